@@ -1,0 +1,47 @@
+Option Explicit On
+Imports System.IO
+Imports System.Windows.Forms
+Module Combine_CSV
+    ''' <summary>
+    ''' If the desktop is the chosen folder, an earlier output file is read back as an input.
+    ''' </summary>
+    Dim OUTpath As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "OUTcsv.csv")
+
+    Public Sub ag()
+        Dim pathstring As String = ""
+        Dim BROW As New FolderBrowserDialog
+        With BROW
+            .RootFolder = Environment.SpecialFolder.Desktop
+            .SelectedPath = "c:\"
+            .Description = "Select the defalt public directory"
+            If .ShowDialog() = DialogResult.OK Then
+                pathstring = .SelectedPath
+                If .SelectedPath.Substring(.SelectedPath.Length - 1, 1) <> "\" Then
+                    pathstring = .SelectedPath & "\"
+                Else
+                    pathstring = .SelectedPath
+                End If
+            End If
+        End With
+        ' Empty only when the dialog was not confirmed with OK.
+        If pathstring = "" Then Return
+        Dim l = System.IO.Directory.GetFiles(pathstring, "*.csv").ToList()
+        If l.Count = 0 Then Return
+        Dim OUTl = File.ReadAllLines(l(0)).ToList()
+        l.RemoveAt(0)
+
+        For Each f In l
+            Dim i As Integer = 0
+            For Each record In File.ReadAllLines(f)
+                Dim a = Split(record, ",")
+                ' Rows pair by position: a file longer than the first throws on OUTl(i), and a
+                ' shorter one leaves the later rows unchanged.
+                OUTl(i) = OUTl(i) & "," & a(a.Length - 1)
+                i = i + 1
+            Next
+        Next
+        File.WriteAllLines(OUTpath, OUTl)
+        End
+    End Sub
+
+End Module

@@ -1,0 +1,3 @@
+Public Class FRMintemedio
+
+End Class

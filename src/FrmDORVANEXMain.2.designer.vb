@@ -1,0 +1,53 @@
+Partial Class FrmDORVANEXMain
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+    Friend WithEvents btn_LogoAction As ToolStripButton
+    Friend WithEvents cboLogoAction As ToolStripComboBox
+    Friend WithEvents TS_RELOAD_DEM As ToolStripButton
+    Friend WithEvents ToolStripTabItem11 As Syncfusion.Windows.Forms.Tools.ToolStripTabItem
+    Friend WithEvents ToolStripEx20 As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents ToolStripButton18 As ToolStripButton
+    Friend WithEvents ToolStripButton19 As ToolStripButton
+    Friend WithEvents ToolStripButton20 As ToolStripButton
+    Friend WithEvents ToolStripButton21 As ToolStripButton
+    Friend WithEvents ToolStripEx21Prod As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents butTactics As ToolStripButton
+    Friend WithEvents TSBtn_Exec_SUM As ToolStripButton
+    Friend WithEvents ToolStripTabItem12 As Syncfusion.Windows.Forms.Tools.ToolStripTabItem
+    Friend WithEvents ToolStripEx23 As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents btn_clear_Dist As ToolStripButton
+    Private WithEvents SupportToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents GenerateExcelTMsToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents OpenStreetViewToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents ImageList1 As ImageList
+    Private WithEvents StreetViewDORVANEX As ToolStripMenuItem
+    Private WithEvents txbDORVANEX As ToolStripMenuItem
+    Private WithEvents GPSDrivingToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents tsmcallMemoryTest As ToolStripMenuItem
+    Private WithEvents SynchDatabaseToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents WebToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents LocalonlineToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents ResearchDevelopToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents MapinfoToolStripMenuItem1 As ToolStripMenuItem
+    Private WithEvents CovexHullToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents TooltipTestToolStripMenuItem1 As ToolStripMenuItem
+    Private WithEvents ImageControlToolStripMenuItem1 As ToolStripMenuItem
+    Private WithEvents BigMapMakerToolStripMenuItem1 As ToolStripMenuItem
+    Private WithEvents ShapeFilesToolStripMenuItem1 As ToolStripMenuItem
+    Private WithEvents ProductionToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents CheckMissingItemsToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents SavePolygonFromKMLToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents TrafficThemeToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents CreateKMLToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents CreateCustomKMLToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents CheckMarketErrorsToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents InsertIntoAreasDFromPolygonToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents SearchLatLatFromAddressToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents NewComboboxToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents VolGraphToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents GeoCodingToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents LoadPOIToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents CompararHistoricosToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents KMLToolStripMenuItem1 As ToolStripMenuItem
+    Private WithEvents JapanTraficoToolStripMenuItem As ToolStripMenuItem
+End Class

@@ -1,0 +1,476 @@
+Imports GMap.NET.WindowsForms.Markers
+Imports Syncfusion.Runtime.Serialization
+
+Partial Public Class FrmDORVANEXMain
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+    Private Sub ToolStripButton3_Click_3(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
+        '' use this event as example to create buffer (polygon)
+
+        Dim route1 As GMap.NET.WindowsForms.GMapPolygon = New GMap.NET.WindowsForms.GMapPolygon(Utilities.pointsBoundary, "polygon") With {
+            .Fill = New SolidBrush(Color.FromArgb(40, Color.Blue)),
+            .Name = "Boundary",
+            .Tag = "Boundary",
+            .Stroke = New Pen(Color.Black, 10),
+            .IsHitTestVisible = True
+            }
+        ' The polygon goes on the shared overlay, where it stays until that overlay is cleared.
+        Utilities.polygons.Polygons.Add(route1)
+        DORVANEXMap.Refresh()
+    End Sub
+    Private Sub TS_BTN_CREATE_BUFFER_Click(sender As Object, e As EventArgs) Handles TS_BTN_CREATE_BUFFER.Click
+        With New Frm_Create_HiWay_Boundary
+            .ini_(DORVANEXMap)
+            .Show()
+            .TopMost = True
+        End With
+    End Sub
+    Private Sub TS_BTN_HIWAY_RPT1_Click(sender As Object, e As EventArgs) Handles TS_BTN_HIWAY_RPT1.Click
+        Dim dt As DataTable
+        Dim ar3(2) As Integer
+        With New frmHighway
+            dt = BD.queryDataTable("Select * From ")
+            .ini_(ar3, 1)
+            .Show()
+        End With
+    End Sub
+    Private Sub DataEntryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+        With New Frm_Traffic_Entry
+            .Show()
+        End With
+    End Sub
+    Private Sub GenerateHeatmapPointsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GenerateHeatmapPointsToolStripMenuItem.Click
+        Create_Heatmap("LOC_VOL")
+    End Sub
+    Private Sub LeafletToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles LeafletToolStripMenuItem.Click
+        Dim leafletWin = New frm_Leaflet()
+        leafletWin.Show()
+    End Sub
+    Private Sub SicomXOMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SicomXOMToolStripMenuItem.Click
+        ' Markers are cleared first so the map shows only stations geocoded in this run.
+        Utilities.objectsMark.Markers.Clear()
+        Dim dt_For_KML As New DataTable
+        With dt_For_KML
+            .Columns.Add("Label1", GetType(String))
+            .Columns.Add("Label2", GetType(String))
+            .Columns.Add("LATY_NUM", GetType(Double))
+            .Columns.Add("LONX_NUM", GetType(Double))
+        End With
+
+        Dim dw As DataRow
+
+        Dim qq1 = "select * From sicom_2018 Where sicom_2018.MAYORISTA_QUE_LE_ABASTECE Like '%PETROMIL%'"
+
+        Dim q1st = DORVANEXInputBox.DORVANEXCollectDataInput1("Choose Items to create KML with via the query below:" & vbCrLf &
+                                                    "Must include Label1, Label2, LONX_NUM, LATY_NUM, Brand ", qq1)
+
+        ' The query must return DIRECCION, CIUDAD, DEPARTAMENTO, RAZON_SOCIAL_OPERADOR,
+        ' NOMBRE_DEL_ESTABLECIMIENTO and sicom_dorvanex_id, since all are read by name below; a
+        ' missing one throws.
+        Dim dt As DataTable = BD.QueryView(q1st)
+
+        For www As Integer = 0 To dt.Rows.Count - 1
+
+            Dim search_string As String = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
+                                           dt.Rows(www).Item("DEPARTAMENTO") & " Colombia"
+
+            Dim addr As New GMap.NET.PointLatLng
+            addr = Geocode_with_Here(search_string)
+
+            ' A latitude of 0 is taken as a failed geocode. Such rows get no marker, no KML row
+            ' and no database update.
+            If addr.Lat <> 0 Then
+                Dim mm0 As New GMap.NET.WindowsForms.Markers.GMarkerGoogle(addr, GMarkerGoogleType.green)
+                mm0.ToolTipText = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine & search_string
+                Utilities.objectsMark.Markers.Add(mm0)
+                dw = dt_For_KML.NewRow
+                dw.Item("Label1") = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine &
+                                     dt.Rows(www).Item("NOMBRE_DEL_ESTABLECIMIENTO")
+                dw.Item("Label2") = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
+                                           dt.Rows(www).Item("DEPARTAMENTO")
+                dw.Item("LATY_NUM") = addr.Lat
+                dw.Item("LONX_NUM") = addr.Lng
+                dt_For_KML.Rows.Add(dw)
+                ' Coordinates are stored by sicom_dorvanex_id, so running the same query again
+                ' overwrites them.
+                BD.QueryUpdate(
+                    "Update sicom_2018 Set LATY_NUM=" & addr.Lat & ", LONX_NUM=" & addr.Lng & " Where sicom_dorvanex_id=" &
+                    dt.Rows(www).Item("sicom_dorvanex_id"))
+            End If
+
+        Next
+
+        ' The KML holds only the rows that were geocoded.
+        Create_Custom_KML(dt_For_KML, True)
+    End Sub
+    Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles TS_SETTINGS_TRAF_DEM.Click
+        With New frmLayerSettings
+            .INI(DORVANEXMap)
+            .ShowDialog()
+        End With
+    End Sub
+    Private Sub ToolStripButton9_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton9.Click
+        Try
+            Dim outlet_location_latitude As Double = DORVANEXMap.Position.Lat
+
+            Dim newloo As New GMap.NET.PointLatLng
+            Dim srcds As GMap.NET.WindowsForms.GMapPolygon
+
+            newloo = DORVANEXMap.Position
+            Dim LNG_For_Isochrone As Double = newloo.Lng
+
+            ' The third argument is TA_Distance scaled by 1000. With TA_UNIT "KM", 5 gives 5000;
+            ' otherwise 5 gives 5/1.609344*1000 ≈ 3106.9.
+            Dim poly As List(Of GMap.NET.PointLatLng) = Generate_Isocrone(outlet_location_latitude,
+                                                                     LNG_For_Isochrone,
+                                                                       If(My.Settings.TA_UNIT = "KM",
+                                                                       My.Settings.TA_Distance * 1000,
+                                                                       My.Settings.TA_Distance / 1.609344 * 1000))
+
+            newloo.Lng = LNG_For_Isochrone
+
+            srcds = New GMap.NET.WindowsForms.GMapPolygon(poly, "polygons") With {
+                .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50,
+                                                         My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
+                .Name = "Isoline",
+                .Stroke = New Pen(Color.Green, 3),
+                .IsHitTestVisible = True
+             }
+            Utilities.polygons.Polygons.Add(srcds)
+
+            DORVANEXMap.Refresh()
+
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+    Private Sub PgPeruToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PgPeruToolStripMenuItem.Click
+        ' Only the LAGAS and NAGAS models open this report; any other model does nothing.
+        If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
+            ' The outlet id is the text before the first "/": "125/North" gives 125, and text
+            ' without a leading number gives 0.
+            Dim item() As String = cboOutlets.Text.Split("/")
+            With New frmOnePagePeru
+                .iniID(Val(item(0)))
+                .Show()
+            End With
+        End If
+    End Sub
+    Private Sub PgParaguayToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PgParaguayToolStripMenuItem.Click
+        If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
+            Dim item() As String = cboOutlets.Text.Split("/")
+            With New frm1P_Paraguay
+                .iniID(Val(item(0)))
+                .Show()
+            End With
+        End If
+    End Sub
+
+    Private Sub SwitchToolStripButton4_Click(sender As Object, e As EventArgs) Handles SwitchToolStripButton4.Click
+        ' The switching flag and the tactic reset are set before any form is closed, including
+        ' this one at the end.
+        Utilities.swtiching_markets = True
+        Utilities.Active_TACTIC_ID = 0
+        ' Walk the open forms from last to first because Close removes a form from OpenForms;
+        ' going forward would skip forms or run past the end. This form, FrmStart and
+        ' DORVANEXAboutBox are left open here.
+        For i = My.Application.OpenForms.Count - 1 To 0 Step -1
+            If Not (My.Application.OpenForms.Item(i) Is Me) And
+                        My.Application.OpenForms.Item(i).Name <> "FrmStart" And
+                        My.Application.OpenForms.Item(i).Name <> "DORVANEXAboutBox" Then
+                '' Close all child forms of the parent.
+                My.Application.OpenForms.Item(i).Close()
+            End If
+        Next
+
+        MyBase.Close()
+    End Sub
+    Private Sub DrawPoliesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DrawPoliesToolStripMenuItem.Click
+        Draw_Polies(DORVANEXMap, "D_Estratos2", "Coords", "Localidad")
+    End Sub
+    Private Sub MatchIncomeBogotaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MatchIncomeBogotaToolStripMenuItem.Click
+
+
+        ' AREA_ID is asked for only while it is 0; later runs reuse the value already entered.
+        If AREA_ID = 0 Then AREA_ID = InputBox("area id?")
+
+        ' Rectangle from SelectedArea with its top-left at (Lat, Lng), going down by HeightLat and
+        ' right by WidthLng, and closed by repeating the first corner. Lat 4.7, Lng -74.1,
+        ' HeightLat 0.1, WidthLng 0.2 give 4.7 -74.1, 4.6 -74.1, 4.6 -73.9, 4.7 -73.9, 4.7 -74.1.
+        ' Only rows of AREA_ID inside it are deleted.
+        Dim qquer = "delete from AREAS_COORDINATES  where  ST_CONTAINS((" _
+                    & "  ST_PolygonFromText('POLYGON((" & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
+                    & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
+                    & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng + DORVANEXMap.SelectedArea.WidthLng) & "," _
+                    & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng + DORVANEXMap.SelectedArea.WidthLng) & "," _
+                    & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "))')    " _
+                    & "), point( Lat, Lon)) and Area_id=" & AREA_ID
+
+        BD.ExecuteQuerytAlter(qquer)
+
+    End Sub
+    Private Sub TS_LBL_STATUS_TextChanged(sender As Object, e As EventArgs) Handles TS_LBL_STATUS.TextChanged
+        If TS_LBL_STATUS.Text.Length = 0 Then
+            Polygon_Enter_id = ""
+        End If
+    End Sub
+    Private Sub FromPOITToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FromPOITToolStripMenuItem.Click
+        ' FileMode.Create overwrites an existing file. The folder setting is joined to the name
+        ' with no separator, so it must end with one.
+        Dim objFileStream As _
+       New System.IO.FileStream(My.Settings.SettingPermissFolder & Utilities.Market_Name & "_Custom_kml.kml", _
+       IO.FileMode.Create, IO.FileAccess.Write)
+        'Create a new StreamWriter object
+        Dim objStreamWriter As New System.IO.StreamWriter(objFileStream, System.Text.Encoding.UTF8)
+        Dim Content As String = "<?xml version=""1.0"" encoding=""utf-8"" standalone=""yes""?>      <kml xmlns=""http://earth.google.com/kml/2.0""> 
+  <Document>  
+  <name>DORVANEX Import</name>
+  <Style id=""My_Style"">
+  <IconStyle> <Icon> <href>http://icons.example/LogoMarkers/ball.png</href> </Icon></IconStyle>
+  </Style>
+    <Style id=""polystyle"">    
+      <LineStyle>   
+        <color>ff7faaff</color>
+      </LineStyle>
+      <PolyStyle>   
+        <fill>0</fill>
+      </PolyStyle>
+    </Style>
+    <Style id=""textstyle"">
+        <IconStyle>
+          <Icon></Icon>
+        </IconStyle>
+        <LabelStyle>
+          <color>ff0000ff</color>
+        </LabelStyle>
+    </Style>
+    <Style id=""pointstyle"">
+        <LabelStyle>
+          <color>ff00ff00</color>
+        </LabelStyle>
+    </Style>"
+        ' This Folder is closed by the closing block after the loop.
+        Content += vbNewLine & "  <Folder>"
+        Content += vbNewLine & "  <name>Layer STORES</name>"
+        objStreamWriter.WriteLine(Content)
+
+
+        Dim qO As String = "Select OUTL_ID, OUTL_NAME,  LONX_NUM, LATY_NUM  From OUTL_POI"
+        Dim q_ As String = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input query:", qO)
+        Dim dt As DataTable = BD.QueryView(q_)
+
+        For Each row In dt.Rows
+
+
+            ' "&" is replaced because a bare ampersand is not valid in XML text. The name is taken
+            ' from the second column by position, and KML coordinates go longitude first.
+            Content = ("     <Placemark>" & vbNewLine &
+            "     <name>" & row(1).ToString.Replace("&", "and") & "        </name>" & vbNewLine &
+            "   <styleUrl> #My_Style</styleUrl>" & vbNewLine &
+            "     <Point>" & vbNewLine &
+            "       <coordinates>" &
+                            row("lonx_num") & "," &
+                            row("laty_num") & ",0</coordinates>" &
+                            vbNewLine &
+            "     </Point>" & vbNewLine &
+            "   </Placemark>")
+
+            objStreamWriter.WriteLine(Content)
+        Next
+
+        Content = ("</Folder>" & vbCr &
+        "  </Document>" & vbCr &
+        "  </kml>")
+
+        objStreamWriter.WriteLine(Content)
+
+        ' Closing the writer also closes the FileStream under it.
+        objStreamWriter.Close()
+
+        MsgBox("finished creating KML...")
+    End Sub
+
+    Private Sub TemplatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TemplatesToolStripMenuItem.Click
+        With New FrmTemplates
+            .ShowDialog()
+        End With
+    End Sub
+    Private Sub PgSinGNVPRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PgSinGNVPRToolStripMenuItem.Click
+        If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
+            Dim item() As String = cboOutlets.Text.Split("/")
+            With New frm1P_SinGNV_PR
+                .iniID(Val(item(0)))
+                .Show()
+            End With
+        End If
+    End Sub
+    Private Sub TSB_LOCATION_INFO_CheckedChanged(sender As Object, e As EventArgs) Handles TSB_LOCATION_INFO.CheckedChanged
+        ' The location-info, new-outlet and POI buttons act as one choice; checking this one
+        ' unchecks the other two.
+        If TSB_LOCATION_INFO.Checked = True Then
+            TSB_NewOutlet.Checked = False
+            TSB_GETPOI.Checked = False
+        End If
+    End Sub
+    Private Sub ToolStripButton16_Click_1(sender As Object, e As EventArgs) Handles TS_BTN_Loasd_Mkt_Dem_Areas.Click
+
+        Cursor = Cursors.WaitCursor
+
+        ' Cleared so areas from an earlier load don't stack with the new ones.
+        Utilities.Demographics_Overlay_areas.Polygons.Clear()
+
+        ' Both branches show a new frmThematicIncome; the default instance is closed first when it
+        ' is visible.
+        If frmThematicIncome Is Nothing Then
+
+            With New frmThematicIncome
+                .Show(Me)
+            End With
+        Else
+            If frmThematicIncome.Visible Then frmThematicIncome.Close()
+
+            With New frmThematicIncome
+                .Show(Me)
+            End With
+        End If
+
+        Display_DEMOG_AREAS(NewCenter, DORVANEXMap, TS_ProgressBar1)   'drag and load
+
+        Cursor = Cursors.Default
+    End Sub
+    Private Sub SaveRibbonToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveRibbonToolStripMenuItem.Click
+        Dim appstate As AppStateSerializer
+        ' Ribbon.xml goes to the current working directory, which need not be the program folder.
+        appstate = New AppStateSerializer(SerializeMode.XMLFile, Environment.CurrentDirectory & "\Ribbon.xml")
+        RibbonControlAdv1.SaveState(appstate)
+        appstate.PersistNow()
+    End Sub
+    Private Sub TS_btn_DrawDemog_for_blue_square_Click(sender As Object, e As EventArgs) Handles TS_btn_DrawDemog_for_blue_square.Click
+        Cursor = Cursors.WaitCursor
+
+        Utilities.Demographics_Overlay_areas.Polygons.Clear()
+
+        If frmThematicIncome Is Nothing Then
+
+            With New frmThematicIncome
+                .Show(Me)
+            End With
+        Else
+            If frmThematicIncome.Visible Then frmThematicIncome.Close()
+
+            With New frmThematicIncome
+                .Show(Me)
+            End With
+        End If
+
+        Display_DEMOG_AREAS_4_BlueSquare(NewCenter, DORVANEXMap, TS_ProgressBar1)
+
+        Cursor = Cursors.Default
+    End Sub
+    Private Sub ToolStripDropDownButton1_Click(sender As Object, e As EventArgs) Handles ToolStripDropDownButton1.Click
+        With New FRM_AREAS_POLYGONS_NEW
+            .INI(DORVANEXMap, Me, photoList)
+            .Show(Me)
+        End With
+    End Sub
+    Private Sub TS_CKBX_Traffic_Visualize_CheckedChanged(sender As Object, e As EventArgs) Handles TS_CKBX_Traffic_Visualize.CheckedChanged
+        If TS_CKBX_Traffic_Visualize.Checked = True Then
+            With New Traffic_Poly_Functions
+                Call .DrawPolyline2(DORVANEXMap)
+            End With
+        Else
+            ' Clears every route in routesOverlay, not only those drawn by DrawPolyline2.
+            Utilities.routesOverlay.Routes.Clear()
+        End If
+    End Sub
+    Private Sub ToolStripButton11_Click(sender As Object, e As EventArgs) Handles TS_btn_Traf_Them_Create.Click
+
+        With New Frm_Traaffic_Theme
+            .INI(DORVANEXMap)
+            .Show()
+        End With
+
+    End Sub
+    Private Sub IsochroneToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles IsochroneToolStripMenuItem.Click
+        Try
+            ' An outlet id with no match throws at Rows(0), and the Catch shows the message.
+            Dim outlet_location_latitude As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows(0).Item(0)
+            Dim Outlet_location_Longitude As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows(0).Item(0)
+
+            Dim srcds = New GMap.NET.WindowsForms.GMapPolygon(Generate_Isocrone(outlet_location_latitude, Outlet_location_Longitude,
+                                                               If(My.Settings.TA_UNIT = "KM",
+                                                                  My.Settings.TA_Distance * 1000,
+                                                                  My.Settings.TA_Distance / 1.609344 * 1000)),
+                                                                 "polygons") With {
+                .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50,
+                                                         My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
+                .Name = "Isoline",
+                .Stroke = New Pen(Color.Green, 3),
+                .IsHitTestVisible = True
+             }
+
+            Utilities.polygons.Polygons.Add(srcds)
+            DORVANEXMap.Refresh()
+
+        Catch ex As Exception
+            MsgBox(ex.Message & vbNewLine)
+        End Try
+    End Sub
+    Private Sub DemandRptToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DemandRptToolStripMenuItem.Click
+        ' An outlet id with no match leaves Rows empty and Rows(0) throws; this handler has no
+        ' Try, unlike the isochrone one.
+        Dim outlet_location_latitude As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows(0).Item(0)
+        Dim Outlet_location_Longitude As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows(0).Item(0)
+        Dim poly As New List(Of GMap.NET.PointLatLng)
+        Dim out_gmap_poly As GMap.NET.WindowsForms.GMapPolygon
+
+        poly = Generate_Isocrone(outlet_location_latitude, Outlet_location_Longitude,
+                                If(My.Settings.TA_UNIT = "KM",
+                                    My.Settings.TA_Distance * 1000,
+                                    My.Settings.TA_Distance / 1.609344 * 1000))
+
+        out_gmap_poly = New GMap.NET.WindowsForms.GMapPolygon(poly, "polygons") With {
+            .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50,
+                                                     My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
+            .Stroke = New Pen(Color.Green, 3),
+            .IsHitTestVisible = True
+        }
+
+        ' Builds WKT from the isochrone points in "lat lng" order, which matches point(LATY_NUM,
+        ' LONX_NUM) in the queries below. Two points give " ST_GEOMFROMTEXT('POLYGON((4.7
+        ' -74.1,4.8 -74.0))')" once the trailing comma is cut.
+        Dim q20 As String = " ST_GEOMFROMTEXT('POLYGON(("
+        For i = 0 To poly.Count - 1
+            q20 += poly(i).Lat & " " & poly(i).Lng & ","
+        Next i
+        q20 = Strings.Left(q20, Len(q20) - 1)
+        q20 += "))')"
+
+        Load_or_Display_Demographic(
+            " where  ST_CONTAINS((Select" & q20 & "), point( LATY_NUM, LONX_NUM)) and (Tactic_ID=" &
+            Utilities.Active_TACTIC_ID & " or (TACTIC_ID=0));")
+
+        ' Inc is the household-weighted mean of median income, SUM(med*hh)/SUM(hh). For example,
+        ' 100 households at 2000 and 300 at 1000 give (200000+300000)/400 = 1250. Unlike the
+        ' demographic load above, these totals are not filtered by Tactic_ID.
+        Dim dt As DataTable =
+                BD.QueryView(
+                    "Select  SUM(D.HSEHLD_CNT) As HHLD, SUM(D.POPULATION_CNT) As Pop, Round(SUM(D.MED_HH_INC_AMT*HSEHLD_CNT)/SUM(D.HSEHLD_CNT),0)  As Inc From D " &
+                    " where  ST_CONTAINS((Select" & q20 & "), point( LATY_NUM, LONX_NUM)) ;")
+        ' The polygon's Name carries the totals so they show with the shape.
+        out_gmap_poly.Name = " HHLD: " & dt.Rows(0)(0) & " POP:   " & dt.Rows(0)(1) & " Inc:  " & dt.Rows(0)(2)
+        Utilities.polygons.Polygons.Add(out_gmap_poly)
+        DORVANEXMap.Refresh()
+    End Sub
+    Private Sub CreateAreasFromFlujosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateAreasFromFlujosToolStripMenuItem.Click
+        ' Territories of 0 or less are skipped. Each remaining territory is passed to setareas
+        ' with LatiY and LongX renamed to laty_num and lonx_num.
+        Dim DT As DataTable = BD.QueryView("select distinct TC_TERRITORY from FLUJOS where TC_TERRITORY>0")
+
+        For I = 0 To DT.Rows.Count - 1
+            setareas("select LatiY as laty_num, LongX as lonx_num, TC_TERRITORY from FLUJOS where TC_TERRITORY= " & DT.Rows(I).Item("TC_TERRITORY"))
+        Next
+        MsgBox("Finished")
+
+    End Sub
+End Class

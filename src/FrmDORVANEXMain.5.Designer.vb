@@ -1,0 +1,52 @@
+Partial Class FrmDORVANEXMain
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents NotifyIcon1 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripEx39 As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Private WithEvents SearchAddressFromLatLonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Settings As System.Windows.Forms.ToolStripButton
+    Private WithEvents MigrarFromOUTLbkpToOUTlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents CMS_LOGO_Action As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents DataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents PhotoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents StreetviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents OutReviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsbRefreshPutlinPoly As System.Windows.Forms.ToolStripButton
+    Private WithEvents PLOTToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents RelocateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ckbx_Draw_Polygon As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ToolStripButtonClearPOI As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBtn_ProcessTac As System.Windows.Forms.ToolStripButton
+    Private WithEvents SetGoogleAddressByLatLonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents OnePagerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripEx21 As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents ToolStripButton13 As System.Windows.Forms.ToolStripButton
+    Private WithEvents CreateKmlFromAREASToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripEx22 As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents TSB_CREATE_THEMATIC_MAP As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS_CKBX_ZOOMToolView As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents TSBTN_QUERY As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ExitToolStripButton54 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripCheckBox1 As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents TSBtn_OfflineMapping As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TSBnt_Unlock As ToolStripButton
+    Friend WithEvents ToolStripEx2 As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents SyncLocal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SynctoWeb As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents tsbExport As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS_btn_ClearRoutes As System.Windows.Forms.ToolStripButton
+    Friend WithEvents timerLoad As System.Windows.Forms.Timer
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+End Class

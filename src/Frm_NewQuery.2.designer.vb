@@ -1,0 +1,56 @@
+Partial Class Frm_NewQuery
+    Inherits Syncfusion.Windows.Forms.MetroForm
+
+    Friend WithEvents SplitContainerAdv1 As Syncfusion.Windows.Forms.Tools.SplitContainerAdv
+    Friend WithEvents SplitContainerAdv2 As Syncfusion.Windows.Forms.Tools.SplitContainerAdv
+    Friend WithEvents SplitContainerAdv3 As Syncfusion.Windows.Forms.Tools.SplitContainerAdv
+    Friend WithEvents SplitContainerAdv4 As Syncfusion.Windows.Forms.Tools.SplitContainerAdv
+    Friend WithEvents Select_str_RT As System.Windows.Forms.RichTextBox
+    Friend WithEvents Label_Select As System.Windows.Forms.Label
+    Friend WithEvents FROM_STR_RT As System.Windows.Forms.RichTextBox
+    Friend WithEvents Where_str As System.Windows.Forms.TextBox
+    Friend WithEvents having_Str As System.Windows.Forms.TextBox
+    Friend WithEvents Orderby_str As System.Windows.Forms.TextBox
+    Friend WithEvents SET_VAR_TXT As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Having As System.Windows.Forms.Label
+    Friend WithEvents Label_OrderBy As System.Windows.Forms.Label
+    Friend WithEvents ToolStripEx_Top As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents TS_btn_Collapse As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TS_DDButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TS_mnu_load As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_Mnu_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_Mnu_SAVE_AS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripEx_Bottom As Syncfusion.Windows.Forms.Tools.ToolStripEx
+    Friend WithEvents TS_CKBX_GEO As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Groupby_str As System.Windows.Forms.TextBox
+    Friend WithEvents Label_GroupBy As System.Windows.Forms.Label
+    Friend WithEvents MiMenu As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents ToolTip1 As ToolTip
+    Friend WithEvents CM_ROUTING As ContextMenuStrip
+    Friend WithEvents TS_mnu_Route As ToolStripMenuItem
+    Friend WithEvents DMD_MENU As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents GetCoordinatesToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents mnuStrip_GeoCode As ContextMenuStrip
+    Friend WithEvents CenterMapToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents PlotToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As HelpProvider
+    Friend WithEvents TS_Mnu_Clear As ToolStripMenuItem
+    Friend WithEvents TS_Mnu_SyntaxT As ToolStripMenuItem
+    Friend WithEvents TS_DDB_Map_Actions As ToolStripDropDownButton
+    Friend WithEvents CirclesToSelectionToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ShowToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents CreateLayerToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents TS_btn_Font As ToolStripButton
+    Friend WithEvents CreateAreaToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip2 As ContextMenuStrip
+    Friend WithEvents TS_MNU_MAP As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip4 As ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem8 As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As ToolStripMenuItem
+    Friend WithEvents TS_btn_Run_Query As ToolStripButton
+    Friend WithEvents TS_MNU_Item_FindAddress As ToolStripMenuItem
+    Friend WithEvents TS_MENU_HIGHWAY As ToolStripMenuItem
+End Class

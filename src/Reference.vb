@@ -1,0 +1,6 @@
+''' <summary>
+''' This class declares no members.
+''' </summary>
+Public Class Reference
+
+End Class

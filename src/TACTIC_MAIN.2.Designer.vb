@@ -1,0 +1,56 @@
+Partial Class TACTIC_MAIN
+    Inherits Syncfusion.Windows.Forms.MetroForm
+
+    Friend WithEvents MultiColumnTreeView1 As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.MultiColumnTreeView
+    Private WithEvents imageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents StatusStripEx1 As Syncfusion.Windows.Forms.Tools.StatusStripEx
+    Friend WithEvents TS_LBL_TACTC As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusStripPanelItem1 As Syncfusion.Windows.Forms.Tools.StatusStripPanelItem
+    Friend WithEvents SearchTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Private WithEvents OUTLET_MENU As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents TSM_EDIT_TAC As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TSM_CENTER_MAP As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TSM_TAC_CHANGES_RPT As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem23 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem24 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ToolStripMenuItem25 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TSM_COPY_OUTL As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TSM_Delete_OUTL As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TACTIC_MENU As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents EjecutarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents tsmDistanceOverride As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ArchivoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents CambiarNombreToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents CopiarToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents EliminarToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents Visualizar_Tactica As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents AnalizarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ChangeFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents tsmTA As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ViewAreaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ViewAreaTop60ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents SaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ClearToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents SelectedShowAndSaveTop60ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents SelectedAllAndSaveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents MarketAnalisysToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents tsmDistanceFlush As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents menuOrderBy As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents OnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents OffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents PlotarEnMapaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents EjecutarToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents LocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents RealToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TacticSummaryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents OrderByNameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents DateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents NameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

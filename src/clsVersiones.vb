@@ -1,0 +1,3 @@
+Public Class clsVersiones
+
+End Class

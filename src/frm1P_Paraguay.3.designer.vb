@@ -1,0 +1,4 @@
+Partial Class frm1P_Paraguay
+    Inherits System.Windows.Forms.Form
+
+End Class

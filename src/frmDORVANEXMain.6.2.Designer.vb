@@ -1,0 +1,4 @@
+Partial Class frmDORVANEXMain
+    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
+
+End Class

@@ -1,0 +1,81 @@
+Partial Class frmGASluanda_Survey
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PrintDialog1 As PrintDialog
+    Friend WithEvents PageSetupDialog1 As PageSetupDialog
+    Friend WithEvents PrintPreviewDialog1 As PrintPreviewDialog
+    Friend WithEvents PrintDocument1 As Printing.PrintDocument
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents Form_Header As Label
+    Friend WithEvents ToolTip1 As ToolTip
+
+
+    Friend WithEvents Save As ToolStripButton
+    Friend WithEvents ErrorCheck As ToolStripButton
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents butDORVANEXPrevious As Button
+    Friend WithEvents butDORVANEXNext As Button
+
+    Friend WithEvents tsbPhoto As ToolStripButton
+    Friend WithEvents TabPage2 As TabPage
+    Friend WithEvents CheckBox12 As CheckBox
+    Friend WithEvents CheckBox51 As CheckBox
+    Friend WithEvents cboCVSBrand As ComboBox
+    Friend WithEvents Label51 As Label
+    Friend WithEvents TextBox55 As TextBox
+    Friend WithEvents TextBox86 As TextBox
+    Friend WithEvents TextBox27 As TextBox
+    Friend WithEvents TextBox34 As TextBox
+    Friend WithEvents TextBox56 As TextBox
+    Friend WithEvents TextBox67 As TextBox
+    Friend WithEvents TextBox73 As TextBox
+    Friend WithEvents TextBox70 As TextBox
+    Friend WithEvents TextBox62 As TextBox
+    Friend WithEvents TextBox69 As TextBox
+    Friend WithEvents TextBox68 As TextBox
+    Friend WithEvents TextBox64 As TextBox
+    Friend WithEvents TextBox61 As TextBox
+    Friend WithEvents TextBox77 As TextBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents Label66 As Label
+    Friend WithEvents Label92 As Label
+    Friend WithEvents Label85 As Label
+    Friend WithEvents Label50 As Label
+    Friend WithEvents Label52 As Label
+    Friend WithEvents Label53 As Label
+    Friend WithEvents CheckBox9 As CheckBox
+    Friend WithEvents CheckBox13 As CheckBox
+    Friend WithEvents CheckBox14 As CheckBox
+    Friend WithEvents Label71 As Label
+    Friend WithEvents CheckBox59 As CheckBox
+    Friend WithEvents CheckBox58 As CheckBox
+    Friend WithEvents CheckBox53 As CheckBox
+    Friend WithEvents CheckBox52 As CheckBox
+    Friend WithEvents CheckBox44 As CheckBox
+    Friend WithEvents CheckBox43 As CheckBox
+    Friend WithEvents CheckBox41 As CheckBox
+    Friend WithEvents CheckBox42 As CheckBox
+    Friend WithEvents CheckBox30 As CheckBox
+    Friend WithEvents CheckBox29 As CheckBox
+    Friend WithEvents CheckBox28 As CheckBox
+    Friend WithEvents CheckBox27 As CheckBox
+    Friend WithEvents Label79 As Label
+    Friend WithEvents CheckBox26 As CheckBox
+    Friend WithEvents CheckBox25 As CheckBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents CheckBox23 As CheckBox
+    Friend WithEvents CheckBox22 As CheckBox
+    Friend WithEvents Label42 As Label
+    Friend WithEvents Label74 As Label
+    Friend WithEvents CheckBox32 As CheckBox
+    Friend WithEvents CheckBox33 As CheckBox
+    Friend WithEvents Label73 As Label
+    Friend WithEvents CheckBox34 As CheckBox
+    Friend WithEvents CheckBox35 As CheckBox
+    Friend WithEvents Label72 As Label
+    Friend WithEvents CheckBox36 As CheckBox
+    Friend WithEvents Label63 As Label
+    Friend WithEvents CheckBox37 As CheckBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents CheckBox38 As CheckBox
+End Class

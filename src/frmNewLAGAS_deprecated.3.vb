@@ -1,0 +1,5 @@
+Partial Public Class frmNewLAGAS_deprecated
+
+    Inherits Syncfusion.Windows.Forms.MetroForm
+
+End Class

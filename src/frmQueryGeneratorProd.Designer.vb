@@ -1,0 +1,57 @@
+Partial Class frmQueryGeneratorProd
+    Inherits Syncfusion.Windows.Forms.MetroForm
+
+    Friend WithEvents MiMenu As ContextMenuStrip
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents CM_ROUTING As ContextMenuStrip
+    Friend WithEvents DMD_MENU As ContextMenuStrip
+    Friend WithEvents mnuStrip_GeoCode As ContextMenuStrip
+    Friend WithEvents SplitContainer1 As SplitContainer
+    Friend WithEvents RadioButton3 As RadioButton
+    Friend WithEvents Label1 As Label
+    Friend WithEvents RadioButton2 As RadioButton
+    Friend WithEvents RadioButton1 As RadioButton
+    Friend WithEvents Groupby_str As TextBox
+    Friend WithEvents PictureBox3 As PictureBox
+    Friend WithEvents Where_str As TextBox
+    Friend WithEvents PictureBox2 As PictureBox
+    Friend WithEvents Orderby_str As TextBox
+    Friend WithEvents PictureBox1 As PictureBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents SelectItems As ComboBox
+    Friend WithEvents Selectable As ComboBox
+    Friend WithEvents DataGridView1 As DataGridView
+    Friend WithEvents DataGridView2 As DataGridView
+    Friend WithEvents SplitContainer2 As SplitContainer
+    Friend WithEvents Label6 As Label
+    Friend WithEvents SET_VAR_TXT As TextBox
+    Friend WithEvents Select_str_RT As RichTextBox
+    Friend WithEvents RichTextBox1 As RichTextBox
+    Friend WithEvents FROM_STR_RT As RichTextBox
+    Friend WithEvents HelpProvider1 As HelpProvider
+    Friend WithEvents Label7 As Label
+    Friend WithEvents having_Str As TextBox
+    Friend WithEvents StatusStrip1 As StatusStrip
+    Friend WithEvents ToolStripPanelItem1 As Syncfusion.Windows.Forms.Tools.ToolStripPanelItem
+    Friend WithEvents TS_CKBX_Columns As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents TS_CKBX_Add_ID As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents ToolStripPanelItem2 As Syncfusion.Windows.Forms.Tools.ToolStripPanelItem
+    Friend WithEvents TS_CKBO_GEOCODE As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents TS_CKBX_DMD_AREAS As Syncfusion.Windows.Forms.Tools.ToolStripCheckBox
+    Friend WithEvents StatusStripPanelItem1 As Syncfusion.Windows.Forms.Tools.StatusStripPanelItem
+    Friend WithEvents TS_ProgressBar1 As ToolStripProgressBar
+    Friend WithEvents TS_StatusLabel1 As ToolStripStatusLabel
+    Private WithEvents MapaToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents FotoToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents DatosToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents QueryToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents LoadQueriesToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents SaveToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents SaveAsToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents ClearToolStripMenuItem As ToolStripMenuItem
+    Private WithEvents PrintToolStripMenuItem2 As ToolStripMenuItem
+End Class
