@@ -29,7 +29,7 @@ Public Module BD
                 bdName = "DORVANEX_USERS"
             Case 1
                 bdName = "DORVANEX_USERS"
-                SOURCE = "203.0.113.10"
+                SOURCE = My.Settings.DefaultBDsource
                 UID = "DORVANEX_REMOTE"
                 PWD = "<DB_PASSWORD>"
                 PORT = "3306"

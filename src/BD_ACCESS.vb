@@ -2,6 +2,7 @@ Imports System
 Imports System.Data.OleDb
 Imports System.Data
 
+Namespace Jet ' kept apart so the program's unqualified calls resolve to BD
 ''' <summary>
 ''' Every call shares the single Cnx field, so one call must finish before the next one replaces it
 ''' with a new connection.
@@ -213,3 +214,4 @@ Public Module BD_ACCESS
     End Function
 
 End Module
+End Namespace

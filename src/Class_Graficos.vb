@@ -144,11 +144,11 @@ Public Class Traffic_Poly_Functions
 
             For i = 0 To qryFlowCords.Rows.Count - 1
 
-                Dim originalLatLng As New LatLng(qryFlowCords(i).Item("lat1"), qryFlowCords(i).Item("lon1"))
-                Dim destinationLatLng As New LatLng(qryFlowCords(i).Item("lat2"), qryFlowCords(i).Item("lon2"))
+                Dim originalLatLng As New LatLng(qryFlowCords.Rows(i).Item("lat1"), qryFlowCords.Rows(i).Item("lon1"))
+                Dim destinationLatLng As New LatLng(qryFlowCords.Rows(i).Item("lat2"), qryFlowCords.Rows(i).Item("lon2"))
                 Dim myKey As String = "YOUR_GOOGLE_API_KEY"
                 Dim routeDirections As RouteDirections = New RouteDirections(myKey)
-                Dim myroute As Route = routeDirections.GetRoute(True, New Location(originalLatLng), New Location(destinationLatLng))
+                Dim myroute As Route = routeDirections.GetRoute(True, New GoogleDirections.Location(originalLatLng), New GoogleDirections.Location(destinationLatLng))
 
 
                 Try

@@ -112,7 +112,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         TS_ZoomContol.Visible = TS_CKBX_ZOOMToolView.Checked
     End Sub
-    Private Sub IncomeToSquareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IncomeToSquareToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IncomeToSquareToolStripMenuItem.Click
 
         Dim selectedArea As RectLatLng? = Nothing
         selectedArea = DORVANEXMap.SelectedArea
@@ -177,7 +177,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         FRM.Show()
     End Sub
     Private Sub Btn_New_Quad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim FRM As New Frm_Smart_Quad
+        Dim FRM As New Frm_Smart_Quad2
         With FRM
             .iniMap(DORVANEXMap)
             .Quadini(4, AREA_ID, 0)

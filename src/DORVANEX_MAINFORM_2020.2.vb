@@ -93,6 +93,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
     Public Sub New()
         InitializeComponent()
+        AddHandler Utilities.blinkTimer.Tick, AddressOf blinkTimer_Tick
     End Sub
 
     ''' <summary>
@@ -100,6 +101,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
     ''' </summary>
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        RemoveHandler Utilities.blinkTimer.Tick, AddressOf blinkTimer_Tick
         ' Finally makes sure the base form is disposed even if disposing the components throws.
         Try
             ' Components are released only on an explicit Dispose, not from the finalizer, and

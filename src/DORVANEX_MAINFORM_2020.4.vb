@@ -461,8 +461,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 If _AppID = 4 Then
                     ' The Items lookup by name returns Nothing when there is no such item, which
                     ' is why each one is checked first.
-                    If CMS_LOGO_Action.Items("Demand Rpt") IsNot Nothing Then CMS_LOGO_Action.Items("Demand Rpt").Visible = False
-                    If CMS_LOGO_Action.Items("Isochrone") IsNot Nothing Then CMS_LOGO_Action.Items("Isochrone").Visible = False
+                    If CMS_LOGO_Action.Items("DemandRptToolStripMenuItem") IsNot Nothing Then CMS_LOGO_Action.Items("DemandRptToolStripMenuItem").Visible = False
+                    If CMS_LOGO_Action.Items("IsochroneToolStripMenuItem") IsNot Nothing Then CMS_LOGO_Action.Items("IsochroneToolStripMenuItem").Visible = False
                 End If
             Else
                 ' Users of this group keep tsAutomaticTactic visible; every other user outside the
@@ -473,8 +473,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 End If
                 CkBxNewTraffic.Visible = False
                 txbDORVANEX.Visible = False
-                If CMS_LOGO_Action.Items("PLOT") IsNot Nothing Then CMS_LOGO_Action.Items("PLOT").Visible = False
-                If CMS_LOGO_Action.Items("RELOCATE") IsNot Nothing Then CMS_LOGO_Action.Items("RELOCATE").Visible = False
+                If CMS_LOGO_Action.Items("PLOTToolStripMenuItem") IsNot Nothing Then CMS_LOGO_Action.Items("PLOTToolStripMenuItem").Visible = False
+                If CMS_LOGO_Action.Items("RelocateToolStripMenuItem") IsNot Nothing Then CMS_LOGO_Action.Items("RelocateToolStripMenuItem").Visible = False
             End If
 
             With DORVANEXMap

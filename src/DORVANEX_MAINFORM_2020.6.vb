@@ -415,6 +415,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
             Me.TS_CKBX_Traffic_Visualize = New ToolStripButton With {
                 .AutoSize = True,
+                .CheckOnClick = True,
                 .Text = "Visualize",
                 .DisplayStyle = ToolStripItemDisplayStyle.ImageAndText,
                 .Size = New System.Drawing.Size(69, 33),
@@ -1479,7 +1480,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         Clear_Tactics_TS_btn = CType(TS_CLEAR_PAN.Items(8), ToolStripButton)
 
 
-        AddHandler Clear_Markers_TS_btn.Click, AddressOf Distance_Clear_TS_BTN_Click
+        AddHandler Clear_Markers_TS_btn.Click, AddressOf Markers_Clear_TS_BTN_Click
         AddHandler Clear_Polygons_TS_btn.Click, AddressOf Polygons_Clear_TS_BTN_Click
         AddHandler Clear_Circles_TS_btn.Click, AddressOf Circles_Clear_TS_BTN_Click
         AddHandler Clear_Distance_TS_btn.Click, AddressOf Distance_Clear_TS_BTN_Click

@@ -215,7 +215,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
                     Case "NEW QUAD"
-                        Dim f2 As New Frm_Smart_Quad
+                        Dim f2 As New Frm_Smart_Quad2
                         DR = BD.queryDataTable("Select AREA_ID FROM AREAS Where OUTL_ID=" & Outlet_Clicked)
                         If DR.Rows.Count > 0 Then
                             AREA_ID = DR.Rows(0).Item(0)

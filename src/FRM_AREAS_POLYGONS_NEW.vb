@@ -901,13 +901,13 @@ Public Class FRM_AREAS_POLYGONS_NEW
         ' otherwise the form is opened for the area alone.
         If Tact > 0 Then
             With Frm
-                .IS_THIS_A_AREA_IN_TACTIC(AREA_ID) = Active_TACTIC_ID
+                .set_IS_THIS_A_AREA_IN_TACTIC(AREA_ID, Active_TACTIC_ID)
                 .INI(_myBCGmap)
                 .Show()
             End With
         Else
             With Frm
-                .is_an_Area = AREA_ID
+                .set_is_an_Area(AREA_ID)
                 .INI(_myBCGmap)
                 .Show()
             End With
@@ -1047,7 +1047,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
 
     End Sub
     Private Sub SmartQuadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SmartQuadToolStripMenuItem.Click
-        Dim Smart As New Frm_Smart_Quad
+        Dim Smart As New Frm_Smart_Quad2
         AREA_ID = Clicked_Polygon_Node
 
         With Smart

@@ -27,7 +27,7 @@ Public Class FRM_RUN_PZ
     End Sub
 
     Private Sub FRM_RUN_PZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        DORVANEX_SKIN.DORVANEX_background(Me)
+        DORVANEX_SKIN.DORVANEX_background(Me, "")
 
         ' Both stay hidden until a run for all outlets shows them.
         Me.StatusStripProgressBar1.Visible = False

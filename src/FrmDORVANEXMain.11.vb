@@ -18,144 +18,12 @@ Imports System.Text
 Partial Public Class FrmDORVANEXMain
     Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
-    Private Sub FromPriceCompletoPRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FromPriceCompletoPRToolStripMenuItem.Click
-        ' FileMode.Create overwrites any earlier Price.kml in the settings folder. The settings
-        ' value must end with a path separator, because the file name is appended directly.
-        Dim aFileStream As New FileStream(My.Settings.SettingPermissFolder & "Price.kml", FileMode.Create, FileAccess.Write)
-        Dim aStreamWriter As New StreamWriter(aFileStream, System.Text.Encoding.UTF8)
-        Dim Zone_Style As String = ""
-        ' The header defines My_Style and My_Style2, which the placemarks refer to by id. It also
-        ' opens the Folder, Document and kml elements that the footer closes.
-        Dim Buffer As String = "<?xml version=""1.0"" encoding=""utf-8"" standalone=""yes""?>      <kml xmlns=""http://earth.google.com/kml/2.0""> " & Chr(13) &
-"  <Document>  " & Chr(13) &
-"  <name>Mapinfo Import</name>   " & Chr(13) &
-"  <Style id=""My_Style""> " & Chr(13) &
-"  <IconStyle> <Icon> <href>https://markers.example/LogoMarkers/symbol_dollar.png</href> </Icon></IconStyle>     " & Chr(13) &
-"  </Style>    " & Chr(13) &
-"      <Style id=""My_Style2"">      " & Chr(13) &
-"  <IconStyle> <Icon> <href>https://markers.example/LogoMarkers/symbol_dollar1.png</href> </Icon></IconStyle>     " & Chr(13) &
-"  </Style>    " & Chr(13) &
-"    <Style id=""polystyle"">    " & Chr(13) &
-"      <LineStyle>   " & Chr(13) &
-"        <color>ff7faaff</color> " & Chr(13) &
-"      </LineStyle>  " & Chr(13) &
-"      <PolyStyle>   " & Chr(13) &
-"        <fill>0</fill>    " & Chr(13) &
-"      </PolyStyle>  " & Chr(13) &
-"    </Style>  " & Chr(13) &
-"    <Style id=""textstyle"">    " & Chr(13) &
-"        <IconStyle> " & Chr(13) &
-"          <Icon></Icon>   " & Chr(13) &
-"        </IconStyle>      " & Chr(13) &
-"        <LabelStyle>      " & Chr(13) &
-"          <color>ff0000ff</color>     " & Chr(13) &
-"        </LabelStyle>     " & Chr(13) &
-"    </Style>  " & Chr(13) &
-"    <Style id=""pointstyle"">   " & Chr(13) &
-"        <LabelStyle>      " & Chr(13) &
-"          <color>ff00ff00</color>     " & Chr(13) &
-"        </LabelStyle>     " & Chr(13) &
-"    </Style>  " & Chr(13) &
-"  <Folder>    " & Chr(13) &
-"  <name>Layer STORES</name>     "
-        aStreamWriter.WriteLine(Buffer)
-        Dim SQ As String
-        ' The inner join drops any price row whose OUTL_ID has no OUTL record, so those outlets
-        ' get no coordinates and no placemark.
-        SQ = "select PRECIOS_COMPLETOS.OUTL_ID,REGU,PREM,DSL,REGU1,PREM1,DSL1 ,OUTL.LATY_NUM,OUTL.Lonx_num  from PRECIOS_COMPLETOS inner join OUTL on OUTL.outl_id=PRECIOS_COMPLETOS.OUTL_ID"
-        Dim Tb As DataTable = BD.QueryView(SQ)
-        Dim row As Object
-
-        For Each row In Tb.Rows
-            ' Outlets with any positive current price (REGU, PREM or DSL) get My_Style. All others
-            ' fall back to the REGU1/PREM1/DSL1 columns and get My_Style2. NZ treats null as 0.
-            If (NZ(row("REGU"), 0) > 0) Or (NZ(row("PREM"), 0) > 0) Or (NZ(row("DSL"), 0) > 0) Then
-                Dim LBL_desc = ""
-                If (NZ(row("REGU"), 0) > 0) Then
-                    ' Only positive prices are listed. For example, REGU 0, PREM null and DSL 3.5
-                    ' give the label " - DSL 3.5". With no positive price, the name is just
-                    ' OUTL_ID.
-                    LBL_desc = LBL_desc & (" - REG " & NZ(row("REGU"), 0))
-                End If
-                If (NZ(row("PREM"), 0) > 0) Then
-                    LBL_desc = LBL_desc & (" - PREM " & NZ(row("PREM"), 0))
-                End If
-                If (NZ(row("DSL"), 0) > 0) Then
-                    LBL_desc = LBL_desc & (" - DSL " & NZ(row("DSL"), 0))
-                End If
-                ' CDATA keeps characters in the id or label from breaking the XML. KML coordinates
-                ' are written longitude first, then latitude, then altitude 0.
-                Buffer = " <Placemark> " & Chr(13) &
-"       <name>    " & Chr(13) &
-"         <![CDATA[" & row("OUTL_ID") & LBL_desc & "]]>   " & Chr(13) &
-"       </name>   " & Chr(13) &
-"       <LookAt>  " & Chr(13) &
-"         <longitude>" & Chr(13) & row("lonx_num") & Chr(13) &
-"</longitude>     " & Chr(13) &
-"         <latitude>" & Chr(13) & row("laty_num") & Chr(13) &
-"</latitude>      " & Chr(13) &
-"         <range>1000</range> " & Chr(13) &
-"         <tilt>0</tilt>      " & Chr(13) &
-"         <heading>0</heading>      " & Chr(13) &
-"       </LookAt> " & Chr(13) &
-"     <styleUrl> #My_Style</styleUrl>     " & Chr(13) &
-"       <Point>   " & Chr(13) &
-"         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & Chr(13) &
-"       </Point>  " & Chr(13) &
-"     </Placemark>      "
-                aStreamWriter.WriteLine(Buffer)
-            Else
-                ' This branch is also reached when all six price columns are zero or null. Such
-                ' outlets still get a My_Style2 placemark with an empty label.
-                Dim LBL_desc = ""
-                If (NZ(row("REGU1"), 0) > 0) Then
-                    LBL_desc = LBL_desc & (" - REG " & NZ(row("REGU1"), 0))
-                End If
-                If (NZ(row("PREM1"), 0) > 0) Then
-                    LBL_desc = LBL_desc & (" - PREM " & NZ(row("PREM1"), 0))
-                End If
-                If (NZ(row("DSL1"), 0) > 0) Then
-                    LBL_desc = LBL_desc & (" - DSL " & NZ(row("DSL1"), 0))
-                End If
-                Buffer = " <Placemark> " & Chr(13) &
-"       <name>    " & Chr(13) &
-"       <![CDATA[" & row("OUTL_ID") & Chr(13) & LBL_desc & "]]>    " & Chr(13) &
-"       </name>   " & Chr(13) &
-"       <LookAt>  " & Chr(13) &
-"         <longitude>" & Chr(13) & row("lonx_num") & Chr(13) &
-"</longitude>     " & Chr(13) &
-"         <latitude>" & Chr(13) & row("laty_num") & Chr(13) &
-"</latitude>      " & Chr(13) &
-"         <range>1000</range> " & Chr(13) &
-"         <tilt>0</tilt>      " & Chr(13) &
-"         <heading>0</heading>      " & Chr(13) &
-"       </LookAt> " & Chr(13) &
-"     <styleUrl> #My_Style2</styleUrl>    " & Chr(13) &
-"       <Point>   " & Chr(13) &
-"         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & Chr(13) &
-"       </Point>  " & Chr(13) &
-"     </Placemark>      "
-                aStreamWriter.WriteLine(Buffer)
-            End If
-        Next
-
-        ' These closing tags must match the elements opened in the header.
-        Buffer = "   </Folder>   " & Chr(13) &
-"  </Document> " & Chr(13) &
-"  </kml>      "
-        aStreamWriter.WriteLine(Buffer)
-        ' Closing the writer also closes the FileStream underneath it, and it flushes the text
-        ' that has been buffered.
-        aStreamWriter.Close()
-        MsgBox("finished")
-    End Sub
-
     Private Sub ObjectMarkToolStripMenuItem_Click(sender As Object, e As EventArgs)
 
 
     End Sub
 
-    Private Sub ToolStripButton16_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton16_Click(sender As Object, e As EventArgs) Handles btn_ReloadOutl.Click
         ' Only user type 2 reads the main tactic from SETTINGS. A null or zero value falls back to
         ' the base case.
         If ApplicationUserTypeID = 2 Then
@@ -177,7 +45,7 @@ Partial Public Class FrmDORVANEXMain
 
 
     End Sub
-    Private Sub ToolStripButton15_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton15_Click(sender As Object, e As EventArgs) Handles ToolStripButton15.Click
         ' The traffic layer is cleared before reloading so its items are not drawn twice.
         Traffic_Overlay.Clear()
         DORVANEXMap.Refresh()
@@ -203,7 +71,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
     Private Sub ToolStripButton19_Click(sender As Object, e As EventArgs) Handles ToolStripButton19.Click
-        frmShowZones1 = New Frm_ZONES_DISPLAYvb
+        frmShowZones1 = New Frm_TA_PRICES
         With frmShowZones1
             .INI(DORVANEXMap)
             .Show(Me)
@@ -232,13 +100,13 @@ Partial Public Class FrmDORVANEXMain
         TS_LBL_STATUS.Text = "Distance: 0"
     End Sub
 
-    Private Sub ToolStripLabel1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripLabel1_Click(sender As Object, e As EventArgs) Handles ToolStripLabel1.Click
         Dim Deb As New Frm_Overlay_Control
         Deb.ini_(DORVANEXMap, Me)
         Deb.Show()
     End Sub
 
-    Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton9_Click(sender As Object, e As EventArgs) Handles TSBtn_Traslations.Click
         Try
             Dim frm As New frmTranslation
             frm.ShowDialog()
@@ -282,7 +150,7 @@ Partial Public Class FrmDORVANEXMain
 
     End Sub
 
-    Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton7_Click(sender As Object, e As EventArgs) Handles TSBtn_Market_Review.Click
         Dim frm As New MARKET_REVIEW
         With frm
             Call .ini_(0, DORVANEXMap, Active_TACTIC_ID)
@@ -290,7 +158,7 @@ Partial Public Class FrmDORVANEXMain
         End With
     End Sub
 
-    Private Sub Btn_OUTLET_REVIEW(sender As Object, e As EventArgs)
+    Private Sub Btn_OUTLET_REVIEW(sender As Object, e As EventArgs) Handles TSBtn_OUT_REview.Click
         Try
             ' With nothing selected, the first outlet is chosen. On an empty list this throws, and
             ' the Catch below reports it.
@@ -316,7 +184,7 @@ Partial Public Class FrmDORVANEXMain
         End Try
     End Sub
 
-    Private Sub ToolStripTabItem1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripTabItem1_Click(sender As Object, e As EventArgs) Handles TS_TAB_PREFERENCES.Click
 
         ' Only these five settings values change the label. Any other value leaves its text as it
         ' was.
@@ -342,7 +210,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
     Private Sub btn_Smart_Quad_Click(sender As Object, e As EventArgs) Handles TS_btn_Quad.Click
-        Dim deb As New Frm_Smart_Quad
+        Dim deb As New Frm_Smart_Quad2
         With deb
             Call .iniMap(DORVANEXMap)
             Call .Quadini(4, AREA_ID, 0)

@@ -24,7 +24,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub TSB_Choose_Label_Click_1(sender As Object, e As EventArgs)
+    Private Sub TSB_Choose_Label_Click_1(sender As Object, e As EventArgs) Handles TSB_Choose_Label.Click
         Dim f As New FrmSelectLabels
         f.INI(False, DORVANEXMap)
 
@@ -141,7 +141,7 @@ Partial Public Class FrmDORVANEXMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ToolStripButton10_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton10_Click(sender As Object, e As EventArgs) Handles TSBtn_Routing.Click
 
     End Sub
 
@@ -255,7 +255,7 @@ Partial Public Class FrmDORVANEXMain
         Dim IsoPolys As New IsoChrones
         IsoPolys.Calc_ISO_DIST(DORVANEXMap.Position.Lat, DORVANEXMap.Position.Lng, My.Settings.TA_Distance)
     End Sub
-    Private Sub OverlayToolStripButton66_Click(sender As Object, e As EventArgs)
+    Private Sub OverlayToolStripButton66_Click(sender As Object, e As EventArgs) Handles OverlayToolStripButton66.Click
         With New frmPICTURElayers
             .ini_(DORVANEXMap)
             .Show()
@@ -294,7 +294,7 @@ Partial Public Class FrmDORVANEXMain
         objectsMark.Markers.Clear()
     End Sub
 
-    Private Sub FindAddressToolStripButton14_Click(sender As Object, e As EventArgs)
+    Private Sub FindAddressToolStripButton14_Click(sender As Object, e As EventArgs) Handles TSBtn_FindAddress.Click
         Try
             If frmFindAddress1.CanFocus = False Then
                 frmFindAddress1 = New frmFindAddress
@@ -320,55 +320,6 @@ Partial Public Class FrmDORVANEXMain
             .Top = Me.Top
             .Left = Me.Left
         End With
-    End Sub
-
-    Private Sub MigrarFromOUTLbkpToOUTlToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MigrarFromOUTLbkpToOUTlToolStripMenuItem.Click
-
-
-        Try
-            Dim tablita As String = InputBox("from what table.  example: SAPPORO_2017.OUTL", "Table")
-
-
-            Dim outl_id As String = ""
-
-            Dim TAB_OUTL_1 As DataTable
-            TAB_OUTL_1 = BD.QueryView("select * from OUTL limit 0")
-            Dim TAB_OUTL_2 As DataTable
-            TAB_OUTL_2 = BD.QueryView("Select * from " & tablita & " limit 0")
-            Dim missing As String = ""
-            Dim Col_string_INSERT As String = "INSERT into OUTL ("
-            Dim Col_string_SELECT As String = " select "
-
-            For Each column1 As DataColumn In TAB_OUTL_1.Columns
-                Dim existo As Boolean = False
-                For Each column2 As DataColumn In TAB_OUTL_2.Columns
-
-                    If column1.ColumnName.ToUpper = column2.ColumnName.ToUpper Then
-                        Col_string_INSERT += "`" & column2.ColumnName & "`,"
-                        Col_string_SELECT += "`" & column1.ColumnName & "`,"
-                        existo = True
-                        TAB_OUTL_2.Columns.Remove(column2.ColumnName)
-                        Exit For
-                    End If
-
-                Next
-                If existo = False Then
-                    missing += column1.ColumnName & "     "
-                End If
-
-            Next
-            Col_string_INSERT = Col_string_INSERT.Substring(0, Col_string_INSERT.Length - 1) & ")" & vbCr
-            Col_string_SELECT = Col_string_SELECT.Substring(0, Col_string_SELECT.Length - 1) & " from " + tablita
-
-
-            Dim STR As String = Col_string_INSERT & Col_string_SELECT
-            Clipboard.Clear()
-            Clipboard.SetText(STR)
-            MsgBox("done")
-        Catch ex As Exception
-            MsgBox(ex.Message)
-        End Try
-
     End Sub
 
     Private Sub Settings_Click(sender As Object, e As EventArgs) Handles Settings.Click

@@ -13,7 +13,7 @@ Partial Public Class FrmDORVANEXMain
     Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
 
-    Private Sub DORVANEXMap_MouseClick(sender As Object, e As MouseEventArgs)
+    Private Sub DORVANEXMap_MouseClick(sender As Object, e As MouseEventArgs) Handles DORVANEXMap.MouseClick
 
         If clickOnMarker = True Then
             clickOnMarker = False

@@ -19,53 +19,6 @@ Imports Http_functions
 Partial Public Class FrmDORVANEXMain
 	Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
-	Private Sub PLOTToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PLOTToolStripMenuItem.Click
-		Try
-			Dim address As String
-
-			If Model = "JPCST" Then
-				' Column 0 is ADDRESS. If no OUTL row matches, Rows(0) throws and the Catch shows
-				' the message.
-				address = BD.QueryView("Select ADDRESS, OUTL_NAME from OUTL Where OUTL_ID=" & CLng(Outlet_Clicked)).Rows(0)(0)
-			ElseIf Model = "LAGAS" Then
-				address = Class1.NZ(BD.QueryView("Select Concat(ADDRESS, ',',Municipio,',',Departamento ) As Address From OUTL Where OUTL_ID=" & CLng(Outlet_Clicked)).Rows(0)(0), "")
-			Else
-				address = Class1.NZ(BD.QueryView("Select Concat(ADDRESS, ',',Municipio,',',Departamento) As Address From OUTL Where OUTL_ID=" & CLng(Outlet_Clicked)).Rows(0)(0), "")
-			End If
-
-			' An empty address stops here, before the geocoder is called.
-			If address = "" Then
-				MsgBox("Outlet's Address is missing...")
-				Exit Sub
-			End If
-
-			Dim status1 As GeoCoderStatusCode = GeoCoderStatusCode.UNKNOWN_ERROR
-			Dim pos1 = GMapProviders.GoogleMap.GetPoint(address, status1)
-
-			Dim marker As GMarkerGoogle
-
-			' The green marker and the recentring happen only when geocoding returned a point with
-			' status OK.
-			If (pos1.HasValue AndAlso status1 = GeoCoderStatusCode.OK) Then
-
-				marker = New GMarkerGoogle(pos1.Value, GMarkerGoogleType.green)
-
-				marker.ToolTipText = address
-				objectsMark.Markers.Add(marker)
-
-				DORVANEXMap.Position = New PointLatLng(Double.Parse(pos1.Value.Lat, Globalization.CultureInfo.InvariantCulture), Double.Parse(pos1.Value.Lng, Globalization.CultureInfo.InvariantCulture))
-
-			End If
-
-			marker = New GMarkerGoogle(pos1.Value, GMarkerGoogleType.blue_dot)
-
-			marker.ToolTipText = address
-			objectsMark.Markers.Add(marker)
-		Catch ex As Exception
-			MsgBox(ex.Message)
-		End Try
-	End Sub
-
 
     Private Sub RelocateToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RelocateToolStripMenuItem.Click
         TS_LBL_STATUS.Text = "Relocating " & Outlet_Clicked

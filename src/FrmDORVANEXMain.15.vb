@@ -6,11 +6,6 @@ Imports ZALLALIA.MYBCG.NET
 Partial Public Class FrmDORVANEXMain
     Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
-    Private Sub SetGoogleAddressByLatLonToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SetGoogleAddressByLatLonToolStripMenuItem.Click
-        Dim frm As New frmGoogleAddress
-        frm.ShowDialog()
-    End Sub
-
     Private Sub ToolStripButton14_Click(sender As Object, e As EventArgs) Handles ToolStripButton14.Click
         Dim FrmTactic As New Frm_View_tactic_Results
         FrmTactic.Show(Me)
@@ -43,6 +38,7 @@ Partial Public Class FrmDORVANEXMain
 
     End Sub
 
+
     Private Sub OnePagerToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OnePagerToolStripMenuItem.Click
 
         ' The outlet text is expected to start with the id before a "/". Val reads the leading
@@ -56,93 +52,6 @@ Partial Public Class FrmDORVANEXMain
         frm.iniID(tmpID)
 
         frm.Show(Me)
-
-    End Sub
-
-    Private Sub CreateKmlFromAREASToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateKmlFromAREASToolStripMenuItem.Click
-        ' FileMode.Create overwrites any existing POLYGONE.kml. The settings folder is joined
-        ' without a separator, so it has to end with one.
-        Dim fs As FileStream = New FileStream(My.Settings.SettingPermissFolder & "POLYGONE.kml", FileMode.Create, FileAccess.Write)
-
-        ' Write the data to the file, byte by byte.
-        Dim myStreamWriter As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
-        Dim mystring As String = "<?xml version=""1.0"" encoding=""utf-8""?> " & _
-" <kml xmlns=""http://www.opengis.net/kml/2.2"">" & _
-"  <Document>" & _
-"  <name>DORVANEX</name>" & _
-" "
-        myStreamWriter.WriteLine(mystring)
-        Dim mydt As DataTable = BD.QueryView("select " & _
-                    "Area_Name,Lat,Lon,SeqNum from AREAS inner join AREAS_COORDINATES on AREAS_COORDINATES.area_id=AREAS.area_id " & _
-                    "where AREAS.level2 like ' LIMA' " & _
-                    "order by Area_Name,SeqNum ")
-        Dim tmpAreaName As String = ""
-        Dim tmpCount As Integer = 0
-        For Each mrow In mydt.Rows
-
-            ' The rows are sorted by Area_Name then SeqNum, so a change of name starts a new
-            ' Placemark. Its points are then written in sequence order.
-            If tmpAreaName <> mrow("Area_Name") Then
-                tmpAreaName = mrow("Area_Name")
-                ' tmpCount is 0 only on the first row. There is no earlier Placemark to close
-                ' then.
-                If tmpCount = 0 Then
-
-                Else
-                    mystring = "   </coordinates>    " & vbCr & _
-                               "  </LinearRing>     " & vbCr & _
-                               "  </outerBoundaryIs>      " & vbCr & _
-                               "  </Polygon>  " & vbCr & _
-                               "  </Placemark>      "
-                    myStreamWriter.WriteLine(mystring)
-                End If
-                mystring = " <Placemark> " & vbCr & _
-                              "     <name>" & tmpAreaName & "</name>      " & vbCr & _
-                              "     <Style>     " & vbCr & _
-                              "     <PolyStyle> " & vbCr & _
-                               "     <color>7fff8080</color> " & vbCr & _
-                               "     </PolyStyle>      " & vbCr & _
-                              "     </Style>    " & vbCr & _
-                              "     <Region>    " & vbCr & _
-                               "     </Region>   " & vbCr & _
-                             "     <Polygon>   " & vbCr & _
-                              "     <outerBoundaryIs> " & vbCr & _
-                              "     <LinearRing>      " & vbCr & _
-                               "     <coordinates>     "
-                myStreamWriter.WriteLine(mystring)
-
-            End If
-            tmpCount += 1
-            ' KML lists coordinates as longitude,latitude, the reverse of the query's column
-            ' order.
-            mystring = mrow("lon") & "," & mrow("lat") & " "
-
-            myStreamWriter.WriteLine(mystring)
-        Next
-
-        ' Closes the last open Placemark and the document.
-        mystring = "   </coordinates>    " & vbCr & _
-                               "   </LinearRing>     " & vbCr & _
-                               "   </outerBoundaryIs>      " & vbCr & _
-                               "   </Polygon>  " & vbCr & _
-                               "   </Placemark>      " & vbCr & _
-                                "   </Document> </kml>      "
-
-        myStreamWriter.WriteLine(mystring)
-
-        myStreamWriter.Close()
-
-        MsgBox("finished")
-    End Sub
-
-
-    Private Sub OffLineMappingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OffLineMappingToolStripMenuItem.Click
-
-        Dim FrmNewOutlet As New FrmOutletsControl_deprecated
-
-        FrmNewOutlet.INI(DORVANEXMap)
-        FrmNewOutlet.Show(Me)
-
 
     End Sub
 
@@ -368,47 +277,6 @@ Partial Public Class FrmDORVANEXMain
         Ckbx_OUTL_SQUARES.Checked = True
     End Sub
 
-    Private Sub RenamePhotosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RenamePhotosToolStripMenuItem.Click
-        Dim tmpPath As String = My.Settings.SettingPermissFolder
-        Dim info As New System.IO.DirectoryInfo(tmpPath)
-        Dim fileInfo As System.IO.FileInfo() = info.GetFiles()
-        Dim file As System.IO.FileInfo
-        Dim tmpDt As DataTable = BD.QueryView("select outl_id, CLNT_OUTL_ID from OUTL Order by OUTL_ID")
-        For Each file In fileInfo
-            Dim tmpFileName As String = file.Name
-
-            ' Only an exact ".JPG" or ".jpg" extension is stripped. Any other file keeps its
-            ' extension and then fails the numeric check.
-            If tmpFileName.Substring(tmpFileName.Length - 4, 4) = ".JPG" Then tmpFileName = tmpFileName.Replace(".JPG", "").Trim _
-        Else If tmpFileName.Substring(tmpFileName.Length - 4, 4) = ".jpg" Then tmpFileName = tmpFileName.Replace(".jpg", "").Trim
-            ' "(Copy)" is removed so a copied photo maps to the same outlet as its original.
-            tmpFileName = tmpFileName.Replace("(Copy)", "").Trim
-            If IsNumeric(tmpFileName) Then
-                ' The file name is taken as a CLNT_OUTL_ID. Only the first matching outlet is
-                ' used.
-                Dim tmpArr As DataRow() = tmpDt.Select("CLNT_OUTL_ID = " & tmpFileName)
-                If tmpArr.Count > 0 Then
-                    Dim tmpID As Integer = tmpArr(0)("outl_id")
-                    Try
-                        ' File.Copy does not overwrite, so a second photo for the same outlet
-                        ' fails here and is saved with suffix B. The Work folder must already
-                        ' exist.
-                        System.IO.File.Copy(file.FullName, Trim(tmpPath & "Work\" & tmpID.ToString & "A.JPG"))
-                    Catch tmpEx As Exception
-                        System.IO.File.Copy(file.FullName, Trim(tmpPath & "Work\" & tmpID.ToString & "B.JPG"))
-                    End Try
-                End If
-            End If
-
-
-        Next
-        MsgBox("done")
-    End Sub
-
-    Private Sub TCDataEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TCDataEntryToolStripMenuItem.Click
-
-
-    End Sub
     Private Sub ToolStripEx5_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs)
         Try
             Dim mydt As DataTable = BD.queryDataTable("Select * From OUTL_ORIG Right Join OUTL On OUTL.OUTL_ID=OUTL_ORIG.OUTL_ID;")
@@ -474,14 +342,6 @@ Partial Public Class FrmDORVANEXMain
         frm.set_is_Historic()
         frm.Show()
 
-    End Sub
-
-    Private Sub HPXLSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HPXLSToolStripMenuItem.Click
-        Utilities.Create_XLS_Colombia()
-    End Sub
-
-    Private Sub PowerPointHPToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PowerPointHPToolStripMenuItem.Click
-        Utilities.Generate_POWERPOINT(DORVANEXMap)
     End Sub
 
     Private Sub ToolStripCheckBox2_Click(sender As Object, e As EventArgs) Handles TS_CHECK_Production.Click

@@ -183,32 +183,6 @@ Partial Public Class FrmDORVANEXMain
         TS_ProgressBar1.Visible = False
         MsgBox("Done")
     End Sub
-    Private Sub LoadTableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadTableToolStripMenuItem.Click
-        ' Product columns are built from Active_Product, so product 2 reads p2_br_name,
-        ' p2_offr_ans and p2_vol.
-        Dim dt As DataTable = BD.queryDataTable("Select outl_id, Concat(outl_id,' / ',outl_name) as Name, outl_name, p" + CStr(Active_Product) + "_br_name,TYPE_OF_OPERATION, p" + CStr(Active_Product) + "_offr_ans, p" + CStr(Active_Product) + "_vol,  laty_num ,lonx_num From hkdoNE2015.OUTL Order by outl_id;")
-
-        Dim Logo As String = Logos_Dir + "yellow_small.png"
-        Dim defaultImage = TryCast(Image.FromFile(Logo), Bitmap)
-
-        Dim marker As GMapMarkerImage
-
-        For fila As Integer = 0 To dt.Rows.Count - 1
-            Dim r_dr As DataRow = dt.Rows(fila)
-            marker = New MYBCG.NET.GMapMarkerImage(New PointLatLng(r_dr("LATY_NUM"), r_dr("LONX_NUM")), defaultImage, False)
-            With marker
-                .Size = New Size(19, 19)
-                .IsVisible = True
-                ' The tag is pipe-separated, with the outlet id after the layer name.
-                .Tag = "TMP_LAYER|" & r_dr("OUTL_ID")
-                .ToolTip = New GMapRoundedToolTip(marker)
-                .ToolTipMode = MarkerTooltipMode.OnMouseOver
-                .ToolTipText = r_dr("Name") & vbNewLine & r_dr("P" & CStr(Active_Product) & "_BR_NAME")
-                .ToolTip.Fill = Brushes.WhiteSmoke
-            End With
-        Next
-
-    End Sub
 
     Private Sub cbo_Square_vars_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbo_Square_vars.SelectedIndexChanged
         ' The order must match the items of cbo_Square_vars, because SelectedIndex indexes this

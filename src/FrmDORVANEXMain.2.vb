@@ -65,10 +65,6 @@ Partial Public Class FrmDORVANEXMain
     Dim Edit_Territory_ID As Integer = 0
     Dim clickOnMarker As Boolean = False
 #Region " Windows API functions for smart hide "
-    <DllImport("user32.dll", SetLastError:=True, CharSet:=Runtime.InteropServices.CharSet.Auto)>
-    Public Shared Function GetSystemMetrics(ByVal smIndex As Integer) As Integer
-    End Function
-
     Public isDisplay_POI As Boolean = False
 
     Public Function isTouchEnabled() As Boolean
@@ -145,14 +141,6 @@ Partial Public Class FrmDORVANEXMain
         Else
             changeColorTsZoom(CInt(DORVANEXMap.Zoom), Color.LightSteelBlue)
         End If
-    End Sub
-
-    Public Sub callMemoryTest()
-        Dim currentProcess As Process = Process.GetCurrentProcess()
-        ' VB's / yields a Double, so byte counts become fractional kilobytes: 52428800 bytes shows
-        ' as 51200 K. GetTotalMemory(True) forces a collection before reading, so this call can
-        ' pause the UI.
-        MessageBox.Show("Mem Usage (Working Set): " & currentProcess.WorkingSet64 / 1024 & " K" & vbCrLf & "VM Size (Private Bytes): " & currentProcess.PagedMemorySize64 / 1024 & " K" & vbCrLf & "GC TotalMemory: " & GC.GetTotalMemory(True) & " bytes", "Current Memory Usage")
     End Sub
 
 End Class

@@ -34,74 +34,10 @@ Partial Public Class FrmDORVANEXMain
             .Show()
         End With
     End Sub
-    Private Sub DataEntryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DataEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataEntryToolStripMenuItem.Click
         With New Frm_Traffic_Entry
             .Show()
         End With
-    End Sub
-    Private Sub GenerateHeatmapPointsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GenerateHeatmapPointsToolStripMenuItem.Click
-        Create_Heatmap("LOC_VOL")
-    End Sub
-    Private Sub LeafletToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles LeafletToolStripMenuItem.Click
-        Dim leafletWin = New frm_Leaflet()
-        leafletWin.Show()
-    End Sub
-    Private Sub SicomXOMToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SicomXOMToolStripMenuItem.Click
-        ' Markers are cleared first so the map shows only stations geocoded in this run.
-        Utilities.objectsMark.Markers.Clear()
-        Dim dt_For_KML As New DataTable
-        With dt_For_KML
-            .Columns.Add("Label1", GetType(String))
-            .Columns.Add("Label2", GetType(String))
-            .Columns.Add("LATY_NUM", GetType(Double))
-            .Columns.Add("LONX_NUM", GetType(Double))
-        End With
-
-        Dim dw As DataRow
-
-        Dim qq1 = "select * From sicom_2018 Where sicom_2018.MAYORISTA_QUE_LE_ABASTECE Like '%PETROMIL%'"
-
-        Dim q1st = DORVANEXInputBox.DORVANEXCollectDataInput1("Choose Items to create KML with via the query below:" & vbCrLf &
-                                                    "Must include Label1, Label2, LONX_NUM, LATY_NUM, Brand ", qq1)
-
-        ' The query must return DIRECCION, CIUDAD, DEPARTAMENTO, RAZON_SOCIAL_OPERADOR,
-        ' NOMBRE_DEL_ESTABLECIMIENTO and sicom_dorvanex_id, since all are read by name below; a
-        ' missing one throws.
-        Dim dt As DataTable = BD.QueryView(q1st)
-
-        For www As Integer = 0 To dt.Rows.Count - 1
-
-            Dim search_string As String = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
-                                           dt.Rows(www).Item("DEPARTAMENTO") & " Colombia"
-
-            Dim addr As New GMap.NET.PointLatLng
-            addr = Geocode_with_Here(search_string)
-
-            ' A latitude of 0 is taken as a failed geocode. Such rows get no marker, no KML row
-            ' and no database update.
-            If addr.Lat <> 0 Then
-                Dim mm0 As New GMap.NET.WindowsForms.Markers.GMarkerGoogle(addr, GMarkerGoogleType.green)
-                mm0.ToolTipText = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine & search_string
-                Utilities.objectsMark.Markers.Add(mm0)
-                dw = dt_For_KML.NewRow
-                dw.Item("Label1") = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine &
-                                     dt.Rows(www).Item("NOMBRE_DEL_ESTABLECIMIENTO")
-                dw.Item("Label2") = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
-                                           dt.Rows(www).Item("DEPARTAMENTO")
-                dw.Item("LATY_NUM") = addr.Lat
-                dw.Item("LONX_NUM") = addr.Lng
-                dt_For_KML.Rows.Add(dw)
-                ' Coordinates are stored by sicom_dorvanex_id, so running the same query again
-                ' overwrites them.
-                BD.QueryUpdate(
-                    "Update sicom_2018 Set LATY_NUM=" & addr.Lat & ", LONX_NUM=" & addr.Lng & " Where sicom_dorvanex_id=" &
-                    dt.Rows(www).Item("sicom_dorvanex_id"))
-            End If
-
-        Next
-
-        ' The KML holds only the rows that were geocoded.
-        Create_Custom_KML(dt_For_KML, True)
     End Sub
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles TS_SETTINGS_TRAF_DEM.Click
         With New frmLayerSettings
@@ -144,18 +80,7 @@ Partial Public Class FrmDORVANEXMain
             MsgBox(ex.Message)
         End Try
     End Sub
-    Private Sub PgPeruToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PgPeruToolStripMenuItem.Click
-        ' Only the LAGAS and NAGAS models open this report; any other model does nothing.
-        If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
-            ' The outlet id is the text before the first "/": "125/North" gives 125, and text
-            ' without a leading number gives 0.
-            Dim item() As String = cboOutlets.Text.Split("/")
-            With New frmOnePagePeru
-                .iniID(Val(item(0)))
-                .Show()
-            End With
-        End If
-    End Sub
+
     Private Sub PgParaguayToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PgParaguayToolStripMenuItem.Click
         If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
             Dim item() As String = cboOutlets.Text.Split("/")
@@ -188,122 +113,12 @@ Partial Public Class FrmDORVANEXMain
     Private Sub DrawPoliesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DrawPoliesToolStripMenuItem.Click
         Draw_Polies(DORVANEXMap, "D_Estratos2", "Coords", "Localidad")
     End Sub
-    Private Sub MatchIncomeBogotaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MatchIncomeBogotaToolStripMenuItem.Click
-
-
-        ' AREA_ID is asked for only while it is 0; later runs reuse the value already entered.
-        If AREA_ID = 0 Then AREA_ID = InputBox("area id?")
-
-        ' Rectangle from SelectedArea with its top-left at (Lat, Lng), going down by HeightLat and
-        ' right by WidthLng, and closed by repeating the first corner. Lat 4.7, Lng -74.1,
-        ' HeightLat 0.1, WidthLng 0.2 give 4.7 -74.1, 4.6 -74.1, 4.6 -73.9, 4.7 -73.9, 4.7 -74.1.
-        ' Only rows of AREA_ID inside it are deleted.
-        Dim qquer = "delete from AREAS_COORDINATES  where  ST_CONTAINS((" _
-                    & "  ST_PolygonFromText('POLYGON((" & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
-                    & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
-                    & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng + DORVANEXMap.SelectedArea.WidthLng) & "," _
-                    & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng + DORVANEXMap.SelectedArea.WidthLng) & "," _
-                    & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "))')    " _
-                    & "), point( Lat, Lon)) and Area_id=" & AREA_ID
-
-        BD.ExecuteQuerytAlter(qquer)
-
-    End Sub
     Private Sub TS_LBL_STATUS_TextChanged(sender As Object, e As EventArgs) Handles TS_LBL_STATUS.TextChanged
         If TS_LBL_STATUS.Text.Length = 0 Then
             Polygon_Enter_id = ""
         End If
     End Sub
-    Private Sub FromPOITToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FromPOITToolStripMenuItem.Click
-        ' FileMode.Create overwrites an existing file. The folder setting is joined to the name
-        ' with no separator, so it must end with one.
-        Dim objFileStream As _
-       New System.IO.FileStream(My.Settings.SettingPermissFolder & Utilities.Market_Name & "_Custom_kml.kml", _
-       IO.FileMode.Create, IO.FileAccess.Write)
-        'Create a new StreamWriter object
-        Dim objStreamWriter As New System.IO.StreamWriter(objFileStream, System.Text.Encoding.UTF8)
-        Dim Content As String = "<?xml version=""1.0"" encoding=""utf-8"" standalone=""yes""?>      <kml xmlns=""http://earth.google.com/kml/2.0""> 
-  <Document>  
-  <name>DORVANEX Import</name>
-  <Style id=""My_Style"">
-  <IconStyle> <Icon> <href>http://icons.example/LogoMarkers/ball.png</href> </Icon></IconStyle>
-  </Style>
-    <Style id=""polystyle"">    
-      <LineStyle>   
-        <color>ff7faaff</color>
-      </LineStyle>
-      <PolyStyle>   
-        <fill>0</fill>
-      </PolyStyle>
-    </Style>
-    <Style id=""textstyle"">
-        <IconStyle>
-          <Icon></Icon>
-        </IconStyle>
-        <LabelStyle>
-          <color>ff0000ff</color>
-        </LabelStyle>
-    </Style>
-    <Style id=""pointstyle"">
-        <LabelStyle>
-          <color>ff00ff00</color>
-        </LabelStyle>
-    </Style>"
-        ' This Folder is closed by the closing block after the loop.
-        Content += vbNewLine & "  <Folder>"
-        Content += vbNewLine & "  <name>Layer STORES</name>"
-        objStreamWriter.WriteLine(Content)
 
-
-        Dim qO As String = "Select OUTL_ID, OUTL_NAME,  LONX_NUM, LATY_NUM  From OUTL_POI"
-        Dim q_ As String = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input query:", qO)
-        Dim dt As DataTable = BD.QueryView(q_)
-
-        For Each row In dt.Rows
-
-
-            ' "&" is replaced because a bare ampersand is not valid in XML text. The name is taken
-            ' from the second column by position, and KML coordinates go longitude first.
-            Content = ("     <Placemark>" & vbNewLine &
-            "     <name>" & row(1).ToString.Replace("&", "and") & "        </name>" & vbNewLine &
-            "   <styleUrl> #My_Style</styleUrl>" & vbNewLine &
-            "     <Point>" & vbNewLine &
-            "       <coordinates>" &
-                            row("lonx_num") & "," &
-                            row("laty_num") & ",0</coordinates>" &
-                            vbNewLine &
-            "     </Point>" & vbNewLine &
-            "   </Placemark>")
-
-            objStreamWriter.WriteLine(Content)
-        Next
-
-        Content = ("</Folder>" & vbCr &
-        "  </Document>" & vbCr &
-        "  </kml>")
-
-        objStreamWriter.WriteLine(Content)
-
-        ' Closing the writer also closes the FileStream under it.
-        objStreamWriter.Close()
-
-        MsgBox("finished creating KML...")
-    End Sub
-
-    Private Sub TemplatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TemplatesToolStripMenuItem.Click
-        With New FrmTemplates
-            .ShowDialog()
-        End With
-    End Sub
-    Private Sub PgSinGNVPRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PgSinGNVPRToolStripMenuItem.Click
-        If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
-            Dim item() As String = cboOutlets.Text.Split("/")
-            With New frm1P_SinGNV_PR
-                .iniID(Val(item(0)))
-                .Show()
-            End With
-        End If
-    End Sub
     Private Sub TSB_LOCATION_INFO_CheckedChanged(sender As Object, e As EventArgs) Handles TSB_LOCATION_INFO.CheckedChanged
         ' The location-info, new-outlet and POI buttons act as one choice; checking this one
         ' unchecks the other two.
@@ -337,13 +152,6 @@ Partial Public Class FrmDORVANEXMain
         Display_DEMOG_AREAS(NewCenter, DORVANEXMap, TS_ProgressBar1)   'drag and load
 
         Cursor = Cursors.Default
-    End Sub
-    Private Sub SaveRibbonToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveRibbonToolStripMenuItem.Click
-        Dim appstate As AppStateSerializer
-        ' Ribbon.xml goes to the current working directory, which need not be the program folder.
-        appstate = New AppStateSerializer(SerializeMode.XMLFile, Environment.CurrentDirectory & "\Ribbon.xml")
-        RibbonControlAdv1.SaveState(appstate)
-        appstate.PersistNow()
     End Sub
     Private Sub TS_btn_DrawDemog_for_blue_square_Click(sender As Object, e As EventArgs) Handles TS_btn_DrawDemog_for_blue_square.Click
         Cursor = Cursors.WaitCursor
@@ -461,16 +269,5 @@ Partial Public Class FrmDORVANEXMain
         out_gmap_poly.Name = " HHLD: " & dt.Rows(0)(0) & " POP:   " & dt.Rows(0)(1) & " Inc:  " & dt.Rows(0)(2)
         Utilities.polygons.Polygons.Add(out_gmap_poly)
         DORVANEXMap.Refresh()
-    End Sub
-    Private Sub CreateAreasFromFlujosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateAreasFromFlujosToolStripMenuItem.Click
-        ' Territories of 0 or less are skipped. Each remaining territory is passed to setareas
-        ' with LatiY and LongX renamed to laty_num and lonx_num.
-        Dim DT As DataTable = BD.QueryView("select distinct TC_TERRITORY from FLUJOS where TC_TERRITORY>0")
-
-        For I = 0 To DT.Rows.Count - 1
-            setareas("select LatiY as laty_num, LongX as lonx_num, TC_TERRITORY from FLUJOS where TC_TERRITORY= " & DT.Rows(I).Item("TC_TERRITORY"))
-        Next
-        MsgBox("Finished")
-
     End Sub
 End Class

@@ -3,64 +3,6 @@ Imports GMap.NET
 Partial Public Class FrmDORVANEXMain
     Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
-    Public Sub setareas(ByVal query As String)
-
-        Dim dt As DataTable
-
-        Dim nr As DataRow
-        dt = BD.QueryView(query)
-        Dim finde As Boolean = False
-
-
-        If dt.Rows.Count > 0 Then
-
-
-            ' For reads its end value once, so the corner rows appended inside the loop are never
-            ' looped over themselves.
-            For i As Integer = 0 To dt.Rows.Count - 1
-
-                ' Each original point adds four corners of a box 0.0005 degrees either side; lat
-                ' 10.0, lon 20.0 gives 9.9995/19.9995 through 10.0005/20.0005.
-                nr = dt.NewRow
-                nr(0) = dt.Rows(i)("lATY_NUM") - 0.0005
-                nr(1) = dt.Rows(i)("LONX_NUM") - 0.0005
-                dt.Rows.Add(nr)
-
-                nr = dt.NewRow
-                nr(0) = dt.Rows(i)("lATY_NUM") + 0.0005
-                nr(1) = dt.Rows(i)("LONX_NUM") + 0.0005
-                dt.Rows.Add(nr)
-
-                nr = dt.NewRow
-                nr(0) = dt.Rows(i)("lATY_NUM") - 0.0005
-                nr(1) = dt.Rows(i)("LONX_NUM") + 0.0005
-                dt.Rows.Add(nr)
-
-                nr = dt.NewRow
-                nr(0) = dt.Rows(i)("lATY_NUM") + 0.0005
-                nr(1) = dt.Rows(i)("LONX_NUM") - 0.0005
-                dt.Rows.Add(nr)
-
-            Next
-
-            If dt.Rows.Count > 0 Then
-                ' With And, the copy of the first row is appended only when both latitude and
-                ' longitude differ from the last row.
-                If dt.Rows(0).Item("LATY_NUM") <> dt.Rows(dt.Rows.Count - 1).Item("LATY_NUM") And dt.Rows(0).Item("LONX_NUM") <> dt.Rows(dt.Rows.Count - 1).Item("LONX_NUM") Then
-                    nr = dt.NewRow
-                    nr(0) = dt.Rows(0)("lATY_NUM")
-                    nr(1) = dt.Rows(0)("LONX_NUM")
-                    dt.Rows.Add(nr)
-                End If
-            End If
-            Dim hull As List(Of PointLatLng) = Utilities.Create__ConvexHull(dt, True)
-
-            ' Row 0 is still an original query row, so it holds the territory value that the added
-            ' corner rows lack.
-            savePoly(hull, "TC " & dt.Rows(0)("TC_TERRITORY"))
-        End If
-
-    End Sub
     Public Sub savePoly(ByVal poly As List(Of PointLatLng), ByVal outl_name As String)
 
         Dim query As String
@@ -103,7 +45,7 @@ Partial Public Class FrmDORVANEXMain
 
         BD.ExecuteQuerytAlter(sqlupdate)
     End Sub
-    Private Sub MyForm_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub MyForm_MouseMove(sender As Object, e As MouseEventArgs) Handles DORVANEXMap.MouseMove
 
         If TS_CKBX_ZOOMToolView.Checked Then
 

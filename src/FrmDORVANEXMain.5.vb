@@ -18,8 +18,6 @@ Imports SyncfusionApp1.generate_xls
 Partial Public Class FrmDORVANEXMain
     Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
-    Private Property ImageList1 As ImageList
-
     Private Sub timerLoad_Tick(sender As Object, e As EventArgs) Handles timerLoad.Tick
 
         ' The timer is disabled before any work, so this body runs once even if loading takes
@@ -214,85 +212,10 @@ Partial Public Class FrmDORVANEXMain
 
     End Sub
 
-    ''' <summary>
-    ''' Every call adds a new "Shapes" overlay, so repeated calls stack overlays, and the Clear
-    ''' below empties only the new one.
-    ''' </summary>
-    Public Sub LoadShapfile(ShapeMunicipality As String)
-
-        Application.DoEvents()
-
-        Dim shapefile As New Catfood.Shapefile.Shapefile
-        Dim myPolygon As Catfood.Shapefile.ShapePolygon
-        Dim lngx As Double
-        Dim latY As Double
-        Dim num As Integer
-        Const MyOverlay As String = "Shapes"
-        Dim Myoverlayshape As New GMapOverlay(MyOverlay)
-        DORVANEXMap.Overlays.Add(Myoverlayshape)
-        Dim polygonNew As GMapPolygon
-        Myoverlayshape.Polygons.Clear() ' Clear
-
-        Dim points As New List(Of GMap.NET.PointLatLng)
-        shapefile.Open("U:\DORVANEX_WORK_AREA\Markets2014\Panama\Administrative Areas\PAN_adm\PAN_adm2.shp")
-        Dim GID_0Val, GID_1Val, GID_2Val As String
-        Dim coloruse As System.Drawing.Color
-        Dim brushuse As System.Drawing.Brush
-        For Each myPolygon In shapefile ' For each polygon
-
-            GID_0Val = myPolygon.GetMetadata(0)
-            GID_1Val = myPolygon.GetMetadata(1)
-            GID_2Val = myPolygon.GetMetadata("NAME_2")
-            For Each p In myPolygon.Parts
-
-                num = p.Count
-                Try
-
-                    For j As Integer = 0 To num - 1
-                        lngx = DORVANEXMap.FromLocalToLatLng(p.ElementAt(j).X, p.ElementAt(j).Y).Lng
-                        latY = DORVANEXMap.FromLocalToLatLng(p.ElementAt(j).X, p.ElementAt(j).Y).Lat
-
-                        points.Add(New GMap.NET.PointLatLng(lngx, latY))
-                    Next j
-                Catch ex As System.IndexOutOfRangeException
-                    MessageBox.Show(ex.Message)
-
-                End Try
-
-                polygonNew = New GMapPolygon(points, MyOverlay)
-                polygonNew.Tag = GID_0Val ' comentar del original solo agregado para evitar error 
-
-                ' Alpha 100 of 255 gives a stroke about 39% opaque; the fill at 25 of 255 is about
-                ' 10% opaque.
-                coloruse = Color.FromArgb(100, Color.Black)
-                brushuse = New SolidBrush(Color.FromArgb(25, Color.White))
-
-                With polygonNew
-                    .Stroke.Color = coloruse
-
-                    .Stroke.Width = 2
-                    .Stroke.EndCap = Drawing2D.LineCap.Round
-                    .Stroke.LineJoin = Drawing2D.LineJoin.Round
-
-                    .Fill = brushuse
-                End With
-                Myoverlayshape.IsVisibile = True
-                Myoverlayshape.Polygons.Add(polygonNew)
-
-                ' This lets the form repaint and take input during long loads, so any event
-                ' handler, including one that calls this method again, can run at this point.
-                Application.DoEvents()
-            Next p
-            points.Clear()
-
-        Next myPolygon
-        DORVANEXMap.Refresh()
+    Private Sub DORVANEXMap_LocationChanged() Handles DORVANEXMap.LocationChanged
     End Sub
 
-    Private Sub DORVANEXMap_LocationChanged()
-    End Sub
-
-    Private Sub DORVANEXMap_OnMapZoomChanged()
+    Private Sub DORVANEXMap_OnMapZoomChanged() Handles DORVANEXMap.OnMapZoomChanged
         TS_LBL_ZOOM.Text = "  " & Translated_Str("Zoom") & ": " & DORVANEXMap.Zoom.ToString
         changeColorTsZoom(DORVANEXMap.Zoom, Color.LightSteelBlue)
 
@@ -337,7 +260,7 @@ Partial Public Class FrmDORVANEXMain
         ListBox1.Visible = False
     End Sub
 
-    Private Sub cboOutlets_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboOutlets_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboOutlets.SelectedIndexChanged
         ' While the data source is being bound, the combo text can read "System.Data.DataRowView",
         ' so that value is skipped along with empty text.
         If cboOutlets.Text = "" Or cboOutlets.Text = "System.Data.DataRowView" Then Exit Sub
@@ -369,13 +292,13 @@ Partial Public Class FrmDORVANEXMain
         End Try
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles ckbxDisplayOUTL.CheckedChanged
         Outlet_Overlay.IsVisibile = ckbxDisplayOUTL.Checked
         DORVANEXMap.Refresh()
     End Sub
 
 
-    Private Sub traf_show_CheckedChanged_1(sender As Object, e As EventArgs)
+    Private Sub traf_show_CheckedChanged_1(sender As Object, e As EventArgs) Handles CkBx_Traffic_Show.CheckedChanged
         If CkBx_Traffic_Show.Checked Then
             ' The first check loads the layer and later checks only toggle visibility. If the load
             ' adds no markers, the next check loads again.
@@ -397,7 +320,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub DORVANEXMap_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DORVANEXMap_DoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DORVANEXMap.DoubleClick
 
         lat = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lat
         lng = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng
@@ -489,7 +412,7 @@ Partial Public Class FrmDORVANEXMain
             Return DirectCast(formatter.Deserialize(ms), T)
         End Using
     End Function
-    Private Sub DORVANEXMap_OnPositionChanged(point As GMap.NET.PointLatLng)
+    Private Sub DORVANEXMap_OnPositionChanged(point As GMap.NET.PointLatLng) Handles DORVANEXMap.OnPositionChanged
         ' Position updates are ignored while tiles are being fetched.
         If is_Tile_position_Fetch Then Exit Sub
         TS_LATLON_TXT.Visible = True
@@ -503,7 +426,7 @@ Partial Public Class FrmDORVANEXMain
 
         Draw_DORVANEX_LOGO(New GMap.NET.PointLatLng(DORVANEXMap.ViewArea.Lat, DORVANEXMap.ViewArea.Lng), DORVANEXMap.Zoom)
     End Sub
-    Private Sub ckbxDemographics_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckbxDemographics_CheckedChanged(sender As Object, e As EventArgs) Handles ckbxDemographics.CheckedChanged
         ' if the overlay has no markers and the check box is clicked , load markers else hide or show the overlay 
         If ckbxDemographics.Checked Then
             ' Loading is lazy in the same way as for traffic. The filter must start with a space

@@ -35,7 +35,7 @@ Partial Public Class FrmDORVANEXMain
     ''' Handles a click on any map marker. Left clicks run the action chosen in cboLogoAction or the
     ''' edit behaviour for the marker's kind. Right clicks open menus or start moves and removals.
     ''' </summary>
-    Private Sub DORVANEXMap_OnMarkerClick(item As GMapMarker, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DORVANEXMap_OnMarkerClick(item As GMapMarker, e As System.Windows.Forms.MouseEventArgs) Handles DORVANEXMap.OnMarkerClick
         Dim Str() As String
         ' This is set before the early exits, so it is true even for markers that are then
         ' ignored.
@@ -218,7 +218,7 @@ Partial Public Class FrmDORVANEXMain
                             GoTo Exit_Marker
                         End If
                     Case "NEW QUAD"
-                        Dim Quad As New Frm_Smart_Quad
+                        Dim Quad As New Frm_Smart_Quad2
                         Dim AREAS As DataTable
                         AREAS = queryDataTable("Select AREA_ID FROM AREAS Where OUTL_ID=" & Outlet_Clicked)
                         If AREAS.Rows.Count > 0 Then
@@ -648,7 +648,7 @@ Partial Public Class FrmDORVANEXMain
                         End If
                         Dim House_Hold_inc As String = ""
                         Dim DemographicColor As Color
-                        For x = 0 To tbDemographics.Rows.Count - 1
+                        For x As Integer = 0 To tbDemographics.Rows.Count - 1
                             ' Income bands are: below 2 grey, 3 to 5 blue, 6 to 8 yellow, 9 to 11
                             ' orange, above 11 red. A value of exactly 2, or one between bands
                             ' such as 5.5, matches no branch. It keeps the previous row's label

@@ -14,7 +14,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class FrmDORVANEXMain
     Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
 
-    Private Sub DORVANEXMap_OnMarkerEnter(ByVal item As GMapMarker)
+    Private Sub DORVANEXMap_OnMarkerEnter(ByVal item As GMapMarker) Handles DORVANEXMap.OnMarkerEnter
         ' Rect markers and untagged markers never become drag candidates.
         If TypeOf item Is BGGmapMarkerRect Or item.Tag Is Nothing Then Exit Sub
 
@@ -29,7 +29,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub DORVANEXMap_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub DORVANEXMap_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DORVANEXMap.MouseMove
 
         If e.Button = Windows.Forms.MouseButtons.Left AndAlso isMouseDown Then ' left mouse button
             If currentMarker IsNot Nothing Then ' if marker is manually dragging
@@ -51,7 +51,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub BCGmap_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BCGmap_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DORVANEXMap.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Left And isMouseDown Then
             ' Cleared first, so a later MouseMove without a new MouseDown does not keep dragging.
             isMouseDown = False
@@ -175,14 +175,14 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub BCGmap_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub BCGmap_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles DORVANEXMap.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             isMouseDown = True
 
         End If
     End Sub
 
-    Private Sub MainForm_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub MainForm_KeyPress(sender As Object, e As KeyPressEventArgs) Handles DORVANEXMap.KeyPress
         If DORVANEXMap.Focused Then
             If e.KeyChar = "+" Then
                 '  This will always zoom "in" on the center of the map.
@@ -360,7 +360,7 @@ Partial Public Class FrmDORVANEXMain
         End If
     End Sub
 
-    Private Sub ckbxMoveTraffic_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub ckbxMoveTraffic_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles ckbxMoveTraffic.CheckedChanged
         ' Traffic mode never sets isMoveTraff. Checking it only clears the demographic box.
         isMoveTraff = False  'keep just the Line Chart info :)
         If ckbxMoveTraffic.Checked = True Then
@@ -371,7 +371,7 @@ Partial Public Class FrmDORVANEXMain
 
     End Sub
 
-    Private Sub ckbxMoveDemographic_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ckbxMoveDemographic_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbxMoveDemographic.CheckedChanged
         isMoveDemo = ckbxMoveDemographic.Checked
         If ckbxMoveDemographic.Checked = True Then
             ckbxMoveTraffic.Checked = False
@@ -445,7 +445,7 @@ Partial Public Class FrmDORVANEXMain
     ''' <summary>
     ''' This runs in every mode and sets the stroke to whatever Poly_Color last held.
     ''' </summary>
-    Private Sub MainMap_OnPolygonLeave(ByVal item As GMapPolygon)
+    Private Sub MainMap_OnPolygonLeave(ByVal item As GMapPolygon) Handles DORVANEXMap.OnPolygonLeave
         currentPolygon = Nothing
         item.Stroke.Color = Poly_Color
 
@@ -454,7 +454,7 @@ Partial Public Class FrmDORVANEXMain
         objectsMark.Markers.Clear()
     End Sub
 
-    Private Sub MainMap_OnPolygonEnter(item As GMapPolygon)
+    Private Sub MainMap_OnPolygonEnter(item As GMapPolygon) Handles DORVANEXMap.OnPolygonEnter
         ' In edit or draw mode no highlight is applied and Poly_Color is not updated.
         If Edit_Poly_Flag = True Or Draw_Poly_Flag = True Then Exit Sub
         Try
@@ -493,7 +493,7 @@ Partial Public Class FrmDORVANEXMain
 
     'GMapPolygon Event Click 
 
-    Private Sub DORVANEXMap_OnPolygonClick(item As GMapPolygon, e As MouseEventArgs)
+    Private Sub DORVANEXMap_OnPolygonClick(item As GMapPolygon, e As MouseEventArgs) Handles DORVANEXMap.OnPolygonClick
 
         ' Clicks are ignored while a new outlet or a new demographic is being placed.
         If TSB_NewOutlet.Checked = True Or tchNewDemographics.Checked Then Exit Sub
@@ -565,7 +565,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub cboMapType_SelectedIndexChanged_1(sender As Object, e As EventArgs)
+    Private Sub cboMapType_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cboMapType.SelectedIndexChanged
         ' SelectedItem must be a GMapProvider, otherwise DirectCast throws.
         DORVANEXMap.MapProvider = DirectCast(cboMapType.SelectedItem, GMapProvider)
     End Sub
@@ -575,29 +575,16 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
 
-    Private Sub tchNewDemographics_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub tchNewDemographics_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles tchNewDemographics.CheckedChanged
 
         isCreateNewDemographic = tchNewDemographics.Checked
 
     End Sub
 
-    Private Sub tchNewTraffic_CheckedChanged(sender As Object, e As System.EventArgs)
+    Private Sub tchNewTraffic_CheckedChanged(sender As Object, e As System.EventArgs) Handles CkBxNewTraffic.CheckedChanged
         isCreateNewTraffic = CkBxNewTraffic.Checked
 
 
-    End Sub
-
-    Private Sub LoadPOIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadPOIToolStripMenuItem.Click
-
-        Dim dt As DataTable
-        dt = BD.queryDataTable("Select * FROM OUTL_POI;")
-        For i = 0 To dt.Rows.Count - 1
-            ' The label is "name/address". A null address gives an empty part after the slash.
-            Dim label As String = CStr(dt.Rows(i)("OUTL_NAME") & "/" & dt.Rows(i)("Address"))
-            ' LATY_NUM is the latitude and LONX_NUM the longitude. A null value in either makes
-            ' CDbl throw and stops the loop at that row.
-            Utilities.Show_square_in_map(New PointLatLng(CDbl(dt.Rows(i)("LATY_NUM")), CDbl(dt.Rows(i)("LONX_NUM"))), label, Color.Green)
-        Next
     End Sub
 
 

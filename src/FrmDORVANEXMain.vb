@@ -184,7 +184,7 @@ Partial Public Class FrmDORVANEXMain : Inherits Syncfusion.Windows.Forms.Tools.R
     ''' </summary>
     Dim polyLine As GMap.NET.WindowsForms.GMapRoute
     Dim frmPriceShowZones1 As frmPricesChart
-    Dim frmShowZones1 As Frm_ZONES_DISPLAYvb
+    Dim frmShowZones1 As Frm_TA_PRICES
 
     Dim frmEjecutarTactic As Ejecutar_Estrategia
 

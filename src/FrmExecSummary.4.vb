@@ -9,7 +9,6 @@ Imports Syncfusion.Windows.Forms
 Partial Public Class FrmExecSummary
     Inherits Syncfusion.Windows.Forms.MetroForm
 
-    Private Property colorPickerButton1 As Syncfusion.Windows.Forms.ColorPickerButton
 
     ''' <summary>
     ''' Returns the SQL text for the chart, not data. Indice picks both the Data label matched in

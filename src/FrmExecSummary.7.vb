@@ -656,7 +656,7 @@ Partial Public Class FrmExecSummary
             myPieitem11.LabelType = PieLabelType.Name_Percent
             ' With more than twelve rows the twelfth slice shows value and percent instead of name
             ' and percent. It is the only slice whose brand name is not in its label.
-            myPieitem12.LabelType = PieLabelType.Value_Percent
+            myPieitem12.LabelType = PieLabelType.Percent
 
 
         Else

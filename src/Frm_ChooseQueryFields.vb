@@ -51,7 +51,7 @@ Public Class Frm_ChooseQueryFields
         Me.Text = ""
         With SfListView1
             .DataSource = GetDataSource()
-            .DisplayMember = Utilities.Language
+            .DisplayMember = "English"
             .ShowCheckBoxes = True
             .CheckBoxSelectionMode = Enums.CheckBoxSelectionMode.SelectOnCheck
             .CheckedItems.Clear()

@@ -109,7 +109,7 @@ Public Class Frm_Create_HiWay_Boundary
             Dim result = MsgBox("this highway already exist, You want to replace it? " & HiWay_NAME, MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, " replace ")
             If result = MsgBoxResult.Yes Then
                 Highway_ID = (BD.QueryView("select HIGHWAY_ID from HIGHWAY where NAME ='" & HiWay_NAME_sql & "'").Rows(0).Item(0))
-                BD.QueryDelete("delete from HIGHWAY_OUTL where Area_ID=" & Highway_ID)
+                BD.QueryDelete("delete from HIGHWAY_OUTL where HIGHWAY_ID=" & Highway_ID)
             Else
                 Exit Sub
             End If

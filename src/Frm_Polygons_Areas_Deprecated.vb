@@ -891,7 +891,7 @@ Public Class Frm_Polygons_Areas_Deprecated
     End Sub
 
     Private Sub SmartQuadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SmartQuadToolStripMenuItem.Click
-        Dim smart_quad = New Frm_Smart_Quad()
+        Dim smart_quad = New Frm_Smart_Quad2()
         AREA_ID = Clicked_Polygon_Node
         With smart_quad
             .Quadini(3, AREA_ID, 0)

@@ -215,7 +215,7 @@ Public Class Frm_Query_Tactic
         AddHandler ROToolStripMenuItem_fUN.Click, AddressOf ROToolStripMenuItem_Click
         AddHandler fotoToolStripMenuItem.Click, AddressOf PhotoToolStripMenuItem_Click
         AddHandler centerToolStripMenuItem.Click, AddressOf CenterMapToolStripMenuItem_Click
-        AddHandler TA_ToolStripMenuItem.Click, AddressOf CenterMapToolStripMenuItem_Click
+        AddHandler TA_ToolStripMenuItem.Click, AddressOf TA_ToolStripMenuItem_Click
         AddHandler GridGroupingControl1.QueryCellStyleInfo, AddressOf GridGroupingControl1_QueryCellStyleInfo
         AddHandler GridGroupingControl1.TableControlCellCursor, AddressOf GridGroupingControl1_TableControlCellCursor
         AddHandler GridGroupingControl1.TableControlCheckBoxClick, AddressOf GridGroupingControl1_TableControlCheckBoxClick

@@ -666,7 +666,7 @@ Public Class Frm_Smart_Quad2
                 ElseIf Model = "LAGAS" Then
                     Dim frm As New frmGasLat
                     If Active_TACTIC_ID > 0 Then
-                        frm.is_a_Tactic = Active_TACTIC_ID
+                        frm.set_is_a_Tactic(Active_TACTIC_ID)
                     End If
                     frm.iniID(YY, myDORVANEXMap)
                     frm.Show(Me)

@@ -107,6 +107,8 @@ Public Class Frm_TACTIC_SHARES
         GridDataBoundGrid1.Properties.FixedLinesColor = Color.Black
         AddHandler GridDataBoundGrid1.Model.QueryCellInfo, AddressOf Model_QueryCellInfo
         AddHandler GridDataBoundGrid1.Model.QueryCellInfo, AddressOf Model_QueryCellInfo
+        AddHandler GridDataBoundGrid1.Model.QueryColWidth, AddressOf GetColWidth
+        AddHandler GridDataBoundGrid1.Model.QueryRowHeight, AddressOf GetRowHeight
     End Sub
     ''' <summary>
     ''' Scales every visible column from index 2 on by (client width - row header width) / total
@@ -975,11 +977,11 @@ Public Class Frm_TACTIC_SHARES
         End Try
     End Sub
 
-    Private Sub Form1_Layout(sender As Object, e As LayoutEventArgs)
+    Private Sub Form1_Layout(sender As Object, e As LayoutEventArgs) Handles MyBase.Layout
         GridDataBoundGrid1.Refresh()
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs)
+    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         GridDataBoundGrid1.Refresh()
     End Sub
 

@@ -376,4 +376,54 @@ Module KML_Handling
         MsgBox("finished")
     End Sub
 
+    ''' <summary>
+    ''' Draws a KML file's placemarks on KML_Overlay (polygons, lines, points); with no file name it asks
+    ''' for one. Returns how many shapes were drawn.
+    ''' </summary>
+    Public Function Load_KML(ByVal map As GMap.NET.WindowsForms.GMapControl, ByVal file As String) As Integer
+        If file Is Nothing Then
+            Using dlg As New OpenFileDialog With {.Filter = "KML files (*.kml)|*.kml"}
+                If dlg.ShowDialog() <> DialogResult.OK Then Return 0
+                file = dlg.FileName
+            End Using
+        End If
+        Dim inv = Globalization.CultureInfo.InvariantCulture
+        Dim n As Integer = 0
+        Dim doc = XDocument.Load(file)
+        For Each pm In doc.Descendants().Where(Function(x) x.Name.LocalName = "Placemark")
+            Dim name As String = If(pm.Elements().FirstOrDefault(Function(x) x.Name.LocalName = "name")?.Value, IO.Path.GetFileNameWithoutExtension(file))
+            For Each geo In pm.Descendants().Where(Function(x) x.Name.LocalName = "Polygon" OrElse x.Name.LocalName = "LineString" OrElse x.Name.LocalName = "Point")
+                Dim c = geo.Descendants().FirstOrDefault(Function(x) x.Name.LocalName = "coordinates")
+                If c Is Nothing Then Continue For
+                Dim pts As New List(Of GMap.NET.PointLatLng)
+                For Each tuple As String In c.Value.Split(New Char() {" "c, ControlChars.Lf, ControlChars.Cr, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
+                    Dim v = tuple.Split(","c)
+                    If v.Length >= 2 Then pts.Add(New GMap.NET.PointLatLng(Double.Parse(v(1), inv), Double.Parse(v(0), inv)))
+                Next
+                If pts.Count = 0 Then Continue For
+                Select Case geo.Name.LocalName
+                    Case "Polygon"
+                        KML_Overlay.Polygons.Add(New GMap.NET.WindowsForms.GMapPolygon(pts, name))
+                    Case "LineString"
+                        KML_Overlay.Routes.Add(New GMap.NET.WindowsForms.GMapRoute(pts, name))
+                    Case Else
+                        KML_Overlay.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerGoogle(pts(0), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green) With {.ToolTipText = name})
+                End Select
+                n += 1
+            Next
+        Next
+        If Not map.Overlays.Contains(KML_Overlay) Then map.Overlays.Add(KML_Overlay)
+        map.Refresh()
+        Return n
+    End Function
+
+    ''' <summary>An OSM-exported KML is read the same way.</summary>
+    Public Sub Load_KML_From_OSM(ByVal map As GMap.NET.WindowsForms.GMapControl)
+        Load_KML(map, Nothing)
+    End Sub
+
+    ''' <summary>The LINQ reading: Load_KML reads the file with LINQ to XML.</summary>
+    Public Sub Load_KML_LINQ(ByVal map As GMap.NET.WindowsForms.GMapControl, ByVal file As String)
+        Load_KML(map, file)
+    End Sub
 End Module

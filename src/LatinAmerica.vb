@@ -52,8 +52,6 @@ Partial Public Module LatinAmerica
     Dim SERV_TIRE_REPAIR As Object
     Dim QSR_SANDWICH As Object
     Dim CST_COOLER_DOORS As Object
-    Dim CNG_ADDR1_TRAFF As Object
-    Dim CNG_ADDR2_TRAFF As Object
     Dim DSL_SELF_GRD2_PRICE As Object
     Dim DSL_SELF_GRD2_PRICE_POST As Object
     Dim DSL_ATTD_GRD1_PRICE As Object
@@ -64,23 +62,17 @@ Partial Public Module LatinAmerica
     Dim PMT_POST_PAY As Object
     Dim PMT_PRE_PAY As Object
     Dim INTERSTATE_AWARENESS_RATING As Object
-    Dim INTERSTATE_CONVENIENCE_RATING As Object
     Dim GAS_SELF_NOZZLES As Object
     Dim GAS_ATTD_CANOPY_FP As Object
     Dim GAS_ATTD_NO_CANOPY_FP As Object
-    Dim MKT_CNG_HI_PCT As Object
-    Dim MKT_CNG_LO_PCT As Object
     Dim BYPASS_LANES As Object
     Dim LOTFRONT As Object
-    Dim SITE_LOCATION As Object
     Dim GAS_ATTD_OCT3_POSTED As Object
     Dim GAS_SELF_OCT1_POST As Object
     Dim TYPE_LOCATION As Object
     Dim GAS_ATTD_GRD1_PRICE As Object
     Dim GAS_ATTD_GRD2_PRICE As Object
     Dim GAS_ATTD_GRD3_PRICE As Object
-    Dim ACCESS_TO_3RD_STREET As Object
-    Dim ADDRESS1_THRU_LANES As Object
     Dim MKT_DSL_PRICE_ATTD_GRD1_AVG As Object
     Dim WSH_FAC_TYPE As Object
     Dim GAS_SELF_OCT3_POST As Object
@@ -88,15 +80,12 @@ Partial Public Module LatinAmerica
     Dim HOURS_OPEN_SAT As Object
     Dim HOURS_OPEN_SUN As Object
     Dim HOURS_CST_NOT_OFRD As Object
-    Dim NEAR_FAR_CORNER As Object
     Dim LOTDEPTH As Object
     Dim VISIBILITY_RATING As Object
     Dim GNV_APPEARANCE As Object
     Dim APPEARANCE_RATING As Object
     Dim P1_OFFR_ANS As Object
     Dim WSH_CLOTH As Object
-    Dim ACCESS_2_PRIMARY_ST As Object
-    Dim MKT_CNG_PRICE_AVG As Object
     Dim MKT_CNTRY_CODE As Object
     Dim MKT_CST_PRICE_1_AVG As Object
     Dim CNG_CANOPY_SFP As Object
@@ -112,7 +101,6 @@ Partial Public Module LatinAmerica
     Dim MKT_DSL_ATTD_GRD1_LO_PCT As Object
     Dim MKT_DSL_ATTD_GRD2_HI_PCT As Object
     Dim MKT_DSL_ATTD_GRD2_LO_PCT As Object
-    Dim ADDRESS1_NEAR_TRAFFIC_CONTROL As Object
     Dim DSL_ATTD_GRD1_PRICE_POST As Object
     Dim GAS_OCT2_SFP As Object
     Dim GAS_OCT3_SFP As Object
@@ -159,13 +147,9 @@ Partial Public Module LatinAmerica
     Dim P2_OFFR_ANS As Object
     Dim P3_OFFR_ANS As Object
     Dim P4_OFFR_ANS As Object
-    Dim ADDRESS1_BARRIER As Object
-    Dim ADDRESS2_BARRIER As Object
-    Dim ADDRESS2_THRU_LANES As Object
     Dim WSH_BRUSHLESS As Object
     Dim WSH_DRYER As Object
     Dim ACCESSIBILITY_RATING As Object
-    Dim CNG_PRICE As Object
     Dim CNG_PRICE_POST As Object
     Dim CNG_NOZ As Object
     Dim CST_PRICE_Rate As Object
@@ -181,8 +165,6 @@ Partial Public Module LatinAmerica
     Dim GAS_SELF_NO_CANOPY_FP As Object
     Dim QSR_CHICKEN As Object
     Dim QSR_CHAIN2 As Object
-    Dim ADDRESS2_NEAR_TRAFFIC_CONTROL As Object
-    Dim DSL_BSNS_CREDIT_DAYS As Object
     Dim HOURS_ATTD_NOT_OFRD As Object
     Dim QSR_PIZZA As Object
     Dim QSR_HAMBURGER As Object
@@ -213,7 +195,6 @@ Partial Public Module LatinAmerica
     Dim MKT_GAS_SELF_GRD3_HI_PCT As Object
     Dim MKT_GAS_SELF_GRD3_LO_PCT As Object
     Dim MKT_OIL_CHANGE_AVG As Object
-    Dim MKT_PRODUCT_RATIO_CNG As Object
     Dim MKT_PRODUCT_RATIO_DSL_GRD1 As Object
     Dim MKT_PRODUCT_RATIO_DSL_GRD2 As Object
     Dim MKT_PRODUCT_RATIO_GAS_GRD1 As Object
@@ -222,14 +203,12 @@ Partial Public Module LatinAmerica
     Dim MKT_QSR_SALES_AVG As Object
     Dim MKT_SERVICE_RATIO_ATTD_DSL As Object
     Dim MKT_SERVICE_RATIO_ATTD_GAS As Object
-    Dim MKT_SERVICE_RATIO_CNG As Object
     Dim MKT_SERVICE_RATIO_SELF_DSL As Object
     Dim MKT_SERVICE_RATIO_SELF_GAS As Object
     Dim MKT_WASH_PRICE_AVG As Object
     Dim MKT_WSH_VOL_AVG As Object
     Dim Type_Of_Pump As Object
     Dim P1_VOL As Object
-    Dim P2_VOL As Object
 
 
     ''' <summary>

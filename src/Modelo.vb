@@ -1253,7 +1253,7 @@ ExitProcess:
                                     ' with Tac_Type 1.
                                     If tbl_Tmp.Rows.Count > 0 Then
                                         Dim RW_BA_BC As DataRow
-                                        For x = 0 To tbl_Tmp.Rows.Count - 1
+                                        For x As Integer = 0 To tbl_Tmp.Rows.Count - 1
                                             RW_BA_BC = tbl_Tmp.Rows(x)
                                             BD.QueryUpdate("Update VVSR_PROCESSING  " &
                                                      "Set BA_SCR=" & RW_BA_BC("BA_SCR") &
@@ -1333,7 +1333,7 @@ ExitProcess:
 
                                     If tbl_Tmp.Rows.Count > 0 Then
                                         Dim RW_BA_BC As DataRow
-                                        For x = 0 To tbl_Tmp.Rows.Count - 1
+                                        For x As Integer = 0 To tbl_Tmp.Rows.Count - 1
                                             RW_BA_BC = tbl_Tmp.Rows(x)
                                             BD.QueryUpdate("Update VVSR_PROCESSING " &
                                                      "Set BA_SCR=" & RW_BA_BC("BA_SCR") &

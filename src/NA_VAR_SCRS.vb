@@ -333,7 +333,7 @@ Partial Public Module NA_VAR_SCRS
     ''' True or False, never 5 or 0. Both vTrue and vFalse are evaluated by the caller before the
     ''' call, unlike the If operator.
     ''' </summary>
-    Public Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue, ByRef vFalse) As Boolean
+    Public Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue As Object, ByRef vFalse As Object) As Boolean
         ' vBool is typed Boolean, so an Object passed here is converted at the call, and a value
         ' that cannot convert throws there.
         If vBool = True Then

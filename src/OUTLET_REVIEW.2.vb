@@ -212,7 +212,7 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
-    Private Sub cbo_Brand_SelectedvalueChanged(sender As Object, e As EventArgs)
+    Private Sub cbo_Brand_SelectedvalueChanged(sender As Object, e As EventArgs) Handles cbo_Brand.SelectedValueChanged
         If TypeOf cbo_Brand.SelectedValue Is DataRowView Then Exit Sub
 
         ' The loading flag suppresses reloading the outlets while the combos are being filled.
@@ -233,7 +233,7 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
-    Private Sub EDS_ID_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub EDS_ID_SelectedValueChanged(sender As Object, e As EventArgs) Handles Cbo_OUTL_ID.SelectedValueChanged
         If TypeOf Cbo_OUTL_ID.SelectedValue Is DataRowView Then Exit Sub
         If Cbo_OUTL_ID.SelectedValue Is Nothing Then Exit Sub
 

@@ -13,8 +13,6 @@ Imports Syncfusion.Windows.Controls.Notification
 Partial Public Class OUTLET_REVIEW
     Inherits Syncfusion.Windows.Forms.MetroForm
 
-    Const SRCCOPY As Integer = &HCC0020
-
     Private WithEvents pd As System.Drawing.Printing.PrintDocument
 
     ''' <summary>
@@ -140,7 +138,7 @@ Partial Public Class OUTLET_REVIEW
             Next
         End With
     End Sub
-    Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub DataGridView1_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridView1.DataError
         'Handle data errors
 
         'Whenever the grid encounters a data-related exception, the 
@@ -171,7 +169,7 @@ Partial Public Class OUTLET_REVIEW
         End If
     End Sub
 
-    Private Sub Producto_SelectedvalueChanged(sender As Object, e As EventArgs)
+    Private Sub Producto_SelectedvalueChanged(sender As Object, e As EventArgs) Handles cbo_Product.SelectedValueChanged
         ' SelectedValue is a DataRowView while the combo is still being bound, so no refresh is
         ' started from that state.
         If TypeOf cbo_Product.SelectedValue Is DataRowView Then Exit Sub
@@ -183,7 +181,7 @@ Partial Public Class OUTLET_REVIEW
             End If
         End If
     End Sub
-    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+    Private Sub pd_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles pd.PrintPage
         ' A single page is drawn at 100,100. Any part of the image beyond the page is not carried
         ' onto another page.
         e.Graphics.DrawImage(formImage, 100, 100)
@@ -273,12 +271,12 @@ Partial Public Class OUTLET_REVIEW
         setupdialog.ShowDialog()
         pd.Print()
     End Sub
-    Private Sub CopiarToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub CopiarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         GetFormImageNoTitle()
         Clipboard.SetDataObject(formImage)
     End Sub
 
-    Private Sub PictureBoxRefresh_Click(sender As Object, e As EventArgs)
+    Private Sub PictureBoxRefresh_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         If My.Settings.TA_UNIT = "KM" Then
         Else
@@ -297,7 +295,7 @@ Partial Public Class OUTLET_REVIEW
     End Sub
 
 
-    Private Sub MapaToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub MapaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MapToolStripMenuItem.Click
         Dim mySql As String
         Dim myT2 As New DataTable
         mySql = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & CInt(Cbo_OUTL_ID.SelectedValue) & " ;"
@@ -312,7 +310,7 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
-    Private Sub DatosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DatosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataToolStripMenuItem.Click
         If Model = "LAGAS" Or Model = "NAGAS" Then
 
             ' An open frmGasLat is closed first, so only one stays open.
@@ -323,7 +321,7 @@ Partial Public Class OUTLET_REVIEW
         End If
     End Sub
 
-    Private Sub FotosToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub FotosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PicsToolStripMenuItem.Click
         ' Setting myOutlID here also changes which row Format_Vols_Vars_Color highlights and which
         ' photos Display_Avail_Pics checks.
         myOutlID = (Cbo_OUTL_ID.SelectedValue)
@@ -339,7 +337,7 @@ Partial Public Class OUTLET_REVIEW
         End If
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs)
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' The timer is stopped before the checks run, so each start gives only one pass.
         Timer1.Enabled = False
         Timer1.Stop()
@@ -380,7 +378,7 @@ Partial Public Class OUTLET_REVIEW
         End If
 
     End Sub
-    Private Sub DataGridView1_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs)
+    Private Sub DataGridView1_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
         Format_Vols_Vars_Color()
     End Sub
 
@@ -412,7 +410,7 @@ Partial Public Class OUTLET_REVIEW
         Return mycolor
     End Function
 
-    Private Sub Marca_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Marca_CheckedChanged(sender As Object, e As EventArgs) Handles Marca.CheckedChanged
         Bind_Brand_Combo()
         Load_ID_Combo()
     End Sub

@@ -12,11 +12,6 @@ Partial Public Class OUTLET_REVIEW
     Inherits Syncfusion.Windows.Forms.MetroForm
 
 
-    <DllImport("gdi32.dll", SetLastError:=True)>
-    Private Shared Function BitBlt(ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Integer) As Long
-    End Function
-
-    Private Const SRCCOPY As Integer = &HCC0020
     Protected Sub Generate_POWERPOINT()
         Try
 
@@ -230,7 +225,7 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles TS_REFRESH.Click
         refresh_selection()
     End Sub
     Private Sub refresh_selection()
@@ -276,7 +271,7 @@ Partial Public Class OUTLET_REVIEW
 
 
 
-    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs)
+    Private Sub WebBrowser1_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         Dim doc As IHTMLDocument2 = CType(WebBrowser1.Document.DomDocument, IHTMLDocument2)
 
         ' Any page whose body text contains "404" clears the picture.
@@ -302,7 +297,7 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
-    Private Sub ToolStripEx1_click(sender As Object, e As EventArgs)
+    Private Sub ToolStripEx1_click(sender As Object, e As EventArgs) Handles TSB4.Click, TSB5.Click, TSCB6.Click, TSCB7.Click, TSCB8.Click, TSCB9.Click, TSCB10.Click
         Dim Appd As String = ""
 
         ' The "C-ST" button maps to suffix "T"; any other button uses its own text as the suffix.

@@ -12,7 +12,7 @@ Partial Public Class OUTLET_REVIEW
     ''' chosen in this order: "WHITE FLAG" with product 3 gets CVS_GAS, then a file named by the
     ''' Marca1 text, then a default that depends on Model.
     ''' </summary>
-    Private Sub DataGridView1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs)
+    Private Sub DataGridView1_CellFormatting(sender As Object, e As DataGridViewCellFormattingEventArgs) Handles DataGridView1.CellFormatting
         Try
 
             If DataGridView1.Columns("Marca") Is Nothing Then Exit Sub
@@ -59,14 +59,14 @@ Partial Public Class OUTLET_REVIEW
     End Sub
 
 
-    Private Sub PowerPointToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PowerPointToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PowerPointToolStripMenuItem.Click
 
         LoadAllpics = False
         Generate_POWERPOINT()
         LoadAllpics = True
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles btn_center_map.Click
 
         Dim QUERY As String
         Dim mydatarow As DataRow

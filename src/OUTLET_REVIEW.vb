@@ -136,4 +136,34 @@ Partial Public Class OUTLET_REVIEW
         InitializeComponent()
     End Sub
 
+    Function MycallBack() As Boolean
+        Return False
+    End Function
+
+    Public Sub setselectedEDS_ID(ByVal id As Integer)
+        selectedEDS_ID = id
+    End Sub
+
+    Public Sub iniID(ByVal ID As Integer, ByVal myMap1 As GMapControl)
+        myOutlID = ID
+        _MyDORVANEXMap = myMap1
+    End Sub
+
+    ' Fills the product, brand and outlet combos, then selects the outlet given by setselectedEDS_ID (or iniID).
+    Private Sub OUTLET_REVIEW_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Try
+            loading = True
+            Utilities.FillComboBox(cbo_Product, BD.queryDataTable("Select Ref_Prod, Abreviacion From PRODS Where modeled=1"), False, "")
+            cbo_Product.SelectedValue = "1" ' FillComboBox keeps ids as text
+            Bind_Brand_Combo()
+            Load_ID_Combo()
+            pd = New System.Drawing.Printing.PrintDocument
+            Cbo_OUTL_ID.SelectedIndex = -1
+            loading = False
+            Cbo_OUTL_ID.SelectedValue = CStr(If(selectedEDS_ID <> 0, selectedEDS_ID, myOutlID))
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+    End Sub
+
 End Class

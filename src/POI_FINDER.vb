@@ -134,10 +134,10 @@ Module POI_FINDER
                 ' The position is a two-element array, read as [lat, lng].
                 pos = item("position").ToList
                 Dim nrow = dtPoi.NewRow()
-                nrow("name") = item("title").ToString.NZ("")
-                nrow("vicinity") = item("vicinity").ToString.NZ("")
-                nrow("lat") = pos(0).NZ("0")
-                nrow("Lng") = pos(1).NZ("0")
+                nrow("name") = NZ(item("title").ToString, "")
+                nrow("vicinity") = NZ(item("vicinity").ToString, "")
+                nrow("lat") = NZ(pos(0), "0")
+                nrow("Lng") = NZ(pos(1), "0")
                 dtPoi.Rows.Add(nrow)
             Next
 

@@ -145,7 +145,7 @@ Partial Public Class TACTIC_MAIN
             ' Makes hidden nodes from the last search visible again, but only under the first
             ' root. Highlight colours set by an earlier search are not cleared.
             For m = 0 To MultiColumnTreeView1.Nodes(0).Nodes.Count - 1
-                For x = 0 To MultiColumnTreeView1.Nodes(0).Nodes(m).Nodes.Count - 1
+                For x As Integer = 0 To MultiColumnTreeView1.Nodes(0).Nodes(m).Nodes.Count - 1
                     For y = 0 To MultiColumnTreeView1.Nodes(0).Nodes(m).Nodes(x).Nodes.Count - 1
                         If MultiColumnTreeView1.Nodes(0).Nodes(m).Nodes(x).Nodes(y).Visible = False Then MultiColumnTreeView1.Nodes(0).Nodes(m).Nodes(x).Nodes(y).Visible = True
 
@@ -154,7 +154,7 @@ Partial Public Class TACTIC_MAIN
             Next
 
             For m = 0 To MultiColumnTreeView1.Nodes.Count - 1
-                For x = 0 To MultiColumnTreeView1.Nodes(m).Nodes.Count - 1
+                For x As Integer = 0 To MultiColumnTreeView1.Nodes(m).Nodes.Count - 1
                     For y = 0 To MultiColumnTreeView1.Nodes(m).Nodes(x).Nodes.Count - 1
                         For z = 0 To MultiColumnTreeView1.Nodes(m).Nodes(x).Nodes(y).Nodes.Count - 1
                             Dim patternString As String = "*" & SearchTextBox1.Text & "*"

@@ -38,7 +38,7 @@ Partial Public Class TACTIC_MAIN
     End Sub
     Private Sub NewQuadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NewQuadToolStripMenuItem.Click
         Try
-            With New Frm_Smart_Quad
+            With New Frm_Smart_Quad2
                 ' AREA_ID is reset to 0 before Quadini, so the new quad starts without an area.
                 ' The map and tactic are set before Show.
                 AREA_ID = 0
@@ -55,7 +55,7 @@ Partial Public Class TACTIC_MAIN
         Try
             With New frmQuad1
                 .INI(_myBCGmap)
-                .is_a_Tactic = Local_Active_TACTIC_ID
+                .set_is_a_Tactic(Local_Active_TACTIC_ID)
                 .Show()
             End With
         Catch ex As Exception

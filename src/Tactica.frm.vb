@@ -386,4 +386,14 @@ Partial Public Class frmViewTactic
         End If
     End Sub
 
+    ''' <summary>
+    ''' Written from its caller (the "Select" header click): colours the grid rows of the given store
+    ''' as selected (True) or back to default_color (False).
+    ''' </summary>
+    Private Sub set_color_gdo_row(ByVal store As Object, ByVal selected As Boolean)
+        For Each r As DataGridViewRow In DataGridView1.Rows
+            If Convert.ToString(r.Cells("STORE").Value) = Convert.ToString(store) Then r.DefaultCellStyle.BackColor = If(selected, DataGridView1.DefaultCellStyle.SelectionBackColor, default_color)
+        Next
+    End Sub
+
 End Class

@@ -295,7 +295,7 @@ Public Class TreeViewCST1
     ''' <summary>
     ''' Only root nodes have no separator in FullPath, so only their labels are kept from editing.
     ''' </summary>
-    Private Sub TreeView1_BeforeLabelEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+    Private Sub TreeView1_BeforeLabelEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles TreeView1.BeforeLabelEdit
         e.CancelEdit = (e.Node.FullPath.IndexOf(TreeView1.PathSeparator) = -1)
     End Sub
 

@@ -281,13 +281,13 @@ Public Class TreeViewCSTtactic
         Next
     End Sub
 
-    Private Sub TreeView1_BeforeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs)
+    Private Sub TreeView1_BeforeLabelEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.NodeLabelEditEventArgs) Handles TreeView1.BeforeLabelEdit
         ' Only the root's FullPath contains no separator, so only the root's label is locked
         ' against editing.
         e.CancelEdit = e.Node.FullPath.IndexOf(TreeView1.PathSeparator) = -1
     End Sub
 
-    Private Sub TreeView1_NodeMouseClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs)
+    Private Sub TreeView1_NodeMouseClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
 
         Try
             Dim slash_pos, start_pos, id_len As Integer
@@ -559,7 +559,7 @@ Public Class TreeViewCSTtactic
     ''' Indice_Global as left by the last Populate_Grid call. Before any such call they are still
     ''' zeros and empty labels.
     ''' </summary>
-    Private Sub DataGridView1_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub DataGridView1_ColumnHeaderMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
         Dim myDgv As DataGridView = DataGridView1
         Const TitleFont As String = "Arial Narrow"
         Const TitleFontSize As Single = 9.75!

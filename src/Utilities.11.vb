@@ -189,4 +189,30 @@ Partial Public Module Utilities
         ' This message is shown even when some rows failed.
         MsgBox("Task completed. Review data...")
     End Sub
+    ' Written from its callers: the product and square-size codes the outlet themes compare with.
+    Public Enum Product
+        GASOLINE_REGU = 1
+    End Enum
+    Public Enum Classification
+        M_BOX = 23
+    End Enum
+
+    ''' <summary>
+    ''' Written from its callers: True when the photo exists, a local or shared path through the file
+    ''' system, an http address when a HEAD request answers 200. No answer returns False.
+    ''' </summary>
+    Public Function Web_Exist(ByVal dir As String) As Boolean
+        If Not dir.ToUpper.StartsWith("HTTP") Then Return System.IO.File.Exists(dir)
+        Try
+            Dim request As HttpWebRequest = CType(WebRequest.Create(dir), HttpWebRequest)
+            request.Method = "HEAD"
+            request.Timeout = 5000
+            Using response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
+                Return response.StatusCode = HttpStatusCode.OK
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
 End Module

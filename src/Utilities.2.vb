@@ -381,4 +381,15 @@ Partial Public Module Utilities
 
     End Sub
 
+    ''' <summary>
+    ''' Written from its callers (load the market's demand areas): the D_POLYGONS areas inside the
+    ''' map's current view, drawn as Display_SOCIODEMOG_AREAS draws them.
+    ''' </summary>
+    Public Sub Display_DEMOG_AREAS(center_point As PointLatLng, myDORVANEX As GMapControl,
+                                _myprgress As ToolStripProgressBar)
+        Dim v As RectLatLng = myDORVANEX.ViewArea
+        Display_SOCIODEMOG_AREAS(New List(Of PointLatLng) From {New PointLatLng(v.Lat, v.Lng), New PointLatLng(v.Lat - v.HeightLat, v.Lng),
+            New PointLatLng(v.Lat - v.HeightLat, v.Lng + v.WidthLng), New PointLatLng(v.Lat, v.Lng + v.WidthLng), New PointLatLng(v.Lat, v.Lng)}, myDORVANEX, _myprgress)
+    End Sub
+
 End Module

@@ -395,4 +395,25 @@ Partial Public Module Utilities
     End Function
 
 
+    ''' <summary>
+    ''' Written from its callers: the FLUJOS traffic counts as markers on Traffic_Overlay, tagged
+    ''' "TRAFFIC|ID|index" as a new count is when it is created on the map.
+    ''' </summary>
+    Public Sub Load_or_Display_Traffic()
+        Dim dt As DataTable = BD.queryDataTable("Select ID, StreetName, GASOLINE_TRAFFIC, DIESEL_TRAFFIC, GNV_TRAFFIC, LatiY, LongX From FLUJOS")
+        If dt Is Nothing Then Exit Sub
+        Dim thumbNail As Bitmap = TryCast(Image.FromFile(Logos_Dir & "TrafficSmall.png"), Bitmap)
+        For Each dr As DataRow In dt.Rows
+            Dim marker As New MYBCG.NET.GMapMarkerImage(New PointLatLng(NZ(dr("LatiY"), 0), NZ(dr("LongX"), 0)), thumbNail, False)
+            marker.Tag = "TRAFFIC" & "|" & dr("ID") & "|" & Traffic_Overlay.Markers.Count.ToString
+            marker.ToolTip = New GMapRoundedToolTip(marker)
+            marker.ToolTipMode = MarkerTooltipMode.OnMouseOver
+            marker.ToolTipText = "ID: " & dr("ID") & "-" & NZ(dr("StreetName"), "") & vbCrLf & "Gas: " & NZ(dr("GASOLINE_TRAFFIC"), 0) &
+                " Dsl: " & NZ(dr("DIESEL_TRAFFIC"), 0) & " GNV: " & NZ(dr("GNV_TRAFFIC"), 0)
+            marker.Size = New Size(18, 18)
+            Traffic_Overlay.Markers.Add(marker)
+        Next
+        Traffic_Overlay.IsVisibile = True
+    End Sub
+
 End Module

@@ -345,4 +345,69 @@ Partial Public Module Utilities
         Return resizedImage
     End Function
 
+    ''' <summary>
+    ''' Written from its callers: one vertex of the polygon being drawn, a small marker tagged
+    ''' "POLYGON_VERTICE|n" on the polygons overlay.
+    ''' </summary>
+    Public Sub AddPoint_for_Polygon(MyPolyPoint As PointLatLng)
+        Dim mmark As New MYBCG.NET.GMapMarkerImage(MyPolyPoint, TryCast(Image.FromFile(Logos_Dir & "transparentsquare.png"), Bitmap), False)
+        mmark.Tag = "POLYGON_VERTICE" & "|" & polygons.Markers.Count
+        mmark.Size = New Size(6, 6)
+        polygons.Markers.Add(mmark)
+    End Sub
+
+    ''' <summary>
+    ''' Written from its callers: rebuilds the drawn polygon from the vertex markers, in overlay
+    ''' order, renumbering their tags from 0. Other polygons on the overlay stay.
+    ''' </summary>
+    Public Sub RegeneratePolygon(myMap As GMapControl)
+        Dim list As New List(Of PointLatLng)
+        For Each MyMark As GMapMarker In polygons.Markers
+            If MyMark.Tag IsNot Nothing AndAlso MyMark.Tag.ToString.ToUpper.StartsWith("POLYGON_VERTICE") Then
+                MyMark.Tag = "POLYGON_VERTICE" & "|" & list.Count
+                list.Add(MyMark.Position)
+            End If
+        Next
+        If polygon IsNot Nothing Then polygons.Polygons.Remove(polygon)
+        polygon = New GMapPolygon(list, "polygon") With {.Fill = New SolidBrush(Color.FromArgb(50, Color.Red)), .Stroke = New Pen(Color.Red, 1)}
+        polygons.Polygons.Add(polygon)
+        myMap.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Written from its callers: the convex hull of the rows' LATY_NUM/LONX_NUM drawn on _Overlay,
+    ''' tagged myTag and named myName; with Center the map is centred on the points.
+    ''' </summary>
+    Public Sub Draw_Center_Polygon_Hull(myMap As GMapControl, Center As Boolean, dt As DataTable, _Overlay As GMapOverlay, myTag As String, myName As String)
+        Dim points As New List(Of PointLatLng)
+        For Each r As DataRow In dt.Rows
+            points.Add(New PointLatLng(r("LATY_NUM"), r("LONX_NUM")))
+        Next
+        If points.Count = 0 Then Exit Sub
+        Dim hull As New List(Of PointLatLng)
+        Dim CHull As New ConvexHullDORVANEX()
+        CHull.chainHull_2D(points, points.Count, hull)
+        Dim myHull As New GMapPolygon(hull, myName) With {.Fill = New SolidBrush(Color.FromArgb(50, Color.Aquamarine)), .Name = myName,
+            .Stroke = New Pen(Color.Brown, 2), .Tag = myTag, .IsHitTestVisible = True}
+        _Overlay.Polygons.Add(myHull)
+        If Center Then myMap.Position = New PointLatLng(points.Average(Function(p) p.Lat), points.Average(Function(p) p.Lng))
+        myMap.Refresh()
+    End Sub
+
+    ''' <summary>
+    ''' Written from its callers: draws the ST_BUFFER ring around a street ("lat lon,lat lon,...",
+    ''' the text inside POLYGON(( )) as the callers cut it) on the polygons overlay and keeps it in
+    ''' polygonHighway, the area the highway outlets are picked from.
+    ''' </summary>
+    Public Sub Draw_Street_Polygon_Buffer(Geometry As String, myMap As GMapControl)
+        Dim points As New List(Of PointLatLng)
+        For Each pt As String In Geometry.Replace("(", "").Replace(")", "").Split(","c)
+            Dim ll() As String = pt.Trim.Split(" "c)
+            If ll.Length >= 2 Then points.Add(New PointLatLng(Val(ll(0)), Val(ll(1))))
+        Next
+        polygonHighway = New GMapPolygon(points, "highway") With {.Fill = New SolidBrush(Color.FromArgb(50, Color.Blue)), .Stroke = New Pen(Color.Blue, 1)}
+        polygons.Polygons.Add(polygonHighway)
+        myMap.Refresh()
+    End Sub
+
 End Module

@@ -389,7 +389,7 @@ Partial Public Module Utilities
         ' space: tags OUT7 and OUT9 give "OUTL_ID=OUT7 or OUTL_ID=OUT9 or ", trimmed to
         ' "OUTL_ID=OUT7 or OUTL_ID=OUT9 ".
         selected = selected.Substring(0, selected.Length - 3)
-        Dim myZones As Frm_ZONES_DISPLAYvb = Nothing
+        Dim myZones As Frm_TA_PRICES = Nothing
         Dim fr As Integer
         ' The loop has no Exit For, so with several zone screens open the one at the lowest index
         ' wins, and it only receives the selection while visible.

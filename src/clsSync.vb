@@ -6,14 +6,14 @@ Public Class clsSync
         bdaux = New BDindependent
         ' By default the remote database has the same name as the local one, uppercased. The two
         ' checks below map specific names to other schema names.
-        bdaux.setConnecionString("Data Source=203.0.113.10;uid=sync_user;Password=YOUR_PASSWORD;Database=" & BD.getname.ToString.ToUpper & ";default command timeout=30000;Port=3306;character set=utf8;Connection Timeout=60;")
+        bdaux.setConnecionString("Data Source=" & My.Settings.DefaultBDsource & ";uid=sync_user;Password=YOUR_PASSWORD;Database=" & BD.getname.ToString.ToUpper & ";default command timeout=30000;Port=3306;character set=utf8;Connection Timeout=60;")
 
         If BD.getname.ToString.ToUpper = "PUERTO RICO" Then
-            bdaux.setConnecionString("Data Source=203.0.113.10;uid=sync_user;Password=YOUR_PASSWORD;Database=Puerto Rico;default command timeout=30000;Port=3306;character set=utf8;Connection Timeout=60;")
+            bdaux.setConnecionString("Data Source=" & My.Settings.DefaultBDsource & ";uid=sync_user;Password=YOUR_PASSWORD;Database=Puerto Rico;default command timeout=30000;Port=3306;character set=utf8;Connection Timeout=60;")
         End If
 
         If BD.getname.ToString.ToUpper = "DORTAVEX" Then
-            bdaux.setConnecionString("Data Source=203.0.113.10;uid=sync_user;Password=YOUR_PASSWORD;Database=DORTAVEX1;default command timeout=30000;Port=3306;character set=utf8;Connection Timeout=60;")
+            bdaux.setConnecionString("Data Source=" & My.Settings.DefaultBDsource & ";uid=sync_user;Password=YOUR_PASSWORD;Database=DORTAVEX1;default command timeout=30000;Port=3306;character set=utf8;Connection Timeout=60;")
         End If
     End Sub
 

@@ -73,4 +73,81 @@ Partial Class frm1P_SinGNV_1
     Friend WithEvents Label31 As Label
     Friend WithEvents TextBox50 As TextBox
     Friend WithEvents Label43 As Label
+    ' Written from its callers: no file holds this form's designer, so InitializeComponent builds just the
+    ' controls the form's code uses (the operation-type group as in the sibling one-pagers).
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.PrintDialog1 = New PrintDialog()
+        Me.PageSetupDialog1 = New PageSetupDialog()
+        Me.PrintPreviewDialog1 = New PrintPreviewDialog()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.PrintDocument2 = New System.Drawing.Printing.PrintDocument()
+        Me.PrintDialog2 = New PrintDialog()
+        Me.PictureBox3 = New PictureBox()
+        Me.lblLayout0 = New Label()
+        Me.lblLayout1 = New Label()
+        Me.lblLayout2 = New Label()
+        Me.lblLayout3 = New Label()
+        Me.ToolTip1 = New ToolTip(Me.components)
+        Me.MenuStrip1 = New MenuStrip()
+        Me.FileToolStripMenuItem = New ToolStripMenuItem("File")
+        Me.PrintToolStripMenuItem = New ToolStripMenuItem("Print")
+        Me.PrintPreviewToolStripMenuItem = New ToolStripMenuItem("PrintPreview")
+        Me.PageSetupToolStripMenuItem = New ToolStripMenuItem("PageSetup")
+        Me.CopyClipboardToolStripMenuItem = New ToolStripMenuItem("Copy Clipboard")
+        Me.PrintAllToolStripMenuItem = New ToolStripMenuItem("Print All ")
+        Me.PrintSelected_TS_MenuItem = New ToolStripMenuItem("Print Selected")
+        Me.PrintAllEmptyToolStripMenuItem = New ToolStripMenuItem("Print All empty")
+        Me.PrintBlankFormToolStripMenuItem = New ToolStripMenuItem("Print Blank Form")
+        Me.Panel1 = New Panel()
+        Me.gbTipoOperacion = New GroupBox()
+        Me.RadioButtonDORVANEX8 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX9 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX10 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX11 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX12 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX13 = New RadioButtonDORVANEX(Me.components)
+        Me.SuspendLayout()
+        Me.PrintDialog1.Document = Me.PrintDocument1
+        Me.PrintPreviewDialog1.Document = Me.PrintDocument1
+        Me.PageSetupDialog1.Document = Me.PrintDocument1
+        Me.PrintDialog2.Document = Me.PrintDocument2
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {Me.PrintToolStripMenuItem, Me.PrintPreviewToolStripMenuItem, Me.PageSetupToolStripMenuItem, Me.CopyClipboardToolStripMenuItem, Me.PrintAllToolStripMenuItem, Me.PrintSelected_TS_MenuItem, Me.PrintAllEmptyToolStripMenuItem, Me.PrintBlankFormToolStripMenuItem})
+        Me.MenuStrip1.Items.Add(Me.FileToolStripMenuItem)
+        Dim rb() As RadioButtonDORVANEX = {Me.RadioButtonDORVANEX13, Me.RadioButtonDORVANEX12, Me.RadioButtonDORVANEX11, Me.RadioButtonDORVANEX10, Me.RadioButtonDORVANEX9, Me.RadioButtonDORVANEX8}
+        Dim rbText() As String = {"CODO", "COCO", "DODO", "OTHER", "CLOSED", "U Const"}
+        For i As Integer = 0 To 5
+            rb(i).BCGfield = "TYPE_OF_OPERATION"
+            rb(i).Tag = CStr(i + 1)
+            rb(i).Text = rbText(i)
+            rb(i).SetBounds(6 + 64 * (i \ 3), 18 + 21 * (i Mod 3), 64, 17)
+        Next
+        Me.gbTipoOperacion.Controls.AddRange(rb)
+        Me.gbTipoOperacion.SetBounds(269, 4, 149, 81)
+        Me.gbTipoOperacion.Text = "Tipo de Operación"
+        Dim lbl() As Label = {Me.lblLayout0, Me.lblLayout1, Me.lblLayout2, Me.lblLayout3}
+        For i As Integer = 0 To 3
+            lbl(i).Tag = CStr(i)
+            lbl(i).SetBounds(670, 406 + 22 * i, 67, 13)
+        Next
+        Me.PictureBox3.SetBounds(430, 2, 351, 288)
+        Me.Panel1.Controls.AddRange(lbl)
+        Me.Panel1.Controls.Add(Me.PictureBox3)
+        Me.Panel1.Controls.Add(Me.gbTipoOperacion)
+        Me.Panel1.BackColor = Color.White
+        Me.Panel1.Dock = DockStyle.Fill
+        Me.ClientSize = New Size(786, 1020)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frm1P_SinGNV_1"
+        Me.Text = "Atributos de la Estación"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

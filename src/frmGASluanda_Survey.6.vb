@@ -246,7 +246,7 @@ Partial Public Class frmGASluanda_Survey
         If dtr.Rows.Count > 0 Then
             drr = dtr.Rows(0)
             Try
-                _mymap.Position = New PointLatLng(Double.Parse(CStr(drr("LONX_NUM"))), Double.Parse(CStr(drr("LATY_NUM"))))
+                _mymap.Position = New PointLatLng(Double.Parse(CStr(drr("LATY_NUM"))), Double.Parse(CStr(drr("LONX_NUM"))))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

@@ -23,12 +23,12 @@ Partial Public Class frmGasLat
             ' Tag prefixes: "#" stores the number (SelectedIndex for combos) and "%" stores the
             ' combo text. The prefix is stripped to get the column name, and an unprefixed tag is
             ' the column name itself.
-            If Left(cntl.Tag, 1) = "#" Then
-                Update_Str = Update_Str & Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & comboBox_.SelectedIndex & ", "
-                dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.SelectedIndex
-            ElseIf Left(cntl.Tag, 1) = "%" Then
-                Update_Str = Update_Str & Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Chr(34) & MySqlHelper.EscapeString(comboBox_.Text) & Chr(34) & ", "
-                dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.Text
+            If Strings.Left(cntl.Tag, 1) = "#" Then
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & comboBox_.SelectedIndex & ", "
+                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.SelectedIndex
+            ElseIf Strings.Left(cntl.Tag, 1) = "%" Then
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Chr(34) & MySqlHelper.EscapeString(comboBox_.Text) & Chr(34) & ", "
+                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.Text
             Else
                 '---aqui se parsean las lineas de Status  tipo COMBOBOX---
                 Update_Str = Update_Str & cntl.Tag & "=" & Chr(34) & MySqlHelper.EscapeString(cntl.Text) & Chr(34) & ", "
@@ -38,24 +38,24 @@ Partial Public Class frmGasLat
         End If
 
         If TypeOf cntl Is TextBox Then
-            If Left(cntl.Tag, 1) = "#" Then
-                Update_Str = Update_Str & Right(cntl.Tag, Len(cntl.Tag) - 1) & "="
+            If Strings.Left(cntl.Tag, 1) = "#" Then
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "="
                 ' Blank or whitespace text is stored as 0, because Double.Parse throws on it. Text
                 ' that is not a number still throws here.
                 If (IsDBNull(cntl.Text) Or cntl.Text.trim = "") Then
                     Update_Str = Update_Str & "0, "
-                    dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = 0
+                    dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = 0
                 Else
                     ' An existing value whose type name has no "Int" (Double, Decimal, or DBNull
                     ' for an empty column) takes the Str branch. Str always writes "." as the
                     ' decimal separator and a leading space for non-negative numbers, so 12.5
                     ' becomes " 12.5" whatever the culture.
-                    If (dr(Right(cntl.Tag, Len(cntl.Tag) - 1))).GetType.Name.ToString.Contains("Int") Then
-                        dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
+                    If (dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1))).GetType.Name.ToString.Contains("Int") Then
+                        dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
                         Update_Str = Update_Str & Double.Parse(cntl.Text) & ", "
                     Else
                         Update_Str = Update_Str & Str(Double.Parse(cntl.Text)) & ", "
-                        dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
+                        dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
                     End If
                 End If
             Else
@@ -227,7 +227,7 @@ Partial Public Class frmGasLat
                             For Each ctr In cntl.Controls
                                 ' The "#" prefix is stripped so the name matches the column names
                                 ' stored with each error.
-                                If Left(ctr.Tag, 1) = "#" Then ctrlName = (Right(ctr.Tag, Len(ctr.Tag) - 1)).ToString Else If ctr.Tag <> Nothing Then ctrlName = ctr.Tag
+                                If Strings.Left(ctr.Tag, 1) = "#" Then ctrlName = (Strings.Right(ctr.Tag, Len(ctr.Tag) - 1)).ToString Else If ctr.Tag <> Nothing Then ctrlName = ctr.Tag
                                 If ctrlName = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                     TabControl1.SelectedIndex = i
                                     ctr.Focus()
@@ -236,7 +236,7 @@ Partial Public Class frmGasLat
 
                         Else
 
-                            If Left(cntl.Tag, 1) = "#" Then ctrlName = (Right(cntl.Tag, Len(cntl.Tag) - 1)).ToString Else If cntl.Tag <> Nothing Then ctrlName = cntl.Tag
+                            If Strings.Left(cntl.Tag, 1) = "#" Then ctrlName = (Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)).ToString Else If cntl.Tag <> Nothing Then ctrlName = cntl.Tag
                             'el tag se usa para identificar que control tiene que llevar el error creado
                             If ctrlName = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                 ' The loop does not stop on a match, so if several controls match,

@@ -315,4 +315,14 @@ Partial Public Class frmGasLatNew2analyzer
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
     End Sub
 
+    ' setData, Save_Attributes_to_OUTL1 and Clear_Form are called here but were written nowhere in this class: the rules of SurveyData.
+    Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
+        Return SurveySetData(Update_Str, cntl, dr)
+    End Function
+    Public Function Save_Attributes_to_OUTL1(outl As Boolean, fecha As DateTime) As Boolean
+        Return SurveySaveTabs(TabControl1, dr, outl, fecha, cboGASBrand.Text)
+    End Function
+    Private Sub Clear_Form()
+        SurveyClearTabs(TabControl1)
+    End Sub
 End Class

@@ -40,8 +40,8 @@ Partial Public Class frmGasLatNew2planner
                         ElseIf TypeOf c Is TextBox Then
                             ' A "#" prefix marks a numeric column; the name after the prefix is
                             ' the real column.
-                            If Left(c.Tag, 1) = "#" Then
-                                Query = Query & Right(c.Tag, Len(c.Tag) - 1) & ","
+                            If Strings.Left(c.Tag, 1) = "#" Then
+                                Query = Query & Strings.Right(c.Tag, Len(c.Tag) - 1) & ","
 
                                 Query_Val = Query_Val & Double.Parse(c.Text) & ","
 
@@ -90,11 +90,11 @@ Partial Public Class frmGasLatNew2planner
 
                         ' A "%" combo stores whatever text is shown, without the prefix on the
                         ' column name.
-                        If Left(cmbox.Tag, 1) = "%" Then
-                            Query = Query & Right(cmbox.Tag, Len(cmbox.Tag) - 1) & ","
+                        If Strings.Left(cmbox.Tag, 1) = "%" Then
+                            Query = Query & Strings.Right(cmbox.Tag, Len(cmbox.Tag) - 1) & ","
                             Query_Val = Query_Val + "'" & MySqlHelper.EscapeString(cmbox.Text) & "',"
-                        ElseIf Left(cmbox.Tag, 1) = "#" Then
-                            Query = Query & Right(cmbox.Tag, Len(cmbox.Tag) - 1) & ","
+                        ElseIf Strings.Left(cmbox.Tag, 1) = "#" Then
+                            Query = Query & Strings.Right(cmbox.Tag, Len(cmbox.Tag) - 1) & ","
                             ' A "#" combo stores its list position, not its text, so reordering
                             ' the DLookup_Array list changes the meaning of saved rows.
                             Query_Val = Query_Val & cmbox.SelectedIndex & ","
@@ -103,8 +103,8 @@ Partial Public Class frmGasLatNew2planner
                             Query_Val = Query_Val + "'" & MySqlHelper.EscapeString(cmbox.Text) & "',"
                         End If
                     ElseIf TypeOf cntl Is TextBox Then
-                        If Left(cntl.Tag, 1) = "#" Then
-                            Query = Query & Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
+                        If Strings.Left(cntl.Tag, 1) = "#" Then
+                            Query = Query & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
                             ' A blank numeric box is saved as 0.
                             If (IsDBNull(cntl.Text) Or cntl.Text.Trim = "") Then
                                 Query_Val = Query_Val + "0,"
@@ -217,19 +217,19 @@ Partial Public Class frmGasLatNew2planner
                 End If
 
             ElseIf TypeOf cntl Is ComboBox Then
-                If Left(cntl.Tag, 1) = "#" Then
+                If Strings.Left(cntl.Tag, 1) = "#" Then
                     comboBox_ = cntl
 
                     comboBox_.Items.Clear()
-                    comboBox_.Items.AddRange(DLookup_Array(Right(cntl.Tag, Len(cntl.Tag) - 1)))
+                    comboBox_.Items.AddRange(DLookup_Array(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)))
 
                     ' The column holds a list position written by the insert, so it is read back
                     ' straight into SelectedIndex.
-                    comboBox_.SelectedIndex = NZ(dr(Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)
+                    comboBox_.SelectedIndex = NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)
 
-                ElseIf Left(cntl.Tag, 1) = "%" Then
+                ElseIf Strings.Left(cntl.Tag, 1) = "%" Then
                     comboBox_ = cntl
-                    comboBox_.Text = NZ(dr(Right(cntl.Tag, Len(cntl.Tag) - 1)), "")
+                    comboBox_.Text = NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), "")
 
                 Else
                     comboBox_ = cntl
@@ -243,22 +243,22 @@ Partial Public Class frmGasLatNew2planner
             ElseIf TypeOf cntl Is TextBox Then
                 ' Text boxes with an empty tag or a bare "#" tag are not filled.
                 If (cntl.Tag <> "") And (cntl.Tag <> "#") Then
-                    If Left(cntl.Tag, 1) = "#" Then
+                    If Strings.Left(cntl.Tag, 1) = "#" Then
                         ' Coordinates skip the number formats so they keep their full precision
                         ' and no group separators.
                         If cntl.Tag.ToString.ToUpper = "#LATY_NUM" Or cntl.Tag.ToString.ToUpper = "#LONX_NUM" Then
-                            cntl.Text = NZ(dr(Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)
+                            cntl.Text = NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)
                         Else
                             ' The column's runtime type picks the format; a null column has type
                             ' DBNull and so takes the Double path as 0.
-                            If dr(Right(cntl.Tag, Len(cntl.Tag) - 1)).GetType().Name.ToString.Contains("Int") Then
-                                Dim d As Integer = Integer.Parse(CStr(NZ(dr(Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)))
+                            If dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)).GetType().Name.ToString.Contains("Int") Then
+                                Dim d As Integer = Integer.Parse(CStr(NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)))
                                 ' N0 adds group separators, e.g. 12345 shows as "12,345" in an
                                 ' en-US culture; Double.Parse with its default style accepts them
                                 ' when the row is saved.
                                 cntl.Text = d.ToString("N0", System.Globalization.CultureInfo.CurrentCulture.NumberFormat)
                             Else
-                                Dim d As Double = Double.Parse(CStr(NZ(dr(Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)))
+                                Dim d As Double = Double.Parse(CStr(NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)))
                                 ' The "#.##" format rounds to two decimals and shows zero as an
                                 ' empty box, e.g. 3.456 gives "3.46".
                                 cntl.Text = d.ToString("#.##", System.Globalization.CultureInfo.CurrentCulture.NumberFormat)

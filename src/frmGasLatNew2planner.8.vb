@@ -339,24 +339,24 @@ Partial Public Class frmGasLatNew2planner
 
     End Function
 
-    Private Sub txtOverrideAreaScore1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOverrideAreaScore1_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOverrideAreaScore1.Validating
 
         ' Area score overrides accept 50 to 250, or 0.
         e.Cancel = ValidarRango(Me.txtOverrideAreaScore1, 50, 250, Color.LightSkyBlue)
 
     End Sub
-    Private Sub txtOverrideAreaScore2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOverrideAreaScore2_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOverrideAreaScore2.Validating
 
         e.Cancel = ValidarRango(Me.txtOverrideAreaScore2, 50, 250, Color.LightSkyBlue)
 
     End Sub
 
-    Private Sub txtOverrideAreaScore3__Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOverrideAreaScore3__Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOverrideAreaScore3.Validating
 
         e.Cancel = ValidarRango(Me.txtOverrideAreaScore3, 50, 250, Color.LightSkyBlue)
 
     End Sub
-    Private Sub txtOverrideAreaScore4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOverrideAreaScore4_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOverrideAreaScore4.Validating
 
         e.Cancel = ValidarRango(Me.txtOverrideAreaScore4, 50, 250, Color.LightSkyBlue)
 
@@ -479,7 +479,7 @@ Partial Public Class frmGasLatNew2planner
         is_Dirty = True
     End Sub
 
-    Private Sub TextBox98_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox98_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox98.Validating
 
         ' These fields accept 0 to 2. A rejected value is shown on white, an accepted one on
         ' tomato.
@@ -487,44 +487,44 @@ Partial Public Class frmGasLatNew2planner
 
     End Sub
 
-    Private Sub TextBox94_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox94_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox94.Validating
 
         e.Cancel = ValidarRango(Me.TextBox94, 0, 2, Color.Tomato)
 
     End Sub
 
-    Private Sub TextBox89_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox89_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox89.Validating
 
         e.Cancel = ValidarRango(Me.TextBox89, 0, 2, Color.Tomato)
 
     End Sub
 
-    Private Sub TextBox74_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox74_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox74.Validating
 
         e.Cancel = ValidarRango(Me.TextBox74, 0, 2, Color.Tomato)
 
     End Sub
 
-    Private Sub TextBox99_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox99_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox99.Validating
 
         ' These fields accept 10 to 250, or 0.
         e.Cancel = ValidarRango(Me.TextBox99, 10, 250, Color.Tomato)
 
     End Sub
 
-    Private Sub TextBox95_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox95_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox95.Validating
 
         e.Cancel = ValidarRango(Me.TextBox95, 10, 250, Color.Tomato)
 
     End Sub
 
-    Private Sub TextBox91_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox91_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox91.Validating
 
         e.Cancel = ValidarRango(Me.TextBox91, 10, 250, Color.Tomato)
 
     End Sub
 
-    Private Sub TextBox1_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub TextBox1_Validating(sender As System.Object, e As System.ComponentModel.CancelEventArgs) Handles TextBox1.Validating
 
         e.Cancel = ValidarRango(Me.TextBox1, 10, 250, Color.Tomato)
 

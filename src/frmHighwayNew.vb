@@ -120,7 +120,7 @@ Public Class frmHighwayNew
         ' 0 lists every outlet with no highway filter.
         If cboHighway.SelectedValue = 0 Then
 
-            Dim v1 As DataTable = BD.QueryView("select  OUTL_ID,OUTL_NAME as Nombre,P1_BR_name as Marca, Municipio, Departamento from OUTL order by " & If(Not IsNothing(ComboBox3.SelectedItem), ComboBox3.SelectedItem, "OUTL_ID"))
+            Dim v1 As DataTable = BD.QueryView("select  OUTL_ID,OUTL_NAME as Nombre,P1_BR_name as Marca, Municipio, Departamento from OUTL order by " & If(Not Information.IsNothing(ComboBox3.SelectedItem), ComboBox3.SelectedItem, "OUTL_ID"))
 
 
             view1 = New DataView(v1)
@@ -132,7 +132,7 @@ Public Class frmHighwayNew
 
 
 
-            Dim v2 As DataTable = BD.QueryView("select  OUTL_ID,OUTL_NAME  as Nombre,P1_BR_name as Marca, Municipio, Departamento from OUTL order by " & If(Not IsNothing(ComboBox4.SelectedItem), ComboBox4.SelectedItem, "OUTL_ID"))
+            Dim v2 As DataTable = BD.QueryView("select  OUTL_ID,OUTL_NAME  as Nombre,P1_BR_name as Marca, Municipio, Departamento from OUTL order by " & If(Not Information.IsNothing(ComboBox4.SelectedItem), ComboBox4.SelectedItem, "OUTL_ID"))
 
             view2 = New DataView(v2)
             ComboBox2.DataSource = view2
@@ -143,7 +143,7 @@ Public Class frmHighwayNew
 
             Dim v1 As DataTable = BD.QueryView("select  OUTL.OUTL_ID, OUTL_NAME  as Nombre,P1_BR_name as Marca, Municipio, Departamento  " &
             "from OUTL inner join HIGHWAY_OUTL on  HIGHWAY_OUTL.OUTL_ID=OUTL.OUTL_ID where HIGHWAY_OUTL.HIGHWAY_ID=" & CInt(cboHighway.SelectedValue) &
-            " order by " & If(Not IsNothing(ComboBox3.SelectedItem), ComboBox3.SelectedItem, "OUTL_ID"))
+            " order by " & If(Not Information.IsNothing(ComboBox3.SelectedItem), ComboBox3.SelectedItem, "OUTL_ID"))
 
 
             view1 = New DataView(v1)
@@ -157,7 +157,7 @@ Public Class frmHighwayNew
 
             Dim v2 As DataTable = BD.QueryView("select  OUTL.OUTL_ID, OUTL_NAME  as Nombre,P1_BR_name as Marca, Municipio, Departamento  " &
             "from OUTL inner join HIGHWAY_OUTL on  HIGHWAY_OUTL.OUTL_ID=OUTL.OUTL_ID where HIGHWAY_OUTL.HIGHWAY_ID=" & CInt(cboHighway.SelectedValue) &
-            " order by " & If(Not IsNothing(ComboBox4.SelectedItem), ComboBox4.SelectedItem, "OUTL_ID"))
+            " order by " & If(Not Information.IsNothing(ComboBox4.SelectedItem), ComboBox4.SelectedItem, "OUTL_ID"))
 
             view2 = New DataView(v2)
             ComboBox2.DataSource = view2

@@ -36,7 +36,7 @@ Public Class frmImageControl
         ImageControl1.Image = Nothing
     End Sub
 
-    Private Sub ToolStripRadioButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripRadioButton1_Click(sender As Object, e As EventArgs) Handles rdobtnPan1.Click, rdobtnWinZoom.Click
         ImageControl1.PanMode = rdobtnPan1.Checked
     End Sub
 

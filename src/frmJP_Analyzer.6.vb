@@ -98,7 +98,7 @@ Partial Public Class frmJP_Analyzer
     End Sub
 
     Private Sub TS_BTN_MAP_Click(sender As Object, e As EventArgs) Handles TS_BTN_MAP.Click
-        Dim resFrm As New FRM_JAPAN_MAP
+        Dim resFrm As New frm_Leaflet
         resFrm.ini_(BD.QueryView("Select LATY_NUM FROM OUTL Where OUTL_ID=" & myOutlID.ToString).Rows(0)(0),
                          BD.QueryView("Select LONX_NUM FROM OUTL Where OUTL_ID=" & myOutlID.ToString).Rows(0)(0),
                          0)

@@ -20,7 +20,7 @@ Partial Public Class frmJP_Analyzer
     Public Sub getDataTemplate(ByVal cntl As Windows.Forms.Control, ByVal Dr_template As DataRow)
         Try
 
-            If TypeOf cntl Is myDORVANEXForm.ComboDORVANEX Then
+            If TypeOf cntl Is ComboDORVANEX Then
                 combo = cntl
                 combo.SelectedValue = IIf(IsDBNull(Dr_template.Item(combo.Tag)) = True, 0, Dr_template.Item(combo.Tag))
             ElseIf TypeOf cntl Is ComboBox Then

@@ -360,4 +360,11 @@ Partial Public Class frmJP_Survey
 
     End Sub
 
+    ' setData, Save_Attributes_to_OUTL1 are called here but were written nowhere in this class: the rules of SurveyData.
+    Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
+        Return SurveySetData(Update_Str, cntl, dr)
+    End Function
+    Public Function Save_Attributes_to_OUTL1(outl As Boolean, fecha As DateTime) As Boolean
+        Return SurveySaveTabs(TabControl1, dr, outl, fecha, Nothing)
+    End Function
 End Class

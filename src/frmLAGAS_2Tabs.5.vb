@@ -213,8 +213,8 @@ Partial Public Class frmLAGAS_2Tabs
                         For Each mycontrol2 In myTabs2
                             ' A leading "#" in a Tag is dropped, so "#P2_BR_NAME" matches the
                             ' error tag "P2_BR_NAME".
-                            If Left(mycontrol2.Tag, 1) = "#" Then
-                                myTag = Right(mycontrol2.Tag, Len(mycontrol2.Tag) - 1).ToString
+                            If Strings.Left(mycontrol2.Tag, 1) = "#" Then
+                                myTag = Strings.Right(mycontrol2.Tag, Len(mycontrol2.Tag) - 1).ToString
                             Else
                                 If mycontrol2.Tag <> Nothing Then
                                     myTag = mycontrol2.Tag
@@ -228,8 +228,8 @@ Partial Public Class frmLAGAS_2Tabs
                             End If
                         Next
                     Else
-                        If Left(cntl.Tag, 1) = "#" Then
-                            myTag = Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
+                        If Strings.Left(cntl.Tag, 1) = "#" Then
+                            myTag = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                         Else
                             If cntl.Tag <> Nothing Then
                                 myTag = cntl.Tag
@@ -259,8 +259,8 @@ Partial Public Class frmLAGAS_2Tabs
                     If TypeName(cntl) = "GroupBox" Then
                         Dim myTabs2 = cntl.Controls
                         For Each mycontrol2 In myTabs2
-                            If Left(mycontrol2.Tag, 1) = "#" Then
-                                myTag = Right(mycontrol2.Tag, Len(mycontrol2.Tag) - 1)
+                            If Strings.Left(mycontrol2.Tag, 1) = "#" Then
+                                myTag = Strings.Right(mycontrol2.Tag, Len(mycontrol2.Tag) - 1)
                             Else
                                 myTag = mycontrol2.Tag
                             End If
@@ -270,8 +270,8 @@ Partial Public Class frmLAGAS_2Tabs
                             End If
                         Next
                     Else
-                        If Left(cntl.Tag, 1) = "#" Then
-                            myTag = Right(cntl.Tag, Len(cntl.Tag) - 1)
+                        If Strings.Left(cntl.Tag, 1) = "#" Then
+                            myTag = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)
                         Else
                             myTag = cntl.Tag
                         End If
@@ -434,4 +434,14 @@ Partial Public Class frmLAGAS_2Tabs
 
 #End Region
 
+    ' setData, Save_Attributes_to_OUTL1 and Clear_Form are called here but were written nowhere in this class: the rules of SurveyData.
+    Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
+        Return SurveySetData(Update_Str, cntl, dr)
+    End Function
+    Public Function Save_Attributes_to_OUTL1(outl As Boolean, fecha As DateTime) As Boolean
+        Return SurveySaveTabs(TabControl1, dr, outl, fecha, cboGASBrand.Text)
+    End Function
+    Private Sub Clear_Form()
+        SurveyClearTabs(TabControl1)
+    End Sub
 End Class

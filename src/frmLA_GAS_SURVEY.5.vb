@@ -4,7 +4,7 @@ Partial Public Class frmLA_GAS_SURVEY
     Inherits System.Windows.Forms.Form
 
 
-    Public Function setData(ByRef Update_Str As String, cntl) As Boolean
+    Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
         Try
             If TypeOf (cntl) Is ComboDORVANEX Then
                 combo = cntl

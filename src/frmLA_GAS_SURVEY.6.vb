@@ -148,7 +148,7 @@ Partial Public Class frmLA_GAS_SURVEY
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
 
         Dim dt1 As New DataTable()
         Dim dr1 As DataRow
@@ -161,7 +161,7 @@ Partial Public Class frmLA_GAS_SURVEY
                 ' A null or non-numeric coordinate throws inside the Try, so its message is shown
                 ' and the map stays where it was. If no row matches the ID, the map is left
                 ' unchanged without a message.
-                _myMap.Position = New PointLatLng(Double.Parse(dr1("LONX_NUM")), Double.Parse(dr1("LATY_NUM")))
+                _myMap.Position = New PointLatLng(Double.Parse(dr1("LATY_NUM")), Double.Parse(dr1("LONX_NUM")))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try

@@ -15,6 +15,20 @@ Public Class frmLayerSettings
         myBCGmap = mymap
     End Sub
 
+    ' Written from its caller (Button4_Click): draws each KML <coordinates> list ("lng,lat[,alt] ...") as a polygon on the map.
+    Private Sub displayKML(doc As XmlDocument)
+        Dim ov As New GMap.NET.WindowsForms.GMapOverlay("KML")
+        For Each c As XmlNode In doc.GetElementsByTagName("coordinates")
+            Dim pts As New List(Of PointLatLng)
+            For Each t In c.InnerText.Split({" "c, ControlChars.Lf, ControlChars.Cr, ControlChars.Tab}, StringSplitOptions.RemoveEmptyEntries)
+                Dim v = t.Split(","c)
+                pts.Add(New PointLatLng(Val(v(1)), Val(v(0))))
+            Next
+            ov.Polygons.Add(New GMap.NET.WindowsForms.GMapPolygon(pts, "KML"))
+        Next
+        myBCGmap.Overlays.Add(ov)
+    End Sub
+
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles btn_Reset.Click
         My.Settings.Reset()
         load_()

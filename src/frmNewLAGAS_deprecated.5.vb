@@ -344,7 +344,7 @@ Partial Public Class frmNewLAGAS_deprecated
 
     End Sub
 
-    Private Sub PrintPreviewToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintPreviewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPreviewToolStripMenuItem.Click
         Try
             PrintPreviewDialog1.ShowDialog()
 
@@ -353,13 +353,13 @@ Partial Public Class frmNewLAGAS_deprecated
         End Try
     End Sub
 
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.Print()
         End If
     End Sub
 
-    Private Sub PageSetupToolStripMenuItem_Click_1(sender As Object, e As EventArgs)
+    Private Sub PageSetupToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles PageSetupToolStripMenuItem.Click
         Me.PageSetupDialog1.PageSettings = Me.PrintDocument1.DefaultPageSettings
 
         Try

@@ -219,7 +219,7 @@ Partial Public Class frmNewLAGAS_deprecated
         End If
     End Sub
 
-    Private Sub TS_btn_Find_OUTL_Click(sender As Object, e As EventArgs)
+    Private Sub TS_btn_Find_OUTL_Click(sender As Object, e As EventArgs) Handles TS_btn_Find_OUTL.Click
         If CInt(TS_OUTL_ID.Text) > 0 Then
             myOutlID = TS_OUTL_ID.Text
         Else

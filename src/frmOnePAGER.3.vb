@@ -57,7 +57,7 @@ Partial Public Class frmOnePAGER
                     V.RowFilter = "[" & "LK_GRP_NAME" & "] = '" & comboBCGa.LookUp & "'"
 
                     If V.Count > 0 Then
-                        Utilities.FillComboBox(comboBCGa, V.ToTable)
+                        Utilities.FillComboBox(comboBCGa, V.ToTable, False)
                         ' An empty Tag means the combo is not bound to a column. A null value
                         ' selects 0.
                         If comboBCGa.Tag <> "" Then

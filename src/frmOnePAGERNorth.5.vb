@@ -116,6 +116,109 @@ Partial Public Class frmOnePAGERNorth
     End Sub
     Private Sub Set_Error_Mesages()
     End Sub
+    ' Written from its callers (Save_Click, ToolStripButton4_Click), as in the sibling LA surveys: adds
+    ' "column=value, " for one tagged control to Update_Str and copies the value into dr.
+    Public Function setData(ByRef Update_Str As String, ByVal cntl As Object) As Boolean
+        Try
+            If TypeOf cntl Is ComboDORVANEX Then
+                combo = cntl
+                Update_Str = Update_Str & combo.Tag & "=" & Isnothing(combo.SelectedValue, 0) & ", "
+                dr.Item(combo.Tag) = Isnothing(combo.SelectedValue, 0)
+            ElseIf TypeOf cntl Is ComboBox Then
+                comboBox_ = cntl
+                If Strings.Left(comboBox_.Tag, 1) = "#" Then
+                    Update_Str = Update_Str & Strings.Right(comboBox_.Tag, Len(comboBox_.Tag) - 1) & "=" & comboBox_.SelectedIndex & ", "
+                    dr(Strings.Right(comboBox_.Tag, Len(comboBox_.Tag) - 1)) = comboBox_.SelectedIndex
+                ElseIf Strings.Left(comboBox_.Tag, 1) = "%" Then
+                    Update_Str = Update_Str & Strings.Right(comboBox_.Tag, Len(comboBox_.Tag) - 1) & "='" & SqlText(comboBox_.Text) & "', "
+                    dr(Strings.Right(comboBox_.Tag, Len(comboBox_.Tag) - 1)) = comboBox_.Text.Trim.ToUpper
+                ElseIf comboBox_.Tag <> "" Then
+                    Update_Str = Update_Str & comboBox_.Tag & "='" & SqlText(comboBox_.Text) & "', "
+                    dr.Item(comboBox_.Tag) = comboBox_.Text
+                End If
+            ElseIf TypeOf cntl Is TextBox Then
+                If cntl.Tag <> "" And cntl.Tag <> "#" And cntl.Tag <> "LAST_MODIFIED" Then
+                    If Strings.Left(cntl.Tag, 1) = "#" Then
+                        Dim v As Double = IIf(cntl.Text.Trim = "", 0, cntl.Text)
+                        Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(v) & ", "
+                        dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = v
+                    Else
+                        Update_Str = Update_Str & cntl.Tag & "='" & SqlText(cntl.Text) & "', "
+                        dr.Item(cntl.Tag) = cntl.Text.Trim.ToUpper
+                    End If
+                End If
+            ElseIf TypeOf cntl Is CheckBox Then
+                myCheckbox = cntl
+                Dim v As Integer = IIf(myCheckbox.CheckState = CheckState.Checked, 1, 0)
+                Update_Str = Update_Str & myCheckbox.Tag & "=" & v & ", "
+                dr.Item(myCheckbox.Tag) = v
+            ElseIf TypeOf cntl Is RadioButton Then
+                myRadioButton = cntl
+                If myRadioButton.Tag <> "" AndAlso myRadioButton.Tag.ToString.Substring(0, 1) <> "*" Then
+                    Update_Str = Update_Str & myRadioButton.Tag & "=" & IIf(myRadioButton.Checked, 1, 0) & ", "
+                    dr.Item(myRadioButton.Tag) = IIf(myRadioButton.Checked, 1, 0)
+                End If
+            End If
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message & vbCr & "In the field: " & cntl.tag)
+            Return False
+        End Try
+    End Function
+
+    ' Written from its callers (Save_Click): one UPDATE per tab page of OUTL by ID, or of the
+    ' OUTL_HISTORIC row this form inserted (ID + LAST_MODIFIED = fecha).
+    Public Function Save_Attributes_to_OUTL1(ByVal outl As Boolean, ByVal fecha As Date) As Boolean
+        Try
+            Me.Cursor = Cursors.WaitCursor
+            Dim Update_Str As String
+            For tab As Integer = 0 To TabControl1.TabPages.Count - 1
+                Update_Str = IIf(outl, "Update OUTL Set ", "Update OUTL_HISTORIC Set ")
+                For Each cntl In TabControl1.TabPages(tab).Controls
+                    If TypeName(cntl) = "GroupBox" Then
+                        For Each GrBox As Object In cntl.Controls
+                            If Not setData(Update_Str, GrBox) Then Return False
+                        Next
+                    ElseIf Not setData(Update_Str, cntl) Then
+                        Return False
+                    End If
+                Next
+                Update_Str = Update_Str & " P2_BR_NAME='" & SqlText(UCase(cboGASBrand.Text)) & "', LAST_MODIFIED='" & AssembleDateTime(fecha) & "' Where ID=" & dr("ID")
+                If Not outl Then Update_Str = Update_Str & " and LAST_MODIFIED='" & AssembleDateTime(fecha) & "'"
+                BD.QueryUpdate(Update_Str)
+            Next
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return False
+        Finally
+            Me.Cursor = Cursors.Default
+        End Try
+    End Function
+
+    ' Written from its caller (Load of a new outlet): blanks the tagged controls of every tab page.
+    Private Sub Clear_Form()
+        For tab As Integer = 0 To TabControl1.TabPages.Count - 1
+            For Each cntl In TabControl1.TabPages(tab).Controls
+                For Each c As Object In IIf(TypeName(cntl) = "GroupBox", cntl.Controls, New Control() {cntl})
+                    If TypeOf c Is ComboBox Then
+                        c.SelectedIndex = -1
+                        c.Text = ""
+                    ElseIf TypeOf c Is TextBox Then
+                        c.Text = ""
+                    ElseIf TypeOf c Is CheckBox Then
+                        c.Checked = False
+                    ElseIf TypeOf c Is RadioButton Then
+                        c.Checked = False
+                    End If
+                Next
+            Next
+        Next
+    End Sub
+
+    Private Sub OnePAGER_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        IS_THIS_A_TACTIC = False
+    End Sub
     Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellContentClick
         Dim NewField As String = ""
         ' Only clicks on column 0 of a data row act; RowIndex -1 is the header. Column 1 holds the

@@ -84,4 +84,78 @@ Partial Class frmOnePAGERNorth
     Friend WithEvents TextBox119 As TextBox
     Friend WithEvents TextBox120 As TextBox
     Friend WithEvents TextBox121 As TextBox
+    ' Written from its callers: no file holds this form's designer, so InitializeComponent builds just the
+    ' controls the form's code uses, bound by Tag as in the sibling LA surveys (frmLA_GAS_SURVEY).
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.PrintDialog1 = New PrintDialog()
+        Me.PageSetupDialog1 = New PageSetupDialog()
+        Me.PrintPreviewDialog1 = New PrintPreviewDialog()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.ToolTip1 = New ToolTip(Me.components)
+        Me.MenuStrip1 = New MenuStrip()
+        Me.FileToolStripMenuItem = New ToolStripMenuItem("File")
+        Me.PrintToolStripMenuItem = New ToolStripMenuItem("Print")
+        Me.PrintPreviewToolStripMenuItem = New ToolStripMenuItem("Print Preview")
+        Me.InfoToolStripMenuItem = New ToolStripMenuItem("Info")
+        Me.Save = New ToolStripButton("Guardar")
+        Me.ErrorCheck = New ToolStripButton("Errores")
+        Me.tsbPhoto = New ToolStripButton("Photo")
+        Me.ToolStripButton1 = New ToolStripButton("DORVANEX")
+        Me.Form_Header = New Label()
+        Me.butDORVANEXPrevious = New Button()
+        Me.butDORVANEXNext = New Button()
+        Me.Button1 = New Button()
+        Me.TabControl1 = New TabControl()
+        Me.TabPage1 = New TabPage("General")
+        Me.txtOUTL_ID = New TextBox()
+        Me.LATY_NUM = New TextBox()
+        Me.LONX_NUM = New TextBox()
+        Me.cboGASBrand = New ComboBox()
+        Me.cbRegion = New ComboBox()
+        Me.cboCVSBrand = New ComboBox()
+        Me.cboJefeZona = New ComboDORVANEX()
+        Me.DataGridView1 = New DataGridView()
+        Me.SuspendLayout()
+        Me.PrintDialog1.Document = Me.PrintDocument1
+        Me.PrintPreviewDialog1.Document = Me.PrintDocument1
+        Me.PageSetupDialog1.Document = Me.PrintDocument1
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {Me.PrintToolStripMenuItem, Me.PrintPreviewToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New ToolStripItem() {Me.FileToolStripMenuItem, Me.InfoToolStripMenuItem, Me.Save, Me.ErrorCheck, Me.tsbPhoto, Me.ToolStripButton1})
+        Me.Form_Header.SetBounds(10, 30, 500, 24)
+        Me.Form_Header.Font = New Font("Microsoft Sans Serif", 12.0!, FontStyle.Bold)
+        Me.butDORVANEXPrevious.SetBounds(560, 28, 40, 26)
+        Me.butDORVANEXPrevious.Text = "<"
+        Me.butDORVANEXNext.SetBounds(605, 28, 40, 26)
+        Me.butDORVANEXNext.Text = ">"
+        Me.Button1.SetBounds(650, 28, 40, 26)
+        Me.Button1.Visible = False
+        Me.TabControl1.SetBounds(10, 60, 760, 420)
+        Me.TabControl1.TabPages.Add(Me.TabPage1)
+        Me.txtOUTL_ID.SetBounds(17, 19, 85, 20)
+        Me.txtOUTL_ID.Tag = "#OUTL_ID"
+        Me.LATY_NUM.SetBounds(576, 10, 150, 20)
+        Me.LATY_NUM.Tag = "#LATY_NUM"
+        Me.LONX_NUM.SetBounds(576, 39, 150, 20)
+        Me.LONX_NUM.Tag = "#LONX_NUM"
+        Me.cboGASBrand.SetBounds(103, 44, 148, 21)
+        Me.cboGASBrand.Tag = "%P1_BR_NAME"
+        Me.cbRegion.SetBounds(323, 44, 156, 21)
+        Me.cbRegion.Tag = "%REGION"
+        Me.cboCVSBrand.SetBounds(103, 75, 148, 21)
+        Me.cboCVSBrand.Tag = "%P3_BR_NAME"
+        Me.cboJefeZona.SetBounds(576, 66, 163, 21)
+        Me.cboJefeZona.LookUp = "JEFE_ZONA"
+        Me.cboJefeZona.Tag = "JEFE_ZONA_ID"
+        Me.TabPage1.Controls.AddRange(New Control() {Me.txtOUTL_ID, Me.LATY_NUM, Me.LONX_NUM, Me.cboGASBrand, Me.cbRegion, Me.cboCVSBrand, Me.cboJefeZona})
+        Me.DataGridView1.SetBounds(10, 485, 760, 97)
+        Me.ClientSize = New Size(780, 590)
+        Me.Controls.AddRange(New Control() {Me.DataGridView1, Me.TabControl1, Me.Button1, Me.butDORVANEXNext, Me.butDORVANEXPrevious, Me.Form_Header, Me.MenuStrip1})
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmOnePAGERNorth"
+        Me.Text = "Atributos"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

@@ -106,7 +106,8 @@ Partial Public Class frmOnePAGERprintDortavex
                             End If
                         End If
                     Next
-                ElseIf TypeOf ctl Is CheckBox Then
+                    ' CheckBox6 ("Bidão") carries no Tag: it is bound to no column.
+                ElseIf TypeOf ctl Is CheckBox AndAlso ctl.Tag <> "" Then
                     myCheckbox = ctl
                     ' Only the value 1 checks the box. Null and any other value leave it
                     ' unchecked.

@@ -3269,4 +3269,11 @@ Partial Class frmOnePageNicaragua20
 
     End Sub
 
+    ' Declarations of the controls InitializeComponent builds that no piece declares.
+    Friend WithEvents RadioButtonDORVANEX1, RadioButtonDORVANEX2, RadioButtonDORVANEX3, RadioButtonDORVANEX4, RadioButtonDORVANEX5, RadioButtonDORVANEX6, RadioButtonDORVANEX7 As ZALLALIA.RadioButtonDORVANEX
+    Friend WithEvents Label6, Label7, Label12, Label14, Label15, Label19, Label24, Label26, Label28, Label29, Label30, Label31, Label32, Label35, Label37, Label40, Label43, Label44, Label45, Label52, Label53, Label54, Label95, Label104, Label107, Label111, Label114, Label125 As System.Windows.Forms.Label
+    Friend WithEvents TextBox12, TextBox13, TextBox14, TextBox15, TextBox16, TextBox17, TextBox18, TextBox19, TextBox20, TextBox21, TextBox22, TextBox23, TextBox24, TextBox25, TextBox26, TextBox29, TextBox30, TextBox31, TextBox32, TextBox33, TextBox34, TextBox36, TextBox37, TextBox38, TextBox39, TextBox40, TextBox48, TextBox49, TextBox56 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2, GroupBox3, GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBox1, CheckBox2, CheckBox5, CheckBox6, CheckBox7, CheckBox8, CheckBox10, CheckBox11, CheckBox12, CheckBox15, CheckBox16, CheckBox17, CheckBox18, CheckBox20 As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
 End Class

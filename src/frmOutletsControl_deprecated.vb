@@ -98,7 +98,7 @@ Public Class FrmOutletsControl_deprecated
         End Get
     End Property
 
-    Private Sub ckbxLabelsSwitch_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub ckbxLabelsSwitch_CheckedChanged(sender As Object, e As EventArgs) Handles ckbxLabelsSwitch.CheckedChanged
         If Outlet_Overlay.Markers(0).ToolTipMode = MarkerTooltipMode.Always Then
             For lcv As Integer = 0 To Outlet_Overlay.Markers.Count - 1
                 Outlet_Overlay.Markers(lcv).ToolTipMode = MarkerTooltipMode.OnMouseOver

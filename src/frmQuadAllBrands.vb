@@ -330,7 +330,7 @@ Public Class frmQuadAllBrands
     ''' <summary>
     ''' Reloads all four grids, then reapplies the ticked brands to the new tables.
     ''' </summary>
-    Private Sub cboProducts_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cboProducts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TS_cbo_Products.SelectedIndexChanged
         doIt()
         refresh_me()
     End Sub

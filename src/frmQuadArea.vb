@@ -44,6 +44,18 @@ Public Class frmQuadAREA
         AddHandler zg1.MouseClick, AddressOf zedGraphControl2_MouseClick
     End Sub
 
+    ' Written from its AddHandler in New (as frmQuad1's "Center On Map" action): a click on a point whose
+    ' label starts with an OUTL_ID centres the map on that outlet.
+    Private Sub zedGraphControl2_MouseClick(ByVal sender As Object, e As MouseEventArgs)
+        Dim rt0 As CurveItem = Nothing
+        Dim idx As Integer
+        If Not zg1.GraphPane.FindNearestPoint(New PointF(e.X, e.Y), zg1.GraphPane.CurveList, rt0, idx) Then Exit Sub
+        Dim dt As DataTable = BD.queryDataTable("Select LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & CInt(Val(CStr(rt0(idx).Tag))) & ";")
+        If dt.Rows.Count > 0 AndAlso _MyDORVANEXMap IsNot Nothing Then
+            _MyDORVANEXMap.Position = New GMap.NET.PointLatLng(Convert.ToDouble(dt.Rows(0)("LATY_NUM")), Convert.ToDouble(dt.Rows(0)("LONX_NUM")))
+        End If
+    End Sub
+
     ''' <summary>
     ''' Must run before the chart is built, because every VVSR_TAC query filters on Tactic_ID =
     ''' myTacID, and it stays 0 until this is called.
@@ -203,7 +215,7 @@ Public Class frmQuadAREA
                 myPtsAvg_vol.Add(x1, y1)
 
                 ' "###,###,###" prints 1234567 as "1,234,567" and prints 0 as an empty string.
-                Dim myCurvex As LineItem = myPane.AddCurve(IIf(Language = "Spanish", "Prom Vol Ubic- ", "Avg Loc Vol- ") & CDbl(DORVANEXRound(avg_vol)).ToString("###,###,###"), myPtsAvg_vol, System.Drawing.Color.Blue, SymbolType.Circle)
+                Dim myCurvex As LineItem = myPane.AddCurve(IIf(Language = "Spanish", "Prom Vol Ubic- ", "Avg Loc Vol- ") & CDbl(DORVANEXRound(avg_vol, 0)).ToString("###,###,###"), myPtsAvg_vol, System.Drawing.Color.Blue, SymbolType.Circle)
                 myCurvex.Symbol.Size = 12
                 myCurvex.Symbol.Border.IsVisible = False
 
@@ -251,7 +263,7 @@ Public Class frmQuadAREA
             yv = max_vol * 2
             myPtsAvg.Add(xv, yv)
 
-            Dim myCurve2 As LineItem = myPane.AddCurve(IIf(Language = "Spanish", "Prom Vol Real- ", "Avg Actual Vol- ") & CDbl(DORVANEXRound(avg_vol)).ToString("###,###,###"), myPtsAvg, System.Drawing.Color.Blue, SymbolType.VDash)
+            Dim myCurve2 As LineItem = myPane.AddCurve(IIf(Language = "Spanish", "Prom Vol Real- ", "Avg Actual Vol- ") & CDbl(DORVANEXRound(avg_vol, 0)).ToString("###,###,###"), myPtsAvg, System.Drawing.Color.Blue, SymbolType.VDash)
             myCurve2.Symbol.Size = 12
             myCurve2.Symbol.Border.IsVisible = False
 

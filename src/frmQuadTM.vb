@@ -38,6 +38,18 @@ Partial Public Class frmQuadTM
         AddHandler zg1.MouseClick, AddressOf zedGraphControl2_MouseClick
     End Sub
 
+    ' Written from its AddHandler in New (as frmQuad1's "Center On Map" action): a click on a point whose
+    ' label starts with an OUTL_ID centres the map on that outlet.
+    Private Sub zedGraphControl2_MouseClick(ByVal sender As Object, e As MouseEventArgs)
+        Dim rt0 As CurveItem = Nothing
+        Dim idx As Integer
+        If Not zg1.GraphPane.FindNearestPoint(New PointF(e.X, e.Y), zg1.GraphPane.CurveList, rt0, idx) Then Exit Sub
+        Dim dt As DataTable = BD.queryDataTable("Select LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & CInt(Val(CStr(rt0(idx).Tag))) & ";")
+        If dt.Rows.Count > 0 AndAlso _MyDORVANEXMap IsNot Nothing Then
+            _MyDORVANEXMap.Position = New GMap.NET.PointLatLng(Convert.ToDouble(dt.Rows(0)("LATY_NUM")), Convert.ToDouble(dt.Rows(0)("LONX_NUM")))
+        End If
+    End Sub
+
     Public Sub ini(ByVal myMap1 As GMapControl)
         _MyDORVANEXMap = myMap1
     End Sub

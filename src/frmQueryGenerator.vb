@@ -200,7 +200,7 @@ Public Class frmQueryGenerator
 
     End Sub
 
-    Private Sub CheckBox2_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub CheckBox2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox2.CheckedChanged
         If CheckBox2.Checked = True Then
             Select_str.Text = "OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name" & Select_str.Text
         Else

@@ -408,7 +408,7 @@ Partial Public Class frmQueryGeneratorProd
 
     End Sub
 
-    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox3_CheckedChanged(sender As Object, e As EventArgs) Handles TS_CKBX_DMD_AREAS.CheckedChanged
         If Me.TS_CKBX_DMD_AREAS.Checked Then
             DataGridView1.ContextMenuStrip = DMD_MENU
         Else

@@ -144,7 +144,7 @@ Public Class frmStreetViewDORVANEX
     ''' This does not move the view. The new values take effect on the next Run_View or document
     ''' completion.
     ''' </summary>
-    Public Sub SetLatLong(ByVal lat As Single, lng As Single)
+    Public Sub SetLatLong(ByVal lat As Single, lng As Single) Implements ZALLALIA.MISAVEL.WebControlInWinforms.IMapControlInteractable.SetLatLong
         _Latitudes = lat
         _Longitudes = lng
     End Sub

@@ -73,7 +73,7 @@ Public Class frmTranslation
             DataGridViewLK.Columns("changed").Visible = False
 
             'error
-            dgvLogicErrors.DataSource = BD.QueryView("select ErrorMessage as `Base Code`," & Lang & " as `" & CB1type & "`,0 as changed from " & Honduras_Var.IIf(Model = "JPSCT", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA") & " order by ErrorMessage")
+            dgvLogicErrors.DataSource = BD.QueryView("select ErrorMessage as `Base Code`," & Lang & " as `" & CB1type & "`,0 as changed from " & Honduras_Var.IIf(Model = "JPCST", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA") & " order by ErrorMessage")
             dgvLogicErrors.Columns(0).ReadOnly = True
             dgvLogicErrors.Columns("changed").Visible = False
         End If
@@ -195,7 +195,7 @@ Public Class frmTranslation
 
         ' Must select the same table as load1, or edits would be written to a table other than the
         ' one shown.
-        [iN] = Honduras_Var.IIf(Model = "JPSCT", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA")
+        [iN] = Honduras_Var.IIf(Model = "JPCST", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA")
 
 
         For k = 0 To dgvLogicErrors.RowCount - 1

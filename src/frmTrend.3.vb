@@ -235,7 +235,7 @@ Partial Public Class frmTrend
     ''' Several brands share a colour, so a colour does not identify a single brand.
     ''' </summary>
     Function Brand_Color(ByVal Brando As String) As System.Drawing.Color
-        Dim BR As String = Trim(Brando).ToString.ToUpper
+        Dim BR As String = Microsoft.VisualBasic.Trim(Brando).ToString.ToUpper
         Select Case BR
             Case "ESSO"
                 Return Color.Red

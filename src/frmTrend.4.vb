@@ -448,9 +448,9 @@ Partial Public Class frmTrend
 
     Private Sub Variable_SelectedIndexChanged(sender As Object, e As EventArgs)
         If TS_rb_Region.Checked Then
-            Bar_Graphs(zg1)
-        Else
             Regional_Bar_Graphs(zg1)
+        Else
+            Bar_Graphs(zg1)
         End If
     End Sub
 End Class

@@ -316,6 +316,7 @@ Partial Public Class frmTrend
             End If
         End If
         SetSize()
+        AddHandler TS_CBO_VARIABLE.SelectedIndexChanged, AddressOf Variable_SelectedIndexChanged
         If Utilities.Language = "Spanish" Then
             ' These arrays are replaced after the charts above are drawn, so only later redraws
             ' show the Spanish names.

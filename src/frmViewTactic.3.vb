@@ -10,7 +10,6 @@ Imports Syncfusion.GridHelperClasses.Windows
 Partial Public Class frmViewTactic
     Inherits System.Windows.Forms.Form
 
-    Dim myBmp As Bitmap
     ''' <summary>
     ''' Rebuilds the baseline (TACTIC_ID 0) and the chosen tactic's per-brand figures, then shows
     ''' each brand's tactic value and its difference from the baseline. A market total row is added

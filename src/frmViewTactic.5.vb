@@ -4,13 +4,6 @@ Imports System.Reflection
 Partial Public Class frmViewTactic
     Inherits System.Windows.Forms.Form
 
-    Private Declare Function BitBlt Lib "gdi32.dll" _
-           (ByVal hdcDest As IntPtr, ByVal nXDest As Integer, _
-            ByVal nYDest As Integer, ByVal nWidth As Integer, _
-            ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, _
-            ByVal nXSrc As Integer, ByVal nYSrc As Integer, _
-            ByVal dwRop As Int32) As Long
-    Private Const SRCCOPY As Int32 = &HCC0020
     Sub Simulacion()
 
         ' Unchecking runs CheckBox1_CheckedChanged, which removes the Select column, stops

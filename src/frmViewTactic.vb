@@ -28,7 +28,7 @@ Partial Public Class frmViewTactic
     ''' Field initializers run before the constructor body, so Archivo_Source is called before
     ''' InitializeComponent, while no control exists yet.
     ''' </summary>
-    Dim Tactic_Name As String = Archivo_Source()
+    Dim Tactic_Name As String = Archivo_Source
     Dim flagAnimation As Boolean = True
     Private Declare Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, ByVal nYSrc As Integer, ByVal dwRop As Integer) As Long
     ''' <summary>

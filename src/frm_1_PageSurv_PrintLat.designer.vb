@@ -72,4 +72,66 @@ Partial Class frm_1_PageSurv_PrintLat
     Friend WithEvents RadioButtonDORVANEX36 As RadioButtonDORVANEX
     Friend WithEvents RadioButtonDORVANEX37 As RadioButtonDORVANEX
     Friend WithEvents RadioButtonDORVANEX38 As RadioButtonDORVANEX
+    ' Written from its callers: no file holds this form's designer, so InitializeComponent builds just the
+    ' controls the form's code uses (the operation-type group as in the sibling one-pagers).
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.PrintDialog1 = New PrintDialog()
+        Me.PageSetupDialog1 = New PageSetupDialog()
+        Me.PrintPreviewDialog1 = New PrintPreviewDialog()
+        Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
+        Me.ToolTip1 = New ToolTip(Me.components)
+        Me.MenuStrip1 = New MenuStrip()
+        Me.FileToolStripMenuItem = New ToolStripMenuItem("File")
+        Me.PrintToolStripMenuItem = New ToolStripMenuItem("Print")
+        Me.PrintPreviewToolStripMenuItem = New ToolStripMenuItem("PrintPreview")
+        Me.PageSetupToolStripMenuItem = New ToolStripMenuItem("PageSetup")
+        Me.CopyClipboardToolStripMenuItem = New ToolStripMenuItem("Copy Clipboard")
+        Me.PrintAllToolStripMenuItem = New ToolStripMenuItem("Print All ")
+        Me.PrintAllASToolStripMenuItem = New ToolStripMenuItem("Print All AS")
+        Me.PrintAllEmptyToolStripMenuItem = New ToolStripMenuItem("Print All empty")
+        Me.PrintAllByAreasToolStripMenuItem = New ToolStripMenuItem("print all by areas")
+        Me.PrintBlankFormToolStripMenuItem = New ToolStripMenuItem("Print Blank Form")
+        Me.Panel1 = New Panel()
+        Me.gbTipoOperacion = New GroupBox()
+        Me.RadioButtonDORVANEX8 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX9 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX10 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX11 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX12 = New RadioButtonDORVANEX(Me.components)
+        Me.RadioButtonDORVANEX13 = New RadioButtonDORVANEX(Me.components)
+        Me.SuspendLayout()
+        Me.PrintDialog1.Document = Me.PrintDocument1
+        Me.PrintPreviewDialog1.Document = Me.PrintDocument1
+        Me.PageSetupDialog1.Document = Me.PrintDocument1
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New ToolStripItem() {Me.PrintToolStripMenuItem, Me.PrintPreviewToolStripMenuItem, Me.PageSetupToolStripMenuItem, Me.CopyClipboardToolStripMenuItem, Me.PrintAllToolStripMenuItem, Me.PrintAllASToolStripMenuItem, Me.PrintAllEmptyToolStripMenuItem, Me.PrintAllByAreasToolStripMenuItem, Me.PrintBlankFormToolStripMenuItem})
+        Me.MenuStrip1.Items.Add(Me.FileToolStripMenuItem)
+        Dim rb() As RadioButtonDORVANEX = {Me.RadioButtonDORVANEX13, Me.RadioButtonDORVANEX12, Me.RadioButtonDORVANEX11, Me.RadioButtonDORVANEX10, Me.RadioButtonDORVANEX9, Me.RadioButtonDORVANEX8}
+        Dim rbText() As String = {"CODO", "COCO", "DODO", "OTHER", "CLOSED", "U Const"}
+        For i As Integer = 0 To 5
+            rb(i).BCGfield = "TYPE_OF_OPERATION"
+            rb(i).Tag = CStr(i + 1)
+            rb(i).Text = rbText(i)
+            rb(i).SetBounds(6 + 64 * (i \ 3), 18 + 21 * (i Mod 3), 64, 17)
+        Next
+        Me.gbTipoOperacion.Controls.AddRange(rb)
+        Me.gbTipoOperacion.SetBounds(269, 4, 149, 81)
+        Me.gbTipoOperacion.Text = "Tipo de Operación"
+        Me.Panel1.Controls.Add(Me.gbTipoOperacion)
+        Me.Panel1.BackColor = Color.White
+        Me.Panel1.Dock = DockStyle.Fill
+        Me.ClientSize = New Size(786, 1020)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frm_1_PageSurv_PrintLat"
+        Me.Text = "Atributos de la Estación"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
 End Class

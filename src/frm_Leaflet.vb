@@ -99,7 +99,7 @@ Public Class frm_Leaflet
         WebBrowser1.ScriptErrorsSuppressed = True
     End Sub
 
-    Private Sub webBrowser_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs)
+    Private Sub webBrowser_DocumentCompleted(ByVal sender As Object, ByVal e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         WebBrowser1.ScriptErrorsSuppressed = True
     End Sub
 

@@ -10,10 +10,10 @@ Partial Public Class frm_OnePG_CST
     Private Sub ROForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         'Charge Logo
-        If _AppID = ENUM_APP_ID.Planner Then
+        If _AppID = Utilities.AppID.Planner Then
             ' Bitmap.FromFile keeps the image file open while the bitmap is in use.
             Me.PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir & "Planner.jpg"), Bitmap)
-        ElseIf _AppID = ENUM_APP_ID.Analyzer Then
+        ElseIf _AppID = Utilities.AppID.Analyzer Then
             Me.PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir & "Analyzer.jpg"), Bitmap)
         Else
             Me.PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir & "DORVANEXLogo.jpg"), Bitmap)
@@ -64,6 +64,8 @@ Partial Public Class frm_OnePG_CST
                     Me.Tipo_Tactica.Visible = False
                     Me.Create_Alter_Tac.Visible = False
                     Me.Save.Visible = True
+                    ' Save writes the row by myTacticID: the row shown is the active tactic's.
+                    Me.myTacticID = Utilities.Active_TACTIC_ID
                 End If
                 ' Rows from OUTL carry the aliased 0, so the first tactic type is selected for
                 ' them.
@@ -247,8 +249,8 @@ Partial Public Class frm_OnePG_CST
                         ' A tag starting with "#" marks a numeric column. The "#" is dropped from
                         ' the column name and the value is written without quotes. The text must
                         ' parse as a number in the current culture.
-                        If Left(CType(control.Tag, String), 1) = "#" Then
-                            sql_col_names = sql_col_names & Right(CType(control.Tag, String), Len(control.Tag) - 1) & ","
+                        If Strings.Left(CType(control.Tag, String), 1) = "#" Then
+                            sql_col_names = sql_col_names & Strings.Right(CType(control.Tag, String), Len(control.Tag) - 1) & ","
                             sql_values = sql_values & CStr(Double.Parse(control.Text)) & ","
                         Else
                             sql_col_names = sql_col_names & control.Tag & ","
@@ -287,11 +289,11 @@ Partial Public Class frm_OnePG_CST
                     myComboBox = CType(cntl, System.Windows.Forms.ComboBox)
                     ' A "%" tag is stored as quoted text under the tag name without its first
                     ' character.
-                    If Left(CType(myComboBox.Tag, String), 1) = "%" Then
-                        sql_col_names = sql_col_names & Right(CType(myComboBox.Tag, String), Len(myComboBox.Tag) - 1) & ","
+                    If Strings.Left(CType(myComboBox.Tag, String), 1) = "%" Then
+                        sql_col_names = sql_col_names & Strings.Right(CType(myComboBox.Tag, String), Len(myComboBox.Tag) - 1) & ","
                         sql_values = sql_values & "'" & MySqlHelper.EscapeString(myComboBox.Text) & "',"
-                    ElseIf Left(CType(myComboBox.Tag, String), 1) = "#" Then
-                        sql_col_names = sql_col_names & Right(CType(myComboBox.Tag, String), Len(myComboBox.Tag) - 1) & ","
+                    ElseIf Strings.Left(CType(myComboBox.Tag, String), 1) = "#" Then
+                        sql_col_names = sql_col_names & Strings.Right(CType(myComboBox.Tag, String), Len(myComboBox.Tag) - 1) & ","
                         ' A "#" combo stores its position in the list instead of its text, and
                         ' that position is -1 when nothing is selected.
                         sql_values = sql_values & myComboBox.SelectedIndex & ","
@@ -302,8 +304,8 @@ Partial Public Class frm_OnePG_CST
 
                     End If
                 ElseIf TypeOf cntl Is System.Windows.Forms.TextBox Then
-                    If Left(CType(cntl.Tag, String), 1) = "#" Then
-                        sql_col_names = sql_col_names & Right(CType(cntl.Tag, String), Len(cntl.Tag) - 1) & ","
+                    If Strings.Left(CType(cntl.Tag, String), 1) = "#" Then
+                        sql_col_names = sql_col_names & Strings.Right(CType(cntl.Tag, String), Len(cntl.Tag) - 1) & ","
                         ' A blank numeric box at panel level is saved as 0 instead of being
                         ' parsed.
                         If IsDBNull(cntl.Text) Or cntl.Text.Trim = "" Then

@@ -15,13 +15,13 @@ Partial Public Class frm_OnePG_CST
         ElseIf TypeOf (cntl) Is System.Windows.Forms.ComboBox Then
             comboBox_ = cntl
             ' combobox stored as numbers
-            If Left(cntl.Tag, 1) = "#" Then
-                Update_Str = Update_Str & Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & comboBox_.SelectedIndex & ", "
-                dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.SelectedIndex
+            If Strings.Left(cntl.Tag, 1) = "#" Then
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & comboBox_.SelectedIndex & ", "
+                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.SelectedIndex
                 ' combobox stored as text
-            ElseIf Left(cntl.Tag, 1) = "%" Then
-                Update_Str = Update_Str & Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Chr(34) & comboBox_.Text & Chr(34) & ", "
-                dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.Text
+            ElseIf Strings.Left(cntl.Tag, 1) = "%" Then
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Chr(34) & comboBox_.Text & Chr(34) & ", "
+                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = comboBox_.Text
                 ' normal combobox
             Else
                 Update_Str = Update_Str & cntl.Tag & "=" & Chr(34) & cntl.Text & Chr(34) & ", "
@@ -30,21 +30,21 @@ Partial Public Class frm_OnePG_CST
 
         ElseIf TypeOf (cntl) Is TextBox Then
             'if textbox only data should be converted to number
-            If Left(cntl.Tag, 1) = "#" Then
-                Update_Str = Update_Str & Right(cntl.Tag, Len(cntl.Tag) - 1) & "="
+            If Strings.Left(cntl.Tag, 1) = "#" Then
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "="
                 'an empty field is stored as 0
                 If IsDBNull(cntl.Text) Or cntl.Text.trim = "" Then
                     Update_Str = Update_Str & "0" & ", "
-                    dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = 0
+                    dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = 0
                 Else
                     'check if the column data type is Int
-                    If dr(Right(cntl.Tag, Len(cntl.Tag) - 1)).GetType.Name.ToString().Contains("Int") Then
-                        dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
+                    If dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)).GetType.Name.ToString().Contains("Int") Then
+                        dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
                         Update_Str = Update_Str & Double.Parse(cntl.Text) & ", "
                     Else
                         Dim numText = Str(Double.Parse(cntl.Text))
                         Update_Str = Update_Str & Str(Double.Parse(cntl.Text)) & ", "
-                        dr(Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
+                        dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Double.Parse(cntl.Text)
                     End If
                 End If
             Else

@@ -131,6 +131,8 @@ Public Class frm_TACTIC_SYNFUSION
         ' QueryCellInfo is wired after the first bind, so its colours appear on the next repaint.
         AddHandler GridDataBoundGrid1.Model.QueryCellInfo, _
       New GridQueryCellInfoEventHandler(AddressOf Model_QueryCellInfo)
+        AddHandler GridDataBoundGrid1.Model.QueryColWidth, AddressOf GetColWidth
+        AddHandler GridDataBoundGrid1.Model.QueryRowHeight, AddressOf GetRowHeight
 
         Me.StartPosition = FormStartPosition.CenterScreen
         GridDataBoundGrid1.Model.BaseStylesMap("Column Header").StyleInfo.Font.Bold = True
@@ -790,10 +792,10 @@ Public Class frm_TACTIC_SYNFUSION
         End If
     End Sub ' GetRowHeight
 
-    Private Sub Form1_Layout(ByVal sender As Object, ByVal e As LayoutEventArgs)
+    Private Sub Form1_Layout(ByVal sender As Object, ByVal e As LayoutEventArgs) Handles MyBase.Layout
         GridDataBoundGrid1.Refresh()
     End Sub
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
         GridDataBoundGrid1.Refresh()
     End Sub
 

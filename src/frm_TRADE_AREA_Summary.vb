@@ -28,14 +28,14 @@ Public Class frm_TRADE_AREA_Summary
         ' keeps the designer's Office2007Blue. The CType between the two enums maps by numeric
         ' value.
         If DORVANEX_APP_COLOR = Color.FromArgb(187, 212, 246) Then
-            Me.GridGroupingControl2.GridVisualStyles = GridVisualStyles.Office2007Silver
-            Me.ToolStripEx1.OfficeColorScheme = CType(GridVisualStyles.Office2007Silver, ToolStripEx.ColorScheme)
+            Me.GridGroupingControl2.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Silver
+            Me.ToolStripEx1.OfficeColorScheme = CType(Syncfusion.Windows.Forms.GridVisualStyles.Office2007Silver, Syncfusion.Windows.Forms.Tools.ToolStripEx.ColorScheme)
         ElseIf DORVANEX_APP_COLOR = Color.FromArgb(202, 207, 217) Then
-            Me.GridGroupingControl2.GridVisualStyles = GridVisualStyles.Office2007Blue
-            Me.ToolStripEx1.OfficeColorScheme = CType(GridVisualStyles.Office2007Blue, ToolStripEx.ColorScheme)
+            Me.GridGroupingControl2.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Blue
+            Me.ToolStripEx1.OfficeColorScheme = CType(Syncfusion.Windows.Forms.GridVisualStyles.Office2007Blue, Syncfusion.Windows.Forms.Tools.ToolStripEx.ColorScheme)
         ElseIf DORVANEX_APP_COLOR = Color.FromArgb(113, 113, 113) Then
-            Me.GridGroupingControl2.GridVisualStyles = GridVisualStyles.Office2007Black
-            Me.ToolStripEx1.OfficeColorScheme = CType(GridVisualStyles.Office2007Black, ToolStripEx.ColorScheme)
+            Me.GridGroupingControl2.GridVisualStyles = Syncfusion.Windows.Forms.GridVisualStyles.Office2007Black
+            Me.ToolStripEx1.OfficeColorScheme = CType(Syncfusion.Windows.Forms.GridVisualStyles.Office2007Black, Syncfusion.Windows.Forms.Tools.ToolStripEx.ColorScheme)
         End If
 
 
@@ -193,7 +193,7 @@ Public Class frm_TRADE_AREA_Summary
     ''' "|" field equals the outlet id, then writes its AREAS row, its points, the outlets inside it
     ''' and its Bounds shape.
     ''' </summary>
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         '' First, check if the Traarea for this outlet existe Int the areas table.
         Dim contPol As Integer = 0
         If Circle_Overlay.Polygons.Count = 0 Then

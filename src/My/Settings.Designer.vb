@@ -259,7 +259,7 @@ Namespace My
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("172.17.2.226")>
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")>
         Public Property DefaultBDsource() As String
             Get
                 Return CType(Me("DefaultBDsource"), String)

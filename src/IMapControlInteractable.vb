@@ -1,0 +1,8 @@
+' Written from its callers (the street-view forms): lets a page script move the form to a position.
+Namespace MISAVEL.WebControlInWinforms
+
+    Public Interface IMapControlInteractable
+        Sub SetLatLong(ByVal lat As Single, ByVal lng As Single)
+    End Interface
+
+End Namespace

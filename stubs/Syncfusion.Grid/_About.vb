@@ -1,0 +1,1 @@
+' Stand-in for Syncfusion.Grid (not served here): see the README.

@@ -1,0 +1,1 @@
+' Stand-in for Syncfusion.Shared (not served here): see the README.
