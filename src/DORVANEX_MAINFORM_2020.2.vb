@@ -43,8 +43,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
     Dim isDraggingCurrMarker As Boolean = False
 
 
-    Dim Logos_Dir As String = "Images\"
-    Dim Resources_Dir As String = "Resources\"
+    Dim Logos_Dir As String = "Images" & IO.Path.DirectorySeparatorChar
+    Dim Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
     Dim Outlet_Clicked As String = ""
     Dim Outlet_ToMove As String = ""
     Dim Traffic_ToMove As String = ""

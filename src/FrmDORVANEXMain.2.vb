@@ -38,8 +38,8 @@ Partial Public Class FrmDORVANEXMain
     Private isMouseDown As Boolean = False
     Private Marker_Pos As Integer = 0
     Private isDraggingCurrMarker As Boolean = False 'El usuario está moviendo un marker actual
-    Private Logos_Dir As String = "Images\"
-    Private Resources_Dir As String = "Resources\"
+    Private Logos_Dir As String = "Images" & IO.Path.DirectorySeparatorChar
+    Private Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
     Private Outlet_Clicked As String = ""
     Private Outlet_ToMove As String = ""
     Private Traffic_ToMove As String = ""

@@ -12,7 +12,7 @@ Public Class FrmTacDemographic
     Private dt As DataTable
     Private _myBCGmap As GMapControl
     Private _tac_desc As String
-    Private Resources_Dir As String = "Resources\"
+    Private Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
     Private DORVANEX_Tooltip_Font As Font = New Font("Times New Roman", 10, FontStyle.Bold)
     ''' <summary>
     ''' Evaluated once, when the form is built and before Load runs. The ratio is total positive

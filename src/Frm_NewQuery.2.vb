@@ -15,7 +15,7 @@ Partial Public Class Frm_NewQuery
     Public sourceQueryID As Integer = 0
 
     Private focusIn As String = "select"
-    Private Resources_Dir As String = "Resources\"
+    Private Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
 
 
 

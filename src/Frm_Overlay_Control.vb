@@ -13,7 +13,7 @@ Public Class Frm_Overlay_Control
     ''' A relative path, resolved against the process's current directory rather than the
     ''' executable's folder.
     ''' </summary>
-    Dim Resources_Dir As String = "Resources\"
+    Dim Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
     ''' <summary>
     ''' Stays True until Load has built the columns, filled the grid and read the custom layers. It
     ''' is cleared only at the end of Load.

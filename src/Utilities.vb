@@ -176,7 +176,7 @@ Partial Public Module Utilities
     '##########################################
     Public New_OUTL_ID As Integer = 0
     '############################
-    Public Logos_Dir As String = "Images\"
+    Public Logos_Dir As String = "Images" & IO.Path.DirectorySeparatorChar
 
     Public Market_Name As String = ""
     Public Country_name As String = ""
