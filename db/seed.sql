@@ -3,8 +3,8 @@
 USE DORVANEX_USERS;
 INSERT INTO APPS_ (ID, NAME) VALUES (1, 'Analyzer'), (2, 'Planner'), (4, 'Survey');
 INSERT INTO INFO_ (ID_, Name_, name_Display, SOURCE_, UID_, PWD_, PORT_) VALUES
-  (1, 'DEMO_MARKET', 'Demo Market', '127.0.0.1', 'root', '', '3306'),
-  (2, 'DEMO_MARKET', 'Demo Market (copy)', '127.0.0.1', 'root', '', '3306');
+  (1, 'DEMO_MARKET', 'Demo Market', '127.0.0.1', 'dorvanex', 'ZG9ydmFuZXg=', '3306'),
+  (2, 'DEMO_MARKET', 'Demo Market (copy)', '127.0.0.1', 'dorvanex', 'ZG9ydmFuZXg=', '3306');
 -- empresa 'DORVANEX' is the company user (extra menus, edits); 'demo' logs straight in (one model),
 -- 'multi' has two models so the product/model step shows.
 INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login, user_password, timebomb, user_last_save, user_email) VALUES
@@ -48,3 +48,120 @@ INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_
   UNION ALL SELECT OUTL_ID, 0, 2, P2_BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, P2_VOL, P2_VOL, P2_VOL, P2_VOL, 1 FROM OUTL;
 INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE)
   SELECT OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE FROM VVSR_TAC WHERE TACTIC_ID = 0;
+-- Lookups of the demographic and traffic-count editors, and one theme variable (frm_Theme).
+INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
+  ('TYPE_OF_D', 0, 'Residential', 'Residential', 'Residencial', ''), ('TYPE_OF_D', 1, 'Commercial', 'Commercial', 'Comercial', ''),
+  ('TYPE_OF_COUNT', 0, 'Manual', 'Manual', 'Manual', ''), ('TYPE_OF_COUNT', 1, 'Automatic', 'Automatic', 'Automatico', '');
+INSERT INTO OUTL_LABEL (NameID, english, Spanish, thematic) VALUES ('OUTL.P1_VOL', 'Gasoline volume', 'Volumen gasolina', 1);
+-- Brand summary of the seed outlets (quads list brands from it).
+INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('TERPEL', 1, 2), ('PRIMAX', 1, 1), ('BIOMAX', 1, 1), ('TEXACO', 1, 1), ('MOBIL', 1, 1),
+  ('TERPEL', 2, 2), ('PRIMAX', 2, 1), ('BIOMAX', 2, 1), ('TEXACO', 2, 1), ('MOBIL', 2, 1);
+-- Scoring models (issue 6): the regression coefficients of the tactic run (RC b0..b16, per product), base-case
+-- scores of the seed outlets, their base-case convenience ratings (CR, tactic 0: straight-line km, no override)
+-- and one demand point (D) at Carrera 15 # 85 (4.6800, -74.0800), where the tests open a new outlet.
+INSERT INTO RC (Ref_Prod, b0, b1, b2, b3, b4, b5, b6, b7, b8, b9, b10, b11, b12, b13, b14, b15, b16) VALUES
+  (1, 3, 0.5, 0.3, 0.4, 0.2, 0.3, 0.2, 0, 1, 0.5, 1, 1, 1, 1, 1, 4000, 1),
+  (2, 2, 0.5, 0.3, 0.4, 0.2, 0.3, 0.2, 0, 1, 0.5, 1, 1, 1, 1, 1, 4000, 1);
+UPDATE VVSR SET DMD_SCR = 100, TRAFFIC_SCR = 100, FAC_SCR = 100, MERCH_SCR = 100, PRICE_SCR = 100, AREA_SCR = 100, OPER_SCR = 100, BA_SCR = 25, BC_SCR = 1;
+INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
+  SELECT 0, a.OUTL_ID, b.OUTL_ID, ROUND(GetDistance(a.LATY_NUM, a.LONX_NUM, b.LATY_NUM, b.LONX_NUM), 3), 0, 0 FROM OUTL a, OUTL b;
+UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
+-- Its demand columns are what LA_DEMAND.Calc_LA_DMD gives (MKT version 1): GAS = AUTO*100, DSL = (5*income)^0.5, CST = income^0.5*households + 10*AUTO.
+INSERT INTO D (DMD_ID, TACTIC_ID, LATY_NUM, LONX_NUM, GAS_DEMAND, DSL_Demand, CST_DEMAND, GNC_Demand, AUTO_CNT, HSEHLD_CNT, MED_HH_INC_AMT, GNV_CNT)
+  VALUES (1, 0, 4.6800, -74.0800, 2000, POW(200000, 0.5), 10200, 0, 20, 50, 40000, 0);
+-- Product 3 exists but is not modeled (the market averages read its Modeled flag, as they read product 4's).
+INSERT INTO PRODS (Ref_Prod, PROD_NAME, Abreviacion, PROD_DESC_TXT, producto, Modeled, VOL_UNIT, CLIENT_NAME, Closed_Prod) VALUES
+  (3, 'C-Store', 'CST', 'C-Store', 3, 0, 'USD', '', 1);
+-- Observed prices and volumes; MKT holds the averages LAMKTAVG.CalcLaMktAverages computes from them.
+UPDATE OUTL SET GAS_ATTD_GRD1_PRICE = ELT(OUTL_ID, 150, 160, 175, 0, 0, 0), GAS_ATTD_GRD2_PRICE = ELT(OUTL_ID, 170, 180, 0, 0, 0, 0),
+  DSL_ATTD_GRD1_PRICE = ELT(OUTL_ID, 140, 150, 0, 0, 0, 0), WSH_VOL = ELT(OUTL_ID, 300, 0, 0, 500, 0, 0), OIL_CHANGE_VOL = ELT(OUTL_ID, 0, 60, 0, 0, 0, 0);
+UPDATE MKT SET GAS_PRICE_ATTD_GRD1_AVG = 162, GAS_PRICE_ATTD_GRD2_AVG = 175, DSL_PRICE_ATTD_GRD1_AVG = 145, WSH_VOL_AVG = 400, OIL_CHANGE_AVG = 60,
+  QSR_SALES_AVG = 0, GAS_OBS_VOL_AVG = 650000 / 6, DSL_OBS_VOL_AVG = 55000, CST_PRICE_1_AVG = 2000;
+-- The local-server (Japanese survey) path (issue 5): FrmStart's "Local Server Setup" opens only a JPCST market.
+-- User 'jp' (password 'jp' -> 'anA=') has one model, DEMO_JAPAN: four convenience stores in Sapporo.
+USE DORVANEX_USERS;
+INSERT INTO INFO_ (ID_, Name_, name_Display, SOURCE_, UID_, PWD_, PORT_) VALUES (3, 'DEMO_JAPAN', 'Demo Japan', '127.0.0.1', 'root', '', '3306');
+INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login, user_password, timebomb, user_last_save, user_email) VALUES
+  (3, 1, 'Japan User', 0, 'DEMO', 'jp', 'anA=', 900000, NOW(), 'jp@example.com');
+INSERT INTO USERS_MODEL (USER_ID, MODEL_ID, APP_ID) VALUES (3, 3, 1);
+USE DEMO_JAPAN;
+INSERT INTO BD_VERSION (BD_VERSION1) VALUES (42);
+INSERT INTO MKT (version, CNTRY_NAME, REF_PROD) VALUES ('1', 'Japan', 1);
+INSERT INTO SETTINGS (Version, MODEL, LANGUAGES, PHOTOS_DIR, Market_Name, KML_DIR, Isochrone, MAX_LAT, MIN_LAT, MAX_LON, MIN_LON,
+  PRICING_MODULE, INDUSTRY, DmdDsl100, MAIN_TACTIC_ID, DEFAULT_ROUTING, PHOTOS_UPLOAD_PATH, KML_PATH, LOCAL_PHOTOS_DIR, MAP_DIR, DRIVE_LETTER, AsTheCrowFlies, VOLUME_UNIT)
+VALUES ('1', 'JPCST', 'English,Japanese', '', 'Demo Japan', '', '', 43.10, 43.00, 141.42, 141.28,
+  0, 'CVS', 0, 0, 'OSM', '', '', '', '', '', 1, 1);
+INSERT INTO PRODS (Ref_Prod, PROD_NAME, Abreviacion, PROD_DESC_TXT, producto, Modeled, VOL_UNIT, CLIENT_NAME, Closed_Prod) VALUES
+  (1, 'Convenience store', 'CVS', 'Convenience store', 1, 1, 'YEN', '', 1);
+INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN, ROUTING_METHOD, VOLUME_LIMIT, RUN_ERROR)
+VALUES (0, 'Base Case', NOW(), '', '', 3, 1, 'OSM', 1000, '');
+-- A square around Sapporo.
+INSERT INTO BOUNDARY (SeqNum, Lat, Lon) VALUES (1, 43.00, 141.28), (2, 43.10, 141.28), (3, 43.10, 141.42), (4, 43.00, 141.42), (5, 43.00, 141.28);
+INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, CITY, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, Type_Business_LK, P1_BR_NAME, P1_OFFR_ANS, P1_VOL, SRVY_DATE) VALUES
+  (1, 1, 'Odori', 'Odori Nishi 4', 'Sapporo', 43.0605, 141.3540, 1, 1, 'CVS', 1, 5000, NOW()),
+  (2, 2, 'Susukino', 'Minami 4 Nishi 3', 'Sapporo', 43.0555, 141.3530, 1, 1, 'CVS', 1, 6000, NOW()),
+  (3, 3, 'Sapporo Station', 'Kita 6 Nishi 4', 'Sapporo', 43.0686, 141.3508, 1, 3, 'CVS', 1, 7000, NOW()),
+  (4, 4, 'Maruyama', 'Minami 1 Nishi 27', 'Sapporo', 43.0540, 141.3160, 1, 1, 'CVS', 1, 4000, NOW());
+USE DEMO_MARKET;
+-- One-page reports (issues 12-14): product 4 (CNG, not modeled: the sheets hide its fields), the lookup groups the
+-- sheets take captions from, area 25909's outlets (batch prints), last year's survey (outlet 1 had another
+-- brand and volume) and a tactic row (outlet 2 rebranded in tactic 1).
+INSERT INTO PRODS (Ref_Prod, PROD_NAME, Abreviacion, PROD_DESC_TXT, producto, Modeled, VOL_UNIT, CLIENT_NAME, Closed_Prod) VALUES
+  (4, 'CNG', 'GNV', 'Natural gas', 4, 0, 'M3', '', 1);
+INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
+  ('FORECOURT_LAYOUT', 0, 'N/A', 'N/A', 'N/A', ''), ('FORECOURT_LAYOUT', 1, 'Otro', 'Other', 'Otro', ''),
+  ('FORECOURT_LAYOUT', 2, 'Four Square', 'Four Square', 'Four Square', ''), ('FORECOURT_LAYOUT', 3, 'Peaje', 'Toll', 'Peaje', ''),
+  ('TYPE_OF_OPERATION2', 1, 'CODO', 'CODO', 'CODO', ''), ('TYPE_OF_OPERATION2', 2, 'COCO', 'COCO', 'COCO', ''),
+  ('TYPE_OF_OPERATION2', 3, 'DODO', 'DODO', 'DODO', ''), ('TYPE_OF_OPERATION2', 4, 'OTHER', 'Other', 'Otro', ''),
+  ('TACTIC_TYPE', 0, 'Change', 'Change', 'Cambio', ''), ('TACTIC_TYPE', 1, 'Rebrand', 'Rebrand', 'Cambio de marca', ''),
+  ('TACTIC_TYPE', 2, 'New Build', 'New Build', 'Nueva EDS', '');
+INSERT INTO AREAS_OUTL (Area_ID, OUTL_ID) VALUES (25909, 1), (25909, 2), (376, 3);
+INSERT INTO OUTL_PREV_YR SELECT * FROM OUTL;
+UPDATE OUTL_PREV_YR SET P1_BR_NAME = 'PRIMAX', P1_VOL = 100000 WHERE OUTL_ID = 1;
+INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN, ROUTING_METHOD, VOLUME_LIMIT, RUN_ERROR)
+VALUES (1, 'Rebrand Autopista Norte', NOW(), '', '', 1, 0, 'OSM', 1000, '');
+INSERT INTO OUTL_TAC SELECT *, 1, 1, 'Rebrand Autopista Norte' FROM OUTL WHERE OUTL_ID = 2;
+UPDATE OUTL_TAC SET P1_BR_NAME = 'BIOMAX', P2_BR_NAME = 'BIOMAX' WHERE OUTL_ID = 2 AND TACTIC_ID = 1;
+-- Price-zone settings (one row): the mass price tactics are the tactics whose description holds this text.
+INSERT INTO DEMO_MARKET.PRICE_ZONES_SETTINGS (MASS_TACTIC_NAME, MIN_NUM_KC, MIN_VOL_CNG) VALUES ('Price -3', 0, 0);
+-- Price zones and zones of the earlier main window (issue 7): the client brand, the mass price tactics' text, limits.
+USE DEMO_JAPAN;
+INSERT INTO PRICE_ZONES_SETTINGS (CLIENT_NAME1, MASS_TACTIC_NAME, MIN_NUM_KC, MIN_VOL_CNG) VALUES ('CVS', 'Price -3', 10, 1000);
+INSERT INTO ZONES_SETTINGS (CLIENT_NAME) VALUES ('CVS');
+INSERT INTO ZONES (ZONE_ID, Zone_Name) VALUES (1, 'Chuo'), (2, 'Kita');
+-- Rule-table checks (QCONTROL_LA.LogicChecks_Lat): message in column 7 (ErrorMessage), field in column 8 (focusField).
+USE DORVANEX_GENERIC_TBLS;
+INSERT INTO LOGIC_ERROR_LA (ID, DORVANEX_PRODUCT, Producto, formula, English, Spanish, Japanese, ErrorMessage, focusField) VALUES
+  (1, 0, 1, 'P1_OFFR_ANS=1 AND (P1_VOL IS NULL OR P1_VOL=0)', 'Warning: Gasoline offered but its volume is 0', 'Advertencia: ofrece gasolina pero su volumen es 0', '', 'Warning: Gasoline offered but its volume is 0', 'P1_VOL'),
+  (2, 0, 2, 'P2_OFFR_ANS=1 AND P2_VOL<35000 AND TYPE_OF_OPERATION=3', 'Warning: DODO outlet with a diesel volume below 35000', 'Advertencia: DODO con volumen de diesel menor a 35000', '', 'Warning: DODO outlet with a diesel volume below 35000', 'P2_VOL');
+-- Tactics and queries (issues 15-16): the tactic-type letters of the result grids (0 base, 1 changed, 2 new, 3 closed).
+USE DEMO_MARKET;
+INSERT INTO TAC_DESCRIPTION (Code, Abbrev) VALUES (0, 'B'), (1, 'M'), (2, 'N'), (3, 'C');
+-- Surveys (issues 9-11): Client_ANS is a check box on the LA planner/survey screens (0/1, as they write it).
+USE DEMO_MARKET;
+UPDATE OUTL SET Client_ANS = '0';
+-- The Japan model (issue 6) on DEMO_JAPAN: the market averages (the facility points divide by the fixture, area and
+-- parking ones, so they must not be 0; only milk and egg have price averages, the other items score 0), the rating
+-- coefficients, base-case scores (every score 100), straight-line convenience ratings,
+-- one demand zone at Odori (CST demand = (households + 0.06 enrolment2 + 0.16 enrolment3 + employees)^0.4 = 1000^0.4)
+-- and one rule of the JP error checks (QCONTROL_JP: message at column 7, field at 8).
+USE DEMO_JAPAN;
+UPDATE MKT SET AVG_PRICE_MILK = 200, AVG_PRICE_EGG = 250, AVG_FREEZER_DOOR_CNT = 4, AVG_REFRIGERATOR_DOOR_CNT = 10, AVG_OPEN_CASE_WIDTH = 6,
+  AVG_SALES_AREA_SIZE = 100, AVG_DEDICATED_PARKING_CNT = 5, AVG_HOTCHEF_WIDTH = 3;
+INSERT INTO RC (Ref_Prod, b0, b1, b2, b3, b4, b5, b6, b7, b8, b9, b10, b11, b12, b13, b14, b15, b16) VALUES
+  (1, 3, 0.5, 0.3, 0.4, 0.2, 0.3, 0.2, 0, 1, 0.5, 1, 1, 1, 1, 1, 4000, 1);
+INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE,
+  DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR)
+  SELECT OUTL_ID, 1, P1_BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, P1_VOL, P1_VOL, P1_VOL, P1_VOL, 1, 100, 100, 100, 100, 100, 100, 100, 25, 1 FROM OUTL;
+INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
+  SELECT 0, a.OUTL_ID, b.OUTL_ID, ROUND(GetDistance(a.LATY_NUM, a.LONX_NUM, b.LATY_NUM, b.LONX_NUM), 3), 0, 0 FROM OUTL a, OUTL b;
+UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
+INSERT INTO D (DMD_ID, TACTIC_ID, LATY_NUM, LONX_NUM, CST_DEMAND, HSEHLD_CNT, ENROLL2_CNT, ENROLL3_CNT, EMP_CNT)
+  VALUES (1, 0, 43.0605, 141.3540, POW(1000, 0.4), 900, 1000, 250, 0);
+USE DORVANEX_GENERIC_TBLS;
+INSERT INTO LOGIC_ERROR_JP (ID, DORVANEX_PRODUCT, Producto, formula, English, Spanish, Japanese, ErrorMessage, focusField) VALUES
+  (1, 0, 0, 'P1_VOL < 4500', 'Warning: store sales below 4500', 'Advertencia: ventas de la tienda menores a 4500', '', 'Warning: store sales below 4500', 'P1_VOL');
+-- Japanese surveys and planner (issue 8): the tactic types the JP planner lists.
+INSERT INTO DEMO_JAPAN.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
+  ('TACTIC_TYPE', 0, 'Change', 'Change', 'Cambio', ''), ('TACTIC_TYPE', 1, 'Rebrand', 'Rebrand', 'Cambio de marca', ''),
+  ('TACTIC_TYPE', 2, 'New Build', 'New Build', 'Nueva EDS', '');

@@ -1,6 +1,6 @@
 #!/bin/bash
 # Starts MariaDB on 127.0.0.1:3306 (no systemd needed), sets root to an empty password and
-# (re)loads the ZALLALIA databases: DORVANEX_USERS, DEMO_MARKET, DORVANEX_GENERIC_TBLS.
+# (re)loads the ZALLALIA databases: DORVANEX_USERS, DEMO_MARKET, DEMO_JAPAN, DORVANEX_GENERIC_TBLS.
 # Run as root on Debian; --install first installs the packages. Safe to rerun.
 set -e
 cd "$(dirname "$0")"
@@ -53,6 +53,11 @@ fi
 SQL="ALTER USER 'root'@'localhost' IDENTIFIED VIA mysql_native_password USING PASSWORD('');
 CREATE USER IF NOT EXISTS 'root'@'127.0.0.1' IDENTIFIED VIA mysql_native_password USING PASSWORD('');
 GRANT ALL PRIVILEGES ON *.* TO 'root'@'127.0.0.1' WITH GRANT OPTION;
+-- The demo market's own account (INFO_ row: UID_ dorvanex, PWD_ EncriptarStr('dorvanex')).
+CREATE USER IF NOT EXISTS 'dorvanex'@'127.0.0.1' IDENTIFIED VIA mysql_native_password USING PASSWORD('dorvanex');
+CREATE USER IF NOT EXISTS 'dorvanex'@'localhost' IDENTIFIED VIA mysql_native_password USING PASSWORD('dorvanex');
+GRANT ALL PRIVILEGES ON *.* TO 'dorvanex'@'127.0.0.1';
+GRANT ALL PRIVILEGES ON *.* TO 'dorvanex'@'localhost';
 -- Web mode (BD.INI1, gServer 1) signs in to DORVANEX_USERS with the account the code names; its server setting points here.
 CREATE USER IF NOT EXISTS 'DORVANEX_REMOTE'@'127.0.0.1' IDENTIFIED VIA mysql_native_password USING PASSWORD('<DB_PASSWORD>');
 CREATE USER IF NOT EXISTS 'DORVANEX_REMOTE'@'localhost' IDENTIFIED VIA mysql_native_password USING PASSWORD('<DB_PASSWORD>');
@@ -67,5 +72,7 @@ asksock -e "$SQL" 2>/dev/null || ask -e "$SQL"
 
 ask < schema_users.sql
 ask < schema_model.sql
+# DEMO_JAPAN, a JPCST market for the local-server (Japanese survey) path: the model part of the schema again, under its name.
+sed -n '/^DROP DATABASE IF EXISTS DEMO_MARKET/,$p' schema_model.sql | sed 's/DEMO_MARKET/DEMO_JAPAN/g' | ask
 ask < seed.sql
 echo "MariaDB ready on 127.0.0.1:3306 (root, empty password); databases loaded."

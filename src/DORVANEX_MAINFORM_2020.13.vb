@@ -41,7 +41,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Dim OBJ As New frmRO_JP_Planner
 
                         If Active_TACTIC_ID > 0 Then
-                            frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
+                            OBJ.set_is_a_Tactic(Active_TACTIC_ID)
                         End If
                         OBJ.iniID(Outlet_Clicked)
                         OBJ.Show()

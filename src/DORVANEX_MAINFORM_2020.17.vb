@@ -19,7 +19,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                     If Open_PG_For_CST Then
                         frmOpenForm = New frm_OnePG_CST
-                        Dim xfrm = frm_OnePG_CST
+                        Dim xfrm = frmOpenForm
                         xfrm.iniID(Outlet_Clicked, DORVANEXMap)
                         xfrm.Show(Me)
                         xfrm = Nothing
@@ -105,7 +105,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                         If Open_PG_For_CST Then
                             frmOpenForm = New frm_OnePG_CST
-                            Dim xfrm = frm_OnePG_CST
+                            Dim xfrm = frmOpenForm
                             xfrm.iniID(Outlet_Clicked, DORVANEXMap)
                             xfrm.Show(Me)
                             xfrm = Nothing

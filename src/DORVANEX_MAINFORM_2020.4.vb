@@ -197,7 +197,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 For Each fileName As String In My.Computer.FileSystem.GetFiles(Logos_Dir, FileIO.SearchOption.SearchTopLevelOnly)
                     If UCase(fileName) Like "*.PNG" Or UCase(fileName) Like "*.BMP" Or UCase(fileName) Like "*.JPG" Then
                         Dim brandView As DataView = tbBrands.DefaultView.Table.DefaultView
-                        Dim brandName As String = fileName.Substring(fileName.LastIndexOf("\") + 1).ToString()
+                        Dim brandName As String = fileName.Substring(fileName.LastIndexOf(Path.DirectorySeparatorChar) + 1).ToString()
                         ' This assumes a dot plus a three-letter extension. For example, "ABC.PNG"
                         ' becomes "ABC" and is looked up as a brand.
                         brandName = brandName.Substring(0, brandName.Length - 4)
@@ -215,7 +215,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             brandName.ToUpper() = "WORLDLA" Or
                             brandName.ToUpper() = "WORLD" Or
                             brandName.ToUpper() = "INDEPENDIENTE" Or
-                            brandName.ToUpper() = "BCGLOGO" Or
+                            brandName.ToUpper() = "DORVANEXLOGO" Or
                             brandName.ToUpper() = "NOT_AVAILABLE" Or
                             brandName.ToUpper() = "DORVANEX3" Or
                             brandName.ToUpper() = "PUMPICON" Or
@@ -246,7 +246,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 logoCount = 0
                 For Each fileName As String In My.Computer.FileSystem.GetFiles(Logos_Dir, FileIO.SearchOption.SearchTopLevelOnly)
                     Dim brandView As DataView = tbBrands.DefaultView.Table.DefaultView
-                    Dim brandName As String = fileName.Substring(fileName.LastIndexOf("\") + 1).ToString()
+                    Dim brandName As String = fileName.Substring(fileName.LastIndexOf(Path.DirectorySeparatorChar) + 1).ToString()
                     brandName = brandName.Substring(0, brandName.Length - 4)
                     brandView.RowFilter = "[BR_NAME] = '" & brandName.Replace("'", "''") & "'"
                     If brandView.Count > 0 Or brandName.ToUpper() = "DORVANEX1" Or
@@ -259,7 +259,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         brandName.ToUpper() = "WORLD" Or
                         brandName.ToUpper() = "WORLDLA" Or
                         brandName.ToUpper() = "INDEPENDIENTE" Or
-                        brandName.ToUpper() = "BCGLOGO" Or
+                        brandName.ToUpper() = "DORVANEXLOGO" Or
                         brandName.ToUpper() = "NOT_AVAILABLE" Or
                         brandName.ToUpper() = "DORVANEX3" Or
                         brandName.ToUpper() = "PUMPICON" Or
@@ -281,10 +281,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         brandName.ToUpper() = "ERROR" Then
                         ' The image key keeps the file's original casing and extension.
                         ' Image.FromFile keeps the file open for as long as the image exists.
-                        photoList.Images.Add(fileName.Substring(fileName.LastIndexOf("\") + 1).ToString(), Image.FromFile(fileName))
+                        photoList.Images.Add(fileName.Substring(fileName.LastIndexOf(Path.DirectorySeparatorChar) + 1).ToString(), Image.FromFile(fileName))
                         ' PhotoListName holds upper-case names with extension, in the order the
                         ' images were added. Index i here refers to image i in photoList.
-                        PhotoListName(logoCount) = fileName.Substring(fileName.LastIndexOf("\") + 1).ToString().ToUpper()
+                        PhotoListName(logoCount) = fileName.Substring(fileName.LastIndexOf(Path.DirectorySeparatorChar) + 1).ToString().ToUpper()
                         logoCount += 1
                     End If
                 Next

@@ -9,7 +9,7 @@ Public Class Ejecutar_Estrategia
     Private MY_TACTIC_ID As Integer
     Private Estacion As Integer
     Private _myBCGmap As GMap.NET.WindowsForms.GMapControl
-    Private _mymainForm As DORVANEX_MAINFORM_2020
+    Private _mymainForm As Form ' the earlier main window (FrmDORVANEXMain) opens this screen too
     Private Current_Row As Integer
     Private Treesortorder As Integer = -1
     Public Nodetodelete As TreeNode

@@ -76,7 +76,7 @@ Public Class FRM_Trade_AREA_VV
             FillStripComboBox(Product, BD.QueryView("SELECT DISTINCT PRODS.Ref_PROD, PRODS.PROD_NAME FROM PRODS Where Modeled=1;"), False, "")
             ' This raises Product.SelectedIndexChanged, which only refreshes the unit label while
             ' Form_loading is True.
-            Product.ComboBox.SelectedValue = Active_Product
+            Product.ComboBox.SelectedValue = CStr(Active_Product) ' FillStripComboBox keeps ids as text
 
 
             ' Each entry's position is the view index passed to Populate_Grid: 0 General, 1

@@ -113,11 +113,12 @@ Public Class FrmEntTemplates
         Dim i As Integer
         ' Moving the current cell through every row commits any pending cell edit before the
         ' values are read. The line after this loop needs at least one row.
-        While i < dgvAccess.RowCount
+        ' Under Mono a current cell on the new-entry row adds a blank table row: that row is skipped.
+        While i < dgvAccess.RowCount - 1
             dgvAccess.CurrentCell = dgvAccess.Rows(i).Cells(1)
             i = i + 1
         End While
-        dgvAccess.CurrentCell = dgvAccess.Rows(0).Cells(1)
+        If Not dgvAccess.Rows(0).IsNewRow Then dgvAccess.CurrentCell = dgvAccess.Rows(0).Cells(1)
 
         Try
             If txtDescription.Text.Length = 0 Then

@@ -38,7 +38,7 @@ Partial Public Class FrmExecSummary
         FillStripComboBox(cbo_product, BD.queryDataTable("Select Ref_Prod, Abreviacion  From PRODS Where modeled=1"), False, "")
         ' The product must be selected before the unit lookup below, which reads the selected
         ' value.
-        cbo_product.ComboBox.SelectedItem = Active_Product
+        cbo_product.ComboBox.SelectedValue = CStr(Active_Product) ' by value: the items are rows (Mono empties the combo on an unknown SelectedItem)
         'Cargar Unit
 
         unit = BD.QueryView("Select VOL_UNIT From PRODS Where Ref_Prod=" & cbo_product.ComboBox.SelectedValue).Rows(0).Item(0)

@@ -83,7 +83,7 @@ Public Class Frm_TACTIC_SHARES
         Else
             FillComboBox(TS_CBO_PRODUCT.ComboBox, querydatatable("Select Ref_Prod, Abreviacion From PRODS Where modeled=1 "), False, "")
         End If
-        TS_CBO_PRODUCT.ComboBox.SelectedItem = Active_Product
+        TS_CBO_PRODUCT.ComboBox.SelectedValue = CStr(Active_Product) ' by value: the items are rows (Mono empties the combo on an unknown SelectedItem)
 
         If ApplicationEmpresaUser <> "DORVANEX" Then
             whereBCGuser = " and level1 <> 'DORVANEX_PROD'"

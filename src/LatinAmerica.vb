@@ -2,9 +2,10 @@ Imports System.Data.OleDb
 Imports ZALLALIA.Utilities
 
 Partial Public Module LatinAmerica
-    Dim con As New OleDbConnection
-    Dim cmd As New OleDbCommand
-    Dim da As New OleDbDataAdapter
+    ' Not constructed here: Mono's OleDbConnection throws NotImplementedException, which made the whole module fail to load (none of the three is used).
+    Dim con As OleDbConnection
+    Dim cmd As OleDbCommand
+    Dim da As OleDbDataAdapter
     Dim dt As New DataTable
     Dim dtMKT As New DataTable
     Dim ds As New DataSet

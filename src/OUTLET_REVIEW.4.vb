@@ -202,6 +202,8 @@ Partial Public Class OUTLET_REVIEW
                 With DataGridView1
 
                     .Columns.Clear()
+                    Dim sizeMode = .AutoSizeColumnsMode ' Mono's DataGridView fails sizing cells while it binds
+                    .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
                     .DataSource = ds_OLD_GRID.Tables(0)
 
                     Dim myImgColumn As New DataGridViewImageColumn
@@ -213,6 +215,7 @@ Partial Public Class OUTLET_REVIEW
                     ' Inserting this column after binding shifts every bound column one place to
                     ' the right. All the numeric column indexes below count it.
                     DataGridView1.Columns.Insert(0, myImgColumn)
+                    .AutoSizeColumnsMode = sizeMode
 
                     .ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
 
@@ -224,11 +227,11 @@ Partial Public Class OUTLET_REVIEW
                     .Columns(0).Width = 30
                     .Columns(1).Width = 90
 
-                    .Columns("REF_PROD").Visible = False
+                    .Columns("Ref_Prod").Visible = False ' Mono matches column names with case
                     .Columns("Rank").Visible = False
                     .Columns("ID").Visible = False
                     .Columns("Marca1").Visible = False
-                    .Columns("type_of_operation").Visible = False
+                    .Columns("Type_of_operation").Visible = False
 
                     Dim defaultStyle As New DataGridViewCellStyle()
                     defaultStyle.Font = New Font("Verdana", 8, FontStyle.Bold)

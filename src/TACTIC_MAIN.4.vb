@@ -452,11 +452,11 @@ Partial Public Class TACTIC_MAIN
             Me.MultiColumnTreeView1.ContextMenuStrip = TACTIC_MENU
             Tactic_Name_Exe = RclikedNode.Text
             Local_Active_TACTIC_ID = RclikedNode.Tag
-            ' Paste is offered only while a store is held on the clipboard.
+            ' Paste is offered only while a store is held on the clipboard. The item keys match its name exactly (Mono compares them with case).
             If StoreCopiedtoClipboard Then
-                TACTIC_MENU.Items("PASTE_TSM").Visible = True
+                TACTIC_MENU.Items("Paste_TSM").Visible = True
             Else
-                TACTIC_MENU.Items("PASTE_TSM").Visible = False
+                TACTIC_MENU.Items("Paste_TSM").Visible = False
             End If
             ' Both fields point at the same tactic node, for the delete and folder actions in
             ' TACTIC_MENU.

@@ -58,7 +58,7 @@ Friend Class clsPriceAreas
 
                 'Se insertan las tacticas con impacto al Inicio del SO 
                 _qry = "SET @row_number:=0; INSERT Into PRICE_PZ (`SORT_ORDER`, `SO` , `CIA_ID`, `Ref_Prod`, `Vol_Change`, `Type_Comp`,`Competitor_ID` )  " &
-                     "Select CONVERT(@row_number:=@row_number+1,SIGNED) AS row_number, T1.*  From  ((Select  OUTL_ID AS 'SO', OUTL_ID, Ref_PROD,  diff, 'PRIM', " &
+                     "Select CONVERT(@row_number:=@row_number+1,SIGNED) AS `row_number`, T1.*  From  ((Select  OUTL_ID AS 'SO', OUTL_ID, Ref_PROD,  diff, 'PRIM', " &
                      " (Select OUTL_ID From VVSR_TAC As O1 Where O1.TAC_TYPE = 1 And O1.Ref_prod=1  And diff>0 And O1.TACTIC_ID=VVSR_TAC.TACTIC_ID) As Afectador" &
                      " From VVSR_TAC Inner Join TACTIC On (VVSR_TAC.TACTIC_ID = TACTIC.TACTIC_ID)  And TACTIC.TACTIC_DESC Like '%" & _massT & "%' " &
                      " Where (OUTL_ID = " & CO_DT.Rows(row).Item("OUTL_ID") & ")" & " And Ref_PROD=1" & " Order by diff" & " LIMIT 10)) as T1"

@@ -199,7 +199,7 @@ Partial Public Class frmGasLat
             .Columns(0).Width = 450
             ' Column 1 holds the target column name used by the cell click to find the field. It
             ' is kept hidden.
-            .Columns(1).Width = 0
+            .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
             For Each row As DataGridViewRow In .Rows
                 With row
                     .Cells(0).Value = QCONTROL_LA.Errorlist_Lat(.Index, 1)

@@ -112,7 +112,7 @@ Partial Public Class frmGasLatNew2analyzer
                 .RowCount = QCONTROL_LA.Error_Index_Lat
                 .ColumnCount = 2
                 .Columns(0).Width = 450
-                .Columns(1).Width = 0
+                .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
                 For Each s As DataGridViewRow In .Rows
                     s.Cells(0).Value = QCONTROL_LA.Errorlist_Lat(s.Index, 1)
                     s.Cells(1).Value = QCONTROL_LA.Errorlist_Lat(s.Index, 2)

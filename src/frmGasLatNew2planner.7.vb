@@ -160,7 +160,7 @@ Partial Public Class frmGasLatNew2planner
                 .RowCount = QCONTROL_LA.Error_Index_Lat
                 .ColumnCount = 2
                 .Columns(0).Width = 450
-                .Columns(1).Width = 0
+                .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
                 For Each r As DataGridViewRow In .Rows
                     r.Cells(0).Value = QCONTROL_LA.Errorlist_Lat(r.Index, 1)
                     r.Cells(1).Value = QCONTROL_LA.Errorlist_Lat(r.Index, 2)

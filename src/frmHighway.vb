@@ -154,8 +154,8 @@ Public Class frmHighway
             Me.DataGridView1.AutoGenerateColumns = True
             Me.DataGridView1.AlternatingRowsDefaultCellStyle.BackColor = Color.LightSteelBlue
             Me.DataGridView1.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
-            Me.DataGridView1.Columns("lAT").Visible = False
-            Me.DataGridView1.Columns("lON").Visible = False
+            Me.DataGridView1.Columns("LAT").Visible = False ' Mono matches column names with case
+            Me.DataGridView1.Columns("LON").Visible = False
             Dim OptCol As New DataGridViewCheckBoxColumn()
             OptCol.AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
             OptCol.ThreeState = False

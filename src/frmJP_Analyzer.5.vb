@@ -169,7 +169,7 @@ Partial Public Class frmJP_Analyzer
             .RowCount = Error_Index_JP
             .ColumnCount = 2
             .Columns.Item(0).Width = 450
-            .Columns.Item(1).Width = 0
+            .Columns.Item(1).Width = .Columns.Item(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
             For Each row As DataGridViewRow In .Rows
                 row.Cells(0).Value = Errorlist_JP(row.Index, 1)
                 row.Cells(1).Value = Errorlist_JP(row.Index, 2)

@@ -30,7 +30,7 @@ Partial Class frmJP_Analyzer
         Me.MenuStrip1 = New MenuStrip()
         Me.FileToolStripMenuItem = New ToolStripMenuItem()
         Me.SuspendLayout()
-        Me.DataGridView1.Name = "DataGridView1" : Me.DataGridView1.Dock = DockStyle.Bottom : Me.DataGridView1.Height = 95
+        Me.DataGridView1.Name = "DataGridView1" : Me.DataGridView1.Dock = DockStyle.Bottom : Me.DataGridView1.Height = 95 : Me.DataGridView1.AllowUserToAddRows = False
         Me.ErrorCheck.Name = "ErrorCheck" : Me.ErrorCheck.Text = "ErrorCheck"
         Me.MenuStrip1.Items.Add(Me.ErrorCheck)
         Me.PageSetupToolStripMenuItem.Name = "PageSetupToolStripMenuItem" : Me.PageSetupToolStripMenuItem.Text = "PageSetup"
@@ -54,17 +54,17 @@ Partial Class frmJP_Analyzer
         Me.TabPage1.Controls.Add(Me.butDORVANEXNext)
         Me.butDORVANEXPrevious.Name = "butDORVANEXPrevious" : Me.butDORVANEXPrevious.Location = New Point(260, 10) : Me.butDORVANEXPrevious.Size = New Size(240, 24) : Me.butDORVANEXPrevious.Text = "butDORVANEXPrevious"
         Me.TabPage1.Controls.Add(Me.butDORVANEXPrevious)
-        Me.cboCVSBrand.Name = "cboCVSBrand" : Me.cboCVSBrand.Location = New Point(510, 10) : Me.cboCVSBrand.Size = New Size(240, 24)
+        Me.cboCVSBrand.Name = "cboCVSBrand" : Me.cboCVSBrand.Tag = "P1_BR_NAME" : Me.cboCVSBrand.Location = New Point(510, 10) : Me.cboCVSBrand.Size = New Size(240, 24)
         Me.TabPage1.Controls.Add(Me.cboCVSBrand)
         Me.cbo_Templates.Name = "cbo_Templates"
         Me.MenuStrip1.Items.Add(Me.cbo_Templates)
-        Me.chbLicenseRice.Name = "chbLicenseRice" : Me.chbLicenseRice.Location = New Point(10, 38) : Me.chbLicenseRice.Size = New Size(240, 24) : Me.chbLicenseRice.Text = "chbLicenseRice"
+        Me.chbLicenseRice.Name = "chbLicenseRice" : Me.chbLicenseRice.Tag = "LICENSE_RICE" : Me.chbLicenseRice.Location = New Point(10, 38) : Me.chbLicenseRice.Size = New Size(240, 24) : Me.chbLicenseRice.Text = "chbLicenseRice"
         Me.TabPage1.Controls.Add(Me.chbLicenseRice)
         Me.lblLicenseRice.Name = "lblLicenseRice" : Me.lblLicenseRice.Location = New Point(260, 38) : Me.lblLicenseRice.Size = New Size(240, 24) : Me.lblLicenseRice.Text = "lblLicenseRice"
         Me.TabPage1.Controls.Add(Me.lblLicenseRice)
-        Me.txtOUTL_ID.Name = "txtOUTL_ID" : Me.txtOUTL_ID.Location = New Point(510, 38) : Me.txtOUTL_ID.Size = New Size(240, 24)
+        Me.txtOUTL_ID.Name = "txtOUTL_ID" : Me.txtOUTL_ID.Tag = "#OUTL_ID" : Me.txtOUTL_ID.Location = New Point(510, 38) : Me.txtOUTL_ID.Size = New Size(240, 24)
         Me.TabPage1.Controls.Add(Me.txtOUTL_ID)
-        Me.txtStoreNAme.Name = "txtStoreNAme" : Me.txtStoreNAme.Location = New Point(10, 66) : Me.txtStoreNAme.Size = New Size(240, 24)
+        Me.txtStoreNAme.Name = "txtStoreNAme" : Me.txtStoreNAme.Tag = "OUTL_NAME" : Me.txtStoreNAme.Location = New Point(10, 66) : Me.txtStoreNAme.Size = New Size(240, 24)
         Me.TabPage1.Controls.Add(Me.txtStoreNAme)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem" : Me.FileToolStripMenuItem.Text = "File"

@@ -141,7 +141,7 @@ Partial Public Class frmJP_Survey
             .RowCount = QCONTROL_JP.Error_Index_JP
             .ColumnCount = 2
             .Columns(0).Width = 450
-            .Columns(1).Width = 0
+            .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
             For Each _Row As DataGridViewRow In .Rows
                 _Row.Cells(0).Value = QCONTROL_JP.Errorlist_JP(_Row.Index, 1)
                 _Row.Cells(1).Value = QCONTROL_JP.Errorlist_JP(_Row.Index, 2)

@@ -182,7 +182,7 @@ Partial Public Class frmLAGAS_2Tabs
 
                 .Columns(0).Width = 450
                 ' Column 1 keeps the field tag for the click handlers; it is hidden, not removed.
-                .Columns(1).Width = 0
+                .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
 
                 For Each myRow As DataGridViewRow In .Rows
                     myRow.Cells(0).Value = QCONTROL_LA.Errorlist_Lat(myRow.Index, 1)

@@ -125,7 +125,7 @@ Partial Public Class frmNewLAGAS_deprecated
             dg.RowCount = QCONTROL_LA.Error_Index_Lat
             dg.ColumnCount = 2
             dg.Columns(0).Width = 450
-            dg.Columns(1).Width = 0
+            dg.Columns(1).Width = dg.Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
             For Each dgw As DataGridViewRow In dg.Rows
                 CntA = dgw.Index
                 dgw.Cells(0).Value = QCONTROL_LA.Errorlist_Lat(CntA, 1)

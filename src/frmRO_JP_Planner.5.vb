@@ -170,7 +170,7 @@ Partial Public Class frmRO_JP_Planner
             .Columns(0).Width = 450
             ' The hidden second column holds the field name that the click handlers match against
             ' control Tags.
-            .Columns(1).Width = 0
+            .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
             For Each row As DataGridViewRow In .Rows
                 row.Cells(0).Value = QCONTROL_JP.Errorlist_JP(row.Index, 1)
                 row.Cells(1).Value = QCONTROL_JP.Errorlist_JP(row.Index, 2)

@@ -69,8 +69,9 @@ Public Class frmTradeAreaSettings
         ColorDialog1.Color = My.Settings.TA_COLOR
         butColor.BackColor = My.Settings.TA_COLOR
         nudDistancia.Value = CDec(My.Settings.TA_Distance)
-        cboTransparencia.SelectedValue = CInt(My.Settings.TA_Transparency)
-        cboSource.SelectedValue = CInt(My.Settings.TA_Source)
+        ' The combo ids are text: under Mono an Integer SelectedValue matches no row.
+        cboTransparencia.SelectedValue = CStr(My.Settings.TA_Transparency)
+        cboSource.SelectedValue = CStr(My.Settings.TA_Source)
         CheckBox1.Checked = My.Settings.TA_SUMMARY_RPT
         CheckBox2.Checked = My.Settings.TA_REVIEW_RPT
         ' Any value other than "KM", including "MILLAS", selects miles.

@@ -293,7 +293,7 @@ Partial Public Class frmTrend
         If dtClients.Rows.Count > 1 Then Client_Name2 = CStr(dtClients.Rows(1)(0))
         If dtClients.Rows.Count > 2 Then Client_Name3 = CStr(dtClients.Rows(2)(0))
         If dtClients.Rows.Count > 3 Then Client_Name4 = CStr(dtClients.Rows(3)(0))
-        TS_CBO_PRODUCT.ComboBox.SelectedValue = 1
+        TS_CBO_PRODUCT.ComboBox.SelectedValue = CStr(1) ' FillComboBox keeps ids as text
         Bind_Variable_Combo()
         ' The Region view is offered only when the first modeled client is "PUMA". Otherwise Trend
         ' is checked, so the test below then always takes the trend branch.

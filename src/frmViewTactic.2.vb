@@ -33,7 +33,7 @@ Partial Public Class frmViewTactic
             FillComboBox(cboProduct, BD.queryDataTable("Select Ref_Prod, Abreviacion From PRODS Where modeled=1 "), False, "")
         End If
         ' Product 1 is the default selection and drives the first simulation below.
-        cboProduct.SelectedValue = 1
+        cboProduct.SelectedValue = "1" ' FillComboBox keeps ids as text
 
         ' For DORVANEX users the filter stays empty and every tactic is listed; others never see
         ' tactics whose level1 is 'DORVANEX PROD'.
@@ -48,7 +48,7 @@ Partial Public Class frmViewTactic
         FillComboBox(cboTactic, DT, False, "")
         ' Rows(0) throws if no TACTIC row has loadTacticID, so the ID must exist.
         Me.Text = "Tactic Results: " & BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & loadTacticID).Rows(0).Item(0)
-        cboTactic.SelectedValue = loadTacticID
+        cboTactic.SelectedValue = CStr(loadTacticID) ' FillComboBox keeps ids as text
         Populate_Simulacion(loadTacticID, cboProduct.SelectedValue)
         ' Cleared after the first population, so the value passed to _INI is in effect only for
         ' the load-time Populate_Simulacion call.

@@ -26,7 +26,7 @@ Public Class frm_Theme
         SQL = "Select OUTL_LABEL.NameID, OUTL_LABEL." & If(Field_Exits_in_Table("OUTL_LABEL", Language), Language, "English") & " From OUTL_LABEL Where thematic=1"
         t = BD.queryDataTable(SQL)
         FillComboBox(ComboBox1, t, False, "")
-        Me.ComboBox1.SelectedItem = 0
+        Me.ComboBox1.SelectedIndex = 0 ' Mono clears the selection on SelectedItem = 0
         Dim varsel As String = "p1_Vol"
         Me.Text = "   Theme Variable:"
         ' Cleared only after the combo is filled, so the fill does not trigger

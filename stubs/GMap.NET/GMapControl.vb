@@ -28,6 +28,7 @@ Namespace GMap.NET.WindowsForms
         Private _selected As RectLatLng
         Private _dragFrom As Point?
         Private _dragged As Boolean
+        Private _started As Boolean ' map events are raised once the control is loaded (handle created)
 
         Public Property MinZoom As Integer = 2
         Public Property MaxZoom As Integer = 24
@@ -82,7 +83,7 @@ Namespace GMap.NET.WindowsForms
             Set(value As PointLatLng)
                 _position = value
                 UpdateAll()
-                RaiseEvent OnPositionChanged(value)
+                If _started Then RaiseEvent OnPositionChanged(value)
             End Set
         End Property
 
@@ -96,7 +97,7 @@ Namespace GMap.NET.WindowsForms
                 If value = _zoom Then Return
                 _zoom = value
                 UpdateAll()
-                RaiseEvent OnMapZoomChanged()
+                If _started Then RaiseEvent OnMapZoomChanged()
             End Set
         End Property
 
@@ -264,6 +265,11 @@ Namespace GMap.NET.WindowsForms
             End Using
             Return False
         End Function
+
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            _started = True
+            MyBase.OnLoad(e)
+        End Sub
 
         Protected Overrides Sub OnResize(e As EventArgs)
             MyBase.OnResize(e)

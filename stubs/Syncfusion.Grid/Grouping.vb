@@ -847,6 +847,11 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
     ''' <summary>A grid showing the rows of its DataSource (DataTable, DataView or list), with summary rows under it.</summary>
     Public Class GridGroupingControl
         Inherits UserControl
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public ReadOnly Property TableControl As GridTableControl
         Public ReadOnly Property Table As GridTable
         Public ReadOnly Property TableDescriptor As GridTableDescriptor

@@ -62,6 +62,11 @@ Namespace Syncfusion.Windows.Forms.Tools
 
     Public Class TextBoxExt
         Inherits TextBox
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property BeforeTouchSize As Size
         Public Property ThemeName As String
         Public Property MetroColor As Color
@@ -113,6 +118,11 @@ Namespace Syncfusion.Windows.Forms.Tools
 
     Public Class CheckBoxAdv
         Inherits CheckBox
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property BeforeTouchSize As Size
         Public Property ThemeName As String
         Public Property MetroColor As Color

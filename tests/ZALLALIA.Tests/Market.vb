@@ -7,8 +7,8 @@ Public Module Market
         BD.ChangeBD("DORVANEX_USERS", "127.0.0.1", "root", "", 3306)
     End Sub
 
-    ''' <summary>The demo model database, as ctlUsers.autentificar1 does after a login.</summary>
+    ''' <summary>The demo model database with its INFO_ account, as ctlUsers.autentificar1 does after a login.</summary>
     Public Sub UseDemo(Optional name As String = "DEMO_MARKET")
-        BD.ChangeBD(name, "127.0.0.1", "root", "", 3306)
+        BD.ChangeBD(name, "127.0.0.1", "dorvanex", "dorvanex", 3306)
     End Sub
 End Module

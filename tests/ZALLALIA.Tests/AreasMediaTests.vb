@@ -1,0 +1,413 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports ZALLALIA
+
+''' <summary>Test data of the areas/media part: outlets 9101-9104 (distinct ids) with base-case scores and CR rows from 9101.</summary>
+Friend Module AreasData
+    Friend Sub Sql(q As String)
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("Server=127.0.0.1;Port=3306;Uid=root;Pwd=;Database=DEMO_MARKET;Allow User Variables=True")
+            c.Open()
+            Call New MySql.Data.MySqlClient.MySqlCommand(q, c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>9101 is the centre; 9102/9103/9104 lie 1, 3 and 40 miles away (CR.CONV_RATE).</summary>
+    Friend Sub Outlets()
+        Market.UseDemo()
+        Clear()
+        Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, JEFE_ZONA_ID, P1_BR_NAME, P1_OFFR_ANS, P1_VOL) VALUES " &
+            "(9101,9101,'TA Centre',4.560,-74.190,1,1,'TERPEL',1,1000),(9102,9102,'TA Near',4.565,-74.190,1,1,'PRIMAX',1,2000)," &
+            "(9103,9103,'TA Mid',4.575,-74.190,2,1,'TEXACO',1,3000),(9104,9104,'TA Far',5.200,-74.190,1,2,'MOBIL',1,4000)")
+        Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) " &
+            "SELECT OUTL_ID, 0, 1, P1_BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, P1_VOL, P1_VOL, P1_VOL, P1_VOL, P1_VOL, 1 FROM OUTL WHERE OUTL_ID BETWEEN 9101 AND 9104")
+        Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (9101,9101,0,0,0),(9101,9102,0,1,1),(9101,9103,0,3,3),(9101,9104,0,40,40)")
+        ZALLALIA.My.MySettings.Default.TA_Source = 1
+        ZALLALIA.My.MySettings.Default.TA_UNIT = "MILES"
+        ZALLALIA.My.MySettings.Default.TA_Distance = 5
+        Utilities.Active_TACTIC_ID = 0
+        Utilities.Active_Product = 1
+        Utilities.Model = "LAGAS"
+        Utilities.dt_OUTL = BD.queryDataTable("Select * From OUTL")
+    End Sub
+
+    ' Area 9101 (a square holding outlets 9101 and 9102), as the main window's polygon save writes it.
+    Friend Sub Area()
+        Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (9101, 0, 1, 'Test Area', 'Polygons', 'Tests', 0)")
+        Sql("INSERT INTO AREAS_COORDINATES (SeqNum, Lat, Lon, Area_ID) VALUES (1,4.555,-74.195,9101),(2,4.570,-74.195,9101),(3,4.570,-74.185,9101),(4,4.555,-74.185,9101)")
+    End Sub
+
+    Friend Sub Clear()
+        For Each t In {"OUTL", "VVSR_TAC", "AREAS_OUTL"}
+            Sql("DELETE FROM " & t & " WHERE OUTL_ID BETWEEN 9101 AND 9199")
+        Next
+        Sql("DELETE FROM CR WHERE FR_OUTL_ID BETWEEN 9101 AND 9199")
+        For Each t In {"AREAS", "AREAS_COORDINATES", "AREAS_OUTL"}
+            Sql("DELETE FROM " & t & " WHERE AREA_ID BETWEEN 9101 AND 9199")
+        Next
+        Sql("DELETE FROM D WHERE DMD_ID BETWEEN 9101 AND 9199")
+        Sql("DELETE FROM FLUJOS WHERE ID BETWEEN 9101 AND 9199")
+        Sql("DELETE FROM TEMPLATE_ALTER WHERE Template_ID IN (SELECT template_id FROM TEMPLATES WHERE Template_Name LIKE 'Test tpl%')")
+        Sql("DELETE FROM TEMPLATES WHERE Template_Name LIKE 'Test tpl%'")
+    End Sub
+
+    Friend Function Scalar(q As String) As Object
+        Return BD.queryDataTable(q).Rows(0)(0)
+    End Function
+End Module
+
+''' <summary>Part "areas": outlet review, trade area, quads, areas/polygons, highways.</summary>
+<Collection("ui")>
+Public Class AreasTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AreasData.Clear()
+    End Sub
+
+    ' M20 OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show.
+    <Fact>
+    Public Sub OutletReviewListsTheTradeAreaOfTheOutlet()
+        AreasData.Outlets()
+        Dim f As New OUTLET_REVIEW
+        Dim d = Dialogs.Run(Sub()
+                                f.setselectedEDS_ID(9101)
+                                f.iniID(9101, Nothing)
+                                f.Show()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim names = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("OUTL_NAME").Value)).ToList()
+        Assert.Equal({"T. Area", "TA Centre", "TA Near", "TA Mid"}, names)
+        Assert.StartsWith("DORVANEX ID: ", f.Text)
+        f.Close()
+    End Sub
+
+    ' M20 logo action "Trade Area": IniID + TA_LIST(outlets of the area) + Show.
+    <Fact>
+    Public Sub TradeAreaReviewListsTheAreaOutletsNearestFirstWithAverages()
+        AreasData.Outlets()
+        Dim f As New FRM_Trade_AREA_VV
+        Dim d = Dialogs.Run(Sub()
+                                f.IniID(9101)
+                                f.TA_LIST("OUTL_ID In (9101,9102,9103)")
+                                f.Show()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim g = f.DataGridView1
+        Assert.Equal({"9101", "9102", "9103", ""}, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells("STORE ID").Value)))
+        Assert.Equal("Averages", g.Rows(3).Cells("Brand").Value)
+        Assert.Equal(2000, CInt(g.Rows(3).Cells("Vol Real").Value)) ' mean of 1000, 2000, 3000
+        f.Close()
+    End Sub
+
+    ' M20 logo action "QUAD" / areas screen "Quadrant": set_is_an_Area + INI + Show draws the matrix.
+    <Fact>
+    Public Sub QuadrantOfAnAreaPlotsTheAreaOutlets()
+        AreasData.Outlets()
+        AreasData.Area()
+        AreasData.Sql("INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE) " &
+                      "SELECT OUTL_ID, 1, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_VOL, LOC_VOL, 1 FROM VVSR_TAC WHERE OUTL_ID IN (9101, 9102)")
+        AreasData.Sql("INSERT INTO AREAS_OUTL (OUTL_ID, AREA_ID) VALUES (9101, 9101), (9102, 9101)")
+        AreasData.Sql("UPDATE AREAS SET Bounds = ST_PolygonFromText('POLYGON((4.555 -74.195,4.570 -74.195,4.570 -74.185,4.555 -74.185,4.555 -74.195))') WHERE AREA_ID = 9101")
+        Dim f As New frmQuad1
+        Dim d = Dialogs.Run(Sub()
+                                f.set_is_an_Area(9101)
+                                f.INI(New GMap.NET.WindowsForms.GMapControl)
+                                f.Show()
+                            End Sub)
+        AreasData.Sql("DELETE FROM VVSR WHERE OUTL_ID IN (9101, 9102)")
+        Assert.Empty(d.Messages)
+        Assert.Equal("Quadrant - Area : Test Area", f.Text)
+        Assert.True(f.zg1.GraphPane.CurveList.Count > 0)
+        f.Close()
+    End Sub
+
+    Private Shared Function AreasScreen() As FRM_AREAS_POLYGONS_NEW
+        ' The screen reads the main window's logo list (Utilities.photoList, filled from Images/ at its load).
+        For Each k In {"FOLDER.PNG", "SUBFOLDER.PNG", "FOLDER_OPEN.PNG", "SUBFOLDER_OPEN.PNG", "DORVANEXLogo.PNG"}
+            If Not Utilities.photoList.Images.ContainsKey(k) Then Utilities.photoList.Images.Add(k, New Drawing.Bitmap(16, 16))
+        Next
+        Dim f As New FRM_AREAS_POLYGONS_NEW
+        f.INI(New GMap.NET.WindowsForms.GMapControl, Nothing, Utilities.photoList)
+        Return f
+    End Function
+
+    ' M20 TS_DD_AreasPoly_display_Click: INI + Show lists the areas; "Update outlets" and "Save to bounds" on area 9101.
+    <Fact>
+    Public Sub AreasScreenListsTheAreaFindsItsOutletsAndSavesItsBounds()
+        AreasData.Outlets()
+        AreasData.Area()
+        Dim f = AreasScreen()
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.UpdateAREA(9101)
+                                GetType(FRM_AREAS_POLYGONS_NEW).GetField("Clicked_Polygon_Node", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 9101)
+                                f.SaveBounds()
+                            End Sub)
+        Dim level1 = f.MultiColumnTreeView1.Nodes(0).Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).Select(Function(n) n.Text)
+        Assert.Contains("Polygons", level1)
+        Assert.Equal({"2 outlets were found within Area 9101"}, d.Messages)
+        Assert.Equal(2L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM AREAS_OUTL WHERE AREA_ID = 9101 AND OUTL_ID IN (9101, 9102)")))
+        Assert.Equal(2L, CLng(AreasData.Scalar("SELECT N_OUTLETS FROM AREAS WHERE AREA_ID = 9101")))
+        ' The ring is closed (a fifth vertex) and the bounds hold outlet 9101, not 9103.
+        Assert.Equal(5L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM AREAS_COORDINATES WHERE AREA_ID = 9101")))
+        Assert.Equal(1L, CLng(AreasData.Scalar("SELECT ST_CONTAINS(Bounds, POINT(4.560, -74.190)) + 0 FROM AREAS WHERE AREA_ID = 9101")))
+        Assert.Equal(0L, CLng(AreasData.Scalar("SELECT ST_CONTAINS(Bounds, POINT(4.575, -74.190)) + 0 FROM AREAS WHERE AREA_ID = 9101")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AreaWithNoOutletInsideSaysSoAndLinksNone()
+        AreasData.Outlets()
+        AreasData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (9102, 0, 1, 'Empty Area', 'Polygons', 'Tests', 0)")
+        AreasData.Sql("INSERT INTO AREAS_COORDINATES (SeqNum, Lat, Lon, Area_ID) VALUES (1,9.0,-70.0,9102),(2,9.1,-70.0,9102),(3,9.1,-69.9,9102)")
+        Dim f = AreasScreen()
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.UpdateAREA(9102)
+                            End Sub)
+        Assert.Equal({"No outlets were found within the polygon ---"}, d.Messages)
+        Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM AREAS_OUTL WHERE AREA_ID = 9102")))
+        f.Close()
+    End Sub
+
+    ' M20 TS_TRADEAREA_SETTINGS_Click: Show, change the distance and unit, Save; the other choices keep their saved values.
+    <Fact>
+    Public Sub TradeAreaSettingsAreSaved()
+        Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Transparency, s.TA_Distance}, unit = s.TA_UNIT
+        s.TA_Source = 2 : s.TA_Transparency = 75 : s.TA_Distance = 5 : s.TA_UNIT = "MILLAS"
+        Try
+            Dim f As New frmTradeAreaSettings
+            Dim d = Dialogs.Run(Sub()
+                                    f.Show()
+                                    f.nudDistancia.Value = 7
+                                    f.rbKM.Checked = True
+                                    f.btn_Save.PerformClick()
+                                End Sub)
+            Assert.Empty(d.Messages)
+            Assert.True(f.IsDisposed)
+            Assert.Equal({2.0, 75.0, 7.0}, {CDbl(s.TA_Source), CDbl(s.TA_Transparency), CDbl(s.TA_Distance)})
+            Assert.Equal("KM", s.TA_UNIT)
+        Finally
+            s.TA_Source = CInt(kept(0)) : s.TA_Transparency = CInt(kept(1)) : s.TA_Distance = kept(2) : s.TA_UNIT = unit
+            s.Save()
+        End Try
+    End Sub
+
+    ' M20 TS_BTN_HIWAY_RPT1_Click: ini_(outlet ids, first outlet) + Show; choosing the product loads the report.
+    <Fact>
+    Public Sub HighwayReportOrdersOutletsByNearestNeighbour()
+        AreasData.Outlets()
+        Dim f As New frmHighway
+        Dim d = Dialogs.Run(Sub()
+                                f.ini_({9101, 9103, 9102}, 9101)
+                                f.Show()
+                                f.Producto.SelectedIndex = 1
+                                f.Producto.SelectedIndex = 0
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim ids = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow AndAlso Not IsDBNull(r.Cells("DORVANEX ID").Value)).Select(Function(r) CInt(r.Cells("DORVANEX ID").Value))
+        Assert.Equal({9101, 9102, 9103}, ids.Take(3))
+        f.Close()
+    End Sub
+
+    ' M20 TS_BTN_CREATE_BUFFER_Click: ini_ + Show; "Create buffer" needs a route, which no route service gives here.
+    <Fact>
+    Public Sub HighwayBufferWithoutARouteSaysSo()
+        Dim f As New Frm_Create_HiWay_Boundary
+        f.ini_(New GMap.NET.WindowsForms.GMapControl)
+        f.Show()
+        f.TXT_FROM.Text = "4.56,-74.19"
+        f.TXT_TO.Text = "4.70,-74.05"
+        Dim d = Dialogs.Run(Sub() f.Draw_Buffer())
+        Assert.Equal({"There was a problem generaring the route.." & vbCr & "Program exits."}, d.Messages)
+        f.Close()
+    End Sub
+End Class
+
+' Part "media": demographics, traffic counts, themes, templates, photos.
+<Collection("ui")>
+Public Class MediaTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AreasData.Clear()
+        ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = ""
+        Utilities.ApplicationEmpresaUser = "None"
+        Utilities.Active_TACTIC_ID = 0
+    End Sub
+
+    ' M20 DORVANEXMap_MouseClick (new demographic): row pre-inserted, setLatLon + Create_New_DMD_AREA, Save.
+    <Fact>
+    Public Sub DemographicPointIsSaved()
+        AreasData.Outlets()
+        AreasData.Sql("INSERT INTO D (DMD_ID, TYPE_OF_D, TACTIC_ID, LATY_NUM, LONX_NUM) VALUES (9101, 0, 0, 4.56, -74.19)")
+        Utilities.ApplicationEmpresaUser = "DORVANEX" ' Save shows for the company user with a tactic open
+        Utilities.Active_TACTIC_ID = 1
+        Dim f As New FrmEditDemographic
+        f.setLatLon(4.56, -74.19)
+        f.Create_New_DMD_AREA("9101")
+        f.Show()
+        f.txtDMD_TXT.Text = "Block 1"
+        f.txtPOPULATION_CNT.Text = "1200"
+        f.txtHSEHLD_CNT.Text = "300"
+        f.txtMED_HH_INC_AMT.Text = ""
+        f.Controls.Find("txtAUTO_CNT", True)(0).Text = "80" ' a Private field
+        Dim d = Dialogs.Run(Sub() f.Save_btn.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal(DialogResult.OK, f.DialogResult)
+        Dim r = BD.queryDataTable("SELECT DMD_TXT, POPULATION_CNT, HSEHLD_CNT, MED_HH_INC_AMT, AUTO_CNT FROM D WHERE DMD_ID = 9101").Rows(0)
+        Assert.Equal({"Block 1", "1200", "300", "0", "80"}, r.ItemArray.Select(Function(v) CStr(v)))
+    End Sub
+
+    <Fact>
+    Public Sub DemographicWithANonNumberIsNotSaved()
+        AreasData.Outlets()
+        AreasData.Sql("INSERT INTO D (DMD_ID, TYPE_OF_D, TACTIC_ID, POPULATION_CNT) VALUES (9102, 0, 0, 5)")
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        Utilities.Active_TACTIC_ID = 1
+        Dim f As New FrmEditDemographic
+        f.editDMD("9102")
+        f.Show()
+        f.txtPOPULATION_CNT.Text = "many"
+        Dim d = Dialogs.Run(Sub() f.Save_btn.PerformClick())
+        Assert.Equal({"Invalid number: many"}, d.Messages)
+        Assert.Equal(5.0, CDbl(AreasData.Scalar("SELECT POPULATION_CNT FROM D WHERE DMD_ID = 9102")))
+        f.Close()
+    End Sub
+
+    ' M20 traffic marker click: editFlujo(id) + Show, then Save (company user).
+    <Fact>
+    Public Sub TrafficCountIsEdited()
+        AreasData.Outlets()
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        AreasData.Sql("INSERT INTO FLUJOS (ID, TrafficID, Nombre_OUTL, LatiY, LongX, SiteID_1, PrimSec_1, TYPE_OF_COUNT, GASOLINE_TRAFFIC) VALUES (9101, 9101, 'TA Centre', 4.56, -74.19, 9101, 1, 1, 100)")
+        Dim f As New frmEditTraffic
+        f.editFlujo(9101)
+        f.Show()
+        f.txtGas.Text = "777"
+        Dim d = Dialogs.Run(Sub() f.butsave.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal(777.0, CDbl(AreasData.Scalar("SELECT GASOLINE_TRAFFIC FROM FLUJOS WHERE ID = 9101")))
+        Assert.Equal(9101, CInt(AreasData.Scalar("SELECT SiteID_1 FROM FLUJOS WHERE ID = 9101")))
+
+        f.Dispose()
+    End Sub
+
+    ' M20 TSB_CREATE_THEMATIC_MAP_Click: Show, then Calculate colours the outlet markers in five bands.
+    <Fact>
+    Public Sub ThemeColoursEveryOutletWithAVolume()
+        AreasData.Outlets()
+        ZALLALIA.My.MySettings.Default.OUTL_FILTER = ""
+        Dim f As New frm_Theme
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.Button1.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim n = CInt(AreasData.Scalar("SELECT COUNT(*) FROM OUTL WHERE P1_VOL > 0"))
+        Assert.Equal(n, Utilities.Outlet_Overlay.Markers.Count)
+        Assert.Contains(Utilities.Outlet_Overlay.Markers, Function(m) CStr(m.Tag).StartsWith("OUTLET|9104|"))
+        ' The top fifth is red: the largest volume bounds band 1.
+        Assert.Equal(CStr(AreasData.Scalar("SELECT MAX(P1_VOL) FROM OUTL")), f.txtMaxRango1.Text)
+        Dim counted = {f.lblRange0, f.lblRange1, f.lblRange2, f.lblRange3, f.lblRange4, f.lblRange5}.Sum(Function(l) CInt(l.Text.Split(" "c)(0)))
+        Assert.Equal(n, counted)
+        f.Close()
+    End Sub
+
+    ' M20 TsbFacMerch_Click: Show gives the facility summary of the first product, by brand, with a MARKET row last.
+    <Fact>
+    Public Sub FacilitySummaryListsBrandsAndTheMarket()
+        AreasData.Outlets()
+        Dim f As New Frm_FAC_MERCH
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        Dim brands = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("Brand").Value)).ToList()
+        Assert.Contains("TEXACO", brands)
+        Assert.Equal("MARKET", brands.Last())
+        f.Close()
+    End Sub
+
+    Private Shared Function TemplateEditor(name As String) As FrmEntTemplates
+        Dim f As New FrmEntTemplates
+        f.Text = "Insert Template"
+        f.CargarDatos(0, New DataGridView, 0, "", False, True, "")
+        f.Show()
+        f.txtDescription.Text = name
+        Return f
+    End Function
+
+    ' FrmTemplates.Insert: FrmEntTemplates "Insert Template" + CargarDatos, Save writes the template (no rule rows).
+    <Fact>
+    Public Sub TemplateIsSavedAndListed()
+        AreasData.Outlets()
+        Dim f = TemplateEditor("Test tpl A")
+        Dim d = Dialogs.Run(Sub() f.Save())
+        Assert.Equal({"Data saved."}, d.Messages)
+        Assert.Equal(1L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATES WHERE Template_Name = 'Test tpl A' AND New_tactica = 0 AND For_Tactics = 1")))
+        Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATE_ALTER WHERE Template_ID = (SELECT MAX(template_id) FROM TEMPLATES)")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TemplateNeedsAUniqueName()
+        AreasData.Outlets()
+        Dim f = TemplateEditor("")
+        Dim d = Dialogs.Run(Sub() f.Save())
+        Assert.Equal({"you need to fill the name"}, d.Messages)
+        f.Close()
+        AreasData.Sql("INSERT INTO TEMPLATES (Template_Name) VALUES ('Test tpl B')")
+        Dim g = TemplateEditor("Test tpl B")
+        d = Dialogs.Run(Sub() g.Save())
+        Assert.Equal({"this name is already created. You can not duplicate the name"}, d.Messages)
+        Assert.Equal(1L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATES WHERE Template_Name = 'Test tpl B'")))
+        g.Close()
+    End Sub
+
+    ' M20 PhotoToolStripMenuItem_Click: iniID + Show over a local photo folder; Delete (company user) removes the shown photo.
+    <Fact>
+    Public Sub PhotosOfAnOutletShowAndDelete()
+        AreasData.Outlets()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "areasmedia_photos") & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(dir)
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(dir & "9101A.JPG", Drawing.Imaging.ImageFormat.Png)
+            b.Save(dir & "9101L.JPG", Drawing.Imaging.ImageFormat.Png)
+        End Using
+        ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = dir
+        ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir
+        Utilities.Photos_Dir = dir
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        AreasData.Sql("UPDATE SETTINGS SET PHOTOS_UPLOAD_PATH = '/photos/'")
+        Dim f As New MyPhotos1
+        Dim d As Dialogs
+        Try
+            d = Dialogs.Run(Sub()
+                                f.iniID(9101, Nothing)
+                                f.Show()
+                            End Sub)
+        Finally
+            AreasData.Sql("UPDATE SETTINGS SET PHOTOS_UPLOAD_PATH = ''")
+        End Try
+        Assert.Empty(d.Messages)
+        Assert.Equal("PHOTOS OF OUTL (9101) TA Centre", f.Text)
+        Assert.NotNull(f.tsbX.Image)
+        d = Dialogs.Run(Sub() f.ButDelete.PerformClick(), answer:=DialogResult.Yes)
+        ' Load shows A, then L (the last letter shown is the one deleted).
+        Assert.Equal({"Are you sure you want to delete the pic 'L'? ", "Photo has been eliminated..."}, d.Messages)
+        Assert.False(IO.File.Exists(dir & "9101L.JPG"))
+        Assert.True(IO.File.Exists(dir & "9101A.JPG"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PhotosWithoutAnUploadPathAskForIt()
+        AreasData.Outlets()
+        Dim f As New MyPhotos1
+        Dim d = Dialogs.Run(Sub()
+                                f.iniID(9101, Nothing)
+                                f.Show()
+                            End Sub)
+        Assert.Equal({"Please set the default path..."}, d.Messages)
+        f.Close()
+    End Sub
+End Class

@@ -1,0 +1,307 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports GMap.NET
+Imports GMap.NET.WindowsForms
+Imports Xunit
+Imports ZALLALIA
+
+''' <summary>The start (model step, local-server and web modes), preferences, settings, translations and the shared computations.</summary>
+<Collection("ui")>
+Public Class CoreTests
+    Private Shared Function Scalar(sql As String) As Object
+        Return BD.QueryView(sql).Rows(0)(0)
+    End Function
+
+    Private Shared Function TempDir() As String
+        Dim d = Path.Combine(Path.GetTempPath(), "corerun_" & Guid.NewGuid.ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub ChosenModelIsLoggedAndBecomesTheDatabase()
+        Utilities.app_for_JPsurvey = False
+        Market.UseUsers()
+        Utilities._AppID = 1
+        Dim c As New ctlUsers
+        Assert.Equal(0, c.autentificar1("multi", "multi")) ' several models: the model step
+        Dim before = CInt(Scalar("select count(*) from LOGGED where UserID=2 and ModelID=2"))
+        Assert.Equal(2, c.autentificarModel(2))
+        Assert.Equal("DEMO_MARKET", BD._BDname)
+        Market.UseUsers()
+        Assert.Equal(before + 1, CInt(Scalar("select count(*) from LOGGED where UserID=2 and ModelID=2")))
+        Assert.Equal(CInt(Scalar("select max(ID) from LOGGED where UserID=2")), Utilities.LoggedId)
+        Assert.Equal(0, c.autentificarModel(99)) ' a model the user doesn't hold
+    End Sub
+
+    <Fact>
+    Public Sub LocalServerPathSetsTheJapaneseSurvey()
+        Dim lang = ZALLALIA.My.MySettings.Default.Setting_Language, ro = ZALLALIA.My.MySettings.Default.RO_FORM
+        Try
+            Dim f As New FrmStart()
+            f.Show()
+            f.chbLocalServer.Checked = True
+            f.txtLogin.Text = "multi"
+            f.txtPassword.Text = "multi"
+            Dim d = Dialogs.Run(AddressOf f.Login1)
+            Assert.Empty(d.Messages)
+            Assert.True(Utilities.app_for_JPsurvey)
+            Assert.True(f.RadioButton2.Checked)
+            Assert.Equal(2, BD.gServer)
+            Assert.Equal("Japanese", ZALLALIA.My.MySettings.Default.Setting_Language)
+            Assert.Equal(2, CInt(ZALLALIA.My.MySettings.Default.RO_FORM))
+            Assert.Equal(ZALLALIA.My.MySettings.Default.DefaultBDUID, BD._UID)
+            Assert.True(f.cboModels.Visible)
+            f.Close()
+        Finally
+            Utilities.app_for_JPsurvey = False
+            ZALLALIA.My.MySettings.Default.Setting_Language = lang
+            ZALLALIA.My.MySettings.Default.RO_FORM = ro
+            ZALLALIA.My.MySettings.Default.Save()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub WebModeLogsInThroughTheRemoteAccount()
+        Dim f As New FrmStart()
+        f.Show()
+        f.RadioButton2.Checked = True
+        f.RadioButton1.Checked = True ' Web: BD.INI1 case 1
+        Assert.Equal(1, BD.gServer)
+        Assert.Equal("DORVANEX_REMOTE", BD._UID)
+        f.txtLogin.Text = "multi"
+        f.txtPassword.Text = "multi"
+        Dim d = Dialogs.Run(AddressOf f.Login1) ' the APP_VERSION check, then the login
+        Assert.Empty(d.Messages)
+        Assert.True(f.cboModels.Visible)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PreferencesOfANewUserAreStoredAndReadBack()
+        Market.UseUsers()
+        BD.QueryDelete("delete from USER_PREFERENCES where USER_ID=9401")
+        Dim c As New ctlUsers
+        Dim keep = ZALLALIA.My.MySettings.Default.OUTL_FILTER
+        Try
+            ZALLALIA.My.MySettings.Default.OUTL_FILTER = "OUTL_ID<>'9'"
+            ZALLALIA.My.MySettings.Default.TA_Distance = 2.5
+            c.LoadPreferences(9401) ' no row: insert and save this machine's settings
+            Assert.Equal("OUTL_ID<>'9'", CStr(Scalar("select OUTL_FILTER from USER_PREFERENCES where USER_ID=9401")))
+            ZALLALIA.My.MySettings.Default.OUTL_FILTER = "changed"
+            ZALLALIA.My.MySettings.Default.TA_Distance = 9
+            c.LoadPreferences(9401) ' a row: the settings come from it
+            Assert.Equal("OUTL_ID<>'9'", ZALLALIA.My.MySettings.Default.OUTL_FILTER)
+            Assert.Equal(2.5, CDbl(ZALLALIA.My.MySettings.Default.TA_Distance))
+        Finally
+            ZALLALIA.My.MySettings.Default.OUTL_FILTER = keep
+            ZALLALIA.My.MySettings.Default.Save()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SettingsAreSavedReadBackAndReset()
+        Market.UseDemo()
+        Utilities.Model = "LAGAS"
+        Dim lbl As New Syncfusion.Windows.Forms.Tools.StatusStripLabel
+        Dim f As New frmSettings
+        f.INI_(lbl)
+        f.Show()
+        ' An empty folder: nothing is saved, the window stays.
+        f.txtFolder.Text = ""
+        Dim d = Dialogs.Run(Sub() f.btn_Save.PerformClick())
+        Assert.Equal({"Please select a default public folder, Settings were not saved.."}, d.Messages)
+        Assert.False(f.IsDisposed)
+        f.txtFolder.Text = TempDir()
+        f.ComboBox1.Text = "Español"
+        f.RadioButton2.Checked = True
+        f.NumericUpDown1.Value = 17
+        f.btn_Save.PerformClick()
+        Assert.True(f.IsDisposed)
+        Assert.Equal("Español", lbl.Text)
+        ZALLALIA.My.MySettings.Default.Reload()
+        Assert.Equal("Spanish", ZALLALIA.My.MySettings.Default.Setting_Language)
+        Assert.Equal(1, CInt(ZALLALIA.My.MySettings.Default.RO_FORM))
+        Assert.Equal(17, CInt(ZALLALIA.My.MySettings.Default.Setting_Label_Zoom))
+        Dim g As New frmSettings
+        g.INI_(lbl)
+        g.Show()
+        Assert.Equal("Español", g.ComboBox1.Text)
+        Assert.True(g.RadioButton2.Checked)
+        g.Button3.PerformClick() ' Reset: the defaults
+        Assert.Equal("English", ZALLALIA.My.MySettings.Default.Setting_Language)
+        Assert.Equal("English", g.ComboBox1.Text)
+        Assert.NotEqual(17, CInt(g.NumericUpDown1.Value))
+        g.Close()
+        Utilities.Language = ZALLALIA.My.MySettings.Default.Setting_Language ' as the main window reads it at load
+    End Sub
+
+    <Fact>
+    Public Sub TranslationEditedInALanguageIsSaved()
+        Market.UseDemo()
+        Utilities.Model = "LAGAS"
+        BD.QueryDelete("delete from TRANSLATIONS where ID=9401")
+        BD.QueryInsert("insert into TRANSLATIONS (ID, TEXTO, English, SPANISH) values (9401, 'CORE_TEST', 'Hello', '')")
+        Dim f As New frmTranslation
+        f.Show()
+        f.ComboBox1.Text = "Español"
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) Class1.NZ(r.Cells(0).Value, 0) = 9401)
+        f.DataGridView1.CurrentCell = row.Cells(2)
+        f.DataGridView1.BeginEdit(False) ' marks the row changed
+        f.DataGridView1.EditingControl.Text = "Hola"
+        f.DataGridView1.EndEdit()
+        Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
+        Assert.Equal({"saved"}, d.Messages)
+        Assert.Equal("Hola", CStr(Scalar("select SPANISH from TRANSLATIONS where ID=9401")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DistanceToolSumsTheLegs()
+        Dim unit = ZALLALIA.My.MySettings.Default.TA_UNIT
+        Dim map As New GMapControl
+        Dim lbl As New ToolStripLabel
+        Try
+            Utilities.Dist_Overlay.Markers.Clear()
+            Utilities.Recalc_Dist1(lbl, map)
+            Assert.Equal("Dist: 0", lbl.Text)
+            Utilities.Dist_Overlay.Markers.Add(New Markers.GMarkerGoogle(New PointLatLng(0, 0), Markers.GMarkerGoogleType.green))
+            Utilities.Dist_Overlay.Markers.Add(New Markers.GMarkerGoogle(New PointLatLng(1, 0), Markers.GMarkerGoogleType.green))
+            ZALLALIA.My.MySettings.Default.TA_UNIT = "KM"
+            Utilities.Recalc_Dist1(lbl, map) ' one degree of latitude
+            Assert.Equal("Dist: 111.31Km", lbl.Text) ' 111318.8 m; DORVANEXRound adds 0.05, not 0.5
+            ZALLALIA.My.MySettings.Default.TA_UNIT = "MI"
+            Utilities.Recalc_Dist1(lbl, map)
+            Assert.Equal("Dist: 69.17Miles", lbl.Text)
+            Assert.Equal(1, Utilities.Dist_Overlay.Routes.Count)
+        Finally
+            ZALLALIA.My.MySettings.Default.TA_UNIT = unit
+            Utilities.Dist_Overlay.Markers.Clear()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConvenienceRatingsAsTheCrowFlies()
+        Market.UseDemo()
+        Utilities.Model = "LAGAS"
+        For Each t In {"CR", "OUTL_TAC", "TACTIC"}
+            BD.QueryDelete("delete from " & t & " where TACTIC_ID=9411")
+        Next
+        BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC, ROUTING_METHOD) values (9411, 'Core two new sites', 'OSM')")
+        BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, TACTIC_ID, Tac_Type, LATY_NUM, LONX_NUM, TYPE_LOCATION) values (9411, 9411, 2, 4.6480, -74.1000, 0), (9412, 9411, 2, 4.6660, -74.1150, 0)")
+        Funciones_Distancia.Create_CR_withoutProduct(Nothing, Nothing, New ToolStripLabel, 9411, False, "English")
+        Dim dt = BD.QueryView("select FR_OUTL_ID, TO_OUTL_ID, CONV_RATE from CR where TACTIC_ID=9411 and FR_OUTL_ID<>TO_OUTL_ID and FR_OUTL_ID+TO_OUTL_ID=18823 order by FR_OUTL_ID")
+        Assert.Equal(2, dt.Rows.Count) ' both directions of the one pair (SETTINGS.AsTheCrowFlies: no routing)
+        Dim miles = Ole_Operations.Distance(-74.1, 4.648, -74.115, 4.666)
+        Assert.Equal(miles, CDbl(dt.Rows(0)("CONV_RATE")), 4)
+        Assert.InRange(miles, 1.4, 1.7)
+        Assert.Equal(2, CInt(Scalar("select count(*) from CR where TACTIC_ID=9411 and FR_OUTL_ID=TO_OUTL_ID and CONV_RATE=0")))
+    End Sub
+
+    <Fact>
+    Public Sub ConvexHullKeepsTheOuterPoints()
+        Dim dt As New DataTable
+        dt.Columns.Add("LAT", GetType(Double))
+        dt.Columns.Add("LON", GetType(Double))
+        For Each p In {({4.6, -74.1}), ({4.7, -74.1}), ({4.65, -74.05}), ({4.7, -74.0}), ({4.6, -74.0})}
+            dt.Rows.Add(p(0), p(1))
+        Next
+        Dim n = Utilities.polygons.Polygons.Count
+        Dim hull = Utilities.Create__ConvexHull(dt, False)
+        Assert.DoesNotContain(New PointLatLng(4.65, -74.05), hull)
+        Assert.Equal(4, hull.Distinct().Count())
+        Assert.Equal(n + 1, Utilities.polygons.Polygons.Count)
+        Dim d = Dialogs.Run(Sub() Utilities.Create__ConvexHull(dt.Clone(), True))
+        Assert.Equal({"List is empty"}, d.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub JenksBreaksOfTheBaseVolumes()
+        Market.UseDemo()
+        ' Base-case volumes far above the seed's, so their gaps are the five largest.
+        BD.QueryInsert("insert into VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, CALC_VOL) values (9451, 0, 1, 1000000), (9452, 0, 1, 3000000), (9453, 0, 1, 6000000), (9454, 0, 1, 10000000), (9455, 0, 1, 15000000)")
+        Try
+            Dim d = Dialogs.Run(Sub() Jenks_ClassificationMethod.CreateNatBreaks(Jenks_ClassificationMethod.moRawGaps, "CALC_VOL"))
+            Assert.Equal({"1000000 -- 3000000 -- 6000000 -- 10000000"}, d.Messages)
+            d = Dialogs.Run(Sub() Jenks_ClassificationMethod.CreateNatBreaks(Jenks_ClassificationMethod.moJenks, "CALC_VOL"))
+            Assert.Equal({"Jenks not yet supported."}, d.Messages)
+        Finally
+            BD.QueryDelete("delete from VVSR_TAC where OUTL_ID between 9451 and 9455")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub KmlOfStationsIsWrittenAndReadBack()
+        Market.UseDemo()
+        Dim keep = ZALLALIA.My.MySettings.Default.SettingPermissFolder
+        Try
+            ZALLALIA.My.MySettings.Default.SettingPermissFolder = TempDir()
+            Dim sites = BD.QueryView("Select OUTL_ID as Label1, OUTL_NAME as Label2, P1_BR_NAME as Brand, LONX_NUM, LATY_NUM From OUTL Where OUTL_ID<=6")
+            Dim d = Dialogs.Run(Sub() KML_Handling.Create_Custom_KML(sites, True))
+            Assert.Equal({"Finished: KML has been successfully created."}, d.Messages)
+            Dim file = ZALLALIA.My.MySettings.Default.SettingPermissFolder & "DORVANEX_Custom_kml.kml"
+            Utilities.KML_Overlay.Markers.Clear()
+            Assert.Equal(6, KML_Handling.Load_KML(New GMapControl, file))
+            Assert.Contains(Utilities.KML_Overlay.Markers, Function(m) m.ToolTipText.StartsWith("1/Calle 26") AndAlso Math.Abs(m.Position.Lat - 4.648) < 0.000001)
+            ZALLALIA.My.MySettings.Default.SettingPermissFolder = "/no/such/folder/"
+            d = Dialogs.Run(Sub() KML_Handling.Create_Custom_KML(sites, True))
+            Assert.Equal("You do not seem to have write priovileges to your default folder: /no/such/folder/", d.Messages.Last)
+        Finally
+            ZALLALIA.My.MySettings.Default.SettingPermissFolder = keep
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FindAddressWithoutAServerSaysNotFound()
+        Dim map As New GMapControl
+        Dim f As New frmFindAddress
+        f.ini_(map)
+        f.Show()
+        f.txtAddress.Text = "Calle 26 Bogota"
+        Dim d = Dialogs.Run(Sub() f.btnFind.PerformClick())
+        Assert.Single(d.Messages)
+        Assert.StartsWith("The address could not be found", d.Messages(0))
+        f.txtAddress.Text = "4.648, -74.1"
+        f.btnFind.PerformClick()
+        Assert.Equal(4.648, map.Position.Lat, 6)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PriceTacticsArePopulatedFromTheMassTactics()
+        Market.UseDemo()
+        BD.QueryDelete("delete from VVSR_TAC where TACTIC_ID in (9401, 9402)")
+        BD.QueryDelete("delete from TACTIC where TACTIC_ID in (9401, 9402)")
+        BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC) values (9401, 'Core Price -3 at 1'), (9402, 'Core Price -3 at 2')")
+        ' Each tactic cuts the price at one outlet (Tac_Type 1, gains) and the other loses.
+        BD.QueryInsert("insert into VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, Tac_Type, Diff) values (1, 9401, 1, '1', 500), (2, 9401, 1, '0', -300), (2, 9402, 1, '1', 400), (1, 9402, 1, '0', -200)")
+        Dim d = Dialogs.Run(Sub() PRICING_UTILS.Populate_Price_Tactics(New ToolStripProgressBar), answer:=DialogResult.Yes)
+        Assert.True(d.Messages.All(Function(m) m.StartsWith("You want to re-repopulate")))
+        Dim dt = BD.QueryView("select SO_ID, SO, TAC_RES, CO_ID, VOL_CHANGE from PRICE_TACTICS where SO_ID=1 order by SO")
+        Assert.Equal(2, dt.Rows.Count)
+        Assert.Equal({200.0, 2.0, 200.0}, {CDbl(dt.Rows(0)("TAC_RES")), CDbl(dt.Rows(0)("CO_ID")), CDbl(dt.Rows(0)("VOL_CHANGE"))}) ' loses 200 to outlet 2
+        Assert.Equal({500.0, 1.0, 999999.0}, {CDbl(dt.Rows(1)("TAC_RES")), CDbl(dt.Rows(1)("CO_ID")), CDbl(dt.Rows(1)("VOL_CHANGE"))}) ' its own cut
+        BD.QueryDelete("delete from TACTIC where TACTIC_ID in (9401, 9402)")
+    End Sub
+
+    <Fact>
+    Public Sub BadSqlShowsTheErrorOrReturnsZero()
+        Market.UseDemo()
+        Dim dt As DataTable = Nothing
+        Dim d = Dialogs.Run(Sub() dt = BD.QueryView("select * from NO_SUCH_TABLE"))
+        Assert.Single(d.Messages)
+        Assert.Contains("no_such_table", d.Messages(0).ToLower)
+        Assert.Equal(0, dt.Columns.Count)
+        d = Dialogs.Run(Sub() Assert.Equal(0, BD.ConsultWithOutAlerts("select * from NO_SUCH_TABLE")))
+        Assert.Empty(d.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub SyncLocalToOnlineOnTheSameServer()
+        Market.UseDemo()
+        Dim d = Dialogs.Run(Sub() Call New clsSync().localToOnline(), answer:=DialogResult.Yes)
+        Assert.Equal({"are you sure?", "Sync Modifications:0"}, d.Messages) ' the online copy is the same database: nothing newer
+        d = Dialogs.Run(Sub() Call New clsSync().localToOnline(), answer:=DialogResult.No)
+        Assert.Equal({"are you sure?"}, d.Messages)
+    End Sub
+End Class

@@ -1,0 +1,352 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+Imports ZALLALIA
+
+''' <summary>
+''' The scoring models (issue 6) on the seed market DEMO_MARKET (LAGAS, Colombia, MKT version 1) of db/seed.sql:
+''' the tactic run, the LA scorer, demand, market averages, the rule-table checks and the trade-area grid.
+''' Tactics made here use ids 601-609 and the new outlet 601.
+''' </summary>
+<Collection("ui")>
+Public Class ModelTests
+    Implements IDisposable
+
+    Sub New()
+        Market.UseDemo()
+        Utilities.Model = "LAGAS"
+        Utilities.DmdDsl100 = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>A tactic that opens outlet outlId (TERPEL, gasoline only) at the seed demand point (4.68, -74.08).</summary>
+    Private Shared Sub MakeNewOutletTactic(id As Integer, outlId As Integer, typeOfOperation As Integer)
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryUpdate("DELETE FROM " & t & " WHERE TACTIC_ID=" & id)
+        Next
+        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (" & id & ", 'Models test " & id & "', NOW(), 'Models', 'Tests', 1, 0)")
+        BD.QueryInsert("INSERT INTO OUTL_TAC (OUTL_ID, ID, TACTIC_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, P1_OFFR_ANS, P2_OFFR_ANS, P1_BR_NAME, P2_BR_NAME) VALUES (" &
+                       outlId & ", " & outlId & ", " & id & ", 2, 'Carrera 15', 4.68, -74.08, " & typeOfOperation & ", 1, 0, 'TERPEL', 'TERPEL')")
+    End Sub
+
+    ''' <summary>Runs tactic id from the tactic tree (Ejecutar_Estrategia's Run button), answering Yes.</summary>
+    Friend Shared Function RunFromTree(id As Integer) As Dialogs
+        Dim f As New Ejecutar_Estrategia
+        f.Show()
+        f.TreeView1.SelectedNode = AllNodes(f.TreeView1.Nodes).First(Function(n) n.Level = 3 AndAlso CStr(n.Tag) = CStr(id))
+        BD.QueryUpdate("update SETTINGS set RUNNNG_TACTIC=0")
+        Dim d = Dialogs.Run(Sub() f.ToolStripButton4.PerformClick(), answer:=DialogResult.Yes)
+        f.Close()
+        Return d
+    End Function
+
+    Private Shared Function AllNodes(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(AllNodes(n.Nodes)))
+    End Function
+
+    Private Shared Function Value(sql As String) As Double
+        Return CDbl(BD.QueryView(sql).Rows(0)(0))
+    End Function
+
+    <Fact>
+    Public Sub TacticRunScoresTheNewOutletIntoVVSR_TAC()
+        MakeNewOutletTactic(601, 601, 1)
+        Dim d = RunFromTree(601)
+        Assert.Equal({"Do you want to run Models test 601", "Tactic ran successfully."}, d.Messages)
+        Dim rows = BD.queryDataTable("SELECT * FROM VVSR_TAC WHERE TACTIC_ID=601")
+        Assert.Equal(13, rows.Rows.Count) ' 6 outlets x 2 products + the new outlet's gasoline
+        Dim r = rows.Select("OUTL_ID=601")(0)
+        ' Demand 2000 at distance 0 x b14 1 / b15 4000 x 100 = 50; the LA scores of a bare row hit the floor 10;
+        ' brand and brand coefficient come from the TERPEL outlets (25, 1); operation defaults to 100.
+        Assert.Equal({50.0, 10, 10, 10, 10, 25, 1, 100}, {"DMD_SCR", "FAC_SCR", "MERCH_SCR", "PRICE_SCR", "TRAFFIC_SCR", "BA_SCR", "BC_SCR", "OPER_SCR"}.Select(Function(c) CDbl(r(c))))
+        Assert.True(CDbl(r("CALC_VOL")) > 0)
+        ' The nearest outlet (1, Calle 26, 2.1 km) loses volume to the new one.
+        Assert.True(Value("SELECT CALC_AFT_CIERRE FROM VVSR_TAC WHERE TACTIC_ID=601 AND OUTL_ID=1 AND Ref_Prod=1") < 120000)
+        Assert.Equal(1.0, Value("SELECT RAN FROM TACTIC WHERE TACTIC_ID=601"))
+    End Sub
+
+    <Fact>
+    Public Sub NewOutletOfOperationTypeFiveGetsNoScoreRow()
+        MakeNewOutletTactic(602, 601, 5)
+        Dim d = RunFromTree(602)
+        Assert.Equal("Tactic ran successfully.", d.Messages.Last)
+        Assert.Equal(0.0, Value("SELECT COUNT(*) FROM VVSR_TAC WHERE TACTIC_ID=602 AND OUTL_ID=601"))
+    End Sub
+
+    <Fact>
+    Public Sub NewUnitThatIsAlreadyOpenStopsTheRun()
+        MakeNewOutletTactic(603, 1, 1) ' outlet 1 is open in VVSR
+        Dim d = RunFromTree(603)
+        Assert.Equal({"Do you want to run Models test 603",
+                      "Error: cannot simulate a new unit that is open in the database.  Program is exiting...",
+                      "Tactic Models test 603 did not run successfully.",
+                      "Tactic did not execute properly...  Please review inputs and run it again."}, d.Messages)
+        Assert.Equal(0.0, Value("SELECT COUNT(*) FROM VVSR_TAC WHERE TACTIC_ID=603"))
+        Assert.Equal(0.0, Value("SELECT RAN FROM TACTIC WHERE TACTIC_ID=603"))
+    End Sub
+
+    <Fact>
+    Public Sub TacticZeroIsRefused()
+        Dim d = Dialogs.Run(Sub() Assert.False(Modelo.Run_INI_Convenience_ratings(New Form, New ToolStripProgressBar, New ToolStripStatusLabel, 0, False, 0, "English")))
+        Assert.Equal({"Tactic ID cannot be zero"}, d.Messages)
+    End Sub
+
+    ''' <summary>A bare OUTL_TAC row (every attribute 0) with the given C-store price.</summary>
+    Private Shared Function OutletRow(Optional cstPrice1 As Object = Nothing) As DataRow
+        Dim t = BD.queryDataTable("SELECT * FROM OUTL_TAC WHERE 1=0")
+        Dim r = t.NewRow()
+        r("OUTL_ID") = 601
+        r("P1_OFFR_ANS") = 0
+        If cstPrice1 IsNot Nothing Then r("CST_PRICE_1") = cstPrice1
+        t.Rows.Add(r)
+        Return r
+    End Function
+
+    ' C-store price below version 6: base 100 (no gasoline offered) x MKT CST_PRICE_1_AVG 2000 / the outlet's price;
+    ' a missing or zero price counts as ratio 1; the result is held to 10..599.
+    <Theory>
+    <InlineData(Nothing, 100)>
+    <InlineData(2500, 80)>
+    <InlineData(1600, 125)>
+    <InlineData(40000, 10)>
+    Public Sub CStorePriceScoreFollowsTheMarketAverage(cstPrice1 As Object, expected As Integer)
+        Dim s = LatinAmerica.Calc_LA_Scores_2012(OutletRow(cstPrice1), 3)
+        Assert.Equal(expected, s(3, 3))
+    End Sub
+
+    ' The supermarket scorer (ChileSuper, the tactic run's CLSUPER branch) on a bare row of the columns it reads: the price
+    ' position 1-5 maps to 50/70/100/120/150, any other value to 0, held up to the floor 10.
+    <Theory>
+    <InlineData(4, 120)>
+    <InlineData(9, 10)>
+    Public Sub SupermarketPriceFollowsThePricePosition(position As Integer, expected As Integer)
+        Dim t As New DataTable
+        For Each c In ("OUTL_ID OUTL_NAME PROD_OFFR_WINE_LIQUOR PROD_OFFR_TOBBACO PROD_OFFR_PAY_CENTER PROD_OFFR_PHONE PROD_OFFR_LOTTO PROD_OFFR_ATM " &
+                "PARKING_DEDICATED_CNT HOURS_MON_FRI HOURS_SAT HOURS_SUN DAY_CLOSED_PER_WEEK TRAFFIC_PRIMARY TRAFFIC_SECONDARY BARRIER_PRIMARY " &
+                "BARRIER_SECONDARY STREET_LANE_CNT_FRONT STREET_LANE_CNT_SIDE ADDRESS1_SEMAFORO ADDRESS2_SEMAFORO NEAR_FAR_CORNER RATING_PRICE_POSITION " &
+                "RATING_INSIDE_APPEARANCE RATING_BUILDING_APPEARANCE RATING_ACC RATING_VISIBILITY RATING_CLEANNESS RATING_INSIDE_PROMO_MERCH " &
+                "TYPE_OF_OPERATION TYPE_LOCATION SITE_LOCATION NO_CLERKS REGISTER_CNT_REGULAR SHELVES GONDOLAS_SIZE P1_VOL P1_OFFR_ANS FORMAT SALES_AREA_SIZE").Split(" "c)
+            t.Columns.Add(c, GetType(Integer))
+        Next
+        Dim r = t.Rows.Add()
+        r("RATING_PRICE_POSITION") = position
+        Dim s = ChileSuper.Calc_SUPERMARKET_Scores_2012(r)
+        Assert.Equal(expected, s(1, 3))
+    End Sub
+
+    <Fact>
+    Public Sub ProductOutsideOneToFourScoresNothing()
+        Dim s = LatinAmerica.Calc_LA_Scores_2012(OutletRow(), 5)
+        Assert.True(s.Cast(Of Integer).All(Function(v) v = 0))
+    End Sub
+
+    ' Demand at a point: the sum of D demand / e^(distance x att) within 10; att 1 for LAGAS, 2.8 for JPCST (CST_Demand).
+    <Theory>
+    <InlineData("LAGAS", 4.68, -74.08, 1, 2000)>
+    <InlineData("LAGAS", 4.68, -74.08, 2, 447.21)>
+    <InlineData("JPCST", 4.68, -74.08, 1, 10200)>
+    <InlineData("LAGAS", 5.0, -74.08, 1, 0)>
+    Public Sub DemandAtAPoint(model As String, lat As Double, lon As Double, prod As Integer, expected As Double)
+        Utilities.Model = model
+        Assert.Equal(expected, Demand.Calcular_Demand_Tactica(601, lat, lon, prod), 2)
+    End Sub
+
+    <Fact>
+    Public Sub LaDemandColumnsAreComputedFromTheCensusCounts()
+        BD.QueryUpdate("UPDATE D SET GAS_DEMAND=0, DSL_Demand=0, CST_DEMAND=0 WHERE DMD_ID=1")
+        LA_DEMAND.Calc_LA_DMD(New ToolStripProgressBar)
+        Dim r = BD.QueryView("SELECT GAS_DEMAND, DSL_Demand, CST_DEMAND FROM D WHERE DMD_ID=1").Rows(0)
+        ' MKT version 1: 20 autos x 100; (5 x 40000)^0.5; 40000^0.5 x 50 households + 10 x 20 autos.
+        Assert.Equal(2000.0, CDbl(r(0)))
+        Assert.Equal(447.2136, CDbl(r(1)), 4)
+        Assert.Equal(10200.0, CDbl(r(2)))
+    End Sub
+
+    <Fact>
+    Public Sub LaMarketAveragesAreWrittenToMKT()
+        BD.QueryUpdate("UPDATE MKT SET GAS_PRICE_ATTD_GRD1_AVG=0, WSH_VOL_AVG=0, GAS_OBS_VOL_AVG=0")
+        LAMKTAVG.CalcLaMktAverages()
+        Dim r = BD.QueryView("SELECT GAS_PRICE_ATTD_GRD1_AVG, WSH_VOL_AVG, GAS_OBS_VOL_AVG, QSR_SALES_AVG FROM MKT").Rows(0)
+        ' Prices 150, 160, 175 -> 162 (rounded); wash 300 and 500 -> 400; gasoline volumes 650000 / 6; no QSR sales -> 0.
+        Assert.Equal({162.0, 400, 108333.33, 0}, {CDbl(r(0)), CDbl(r(1)), Math.Round(CDbl(r(2)), 2), CDbl(r(3))})
+    End Sub
+
+    ''' <summary>The main window's Error Checks button (market quality-control file), with the rules it loads at start (analyzer).</summary>
+    <Fact>
+    Public Sub ErrorChecksWriteTheMatchingRuleForEachOutlet()
+        Utilities.errorTable = BD.queryDataTable("Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=0  Union  Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=1")
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "modeltests_qc") & IO.Path.DirectorySeparatorChar
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir
+        Dim m As New DORVANEX_MAINFORM_2020
+        Dim handler = GetType(DORVANEX_MAINFORM_2020).GetMethod("TS_BTNB_CheckMarketErrors_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim d = Dialogs.Run(Sub() handler.Invoke(m, {Nothing, EventArgs.Empty}))
+        Assert.Equal({"Error cheched has finished."}, d.Messages)
+        Dim lines = IO.File.ReadAllLines(IO.Directory.GetFiles(dir).Single())
+        ' Outlet 4 (DODO, diesel 30000) is the only one a rule matches: row 3, id 4, message | field.
+        Assert.Equal({"sep=,", "3, 4, Warning: DODO outlet with a diesel volume below 35000| P2_VOL"}, lines)
+    End Sub
+
+    ' The rules run on the outlet's table: a NULL volume matches the missing-value rule; a bad formula stops the
+    ' pass with its message and the outlet id.
+    <Fact>
+    Public Sub RuleChecksOnOneOutlet()
+        Utilities.errorTable = BD.queryDataTable("Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA ORDER BY ID")
+        Dim t = BD.queryDataTable("SELECT * FROM OUTL WHERE OUTL_ID=1")
+        t.Rows(0)("P1_VOL") = DBNull.Value
+        QCONTROL_LA.LogicChecks_Lat(t)
+        Assert.Equal(1, QCONTROL_LA.Error_Index_Lat)
+        Assert.Equal({"Warning: Gasoline offered but its volume is 0", "P1_VOL"}, {QCONTROL_LA.Errorlist_Lat(0, 1), QCONTROL_LA.Errorlist_Lat(0, 2)})
+
+        Utilities.errorTable.Rows(0)("formula") = "P1_VOL >"
+        Dim d = Dialogs.Run(Sub() QCONTROL_LA.LogicChecks_Lat(t))
+        Assert.Single(d.Messages)
+        Assert.EndsWith(" - 1", d.Messages(0))
+        Assert.Equal(0, QCONTROL_LA.Error_Index_Lat)
+    End Sub
+
+    ''' <summary>The trade-area grid (Entor_Gen, opened with an outlet id as the planner's TA button opens it).</summary>
+    <Fact>
+    Public Sub TradeAreaListsTheCompetitorsAroundTheOutlet()
+        ZALLALIA.My.MySettings.Default.TA_UNIT = "KM" ' 5 km = 3.1 miles
+        ZALLALIA.My.MySettings.Default.TA_Distance = 5
+        ZALLALIA.My.MySettings.Default.TA_Source = 0
+        Dim f As New Entor_Gen
+        f.iniID(1)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal("Trade Area - EDS: 1 - Gasoline  3.1 Ml.", f.Text)
+        ' Outlet 1 itself, outlet 3 at 2.6 (CR.ATCF), then the averages row (gasoline volumes 120000 and 90000).
+        Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(1).Value) & "/" & Convert.ToString(r.Cells(2).Value) & "/" & Convert.ToString(r.Cells(10).Value))
+        Assert.Equal({"1/TERPEL/120000", "3/BIOMAX/90000", "/Averages/105000"}, rows)
+        f.Close()
+    End Sub
+End Class
+
+''' <summary>
+''' The Japan model on DEMO_JAPAN (JPCST, MKT version 1) of db/seed.sql: market averages milk 200, egg 250, freezer doors 4,
+''' refrigerator doors 10, open case 6, sales area 100 (other price averages 0); one error rule (P1_VOL &lt; 4500).
+''' Tactics made here use ids 9301-9309.
+''' </summary>
+<Collection("ui")>
+Public Class JapanModelTests
+    Implements IDisposable
+
+    Sub New()
+        Market.UseDemo("DEMO_JAPAN")
+        Utilities.Model = "JPCST"
+        Utilities.Language = "English"
+        Utilities.DmdDsl100 = False
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryUpdate("DELETE FROM " & t & " WHERE TACTIC_ID=9301")
+        Next
+        Market.UseDemo()
+        Utilities.Model = "LAGAS"
+    End Sub
+
+    ''' <summary>A tactic that alters store 2 (its OUTL row copied into OUTL_TAC) with the given SQL SET list.</summary>
+    Private Shared Sub MakeAlterTactic(id As Integer, changes As String)
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryUpdate("DELETE FROM " & t & " WHERE TACTIC_ID=" & id)
+        Next
+        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (" & id & ", 'Japan test " & id & "', NOW(), 'Models', 'Japan', 3, 0)")
+        BD.QueryInsert("INSERT INTO OUTL_TAC SELECT *, " & id & ", 1, 'Japan test' FROM OUTL WHERE OUTL_ID=2")
+        BD.QueryUpdate("UPDATE OUTL_TAC SET " & changes & " WHERE TACTIC_ID=" & id)
+    End Sub
+
+    <Fact>
+    Public Sub JapanTacticRunRescoresTheChangedStore()
+        MakeAlterTactic(9301, "PRICE_MILK=180, SALES_AREA_SIZE=100, FREEZER_DOOR_CNT=4, REFRIGERATOR_DOOR_CNT=10, OPEN_CASE_WIDTH=6")
+        Dim d = ModelTests.RunFromTree(9301)
+        Assert.Equal({"Do you want to run Japan test 9301", "Tactic ran successfully."}, d.Messages)
+        Dim r = BD.QueryView("SELECT FAC_SCR, MERCH_SCR, PRICE_SCR, TRAFFIC_SCR FROM VVSR_TAC WHERE TACTIC_ID=9301 AND OUTL_ID=2").Rows(0)
+        ' Facility: sales area at the average 19 x 1.25 = 23.75, fixtures at the averages 10, rice (type 1) 0.75, + 25.5 = 60.
+        ' Price: milk 10% below its average, (0.1 x 29.6 + 38.97654) x 3.6184 + 0.5 -> 152. Merchandise and traffic of a
+        ' bare store hit the floor 10.
+        Assert.Equal({60.0, 10, 152, 10}, {CDbl(r(0)), CDbl(r(1)), CDbl(r(2)), CDbl(r(3))})
+        Assert.Equal(1.0, CDbl(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9301").Rows(0)(0)))
+    End Sub
+
+    Private Shared Function StoreRow(column As String, value As Double) As DataRow
+        Dim t = BD.queryDataTable("SELECT * FROM OUTL_TAC WHERE 1=0")
+        Dim r = t.NewRow()
+        r("OUTL_ID") = 9301
+        r(column) = value
+        t.Rows.Add(r)
+        Return r
+    End Function
+
+    ' Each price is weighed against its market average: a missing price counts as the average (141, the base),
+    ' a dearer one lowers the score (egg 10% above: -0.1 x 8.7 -> 138), an item with no market average counts nothing.
+    ' Rows 1 and 2 (both products) get the same scores.
+    <Theory>
+    <InlineData("PRICE_MILK", 0, 141)>
+    <InlineData("PRICE_EGG", 275, 138)>
+    <InlineData("PRICE_BREAD", 50, 141)>
+    Public Sub JapanPriceScoreFollowsTheMarketAverages(column As String, price As Double, expected As Integer)
+        Dim s = Japan.Calc_JP_Scores_2012(StoreRow(column, price))
+        Assert.Equal({expected, expected}, {s(1, 3), s(2, 3)})
+    End Sub
+
+    ' A value the scores cannot hold (an open case 10^12 wide) shows the error and leaves the grid at 0.
+    <Fact>
+    Public Sub JapanScoreOverflowShowsTheErrorAndReturnsZeros()
+        Dim s As Integer(,) = Nothing
+        Dim d = Dialogs.Run(Sub() s = Japan.Calc_JP_Scores_2012(StoreRow("OPEN_CASE_WIDTH", 1000000000000.0)))
+        Assert.StartsWith("System.OverflowException", d.Messages.Single())
+        Assert.True(s.Cast(Of Integer).All(Function(v) v = 0))
+    End Sub
+
+    ''' <summary>The main window's Error Checks button on a JPCST market (QCONTROL_JP.LogicChecks_Japan per store).</summary>
+    <Fact>
+    Public Sub JapanErrorChecksWriteTheMatchingRule()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "modeltests_qc_jp") & IO.Path.DirectorySeparatorChar
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir
+        Dim m As New DORVANEX_MAINFORM_2020
+        Dim handler = GetType(DORVANEX_MAINFORM_2020).GetMethod("TS_BTNB_CheckMarketErrors_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim d = Dialogs.Run(Sub() handler.Invoke(m, {Nothing, EventArgs.Empty}))
+        Assert.Equal({"Error cheched has finished."}, d.Messages)
+        ' Of the seed stores 1-4, store 4 (sales 4000) is the one the rule P1_VOL < 4500 matches; store 3 (business type 3)
+        ' is not checked. (Stores other tests add have longer ids.)
+        Dim lines = IO.File.ReadAllLines(IO.Directory.GetFiles(dir).Single())
+        Assert.Equal("sep=,", lines(0))
+        Assert.Equal({"3,4,,4,Warning: store sales below 4500,P1_VOL"}, lines.Skip(1).Where(Function(l) l.Split(","c)(1).Length = 1))
+    End Sub
+
+    ' A missing rule table gives no entries; a rule that does not parse ends the pass quietly, keeping what was found.
+    <Fact>
+    Public Sub JapanRuleChecksOnOneStore()
+        Dim stores = BD.queryDataTable("SELECT * FROM OUTL ORDER BY OUTL_ID")
+        QCONTROL_JP.LogicChecks_Japan(4, Nothing, stores)
+        Assert.Equal(0, QCONTROL_JP.Error_Index_JP)
+        Dim rules = BD.queryDataTable("SELECT formula, focusField, ErrorMessage FROM DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP WHERE ID=1")
+        rules.Rows.Add("P1_VOL >", "P1_VOL", "Bad rule")
+        rules.Rows.Add("P1_VOL > 0", "P1_VOL", "After the bad rule")
+        QCONTROL_JP.LogicChecks_Japan(4, rules, stores)
+        Assert.Equal(1, QCONTROL_JP.Error_Index_JP)
+        Assert.Equal({"Warning: store sales below 4500", "P1_VOL"}, {QCONTROL_JP.Errorlist_JP(0, 1), QCONTROL_JP.Errorlist_JP(0, 2)})
+    End Sub
+
+    ''' <summary>Hokkaido demand (Demand_Hokkaido, called only by Demand.Calculate_Demand_Scores, which nothing calls).</summary>
+    <Fact>
+    Public Sub HokkaidoDemandComesFromTheZoneCounts()
+        BD.QueryUpdate("UPDATE D SET CST_DEMAND=0 WHERE DMD_ID=1")
+        Demand_Hokkaido.CalcHokkaidoDemand()
+        ' (900 households + 0.06 x 1000 + 0.16 x 250 enrolments + 0 employees)^0.4 = 1000^0.4.
+        Assert.Equal(15.8489, CDbl(BD.QueryView("SELECT CST_DEMAND FROM D WHERE DMD_ID=1").Rows(0)(0)), 4)
+    End Sub
+End Class

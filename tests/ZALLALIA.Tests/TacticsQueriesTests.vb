@@ -1,0 +1,459 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports ZALLALIA
+
+''' <summary>Test data of the tactics and queries screens: tactics 95xx and outlets 95xx of their own on the seed market.</summary>
+Friend Module TacData
+    Friend Function Scalar(sql As String) As Object
+        Return BD.QueryView(sql).Rows(0)(0)
+    End Function
+
+    ''' <summary>A control of a form declared Private in its designer.</summary>
+    Friend Function Ctl(f As Object, name As String) As Object
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance
+        Return f.GetType.GetProperty(name, flags).GetValue(f)
+    End Function
+
+    ''' <summary>Runs a Private method of a form (a handler, as its control would).</summary>
+    Friend Sub Invoke(f As Object, name As String, ParamArray args As Object())
+        f.GetType.GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(f, args)
+    End Sub
+
+    ''' <summary>The globals the main window sets for a planner (LA) market, as DORVANEX_MAINFORM_2020.4 does.</summary>
+    Friend Sub Planner()
+        Market.UseDemo()
+        Utilities.Model = "LAGAS" : Utilities._AppID = 2 : Utilities.Version1 = 1
+        Utilities.Language = "English" : Utilities.ApplicationEmpresaUser = "DORVANEX" : Utilities.ApplicationUserID = 1
+        Utilities.Active_TACTIC_ID = 0 : Utilities.Active_Product = 1 : Utilities.Market_Name = "Demo Market"
+        ' The tree's icons: the main window loads the logos into photoList at login (one is enough, Key_Num falls back to 0).
+        If Utilities.photoList.Images.Count = 0 Then Utilities.photoList.Images.Add("MARKET", New Drawing.Bitmap(22, 22))
+    End Sub
+
+    ''' <summary>Removes the 95xx tactics and outlets of these tests.</summary>
+    Friend Sub Clear()
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryDelete("delete from " & t & " where TACTIC_ID between 9500 and 9599")
+        Next
+    End Sub
+
+    ''' <summary>A tactic 95xx in folder Tests/Tactics, with outlets placed at the given coordinates.</summary>
+    Friend Sub Tactic(id As Integer, name As String, ParamArray outlets As Integer())
+        BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, UserID) values (" & id & ", '" & name & "', 'Tests', 'Tactics', 1)")
+        For Each o In outlets
+            BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, TACTIC_ID, Tac_Type, LATY_NUM, LONX_NUM) values (" & o & ", " & id & ", 2, 4.6" & o Mod 100 & ", -74.1)")
+        Next
+    End Sub
+
+    ''' <summary>Result rows of a tactic (VVSR_TAC), as a run writes them: outlet, product, type, brand, survey and calculated volume.</summary>
+    Friend Sub Result(tac As Integer, outl As Integer, prod As Integer, type As Integer, brand As String, survey As Double, calc As Double)
+        BD.QueryInsert("insert into VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, Tac_Type, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, FL_VOL, BRD_VOL, PRICE_VOL, OPER_VOL, Diff, ACTIVE, DMD_SCR, TRAFFIC_SCR, FAC_SCR, BA_SCR, BC_SCR, PRICE_SCR, MERCH_SCR, AREA_SCR, OPER_SCR) values (" &
+                       outl & "," & tac & "," & prod & "," & type & ",'" & brand & "','Site " & outl & "',1,4.65,-74.1," & survey & "," & calc & "," & calc & "," & calc * 1.3 & "," & calc * 1.2 & "," & calc * 1.1 & "," & calc * 1.05 & "," & calc & "," & calc - survey & ",1,5,5,5,5,1,5,5,50,50)")
+    End Sub
+End Module
+
+''' <summary>Creating, listing and comparing tactics (TACTIC_MAIN and the windows it opens).</summary>
+<Collection("ui")>
+Public Class TacticsTests
+    Implements IDisposable
+
+    Public Sub New()
+        TacData.Planner()
+        TacData.Clear()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TacData.Clear()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub NewTacticIsCreatedInTheChosenFolder()
+        Dim nextId = CInt(TacData.Scalar("select max(TACTIC_ID) from TACTIC")) + 1
+        Dim f As New Save_Tac_Frm
+        f.setLatLon(4.65F, -74.1F)
+        f.Show()
+        f.TS_CKBX_NEW_TAC.Checked = True
+        Ctl(f, "cboFolder").Text = "Tests" : Ctl(f, "cboSubfolder").Text = "Tactics"
+        Ctl(f, "Save_Name_Box").Text = "Tac new site"
+        Dim d = Dialogs.Run(Sub() f.Btn_SaveTac.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal(nextId, Utilities.New_Tactic_id)
+        Assert.False(Utilities.NB_Cancel_Early)
+        Dim r = BD.QueryView("select TACTIC_DESC, LEVEL1, LEVEL2 from TACTIC where TACTIC_ID=" & nextId).Rows(0)
+        BD.QueryDelete("delete from TACTIC where TACTIC_ID=" & nextId)
+        Assert.Equal({"Tac new site", "Tests", "Tactics"}, {CStr(r(0)), CStr(r(1)), CStr(r(2))})
+    End Sub
+
+    <Fact>
+    Public Sub ViewResultsListsTheChangedOutletsBiggestChangeFirst()
+        TacData.Tactic(9510, "Tac view", 9510)
+        TacData.Result(9510, 1, 1, 0, "TERPEL", 120000, 110000)
+        TacData.Result(9510, 2, 1, 0, "PRIMAX", 150000, 150000) ' unchanged base outlet: not listed
+        TacData.Result(9510, 9510, 1, 2, "TERPEL", 0, 40000)
+        TacData.Result(9510, 9510, 2, 2, "TERPEL", 0, 9000) ' other product
+        Dim f As New frmViewTactic
+        f._INI(Nothing, 9510, 255)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal("Tactic Results: Tests/Tactics/Tac view", f.Text)
+        Dim g As DataGridView = Ctl(f, "DataGridView1")
+        Dim rows = g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("STORE").Value & " " & r.Cells("S").Value & " " & r.Cells("Diff").Value).ToArray()
+        Assert.Equal({"9510 N 40000", "1 B -10000"}, rows)
+    End Sub
+
+    <Fact>
+    Public Sub CompareTwoTacticsShowsTheSecondMinusTheFirst()
+        TacData.Tactic(9520, "Tac compare A") : TacData.Tactic(9521, "Tac compare B", 9521)
+        TacData.Result(9520, 1, 1, 0, "TERPEL", 120000, 110000)
+        TacData.Result(9521, 1, 1, 0, "TERPEL", 120000, 100000)
+        TacData.Result(9521, 9521, 1, 2, "PRIMAX", 0, 30000)
+        Dim f As New frmCompare2tactics
+        f.Show()
+        f.cboTactic1.ComboBox.SelectedValue = "9520" : f.cboTactic2.ComboBox.SelectedValue = "9521"
+        Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
+        Assert.Empty(d.Messages)
+        Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("EDS").Value & " " & r.Cells("Tactic Volume").Value & " " & r.Cells("Diff").Value).ToArray()
+        Assert.Equal({"9521 30000 30000", "1 -10000 -10000"}, rows)
+    End Sub
+
+    <Fact>
+    Public Sub MassTacticsMakeOneClosureTacticPerTickedOutlet()
+        TacData.Tactic(9530, "Tac mass seed")
+        Dim f As New frmAutoTactics2
+        f.Ini_(" ( OUTL_ID = 1 Or OUTL_ID = 2 )")
+        f.Show()
+        Assert.Equal(2, f.DataGridView1.RowCount) ' both ticked
+        f.RadioButton3.Checked = True
+        f.cboTactics.SelectedIndex = 1 ' Closure
+        f.txtName.Text = "Tac close"
+        f.cboFolder.Text = "Tests" : f.cboSubfolder.Text = "Mass"
+        Dim d = Dialogs.Run(Sub() f.Button5.PerformClick())
+        Assert.Equal({"Tactics have been created"}, d.Messages)
+        Dim t = BD.QueryView("select t.TACTIC_DESC, t.LEVEL2, o.OUTL_ID, o.Tac_Type, o.TYPE_OF_OPERATION, o.P1_OFFR_ANS from TACTIC t join OUTL_TAC o on o.TACTIC_ID=t.TACTIC_ID where t.TACTIC_ID in (9531, 9532) order by t.TACTIC_ID")
+        Assert.Equal({"Tac close 1 Calle 26|Mass|1|3|5|0", "Tac close 2 Autopista Norte|Mass|2|3|5|0"},
+                     t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub MassTacticsNeedATemplate()
+        Dim f As New frmAutoTactics2
+        f.Show()
+        f.RadioButton1.Checked = True
+        f.cboTactics.SelectedIndex = -1
+        Dim d = Dialogs.Run(Sub() f.Button5.PerformClick())
+        Assert.Equal({"Please select the tactic template"}, d.Messages)
+    End Sub
+
+    ''' <summary>The node of TACTIC_MAIN's tree with this tag under the given parent nodes (depth first).</summary>
+    Private Shared Function Node(nodes As IEnumerable, tag As String) As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv
+        For Each n As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv In nodes
+            If CStr(n.Tag) = tag Then Return n
+            Dim c = Node(n.Nodes, tag)
+            If c IsNot Nothing Then Return c
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub TacticTreeListsTheTacticInItsFoldersAndDeletesIt()
+        TacData.Tactic(9540, "Tac tree", 9540)
+        TacData.Result(9540, 9540, 1, 2, "TERPEL", 0, 1000)
+        Dim f As New TACTIC_MAIN
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim t = Node(f.MultiColumnTreeView1.Nodes, "9540")
+        Assert.Equal({"Tac tree", "Tactics", "Tests"}, {t.Text, t.Parent.Text, t.Parent.Parent.Text})
+        Assert.Equal(4, t.Level)
+        Assert.Equal("9540", t.Nodes(0).Text) ' its outlet
+        f.MultiColumnTreeView1.SelectedNode = t
+        Invoke(f, "MCTV_DORVANEX_RightClick_Handle", t)
+        d = Dialogs.Run(Sub() Ctl(f, "EliminarToolStripMenuItem1").PerformClick(), answer:=DialogResult.Yes)
+        Assert.Equal(0, CInt(TacData.Scalar("select count(*) from TACTIC where TACTIC_ID=9540")))
+        Assert.Equal(0, CInt(TacData.Scalar("select count(*) from VVSR_TAC where TACTIC_ID=9540")))
+        Assert.Null(Node(f.MultiColumnTreeView1.Nodes, "9540"))
+    End Sub
+
+    <Fact>
+    Public Sub TacticIsMovedToAnotherFolder()
+        TacData.Tactic(9570, "Tac move")
+        Dim f As New TACTIC_MAIN
+        Dialogs.Run(Sub() f.Show())
+        Invoke(f, "MCTV_DORVANEX_RightClick_Handle", Node(f.MultiColumnTreeView1.Nodes, "9570"))
+        ' The folder dialog (frmTacticChangeFolder): type a new subfolder and save.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim c = Application.OpenForms.OfType(Of frmTacticChangeFolder).FirstOrDefault()
+                               If c Is Nothing OrElse Not c.Visible Then Return
+                               t.Stop()
+                               Ctl(c, "cboFolder").Text = "Tests" : Ctl(c, "cboSubfolder").Text = "Moved"
+                               Ctl(c, "Save").PerformClick()
+                           End Sub
+        t.Start()
+        Ctl(f, "ChangeFolderToolStripMenuItem").PerformClick()
+        Assert.Equal("Moved", CStr(TacData.Scalar("select LEVEL2 from TACTIC where TACTIC_ID=9570")))
+        Assert.Equal("Moved", Node(f.MultiColumnTreeView1.Nodes, "9570").Parent.Text) ' the tree is reloaded
+    End Sub
+
+    <Fact>
+    Public Sub QueryOutletDataListsTheTacticsOutlets()
+        TacData.Tactic(9580, "Tac query")
+        TacData.Result(9580, 1, 1, 0, "TERPEL", 120000, 110000)
+        TacData.Result(9580, 9580, 1, 2, "PRIMAX", 0, 30000)
+        TacData.Result(9580, 9580, 2, 2, "PRIMAX", 0, 9000) ' diesel: one row per outlet
+        Dim f As New Frm_Query_Tactic With {._TACTIC_ID = 9580} ' as TACTIC_MAIN's "Query Outlet Data" opens it
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal("Tac query", f.Text)
+        Dim t As DataTable = f.GridGroupingControl1.DataSource
+        Assert.Equal({"1 TERPEL 110000", "9580 PRIMAX 30000"}, t.Rows.Cast(Of DataRow).Select(Function(r) r("DORVANEX ID") & " " & r("Brand") & " " & r("Calc Vol")).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ViewResultsWithoutATacticNodeSaysSo()
+        Dim f As New TACTIC_MAIN
+        Dialogs.Run(Sub() f.Show())
+        f.MultiColumnTreeView1.SelectedNode = f.MultiColumnTreeView1.Nodes(0)
+        Dim d = Dialogs.Run(Sub() Ctl(f, "TSBtn_View_results").PerformClick())
+        Assert.Equal({"Must select a tactic node"}, d.Messages)
+    End Sub
+End Class
+
+''' <summary>The query generator and the reports and charts of the seed market.</summary>
+<Collection("ui")>
+Public Class QueriesTests
+    Implements IDisposable
+
+    Public Sub New()
+        TacData.Planner()
+        TacData.Clear()
+        BD.QueryDelete("delete from QUERIES where ID between 9500 and 9599")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        TacData.Clear()
+        BD.QueryDelete("delete from QUERIES where ID between 9500 and 9599")
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub QueryIsBuiltAndRunOverTheOutlets()
+        Dim f As New Frm_NewQuery
+        Dialogs.Run(Sub() f.Show())
+        f.Select_str_RT.Text = "OUTL_ID, OUTL_NAME" : f.FROM_STR_RT.Text = "OUTL"
+        f.Where_str.Text = "OUTL_ID <= 3" : f.Orderby_str.Text = "OUTL_ID desc"
+        Dim d = Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal({"3 Avenida Boyaca", "2 Autopista Norte", "1 Calle 26"},
+                     f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("OUTL_ID").Value & " " & r.Cells("OUTL_NAME").Value).ToArray())
+        Assert.Equal({3, 2, 1}, f.TS_CBO_SITES.Items.Cast(Of Object).Select(Function(o) CInt(o)).ToArray()) ' the outlet picker
+    End Sub
+
+    <Fact>
+    Public Sub SavedQueryIsLoadedEditedAndSaved()
+        BD.QueryInsert("insert into QUERIES (ID, Name, `select`, `from`, `where`, order_by, group_by, SET_VARS, `having`) values (9550, 'Tac brands', 'P1_BR_NAME, count(*) as N', 'OUTL', '', '', 'P1_BR_NAME', '0', '')")
+        Dim f As New Frm_NewQuery
+        Dialogs.Run(Sub() f.Show())
+        ' The load dialog (FrmQueryLoad): choose the query and press Load.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim q = Application.OpenForms.OfType(Of FrmQueryLoad).FirstOrDefault()
+                               If q Is Nothing OrElse Not q.Visible Then Return
+                               t.Stop()
+                               q.dgvQueries.CurrentCell = q.dgvQueries.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("ID").Value) = 9550).Cells("Name")
+                               q.btnLoad.PerformClick()
+                           End Sub
+        t.Start()
+        f.TS_mnu_load.PerformClick()
+        Assert.Equal(" QUERY : Tac brands", f.Text)
+        Assert.Equal({"P1_BR_NAME, count(*) as N", "OUTL", "P1_BR_NAME"}, {f.Select_str_RT.Text, f.FROM_STR_RT.Text, Ctl(f, "Groupby_str").Text})
+        f.Where_str.Text = "P2_OFFR_ANS = 1"
+        Dim d = Dialogs.Run(Sub() f.TS_Mnu_Save.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal("P2_OFFR_ANS = 1", TacData.Scalar("select `where` from QUERIES where ID=9550"))
+    End Sub
+
+    <Fact>
+    Public Sub UnsavedQueryCannotBeSavedOver()
+        Dim f As New Frm_NewQuery
+        Dialogs.Run(Sub() f.Show())
+        f.Select_str_RT.Text = "OUTL_ID" : f.FROM_STR_RT.Text = "OUTL"
+        Dim d = Dialogs.Run(Sub() f.TS_Mnu_Save.PerformClick())
+        Assert.Equal(1, d.Messages.Count)
+        Assert.StartsWith("This query may be a regional query or it has not been previously saved.", d.Messages(0))
+    End Sub
+
+    <Fact>
+    Public Sub NonBaseSummaryListsTheTacticsChangedAndNewOutlets()
+        TacData.Tactic(9560, "Tac summary", 9560)
+        TacData.Result(9560, 1, 1, 1, "TERPEL", 120000, 100000)
+        TacData.Result(9560, 2, 1, 0, "PRIMAX", 150000, 140000) ' base outlet: not listed
+        TacData.Result(9560, 9560, 1, 2, "TERPEL", 0, 40000)
+        Dim f As New FRM_NB_SUMMARY
+        f.ini_("(VVSR_TAC.TACTIC_ID = 9560)") ' as TACTIC_MAIN's Tactic Analysis > Summary passes it
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim g As DataGridView = Ctl(f, "DataGridView1")
+        Assert.Equal({"Tac summary 1 20000 140000", "Tac summary 9560 40000 140000"},
+                     g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("TACTIC NAME").Value & " " & r.Cells("ID").Value & " " & r.Cells("DIFF").Value & " " & r.Cells("TOT CALC").Value).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub QueryFieldIsHiddenAndReorderedAndSaved()
+        BD.QueryDelete("delete from QUERY_FIELDS where VAR_NAME like 'TAC\_%'")
+        BD.QueryInsert("insert into QUERY_FIELDS (VAR_NAME, Available, SORT_ORDER) values ('TAC_LOC_VOL', 1, 1), ('TAC_CALC_VOL', 1, 2)")
+        Dim f As New frmTASummaryFields ' as Frm_Query_Tactic's "Choose Fields" opens it
+        Dialogs.Run(Sub() f.Show())
+        Dim g As DataGridView = Ctl(f, "DataGridViewLabels")
+        Dim r = g.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells(0).Value) = "TAC_LOC_VOL")
+        Assert.Equal(1, CInt(r.Cells("Select").Value)) ' ticked: available
+        r.Cells("changed").Value = 1 ' as CellBeginEdit marks an edited row
+        r.Cells("Select").Value = 0 : r.Cells("SORT_ORDER").Value = 7
+        Dim d = Dialogs.Run(Sub() Ctl(f, "Button1").PerformClick())
+        Assert.Equal({"Have been saved.?"}, d.Messages)
+        Dim t = BD.QueryView("select VAR_NAME, Available, SORT_ORDER from QUERY_FIELDS where VAR_NAME like 'TAC\_%' order by VAR_NAME")
+        Assert.Equal({"TAC_CALC_VOL 1 2", "TAC_LOC_VOL 0 7"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray)).ToArray())
+        BD.QueryDelete("delete from QUERY_FIELDS where VAR_NAME like 'TAC\_%'")
+    End Sub
+
+    <Fact>
+    Public Sub ExecutiveSummaryChartsTheBaseCaseByBrand()
+        Dim f As New FrmExecSummary
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim zg As ZedGraph.ZedGraphControl = Ctl(f, "zg1")
+        Dim curves = zg.MasterPane.PaneList(0).CurveList
+        Assert.Equal("Average Volume", f.TS_CBO_VARIABLE.Text.Trim) ' the first variable: bars of the average volume per brand
+        Assert.Equal({150000.0, 115000, 100000, 90000, 80000}, Enumerable.Range(0, curves(0).Points.Count).Select(Function(i) curves(0).Points(i).Y)) ' PRIMAX, TERPEL (2 sites), MOBIL, BIOMAX, TEXACO
+        Assert.StartsWith("Market Average - 108,333", curves(1).Label.Text)
+    End Sub
+End Class
+
+''' <summary>Merging, shares, overrides and charts of tactics (TACTIC_MAIN's other windows): tactics and outlets 96xx.</summary>
+<Collection("ui")>
+Public Class TacticReportsTests
+    Implements IDisposable
+
+    Public Sub New()
+        TacData.Planner()
+        Clear()
+    End Sub
+
+    Private Shared Sub Clear()
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryDelete("delete from " & t & " where TACTIC_ID between 9600 and 9699")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clear()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    Private Shared Function Node(nodes As IEnumerable, tag As String, level As Integer) As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv
+        For Each n As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv In nodes
+            If CStr(n.Tag) = tag AndAlso n.Level = level Then Return n
+            Dim c = Node(n.Nodes, tag, level)
+            If c IsNot Nothing Then Return c
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub CheckedOutletsAreMergedIntoAnExistingTacticSkippingTheOnesItHas()
+        TacData.Tactic(9600, "Tac merge A", 9600, 9601) : TacData.Tactic(9602, "Tac merge dest", 9601)
+        Dim f As New TACTIC_MAIN
+        Dialogs.Run(Sub() f.Show())
+        Dim src = Node(f.MultiColumnTreeView1.Nodes, "9600", 4)
+        For Each o In src.Nodes : o.Checked = True : Next
+        ' The merge dialog (Save_Merged_Tacs_Frm): an existing tactic of folder Tests.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim m = Application.OpenForms.OfType(Of Save_Merged_Tacs_Frm).FirstOrDefault()
+                               If m Is Nothing OrElse Not m.Visible Then Return
+                               t.Stop()
+                               m.Táctica_Existente.Checked = True
+                               Ctl(m, "cboFolder").SelectedValue = "Tests"
+                               m.ListBox1.SelectedItem = "Tac merge dest"
+                               m.TS_SAVE.PerformClick()
+                           End Sub
+        t.Start()
+        Application.DoEvents() ' let the window settle: a message left queued would close the first message box
+        Dim d = Dialogs.Run(Sub() Invoke(f, "MergeSelectedToolStripMenuItem_Click", Nothing, EventArgs.Empty), answer:=DialogResult.Yes)
+        Assert.Equal({"Do you want to merge these tactics?  ", "Outlet 9601 is already in the destinationa tactic.  It will not be merged.",
+                      "Tactics have been successfully merged.  Please proceed to visually verify your tactic.."}, d.Messages)
+        Assert.Equal("9600 9601", String.Join(" ", BD.QueryView("select OUTL_ID from OUTL_TAC where TACTIC_ID=9602 order by OUTL_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+    End Sub
+
+    <Fact>
+    Public Sub MergeWithoutACheckedOutletSaysSo()
+        Dim f As New TACTIC_MAIN
+        Dialogs.Run(Sub() f.Show())
+        Application.DoEvents()
+        Dim d = Dialogs.Run(Sub() Invoke(f, "MergeSelectedToolStripMenuItem_Click", Nothing, EventArgs.Empty), answer:=DialogResult.Yes)
+        Assert.Equal({"Do you want to merge these tactics?  ", "Please select at least 1 outlet or Store"}, d.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub DistanceOverrideIsSavedForTheEditedPair()
+        TacData.Tactic(9610, "Tac override")
+        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) values (9610, 1, 2, 1.5), (9610, 1, 3, 2.5)")
+        Dim f As New tacticCROverride
+        f.Ini_(9610, "Tac override") ' as TACTIC_MAIN's Distance Override opens it
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Equal("Tac override - Dist. Override", f.Text)
+        Assert.Equal(2, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("TO_OUTL_ID").Value) = 3)
+        row.Cells("OVR_CR").Value = 0.8 : row.Cells("OVR_Description").Value = "river"
+        row.Tag = "Change" ' as CellEndEdit marks an edited row
+        d = Dialogs.Run(Sub() f.btn_save.PerformClick())
+        Assert.Equal({"Overrides have been saved..."}, d.Messages)
+        Dim t = BD.QueryView("select TO_OUTL_ID, OVR_CR, OVR_Description from CR where TACTIC_ID=9610 order by TO_OUTL_ID")
+        Assert.Equal({"2  ", "3 0.8 river"}, t.Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub DistanceOverrideOfATacticWithoutDistancesSaysSo()
+        Dim f As New tacticCROverride
+        f.Ini_(9611, "Tac empty")
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Equal({"CR is empty, you cannot do an override"}, d.Messages)
+    End Sub
+
+    <Fact>
+    Public Sub SharesCompareTheTacticsBrandsWithTheBaseCase()
+        TacData.Tactic(9620, "Tac shares", 9620)
+        TacData.Result(9620, 1, 1, 0, "TERPEL", 120000, 100000)
+        TacData.Result(9620, 9620, 1, 2, "PRIMAX", 0, 50000)
+        Dim f As New Frm_TACTIC_SHARES
+        f.INI(Nothing, 9620, 255, New ImageList)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal("Tactic Results: Tac shares", f.Text)
+        Dim g As DataTable = f.GridDataBoundGrid1.DataSource
+        Dim rows = g.Rows.Cast(Of DataRow).Select(Function(r) r("Brand") & " " & r("# OUTL") & " " & r("OUTL Diff") & " " & r("Tot Vol") & " " & r("MS")).ToArray()
+        ' TERPEL keeps 1 of its 2 base outlets; the new PRIMAX outlet replaces its base one; brands without outlets show 0; then the market.
+        Assert.Equal({"TERPEL 1 -1 100000 66.67", "PRIMAX 1 0 50000 33.33", "BIOMAX 0 -1 0 0", "TEXACO 0 -1 0 0", "MOBIL 0 -1 0 0", "MARKET 2 -4 150000 100"}, rows)
+    End Sub
+
+    <Fact>
+    Public Sub NewBuildsChartShowsGasAndDieselPerNewOutletBiggestFirst()
+        TacData.Tactic(9630, "Tac chart", 9630, 9631)
+        TacData.Result(9630, 9630, 1, 2, "TERPEL", 0, 40000) : TacData.Result(9630, 9630, 2, 2, "TERPEL", 0, 9000)
+        TacData.Result(9630, 9631, 1, 2, "PRIMAX", 0, 20000) : TacData.Result(9630, 9631, 2, 2, "PRIMAX", 0, 30000)
+        TacData.Result(9630, 1, 1, 0, "TERPEL", 120000, 100000) ' base outlet: not a new build
+        Dim f As New frmGraphicStrategia
+        f.setWhere("tactic_id=9630", "CALC_VOL") ' as TACTIC_MAIN's Real Vol opens it
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim p = f.zg1.MasterPane.PaneList(0)
+        Assert.Equal({"9630-Site 9631", "9630-Site 9630"}, p.XAxis.Scale.TextLabels)
+        Assert.Equal({20000.0, 40000}, Enumerable.Range(0, 2).Select(Function(i) p.CurveList(0).Points(i).Y))
+        Assert.Equal({30000.0, 9000}, Enumerable.Range(0, 2).Select(Function(i) p.CurveList(1).Points(i).Y))
+    End Sub
+End Class
