@@ -165,3 +165,5 @@ INSERT INTO LOGIC_ERROR_JP (ID, DORVANEX_PRODUCT, Producto, formula, English, Sp
 INSERT INTO DEMO_JAPAN.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
   ('TACTIC_TYPE', 0, 'Change', 'Change', 'Cambio', ''), ('TACTIC_TYPE', 1, 'Rebrand', 'Rebrand', 'Cambio de marca', ''),
   ('TACTIC_TYPE', 2, 'New Build', 'New Build', 'Nueva EDS', '');
+-- Trend report (issue 16): one survey period, read from this market's own VVSR.
+INSERT INTO DEMO_MARKET.TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_MARKET', 1, '2024');

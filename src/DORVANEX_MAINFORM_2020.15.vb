@@ -6,7 +6,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         If swtiching_markets Then
             INI1()
             If LoggedId > 0 Then
-                QueryUpdate("Update LOGGED set fechaSalida='" & AssembleDateTime(Now) & "' where id=" & LoggedId)
+                QueryUpdate("Update DORVANEX_USERS.LOGGED set fechaSalida='" & AssembleDateTime(Now) & "' where id=" & LoggedId)
             End If
             Dim clsUsers As New ctlUsers
             clsUsers.savePreferencies(ApplicationUserID)

@@ -68,7 +68,7 @@ Public Class Frm_RADAR_Chart
         Series.Points.Add(7, dt.Rows(0)("Area_SCR"))
         Series.Points.Add(8, dt.Rows(0)("OPER_SCR"))
 
-        ChartControl1.Series(0).ConfigItems.RadarItem.Type = ChartRadarDrawType.Symbol
+        Series.ConfigItems.RadarItem.Type = ChartRadarDrawType.Symbol ' the new series: Series(0) is not added yet (the collection was just cleared)
         Series.Style.Symbol.Size = New Size(5, 5)
         Series.Style.Border.Width = 3
         Series.Style.Border.Color = Color.LightGray

@@ -63,6 +63,7 @@ Partial Module Utilities
         ' form is closed only after the marker holds the bitmap. If the clipboard has no image,
         ' bmp is Nothing.
         Dim bmp As Bitmap = TryCast(Clipboard.GetImage(), Bitmap)
+        If bmp Is Nothing Then bmp = New Bitmap(f1.Chart1.Width, f1.Chart1.Height) : f1.Chart1.DrawToBitmap(bmp, f1.Chart1.ClientRectangle) ' Mono's clipboard keeps no image
 
         Dim Query1 = "Select LATY_NUM, LONX_NUM, OUTL_NAME FROM VVSR_TAC Where TACTIC_ID=" & Active_TACTIC_ID & " And Ref_Prod=" & Active_Product & " And OUTL_ID=" & _ID
         Dim _MyTb = BD.queryDataTable(Query1)

@@ -27,6 +27,11 @@ Namespace Syncfusion.Windows.Forms.Tools.Controls.StatusBar
     ''' A status bar panel that lays out the controls it holds.
     Public Class StatusBarExt
         Inherits Panel
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public Property BeforeTouchSize As Size
         Public Property BorderColor As Color
         Public Property CustomLayoutBounds As Rectangle

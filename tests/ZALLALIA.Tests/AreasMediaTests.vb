@@ -224,6 +224,157 @@ Public Class AreasTests
     End Sub
 End Class
 
+''' <summary>Wave 3: layers, quad rankings and the areas loaded onto the map.</summary>
+<Collection("ui")>
+Public Class AreasMoreTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AreasData.Clear()
+        Utilities.Active_TACTIC_ID = 0
+        Utilities._AppID = 0
+    End Sub
+
+    ' Tactic 9101, product 1: 9101 (100 real, 100 loc), 9102 (500, 100), 9103 (600, 900).
+    Private Shared Sub QuadTactic()
+        AreasData.Outlets()
+        AreasData.Sql("UPDATE OUTL SET CLIENT_ANS = 1 WHERE OUTL_ID BETWEEN 9101 AND 9103")
+        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES " &
+                      "(9101,9101,1,'TERPEL','TA Centre',1,100,100,100,100,1),(9102,9101,1,'PRIMAX','TA Near',1,500,500,100,500,1),(9103,9101,1,'TEXACO','TA Mid',2,600,600,900,600,1)")
+    End Sub
+
+    Private Shared Function Column(g As DataGridView, name As String) As List(Of String)
+        Return g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToList()
+    End Function
+
+    ' M20 Btn_Layer_control_Click: ini_(map) + Show lists the overlays; the Clear button and the check box act on them.
+    <Fact>
+    Public Sub LayerControlListsOverlaysClearsAndHidesThem()
+        Dim map As New GMap.NET.WindowsForms.GMapControl
+        Dim outl As New GMap.NET.WindowsForms.GMapOverlay("outlets"), poly As New GMap.NET.WindowsForms.GMapOverlay("areas")
+        outl.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerCross(New GMap.NET.PointLatLng(4.5, -74)))
+        outl.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerCross(New GMap.NET.PointLatLng(4.6, -74)))
+        poly.Polygons.Add(New GMap.NET.WindowsForms.GMapPolygon(New List(Of GMap.NET.PointLatLng) From {New GMap.NET.PointLatLng(4.5, -74), New GMap.NET.PointLatLng(4.6, -74), New GMap.NET.PointLatLng(4.6, -74.1)}, "p"))
+        map.Overlays.Add(outl) : map.Overlays.Add(New GMap.NET.WindowsForms.GMapOverlay("empty")) : map.Overlays.Add(poly)
+        Dim f As New Frm_Overlay_Control
+        f.ini_(map, Nothing)
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        Dim g = f.DataGridView1
+        Assert.Equal({"Oulets", "areas"}, Column(g, "Layer Name"))
+        Assert.Equal({"Markers", "Polygons"}, Column(g, "SubLayer"))
+        Assert.Equal({"2", "1"}, Column(g, "N_items"))
+        g.Rows(0).Cells(2).Value = False ' untick "outlets"
+        Assert.False(outl.IsVisibile)
+        Dim clear = GetType(Frm_Overlay_Control).GetMethod("DataGridView1_CellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        clear.Invoke(f, {g, New DataGridViewCellEventArgs(3, 1)}) ' "Clear" on the polygons row
+        Assert.Empty(poly.Polygons)
+        Assert.Equal({"Oulets"}, Column(g, "Layer Name"))
+        f.Close()
+    End Sub
+
+    ' M20 TS_BTN_QuadRank_Click: ini(tactic) + Show, then Run on "GAS & DSL" places each outlet against the mean location volume.
+    <Fact>
+    Public Sub QuadRankListPlacesOutletsAgainstTheMeanLocationVolume()
+        QuadTactic()
+        Dim f As New frm_Quad_Rank_List
+        Dim d = Dialogs.Run(Sub()
+                                f.ini("9101", "", New GMap.NET.WindowsForms.GMapControl)
+                                f.Show()
+                                f.CBO_TM.ComboBox.Text = ""
+                                f.cboProducts.ComboBox.SelectedIndex = f.cboProducts.ComboBox.FindStringExact("GAS & DSL")
+                                f.TS_RUN.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        ' Mean of the location sums 100, 100, 900 is 367.
+        Assert.Equal({"9101", "9102", "9103"}, Column(f.DataGridView1, "DORVANEX ID"))
+        Assert.Equal({"Low Pot-Low Perf", "Low Pot-Hi Perf", "Hi Pot-Hi Perf"}, Column(f.DataGridView1, "QUAD Position"))
+        Assert.Equal(Drawing.Color.SteelBlue, f.DataGridView1.Rows(1).DefaultCellStyle.BackColor)
+        f.Close()
+    End Sub
+
+    ' M20 TS_BTN_QuadAllBrands_Click: ini_(map, tactic) + Show; choosing a product fills the four quadrant grids by brand.
+    <Fact>
+    Public Sub QuadByBrandSplitsBrandsIntoTheFourQuadrants()
+        QuadTactic()
+        Dim f As New frmQuadAllBrands
+        Dim d = Dialogs.Run(Sub()
+                                f.ini_(New GMap.NET.WindowsForms.GMapControl, 9101)
+                                f.Show()
+                                f.TS_cbo_Products.ComboBox.SelectedIndex = -1
+                                f.TS_cbo_Products.ComboBox.SelectedIndex = f.TS_cbo_Products.ComboBox.FindStringExact(CStr(AreasData.Scalar("SELECT PROD_NAME FROM PRODS WHERE Ref_PROD = 1")))
+                            End Sub)
+        Assert.Empty(d.Messages)
+        ' Mean volume 400: PRIMAX sells above it on a poor location, TEXACO above it on a good one, TERPEL below on a poor one.
+        Assert.Equal({"PRIMAX"}, Column(f.DataGridView1, "Brand"))
+        Assert.Equal({"TEXACO"}, Column(f.DataGridView2, "Brand"))
+        Assert.Equal({"TERPEL"}, Column(f.DataGridView3, "Brand"))
+        Assert.Empty(Column(f.DataGridView4, "Brand"))
+        f.Close()
+    End Sub
+
+    ' Old main window Load_Polygon_Click: INI + Show; a general area chosen and Load draws it on the map.
+    <Fact>
+    Public Sub LoadAreaDrawsItsPolygonOnTheMap()
+        AreasData.Outlets()
+        AreasData.Area()
+        Utilities._AppID = 1
+        Dim before = Utilities.polygons.Polygons.Count, marks = Utilities.objects.Markers.Count
+        Dim f As New frmLoadPolygonos
+        f.INI(New GMap.NET.WindowsForms.GMapControl, Nothing)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.RadioButton2.Checked = True
+                                f.cboAreas.SelectedValue = "9101"
+                                f.but_Load.PerformClick()
+                            End Sub)
+        Try
+            Assert.Empty(d.Messages)
+            Assert.True(f.IsDisposed)
+            Assert.Equal(before + 1, Utilities.polygons.Polygons.Count)
+            Dim p = Utilities.polygons.Polygons.Last()
+            Assert.Equal("Test Area", p.Name)
+            Assert.Equal(5, p.Points.Count) ' the ring is closed
+            Assert.Equal("9101", CStr(Utilities.objects.Markers.Last().ToolTipText))
+        Finally
+            If Utilities.polygons.Polygons.Count > before Then Utilities.polygons.Polygons.RemoveAt(before)
+            If Utilities.objects.Markers.Count > marks Then Utilities.objects.Markers.RemoveAt(marks)
+        End Try
+    End Sub
+    ' M20 StreetviewToolStripMenuItem_Click: ini_(outlet position, outlet) + Show opens the street view on the WebView2 stand-in.
+    <Fact>
+    Public Sub StreetViewOpensOnTheOutletPosition()
+        AreasData.Outlets()
+        Dim f As New NewStreet_View
+        f.ini_(4.56F, -74.19F, 9101)
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        Assert.Equal("View for Outlet: 9101 - TA Centre", f.Text)
+        Assert.Equal({4.56F, -74.19F}, {f._Latitude, f._Longitude})
+        Assert.NotNull(f.WebView21.CoreWebView2) ' the page was loaded
+        f.Close()
+    End Sub
+
+    ' Old main window "Street View" and M20 Leaflet: the two WebBrowser screens open with their coordinates.
+    <Fact>
+    Public Sub GoogleStreetViewAndLeafletOpen()
+        AreasData.Outlets()
+        Dim g As New FrmStreetViewGoogle
+        g.ini_(4.56F, -74.19F, 9101)
+        Dim d = Dialogs.Run(AddressOf g.Show)
+        ' Mono's WebBrowser has no engine, so the page has no Document: Load reports it and the title stays.
+        Assert.Equal({"Object reference not set to an instance of an object"}, d.Messages)
+        Assert.True(g.Visible)
+        Assert.Equal({4.56F, -74.19F}, {g._Latitudes, g._Longitudes})
+        g.Close()
+        Dim l As New frm_Leaflet
+        d = Dialogs.Run(AddressOf l.Show)
+        Assert.Equal("Routing and Maps -- Leaflet", l.Text)
+        l.Close()
+    End Sub
+End Class
+
+
 ' Part "media": demographics, traffic counts, themes, templates, photos.
 <Collection("ui")>
 Public Class MediaTests

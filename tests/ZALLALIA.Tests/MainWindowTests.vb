@@ -20,7 +20,7 @@ Public Class MainWindowTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' doIniJP1 saves Japanese settings and sets the survey flag: put back what the other tests expect.
-        Utilities.app_for_JPsurvey = False
+        Utilities.app_for_JPsurvey = False : Utilities.swtiching_markets = False
         S.Setting_Language = saved(0) : S.RO_FORM = saved(1) : S.First_Ini_load_Script = saved(2) : S.TA_UNIT = saved(3)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
@@ -30,7 +30,9 @@ Public Class MainWindowTests
 
     ''' <summary>A private control of the window (the ribbon's items are built in code).</summary>
     Private Shared Function Item(Of T)(m As Form, name As String) As T
-        Return CType(m.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m), T)
+        Dim fl = m.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
+        If fl Is Nothing Then Return CType(m.GetType.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m), T) ' WithEvents
+        Return CType(fl.GetValue(m), T)
     End Function
 
     Private Shared Sub CallProtected(target As Object, name As String, ParamArray args As Object())
@@ -129,7 +131,7 @@ Public Class MainWindowTests
                    End Sub)
         Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.Yes)
         Assert.Contains("Are you sure you want to close Demo Japan and exit the application?", d.Messages)
-        Assert.IsType(Of Date)(left)
+        Assert.True(TypeOf left Is Date, String.Join(";", d.Messages))
     End Sub
 
     <Fact>
@@ -161,5 +163,137 @@ Public Class MainWindowTests
             CallProtected(m.DORVANEXMap, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, CInt(p.X), CInt(p.Y), 0))
         Next
         Assert.Matches("^Dist: 81\d(\.\d+)?m$", m.TS_LBL_STATUS.Text)
+    End Sub
+    ''' <summary>Ribbon buttons that open a screen beside the map: each screen is open after its click.</summary>
+    <Fact>
+    Public Sub RibbonCommandsOpenTheirScreens()
+        Dim m = OpenJapan()
+        Dim opens = New Dictionary(Of String, String) From {
+            {"btn_Theme", "frm_Theme"}, {"TS_KML_btn", "frmKMLlayers1"}, {"TS_ImageOverlay_btn", "frmPICTURElayers"},
+            {"TS_LayerControl_btn", "Frm_Overlay_Control"}, {"TSBtn_Routing", "frm_Routing"}, {"TSBTN_QUERY", "Frm_NewQuery"},
+            {"TSBtn_QuerybyPics", "frmViewPicturesByQuery"}, {"AboutToolStripButton50", "frmAbout"},
+            {"TS_TRADEAREA_SETTINGS", "frmTradeAreaSettings"}, {"TSBtn_DrawStaticmap", "StaticImage"}}
+        Dim missing As New List(Of String)
+        For Each kv In opens
+            Dim d = Dialogs.Run(Sub() Item(Of ToolStripItem)(m, kv.Key).PerformClick())
+            If Not Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = kv.Value AndAlso f.Visible) Then missing.Add(kv.Key & " " & String.Join(";", d.Messages))
+        Next
+        Assert.Empty(missing)
+    End Sub
+
+    ''' <summary>Ribbon buttons that open a modal dialog (settings, layer settings, translations): each dialog shows.</summary>
+    <Fact>
+    Public Sub RibbonCommandsShowTheirDialogs()
+        Dim m = OpenJapan()
+        Dim opens = New Dictionary(Of String, String) From {
+            {"Settings", "frmSettings"}, {"TS_btn_Demog_Settings", "frmLayerSettings"}, {"TSBtn_Traslations", "frmTranslation"}}
+        For Each kv In opens
+            Dim d = Dialogs.Run(Sub() Item(Of ToolStripItem)(m, kv.Key).PerformClick(), closeTypes:={kv.Value})
+            Assert.Equal({kv.Value}, d.Shown)
+        Next
+    End Sub
+
+    ''' <summary>Boundary draws the market boundary; polygon mode takes three map clicks; Save Polygon writes AREAS rows with the stores inside.</summary>
+    <Fact>
+    Public Sub BoundaryAndDrawnPolygonIsSavedAsAnArea()
+        Dim m = OpenJapan()
+        Item(Of ToolStripItem)(m, "TS_Boundary_btn").PerformClick()
+        Assert.Contains(Utilities.polygons.Polygons, Function(p) CStr(p.Tag) = "Boundary")
+        m.ckbx_Draw_Polygon.Checked = True
+        For Each ll In {New PointLatLng(43.07, 141.34), New PointLatLng(43.05, 141.34), New PointLatLng(43.05, 141.36), New PointLatLng(43.07, 141.36)}
+            Dim p = m.DORVANEXMap.FromLatLngToLocal(ll)
+            CallProtected(m.DORVANEXMap, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, CInt(p.X), CInt(p.Y), 0))
+        Next
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of frmPolygonosSave).FirstOrDefault()
+                               If f Is Nothing OrElse Not f.Visible Then Return
+                               t.Stop()
+                               f.txtName.Text = "mainrun3 test polygon"
+                               f.btnSave.PerformClick()
+                           End Sub
+        Try
+            t.Start()
+            Dim d = Dialogs.Run(Sub() Item(Of ToolStripItem)(m, "But_Save_Poly").PerformClick())
+            Assert.Contains("Polygon 'mainrun3 test polygon' saved with 3 outlets.", d.Messages) ' stores 1, 2, 3 of the seed
+            Dim id = BD.QueryView("select AREA_ID from AREAS where Area_Name='mainrun3 test polygon'").Rows(0)(0)
+            Assert.Equal(4L, CLng(BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=" & id).Rows(0)(0)))
+        Finally
+            t.Dispose()
+            For Each tb In {"AREAS_COORDINATES", "AREAS_OUTL", "AREAS"}
+                BD.QueryUpdate("delete from " & tb & " where Area_ID in (select * from (select AREA_ID from AREAS where Area_Name='mainrun3 test polygon') x)")
+            Next
+            Utilities.polygons.Polygons.Clear() : Utilities.polygons.Markers.Clear()
+        End Try
+    End Sub
+    ''' <summary>A left click on a store runs the action chosen in cboLogoAction: RO Data opens the JPCST survey form (AppID 1,
+    ''' large form), Photo the photos, Outlet Review the CST viewer, Trade Area draws the radial area.</summary>
+    <Fact>
+    Public Sub StoreClickRunsTheChosenAction()
+        Dim m = OpenJapan()
+        Dim ro = Utilities.version_RO_FORM, src = S.TA_Source
+        Try
+            Utilities.version_RO_FORM = 0 : S.TA_Source = 0
+            Dim store = Utilities.Outlet_Overlay.Markers.First(Function(k) CStr(k.Tag).StartsWith("OUTLET|1|"))
+            Dim action = Item(Of ToolStripComboBox)(m, "cboLogoAction")
+            Dim opens = New Dictionary(Of String, String) From {{"RO Data", "frmJP_Analyzer"}, {"Photo", "MyPhotos1"}, {"Outlet Review", "Outlet_ViewerCST"}}
+            For Each kv In opens
+                action.Text = kv.Key
+                Dim d = Dialogs.Run(Sub() CallProtected(m, "DORVANEXMap_OnMarkerClick", store, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                Assert.True(Application.OpenForms.Cast(Of Form).Any(Function(f) f.GetType.Name = kv.Value), kv.Key & ": " & String.Join(";", d.Messages))
+            Next
+            Utilities.Circle_Overlay.Polygons.Clear()
+            action.Text = "Trade Area"
+            Dialogs.Run(Sub() CallProtected(m, "DORVANEXMap_OnMarkerClick", store, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+            Assert.Equal("Radial T.A.", m.TS_LBL_STATUS.Text)
+            Assert.NotEmpty(Utilities.Circle_Overlay.Polygons)
+        Finally
+            Utilities.version_RO_FORM = ro : S.TA_Source = src
+            Utilities.Circle_Overlay.Polygons.Clear()
+        End Try
+    End Sub
+
+    ''' <summary>The Clear buttons empty their overlays; Clear Tactics goes back to the base case.</summary>
+    <Fact>
+    Public Sub ClearButtonsEmptyTheirLayers()
+        Dim m = OpenJapan()
+        Dim p As New PointLatLng(43.06, 141.35)
+        Utilities.objects.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerGoogle(p, GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green))
+        Utilities.objectsPoi.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerGoogle(p, GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green))
+        Dim ring = New List(Of PointLatLng) From {p, New PointLatLng(43.07, 141.35), New PointLatLng(43.07, 141.36)}
+        Dim layers = {Utilities.polygons, Utilities.Circle_Overlay, Utilities.KML_Overlay, Utilities.Dist_Overlay}
+        For Each ov In layers
+            ov.Polygons.Add(New GMap.NET.WindowsForms.GMapPolygon(ring, "t"))
+        Next
+        Utilities.Active_TACTIC_ID = 7
+        For Each b In {"Clear_Tactics_TS_btn", "Clear_Markers_TS_btn", "Clear_Polygons_TS_btn", "Clear_Circles_TS_btn", "Clear_Distance_TS_btn", "Clear_KML_TS_btn", "Clear_POI_TS_btn"}
+            Dialogs.Run(Sub() Item(Of ToolStripItem)(m, b).PerformClick())
+        Next
+        Assert.Empty(Utilities.objects.Markers) : Assert.Empty(Utilities.objectsPoi.Markers)
+        For Each ov In layers
+            Assert.Empty(ov.Polygons)
+        Next
+        Assert.Equal(0, Utilities.Active_TACTIC_ID)
+        Assert.Equal("BASE CASE", m.TS_TXT_ACTIVE_CASE.Text)
+        Assert.NotEmpty(Utilities.Outlet_Overlay.Markers) ' the stores are loaded again
+    End Sub
+
+    ''' <summary>Switch Market closes the other screens and the window without the exit question, writing the leaving time
+    ''' (a direct login like jp's then ends, as FrmStart.ini_Login does; only the model-choice path shows the login again).</summary>
+    <Fact>
+    Public Sub SwitchMarketReturnsToTheLogin()
+        Dim f = Login("jp", localServer:=True)
+        Dim aboutOpen = True, left As Object = Nothing
+        WhenLoaded(Sub(m)
+                       Dim a As New frmAbout : a.Show()
+                       Item(Of ToolStripItem)(m, "TS_SWITCH_MKT").PerformClick()
+                       aboutOpen = Not a.IsDisposed AndAlso a.Visible
+                   End Sub)
+        Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.Yes)
+        left = BD.QueryView("select FechaSalida from DORVANEX_USERS.LOGGED where ID=" & Utilities.LoggedId).Rows(0)(0)
+        Assert.False(aboutOpen)
+        Assert.Empty(Application.OpenForms.OfType(Of DORVANEX_MAINFORM_2020))
+        Assert.DoesNotContain(d.Messages, Function(x) x.StartsWith("Are you sure"))
+        Assert.True(TypeOf left Is Date, String.Join(";", d.Messages))
     End Sub
 End Class

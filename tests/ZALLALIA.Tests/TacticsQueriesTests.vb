@@ -457,3 +457,100 @@ Public Class TacticReportsTests
         Assert.Equal({30000.0, 9000}, Enumerable.Range(0, 2).Select(Function(i) p.CurveList(1).Points(i).Y))
     End Sub
 End Class
+
+''' <summary>The charts and reports the main window and TACTIC_MAIN open: tactics and outlets 97xx.</summary>
+<Collection("ui")>
+Public Class ChartsTests
+    Implements IDisposable
+
+    Public Sub New()
+        TacData.Planner()
+        Clear()
+    End Sub
+
+    Private Shared Sub Clear()
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryDelete("delete from " & t & " where TACTIC_ID between 9700 and 9799")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clear()
+        Utilities.Active_TACTIC_ID = 0
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub VolumeChartShowsTheOutletsVolumeComponentsInThousands()
+        TacData.Tactic(9700, "Tac vol chart", 9700)
+        TacData.Result(9700, 9700, 1, 2, "TERPEL", 0, 40000)
+        Utilities.Active_TACTIC_ID = 9700
+        Dim f As New Volume_Chart
+        f.iniID(9700, Nothing) ' as the main window's Vol Chart (Utilities.Graph_Tooltip) opens it
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal("9700 | Site 9700", f.Text)
+        Dim s = f.Chart1.Series("Benchmark")
+        Assert.Equal({"52", "48", "44", "42", "40", "40"}, s.Points.Select(Function(p) p.Label).ToArray()) ' Loc, F/L, BRD, Price, Ops, Calc
+    End Sub
+    <Fact>
+    Public Sub VolChartTooltipPutsAChartMarkerOnTheOutlet()
+        TacData.Tactic(9701, "Tac tooltip", 9701)
+        TacData.Result(9701, 9701, 1, 2, "TERPEL", 0, 40000)
+        Utilities.Active_TACTIC_ID = 9701
+        Dim n = Utilities.objects.Markers.Count
+        Try
+            Dim d = Dialogs.Run(Sub() Utilities.Graph_Tooltip(9701, New GMap.NET.WindowsForms.GMapControl))
+            Assert.Empty(d.Messages)
+            Assert.Equal(n + 1, Utilities.objects.Markers.Count)
+            Dim m = Utilities.objects.Markers(n)
+            Assert.Equal({"CHART|" & (n + 1), "9701:  -/- Site 9701"}, {CStr(m.Tag), m.ToolTipText})
+            Assert.Equal(4.65, m.Position.Lat, 4)
+            Assert.Empty(Application.OpenForms.OfType(Of Volume_Chart)) ' the hidden chart is closed
+        Finally
+            While Utilities.objects.Markers.Count > n : Utilities.objects.Markers.RemoveAt(n) : End While
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TrendChartsTheAverageVolumePerBrandAgainstTheMarket()
+        Dim f As New frmTrend ' as the main window's Trend opens it; TREND_ANALYSIS names one period (the seed's own VVSR)
+        Ctl(f, "TS_MIN_EDS_BRAND").Text = "1" ' brands with at least one site (10 by default: none on the seed, and the load fails)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        d = Dialogs.Run(Sub() Ctl(f, "TS_CBO_VARIABLE").SelectedIndex = 1) ' Volume
+        Assert.Empty(d.Messages)
+        Dim p = f.zg1.MasterPane.PaneList(0)
+        Assert.Equal({"PRIMAX (1)", "TERPEL (2)", "MOBIL (1)", "BIOMAX (1)", "TEXACO (1)"}, p.XAxis.Scale.TextLabels)
+        Dim avg = p.CurveList.First(Function(c) c.Label.Text = "AVG 2024")
+        Assert.Equal(108333.33, avg.Points(0).Y, 2)
+        Dim bars = p.CurveList.First(Function(c) c.Label.Text = "2024") ' the period's bars
+        Assert.Equal({150000.0, 115000, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
+    End Sub
+    <Fact>
+    Public Sub RadarComparesTheTradeAreaAverageWithTheNearestOutlet()
+        TacData.Tactic(9703, "Tac radar", 9703)
+        TacData.Result(9703, 9703, 1, 2, "TERPEL", 0, 40000)
+        TacData.Result(9703, 1, 1, 0, "TERPEL", 120000, 100000)
+        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, ATCF) values (9703, 9703, 9703, 0), (9703, 9703, 1, 2.5)")
+        Utilities.Active_TACTIC_ID = 9703
+        Dim f As New Frm_RADAR_Chart
+        f.Ini(9703) ' as the main window's outlet menu "Radar" opens it (trade area: ATCF within the set distance)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim c = f.ChartControl1.Series
+        Assert.Equal({"Trade Area", "9703-Site 9703"}, {c(0).Name, c(1).Name})
+        Assert.Equal(70.0, c(0).Points(0).YValues(0)) ' average volume in thousands
+        Assert.Equal(40.0, c(1).Points(0).YValues(0))
+    End Sub
+
+    <Fact>
+    Public Sub RadarOfAnOutletWithoutATradeAreaSaysSo()
+        Dim f As New Frm_RADAR_Chart
+        f.Ini(9704)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Equal({"TA not set..."}, d.Messages)
+    End Sub
+End Class
