@@ -52,7 +52,7 @@ INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY
 INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
   ('TYPE_OF_D', 0, 'Residential', 'Residential', 'Residencial', ''), ('TYPE_OF_D', 1, 'Commercial', 'Commercial', 'Comercial', ''),
   ('TYPE_OF_COUNT', 0, 'Manual', 'Manual', 'Manual', ''), ('TYPE_OF_COUNT', 1, 'Automatic', 'Automatic', 'Automatico', '');
-INSERT INTO OUTL_LABEL (NameID, english, Spanish, thematic) VALUES ('OUTL.P1_VOL', 'Gasoline volume', 'Volumen gasolina', 1);
+INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english, Spanish, thematic) VALUES ('OUTL.P1_VOL', 'OUTL.P1_VOL', 'Gasoline volume', 'Volumen gasolina', 1);
 -- Brand summary of the seed outlets (quads list brands from it).
 INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('TERPEL', 1, 2), ('PRIMAX', 1, 1), ('BIOMAX', 1, 1), ('TEXACO', 1, 1), ('MOBIL', 1, 1),
   ('TERPEL', 2, 2), ('PRIMAX', 2, 1), ('BIOMAX', 2, 1), ('TEXACO', 2, 1), ('MOBIL', 2, 1);

@@ -115,7 +115,7 @@ Public Class frm_TACTIC_SYNFUSION
         End If
 
 
-        cbo_Prod.ComboBox.SelectedValue = Utilities.Active_Product
+        cbo_Prod.ComboBox.SelectedValue = CStr(Utilities.Active_Product) ' by text: FillComboBoxAdv stores ids as text (Mono matches no Integer)
         If Utilities.ApplicationEmpresaUser <> "DORVANEX" Then
             whereBCGuser = " and level1 <> 'DORVANEX PROD'"
         End If

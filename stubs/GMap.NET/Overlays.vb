@@ -152,7 +152,17 @@ Namespace GMap.NET.WindowsForms
         Public Property Size As Size
         Public Property Tag As Object
         Public Property ToolTip As GMapToolTip
+        Private _tipText As String
+        ''' <summary>Setting a text gives the marker a rounded tooltip when it has none.</summary>
         Public Property ToolTipText As String
+            Get
+                Return _tipText
+            End Get
+            Set(value As String)
+                _tipText = value
+                If ToolTip Is Nothing AndAlso Not String.IsNullOrEmpty(value) Then ToolTip = New GMapRoundedToolTip(Me)
+            End Set
+        End Property
         Public Property ToolTipMode As MarkerTooltipMode = MarkerTooltipMode.OnMouseOver
         Public Property IsVisible As Boolean = True
         Public Property IsHitTestVisible As Boolean = True

@@ -562,3 +562,89 @@ Public Class MediaTests
         f.Close()
     End Sub
 End Class
+
+''' <summary>Wave 4: traffic settings and entry, outlet labels. Rows 98xx.</summary>
+<Collection("ui")>
+Public Class AreasMediaMoreTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AreasData.Sql("DELETE FROM FLUJOS_INPUT_DATA WHERE ID BETWEEN 9801 AND 9899")
+        AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 9801 AND 9899")
+    End Sub
+
+    ' Traffic entry "Settings": Load reads FLUJOS_SETTINGS (adding a row to an empty table), Save writes the boxes back.
+    <Fact>
+    Public Sub TrafficSettingsAreSaved()
+        Market.UseDemo()
+        Dim had = CInt(AreasData.Scalar("SELECT COUNT(*) FROM FLUJOS_SETTINGS")) > 0
+        Dim old = BD.queryDataTable("SELECT * FROM FLUJOS_SETTINGS LIMIT 1")
+        Dim f As New Frm_Traffic_Settings
+        Try
+            Dim d = Dialogs.Run(Sub()
+                                    f.Show()
+                                    f.txtbox1.Text = "0.25"
+                                    f.txtbox5.Text = "6"
+                                    f.Save.PerformClick()
+                                End Sub)
+            Assert.Equal({"Store attributes have been saved"}, d.Messages)
+            Assert.True(f.IsDisposed)
+            Assert.Equal(0.25, CDbl(AreasData.Scalar("SELECT Taxis_Per_GNV FROM FLUJOS_SETTINGS")))
+            Assert.Equal(6.0, CDbl(AreasData.Scalar("SELECT Motos_per_Vehicle FROM FLUJOS_SETTINGS")))
+        Finally
+            If had Then
+                Dim r = old.Rows(0)
+                AreasData.Sql(String.Format(Globalization.CultureInfo.InvariantCulture, "UPDATE FLUJOS_SETTINGS SET Taxis_Per_GNV={0}, Motos_per_Vehicle={1}", r("Taxis_Per_GNV"), r("Motos_per_Vehicle")))
+            Else
+                AreasData.Sql("DELETE FROM FLUJOS_SETTINGS")
+            End If
+        End Try
+    End Sub
+
+    ' M10 DataEntryToolStripMenuItem_Click: Show lists the territories; "Calc traffic" averages the counts marked for use.
+    <Fact>
+    Public Sub TrafficEntryAveragesTheCountsOfATerritory()
+        Market.UseDemo()
+        AreasData.Sql("INSERT INTO FLUJOS_INPUT_DATA (ID, TCT_NUM, DAY_OF_COUNT, TrafficID, SiteID_1, GASOLINE_TRAFFIC, USE_IN_AVG) VALUES " &
+                      "(9801,98,1,9801,9801,1000,1),(9802,98,2,9801,9801,1201,1),(9803,98,3,9801,9801,5000,0)")
+        Dim f As New Frm_Traffic_Entry
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.TS_CBO_TERRITORY.Text = "98"
+                                f.tsbCalcTraffic.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Assert.Contains("98", f.TS_CBO_TERRITORY.Items.Cast(Of Object).Select(Function(i) CStr(If(TypeOf i Is DataRowView, i(1), i))))
+        Dim t = CType(f.GridGroupingControl1.DataSource, DataTable)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(1101.0, CDbl(t.Rows(0)("GASOLINE_TRAFFIC"))) ' (1000 + 1201) / 2 rounded; 5000 is not used
+        f.Close()
+    End Sub
+
+    ' M7 TSB_Choose_Label_Click_1: INI(False, map) + Show lists OUTL_LABEL; ticking a variable and OK labels the outlet markers.
+    <Fact>
+    Public Sub SelectLabelsWritesTheChosenVariableOnTheOutletMarkers()
+        Market.UseDemo()
+        AreasData.Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, P1_VOL) VALUES (9801,9801,'Label test',4.5,-74.1,1,1234)")
+        Dim m As New GMap.NET.WindowsForms.Markers.GMarkerCross(New GMap.NET.PointLatLng(4.5, -74.1)) With {.Tag = "OUTLET|9801|"}
+        Utilities.Outlet_Overlay.Markers.Add(m)
+        Dim f As New FrmSelectLabels, lang = Utilities.Language
+        f.INI(False, New GMap.NET.WindowsForms.GMapControl)
+        Utilities.Language = "English"
+        Try
+            Dim d = Dialogs.Run(Sub()
+                                    f.Show()
+                                    Assert.Equal("Gasoline volume", CStr(f.DataGridView1.Rows(0).Cells(1).Value))
+                                    f.DataGridView1.Rows(0).Cells("Selected_Item").Value = 1
+                                    f.btnOk.PerformClick()
+                                End Sub)
+            Assert.Equal({"Labels have been assigned..."}, d.Messages)
+            Assert.EndsWith("1234", m.ToolTipText)
+            Assert.NotNull(m.ToolTip)
+        Finally
+            Utilities.Outlet_Overlay.Markers.Remove(m)
+            Utilities.Language = lang
+            f.Close()
+        End Try
+    End Sub
+End Class

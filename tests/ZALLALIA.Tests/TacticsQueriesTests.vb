@@ -554,3 +554,99 @@ Public Class ChartsTests
         Assert.Equal({"TA not set..."}, d.Messages)
     End Sub
 End Class
+
+''' <summary>TACTIC_MAIN's result grid, gap analysis, benchmark chart and growth windows: tactics and outlets 98xx.</summary>
+<Collection("ui")>
+Public Class MoreTacticScreensTests
+    Implements IDisposable
+
+    Public Sub New()
+        TacData.Planner()
+        Clear()
+    End Sub
+
+    Private Shared Sub Clear()
+        For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+            BD.QueryDelete("delete from " & t & " where TACTIC_ID between 9800 and 9899")
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clear()
+        Utilities.Active_TACTIC_ID = 0 : Utilities.Called_From_ProcessTactic = 0
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TacticResultsGridListsTheChangedOutletsOfTheProduct()
+        TacData.Tactic(9800, "Tac grid", 9800)
+        TacData.Result(9800, 9800, 1, 2, "TERPEL", 0, 40000)
+        TacData.Result(9800, 1, 1, 0, "TERPEL", 120000, 110000)
+        TacData.Result(9800, 2, 1, 0, "PRIMAX", 150000, 150000) ' unchanged base outlet: not listed
+        Dim f As New frm_TACTIC_SYNFUSION
+        f._INI(Nothing, 9800, 255, New ImageList) ' as TACTIC_MAIN's Tactic Results opens it
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal("Tactic Results: Tac grid", f.Text)
+        Dim g As DataTable = f.GridDataBoundGrid1.DataSource
+        Assert.Equal({"9800 N 40000", "1 B -10000"}, g.Rows.Cast(Of DataRow).Select(Function(r) r("DORVANEX") & " " & r("S") & " " & r("Diff")).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub GapAnalysisSplitsTheVolumeIntoGapsAndQuadrants()
+        TacData.Tactic(9810, "Tac gaps", 9810)
+        TacData.Result(9810, 9810, 1, 2, "TERPEL", 0, 40000)
+        TacData.Result(9810, 1, 1, 0, "TERPEL", 120000, 110000)
+        Dim f As New frm_TacticReportSyncGapAnalysis With {._TACTIC_ID = 9810, ._ImageList = New ImageList}
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim g As DataTable = f.GridGroupingControl2.DataSource
+        ' Loc Vol is 1.3 x Calc, Fac 1.2, Brand 1.1: gaps -0.1 each; the GAS average is 75000.
+        Assert.Equal({"1 GAS Base -33000 11000 HPot-HPer", "9810 GAS New BUILD -12000 4000 LPot-LPer"},
+                     g.Rows.Cast(Of DataRow).Select(Function(r) r("DORVANEX ID") & " " & r("Prod") & " " & r("Strat") & " " & r("Loc Gap") & " " & r("Brand Gap") * -1 & " " & r("QUAD")).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub BenchmarkGraphShowsTheOutletsVolumeComponentsPerProduct()
+        TacData.Tactic(9820, "Tac bench", 9820)
+        TacData.Result(9820, 9820, 1, 2, "TERPEL", 0, 40000) : TacData.Result(9820, 9820, 2, 2, "TERPEL", 0, 10000)
+        Dim f As New frmGraphTacticResults
+        f.ini_(9820, 9820) ' as TACTIC_MAIN's Benchmark Graph opens it
+        f.Show()
+        Dim d = Dialogs.Run(Sub() Invoke(f, "Timer1_Tick", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Dim p = f.zg1.GraphPane
+        Assert.Equal("Performance Analysis - 9820  - Tac bench", p.Title.Text)
+        Assert.Equal({"GAS", "DSL"}, p.XAxis.Scale.TextLabels)
+        Assert.Equal({"Loc", "Inver", "Brand", "Price", "Oper", "Real"}, p.CurveList.Select(Function(c) c.Label.Text).ToArray())
+        Assert.Equal({52000.0, 13000}, {p.CurveList(0).Points(0).Y, p.CurveList(0).Points(1).Y})
+        Assert.Equal({40000.0, 10000}, {p.CurveList(5).Points(0).Y, p.CurveList(5).Points(1).Y})
+    End Sub
+
+    <Fact>
+    Public Sub AddGrowthCreatesADemandSourceAtTheMapCentreForTheTactic()
+        TacData.Tactic(9830, "Tac growth")
+        Utilities.Active_TACTIC_ID = 9830
+        Dim map As New GMap.NET.WindowsForms.GMapControl With {.Position = New GMap.NET.PointLatLng(4.7, -74.05)}
+        Dim n = Utilities.Demographics_Overlay.Markers.Count
+        Try
+            Dim f As New FrmTacDemographic
+            f.INI(map, "Tac growth") ' as TACTIC_MAIN's Add Growth opens it
+            Dim d = Dialogs.Run(Sub() f.Show())
+            Assert.Empty(d.Messages)
+            Ctl(f, "txtAUTO_CNT").Text = "2" : f.txtMED_HH_INC_AMT.Text = "100" : f.txtHSEHLD_CNT.Text = "50" : f.txtPOPULATION_CNT.Text = "200"
+            d = Dialogs.Run(Sub() Invoke(f, "Btn_create_Click", Nothing, EventArgs.Empty)) ' the Create button
+            Assert.Empty(d.Messages)
+            Dim r = BD.QueryView("select DMD_ID, LATY_NUM, LONX_NUM, GAS_DEMAND, CST_DEMAND from D where TACTIC_ID=9830").Rows
+            Assert.Equal(1, r.Count)
+            ' Gas demand: autos x (market volume / base autos) = 2 x 650000/20; C-store: sqrt(income) x households + autos x 10.
+            Assert.Equal({1.0, 4.7, -74.05, 65000, 520}, r(0).ItemArray.Select(Function(v) CDbl(v)).ToArray())
+            Assert.Equal(n + 1, Utilities.Demographics_Overlay.Markers.Count)
+        Finally
+            BD.QueryDelete("delete from D where TACTIC_ID between 9800 and 9899")
+            While Utilities.Demographics_Overlay.Markers.Count > n : Utilities.Demographics_Overlay.Markers.RemoveAt(n) : End While
+        End Try
+    End Sub
+End Class
