@@ -167,3 +167,6 @@ INSERT INTO DEMO_JAPAN.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, 
   ('TACTIC_TYPE', 2, 'New Build', 'New Build', 'Nueva EDS', '');
 -- Trend report (issue 16): one survey period, read from this market's own VVSR.
 INSERT INTO DEMO_MARKET.TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_MARKET', 1, '2024');
+-- Price screens (issue 16): the fuels priced in PRICE (PRODUCT_ID = PROD) and the client brand of the price zones.
+INSERT INTO DEMO_MARKET.PRICE_PRODS (REF_PROD, ABREVIATION, ACTIVE, PROD, DESCRIPTION) VALUES (1, 'GAS 93', 1, 1, 'GASOLINE 93'), (4, 'DSL', 1, 4, 'DIESEL');
+INSERT INTO DEMO_MARKET.ZONES_SETTINGS (CLIENT_NAME) VALUES ('TERPEL');

@@ -77,7 +77,7 @@ Public Class FrmAheredar
             .Dock = .Dock
             .EditMode = grillaRef.EditMode
             .Enabled = grillaRef.Enabled
-            .FirstDisplayedCell = grillaRef.FirstDisplayedCell
+            If grillaRef.FirstDisplayedCell IsNot Nothing Then .FirstDisplayedCell = grillaRef.FirstDisplayedCell ' Mono throws on Nothing (.NET takes it)
             .Font = grillaRef.Font
             .ForeColor = grillaRef.ForeColor
             .GridColor = grillaRef.GridColor

@@ -320,7 +320,7 @@ Public Class Frm_Shares_Compare_SF
             " Where Ref_Prod = 1 And Tactic_ID = " & TS_CBO_TAC1.ComboBox.SelectedValue & ") As Tab2" &
             " On Tab1.EDS=Tab2.EDS" &
             " UNION" &
-            " Select  VVSR_TAC.OUTL_ID As EDS, VVSR_TAC.BR_Name As Brand, VVSR_TAC.OUTL_NAME As Name,  if(TAC_TYPE=0,'B',if(TAC_TYPE=1,'NB',If(TAC_TYPE,'Alter','Closure'))),  " &
+            " Select  VVSR_TAC.BR_Name As Brand, VVSR_TAC.OUTL_ID As EDS, VVSR_TAC.OUTL_NAME As Name,  if(TAC_TYPE=0,'B',if(TAC_TYPE=1,'NB',If(TAC_TYPE,'Alter','Closure'))),  " &
             " round(VVSR_TAC.CALC_AFT_CIERRE, 0) As `Tactic Volume 2`,   round(VVSR_TAC.Diff,0) As `Diff 2`," &
             " Round((VVSR_TAC.Diff / VVSR_TAC.Survey_Vol) * 100, 0) As `%3`,  VVSR_TAC.DMD_SCR As `DMD SCR2`, VVSR_TAC.TRAFFIC_SCR As `Traffic SCR2`, " &
             " VVSR_TAC.FAC_SCR As `FAC SCR2`, VVSR_TAC.BA_SCR As `BA SCR2`, round(VVSR_TAC.BC_SCR, 2) As `BC SCR2`, VVSR_TAC.MERCH_SCR As `Merch SCR2`, " &

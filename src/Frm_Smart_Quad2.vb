@@ -38,7 +38,7 @@ Public Class Frm_Smart_Quad2
             FillComboBox(cbo_Products.ComboBox, BD.QueryView("select REF_PROD, ABREVIACION from PRODS Where MODELED=1 Union Select 5, 'Gas & DSl' from PRODS"), False, "")
 
         End If
-        cbo_Products.ComboBox.SelectedValue = Active_Product
+        cbo_Products.ComboBox.SelectedValue = CStr(Active_Product) ' Mono: FillComboBox stores the ids as text
         ' The first row's value is whichever volume column Vol_To_Use holds when the form is
         ' built.
         FillComboBox(cboVariables.ComboBox, BD.QueryView("Select '" + Vol_To_Use + "', 'Calculated Volume'  Union select 'LOC_Vol' ,'Location Volume' UNION  select 'FL_VOL' ,'Facility Volume' UNION   Select 'BRD_VOL' ,'Brand Volume' UNION  select 'OPER_VOL' ,'Operational Volume' UNION  select 'PRICE_VOL' ,'Price Volume' UNION  select 'AREA_SCR' ,'Area SCR' UNION  select 'DMD_SCR' ,'Demand SCR' UNION  select 'Fac_SCR' ,'Facility SCR' UNION  select 'MERCH_SCR' ,'Merch SCR' UNION  select 'PRICE_SCR' ,'Price SCR' UNION  select 'TRAFFIC_SCR' ,'Traffic SCR' UNION  select 'BC_SCR' ,'Brand Concept SCR' UNION  select 'BA_SCR' ,'Brand Aceptance SCR' UNION  select 'Oper_SCR' ,'Operationational SCR' "), False, "")

@@ -54,7 +54,7 @@ Public Class Streetview_Image
         ResizePicture(tsbX, lImage)
         NextPhoto()
     End Sub
-    Private Sub Redraw_Click(sender As Object, e As EventArgs)
+    Private Sub Redraw_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
         Dim m = "https://maps.googleapis.com/maps/api/streetview?size=640x420&location=" & TS_TXT_LAT.Text & "," & TS_TXT_LON.Text & "&fov=" & TS_TXT_zoom.Text & "&heading=" & TS_TXT__head.Text & "&pitch=" & TS_TXT_pitch.Text & GM_API_KEY
         Dim url As String = Trim(m)
         Dim webClient As New WebClient

@@ -29,6 +29,7 @@ Public Class frmHighwayNew
 
         ' Setting these fires the sort handlers, which need view1 and view2. Those start as
         ' separate empty DataViews.
+        cboHighway_SelectedValueChanged(cboHighway, EventArgs.Empty) ' Mono: binding raises no SelectedValueChanged with the value
         ComboBox3.SelectedIndex = 0
         ComboBox4.SelectedIndex = 0
 

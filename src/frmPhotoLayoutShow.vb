@@ -24,7 +24,7 @@ Public Class frmPhotoLayoutShow
         ' When a local photo folder is set, it is used instead of the web copy, with the
         ' "<ID>L.JPG" name.
         If My.Settings.LOCAL_PHOTOS_DIR <> "" Then
-            Me.PictureBox1.Image = System.Drawing.Image.FromFile(My.Settings.LOCAL_PHOTOS_DIR & "\" & myOutlID & "L.JPG")
+            Me.PictureBox1.Image = System.Drawing.Image.FromFile(IO.Path.Combine(My.Settings.LOCAL_PHOTOS_DIR, myOutlID & "L.JPG"))
         Else
             If Not Web_Exist(Photos_Loc_Dir & myOutlID & "_FC.JPG") Then
                 Me.Close()

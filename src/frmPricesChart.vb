@@ -115,7 +115,7 @@ Public Class frmPricesChart
         'Llenado del combo de Product
         Utilities.FillComboBox(cboProducto, BD.QueryView("Select PROD, ABREVIATION from PRICE_PRODS Where Active=1"), False, "")
         ' Preselects the product whose PROD value is 1, and does nothing if there is none.
-        cboProducto.SelectedValue = 1
+        cboProducto.SelectedValue = CStr(1) ' Mono: FillComboBox stores the ids as text
 
     End Sub
 

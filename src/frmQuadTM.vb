@@ -155,7 +155,7 @@ Partial Public Class frmQuadTM
             ' This compares display text, so the 'ALL' row built in Bind_Operacion_Combo must keep
             ' that exact text.
             If Me.cbo_TOP.ComboBox.Text <> "ALL" Then
-                Type_of_Operation_Restriction = " And (VVSR_TACType_of_Operation=" & Me.cbo_TOP.ComboBox.SelectedValue & ")"
+                Type_of_Operation_Restriction = " And (VVSR_TAC.Type_of_Operation=" & Me.cbo_TOP.ComboBox.SelectedValue & ")"
             End If
 
             'CreateCurveStatements
@@ -184,9 +184,9 @@ Partial Public Class frmQuadTM
                             "convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, " & _
                             "sum(" & xaxisCampaña & ") As Calc_Vol1, FAC_SCR , OPER_SCR, MERCH_SCR, " & _
                             " sum(Loc_Vol) as Loc_Vol,(select avg(sum1) from (select sum(Loc_Vol) as sum1 from VVSR_TAC where (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as" & _
-                            "`AVG`, VVSR_TACOUTL_NAME  From VVSR " & _
-                            " WHERE " & StoreTypeFilter & " VVSR_TAC`BR_NAME`=" & """" & BR_Stmts.Rows(counter).Item(0) & """" & _
-                            " And VVSR_TAC" & xaxisCampaña & ">0 " & Type_of_Operation_Restriction & _
+                            "`AVG`, VVSR_TAC.OUTL_NAME  From VVSR VVSR_TAC " & _
+                            " WHERE " & StoreTypeFilter & " VVSR_TAC.`BR_NAME`=" & """" & BR_Stmts.Rows(counter).Item(0) & """" & _
+                            " And VVSR_TAC." & xaxisCampaña & ">0 " & Type_of_Operation_Restriction & _
                             " And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2) " & _
                             "group by OUTL_ID, `AVG`, OUTL_NAME;"
                     createCurve(BR_Stmts.Rows(counter).Item(0), Obj_SQLSTMT, Color.Blue)
@@ -201,19 +201,19 @@ Partial Public Class frmQuadTM
                 ' In this branch counter has never been assigned, so it is 0 and only the first
                 ' brand row is queried and plotted. An empty brand list makes Rows(0) throw, and
                 ' the outer Catch reports it.
-                Obj_SQLSTMT = "Select VVSR_TAC.OUTL_ID,CLIENT_ID, VVSR_TAC.OUTL_NAME, " & _
+                Obj_SQLSTMT = "Select VVSR_TAC.OUTL_ID,OUTL.CLIENT_ID, VVSR_TAC.OUTL_NAME, " & _
                       "convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, " & _
                       xaxisCampaña & " As Calc_Vol1, Loc_Vol, " & _
-                      " VVSR_TAC.Fac_SCR, VVSR_TACTYPE_OF_OPERATION, VVSR_TACOPER_SCR, VVSR_TACMERCH_SCR, " & _
+                      " VVSR_TAC.Fac_SCR, VVSR_TAC.TYPE_OF_OPERATION, VVSR_TAC.OPER_SCR, VVSR_TAC.MERCH_SCR, " & _
                       "((Select avg(Loc_Vol) from VVSR " & _
-                      " where Ref_Prod=" & cbo_PROD.ComboBox.SelectedValue & ")) as`AVG`, VVSR_TAC.OUTL_NAME, VVSR_TACFL_VOL, " & _
-                      " VVSR_TAC.PRICE_VOL, VVSR_TACOPER_VOL " & _
+                      " where Ref_Prod=" & cbo_PROD.ComboBox.SelectedValue & ")) as`AVG`, VVSR_TAC.OUTL_NAME, VVSR_TAC.FL_VOL, " & _
+                      " VVSR_TAC.PRICE_VOL, VVSR_TAC.OPER_VOL " & _
                       " From   VVSR_TAC INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " & _
                       " WHERE " & StoreTypeFilter & _
                       " VVSR_TAC.`BR_NAME`=" & """" & BR_Stmts.Rows(counter).Item(0) & """" & _
-                     " And  VVSR_TAC" & xaxisCampaña & ">0 " & _
-                      " And VVSR_TAC`Ref_Prod`=" & cbo_PROD.ComboBox.SelectedValue & " " & _
-                      If(Me.cbo_TOP.ComboBox.Text = "ALL", " And VVSR_TACType_of_Operation<5", cbo_TOP.ComboBox.SelectedValue) & _
+                     " And  VVSR_TAC." & xaxisCampaña & ">0 " & _
+                      " And VVSR_TAC.`Ref_Prod`=" & cbo_PROD.ComboBox.SelectedValue & " " & _
+                      If(Me.cbo_TOP.ComboBox.Text = "ALL", " And VVSR_TAC.Type_of_Operation<5", cbo_TOP.ComboBox.SelectedValue) & _
                       ";"
                 createCurve(BR_Stmts.Rows(counter).Item(0), Obj_SQLSTMT, Color.Blue)
             End If
@@ -229,24 +229,24 @@ Partial Public Class frmQuadTM
                     ' select takes the average, max and min over those per-outlet sums, filtered
                     ' by manager and operation type.
                     Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from " & _
-                        "(select sum(" & xaxisCampaña & ") as sum1 from VVSR where (VVSR_TAC" & xaxisCampaña & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, " & _
+                        "(select sum(" & xaxisCampaña & ") as sum1 from VVSR VVSR_TAC where (VVSR_TAC." & xaxisCampaña & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, " & _
                         "count(Max_Vol) as N_Outlt  from (select " & _
                         "sum(Calc_Vol) as Max_Vol , sum(" & xaxisCampaña & ") as Max_LVol,  sum(Calc_Vol) as Min_Vol , " & _
-                        "sum(Loc_Vol) as Min_LVol   From VVSR INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " & _
-                        " where " & StoreTypeFilter & "  VVSR_TAC" & xaxisCampaña & ">0 And (Ref_Prod=1 or Ref_Prod=2) " & _
+                        "sum(Loc_Vol) as Min_LVol   From VVSR VVSR_TAC INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " & _
+                        " where " & StoreTypeFilter & "  VVSR_TAC." & xaxisCampaña & ">0 And (Ref_Prod=1 or Ref_Prod=2) " & _
                         If(Me.cbo_TOP.ComboBox.Text = "ALL", "", " And VVSR_TAC.Type_of_Operation=" & Me.cbo_TOP.ComboBox.SelectedValue) & _
                         " " & _
                         " group by VVSR_TAC.OUTL_ID) as tab2"
 
                 Else
                     'SQL QUERY POR UN PRODUCTO
-                    Sql_Strg = "Select ((Select AVG(" & xaxisCampaña & ") From VVSR Where (VVSR_TAC" & xaxisCampaña & ">0) And (VVSR_TAC`Ref_Prod`=" & Me.cbo_PROD.ComboBox.SelectedValue & ") " & ")) as Avg_Vol, " & _
+                    Sql_Strg = "Select ((Select AVG(" & xaxisCampaña & ") From VVSR VVSR_TAC Where (VVSR_TAC." & xaxisCampaña & ">0) And (VVSR_TAC.`Ref_Prod`=" & Me.cbo_PROD.ComboBox.SelectedValue & ") " & ")) as Avg_Vol, " & _
                     " count(Loc_Vol) as N_Outlt, Max(" & xaxisCampaña & ") as Max_Vol , Max(Loc_Vol) as Max_LVol, " & _
                     " Min(" & xaxisCampaña & ") as Min_Vol , Min(Loc_Vol) as Min_LVol " & _
-                    " From VVSR INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " & _
+                    " From VVSR VVSR_TAC INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " & _
                     " where  " & StoreTypeFilter & _
-                    "  VVSR_TAC" & xaxisCampaña & ">0 And VVSR_TAC`Ref_Prod`=" & Me.cbo_PROD.ComboBox.SelectedValue & _
-                    If(Me.cbo_TOP.ComboBox.Text = "ALL", "", " And VVSR_TACType_of_Operation=" & Me.cbo_TOP.ComboBox.SelectedValue) & ";"
+                    "  VVSR_TAC." & xaxisCampaña & ">0 And VVSR_TAC.`Ref_Prod`=" & Me.cbo_PROD.ComboBox.SelectedValue & _
+                    If(Me.cbo_TOP.ComboBox.Text = "ALL", "", " And VVSR_TAC.Type_of_Operation=" & Me.cbo_TOP.ComboBox.SelectedValue) & ";"
                 End If
 
                 ' The aggregate query returns one row, and NZ turns a NULL from no matching

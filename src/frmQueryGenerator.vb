@@ -466,6 +466,7 @@ Public Class frmQueryGenerator
     Private Sub DORVANEX_Calc_Column_Stats()
 
         With DataGridView2
+            .AllowUserToAddRows = False ' Mono: a value set in the new-row placeholder is not kept, so the footer is a real row
             .ColumnCount = DataGridView1.ColumnCount
             .RowCount = 1
         End With

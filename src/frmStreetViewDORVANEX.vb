@@ -102,7 +102,7 @@ Public Class frmStreetViewDORVANEX
         Dim args(2) As Object
         args(0) = _Latitudes
         args(1) = _Longitudes
-        webBrowser1.Document.InvokeScript("setPanoramaViewDORVANEX", args)
+        If webBrowser1.Document IsNot Nothing Then webBrowser1.Document.InvokeScript("setPanoramaViewDORVANEX", args)
         Dim dt As DataTable = Nothing
         If Utilities.Model = "JPCST" And _OUTLID <> 0 Then
             dt = BD.queryDataTable("Select ACC_RATE, BUILDING_APPEARANCE_RATE, VIS_RATE, OUTL_NAME FROM OUTL Where OUTL_ID=" & _OUTLID)

@@ -18,7 +18,8 @@ Namespace Syncfusion.Windows.Forms.Tools
                 Return CType(MyBase.Dock, DockStyleEx)
             End Get
             Set(value As DockStyleEx)
-                MyBase.Dock = CType(value, System.Windows.Forms.DockStyle)
+                ' A designer value past Fill (6: laid out by its Anchor) docks nowhere.
+                MyBase.Dock = If(value > DockStyleEx.Fill, System.Windows.Forms.DockStyle.None, CType(value, System.Windows.Forms.DockStyle))
             End Set
         End Property
         Public Property MetroColor As Color

@@ -158,6 +158,11 @@ Namespace Syncfusion.Windows.Forms.Tools
     ''' A combo box listing rows of a data source; shows DisplayMember, returns ValueMember.
     Public Class MultiColumnComboBox
         Inherits ComboBoxBaseAdv
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property LookUp As Boolean
         Public Property ShowColumnHeader As Boolean = True
         Public Property AllowFiltering As Boolean

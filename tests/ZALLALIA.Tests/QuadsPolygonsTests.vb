@@ -1,0 +1,401 @@
+Imports System.Windows.Forms
+Imports Xunit
+Imports ZALLALIA
+
+''' <summary>Test data of the quads/polygons screens: outlets 7401-7403, area 7401 round 7401/7402, highway 7401.</summary>
+Friend Module QuadData
+    Friend Sub Sql(q As String)
+        Using c As New MySql.Data.MySqlClient.MySqlConnection("Server=127.0.0.1;Port=3306;Uid=root;Pwd=;Database=DEMO_MARKET")
+            c.Open()
+            Call New MySql.Data.MySqlClient.MySqlCommand(q, c).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Friend Function Scalar(q As String) As Object
+        Return BD.queryDataTable(q).Rows(0)(0)
+    End Function
+
+    ''' <summary>7401 (1000 real, 1000 location), 7402 (500000, 10000), 7403 (600000, 900000) on product 1, base case; area 7401 holds 7401 and 7402.</summary>
+    Friend Sub Make()
+        TacData.Planner()
+        Clear()
+        Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, JEFE_ZONA_ID, P1_BR_NAME, P1_OFFR_ANS, P1_VOL, CLIENT_ANS) VALUES " &
+            "(7401,7401,'Q Centre',4.560,-74.190,1,1,'TERPEL',1,100,1),(7402,7402,'Q Near',4.565,-74.190,1,1,'PRIMAX',1,500,1),(7403,7403,'Q Mid',4.575,-74.190,2,2,'TEXACO',1,600,1)")
+        For Each t In {"VVSR_TAC", "VVSR"}
+            Sql("INSERT INTO " & t & " (OUTL_ID, " & If(t = "VVSR_TAC", "TACTIC_ID, ", "") & "Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, FAC_SCR, MERCH_SCR, PRICE_SCR, ACTIVE) VALUES " &
+                String.Join(",", {"(7401,", "(7402,", "(7403,"}.Select(Function(o, i) o & If(t = "VVSR_TAC", "0,", "") & "1,'" & {"TERPEL", "PRIMAX", "TEXACO"}(i) & "','" & {"Q Centre", "Q Near", "Q Mid"}(i) & "'," & {1, 1, 2}(i) & "," & {4.56, 4.565, 4.575}(i) & ",-74.19," & {1000, 500000, 600000}(i) & "," & {1000, 500000, 600000}(i) & "," & {1000, 10000, 900000}(i) & "," & {1000, 500000, 600000}(i) & ",5,5,5,1)")))
+        Next
+        Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (7401, 7401, 1, 'Quad Area', 'Polygons', 'Tests', 0)")
+        Sql("INSERT INTO AREAS_COORDINATES (SeqNum, Lat, Lon, Area_ID) VALUES (1,4.555,-74.195,7401),(2,4.570,-74.195,7401),(3,4.570,-74.185,7401),(4,4.555,-74.185,7401)")
+        Sql("UPDATE AREAS SET Bounds = ST_PolygonFromText('POLYGON((4.555 -74.195,4.570 -74.195,4.570 -74.185,4.555 -74.185,4.555 -74.195))') WHERE AREA_ID = 7401")
+        Sql("INSERT INTO AREAS_OUTL (OUTL_ID, AREA_ID) VALUES (7401, 7401), (7402, 7401)")
+        Utilities.dt_OUTL = BD.queryDataTable("Select * From OUTL")
+    End Sub
+
+    Friend Sub Clear()
+        For Each t In {"OUTL", "VVSR_TAC", "VVSR", "AREAS_OUTL", "HIGHWAY_OUTL"}
+            Sql("DELETE FROM " & t & " WHERE OUTL_ID BETWEEN 7400 AND 7499")
+        Next
+        For Each t In {"AREAS", "AREAS_COORDINATES", "AREAS_OUTL"}
+            Sql("DELETE FROM " & t & " WHERE AREA_ID BETWEEN 7400 AND 7499")
+        Next
+        Sql("DELETE FROM HIGHWAY WHERE HIGHWAY_ID BETWEEN 7400 AND 7499")
+    End Sub
+
+    Friend Function Column(g As DataGridView, name As String) As List(Of String)
+        Return g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToList()
+    End Function
+
+    Friend Function Map() As GMap.NET.WindowsForms.GMapControl
+        Return New GMap.NET.WindowsForms.GMapControl
+    End Function
+End Module
+
+''' <summary>Market tree, quadrants (outlet, tactic, zone manager), quad list and smart quad.</summary>
+<Collection("ui")>
+Public Class QuadsTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        QuadData.Clear()
+        Utilities.Active_TACTIC_ID = 0 : Utilities._AppID = 0
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    ' TreeViewCST1 (nothing opens it): ini_(0) + Show builds market -> product -> MARKET/brand -> outlet.
+    <Fact>
+    Public Sub MarketTreeListsOutletsByProductAndBrandAndFillsTheGrid()
+        QuadData.Make()
+        Dim f As New TreeViewCST1
+        f.ini_(0)
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        Dim root = f.TreeView1.Nodes(0)
+        Assert.Contains("Gasoline", root.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Dim gas = root.Nodes("Gasoline")
+        Assert.Contains("7402/Q Near CODO", gas.Nodes("MARKET").Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        ' Brand nodes of one product need a Brand volume (TOTAL_Vol); G&D lists every brand of products 1 and 2.
+        Assert.Contains("7402/Q Near CODO", root.Nodes("G&D").Nodes("PRIMAX").Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "TreeView1_NodeMouseClick", f.TreeView1, New TreeNodeMouseClickEventArgs(gas, MouseButtons.Left, 1, 0, 0)))
+        Assert.Empty(d.Messages)
+        Assert.True(f.DataGridView1.Rows.Count > 0)
+        ' Automatic tactics: with no outlet ticked it says so; with 7402 ticked it opens frmAutoTactics2.
+        TacData.Invoke(f, "ToolStripMenuItem1_Click", Nothing, EventArgs.Empty)
+        Assert.True(f.TreeView1.CheckBoxes)
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "AutomaticTacticsToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Assert.Equal({"No nodes selected"}, d.Messages)
+        gas.Nodes("MARKET").Nodes("7402").Checked = True
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "AutomaticTacticsToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Dim auto = Application.OpenForms.OfType(Of frmAutoTactics2).Single()
+        auto.Close()
+        f.Close()
+    End Sub
+
+    ' frmQuad1 from the M20 logo action "QUAD" on an outlet with an area: set_is_an_Area + INI + INI_OUTL rings the outlet.
+    <Fact>
+    Public Sub QuadrantOnAnOutletRingsThatOutlet()
+        QuadData.Make()
+        Dim f As New frmQuad1
+        Dim d = Dialogs.Run(Sub()
+                                f.set_is_an_Area(7401)
+                                f.INI(QuadData.Map())
+                                f.INI_OUTL(7402)
+                                f.Show()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim rings = f.zg1.GraphPane.CurveList.Where(Function(c) c.Color = Drawing.Color.DarkGreen).ToList()
+        Assert.Single(rings)
+        ' Brands: "Unselect" then Refresh asks for one, and the last chart stays.
+        Dim curves = f.zg1.GraphPane.CurveList.Count
+        TacData.Invoke(f, "Button2_Click_1", Nothing, EventArgs.Empty)
+        d = Dialogs.Run(Sub() f.TS_btn_Refresh.PerformClick())
+        Assert.Equal({"You must select at least one brand in order to generate this graph"}, d.Messages)
+        Assert.Equal(curves, f.zg1.GraphPane.CurveList.Count)
+        f.Close()
+    End Sub
+
+    ' frmQuadArea (nothing opens it): ini(tactic, map) + Show + Refresh plots the outlets the tactic changed (Diff <> 0),
+    ' a curve per brand, over the market average lines.
+    <Fact>
+    Public Sub TacticQuadrantPlotsTheOutletsTheTacticChanged()
+        QuadData.Make()
+        QuadData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, FAC_SCR, MERCH_SCR, PRICE_SCR, ACTIVE, Diff) " &
+                     "SELECT OUTL_ID, 7401, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, FAC_SCR, MERCH_SCR, PRICE_SCR, ACTIVE, CALC_VOL - 1000 FROM VVSR_TAC WHERE TACTIC_ID = 0 AND OUTL_ID BETWEEN 7401 AND 7403")
+        Dim f As New frmQuadArea
+        f.ini(7401, QuadData.Map())
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.btn_Refresh.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim labels = f.zg1.GraphPane.CurveList.Select(Function(c) c.Label.Text).ToList()
+        Assert.Contains("Avg Actual Vol- 194,555", labels) ' (650000 seed + 1101000) / 9 outlets of product 1
+        ' 7402 (PRIMAX) and 7403 (TEXACO) changed; 7401 did not.
+        Dim plotted = f.zg1.GraphPane.CurveList.Where(Function(c) c.Label.Text = "" AndAlso c.Points.Count > 0).Sum(Function(c) c.Points.Count)
+        Assert.Equal(2, plotted)
+        f.Close()
+    End Sub
+
+    ' frmQuadTM (nothing opens it): ini(map) + Show, a bubble variable chosen, Refresh draws the zone manager's quadrant.
+    <Fact>
+    Public Sub ZoneManagerQuadrantDrawsTheBrands()
+        QuadData.Make()
+        Dim f As New frmQuadTM
+        f.ini(QuadData.Map())
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                CType(TacData.Ctl(f, "cbo_BUBBLE"), ToolStripComboBox).SelectedIndex = 0 ' Fac (Load leaves none chosen)
+                                f.TS_btn_Refresh.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        ' The whole market (manager "Market"): the product 1 average and the curve of the first brand, TERPEL (seed 1, 5 and 7401).
+        Assert.Contains("Avg Actual Vol- 194,555", f.zg1.GraphPane.CurveList.Select(Function(c) c.Label.Text))
+        Dim terpel = f.zg1.GraphPane.CurveList(0)
+        ' (Its query reads every tactic's rows of the brand, so only the outlets are compared.)
+        Assert.Equal({"1", "5", "7401"}, Enumerable.Range(0, terpel.Points.Count).Select(Function(i) CStr(terpel.Points(i).Tag)).Distinct().OrderBy(Function(t) CInt(t)))
+        f.Close()
+    End Sub
+
+    ' FrmQuadList from frmQuadAllBrands Button1 (low potential / high performance); "Map" centres the map on the row.
+    <Fact>
+    Public Sub QuadListShowsTheQuadrantOutletsAndCentresTheMap()
+        QuadData.Make()
+        Dim map = QuadData.Map()
+        Dim a As New frmQuadAllBrands
+        Dim d = Dialogs.Run(Sub()
+                                a.ini_(map, 0)
+                                a.Show()
+                                a.TS_cbo_Products.ComboBox.SelectedIndex = -1
+                                a.TS_cbo_Products.ComboBox.SelectedIndex = a.TS_cbo_Products.ComboBox.FindStringExact("Gasoline")
+                                a.Button1.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim l = Application.OpenForms.OfType(Of FrmQuadList).Single()
+        Assert.Equal("Low Potencial / High Performance", l.Text)
+        Dim dt = CType(l.GridDataBoundGrid1.DataSource, DataTable)
+        Assert.Contains(7402, dt.Rows.Cast(Of DataRow).Select(Function(r) CInt(r("OUTL_ID"))))
+        GetType(FrmQuadList).GetField("MY_ID", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(l, 7402)
+        TacData.Invoke(l, "MapaToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(4.565, map.Position.Lat, 3)
+        l.Close() : a.Close()
+    End Sub
+
+    ' M20 TS_btn_Smart_Quad_Click: IniMap + Quadini(4, area, 0) + Show pre-ticks only the product's client brand (none
+    ' on the seed), so it asks for a brand; ticking brands and Refresh draws a bubble per outlet of those brands.
+    <Fact>
+    Public Sub SmartQuadAsksForABrandThenDrawsABubblePerOutlet()
+        QuadData.Make()
+        Dim f As New Frm_Smart_Quad2
+        Dim d = Dialogs.Run(Sub()
+                                f.IniMap(QuadData.Map())
+                                f.Quadini(4, 0, 0)
+                                f.Show()
+                            End Sub)
+        Assert.Equal({"At least one Brand must be selected..."}, d.Messages)
+        Dim brands = CType(TacData.Ctl(f, "LV_BRANDS"), ListView)
+        For Each it As ListViewItem In brands.Items
+            it.Checked = it.Text = "PRIMAX" OrElse it.Text = "TEXACO"
+        Next
+        d = Dialogs.Run(AddressOf f.TS_btn_Refresh.PerformClick)
+        Assert.Empty(d.Messages)
+        ' The zone manager combo starts on North (1): PRIMAX 2, TEXACO 4 and 7402; 7403 is South.
+        Dim ids = CType(GetType(Frm_Smart_Quad2).GetField("ID_ARRAY", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Integer())
+        Assert.Equal({2, 4, 7402}, ids.Where(Function(i) i > 0).OrderBy(Function(i) i))
+        Assert.Equal(3, f.ChartControl1.Series(0).Points.Count)
+        f.Close()
+    End Sub
+End Class
+
+''' <summary>Areas screens (new and deprecated), outlets control, highway segments.</summary>
+<Collection("ui")>
+Public Class PolygonsTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        QuadData.Clear()
+        Utilities._AppID = 0
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    ' FRM_AREAS_POLYGONS_NEW "Delete" on a clicked area: confirmed, the area, its vertices and links go.
+    <Fact>
+    Public Sub AreasScreenDeletesADeletableArea()
+        QuadData.Make()
+        For Each k In {"FOLDER.PNG", "SUBFOLDER.PNG", "FOLDER_OPEN.PNG", "SUBFOLDER_OPEN.PNG", "DORVANEXLogo.PNG"}
+            If Not Utilities.photoList.Images.ContainsKey(k) Then Utilities.photoList.Images.Add(k, New Drawing.Bitmap(16, 16))
+        Next
+        Dim f As New FRM_AREAS_POLYGONS_NEW
+        f.INI(QuadData.Map(), Nothing, Utilities.photoList)
+        Dim node = GetType(FRM_AREAS_POLYGONS_NEW).GetField("Clicked_Polygon_Node", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                node.SetValue(f, 7401)
+                                TacData.Invoke(f, "TSM_Delete_Click", Nothing, EventArgs.Empty)
+                            End Sub, answer:=DialogResult.Yes)
+        Assert.Equal({"You want to delete this area?", "Deleted"}, d.Messages.Take(2))
+        Assert.Equal(0L, CLng(QuadData.Scalar("SELECT (SELECT COUNT(*) FROM AREAS WHERE AREA_ID=7401)+(SELECT COUNT(*) FROM AREAS_COORDINATES WHERE AREA_ID=7401)+(SELECT COUNT(*) FROM AREAS_OUTL WHERE AREA_ID=7401)")))
+        f.Close()
+    End Sub
+
+    Private Shared Function Walk(n As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        Return n.Cast(Of TreeNode).SelectMany(Function(x) {x}.Concat(Walk(x.Nodes)))
+    End Function
+
+    ' Frm_Polygons_Areas_Deprecated (nothing opens it): INI(map, form) + Show lists the area; Load with none ticked asks
+    ' for one, with the area ticked draws it; a non-deletable area is refused.
+    <Fact>
+    Public Sub OldAreasScreenDrawsTheTickedAreaAndKeepsAFixedOne()
+        QuadData.Make()
+        Dim before = Utilities.polygons.Polygons.Count
+        Dim f As New Frm_Polygons_Areas_Deprecated
+        f.INI(QuadData.Map(), Nothing)
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        Dim tree = CType(TacData.Ctl(f, "TreeView1"), TreeView)
+        Dim area = Walk(tree.Nodes).Single(Function(n) n.Level = 3 AndAlso CStr(n.Tag) = "7401")
+        d = Dialogs.Run(Sub() f.ToolStripButton1.PerformClick())
+        Assert.Equal({"please select at least one zone"}, d.Messages)
+        area.Checked = True
+        Try
+            d = Dialogs.Run(Sub() f.ToolStripButton1.PerformClick())
+            Assert.Empty(d.Messages)
+            Assert.Equal(before + 1, Utilities.polygons.Polygons.Count)
+            Assert.Equal("Quad Area", Utilities.polygons.Polygons.Last().Name)
+        Finally
+            While Utilities.polygons.Polygons.Count > before : Utilities.polygons.Polygons.RemoveAt(before) : End While
+        End Try
+        QuadData.Sql("UPDATE AREAS SET Deletable = 0 WHERE AREA_ID = 7401")
+        GetType(Frm_Polygons_Areas_Deprecated).GetField("Clicked_Polygon_Node", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 7401)
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "TSM_Delete_Click", Nothing, EventArgs.Empty), answer:=DialogResult.Yes)
+        Assert.Equal({"This area cannot be deleted..."}, d.Messages)
+        Assert.Equal(1L, CLng(QuadData.Scalar("SELECT COUNT(*) FROM AREAS WHERE AREA_ID = 7401")))
+        f.Close()
+    End Sub
+
+    ' Old main Load_Polygon_Click (frmLoadPolygonos): on a trade area, "Update" links the outlets inside it and "Delete"
+    ' removes it once confirmed; a general area that is not deletable is refused.
+    <Fact>
+    Public Sub LoadPolygonsLinksTheOutletsOfATradeAreaAndDeletesIt()
+        QuadData.Make()
+        QuadData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (7402, 0, 0, 'Fixed Area', 'Polygons', 'Tests', 0)")
+        QuadData.Sql("DELETE FROM AREAS_OUTL WHERE AREA_ID = 7401")
+        Dim f As New frmLoadPolygonos
+        f.INI(QuadData.Map(), Nothing)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.RadioButton2.Checked = True
+                                f.cboAreas.SelectedValue = "7402"
+                                f.but_Delete.PerformClick()
+                            End Sub, answer:=DialogResult.Yes)
+        Assert.Equal({"you can't delete this area"}, d.Messages)
+        d = Dialogs.Run(Sub()
+                            f.RadioButton1.Checked = True
+                            f.cboAreas.SelectedValue = "7401"
+                            f.Update_Bnt.PerformClick()
+                        End Sub)
+        Assert.Equal({"2 outlets were found within Area 7401"}, d.Messages)
+        Assert.Equal("7401,7402", String.Join(",", BD.QueryView("SELECT OUTL_ID FROM AREAS_OUTL WHERE AREA_ID = 7401 ORDER BY OUTL_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+        d = Dialogs.Run(Sub() f.but_Delete.PerformClick(), answer:=DialogResult.Yes)
+        Assert.Equal({"You want to delete this area?", "Deleted"}, d.Messages)
+        Assert.Equal(0L, CLng(QuadData.Scalar("SELECT (SELECT COUNT(*) FROM AREAS WHERE AREA_ID=7401)+(SELECT COUNT(*) FROM AREAS_COORDINATES WHERE AREA_ID=7401)+(SELECT COUNT(*) FROM AREAS_OUTL WHERE AREA_ID=7401)")))
+        Assert.Equal(1L, CLng(QuadData.Scalar("SELECT COUNT(*) FROM AREAS WHERE AREA_ID = 7402")))
+        f.Close()
+    End Sub
+
+    ' M20 ShapeFilesToolStripMenuItem1_Click -> LoadShapfile("Census"): it opens one fixed file (no file is asked for),
+    ' U:\DORVANEX_WORK_AREA\...\PAN_adm2.shp, which under Mono is a file of that name in the working folder. A one-ring
+    ' polygon written there (with its .dbf) becomes a polygon of the "Shapes" overlay, tagged with its first attribute.
+    <Fact>
+    Public Sub ShapeFileImportDrawsThePolygonsOfTheFixedFile()
+        Const shp = "U:\DORVANEX_WORK_AREA\Markets2014\Panama\Administrative Areas\PAN_adm\PAN_adm2"
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "h4shape"), cwd = Environment.CurrentDirectory
+        IO.Directory.CreateDirectory(dir)
+        Dim m As New DORVANEX_MAINFORM_2020
+        Try
+            Environment.CurrentDirectory = dir
+            Dim pts = {(0.0, 0.0), (0.0, 10.0), (10.0, 10.0), (0.0, 0.0)}
+            Using w As New IO.BinaryWriter(IO.File.Create(shp & ".shp"))
+                Dim big = Sub(v As Integer) w.Write(BitConverter.GetBytes(v).Reverse().ToArray())
+                big(9994) : w.Write(New Byte(19) {}) : big(50 + 4 + 22 + 32) : w.Write(1000) : w.Write(5) : w.Write(New Byte(63) {})
+                big(1) : big(22 + 32) : w.Write(5) : w.Write(New Byte(31) {}) : w.Write(1) : w.Write(pts.Length) : w.Write(0)
+                For Each pt In pts : w.Write(pt.Item1) : w.Write(pt.Item2) : Next
+            End Using
+            ' dBASE: header 32 + 2 fields of 32 + 0x0D, rows of 1 + 3 + 10 bytes.
+            Dim dbf As New List(Of Byte)({3, 0, 0, 0}) : dbf.AddRange(BitConverter.GetBytes(1)) : dbf.AddRange(BitConverter.GetBytes(CUShort(97))) : dbf.AddRange(BitConverter.GetBytes(CUShort(14))) : dbf.AddRange(New Byte(19) {})
+            For Each fld In {("GID_0", 3), ("NAME_2", 10)}
+                Dim d(31) As Byte : Text.Encoding.ASCII.GetBytes(fld.Item1).CopyTo(d, 0) : d(11) = Asc("C"c) : d(16) = CByte(fld.Item2) : dbf.AddRange(d)
+            Next
+            dbf.Add(&HD) : dbf.AddRange(Text.Encoding.ASCII.GetBytes(" PANColon     "))
+            IO.File.WriteAllBytes(shp & ".dbf", dbf.ToArray())
+            m.LoadShapfile("Census")
+            Dim layer = m.DORVANEXMap.Overlays.Single(Function(o) o.Id = "Shapes")
+            Assert.Single(layer.Polygons)
+            Assert.Equal("PAN", layer.Polygons(0).Tag)
+            Assert.Equal(4, layer.Polygons(0).Points.Count)
+        Finally
+            Environment.CurrentDirectory = cwd
+            IO.Directory.Delete(dir, True)
+            m.Dispose()
+        End Try
+    End Sub
+
+    ' Old main MapToolStripMenuItem_Click: INI(map) + Show; choosing an outlet centres the map on it.
+    <Fact>
+    Public Sub OutletsControlCentresTheMapOnTheChosenOutlet()
+        QuadData.Make()
+        Dim map = QuadData.Map()
+        QuadData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (7402, 0, 1, 'Other Area', 'Polygons', 'Tests', 0)")
+        Dim f As New frmOutletsControl_deprecated
+        f.INI(map)
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        Dim outlets = CType(f.MultiColumnComboBox1.DataSource, DataTable).Rows.Cast(Of DataRow).ToList()
+        f.MultiColumnComboBox1.SelectedIndex = outlets.FindIndex(Function(r) CInt(r("DORVANEX ID")) = 7403)
+        Assert.Equal(4.575, map.Position.Lat, 3)
+        ' Load polygons: the ticked area is drawn; in edit mode two ticked areas are refused.
+        Dim list = CType(TacData.Ctl(f, "cklistPolygons"), CheckedListBox)
+        list.SetItemChecked(list.Items.IndexOf("7401 / Quad Area"), True)
+        Dim before = Utilities.polygons.Polygons.Count
+        Try
+            d = Dialogs.Run(Sub() TacData.Invoke(f, "btn_Load_Poly_Click", Nothing, EventArgs.Empty))
+            Assert.Empty(d.Messages)
+            Assert.Equal(before + 1, Utilities.polygons.Polygons.Count)
+            Assert.Equal("Quad Area", Utilities.polygons.Polygons.Last().Name)
+        Finally
+            While Utilities.polygons.Polygons.Count > before : Utilities.polygons.Polygons.RemoveAt(before) : End While
+        End Try
+        list.SetItemChecked(list.Items.IndexOf("7402 / Other Area"), True)
+        CType(TacData.Ctl(f, "CkBxEditPoly"), CheckBox).Checked = True
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "btn_Load_Poly_Click", Nothing, EventArgs.Empty))
+        Assert.Equal({"Only one area can be edited at a time.  Function ends..."}, d.Messages)
+        f.Close()
+    End Sub
+
+    ' M20 TrechosToolStripMenuItem_Click: ini_(map) + Show lists the highway's outlets; the same outlet twice is refused.
+    <Fact>
+    Public Sub HighwaySegmentListsTheHighwayOutletsAndRefusesOneOutletTwice()
+        QuadData.Make()
+        QuadData.Sql("INSERT INTO HIGHWAY (HIGHWAY_ID, NAME) VALUES (7401, 'Test Road')")
+        QuadData.Sql("INSERT INTO HIGHWAY_OUTL (HIGHWAY_ID, OUTL_ID) VALUES (7401, 7401), (7401, 7403)")
+        Dim f As New frmHighwayNew
+        f.ini_(QuadData.Map())
+        Dim d = Dialogs.Run(AddressOf f.Show)
+        Assert.Empty(d.Messages)
+        f.cboHighway.SelectedIndex = f.cboHighway.FindStringExact("Test Road")
+        Assert.Equal(2, f.ComboBox1.Items.Count)
+        f.ComboBox1.SelectedValue = 7401 : f.ComboBox2.SelectedValue = 7401
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "Button1_Click", Nothing, EventArgs.Empty))
+        Assert.Equal({"the two outlet can't be the same"}, d.Messages)
+        ' Two outlets: the route service (Google Directions) gives no route here, so nothing is drawn and nothing said.
+        f.ComboBox2.SelectedValue = 7403
+        Dim routes = Utilities.routesOverlay.Routes.Count
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "Button1_Click", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Assert.Equal(routes, Utilities.routesOverlay.Routes.Count)
+        f.Close()
+    End Sub
+End Class
