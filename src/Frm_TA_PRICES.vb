@@ -21,6 +21,7 @@ Public Class Frm_TA_PRICES
         TreeView1.ImageList = Utilities.photoList
         Utilities.FillComboBox(cboFrom, nquery, False, "")
         Utilities.FillComboBox(cboTO, nquery, False, "")
+        cboFrom.DisplayMember = "ID" : cboTO.ValueMember = "Display" ' the one row holds (first, last) date: From is the first, To the last
         Utilities.FillComboBox(cboProduct, BD.QueryView("select  REF_PROD, ABREVIATION from PRICE_PRODS where ACTIVE =1 order by REF_PROD"), False, "")
         If nquery.Rows.Count > 1 Then
             cboFrom.SelectedIndex = nquery.Rows.Count - 2

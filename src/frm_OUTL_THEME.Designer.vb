@@ -43,6 +43,26 @@ Partial Class frm_OUTL_THEME
         Me.ForeColor = System.Drawing.Color.Olive
         Me.MetroColor = System.Drawing.Color.FromArgb(CType(CType(5, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(63, Byte), Integer))
         Me.Name = "frm_OUTL_THEME"
+        ' The controls the code reads are declared below but created nowhere in the designer as it came: made here, a row a range.
+        Me.lbldesc0 = New System.Windows.Forms.Label() With {.Text = " Nothing", .Location = New System.Drawing.Point(10, 190)}
+        Me.lblRange0 = New System.Windows.Forms.Label() With {.Location = New System.Drawing.Point(240, 190)}
+        Me.txtMinRango1 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(10, 40)}
+        Me.txtMaxRango1 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(120, 40)}
+        Me.lblRange1 = New System.Windows.Forms.Label() With {.Location = New System.Drawing.Point(240, 40)}
+        Me.txtMinRango2 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(10, 70)}
+        Me.txtMaxRango2 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(120, 70)}
+        Me.lblRange2 = New System.Windows.Forms.Label() With {.Location = New System.Drawing.Point(240, 70)}
+        Me.txtMinRango3 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(10, 100)}
+        Me.txtMaxRango3 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(120, 100)}
+        Me.lblRange3 = New System.Windows.Forms.Label() With {.Location = New System.Drawing.Point(240, 100)}
+        Me.txtMinRango4 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(10, 130)}
+        Me.txtMaxRango4 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(120, 130)}
+        Me.lblRange4 = New System.Windows.Forms.Label() With {.Location = New System.Drawing.Point(240, 130)}
+        Me.txtMinRango5 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(10, 160)}
+        Me.txtMaxRango5 = New System.Windows.Forms.TextBox() With {.Location = New System.Drawing.Point(120, 160)}
+        Me.lblRange5 = New System.Windows.Forms.Label() With {.Location = New System.Drawing.Point(240, 160)}
+        Me.Button1 = New System.Windows.Forms.Button() With {.Text = "Apply", .Location = New System.Drawing.Point(400, 330)}
+        Me.Controls.AddRange({Me.lbldesc0, Me.lblRange0, Me.txtMinRango1, Me.txtMaxRango1, Me.lblRange1, Me.txtMinRango2, Me.txtMaxRango2, Me.lblRange2, Me.txtMinRango3, Me.txtMaxRango3, Me.lblRange3, Me.txtMinRango4, Me.txtMaxRango4, Me.lblRange4, Me.txtMinRango5, Me.txtMaxRango5, Me.lblRange5, Me.Button1})
         Me.ResumeLayout(False)
 
     End Sub

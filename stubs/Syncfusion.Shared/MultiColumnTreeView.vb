@@ -210,6 +210,8 @@ Namespace Syncfusion.Windows.Forms.Tools.MultiColumnTreeView
                 Return IsExpanded
             End Get
             Set(value As Boolean)
+                ' As Syncfusion does: expanding a node with no children still raises BeforeExpand (callers fill it there).
+                If value AndAlso TreeView IsNot Nothing AndAlso Not TreeView.IsDisposed AndAlso Not IsExpanded AndAlso MyBase.Nodes.Count = 0 Then TreeView.RaiseBeforeExpand(Me)
                 If value Then Expand() Else Collapse()
             End Set
         End Property
@@ -449,6 +451,10 @@ Namespace Syncfusion.Windows.Forms.Tools.MultiColumnTreeView
                 into.Add(n)
                 Collect(n.Nodes, into)
             Next
+        End Sub
+
+        Friend Sub RaiseBeforeExpand(n As NodeAdv)
+            RaiseEvent BeforeExpand(Me, New TreeViewAdvCancelableNodeEventArgs(n) With {.Action = TreeViewAction.Expand})
         End Sub
 
         Friend Sub RaiseFound(n As NodeAdv)

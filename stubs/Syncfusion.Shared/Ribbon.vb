@@ -177,6 +177,12 @@ Namespace Syncfusion.Windows.Forms.Tools
             Height = 140
         End Sub
 
+        ''' With AutoSize on, the ribbon is as tall as its tab row over the selected tab's strips.
+        Public Overrides Function GetPreferredSize(proposedSize As Size) As Size
+            Dim h = If(_selected Is Nothing, 0, _selected.Panel.GetPreferredSize(New Size(Width, 0)).Height)
+            Return New Size(Width, tabStrip.Height + h)
+        End Function
+
         Friend Sub AddTab(tab As ToolStripTabItem)
             tab.Ribbon = Me
             tabStrip.Items.Add(tab)
@@ -200,6 +206,7 @@ Namespace Syncfusion.Windows.Forms.Tools
                 If _selected IsNot Nothing Then _selected.Panel.Visible = False : _selected.Checked = False
                 _selected = value
                 If value IsNot Nothing Then value.Panel.Visible = True : value.Checked = True
+                If AutoSize AndAlso Parent IsNot Nothing Then Parent.PerformLayout()
                 RaiseEvent SelectedTabItemChanged(Me, EventArgs.Empty)
             End Set
         End Property

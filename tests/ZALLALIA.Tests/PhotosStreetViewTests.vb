@@ -220,6 +220,64 @@ Public Class PhotoLayoutTests
         Assert.Contains("Table 'demo_market.no_such_table' doesn't exist", d.Messages)
         f.Close()
     End Sub
+
+    ' frmViewPicturesByQuery's grid: a click on Sort opens frmPhotoSortOrder (ini_(OUTL_ID), ShowDialog); a double-click on a
+    ' photo opens frmEditPicturesOpenOne (setPic(the cell's image), Show).
+    Private Shared Function ByQuery() As frmViewPicturesByQuery
+        Dim f As New frmViewPicturesByQuery
+        f.Show()
+        f.txtSelect.Text = "select OUTL_ID, OUTL_NAME from OUTL where OUTL_ID = 7501"
+        f.cboNroPics.SelectedItem = "2"
+        f.Button2.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub SortMovesAnOutletsPhotoDownAndRenamesTheFiles()
+        PhotoData.Setup()
+        PhotoData.Photo("7501A.JPG", 40, 30)
+        PhotoData.Photo("7501B.JPG", 60, 30)
+        Dim f = ByQuery()
+        Dim listed As String = Nothing
+        ' While the modal sort window shows: A (selected) one step down, then Save.
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim s = Application.OpenForms.OfType(Of frmPhotoSortOrder).FirstOrDefault()
+                               If s Is Nothing OrElse Not s.Visible Then Return
+                               t.Stop()
+                               listed = s.lblInfo.Text & ":" & String.Join("", s.lstPhotos.Items.Cast(Of Object))
+                               s.btnDown.PerformClick()
+                               s.btnSave.PerformClick()
+                           End Sub
+        t.Start()
+        Dim d = Dialogs.Run(Sub() TacData.Invoke(f, "DataGridView1_CellClick", f.DataGridView1, New DataGridViewCellEventArgs(f.DataGridView1.Columns("SortImagen").Index, 0)))
+        t.Dispose()
+        Assert.Empty(d.Messages)
+        Assert.Equal("2 photos:AB", listed)
+        Using a = Drawing.Image.FromFile(PhotoData.Dir & "7501A.JPG"), b = Drawing.Image.FromFile(PhotoData.Dir & "7501B.JPG")
+            Assert.Equal({60, 40}, {a.Width, b.Width}) ' the former B is now A
+        End Using
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickOnAPhotoOpensItAlone()
+        PhotoData.Setup()
+        PhotoData.Photo("7501A.JPG", 40, 30)
+        Dim f = ByQuery()
+        Dim g = f.DataGridView1
+        Dim d = Dialogs.Run(Sub() TacData.Invoke(f, "DataGridView1_CellDoubleClick", g, New DataGridViewCellEventArgs(g.Columns("Image1").Index, 0)))
+        Assert.Empty(d.Messages)
+        Dim one = Application.OpenForms.OfType(Of frmEditPicturesOpenOne).Single()
+        Assert.Same(g.Rows(0).Cells("Image1").Value, one.ImageControl1.Image)
+        one.Close()
+        ' A double-click on a cell that is not a photo opens nothing; on a photo column's header, the error is shown.
+        TacData.Invoke(f, "DataGridView1_CellDoubleClick", g, New DataGridViewCellEventArgs(g.Columns("OUTL_NAME").Index, 0))
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "DataGridView1_CellDoubleClick", g, New DataGridViewCellEventArgs(g.Columns("Image1").Index, -1)))
+        Assert.Single(d.Messages)
+        Assert.Empty(Application.OpenForms.OfType(Of frmEditPicturesOpenOne).Where(Function(x) x.Visible))
+        f.Close()
+    End Sub
 End Class
 
 ''' <summary>Uploads (FTP screen, nearby photo), the image viewer and the street-view screens.</summary>

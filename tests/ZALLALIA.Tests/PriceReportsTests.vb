@@ -224,11 +224,27 @@ Public Class PriceReportsTests
     End Function
 
     <Fact>
-    Public Sub ZonePriceChartNeedsTwoDates()
+    Public Sub ZonePriceChartDrawsTheMarketFromTheFirstToTheLastPriceDate()
         Dim f = Zones()
         Assert.Equal("Demo Market", f.TreeView1.Nodes(0).Text)
-        ' The date lists hold one row (the first and last price dates): From and To show the same date.
-        Dim d = Dialogs.Run(Sub() Invoke(f, "TreeView1_NodeMouseClick", f.TreeView1, New TreeNodeMouseClickEventArgs(f.TreeView1.Nodes(0), MouseButtons.Left, 1, 0, 0)))
+        ' The date row holds the first and the last price date: From shows the first, To the last.
+        Assert.Equal(#11/15/2026#, CDate(f.cboFrom.Text))
+        Assert.Equal(#12/1/2026 12:15:00 PM#, CDate(f.cboTO.SelectedValue))
+        Dim click = Sub() Invoke(f, "TreeView1_NodeMouseClick", f.TreeView1, New TreeNodeMouseClickEventArgs(f.TreeView1.Nodes(0), MouseButtons.Left, 1, 0, 0))
+        Dim d = Dialogs.Run(click)
+        Assert.Empty(d.Messages)
+        Dim curves = f.zg1.GraphPane.CurveList
+        ' The own brand (TERPEL) averaged per day, and a line per competitor brand, up to the last date's midnight
+        ' (the dates go to SQL without their time, so the prices later on Dec 1 stay out).
+        Dim pts = Function(name As String) String.Join(";", Enumerable.Range(0, curves(name).Points.Count).Select(Function(i) Date.FromOADate(curves(name).Points(i).X).ToString("MM-dd") & "=" & curves(name).Points(i).Y))
+        Assert.Equal("11-15=110;11-30=105", pts("Price TERPEL (2)"))
+        Assert.Equal("11-15=107", pts("MOBIL(1)"))
+        Assert.Equal("11-15=108", pts("PRIMAX(1)"))
+        Assert.Equal(#11/15/2026#.ToOADate, f.zg1.GraphPane.XAxis.Scale.Min)
+        Assert.Equal("Price Trend & Performance -  - GAS 93", f.zg1.GraphPane.Title.Text)
+        ' The same date chosen twice is refused.
+        f.cboFrom.Text = f.cboTO.Text
+        d = Dialogs.Run(click)
         Assert.Equal({"Two diferents dates must be selected!"}, d.Messages)
     End Sub
 

@@ -128,10 +128,15 @@ Public Class ThemesMigrateTests
         Dim d = Dialogs.Run(AddressOf f.Show)
         Assert.Empty(d.Messages)
         Assert.Equal("demo_market", f.MultiColumnTreeView1.Nodes(0).Text)
-        ' The stand-in tree raises no BeforeExpand on the empty root (Syncfusion does), so no tactic node is listed to tick:
-        ' the Migrate button's call for a ticked tactic is made directly.
-        d = Dialogs.Run(Sub() f.migrate("7600", "Tests", "h6 migrated", "demo_market"))
-        Assert.Empty(d.Messages)
+        ' Expanding the empty root fills the tree (folder > subfolder > tactic > outlets); tick the tactic, press Migrate.
+        Dim tac = f.MultiColumnTreeView1.Nodes(0).Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).First(Function(n) n.Text = "Tests") _
+            .Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).First(Function(n) n.Text = "h6 source").Nodes(0)
+        Assert.Equal({"h6 tactic", "7600", "7600,7601"}, {tac.Text, CStr(tac.Tag), String.Join(",", tac.Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).Select(Function(n) n.Text))})
+        tac.Checked = True
+        f.cboFolder.Text = "Tests" : f.cboSubfolder.Text = "h6 migrated"
+        d = Dialogs.Run(AddressOf f.Button5.PerformClick)
+        Assert.Equal({"Tactics have been moved..."}, d.Messages)
+        Assert.Equal(1, f.countSelectedTactics)
         Dim r = BD.queryDataTable("SELECT TACTIC_ID, TACTIC_DESC FROM TACTIC WHERE LEVEL2 = 'h6 migrated'")
         Assert.Equal(1, r.Rows.Count)
         Assert.Equal(maxId + 1, CInt(r.Rows(0)(0)))
@@ -175,6 +180,126 @@ Public Class ThemesMigrateTests
                 s(names(i)) = kept(i)
             Next
             s.Save()
+        End Try
+    End Sub
+    ' ---- Wave 5, helper h7: outlet theme, traffic theme, outlet pickers, template view, migrate tree. Rows 77xx.
+    Private Shared Sub Outlets7700()
+        AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
+        AreasData.Sql("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME, Type_Of_Operation, P1_VOL) VALUES " &
+                      "(7700, 'h7 a', 0.51, 0.5, 'TERPEL', 1, 100), (7701, 'h7 b', 0.52, 0.5, 'MOBIL', 1, 200), (7702, 'h7 c', 0.53, 0.5, 'ESSO', 1, 300), " &
+                      "(7703, 'h7 d', 0.54, 0.5, 'TEXACO', 1, 400), (7704, 'h7 e', 0.55, 0.5, 'BIOMAX', 1, 500)")
+    End Sub
+
+    ' frm_OUTL_THEME (nothing opens it): ini_(variable, FROM/WHERE, name) + Show gives 5 ranges from the variable's distinct
+    ' values and counts each outlet's tactic volume in a band; Apply (Button1) recounts with the ranges as edited.
+    <Fact>
+    Public Sub OutletThemeRangesAndBandCounts()
+        Outlets7700()
+        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, CALC_VOL) VALUES (7700, 7700, 1, 150), (7701, 7700, 1, 250), (7702, 7700, 1, 350), (7703, 7700, 1, 450), (7704, 7700, 1, 600)")
+        Dim keptTac = Utilities.New_Tactic_id, keptProd = Utilities.Active_Product
+        Try
+            Utilities.New_Tactic_id = 7700 : Utilities.Active_Product = 1
+            Dim f As New frm_OUTL_THEME
+            f.ini_("P1_VOL as Vol", " FROM OUTL where OUTL_ID between 7700 and 7704", "Volume")
+            Dim d = Dialogs.Run(AddressOf f.Show)
+            Assert.Empty(d.Messages)
+            Assert.Equal("Thematic Variable: Volume", f.Text)
+            Dim bands = Function() {f.lblRange1, f.lblRange2, f.lblRange3, f.lblRange4, f.lblRange5}.Select(Function(l) l.Text.Split(" "c)(0))
+            Assert.Equal({"500", "500", "400", "500", "300", "400", "200", "300", "100", "200"},
+                         {f.txtMinRango1, f.txtMaxRango1, f.txtMinRango2, f.txtMaxRango2, f.txtMinRango3, f.txtMaxRango3, f.txtMinRango4, f.txtMaxRango4, f.txtMinRango5, f.txtMaxRango5}.Select(Function(t) t.Text))
+            Assert.Equal({"0", "1", "1", "1", "1"}, bands()) ' 600 lies above every range
+            f.txtMaxRango1.Text = "1000"
+            f.Button1.PerformClick()
+            Assert.Equal({"1", "1", "1", "1", "1"}, bands())
+            f.Close()
+        Finally
+            Utilities.New_Tactic_id = keptTac : Utilities.Active_Product = keptProd
+            AreasData.Sql("DELETE FROM VVSR_TAC WHERE OUTL_ID BETWEEN 7700 AND 7799")
+            AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
+        End Try
+    End Sub
+    Private Shared Function TrechoRow(f As Frm_Traaffic_Theme, id As Integer) As DataGridViewRow
+        Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("Traffic_ID").Value) = id)
+    End Function
+
+    ' M20 TS_btn_Traf_Them_Create_Click: INI(map) + Show lists FLUJOS_TRECHOS with a tick column bound to Visible;
+    ' "From"/"To" write the map centre to the one ticked segment; no tick / two ticks say so.
+    <Fact>
+    Public Sub TrafficSegmentEndsAreSetFromTheMapCentre()
+        AreasData.Sql("DELETE FROM FLUJOS_TRECHOS WHERE Traffic_ID BETWEEN 7700 AND 7799")
+        AreasData.Sql("INSERT INTO FLUJOS_TRECHOS (Traffic_ID, Lat1, Lon1, Lat2, Lon2, Visible, lat, lon) VALUES (7700, 4.6, -74.1, 4.7, -74.1, 0, 4.65, -74.1), (7701, 4.6, -74.2, 4.7, -74.2, 0, 4.65, -74.2)")
+        Try
+            Dim map As New GMap.NET.WindowsForms.GMapControl With {.Position = New GMap.NET.PointLatLng(4.5, -74.05)}
+            Dim f As New Frm_Traaffic_Theme
+            f.INI(map)
+            Dim d = Dialogs.Run(AddressOf f.Show)
+            Assert.Empty(d.Messages)
+            Assert.Equal("Visible", f.DataGridView1.Columns("Selected_Item").DataPropertyName)
+            d = Dialogs.Run(AddressOf f.SST_BTN_FROM.PerformClick)
+            Assert.Equal({"Please select one row..."}, d.Messages)
+            TrechoRow(f, 7700).Cells("Selected_Item").Value = 1
+            TrechoRow(f, 7701).Cells("Selected_Item").Value = 1
+            d = Dialogs.Run(AddressOf f.SST_BTN_TO.PerformClick)
+            Assert.Equal({"Only one row should be selected..."}, d.Messages)
+            TrechoRow(f, 7701).Cells("Selected_Item").Value = 0
+            d = Dialogs.Run(Sub()
+                                f.SST_BTN_FROM.PerformClick()
+                                map.Position = New GMap.NET.PointLatLng(4.8, -74.0)
+                                f.SST_BTN_TO.PerformClick()
+                            End Sub)
+            Assert.Empty(d.Messages)
+            Assert.Equal("4.5,-74.05,4.8,-74", CStr(AreasData.Scalar("SELECT CONCAT_WS(',', Lat1, Lon1, Lat2, Lon2) FROM FLUJOS_TRECHOS WHERE Traffic_ID = 7700")))
+            Assert.Equal("4.6,-74.2,4.7,-74.2", CStr(AreasData.Scalar("SELECT CONCAT_WS(',', Lat1, Lon1, Lat2, Lon2) FROM FLUJOS_TRECHOS WHERE Traffic_ID = 7701")))
+            f.Close()
+        Finally
+            AreasData.Sql("DELETE FROM FLUJOS_TRECHOS WHERE Traffic_ID BETWEEN 7700 AND 7799")
+        End Try
+    End Sub
+
+    ' Route & save (ToolStripButton4): the route comes from GMapProviders.GoogleMap.GetDirections, which reaches no
+    ' server here (the stand-in answers ZERO_RESULTS, as offline): the program's message, no coordinates stored.
+    <Fact>
+    Public Sub TrafficRouteWithoutTheDirectionsServiceSaysSo()
+        AreasData.Sql("DELETE FROM FLUJOS_TRECHOS WHERE Traffic_ID BETWEEN 7700 AND 7799")
+        AreasData.Sql("INSERT INTO FLUJOS_TRECHOS (Traffic_ID, Lat1, Lon1, Lat2, Lon2, Visible) VALUES (7700, 4.6, -74.1, 4.7, -74.1, 1)")
+        AreasData.Sql("INSERT INTO FLUJOS (ID, TrafficID, GASOLINE_TRAFFIC) VALUES (7700, 7700, 1200)")
+        Try
+            Dim f As New Frm_Traaffic_Theme
+            f.INI(New GMap.NET.WindowsForms.GMapControl)
+            Dialogs.Run(AddressOf f.Show)
+            TrechoRow(f, 7700).Cells("Selected_Item").Value = 1
+            Dim d = Dialogs.Run(AddressOf f.ToolStripButton4.PerformClick)
+            Assert.Equal({"No route generated for traffic Id: "}, d.Messages)
+            Assert.StartsWith("FLUJOS_COORDINATES has been populated...", f.TS_StatusLabel1.Text)
+            Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM FLUJOS_COORDINATES WHERE Traffic_ID = 7700")))
+            f.Close()
+        Finally
+            AreasData.Sql("DELETE FROM FLUJOS_TRECHOS WHERE Traffic_ID BETWEEN 7700 AND 7799")
+            AreasData.Sql("DELETE FROM FLUJOS WHERE ID BETWEEN 7700 AND 7799")
+        End Try
+    End Sub
+
+    ' Old main NewComboboxToolStripMenuItem_Click: the outlet pickers list OUTL ("ID/ NAME", name alone for autocomplete);
+    ' re-sorting keeps the chosen outlet; Button1 shows the typed choice.
+    <Fact>
+    Public Sub OutletPickersListSortAndShowTheChoice()
+        Outlets7700()
+        Try
+            Dim f As New frmNewCombobox
+            Dialogs.Run(AddressOf f.Show)
+            Assert.Contains("7702/ h7 c", f.ComboBoxOri.Items.Cast(Of String))
+            Assert.True(f.ComboBoxOri.AutoCompleteCustomSource.Contains("h7 c"))
+            f.ComboBox1.SelectedValue = 7702
+            f.ComboBox3.SelectedItem = "Nombre"
+            Assert.Equal(7702, CInt(f.ComboBox1.SelectedValue))
+            Dim names = CType(f.ComboBox1.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("Nombre"))).Where(Function(n) n.StartsWith("h7 ")).ToList()
+            Assert.Equal({"h7 a", "h7 b", "h7 c", "h7 d", "h7 e"}, names)
+            f.ComboBoxOri.Text = "7702/ h7 c"
+            Dim d = Dialogs.Run(AddressOf f.Button1.PerformClick)
+            Assert.Equal({"7702/ h7 c"}, d.Messages)
+            f.Close()
+        Finally
+            AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
         End Try
     End Sub
 End Class
