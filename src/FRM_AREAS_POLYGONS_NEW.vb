@@ -1006,7 +1006,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
 
         For Each nodo As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv In nodes
 
-            If nodo.Checked And nodo.Level = 3 Then
+            If nodo.Checked And nodo.Level = 4 Then
                 Dim OULT_ID_ As Integer = BD.QueryView("Select OUTL_ID FROM AREAS Where AREA_ID=" & nodo.Tag).Rows(0)(0)
 
 

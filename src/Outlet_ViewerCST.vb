@@ -88,7 +88,7 @@ Public Class Outlet_ViewerCST
             ' 0.1 to 10 throws here, and the Catch skips the rest of Load, including creating pd.
             LA_SIZE.Value = My.Settings.TA_Distance
             FillComboBox(Producto, queryDataTable("Select Ref_Prod, Abreviacion  From PRODS Where modeled=1"), False, "")
-            Producto.SelectedValue = 1
+            Producto.SelectedValue = "1" ' FillComboBox keeps ids as text
             Me.Text = Translated_Str(Me.Text)
             Bind_Brand_Combo()
             Load_ID_Combo()
@@ -97,7 +97,7 @@ Public Class Outlet_ViewerCST
             ' and raises SelectedValueChanged, even when that id was already selected.
             EDS_ID.SelectedIndex = -1
             loading = False
-            EDS_ID.SelectedValue = selectedEDS_ID
+            EDS_ID.SelectedValue = CStr(selectedEDS_ID) ' FillComboBox keeps ids as text (Mono matches no Integer)
 
             With DataGridView1
                 .AutoResizeColumns()
@@ -471,7 +471,7 @@ Public Class Outlet_ViewerCST
             ' reads Item(21, i).
             .Columns.Insert(1, dgvImgCol)
             .Columns(1).Width = 50
-            .Columns("REF_PROD").Visible = False
+            .Columns("Ref_Prod").Visible = False ' the name as the query gives it (Mono matches column names with case)
             .Columns("Rank").Visible = False
             .Columns("ID").Visible = False
             .Columns("Brand").Visible = False

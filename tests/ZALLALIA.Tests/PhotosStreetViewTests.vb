@@ -512,3 +512,164 @@ Public Class AddressRouteTests
         j.Close()
     End Sub
 End Class
+
+''' <summary>Wave 7: media jobs no test ran (traffic assign/delete, traffic entry import/push, demographic delete,
+''' street view next/previous, photo import). Rows 8050-8099.</summary>
+<Collection("ui")>
+Public Class MediaGapTests
+    Implements IDisposable
+
+    Private ReadOnly kept As Object() = {Utilities.ApplicationEmpresaUser, Utilities.Active_TACTIC_ID, Utilities.dt_OUTL}
+
+    Public Sub New()
+        PhotoData.Setup()
+        AreasData.Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, P1_BR_NAME) VALUES " &
+                      "(8050,8050,'MG One',4.51,-74.11,1,'TERPEL'),(8051,8051,'MG Two',4.52,-74.12,1,'PRIMAX')")
+        Utilities.dt_OUTL = BD.queryDataTable("Select * From OUTL")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 8050 AND 8099")
+        AreasData.Sql("DELETE FROM FLUJOS WHERE ID BETWEEN 8050 AND 8099")
+        AreasData.Sql("DELETE FROM FLUJOS_INPUT_DATA WHERE TrafficID BETWEEN 8050 AND 8099")
+        AreasData.Sql("DELETE FROM D WHERE DMD_ID BETWEEN 8050 AND 8099")
+        Utilities.ApplicationEmpresaUser = CStr(kept(0))
+        Utilities.Active_TACTIC_ID = CInt(kept(1))
+        Utilities.dt_OUTL = CType(kept(2), DataTable)
+        PhotoData.Clear()
+    End Sub
+
+    ' M20 traffic marker click: editFlujo + Show; Assign writes the count on the site's Prim. address; a future year is refused; Delete.
+    <Fact>
+    Public Sub TrafficCountIsAssignedToItsOutletThenDeleted()
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        AreasData.Sql("INSERT INTO FLUJOS (ID, TrafficID, Nombre_OUTL, LatiY, LongX, SiteID_1, PrimSec_1, TYPE_OF_COUNT, GASOLINE_TRAFFIC, GNV_TRAFFIC, DIESEL_TRAFFIC) VALUES (8050, 8050, 'MG One', 4.51, -74.11, 8050, 1, 1, 500, 0, 40)")
+        Dim f As New frmEditTraffic
+        f.editFlujo(8050)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.txtGas.Text = "650"
+                                f.btn_Assign.PerformClick()
+                            End Sub)
+        Assert.Equal({"Traffic(s) has been assigned..."}, d.Messages)
+        Dim r = BD.queryDataTable("SELECT ADDRESS1_TRAFFIC, DSL_ADR1_AADT_TRAFF, ADDRESS2_TRAFFIC FROM OUTL WHERE OUTL_ID = 8050").Rows(0)
+        Assert.Equal({650.0, 40.0, 0.0}, r.ItemArray.Select(Function(v) CDbl(If(IsDBNull(v), 0, v))))
+        f.txtCurrentYEAR.Text = CStr(Now.Year + 1)
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "txtCurrentYEAR_TextChanged", f.txtCurrentYEAR, EventArgs.Empty))
+        Assert.Equal({"El año no puede ser mayor QUE EL AÑO CORRIENTE"}, d.Messages)
+        d = Dialogs.Run(Sub() f.Button2.PerformClick(), answer:=DialogResult.Yes)
+        Assert.Equal({"Are you sure you want to delete this traffic count?", "Traffic count successfully Deleted!!!!"}, d.Messages)
+        Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM FLUJOS WHERE ID = 8050")))
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    ' M20 DataEntryToolStripMenuItem_Click: Show; "Import from markers" adds the marker under the territory; "Assign" averages the counts
+    ' onto the marker; "Traffic to OUTL" (no clean) fills the outlet's Sec. address from it.
+    <Fact>
+    Public Sub TrafficEntryImportsMarkersAveragesThemAndPushesThemToOutlets()
+        AreasData.Sql("INSERT INTO FLUJOS (ID, TrafficID, Nombre_OUTL, StreetName, SiteID_1, PrimSec_1, GASOLINE_TRAFFIC, GNV_TRAFFIC, DIESEL_TRAFFIC) VALUES (8051, 8051, 'MG One', 'Calle 8', 8050, 2, 300, 10, 20)")
+        Dim f As New Frm_Traffic_Entry
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.TS_CBO_TERRITORY.Text = "97"
+                                f.tsbImportFromMarker.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim r = BD.queryDataTable("SELECT TCT_NUM, SiteID_1, StreetName, PrimSec_1 FROM FLUJOS_INPUT_DATA WHERE TrafficID = 8051").Rows(0)
+        Assert.Equal({"97", "8050", "Calle 8", "2"}, r.ItemArray.Select(Function(v) CStr(v)))
+        ' The day's counts, as entered in the grid: "Assign" (no reset) puts their average on the marker.
+        AreasData.Sql("UPDATE FLUJOS_INPUT_DATA SET GASOLINE_TRAFFIC = 420, DSL_TRAFFIC = 30, GNV_TRAFFIC = 11, USE_IN_AVG = 1 WHERE TrafficID = 8051")
+        d = Dialogs.Run(Sub() f.tsbAssignTraffic.PerformClick(), answer:=DialogResult.No)
+        Assert.Equal({"You want to set the traffic data to zero from markers? ", "Assigned"}, d.Messages)
+        d = Dialogs.Run(Sub() f.tsbTrafficToOUTL.PerformClick(), answer:=DialogResult.No)
+        Assert.Equal({"You want to clean all the traffic data from OUTL? ", "Assigned"}, d.Messages)
+        r = BD.queryDataTable("SELECT ADDRESS2_TRAFFIC, CNG_ADDR2_TRAFF, DSL_ADR2_AADT_TRAFF FROM OUTL WHERE OUTL_ID = 8050").Rows(0)
+        Assert.Equal({420.0, 11.0, 30.0}, r.ItemArray.Select(Function(v) CDbl(v)))
+        ' A count whose marker is gone: Assign refuses and lists it.
+        AreasData.Sql("INSERT INTO FLUJOS_INPUT_DATA (ID, TCT_NUM, TrafficID, GASOLINE_TRAFFIC, USE_IN_AVG) VALUES (8099, 97, 8099, 1, 1)")
+        d = Dialogs.Run(Sub() f.tsbAssignTraffic.PerformClick())
+        Assert.StartsWith("There are ", Assert.Single(d.Messages))
+        Assert.Contains(CType(f.GridGroupingControl1.DataSource, DataTable).Rows.Cast(Of DataRow), Function(x) CInt(x("TrafficID")) = 8099)
+        Assert.Equal(420.0, CDbl(AreasData.Scalar("SELECT GASOLINE_TRAFFIC FROM FLUJOS WHERE ID = 8051")))
+        f.Close()
+    End Sub
+
+    ' M20 DEMOGRAPHICS marker click: editDMD + Show; Delete removes the point and closes (no confirm).
+    <Fact>
+    Public Sub DemographicPointIsDeleted()
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        Utilities.Active_TACTIC_ID = 1
+        AreasData.Sql("INSERT INTO D (DMD_ID, TYPE_OF_D, TACTIC_ID, POPULATION_CNT) VALUES (8050, 0, 0, 5)")
+        Dim f As New FrmEditDemographic
+        f.editDMD("8050")
+        f.Show()
+        Dialogs.Run(Sub() TacData.Invoke(f, "Button2_Click", f.Delete_Btn, EventArgs.Empty)) ' Handles Delete_Btn.Click; answers "Deleted!!!!"
+        Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM D WHERE DMD_ID = 8050")))
+        If Not f.IsDisposed Then f.Close()
+    End Sub
+
+    ' M20 StreetviewToolStripMenuItem_Click: ini_ + Show; Next/Prev step to the neighbouring OUTL_ID.
+    <Fact>
+    Public Sub StreetViewStepsToTheNextAndPreviousOutlet()
+        Dim f As New NewStreet_View
+        f.ini_(4.51F, -74.11F, 8050)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                TacData.Invoke(f, "NextToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Assert.Equal("View for Outlet: 8051 - MG Two", f.Text)
+        Assert.Equal({4.52F, -74.12F}, {f._Latitude, f._Longitude})
+        TacData.Invoke(f, "PrevToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal("View for Outlet: 8050 - MG One", f.Text)
+        Assert.Equal({4.51F, -74.11F}, {f._Latitude, f._Longitude})
+        f.Close()
+    End Sub
+
+    ' frm_SurveyReport "Street View": ini_ + Show; Next/Prev move the panorama's position to the neighbouring outlet
+    ' (Mono's WebBrowser has no page, so each Run_View reports the missing Document, as on opening).
+    <Fact>
+    Public Sub GoogleStreetViewStepsToTheNextAndPreviousOutlet()
+        Dim g As New FrmStreetViewGoogle
+        g.ini_(4.51F, -74.11F, 8050)
+        Dim d = Dialogs.Run(Sub()
+                                g.Show()
+                                g.TS_MI_NEXT.PerformClick()
+                            End Sub)
+        Assert.Equal({"Object reference not set to an instance of an object"}, d.Messages.Distinct())
+        Assert.Equal({4.52F, -74.12F}, {g._Latitudes, g._Longitudes})
+        Dialogs.Run(Sub() g.TS_MI_PREV.PerformClick())
+        Assert.Equal({4.51F, -74.11F}, {g._Latitudes, g._Longitudes})
+        g.Close()
+    End Sub
+
+    ' M20 PhotoToolStripMenuItem_Click, then Import: the chosen JPG (what Selectfile fills) goes resized into the next free letter,
+    ' the source is deleted; a file that is not a JPG is refused.
+    <Fact>
+    Public Sub ImportedPhotoTakesTheNextFreeLetter()
+        PhotoData.Photo("8050A.JPG", 40, 30)
+        PhotoData.Photo("new.jpg", 2048, 1536)
+        IO.File.WriteAllText(PhotoData.Dir & "notes.txt", "x")
+        PhotoData.UploadPath("/photos/")
+        Dim f As New MyPhotos1
+        Dim d = Dialogs.Run(Sub()
+                                f.iniID(8050, Nothing)
+                                f.Show()
+                                For i = 1 To 18 : TacData.Invoke(f, "Timer1_Tick", Nothing, EventArgs.Empty) : Next ' the scan Load starts
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(MyPhotos1).GetField("files", flags).SetValue(f, New String() {PhotoData.Dir & "new.jpg", Nothing})
+        GetType(MyPhotos1).GetField("filesCount", flags).SetValue(f, 1)
+        d = Dialogs.Run(Sub() f.Upload(PhotoData.Dir & "new.jpg"))
+        Assert.Equal({"Please change the file name to one without this characters ' "" /", "File Uploaded"}, d.Messages) ' "/" of a Linux path: a warning only
+        Using b As New Drawing.Bitmap(PhotoData.Dir & "8050B.JPG")
+            Assert.Equal({1024, 768}, {b.Width, b.Height})
+        End Using
+        Assert.False(IO.File.Exists(PhotoData.Dir & "new.jpg"))
+        GetType(MyPhotos1).GetField("files", flags).SetValue(f, New String() {PhotoData.Dir & "notes.txt", Nothing})
+        d = Dialogs.Run(Sub() f.Upload(PhotoData.Dir & "notes.txt"))
+        Assert.Equal({"Please change the file name to one without this characters ' "" /", "THERE IS A FILE THAT IS NOT AN IMAGE"}, d.Messages)
+        f.Close()
+    End Sub
+End Class

@@ -399,3 +399,267 @@ Public Class PolygonsTests
         f.Close()
     End Sub
 End Class
+
+''' <summary>Wave 7: area jobs not run before (outlets 8001-8003, area 8001 holding 8001/8002, highway 8000-8001).</summary>
+<Collection("ui")>
+Public Class AreaJobsTests
+    Implements IDisposable
+
+    Private Shared Sub Make()
+        TacData.Planner()
+        Clean()
+        QuadData.Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, JEFE_ZONA_ID, P1_BR_NAME, P1_OFFR_ANS, P1_VOL) VALUES " &
+            "(8001,8001,'J Centre',3.060,-76.490,1,1,'TERPEL',1,100),(8002,8002,'J Near',3.065,-76.490,1,1,'PRIMAX',1,500),(8003,8003,'J Mid',3.075,-76.490,2,2,'TEXACO',1,600)")
+        For Each t In {"VVSR_TAC", "VVSR"}
+            QuadData.Sql("INSERT INTO " & t & " (OUTL_ID, " & If(t = "VVSR_TAC", "TACTIC_ID, ", "") & "Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE) VALUES " &
+                "(8001," & If(t = "VVSR_TAC", "0,", "") & "1,'TERPEL','J Centre',1,3.06,-76.49,1000,1000,1000,1),(8002," & If(t = "VVSR_TAC", "0,", "") & "1,'PRIMAX','J Near',1,3.065,-76.49,500000,500000,10000,1)")
+        Next
+        QuadData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (8001, 8001, 1, 'J Area', 'Polygons', 'J Tests', 0)")
+        QuadData.Sql("INSERT INTO AREAS_COORDINATES (SeqNum, Lat, Lon, Area_ID) VALUES (1,3.055,-76.495,8001),(2,3.070,-76.495,8001),(3,3.070,-76.485,8001),(4,3.055,-76.485,8001)")
+        QuadData.Sql("UPDATE AREAS SET Bounds = ST_PolygonFromText('POLYGON((3.055 -76.495,3.070 -76.495,3.070 -76.485,3.055 -76.485,3.055 -76.495))') WHERE AREA_ID = 8001")
+        Utilities.Active_Product = 1
+        Utilities.dt_OUTL = BD.queryDataTable("Select * From OUTL")
+    End Sub
+
+    Private Shared Sub Clean()
+        For Each t In {"OUTL", "VVSR_TAC", "VVSR", "AREAS_OUTL", "HIGHWAY_OUTL"}
+            QuadData.Sql("DELETE FROM " & t & " WHERE OUTL_ID BETWEEN 8000 AND 8049")
+        Next
+        For Each t In {"AREAS", "AREAS_COORDINATES", "AREAS_OUTL"}
+            QuadData.Sql("DELETE FROM " & t & " WHERE AREA_ID BETWEEN 8000 AND 8049")
+        Next
+        QuadData.Sql("DELETE FROM HIGHWAY_OUTL WHERE HIGHWAY_ID BETWEEN 8000 AND 8049")
+        QuadData.Sql("DELETE FROM HIGHWAY_OUTL WHERE HIGHWAY_ID IN (SELECT HIGHWAY_ID FROM HIGHWAY WHERE NAME = 'J Road')")
+        QuadData.Sql("DELETE FROM HIGHWAY WHERE HIGHWAY_ID BETWEEN 8000 AND 8049 OR NAME = 'J Road'")
+        QuadData.Sql("DELETE FROM FLUJOS WHERE ID BETWEEN 8000 AND 8049")
+        QuadData.Sql("DELETE FROM CR WHERE FR_OUTL_ID BETWEEN 8000 AND 8049")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clean()
+        Utilities.Active_TACTIC_ID = 0 : Utilities._AppID = 0
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    Private Shared Function Walk(n As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdvCollection) As IEnumerable(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv)
+        Return n.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).SelectMany(Function(x) {x}.Concat(Walk(x.Nodes)))
+    End Function
+
+    ' FRM_AREAS_POLYGONS_NEW (M20 TS_DD_AreasPoly_display_Click): Load with no area ticked asks for one; "Set colour" then
+    ' Load draws the ticked area in that colour; "Centre" centres the map; traffic counts inside; network classification.
+    <Fact>
+    Public Sub AreasScreenColoursDrawsCentresCountsTrafficAndClassifiesTheArea()
+        Make()
+        QuadData.Sql("INSERT INTO FLUJOS (ID, LatiY, LongX) VALUES (8001, 3.06, -76.49), (8002, 3.10, -76.49)")
+        For Each k In {"FOLDER.PNG", "SUBFOLDER.PNG", "FOLDER_OPEN.PNG", "SUBFOLDER_OPEN.PNG", "DORVANEXLogo.PNG"}
+            If Not Utilities.photoList.Images.ContainsKey(k) Then Utilities.photoList.Images.Add(k, New Drawing.Bitmap(16, 16))
+        Next
+        Dim map = QuadData.Map(), before = Utilities.polygons.Polygons.Count, marks = Utilities.objects.Markers.Count
+        Dim f As New FRM_AREAS_POLYGONS_NEW
+        f.INI(map, Nothing, Utilities.photoList)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.TS_btn_LOAD.PerformClick()
+                            End Sub)
+        Assert.Equal({"Please select at least one region."}, d.Messages)
+        GetType(FRM_AREAS_POLYGONS_NEW).GetField("Clicked_Polygon_Node", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 8001)
+        f.ColorPickerButton1.SelectedColor = Drawing.Color.Orange
+        TacData.Invoke(f, "SetColorToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim alpha = CInt(f.TS_CBO_TRANSPARENCY.ComboBox.SelectedValue)
+        Assert.Equal("#FFA500", CStr(QuadData.Scalar("SELECT Color FROM AREAS WHERE AREA_ID = 8001")))
+        Dim area = Walk(f.MultiColumnTreeView1.Nodes).Single(Function(n) CStr(n.Tag) = "8001")
+        area.Checked = True
+        Try
+            d = Dialogs.Run(Sub() f.TS_btn_LOAD.PerformClick())
+            Assert.Empty(d.Messages)
+            Assert.Equal(before + 1, Utilities.polygons.Polygons.Count)
+            Dim p = Utilities.polygons.Polygons.Last()
+            Assert.Equal("J Area", p.Name)
+            Assert.Equal(Drawing.Color.FromArgb(alpha, Drawing.Color.Orange).ToArgb(), CType(p.Fill, Drawing.SolidBrush).Color.ToArgb())
+        Finally
+            While Utilities.polygons.Polygons.Count > before : Utilities.polygons.Polygons.RemoveAt(before) : End While
+            While Utilities.objects.Markers.Count > marks : Utilities.objects.Markers.RemoveAt(marks) : End While
+        End Try
+        TacData.Invoke(f, "CenterAreaInMapToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Assert.Equal(3.0625, map.Position.Lat, 3)
+        Assert.Equal(-76.49, map.Position.Lng, 3)
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "UpdateFlujosToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Assert.Equal({"1 Traffic counts were found within Area 8001"}, d.Messages)
+        ' Area of outlet 8001: area averages 250500 real / 5500 location; 8001 (1000/1000) is below both: blue.
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "NetworkClassificationToolStripMenuItem_Click_1", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Assert.Equal("Blue", CStr(QuadData.Scalar("SELECT Color FROM AREAS WHERE AREA_ID = 8001")))
+        f.Close()
+    End Sub
+    Private Shared Function Ids(c As ComboBox) As List(Of String)
+        Return c.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("ID"))).ToList()
+    End Function
+
+    ' OUTLET_REVIEW (M20 OutReviewToolStripMenuItem_Click): choosing a brand lists that brand's outlets; "zone manager"
+    ' lists the managers instead, and a manager lists the outlets of the zone.
+    <Fact>
+    Public Sub OutletReviewListsTheOutletsOfTheChosenBrandOrZoneManager()
+        Make()
+        Dim f As New OUTLET_REVIEW
+        Dim d = Dialogs.Run(Sub()
+                                f.setselectedEDS_ID(8001)
+                                f.iniID(8001, Nothing)
+                                f.Show()
+                                f.cbo_Brand.SelectedIndex = f.cbo_Brand.FindStringExact("PRIMAX")
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim ids = AreaJobsTests.Ids(f.Cbo_OUTL_ID)
+        Assert.Contains("8002", ids)
+        Assert.DoesNotContain("8001", ids)
+        d = Dialogs.Run(Sub()
+                            f.Marca.Checked = False
+                            f.cbo_Brand.SelectedIndex = f.cbo_Brand.FindStringExact("South")
+                        End Sub)
+        Assert.Empty(d.Messages)
+        Assert.Contains("North", f.cbo_Brand.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("Display"))))
+        ids = AreaJobsTests.Ids(f.Cbo_OUTL_ID)
+        Assert.Contains("8003", ids)
+        Assert.DoesNotContain("8002", ids)
+        f.Close()
+    End Sub
+
+    ' Frm_Create_HiWay_Boundary (M20 TS_BTN_CREATE_BUFFER_Click) "Create area": the named highway takes the outlets inside
+    ' the buffer polygon; the same name again, not replaced, changes nothing.
+    <Fact>
+    Public Sub HighwaySavesTheOutletsInsideTheBufferAndKeepsAnExistingName()
+        Make()
+        QuadData.Sql("INSERT INTO HIGHWAY (HIGHWAY_ID, NAME) VALUES (8000, 'J Old Road')")
+        Dim kept = Utilities.polygonHighway
+        Utilities.polygonHighway = New GMap.NET.WindowsForms.GMapPolygon(New List(Of GMap.NET.PointLatLng) From {
+            New GMap.NET.PointLatLng(3.055, -76.495), New GMap.NET.PointLatLng(3.07, -76.495), New GMap.NET.PointLatLng(3.07, -76.485), New GMap.NET.PointLatLng(3.055, -76.485), New GMap.NET.PointLatLng(3.055, -76.495)}, "hw")
+        Dim f As New Frm_Create_HiWay_Boundary
+        f.ini_(QuadData.Map())
+        Try
+            Dialogs.Run(AddressOf f.Show)
+            AnswerInputBox("J Road")
+            Dim d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick())
+            Assert.Equal({"Finished"}, d.Messages)
+            ' (Its id is the next after the highest; other runs may hold higher ones, so it is found by name.)
+            Dim linked = "SELECT GROUP_CONCAT(OUTL_ID ORDER BY OUTL_ID) FROM HIGHWAY_OUTL WHERE HIGHWAY_ID = (SELECT HIGHWAY_ID FROM HIGHWAY WHERE NAME = 'J Road')"
+            Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
+            AnswerInputBox("J Road")
+            d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.No)
+            Assert.Equal({"this highway already exist, You want to replace it? J Road"}, d.Messages)
+            Assert.Equal(1L, CLng(QuadData.Scalar("SELECT COUNT(*) FROM HIGHWAY WHERE NAME = 'J Road'")))
+            Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
+        Finally
+            Utilities.polygonHighway = kept
+            f.Close()
+        End Try
+    End Sub
+
+    ''' <summary>Types text into Mono's InputBox (a plain Form with a TextBox) and presses OK, once.</summary>
+    Private Shared Sub AnswerInputBox(text As String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType Is GetType(Form) AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               f.Controls.OfType(Of TextBox).First().Text = text
+                               f.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
+    End Sub
+
+    ' FRM_RUN_PZ (old main TSB_CREATE_PZS_Click) "One site model": an outlet id that is not a number is refused.
+    <Fact>
+    Public Sub OneSitePriceModelNeedsANumericOutlet()
+        TacData.Planner()
+        Dim f As New FRM_RUN_PZ
+        Dialogs.Run(AddressOf f.Show)
+        AnswerInputBox("abc")
+        Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
+        Assert.Equal({"Input Must be numeric"}, d.Messages)
+        f.Close()
+    End Sub
+    ' FRM_AREAS_POLYGONS_NEW "Rename" (InputBox) renames the clicked area and reloads the tree; a blank name is ignored.
+    ' "Filter" saves the outlet filter of that area.
+    <Fact>
+    Public Sub AreasScreenRenamesTheAreaAndSavesItsOutletFilter()
+        Make()
+        For Each k In {"FOLDER.PNG", "SUBFOLDER.PNG", "FOLDER_OPEN.PNG", "SUBFOLDER_OPEN.PNG", "DORVANEXLogo.PNG"}
+            If Not Utilities.photoList.Images.ContainsKey(k) Then Utilities.photoList.Images.Add(k, New Drawing.Bitmap(16, 16))
+        Next
+        Dim s = ZALLALIA.My.MySettings.Default, filter = s.OUTL_FILTER
+        Dim f As New FRM_AREAS_POLYGONS_NEW
+        f.INI(QuadData.Map(), Nothing, Utilities.photoList)
+        Try
+            Dialogs.Run(AddressOf f.Show)
+            GetType(FRM_AREAS_POLYGONS_NEW).GetField("Clicked_Polygon_Node", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 8001)
+            AnswerInputBox("   ")
+            Dim d = Dialogs.Run(Sub() TacData.Invoke(f, "TSM_RENAME_Click", Nothing, EventArgs.Empty))
+            Assert.Empty(d.Messages)
+            Assert.Equal("J Area", CStr(QuadData.Scalar("SELECT Area_Name FROM AREAS WHERE AREA_ID = 8001")))
+            AnswerInputBox("J Renamed")
+            d = Dialogs.Run(Sub() TacData.Invoke(f, "TSM_RENAME_Click", Nothing, EventArgs.Empty))
+            Assert.Equal("J Renamed", CStr(QuadData.Scalar("SELECT Area_Name FROM AREAS WHERE AREA_ID = 8001")))
+            Assert.Equal("J Renamed", Walk(f.MultiColumnTreeView1.Nodes).Single(Function(n) CStr(n.Tag) = "8001").Text)
+            TacData.Invoke(f, "FilterAreaToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+            Assert.EndsWith("AREAS_OUTL.AREA_ID =8001)", s.OUTL_FILTER)
+        Finally
+            s.OUTL_FILTER = filter : s.Save()
+            f.Close()
+        End Try
+    End Sub
+    ' Outlet_ViewerCST (M20 logo action "Outlet Review", models other than LAGAS/NAGAS): setselectedEDS_ID + iniID + Show
+    ' lists the outlets within the trade-area radius (5 miles of CR; 8003 is 8 away) with the area average row.
+    <Fact>
+    Public Sub OutletViewerListsTheTradeAreaWithinTheRadius()
+        Make()
+        QuadData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES (8003,0,1,'TEXACO','J Mid',2,3.075,-76.49,600,600,600,600,1)")
+        QuadData.Sql("UPDATE VVSR_TAC SET OPER_VOL = CALC_VOL WHERE OUTL_ID BETWEEN 8001 AND 8003")
+        QuadData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (8001,8001,0,0,0),(8001,8002,0,1,1),(8001,8003,0,8,8)")
+        Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Distance}, unit = s.TA_UNIT
+        s.TA_Source = 1 : s.TA_Distance = 5 : s.TA_UNIT = "MILES"
+        ' Photos come from the photo web server: a closed local port here, so none is found.
+        Dim photos = Utilities.Photos_Dir : Utilities.Photos_Dir = "http://127.0.0.1:9/"
+        Dim f As New Outlet_ViewerCST
+        Try
+            Dim d = Dialogs.Run(Sub()
+                                    f.setselectedEDS_ID(8001)
+                                    f.iniID(8001, QuadData.Map())
+                                    f.Show()
+                                End Sub)
+            Assert.Empty(d.Messages)
+            Dim names = QuadData.Column(f.DataGridView1, "NAME")
+            Assert.Equal({"J Centre", "J Near", "T. Area"}, names.OrderBy(Function(x) x))
+            Assert.StartsWith("8001 / STORE:", f.Text)
+        Finally
+            s.TA_Source = CInt(kept(0)) : s.TA_Distance = kept(1) : s.TA_UNIT = unit : s.Save()
+            Utilities.Photos_Dir = photos
+            f.Close()
+        End Try
+    End Sub
+    ' frm_Quad_Rank_List (M20 TS_BTN_QuadRank_Click) "Map" on the row under the mouse centres the map on that outlet.
+    <Fact>
+    Public Sub QuadRankListCentresTheMapOnTheRowUnderTheMouse()
+        Make()
+        QuadData.Sql("UPDATE OUTL SET CLIENT_ANS = 1 WHERE OUTL_ID BETWEEN 8001 AND 8003")
+        QuadData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES " &
+                     "(8001,8001,1,'TERPEL','J Centre',1,100,100,100,100,1),(8002,8001,1,'PRIMAX','J Near',1,500,500,100,500,1),(8003,8001,1,'TEXACO','J Mid',2,600,600,900,600,1)")
+        Dim map = QuadData.Map()
+        Dim f As New frm_Quad_Rank_List
+        Dim d = Dialogs.Run(Sub()
+                                f.ini("8001", "", map)
+                                f.Show()
+                                f.CBO_TM.ComboBox.Text = ""
+                                f.cboProducts.ComboBox.SelectedIndex = f.cboProducts.ComboBox.FindStringExact("GAS & DSL")
+                                f.TS_RUN.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim row = QuadData.Column(f.DataGridView1, "DORVANEX ID").IndexOf("8003")
+        TacData.Invoke(f, "dataGridView_CellMouseEnter", f.DataGridView1, New DataGridViewCellEventArgs(0, row))
+        d = Dialogs.Run(Sub() TacData.Invoke(f, "MapaToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Assert.Equal(3.075, map.Position.Lat, 3)
+        Assert.Equal(-76.49, map.Position.Lng, 3)
+        f.Close()
+    End Sub
+End Class

@@ -294,3 +294,224 @@ Public Class QueryReportsTests
         End Try
     End Sub
 End Class
+
+''' <summary>Frm_NewQuery's save-as, syntax check, grid save and map selection: outlets and queries 795x.</summary>
+<Collection("ui")>
+Public Class NewQueryMoreTests
+    Implements IDisposable
+
+    Private ReadOnly savedUser As String = Utilities.ApplicationEmpresaUser
+    Private ReadOnly savedOutl As DataTable = Utilities.dt_OUTL
+
+    Public Sub New()
+        TacData.Planner()
+        Clear()
+        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME, P1_BR_NAME, LATY_NUM, LONX_NUM) values (7950, 7950, 'NQ one', 'TERPEL', 4.61, -74.1), (7951, 7951, 'NQ two', 'TERPEL', 4.62, -74.1)")
+    End Sub
+
+    Private Shared Sub Clear()
+        BD.QueryDelete("delete from OUTL where OUTL_ID between 7950 and 7999")
+        BD.QueryDelete("delete from QUERIES where Name like 'NQ 795%'")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Clear()
+        Utilities.ApplicationEmpresaUser = savedUser
+        Utilities.dt_OUTL = savedOutl
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    Private Shared Function Query(where As String) As Frm_NewQuery
+        Dim f As New Frm_NewQuery
+        Dialogs.Run(Sub() f.Show())
+        f.Select_str_RT.Text = "OUTL_ID, OUTL_NAME" : f.FROM_STR_RT.Text = "OUTL" : f.Where_str.Text = where
+        Return f
+    End Function
+
+    ''' <summary>Types text into Mono's InputBox (a plain Form with a TextBox) and presses OK, once.</summary>
+    Private Shared Sub AnswerInputBox(text As String)
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType Is GetType(Form) AndAlso x.Visible)
+                               If f Is Nothing Then Return
+                               t.Stop()
+                               f.Controls.OfType(Of TextBox).First().Text = text
+                               f.DialogResult = DialogResult.OK
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsStoresTheQueryThenSaveUpdatesIt()
+        Dim f = Query("OUTL_ID = 7950")
+        AnswerInputBox("NQ 7950 saved")
+        Dim d = Dialogs.Run(Sub() f.TS_Mnu_SAVE_AS.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal("QUERY : NQ 7950 saved", f.Text)
+        Dim id = CInt(TacData.Scalar("select ID from QUERIES where Name='NQ 7950 saved'"))
+        Assert.Equal(id, CInt(TacData.Scalar("select max(ID) from QUERIES"))) ' max+1
+        Assert.Equal("OUTL_ID, OUTL_NAME|OUTL|OUTL_ID = 7950", CStr(TacData.Scalar("select concat(`select`, '|', `from`, '|', `where`) from QUERIES where ID=" & id)))
+        f.Where_str.Text = "OUTL_ID = 7951"
+        d = Dialogs.Run(Sub() f.TS_Mnu_Save.PerformClick()) ' now saved over
+        Assert.Empty(d.Messages)
+        Assert.Equal("OUTL_ID = 7951", CStr(TacData.Scalar("select `where` from QUERIES where ID=" & id)))
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsWithoutANameSaysSo()
+        Dim f = Query("")
+        Dim n = CInt(TacData.Scalar("select count(*) from QUERIES"))
+        AnswerInputBox("")
+        Dim d = Dialogs.Run(Sub() f.TS_Mnu_SAVE_AS.PerformClick())
+        Assert.Equal({"Please do not leave this field empty."}, d.Messages)
+        Assert.Equal(n, CInt(TacData.Scalar("select count(*) from QUERIES")))
+    End Sub
+
+    <Fact>
+    Public Sub SyntaxCheckSaysOkayOrNamesTheError()
+        Dim f = Query("OUTL_ID = 7950")
+        Dim d = Dialogs.Run(Sub() f.TS_Mnu_SyntaxT.PerformClick())
+        Assert.Equal({"Syntax is okay"}, d.Messages)
+        f.Select_str_RT.Text = "OUTL_ID, NQ_NO_COL"
+        d = Dialogs.Run(Sub() f.TS_Mnu_SyntaxT.PerformClick())
+        Assert.Equal({"Unknown column 'NQ_NO_COL' in 'SELECT'"}, d.Messages) ' BD's query shows the server's error and returns no table: no "okay"
+    End Sub
+
+    <Fact>
+    Public Sub SaveTableWritesTheEditedCellBackToTheQueriedTable()
+        Utilities.ApplicationEmpresaUser = "DORVANEX" ' the company's users have "Save Table"
+        Dim f = Query("OUTL_ID = 7950")
+        Dim d = Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
+        Assert.Empty(d.Messages)
+        f.DataGridView1.Rows(0).Cells("OUTL_NAME").Value = "NQ edited"
+        d = Dialogs.Run(Sub() f.TS_MENUItem_SAVE_TABLE.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Equal("Table Has been saved...", f.TS_StatusLabel1.Text)
+        Assert.Equal("NQ edited", CStr(TacData.Scalar("select OUTL_NAME from OUTL where OUTL_ID=7950")))
+        Assert.Equal("NQ two", CStr(TacData.Scalar("select OUTL_NAME from OUTL where OUTL_ID=7951")))
+    End Sub
+
+    <Fact>
+    Public Sub ShowSelectionPutsTheTickedOutletsOnTheMap()
+        Utilities.dt_OUTL = BD.queryDataTable("select * from OUTL")
+        Dim f = Query("OUTL_ID between 7950 and 7951")
+        f.Orderby_str.Text = "OUTL_ID"
+        Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
+        f.TS_CKBX_GEO.Checked = True ' "Georeference": the tick column and the map menu
+        Dim n = Utilities.Outlet_Overlay.Markers.Count
+        Try
+            Dim d = Dialogs.Run(Sub() Invoke(f, "ShowToolStripMenuItem_Click", Nothing, EventArgs.Empty), answer:=DialogResult.No)
+            Assert.Equal({"At least one row must be selected to display the respective(s) logos"}, d.Messages)
+            f.DataGridView1.Rows(1).Cells("Selected_Item").Value = 1
+            d = Dialogs.Run(Sub() Invoke(f, "ShowToolStripMenuItem_Click", Nothing, EventArgs.Empty), answer:=DialogResult.No) ' keep the map's logos
+            Assert.Equal({"Do you wish to clear the existing map logos?", "Outlet/Stores have been plotted..."}, d.Messages)
+            Assert.Equal(n + 1, Utilities.Outlet_Overlay.Markers.Count)
+            Dim m = Utilities.Outlet_Overlay.Markers(n)
+            Assert.Equal("OUTLET|7951|0", CStr(m.Tag))
+            Assert.Equal(4.62, m.Position.Lat, 4)
+        Finally
+            While Utilities.Outlet_Overlay.Markers.Count > n : Utilities.Outlet_Overlay.Markers.RemoveAt(n) : End While
+        End Try
+    End Sub
+
+    ''' <summary>The area query generator (frmQueryGeneratorProd) on outlet 7950, as FRM_AREAS_POLYGONS_NEW presets it (From OUTL).</summary>
+    Private Shared Function AreaQuery() As frmQueryGeneratorProd
+        Dim f As New frmQueryGeneratorProd
+        f.FROM_STR_RT.Text = "OUTL" : f.Where_str.Text = "OUTL_ID = 7950"
+        Dialogs.Run(Sub() f.Show())
+        f.Select_str_RT.Text = "OUTL_ID, OUTL_NAME"
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub AreaQueryIsSavedAsThenSavedOverButNotBefore()
+        Dim f = AreaQuery()
+        Dim d = Dialogs.Run(Sub() Invoke(f, "SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty)) ' not yet saved
+        Assert.Equal({"You cannot make changes in this query"}, d.Messages)
+        AnswerInputBox("NQ 7952 area")
+        d = Dialogs.Run(Sub() Invoke(f, "SaveAsToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Assert.Equal("QUERY : NQ 7952 area", f.Text)
+        f.Where_str.Text = "OUTL_ID = 7951"
+        d = Dialogs.Run(Sub() Invoke(f, "SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Assert.Equal("OUTL|OUTL_ID = 7951", CStr(TacData.Scalar("select concat(`from`, '|', `where`) from QUERIES where Name='NQ 7952 area'")))
+    End Sub
+
+    <Fact>
+    Public Sub AreaQueryGridEditIsSavedToTheTable()
+        Dim f = AreaQuery()
+        Dim d = Dialogs.Run(Sub() Invoke(f, "PictureBox1_Click", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        f.DataGridView1.Rows(0).Cells("OUTL_NAME").Value = "NQ area edit"
+        d = Dialogs.Run(Sub() Invoke(f, "ToolStripMenuItem2_Click", Nothing, EventArgs.Empty)) ' "Save Table"
+        Assert.Empty(d.Messages)
+        Assert.Equal("Table Has been saved...", CType(Ctl(f, "TS_StatusLabel1"), ToolStripItem).Text)
+        Assert.Equal("NQ area edit", CStr(TacData.Scalar("select OUTL_NAME from OUTL where OUTL_ID=7950")))
+    End Sub
+
+    <Fact>
+    Public Sub NewSiteSearchWritesTheTacticAndOutletScriptsForTheTickedRows()
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        Dim keep = ZALLALIA.My.MySettings.Default.SettingPermissFolder
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "nss7954_" & Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(dir)
+        ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir
+        Try
+            Dim f = Query("OUTL_ID = 7950")
+            f.Select_str_RT.Text = "OUTL_ID, 'Calle 1' as ADDRESS, 1 as BARRIER, 'Cund' as Departamento, 'Bogota' as Municipio, 900 as GASOLINE_TRAFFIC, 'n/a' as DIESEL_TRAFFIC, LATY_NUM, LONX_NUM"
+            Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
+            f.TS_CKBX_GEO.Checked = True
+            f.DataGridView1.Rows(0).Cells("Selected_Item").Value = 1
+            Dim d = Dialogs.Run(Sub() Invoke(f, "NewSiteSearchToolStripMenuItem_Click", Nothing, EventArgs.Empty)) ' no template row on the seed
+            Assert.Equal({"The New Site Search Template is empty. Please populate it before running this option."}, d.Messages)
+            BD.QueryInsert("insert into OUTL_TEMPLATE (OUTL_ID, Plantilla_NAME, P1_BR_NAME) values (7954, 'NEW SITE SEARCH', 'TERPEL')")
+            Dim o = CInt(TacData.Scalar("select max(OUTL_ID) from (select OUTL_ID from OUTL union select OUTL_ID from OUTL_TAC) t")) + 1
+            Dim t = CInt(TacData.Scalar("select max(TACTIC_ID) from TACTIC")) + 1
+            d = Dialogs.Run(Sub() Invoke(f, "NewSiteSearchToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+            Assert.Equal({"get new msgbox"}, d.Messages)
+            Dim tac = IO.File.ReadAllLines(dir & "NSS_TACTIC " & Utilities.Market_Name & ".csv")
+            Assert.Equal({"Replace Into TACTIC (UserID, TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2) Values ", "(" & Utilities.ApplicationUserID & ", " & t & ", 'NSS_" & o & "', 'NewSiteSearch','NSS'),"}, tac)
+            Dim outl = IO.File.ReadAllLines(dir & "NSS_OUTL_TAC " & Utilities.Market_Name & ".csv")
+            Assert.Equal(2, outl.Length)
+            Assert.StartsWith(" Insert Into OUTL_TAC (", outl(0))
+            Assert.EndsWith("OUTL_ID,TACTIC_ID, LONX_NUM, LATY_NUM) Values ", outl(0))
+            Assert.EndsWith("," & o & "," & t & ",-74.1,4.61),", outl(1))
+            Assert.Contains("'Calle 1',", outl(1)) ' the grid's address, traffic and barrier
+            Assert.Contains("900, ", outl(1)) : Assert.Contains("NULL, ", outl(1)) ' a traffic that is not a number
+            Assert.Contains("'TERPEL',", outl(1)) ' the template's own values
+        Finally
+            BD.QueryDelete("delete from OUTL_TEMPLATE where OUTL_ID = 7954")
+            ZALLALIA.My.MySettings.Default.SettingPermissFolder = keep
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub InsertOutletFromARowPutsItAtTheMapCentre()
+        Utilities.ApplicationEmpresaUser = "DORVANEX"
+        Dim map As New GMapControl With {.Position = New PointLatLng(4.63, -74.05)}
+        Dim f = Query("OUTL_ID = 7950")
+        f.INI(map) ' as the main window's Query opens it
+        Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
+        Invoke(f, "dataGridView_CellMouseEnter", f.DataGridView1, New DataGridViewCellEventArgs(0, 0))
+        Dim d = Dialogs.Run(Sub() Invoke(f, "InsertNewOutletstoreToolStripMenuItem_Click", Nothing, EventArgs.Empty)) ' no coordinates in the grid
+        Assert.Equal({"This function requires LATY_NUM and LONX_NUM to be part of the DGV..."}, d.Messages)
+        f.Select_str_RT.Text = "OUTL_ID, 'NQ 7955 addr' as Address, 'MOBIL' as Brand, LATY_NUM, LONX_NUM"
+        Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
+        Dim id = CInt(TacData.Scalar("select max(ID) from OUTL")) + 1
+        Dim n = Utilities.Outlet_Overlay.Markers.Count
+        Try
+            d = Dialogs.Run(Sub() Invoke(f, "InsertNewOutletstoreToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+            Assert.Empty(d.Messages)
+            Assert.Equal("Outlet/Store " & id & " was added successfully", f.TS_StatusLabel1.Text)
+            Assert.Equal(id & " MOBIL MOBIL 4.63 -74.05", String.Join(" ", BD.QueryView("select OUTL_ID, P1_BR_NAME, P2_BR_NAME, LATY_NUM, LONX_NUM from OUTL where Address='NQ 7955 addr'").Rows(0).ItemArray))
+            Assert.Equal("OUTLET|" & id & "|" & n, CStr(Utilities.Outlet_Overlay.Markers(n).Tag))
+        Finally
+            BD.QueryDelete("delete from OUTL where Address='NQ 7955 addr'")
+            While Utilities.Outlet_Overlay.Markers.Count > n : Utilities.Outlet_Overlay.Markers.RemoveAt(n) : End While
+        End Try
+    End Sub
+End Class
