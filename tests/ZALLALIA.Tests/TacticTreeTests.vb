@@ -45,7 +45,7 @@ Public Class TacticTreeTests
         t.Start()
     End Sub
 
-    Private Shared Function TacNode(f As TACTIC_MAIN, tag As String) As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv
+    Friend Shared Function TacNode(f As TACTIC_MAIN, tag As String) As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv
         Dim all As New List(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv)
         Dim walk As Action(Of IEnumerable) = Sub(ns)
                                                  For Each n As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv In ns
@@ -57,7 +57,7 @@ Public Class TacticTreeTests
     End Function
 
     ''' <summary>TACTIC_MAIN on the tactic's node, its tactic menu set as a right click sets it.</summary>
-    Private Shared Function MainOn(tactic As Integer) As TACTIC_MAIN
+    Friend Shared Function MainOn(tactic As Integer) As TACTIC_MAIN
         Dim f As New TACTIC_MAIN
         Dialogs.Run(Sub() f.Show())
         Application.DoEvents()
@@ -314,32 +314,11 @@ Public Class TacticMainJobsTests
         Next
     End Sub
 
-    Private Shared Function Node(f As TACTIC_MAIN, tag As String) As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv
-        Dim all As New List(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv)
-        Dim walk As Action(Of IEnumerable) = Sub(ns)
-                                                 For Each n As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv In ns
-                                                     all.Add(n) : walk(n.Nodes)
-                                                 Next
-                                             End Sub
-        walk(f.MultiColumnTreeView1.Nodes)
-        Return all.First(Function(n) CStr(n.Tag) = tag AndAlso n.Level = 4)
-    End Function
-
-    Private Shared Function MainOn(tactic As Integer) As TACTIC_MAIN
-        Dim f As New TACTIC_MAIN
-        Dialogs.Run(Sub() f.Show())
-        Application.DoEvents()
-        Dim n = Node(f, CStr(tactic))
-        f.MultiColumnTreeView1.SelectedNode = n
-        Invoke(f, "MCTV_DORVANEX_RightClick_Handle", n)
-        Return f
-    End Function
-
     <Fact>
     Public Sub RunIsRefusedWhileLockedAndUnlockClearsTheLock()
         TacData.Tactic(7900, "TT run lock", 7900)
         BD.QueryUpdate("update SETTINGS set RUNNNG_TACTIC=1")
-        Dim f = MainOn(7900)
+        Dim f = TacticTreeTests.MainOn(7900)
         Dim d = Dialogs.Run(Sub() Invoke(f, "ToolStripButton4_Click", Nothing, EventArgs.Empty), answer:=DialogResult.Yes)
         Assert.Equal(2, d.Messages.Count)
         Assert.Equal("Do you want to run TT run lock", d.Messages(0))
@@ -347,7 +326,7 @@ Public Class TacticMainJobsTests
         Invoke(f, "ToolStripButton3_Click_1", Nothing, EventArgs.Empty) ' Unlock
         Assert.Equal(0, CInt(TacData.Scalar("select RUNNNG_TACTIC from SETTINGS")))
         ' Run from the menu on an outlet node.
-        f.MultiColumnTreeView1.SelectedNode = Node(f, "7900").Nodes(0)
+        f.MultiColumnTreeView1.SelectedNode = TacticTreeTests.TacNode(f, "7900").Nodes(0)
         d = Dialogs.Run(Sub() Invoke(f, "EjecutarToolStripMenuItem_Click", Nothing, EventArgs.Empty))
         Assert.Equal({"Must select a tactic node"}, d.Messages)
     End Sub
@@ -356,7 +335,7 @@ Public Class TacticMainJobsTests
     Public Sub DistanceFlushDeletesTheTacticsDistances()
         TacData.Tactic(7910, "TT flush", 7910) : TacData.Tactic(7911, "TT flush other", 7911)
         BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) values (7910, 7910, 1, 1.5), (7910, 1, 7910, 1.2), (7911, 7911, 1, 1.1)")
-        Dim f = MainOn(7910)
+        Dim f = TacticTreeTests.MainOn(7910)
         Dim d = Dialogs.Run(Sub() Invoke(f, "DistanceFlushToolStripMenuItem_Click", Nothing, EventArgs.Empty))
         Assert.Equal({"Done"}, d.Messages)
         Assert.Equal(0, CInt(TacData.Scalar("select count(*) from CR where TACTIC_ID=7910")))
@@ -366,7 +345,7 @@ Public Class TacticMainJobsTests
     <Fact>
     Public Sub SetAsDefaultViewStoresTheTactic()
         TacData.Tactic(7920, "TT default view")
-        Dim f = MainOn(7920)
+        Dim f = TacticTreeTests.MainOn(7920)
         Dim d = Dialogs.Run(Sub() Invoke(f, "SetAsDefaultViewToolStripMenuItem_Click", Nothing, EventArgs.Empty))
         Assert.Empty(d.Messages)
         Assert.Equal(7920, CInt(TacData.Scalar("select MAIN_TACTIC_ID from SETTINGS")))
