@@ -137,6 +137,26 @@ Public Class CoreTests
     End Sub
 
     <Fact>
+    Public Sub SaveKeepsTheSettingsThatWereNotChanged()
+        Dim s = ZALLALIA.My.MySettings.Default
+        s.Reload()
+        Dim names = s.Properties.Cast(Of System.Configuration.SettingsProperty).Select(Function(p) p.Name).Where(Function(n) n <> "RO_FORM").ToList()
+        Dim before = names.ToDictionary(Function(n) n, Function(n) $"{n}={s(n)}")
+        Dim ro = s.RO_FORM
+        s.Reload() ' nothing read before the save, as at the start
+        Try
+            s.RO_FORM = "2" ' one setting changed, as FrmStart.doIniJP1 does
+            s.Save()
+            Assert.All(names, Sub(n) Assert.Equal(before(n), $"{n}={s(n)}")) ' in memory
+            s.Reload()
+            Assert.All(names, Sub(n) Assert.Equal(before(n), $"{n}={s(n)}")) ' and in user.config
+        Finally
+            s.RO_FORM = ro
+            s.Save()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TranslationEditedInALanguageIsSaved()
         Market.UseDemo()
         Utilities.Model = "LAGAS"
