@@ -170,3 +170,12 @@ INSERT INTO DEMO_MARKET.TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_MARKET', 1,
 -- Price screens (issue 16): the fuels priced in PRICE (PRODUCT_ID = PROD) and the client brand of the price zones.
 INSERT INTO DEMO_MARKET.PRICE_PRODS (REF_PROD, ABREVIATION, ACTIVE, PROD, DESCRIPTION) VALUES (1, 'GAS 93', 1, 1, 'GASOLINE 93'), (4, 'DSL', 1, 4, 'DIESEL');
 INSERT INTO DEMO_MARKET.ZONES_SETTINGS (CLIENT_NAME) VALUES ('TERPEL');
+-- Main window and login (issue 25), on the local-server path: 'survey' (password 'survey') is a Survey-edition
+-- (APP_ID 4) user of company DEMO on DEMO_JAPAN; 'jpmulti' (password 'jpmulti', company DORVANEX) has two JPCST
+-- models, DEMO_JAPAN and a second entry for it, so the model step and Switch Market show.
+USE DORVANEX_USERS;
+INSERT INTO INFO_ (ID_, Name_, name_Display, SOURCE_, UID_, PWD_, PORT_) VALUES (25, 'DEMO_JAPAN', 'Demo Japan (copy)', '127.0.0.1', 'root', '', '3306');
+INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login, user_password, timebomb, user_last_save, user_email) VALUES
+  (25, 1, 'Survey User', 0, 'DEMO', 'survey', 'c3VydmV5', 900000, NOW(), 'survey@example.com'),
+  (26, 1, 'Japan Multi User', 0, 'DORVANEX', 'jpmulti', 'anBtdWx0aQ==', 900000, NOW(), 'jpmulti@example.com');
+INSERT INTO USERS_MODEL (USER_ID, MODEL_ID, APP_ID) VALUES (25, 3, 4), (26, 3, 1), (26, 25, 1);

@@ -14,8 +14,8 @@ Public Module BD
     Public erroresCount As Integer
     Public gServer As Integer = 1 'define si el servidor profesional o el casero
     ''' <summary>
-    ''' Overwrites all five settings with the set chosen by gServer. Any value other than 0 or 1
-    ''' leaves the current settings as they are.
+    ''' Overwrites all five settings with the set chosen by gServer (2, Local: the settings' DefaultBD*).
+    ''' Any other value leaves the current settings as they are.
     ''' </summary>
     Sub INI1()
         Select Case gServer
@@ -33,6 +33,8 @@ Public Module BD
                 UID = "DORVANEX_REMOTE"
                 PWD = "<DB_PASSWORD>"
                 PORT = "3306"
+            Case 2
+                ChangeBD("DORVANEX_USERS", My.Settings.DefaultBDsource, My.Settings.DefaultBDUID, My.Settings.DefaultBDpwd, My.Settings.DefaultBDport)
         End Select
     End Sub
 

@@ -75,7 +75,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         Dim suma As DataTable = Nothing
         ' Str always writes a period as the decimal separator whatever the Windows culture, which
         ' keeps the coordinates valid in the SQL text.
-        suma = BD.queryDataTable("Select round(Avg(MED_HH_INC_AMT),0),round(avg(HSEHLD_CNT),0), round(POpulation_CNT,0), round(avg(AUTO_CNT),0) From D Where " _
+        suma = BD.queryDataTable("Select round(Avg(MED_HH_INC_AMT),0),round(avg(HSEHLD_CNT),0), round(avg(POpulation_CNT),0), round(avg(AUTO_CNT),0) From D Where " _
                                    & "(GETDISTANCE(" & Str(point_lat) & "," & Str(Point_lng) & ",LATY_NUM,LONX_NUM)/ 1.609344*1000) < 50 " _
                                    & "and MED_HH_INC_AMT>0 and DMD_ID<>'" & MySqlHelper.EscapeString(Demographic_ToEstimate) & "';")
 

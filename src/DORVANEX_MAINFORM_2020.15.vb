@@ -13,7 +13,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             Exit Sub
         End If
 
-        If MessageBox.Show("Are you sure you want to close " & Market_Name & " and exit the application?", "Exit", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        If MessageBox.Show("Are you sure you want to close " & Market_Name & " and exit the application?", "Exit", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes OrElse (versionUnregister AndAlso Not app_for_JPsurvey) Then
             INI1()
 
             If LoggedId > 0 Then

@@ -59,7 +59,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Else
                             If Market_Name.ToUpper() = "DORTAVEX" Then
                                 Me.frmOpenForm = New frmGASluanda_Survey
-                                frmOpenForm.iniID(Outlet_Clicked)
+                                frmOpenForm.iniID(Outlet_Clicked, DORVANEXMap)
                                 frmOpenForm.Show(Me)
                             Else
                                 Dim myform = New frmOnePAGER()

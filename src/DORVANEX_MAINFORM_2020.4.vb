@@ -370,7 +370,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     TSBtn_DrawStaticmap.Visible = False
                     Traffic_Demog.Visible = False
                     TSB_DISTANCE.Visible = False
-                    TSB_GETPOI.Visible = False
+                    If ApplicationEmpresaUser = "DORVANEX" Then TSB_GETPOI.Visible = False
                     Clear_Distance_TS_btn.Visible = False
                     TSB_LOCATION_INFO.Visible = False
                     TRADEAREA.Visible = False

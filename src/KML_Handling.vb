@@ -407,7 +407,7 @@ Module KML_Handling
                     Case "LineString"
                         KML_Overlay.Routes.Add(New GMap.NET.WindowsForms.GMapRoute(pts, name))
                     Case Else
-                        KML_Overlay.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerGoogle(pts(0), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green) With {.ToolTipText = name})
+                        KML_Overlay.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerGoogle(pts(0), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green) With {.ToolTipText = name, .Tag = "KML|" & KML_Overlay.Markers.Count})
                 End Select
                 n += 1
             Next

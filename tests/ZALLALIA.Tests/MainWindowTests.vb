@@ -296,4 +296,117 @@ Public Class MainWindowTests
         Assert.DoesNotContain(d.Messages, Function(x) x.StartsWith("Are you sure"))
         Assert.True(TypeOf left Is Date, String.Join(";", d.Messages))
     End Sub
+
+    ' Issue 25 ---------------------------------------------------------------------------------------------------
+
+    ''' <summary>The licence check stays in force: answered No at the exit question, the unregistered window still closes
+    ''' and writes the leaving time (a window still open after 5 s is recorded and closed).</summary>
+    <Fact>
+    Public Sub UnregisteredWindowClosesWhateverTheExitAnswer()
+        Dim f = Login("demo")
+        Dim stayed = False
+        Dim t As New Timer With {.Interval = 5000}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               For Each m In Application.OpenForms.OfType(Of DORVANEX_MAINFORM_2020).ToList()
+                                   stayed = True : Utilities.swtiching_markets = True : m.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.No, closeTypes:={"frmLicense"})
+        t.Dispose()
+        Assert.Contains("Are you sure you want to close Demo Market and exit the application?", d.Messages)
+        Assert.False(stayed)
+        Assert.True(TypeOf BD.QueryView("select FechaSalida from DORVANEX_USERS.LOGGED where ID=" & Utilities.LoggedId).Rows(0)(0) Is Date)
+    End Sub
+
+    ''' <summary>A Survey-edition (APP_ID 4) user of a company other than DORVANEX opens Demo Japan with its stores.</summary>
+    <Fact>
+    Public Sub SurveyEditionOfAnotherCompanyOpensTheMainWindow()
+        Dim f = Login("survey", localServer:=True)
+        Dim title = "", stores = 0
+        WhenLoaded(Sub(m)
+                       title = m.Text
+                       stores = Utilities.Outlet_Overlay.Markers.Count
+                       m.Close()
+                   End Sub)
+        Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.Yes)
+        Assert.Contains("ANALYZER SURVEY 2021 -- Demo Japan", title)
+        Assert.True(stores >= 4, String.Join(";", d.Messages))
+    End Sub
+
+    ''' <summary>Local mode, several models: Switch Market, then the other model opens (the users query runs against
+    ''' DORVANEX_USERS again).</summary>
+    <Fact>
+    Public Sub SwitchMarketInLocalModeOpensTheNextModel()
+        S.Last_Session_Zoom = "15" ' a new user takes this machine's settings (empty on a fresh Mono machine)
+        Dim f = Login("jpmulti", localServer:=True)
+        Dialogs.Run(AddressOf f.Login1)
+        f.cboProducts.SelectedIndex = 0 ' Analyzer: both models
+        Dim titles As New List(Of String)
+        For Each model In {3, 25}
+            f.cboModels.SelectedValue = model
+            WhenLoaded(Sub(m)
+                           titles.Add(m.Text)
+                           If model = 3 Then Item(Of ToolStripItem)(m, "TS_SWITCH_MKT").PerformClick() Else m.Close()
+                       End Sub)
+            Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.Yes)
+            Assert.DoesNotContain("Error at login", d.Messages)
+        Next
+        Assert.Equal(2, titles.Count)
+        Assert.Equal(25, CInt(BD.QueryView("select ModelID from DORVANEX_USERS.LOGGED where ID=" & Utilities.LoggedId).Rows(0)(0)))
+    End Sub
+
+    ''' <summary>Outlet menu Data, market DORTAVEX with RO_FORM 2 (LAGAS, Analyzer, before version 11): the survey form opens
+    ''' on the clicked outlet.</summary>
+    <Fact>
+    Public Sub DortavexDataMenuOpensTheSurveyForm()
+        Dim keep As Object() = {Utilities.Model, Utilities._AppID, Utilities.Version1, Utilities.version_RO_FORM, Utilities.Market_Name}
+        Try
+            Market.UseDemo()
+            Utilities.Model = "LAGAS" : Utilities._AppID = 1 : Utilities.Version1 = 10 : Utilities.version_RO_FORM = 2 : Utilities.Market_Name = "DORTAVEX"
+            Dim m As New DORVANEX_MAINFORM_2020
+            GetType(DORVANEX_MAINFORM_2020).GetField("Outlet_Clicked", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(m, "1")
+            Dim d = Dialogs.Run(Sub() CallProtected(m, "DataToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+            Assert.True(Application.OpenForms.OfType(Of frmGASluanda_Survey).Any(), String.Join(";", d.Messages))
+        Finally
+            Utilities.Model = keep(0) : Utilities._AppID = keep(1) : Utilities.Version1 = keep(2) : Utilities.version_RO_FORM = keep(3) : Utilities.Market_Name = keep(4)
+        End Try
+    End Sub
+
+    ''' <summary>A KML point loaded on the map, clicked with action KML (DORVANEX, AppID 1), becomes an OUTL row.</summary>
+    <Fact>
+    Public Sub KmlPointClickedWithActionKmlAddsAnOutlet()
+        Dim m = OpenJapan()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "h25.kml")
+        IO.File.WriteAllText(file, "<kml xmlns=""http://www.opengis.net/kml/2.2""><Document><Placemark><name>KML Store 25</name>" &
+                             "<Point><coordinates>141.36,43.065,0</coordinates></Point></Placemark></Document></kml>")
+        Try
+            Utilities.KML_Overlay.Markers.Clear()
+            KML_Handling.Load_KML(m.DORVANEXMap, file)
+            Utilities.ApplicationEmpresaUser = "DORVANEX"
+            Item(Of ToolStripComboBox)(m, "cboLogoAction").Text = "KML"
+            Dim d = Dialogs.Run(Sub() CallProtected(m, "DORVANEXMap_OnMarkerClick", Utilities.KML_Overlay.Markers(0), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+            Assert.Contains("KML Marker data inserted in OUTL...", d.Messages)
+            Assert.Equal(43.065, CDbl(BD.QueryView("select LATY_NUM from OUTL where OUTL_NAME='KML Store 25'").Rows(0)(0)))
+        Finally
+            BD.QueryUpdate("delete from OUTL where OUTL_NAME='KML Store 25'")
+            Utilities.KML_Overlay.Markers.Clear()
+        End Try
+    End Sub
+
+    ''' <summary>Populate (demographic menu): the point gets the mean population of its neighbours, 100 and 300 give 200.</summary>
+    <Fact>
+    Public Sub PopulateGivesTheMeanPopulationOfTheNeighbours()
+        Market.UseDemo()
+        BD.QueryInsert("insert into D (DMD_ID, LATY_NUM, LONX_NUM, POPULATION_CNT, MED_HH_INC_AMT) values (2501, 4.6, -74.1, 0, 0), (2502, 4.6001, -74.1, 100, 5), (2503, 4.6, -74.1001, 300, 5)")
+        Try
+            Dim m As New DORVANEX_MAINFORM_2020
+            GetType(DORVANEX_MAINFORM_2020).GetField("Demographic_ToEstimate", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(m, "2501")
+            CallProtected(m, "ToolStripMenuItem1_Click", Nothing, EventArgs.Empty)
+            Assert.Equal(200.0, CDbl(BD.QueryView("select POPULATION_CNT from D where DMD_ID=2501").Rows(0)(0)))
+        Finally
+            BD.QueryUpdate("delete from D where DMD_ID in (2501, 2502, 2503)")
+        End Try
+    End Sub
 End Class
