@@ -170,3 +170,7 @@ INSERT INTO DEMO_MARKET.TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_MARKET', 1,
 -- Price screens (issue 16): the fuels priced in PRICE (PRODUCT_ID = PROD) and the client brand of the price zones.
 INSERT INTO DEMO_MARKET.PRICE_PRODS (REF_PROD, ABREVIATION, ACTIVE, PROD, DESCRIPTION) VALUES (1, 'GAS 93', 1, 1, 'GASOLINE 93'), (4, 'DSL', 1, 4, 'DIESEL');
 INSERT INTO DEMO_MARKET.ZONES_SETTINGS (CLIENT_NAME) VALUES ('TERPEL');
+-- C-store sheet (issue 27): the store types its STORE_TYPE combo lists (3 is a convenience store, which opens that sheet).
+INSERT INTO DEMO_MARKET.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
+  ('STORE_TYPE', 0, 'Not Qualifies', 'Not Qualifies', 'No califica', ''), ('STORE_TYPE', 1, 'Variety', 'Variety', 'Variedad', ''),
+  ('STORE_TYPE', 2, 'QSR', 'QSR', 'Comida rapida', ''), ('STORE_TYPE', 3, 'Convenience', 'Convenience', 'Tienda', '');

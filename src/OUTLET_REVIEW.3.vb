@@ -155,7 +155,10 @@ Partial Public Class OUTLET_REVIEW
                 ds = BD.queryDataSet(Query)
                 With Me.DataGridView1
                     .Columns.Clear()
+                    Dim sizeMode = .AutoSizeColumnsMode ' Mono's DataGridView fails sizing cells while it binds
+                    .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
                     .DataSource = ds.Tables(0)
+                    .AutoSizeColumnsMode = sizeMode
                 End With
 
                 For I = 0 To DataGridView1.ColumnCount - 1
@@ -166,7 +169,7 @@ Partial Public Class OUTLET_REVIEW
                 With Me.DataGridView1
                     .Columns(0).Width = 50
                     .Columns(1).Width = 70
-                    .Columns("REF_PROD").Visible = False
+                    .Columns("ref_prod").Visible = False ' the name as the query gives it (Mono matches column names with case)
                     .Columns("Rank").Visible = False
 
                     ' Only columns 6 to 15 are coloured by comparison with the average. The volume
@@ -175,7 +178,7 @@ Partial Public Class OUTLET_REVIEW
                     For J = 2 To 16
                         If J < 2 Or J > 5 Then
                             If J <> 16 Then
-                                For I = 0 To DataGridView1.Rows.Count - 1 Step 2
+                                For I = 0 To DataGridView1.Rows.Count - 2 Step 2 ' each row with the one below it (the new-entry row has none)
                                     ' Only the outlet's own row is coloured. Red means it is below
                                     ' the area average, blue above it and black equal, with empty
                                     ' cells counted as 0.

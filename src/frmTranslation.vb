@@ -122,6 +122,7 @@ Public Class frmTranslation
                 ' RowCount - 2 skips the blank new-row placeholder, since this grid allows adding
                 ' rows. The other grids disallow adding rows and loop to RowCount - 1.
                 For i = 0 To DataGridView1.RowCount - 2
+                    If IsDBNull(DataGridView1.Rows(i).Cells("changed").Value) Then Continue For ' an empty row Mono adds when the new row is typed in (never marked)
                     ' An ID above 0 means an existing row, so it is updated. An empty or 0 ID
                     ' means a row the user added, so it is inserted. The update branch resets
                     ' "changed" to 0 first, so the insert test below cannot fire on the same row.
@@ -140,6 +141,7 @@ Public Class frmTranslation
                 Next
             Else
                 For i = 0 To DataGridView1.RowCount - 2
+                    If IsDBNull(DataGridView1.Rows(i).Cells("changed").Value) Then Continue For ' an empty row Mono adds when the new row is typed in (never marked)
                     If DataGridView1.Rows(i).Cells("changed").Value = 1 And NZ(DataGridView1.Rows(i).Cells(0).Value, 0) > 0 Then
 
                         BD.QueryUpdate("update DORVANEX_GENERIC_TBLS.HELP_LA set TEXTO='" & Esc(DataGridView1.Rows(i).Cells(1).Value) & "'," & Lang & "='" & Esc(DataGridView1.Rows(i).Cells(2).Value) & "' where ID=" & DataGridView1.Rows(i).Cells(0).Value)
@@ -164,6 +166,7 @@ Public Class frmTranslation
         Else
 
             For i = 0 To DataGridView1.RowCount - 2
+                If IsDBNull(DataGridView1.Rows(i).Cells("changed").Value) Then Continue For ' an empty row Mono adds when the new row is typed in (never marked)
                 If DataGridView1.Rows(i).Cells("changed").Value = 1 And NZ(DataGridView1.Rows(i).Cells(0).Value, 0) > 0 Then
 
                     BD.QueryUpdate("update TRANSLATIONS set TEXTO='" & Esc(DataGridView1.Rows(i).Cells(1).Value) & "'," & Lang & "='" & Esc(DataGridView1.Rows(i).Cells(2).Value) & "' where ID=" & DataGridView1.Rows(i).Cells(0).Value)

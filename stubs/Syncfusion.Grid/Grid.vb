@@ -911,7 +911,7 @@ Namespace Syncfusion.Windows.Forms.Grid
                 Dim c = CInt(k >> 32) = 1, i = CInt(k And &HFFFFFFFFL)
                 SetHidden(c, i, True)
             Next
-            For Each kv In sizes
+            For Each kv In sizes.ToList() ' SetSize stores into sizes
                 If CInt(kv.Key >> 32) = 1 Then SetSize(True, CInt(kv.Key And &HFFFFFFFFL), kv.Value)
             Next
         End Sub
@@ -1099,7 +1099,7 @@ Namespace Syncfusion.Windows.Forms.Grid
                 Return RowTemplate.Height
             End Get
             Set(value As Integer)
-                RowTemplate.Height = value
+                RowTemplate.Height = Math.Max(value, If(DefaultCellStyle.Font, Font).Height + 4) ' Mono draws no text in a cell lower than its font
                 Model.DefaultRowHeight = value
             End Set
         End Property
