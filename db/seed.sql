@@ -52,6 +52,28 @@ INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY
 INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
   ('TYPE_OF_D', 0, 'Residential', 'Residential', 'Residencial', ''), ('TYPE_OF_D', 1, 'Commercial', 'Commercial', 'Comercial', ''),
   ('TYPE_OF_COUNT', 0, 'Manual', 'Manual', 'Manual', ''), ('TYPE_OF_COUNT', 1, 'Automatic', 'Automatic', 'Automatico', '');
+-- Lookups of the LA survey's rating and layout lists (frmLAGAS_2Tabs, frmOnePAGERNorth), named as the forms'
+-- own lists name them; code 0 is the "none" entry an empty column selects.
+INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
+  ('Evaluacion', 0, 'N/A', 'None', 'N/A', ''), ('Evaluacion', 1, 'Inferior', 'Inferior', 'Inferior', ''),
+  ('Evaluacion', 2, '< Avg', '< Avg', 'Debajo Prom', ''), ('Evaluacion', 3, 'Avg', 'Avg', 'Promedio', ''),
+  ('Evaluacion', 4, '> Avg', '> Avg', 'Mejor Prom', ''), ('Evaluacion', 5, 'Superior', 'Superior', 'Superior', ''),
+  ('LOT', 0, 'None', 'None', 'Ningun', ''), ('LOT', 1, '< 20M', '< 20M', '< 20M', ''), ('LOT', 2, '21-30M', '21-30M', '21-30M', ''),
+  ('LOT', 3, '31-40M', '31-40M', '31-40M', ''), ('LOT', 4, '41-60M', '41-60M', '41-60M', ''), ('LOT', 5, '61-100M', '61-100M', '61-100M', ''),
+  ('LOT', 6, '> 100M', '> 100M', '> 100M', ''),
+  ('FORECOURT_LAYOUT', 0, 'N/A', 'N/A', 'N/A', ''), ('FORECOURT_LAYOUT', 1, 'Other', 'Other', 'Otro', ''),
+  ('FORECOURT_LAYOUT', 2, 'Four Square', 'Four Square', 'Four Square', ''), ('FORECOURT_LAYOUT', 3, 'Toll', 'Toll', 'Peaje', ''),
+  ('Disposicion_Islas1', 0, 'N/A', 'N/A', 'N/A', ''), ('Disposicion_Islas1', 1, 'Parallel', 'Parallel', 'Paralelo', ''),
+  ('Disposicion_Islas1', 2, 'Four Square', 'Four Square', 'Four Square', ''), ('Disposicion_Islas1', 3, 'SS SG', 'SS SG', 'SS SG', ''),
+  ('Disposicion_Islas1', 4, 'DS SG', 'DS SG', 'DS SG', ''), ('Disposicion_Islas1', 5, 'Other', 'Other', 'Otro', ''),
+  ('PAYMENT_LOCATION', 0, 'N/A', 'N/A', 'N/A', ''), ('PAYMENT_LOCATION', 1, 'Island', 'Island', 'Isla', ''),
+  ('PAYMENT_LOCATION', 2, 'T-C', 'T-C', 'T-C', ''), ('PAYMENT_LOCATION', 3, 'Booth', 'Booth', 'Caseta', ''),
+  ('TYPE_PUMP', 0, 'N/A', 'N/A', 'N/A', ''),
+  ('PROMOCIONES', 0, 'N/A', 'N/A', 'N/A', ''), ('PROMOCIONES', 1, 'Inferior', 'Inferior', 'Inferior', ''),
+  ('PROMOCIONES', 2, 'Avg', 'Avg', 'Promedio', ''), ('PROMOCIONES', 3, 'Superior', 'Superior', 'Superior', ''),
+  ('CST_PRICE', 0, 'N/A', 'None', 'N/A', ''), ('CST_PRICE', 1, 'Inferior', 'Inferior', 'Inferior', ''),
+  ('CST_PRICE', 2, '< Avg', '< Avg', 'Debajo Prom', ''), ('CST_PRICE', 3, 'Avg', 'Avg', 'Promedio', ''),
+  ('CST_PRICE', 4, '> Avg', '> Avg', 'Mejor Prom', ''), ('CST_PRICE', 5, 'Superior', 'Superior', 'Superior', '');
 INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english, Spanish, thematic) VALUES ('OUTL.P1_VOL', 'OUTL.P1_VOL', 'Gasoline volume', 'Volumen gasolina', 1);
 -- Brand summary of the seed outlets (quads list brands from it).
 INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('TERPEL', 1, 2), ('PRIMAX', 1, 1), ('BIOMAX', 1, 1), ('TEXACO', 1, 1), ('MOBIL', 1, 1),
