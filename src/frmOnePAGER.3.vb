@@ -61,7 +61,7 @@ Partial Public Class frmOnePAGER
                         ' An empty Tag means the combo is not bound to a column. A null value
                         ' selects 0.
                         If comboBCGa.Tag <> "" Then
-                            comboBCGa.SelectedValue = Convert.ToString(IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))) ' FillComboBox keeps ids as text (Mono matches no number)
+                            comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                         End If
                     End If
 
@@ -76,11 +76,11 @@ Partial Public Class frmOnePAGER
                             ' The dr2 value is selected first only so that its display text can go
                             ' into the tooltip. The dr value is then restored, so the form shows
                             ' dr.
-                            comboBCGa.SelectedValue = Convert.ToString(dr2(comboBCGa.Tag))
+                            comboBCGa.SelectedValue = dr2(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
                         ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
-                        comboBCGa.SelectedValue = Convert.ToString(IIf(IsDBNull((dr(comboBCGa.Tag))), 0, (dr(comboBCGa.Tag))))
+                        comboBCGa.SelectedValue = IIf(IsDBNull((dr(comboBCGa.Tag))), 0, (dr(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Color.Blue
                     End If
 

@@ -22,10 +22,10 @@ Partial Public Class frm_OnePG_CST
                     If View.Count > 0 Then
                         FillComboBox(comboBCGa, View.ToTable, False, "")
                         If comboBCGa.Tag <> "" Then
-                            comboBCGa.SelectedValue = Convert.ToString(IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))) ' FillComboBox keeps ids as text (Mono matches no number)
+                            comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
                         End If
                     End If
-                    comboBCGa.SelectedValue = Convert.ToString(dr.Item(comboBCGa.Tag))
+                    comboBCGa.SelectedValue = dr.Item(comboBCGa.Tag)
                     comboBCGa.ForeColor = Color.Black
                 End If
             ElseIf TypeOf ctl Is ComboBox Then

@@ -40,10 +40,10 @@ Partial Public Class frm_OnePG_PREV_YR
                             Call Utilities.FillComboBox(comboBCGa, dv.ToTable, False, "")
 
                             If comboBCGa.Tag <> "" Then
-                                comboBCGa.SelectedValue = Convert.ToString(IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))) ' FillComboBox keeps ids as text (Mono matches no number)
+                                comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                             End If
                         End If
-                        comboBCGa.SelectedValue = Convert.ToString(dr(comboBCGa.Tag))
+                        comboBCGa.SelectedValue = dr(comboBCGa.Tag)
 
                         comboBCGa.ForeColor = Color.Black
                         ' NZ maps DBNull to 0, so null and 0 count as equal and are not marked.
@@ -53,10 +53,10 @@ Partial Public Class frm_OnePG_PREV_YR
                             Else
                                 ' Selecting the dr2 value briefly gives the tooltip its display
                                 ' text; the next line restores the dr value.
-                                comboBCGa.SelectedValue = Convert.ToString(dr2(comboBCGa.Tag))
+                                comboBCGa.SelectedValue = dr2(comboBCGa.Tag)
                                 ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                             End If
-                            comboBCGa.SelectedValue = Convert.ToString(IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag)))
+                            comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                             comboBCGa.ForeColor = Color.Blue
                         End If
                     End If
