@@ -27,6 +27,23 @@ Public Class ComboDORVANEX
     End Property
 
 
+    ''' <summary>
+    ''' Mono: ListControl matches a value with Equals, so a number read from a row never finds the text ids
+    ''' FillComboBox binds (.NET's DataView lookup converts it); a value for a text column is matched as text.
+    ''' </summary>
+    Public Shadows Property SelectedValue As Object
+        Get
+            Return MyBase.SelectedValue
+        End Get
+        Set(value As Object)
+            Dim t = TryCast(DataSource, DataTable)
+            If t IsNot Nothing AndAlso value IsNot Nothing AndAlso t.Columns.Contains(ValueMember) AndAlso t.Columns(ValueMember).DataType Is GetType(String) Then
+                value = Convert.ToString(value, Globalization.CultureInfo.InvariantCulture)
+            End If
+            MyBase.SelectedValue = value
+        End Set
+    End Property
+
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         Try
             ' Enter (character 13) is turned into Tab. The base method is not called, so KeyPress
