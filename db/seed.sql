@@ -120,8 +120,8 @@ INSERT INTO OUTL_PREV_YR SELECT * FROM OUTL;
 UPDATE OUTL_PREV_YR SET P1_BR_NAME = 'PRIMAX', P1_VOL = 100000 WHERE OUTL_ID = 1;
 INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN, ROUTING_METHOD, VOLUME_LIMIT, RUN_ERROR)
 VALUES (1, 'Rebrand Autopista Norte', NOW(), '', '', 1, 0, 'OSM', 1000, '');
-INSERT INTO OUTL_TAC SELECT *, 1, 1, 'Rebrand Autopista Norte' FROM OUTL WHERE OUTL_ID = 2;
-UPDATE OUTL_TAC SET P1_BR_NAME = 'BIOMAX', P2_BR_NAME = 'BIOMAX' WHERE OUTL_ID = 2 AND TACTIC_ID = 1;
+INSERT INTO OUTL_TAC SELECT 1, OUTL.* FROM OUTL WHERE OUTL_ID = 2;
+UPDATE OUTL_TAC SET P1_BR_NAME = 'BIOMAX', P2_BR_NAME = 'BIOMAX', Tac_Type = 1, TACTIC_DESC = 'Rebrand Autopista Norte' WHERE OUTL_ID = 2 AND TACTIC_ID = 1;
 -- Price-zone settings (one row): the mass price tactics are the tactics whose description holds this text.
 INSERT INTO DEMO_MARKET.PRICE_ZONES_SETTINGS (MASS_TACTIC_NAME, MIN_NUM_KC, MIN_VOL_CNG) VALUES ('Price -3', 0, 0);
 -- Price zones and zones of the earlier main window (issue 7): the client brand, the mass price tactics' text, limits.
@@ -170,3 +170,127 @@ INSERT INTO DEMO_MARKET.TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_MARKET', 1,
 -- Price screens (issue 16): the fuels priced in PRICE (PRODUCT_ID = PROD) and the client brand of the price zones.
 INSERT INTO DEMO_MARKET.PRICE_PRODS (REF_PROD, ABREVIATION, ACTIVE, PROD, DESCRIPTION) VALUES (1, 'GAS 93', 1, 1, 'GASOLINE 93'), (4, 'DSL', 1, 4, 'DIESEL');
 INSERT INTO DEMO_MARKET.ZONES_SETTINGS (CLIENT_NAME) VALUES ('TERPEL');
+-- What the jobs read (issue 24). DEMO_MARKET: eight more TERPEL outlets, so one brand has the ten that frmTrend's
+-- default minimum per brand asks for, with their base-case scores and convenience ratings.
+USE DEMO_MARKET;
+INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, Municipio, Departamento, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, JEFE_ZONA_ID,
+  P1_BR_NAME, P2_BR_NAME, P1_OFFR_ANS, P2_OFFR_ANS, P1_VOL, P2_VOL, SRVY_DATE, GAS_ATTD_GRD1_PRICE, DSL_ATTD_GRD1_PRICE, Client_ANS) VALUES
+  (7, 7, 'Calle 80', 'Calle 80 # 70-12', 'Bogota', 'Cundinamarca', 4.6900, -74.0900, 1, 1, 'TERPEL', 'TERPEL', 1, 1, 100000, 50000, NOW(), 162, 145, 0),
+  (8, 8, 'Avenida 68', 'Avenida 68 # 22-40', 'Bogota', 'Cundinamarca', 4.6600, -74.0850, 1, 1, 'TERPEL', 'TERPEL', 1, 1, 110000, 45000, NOW(), 158, 142, 0),
+  (9, 9, 'Suba', 'Avenida Suba # 115-30', 'Bogota', 'Cundinamarca', 4.7400, -74.0800, 1, 1, 'TERPEL', 'TERPEL', 1, 1, 90000, 40000, NOW(), 165, 148, 0),
+  (10, 10, 'Fontibon', 'Calle 17 # 100-05', 'Bogota', 'Cundinamarca', 4.6700, -74.1450, 1, 2, 'TERPEL', 'TERPEL', 1, 1, 95000, 55000, NOW(), 160, 145, 0),
+  (11, 11, 'Bosa', 'Autopista Sur # 65-80', 'Bogota', 'Cundinamarca', 4.6100, -74.1850, 1, 2, 'TERPEL', 'TERPEL', 1, 1, 120000, 65000, NOW(), 155, 140, 0),
+  (12, 12, 'Engativa', 'Calle 72 # 110-20', 'Bogota', 'Cundinamarca', 4.7050, -74.1100, 1, 1, 'TERPEL', 'TERPEL', 1, 1, 85000, 35000, NOW(), 164, 146, 0),
+  (13, 13, 'Calle 13', 'Calle 13 # 50-60', 'Bogota', 'Cundinamarca', 4.6350, -74.1200, 1, 2, 'TERPEL', 'TERPEL', 1, 1, 105000, 60000, NOW(), 161, 144, 0),
+  (14, 14, 'Tunal', 'Avenida Boyaca # 48-10 Sur', 'Bogota', 'Cundinamarca', 4.5700, -74.1300, 1, 2, 'TERPEL', 'TERPEL', 1, 1, 80000, 30000, NOW(), 163, 147, 0);
+INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE)
+  SELECT OUTL_ID, 0, 1, P1_BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, P1_VOL, P1_VOL, P1_VOL, P1_VOL, 1 FROM OUTL WHERE OUTL_ID BETWEEN 7 AND 14
+  UNION ALL SELECT OUTL_ID, 0, 2, P2_BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, P2_VOL, P2_VOL, P2_VOL, P2_VOL, 1 FROM OUTL WHERE OUTL_ID BETWEEN 7 AND 14;
+INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE,
+  DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR)
+  SELECT OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE,
+  100, 100, 100, 100, 100, 100, 100, 25, 1 FROM VVSR_TAC WHERE TACTIC_ID = 0 AND OUTL_ID BETWEEN 7 AND 14;
+INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
+  SELECT 0, a.OUTL_ID, b.OUTL_ID, ROUND(GetDistance(a.LATY_NUM, a.LONX_NUM, b.LATY_NUM, b.LONX_NUM), 3), 0, 0 FROM OUTL a, OUTL b
+  WHERE a.OUTL_ID BETWEEN 7 AND 14 OR b.OUTL_ID BETWEEN 7 AND 14;
+UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
+UPDATE BRAND SET N_Sites = 10 WHERE BR_NAME = 'TERPEL';
+-- The operational volume of the base case (Smart Quad's default X axis, the radar) is the surveyed one.
+UPDATE VVSR SET OPER_VOL = Survey_Vol;
+UPDATE VVSR_TAC SET OPER_VOL = Survey_Vol WHERE TACTIC_ID = 0;
+-- The market's service and product ratios (percent of volume: all attended; gasoline 70/30 between its two grades,
+-- diesel one grade) and the high/low price bands (times the average) that the LA price scores weigh prices with.
+UPDATE MKT SET SERVICE_RATIO_ATTD_GAS = 100, PRODUCT_RATIO_GAS_GRD1 = 70, PRODUCT_RATIO_GAS_GRD2 = 30, SERVICE_RATIO_ATTD_DSL = 100,
+  PRODUCT_RATIO_DSL_GRD1 = 100, GAS_ATTD_GRD1_HI_PCT = 1.1, GAS_ATTD_GRD1_LO_PCT = 0.9, GAS_ATTD_GRD2_HI_PCT = 1.1, GAS_ATTD_GRD2_LO_PCT = 0.9,
+  DSL_ATTD_GRD1_HI_PCT = 1.1, DSL_ATTD_GRD1_LO_PCT = 0.9,
+  GAS_PRICE_ATTD_GRD1_AVG = 161, GAS_OBS_VOL_AVG = 1435000 / 14, DSL_OBS_VOL_AVG = 710000 / 14; -- the averages with the eight outlets
+-- Survey values of the free-text ("%") combos: C-store brand and gondola size.
+UPDATE OUTL SET P3_BR_NAME = IF(P1_BR_NAME = 'TERPEL', 'ALTOQUE', 'TIENDA'), CST_GONDOLAS_SIZE = '2';
+-- Lookup groups of the survey, planner and one-page screens' combos (LookUp names), and a third traffic-count type.
+INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
+  ('STORE_TYPE', 0, 'N/A', 'N/A', 'N/A', ''), ('STORE_TYPE', 1, 'Convenience', 'Convenience', 'Tienda Conv.', ''),
+  ('STORE_TYPE', 2, 'Small store', 'Small store', 'Tienda Pequena', ''), ('STORE_TYPE', 3, 'Stand-alone', 'Stand-alone', 'Stand-Alone', ''),
+  ('WSH_FAC_TYPE', 0, 'N/A', 'N/A', 'N/A', ''), ('WSH_FAC_TYPE', 1, 'Manual', 'Manual', 'Manual', ''),
+  ('WSH_FAC_TYPE', 2, 'Automatic', 'Automatic', 'Automatico', ''),
+  ('TYPE_OF_COUNT', 2, 'Pending', 'Pending', 'Pendiente', ''),
+  ('Evaluacion', 0, 'N/A', 'N/A', 'N/A', ''), ('Evaluacion', 1, 'Inferior', 'Inferior', 'Inferior', ''),
+  ('Evaluacion', 2, 'Below avg', 'Below avg', 'Debajo Prom', ''), ('Evaluacion', 3, 'Average', 'Average', 'Promedio', ''),
+  ('Evaluacion', 4, 'Above avg', 'Above avg', 'Mejor Prom', ''), ('Evaluacion', 5, 'Superior', 'Superior', 'Superior', ''),
+  ('ADDRESS_BARRIER', 0, 'None', 'None', 'Sin', ''), ('ADDRESS_BARRIER', 1, 'Total', 'Total', 'Total', ''),
+  ('ADDRESS_BARRIER', 2, 'Partial', 'Partial', 'Parcial', ''),
+  ('NEAR_FAR_CORNER', 0, 'N/A', 'N/A', 'N/A', ''), ('NEAR_FAR_CORNER', 1, 'Near', 'Near', 'Cercana', ''), ('NEAR_FAR_CORNER', 2, 'Far', 'Far', 'Lejana', ''),
+  ('LOT', 0, 'None', 'None', 'Ninguno', ''), ('LOT', 1, '< 20M', '< 20M', '< 20M', ''), ('LOT', 2, '21-30M', '21-30M', '21-30M', ''),
+  ('LOT', 3, '31-40M', '31-40M', '31-40M', ''), ('LOT', 4, '41-60M', '41-60M', '41-60M', ''), ('LOT', 5, '61-100M', '61-100M', '61-100M', ''),
+  ('LOT', 6, '> 100M', '> 100M', '> 100M', ''),
+  ('SELLING_AREA', 0, 'N/A', 'N/A', 'N/A', ''), ('SELLING_AREA', 1, '< 40', '< 40', '< 40', ''), ('SELLING_AREA', 2, '41-80', '41-80', '41-80', ''),
+  ('SELLING_AREA', 3, '81-120', '81-120', '81-120', ''), ('SELLING_AREA', 4, '121-160', '121-160', '121-160', ''), ('SELLING_AREA', 5, '> 160', '> 160', '> 160', ''),
+  ('GONDOLAS_SIZE', 0, 'N/A', 'N/A', 'N/A', ''), ('GONDOLAS_SIZE', 1, 'Small', 'Small', 'Pequena', ''),
+  ('GONDOLAS_SIZE', 2, 'Medium', 'Medium', 'Mediana', ''), ('GONDOLAS_SIZE', 3, 'Large', 'Large', 'Grande', ''),
+  ('HYPERMARKET_TYPE', 0, 'N/A', 'N/A', 'N/A', ''), ('HYPERMARKET_TYPE', 1, 'Large', 'Large', 'Grande', ''), ('HYPERMARKET_TYPE', 2, 'Small', 'Small', 'Pequeno', ''),
+  ('HYPERMARKET_TYPE', 3, 'Wholesale', 'Wholesale', 'Mayorista', ''), ('HYPERMARKET_TYPE', 4, 'Specialist', 'Specialist', 'Especialista', ''),
+  ('HYPERMARKET_TYPE', 5, 'Other', 'Other', 'Otro', ''),
+  ('SITE_LOCATION', 0, 'N/A', 'N/A', 'N/A', ''), ('SITE_LOCATION', 1, 'Mid-block', 'Mid-block', 'Medianera', ''), ('SITE_LOCATION', 2, 'Corner', 'Corner', 'Esquinera', ''),
+  ('SITE_LOCATION', 3, 'T-intersection', 'T-intersection', 'Interseccion-T', ''), ('SITE_LOCATION', 4, 'Corner, one access', 'Corner, one access', 'Esq. con 1 Acceso', ''),
+  ('SITE_LOCATION', 5, 'Other', 'Other', 'Otro', ''),
+  ('TYPE_LOCATION', 0, 'N/A', 'N/A', 'N/A', ''), ('TYPE_LOCATION', 1, 'CBD', 'CBD', 'Centro', ''), ('TYPE_LOCATION', 2, 'City street', 'City street', 'C. Urbana', ''),
+  ('TYPE_LOCATION', 3, 'Rural road', 'Rural road', 'C. Rural', ''), ('TYPE_LOCATION', 4, 'Mall', 'Mall', 'Centro Comercial', ''),
+  ('TYPE_LOCATION', 5, 'Hypermarket', 'Hypermarket', 'HiperMercado', ''), ('TYPE_LOCATION', 6, 'Highway', 'Highway', 'Carretera', ''),
+  ('TYPE_PUMP', 0, 'N/A', 'N/A', 'N/A', ''), ('TYPE_PUMP', 1, 'Mechanical', 'Mechanical', 'Mecanico', ''),
+  ('TYPE_PUMP', 2, 'Electronic', 'Electronic', 'Electronico', ''), ('TYPE_PUMP', 3, 'Multi-product', 'Multi-product', 'Multiproducto', ''),
+  ('Disposicion_Islas1', 0, 'N/A', 'N/A', 'N/A', ''), ('Disposicion_Islas1', 1, 'Parallel', 'Parallel', 'Paralelo', ''),
+  ('Disposicion_Islas1', 2, 'Four Square', 'Four Square', 'Four Square', ''), ('Disposicion_Islas1', 3, 'SS SG', 'SS SG', 'SS SG', ''),
+  ('Disposicion_Islas1', 4, 'DS SG', 'DS SG', 'DS SG', ''), ('Disposicion_Islas1', 5, 'Other', 'Other', 'Otro', ''),
+  ('Disposicion_Islas2', 0, 'N/A', 'N/A', 'N/A', ''), ('Disposicion_Islas2', 1, 'Other', 'Other', 'Otro', ''),
+  ('Disposicion_Islas2', 2, 'Four Square', 'Four Square', 'Four Square', ''), ('Disposicion_Islas2', 3, 'Toll', 'Toll', 'Peaje', ''),
+  ('CST_PRICE', 0, 'N/A', 'N/A', 'N/A', ''), ('CST_PRICE', 1, 'Very high', 'Very high', 'Muy caro', ''), ('CST_PRICE', 2, 'High', 'High', 'Caro', ''),
+  ('CST_PRICE', 3, 'Average', 'Average', 'Promedio', ''), ('CST_PRICE', 4, 'Low', 'Low', 'Barato', ''), ('CST_PRICE', 5, 'Very low', 'Very low', 'Muy barato', ''),
+  ('PROMOCIONES', 0, 'N/A', 'N/A', 'N/A', ''), ('PROMOCIONES', 1, 'None', 'None', 'Ninguna', ''), ('PROMOCIONES', 2, 'Few', 'Few', 'Pocas', ''),
+  ('PROMOCIONES', 3, 'Average', 'Average', 'Promedio', ''), ('PROMOCIONES', 4, 'Many', 'Many', 'Muchas', ''), ('PROMOCIONES', 5, 'Outstanding', 'Outstanding', 'Sobresaliente', ''),
+  ('COFFEE', 0, 'None', 'None', 'No', ''), ('COFFEE', 1, 'Machine', 'Machine', 'Maquina', ''), ('COFFEE', 2, 'Barista', 'Barista', 'Barista', ''),
+  ('PAYMENT_LOCATION', 0, 'N/A', 'N/A', 'N/A', ''), ('PAYMENT_LOCATION', 1, 'Island', 'Island', 'Isla', ''),
+  ('PAYMENT_LOCATION', 2, 'C-store', 'C-store', 'T-C', ''), ('PAYMENT_LOCATION', 3, 'Booth', 'Booth', 'Caseta', ''),
+  ('CI_CURVE', 1, 'Fuels', 'Fuels', 'Combustibles', ''), ('CI_CURVE', 5, 'C-store', 'C-store', 'Tienda', ''),
+  ('CI_CURVE', 6, 'Fast food', 'Fast food', 'Comida rapida', ''), ('CI_CURVE', 7, 'Lubes', 'Lubes', 'Lubricantes', ''),
+  ('Pedestrian_RATE', 0, 'N/A', 'N/A', 'N/A', ''), ('Pedestrian_RATE', 1, 'Very low', 'Very low', 'Muy bajo', ''), ('Pedestrian_RATE', 2, 'Low', 'Low', 'Bajo', ''),
+  ('Pedestrian_RATE', 3, 'Average', 'Average', 'Promedio', ''), ('Pedestrian_RATE', 4, 'High', 'High', 'Alto', ''), ('Pedestrian_RATE', 5, 'Very high', 'Very high', 'Muy alto', '');
+-- Templates: the new build of the LA survey and planner, and the New Site Search of the query screen.
+INSERT INTO OUTL_TEMPLATE (Plantilla_NAME, P1_BR_NAME, P2_BR_NAME, P1_OFFR_ANS, P2_OFFR_ANS, TYPE_OF_OPERATION, GAS_ATTD_GRD1_PRICE, DSL_ATTD_GRD1_PRICE) VALUES
+  ('NUEVA EDS', 'TERPEL', 'TERPEL', 1, 1, 1, 162, 145), ('NEW SITE SEARCH', 'TERPEL', 'TERPEL', 1, 1, 1, 162, 145);
+-- Traffic counts: the code's own defaults (motorcycles per vehicle, share of pick-ups on gasoline).
+INSERT INTO FLUJOS_SETTINGS (Taxis_Per_GNV, CTAS_Camperos_Per_GNV, Automobiles_Per_GNV, Camiones_Per_GNV, Motos_per_Vehicle, CTAS_Camperos_Per_Gasoline)
+  VALUES (0, 0, 0, 0, 5, 0.7);
+-- "Update to Rectangle": the demographic values it writes (the income value is an index 0-12 of its median table).
+INSERT INTO D_UPDATE_FACTORS (MED_HH_INC_AMT, HSEHLD_CNT, POpulation_CNT, AUTO_CNT) VALUES (6, 60, 200, 25);
+-- The demand area of the seed demand point, drawn by Areas (icon 1).
+INSERT INTO D_POLYGONS (DMD_ID, AUTO_CNT, MED_HH_INC_AMT, POPULATION_CNT, HSEHLD_CNT, LATY_NUM, LONX_NUM) VALUES (1, 20, 40000, 150, 50, 4.6800, -74.0800);
+-- Production: demand-area points (Save DORVANEX_POLY), segments (Segments button) and strata (DrawPolies).
+INSERT INTO AREASPOLIGONOS2 (ID, DMD_ID, Lat, Lon) VALUES (1, 1, 4.67, -74.09), (2, 1, 4.69, -74.09), (3, 1, 4.69, -74.07), (4, 1, 4.67, -74.07), (5, 1, 4.67, -74.09);
+INSERT INTO SEGMENTOS (SEG_ID, COORDS) VALUES (1, '4.64 -74.11, 4.66 -74.11, 4.66 -74.09, 4.64 -74.09');
+INSERT INTO D_ESTRATOS2 (Localidad, Coords) VALUES ('Chapinero', '-74.07 4.63; -74.05 4.63; -74.05 4.66; -74.07 4.66');
+-- Photo folders: db/setup.sh makes /var/lib/zallalia/photos with a photo of outlet 1 (1A.JPG). The web-request
+-- paths take it as a file: address, the local ones as a folder.
+UPDATE DEMO_MARKET.SETTINGS SET PHOTOS_DIR = 'file:///var/lib/zallalia/photos/', PHOTOS_UPLOAD_PATH = '/var/lib/zallalia/photos/', LOCAL_PHOTOS_DIR = '/var/lib/zallalia/photos';
+UPDATE DEMO_JAPAN.SETTINGS SET PHOTOS_DIR = 'file:///var/lib/zallalia/photos/', PHOTOS_UPLOAD_PATH = '/var/lib/zallalia/photos/', LOCAL_PHOTOS_DIR = '/var/lib/zallalia/photos';
+-- Each user's saved preferences (ctlUsers.LoadPreferences reads them at login): the program's defaults, with the local photo folder.
+INSERT INTO DORVANEX_USERS.USER_PREFERENCES (USER_ID, SettingPermissFolder, Last_Lon, Last_Lat, Setting_Language, RO_FORM, Last_Session_Zoom,
+  Setting_cluster_Zoom, Last_Session_Maptype, TA_Distance, TA_Format, TA_UNIT, TA_Source, TA_Transparency, Setting_Label_Zoom, First_Ini_load_Script,
+  SettingNewSiteID, SettingNewsiteIdmax, DemogOnMseOver, Demog_1, Demog_2, Demog_3, Demog_4, DemogStacked, TrafficStacked, ShowClosedOUTL, ATCF,
+  OUTL_FILTER, LOAD_OUTL_atSTART, TA_SUMMARY_RPT, TA_REVIEW_RPT, GET_PHOTOS_WEB_WAY, LOCAL_PHOTOS_DIR, LAST_MODEL_OPEN, LAST_APP_OPEN,
+  SettingTrafficGasolina, SettingTrafficDSL, SettingTrafficGNV, SettingTrafficPrevious)
+  SELECT USERS_ID, 'C:\\', 25, -16, 'English', '0', '10', '10', '1', 500, '0', 'Km', 0, 50, 9, 1, 0, 0, 1, 1, '0', '0', '0', 0, 1, 1, 0,
+  '', 1, 1, 1, 1, '/var/lib/zallalia/photos/', 0, '0', 1, 1, 0, 0 FROM DORVANEX_USERS.USERS;
+-- DEMO_JAPAN: its brand summary, base-case scores in VVSR_TAC (tactic 0), a thematic label, a second survey period
+-- for the history compare and the trend, and the JP planner's new-store template.
+USE DEMO_JAPAN;
+INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('CVS', 1, 4);
+-- The model's intercept for these stores: with every base score 100 the model volume of a store is about
+-- exp(b0 + 8.47), so b0 0.2 gives some 5,000-5,800, as the stores' surveys (4,000-7,000); b0 3 gave 93,000-96,000.
+UPDATE RC SET b0 = 0.2 WHERE Ref_Prod = 1;
+UPDATE VVSR SET OPER_VOL = Survey_Vol;
+INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL,
+  ACTIVE, DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR)
+  SELECT OUTL_ID, 0, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL,
+  ACTIVE, DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR FROM VVSR;
+INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english, Spanish, Japanese, thematic) VALUES ('OUTL.P1_VOL', 'OUTL.P1_VOL', 'Store sales', 'Ventas de la tienda', '', 1);
+INSERT INTO TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_JAPAN', 1, '2024');
+INSERT INTO OUTL_TEMPLATE (Plantilla_NAME, P1_BR_NAME, P1_OFFR_ANS, TYPE_OF_OPERATION, Type_Business_LK) VALUES ('NEW STORE', 'CVS', 1, 1, 1);

@@ -75,4 +75,7 @@ ask < schema_model.sql
 # DEMO_JAPAN, a JPCST market for the local-server (Japanese survey) path: the model part of the schema again, under its name.
 sed -n '/^DROP DATABASE IF EXISTS DEMO_MARKET/,$p' schema_model.sql | sed 's/DEMO_MARKET/DEMO_JAPAN/g' | ask
 ask < seed.sql
+# The photo folder the seed's SETTINGS and preferences name: a blank placeholder photo of outlet 1 (front, "A").
+mkdir -p /var/lib/zallalia/photos
+echo '/9j/4AAQSkZJRgABAQAAAQABAAD/2wBDABALDA4MChAODQ4SERATGCgaGBYWGDEjJR0oOjM9PDkzODdASFxOQERXRTc4UG1RV19iZ2hnPk1xeXBkeFxlZ2P/wAALCAAwAEABAREA/8QAFQABAQAAAAAAAAAAAAAAAAAAAAb/xAAUEAEAAAAAAAAAAAAAAAAAAAAA/9oACAEBAAA/AKgAAAAAAAAAAAAAAAH/2Q==' | base64 -d > /var/lib/zallalia/photos/1A.JPG
 echo "MariaDB ready on 127.0.0.1:3306 (root, empty password); databases loaded."

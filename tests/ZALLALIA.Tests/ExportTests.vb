@@ -101,8 +101,8 @@ Public Class ExportTests
         Using wb As New XLWorkbook(dir & "C:\DORVANEX\DORVANEX.xlsx")
             Dim ws = wb.Worksheet("Sheet1")
             ' Row by row from the top, but the grid's last row is left out (the loop stops at RowCount - 2).
-            Assert.Equal(6, f.DataGridView1.RowCount)
-            Assert.Equal(5, ws.LastRowUsed().RowNumber())
+            Assert.Equal(14, f.DataGridView1.RowCount)
+            Assert.Equal(13, ws.LastRowUsed().RowNumber())
             Assert.Equal({"1", "1", "TERPEL", "Calle 26", "M", "GAS"}, Enumerable.Range(1, 6).Select(Function(c) ws.Cell(1, c).GetString()))
         End Using
     End Sub

@@ -59,7 +59,7 @@ Public Class ModelTests
         Dim d = RunFromTree(601)
         Assert.Equal({"Do you want to run Models test 601", "Tactic ran successfully."}, d.Messages)
         Dim rows = BD.queryDataTable("SELECT * FROM VVSR_TAC WHERE TACTIC_ID=601")
-        Assert.Equal(13, rows.Rows.Count) ' 6 outlets x 2 products + the new outlet's gasoline
+        Assert.Equal(29, rows.Rows.Count) ' 14 outlets x 2 products + the new outlet's gasoline
         Dim r = rows.Select("OUTL_ID=601")(0)
         ' Demand 2000 at distance 0 x b14 1 / b15 4000 x 100 = 50; the LA scores of a bare row hit the floor 10;
         ' brand and brand coefficient come from the TERPEL outlets (25, 1); operation defaults to 100.
@@ -172,8 +172,8 @@ Public Class ModelTests
         BD.QueryUpdate("UPDATE MKT SET GAS_PRICE_ATTD_GRD1_AVG=0, WSH_VOL_AVG=0, GAS_OBS_VOL_AVG=0")
         LAMKTAVG.CalcLaMktAverages()
         Dim r = BD.QueryView("SELECT GAS_PRICE_ATTD_GRD1_AVG, WSH_VOL_AVG, GAS_OBS_VOL_AVG, QSR_SALES_AVG FROM MKT").Rows(0)
-        ' Prices 150, 160, 175 -> 162 (rounded); wash 300 and 500 -> 400; gasoline volumes 650000 / 6; no QSR sales -> 0.
-        Assert.Equal({162.0, 400, 108333.33, 0}, {CDbl(r(0)), CDbl(r(1)), Math.Round(CDbl(r(2)), 2), CDbl(r(3))})
+        ' Prices 150, 160, 175 and the eight TERPEL outlets' 1288 -> 161 (rounded); wash 300 and 500 -> 400; gasoline volumes 1435000 / 14; no QSR sales -> 0.
+        Assert.Equal({161.0, 400, 102500, 0}, {CDbl(r(0)), CDbl(r(1)), Math.Round(CDbl(r(2)), 2), CDbl(r(3))})
     End Sub
 
     ''' <summary>The main window's Error Checks button (market quality-control file), with the rules it loads at start (analyzer).</summary>
@@ -222,9 +222,9 @@ Public Class ModelTests
         Dim d = Dialogs.Run(Sub() f.Show())
         Assert.Empty(d.Messages)
         Assert.Equal("Trade Area - EDS: 1 - Gasoline  3.1 Ml.", f.Text)
-        ' Outlet 1 itself, outlet 3 at 2.6 (CR.ATCF), then the averages row (gasoline volumes 120000 and 90000).
+        ' Outlet 1 itself, outlets 8, 3 and 13 within 5 km (CR.ATCF), then the averages row (gasoline volumes 120000, 110000, 90000 and 105000).
         Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) Convert.ToString(r.Cells(1).Value) & "/" & Convert.ToString(r.Cells(2).Value) & "/" & Convert.ToString(r.Cells(10).Value))
-        Assert.Equal({"1/TERPEL/120000", "3/BIOMAX/90000", "/Averages/105000"}, rows)
+        Assert.Equal({"1/TERPEL/120000", "8/TERPEL/110000", "3/BIOMAX/90000", "13/TERPEL/105000", "/Averages/106250"}, rows)
         f.Close()
     End Sub
 End Class
@@ -262,8 +262,8 @@ Public Class JapanModelTests
             BD.QueryUpdate("DELETE FROM " & t & " WHERE TACTIC_ID=" & id)
         Next
         BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (" & id & ", 'Japan test " & id & "', NOW(), 'Models', 'Japan', 3, 0)")
-        BD.QueryInsert("INSERT INTO OUTL_TAC SELECT *, " & id & ", 1, 'Japan test' FROM OUTL WHERE OUTL_ID=2")
-        BD.QueryUpdate("UPDATE OUTL_TAC SET " & changes & " WHERE TACTIC_ID=" & id)
+        BD.QueryInsert("INSERT INTO OUTL_TAC SELECT " & id & ", OUTL.* FROM OUTL WHERE OUTL_ID=2")
+        BD.QueryUpdate("UPDATE OUTL_TAC SET Tac_Type=1, TACTIC_DESC='Japan test', " & changes & " WHERE TACTIC_ID=" & id)
     End Sub
 
     <Fact>

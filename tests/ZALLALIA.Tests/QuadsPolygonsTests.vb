@@ -131,7 +131,7 @@ Public Class QuadsTests
                             End Sub)
         Assert.Empty(d.Messages)
         Dim labels = f.zg1.GraphPane.CurveList.Select(Function(c) c.Label.Text).ToList()
-        Assert.Contains("Avg Actual Vol- 194,555", labels) ' (650000 seed + 1101000) / 9 outlets of product 1
+        Assert.Contains("Avg Actual Vol- 149,176", labels) ' (1435000 seed + 1101000) / 17 outlets of product 1
         ' 7402 (PRIMAX) and 7403 (TEXACO) changed; 7401 did not.
         Dim plotted = f.zg1.GraphPane.CurveList.Where(Function(c) c.Label.Text = "" AndAlso c.Points.Count > 0).Sum(Function(c) c.Points.Count)
         Assert.Equal(2, plotted)
@@ -150,11 +150,11 @@ Public Class QuadsTests
                                 f.TS_btn_Refresh.PerformClick()
                             End Sub)
         Assert.Empty(d.Messages)
-        ' The whole market (manager "Market"): the product 1 average and the curve of the first brand, TERPEL (seed 1, 5 and 7401).
-        Assert.Contains("Avg Actual Vol- 194,555", f.zg1.GraphPane.CurveList.Select(Function(c) c.Label.Text))
+        ' The whole market (manager "Market"): the product 1 average and the curve of the first brand, TERPEL (seed 1, 5, 7-14 and 7401).
+        Assert.Contains("Avg Actual Vol- 149,176", f.zg1.GraphPane.CurveList.Select(Function(c) c.Label.Text))
         Dim terpel = f.zg1.GraphPane.CurveList(0)
         ' (Its query reads every tactic's rows of the brand, so only the outlets are compared.)
-        Assert.Equal({"1", "5", "7401"}, Enumerable.Range(0, terpel.Points.Count).Select(Function(i) CStr(terpel.Points(i).Tag)).Distinct().OrderBy(Function(t) CInt(t)))
+        Assert.Equal({"1", "5", "7", "8", "9", "10", "11", "12", "13", "14", "7401"}, Enumerable.Range(0, terpel.Points.Count).Select(Function(i) CStr(terpel.Points(i).Tag)).Distinct().OrderBy(Function(t) CInt(t)))
         f.Close()
     End Sub
 

@@ -186,11 +186,11 @@ Public Class QueryReportsTests
         f.Select_str_RT.Text = "OUTL_ID, OUTL_NAME, LATY_NUM"
         Dim d = Dialogs.Run(Sub() Invoke(f, "PictureBox1_Click", Nothing, EventArgs.Empty)) ' the run button
         Assert.Empty(d.Messages)
-        Assert.Equal({"1 Calle 26", "3 Avenida Boyaca"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("OUTL_ID").Value & " " & r.Cells("OUTL_NAME").Value).ToArray())
+        Assert.Equal({"1 Calle 26", "3 Avenida Boyaca", "13 Calle 13"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("OUTL_ID").Value & " " & r.Cells("OUTL_NAME").Value).ToArray())
         Dim stats = f.DataGridView2.Rows(0)
-        Assert.Equal(2, CInt(stats.Cells(0).Value)) ' outlets counted
+        Assert.Equal(3, CInt(stats.Cells(0).Value)) ' outlets counted
         Assert.Equal(5.0, CDbl(stats.Cells(2).Value)) ' mean latitude, rounded
-        Assert.Equal(9.314, CDbl(stats.Cells(2).ToolTipText), 3) ' its total
+        Assert.Equal(13.949, CDbl(stats.Cells(2).ToolTipText), 3) ' its total
     End Sub
 
     <Fact>
@@ -465,9 +465,10 @@ Public Class NewQueryMoreTests
             Dialogs.Run(Sub() f.TS_btn_Run_Query.PerformClick())
             f.TS_CKBX_GEO.Checked = True
             f.DataGridView1.Rows(0).Cells("Selected_Item").Value = 1
-            Dim d = Dialogs.Run(Sub() Invoke(f, "NewSiteSearchToolStripMenuItem_Click", Nothing, EventArgs.Empty)) ' no template row on the seed
+            BD.QueryUpdate("update OUTL_TEMPLATE set Plantilla_NAME='NSS off' where Plantilla_NAME='NEW SITE SEARCH'") ' without the seed's template
+            Dim d = Dialogs.Run(Sub() Invoke(f, "NewSiteSearchToolStripMenuItem_Click", Nothing, EventArgs.Empty))
             Assert.Equal({"The New Site Search Template is empty. Please populate it before running this option."}, d.Messages)
-            BD.QueryInsert("insert into OUTL_TEMPLATE (OUTL_ID, Plantilla_NAME, P1_BR_NAME) values (7954, 'NEW SITE SEARCH', 'TERPEL')")
+            BD.QueryUpdate("update OUTL_TEMPLATE set Plantilla_NAME='NEW SITE SEARCH' where Plantilla_NAME='NSS off'")
             Dim o = CInt(TacData.Scalar("select max(OUTL_ID) from (select OUTL_ID from OUTL union select OUTL_ID from OUTL_TAC) t")) + 1
             Dim t = CInt(TacData.Scalar("select max(TACTIC_ID) from TACTIC")) + 1
             d = Dialogs.Run(Sub() Invoke(f, "NewSiteSearchToolStripMenuItem_Click", Nothing, EventArgs.Empty))
@@ -483,7 +484,7 @@ Public Class NewQueryMoreTests
             Assert.Contains("900, ", outl(1)) : Assert.Contains("NULL, ", outl(1)) ' a traffic that is not a number
             Assert.Contains("'TERPEL',", outl(1)) ' the template's own values
         Finally
-            BD.QueryDelete("delete from OUTL_TEMPLATE where OUTL_ID = 7954")
+            BD.QueryUpdate("update OUTL_TEMPLATE set Plantilla_NAME='NEW SITE SEARCH' where Plantilla_NAME='NSS off'")
             ZALLALIA.My.MySettings.Default.SettingPermissFolder = keep
             IO.Directory.Delete(dir, True)
         End Try

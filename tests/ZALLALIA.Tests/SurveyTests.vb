@@ -104,7 +104,7 @@ Public Class SurveyTests
         MakeOutlet("demo_market", 9103)
         BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID=9103")
         BD.QueryUpdate("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (9103, 'Survey test', NOW(), '', '', 1, 1)")
-        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME<>'TACTIC_ID'").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
+        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME NOT IN ('TACTIC_ID', 'Tac_Type')").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
         BD.QueryUpdate("INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT 9103, 1, " & cols & " FROM OUTL WHERE OUTL_ID=9103")
         Dim f As New frmGasLatNew2planner
         f.set_is_a_Tactic(9103)
@@ -231,12 +231,13 @@ Public Class SurveyTests
             Assert.False(ev.HasMorePages)
         End Using
         Dialogs.Run(Sub() f.Close(), answer:=DialogResult.Yes)
-        ' Against history: with no TREND_ANALYSIS row the one-page says so.
+        ' Against history: the store's row in the database TREND_ANALYSIS names (the seed's own period).
         Dim h As New frmOnePAGER_JP
         h.iniID(9204)
         h.set_is_Historic()
         d = Dialogs.Run(Sub() h.Show())
-        Assert.Equal("Table Trend Analysis isnt filled", d.Messages(0))
+        Assert.Empty(d.Messages)
+        Assert.Equal("CVS", h.cboCVSBrand.Text)
         Dialogs.Run(Sub() h.Close(), answer:=DialogResult.Yes)
     End Sub
 
@@ -286,7 +287,7 @@ Public Class SurveyTests
         MakeOutlet("demo_market", 9107)
         BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID=9107")
         BD.QueryUpdate("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (9107, 'GasLat test', NOW(), '', '', 1, 1)")
-        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME<>'TACTIC_ID'").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
+        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME NOT IN ('TACTIC_ID', 'Tac_Type')").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
         BD.QueryUpdate("INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT 9107, 1, " & cols & " FROM OUTL WHERE OUTL_ID=9107")
         Dim f As New frmGasLat
         f.set_is_a_Tactic(9107)

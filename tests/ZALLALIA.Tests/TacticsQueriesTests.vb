@@ -327,8 +327,8 @@ Public Class QueriesTests
         Dim zg As ZedGraph.ZedGraphControl = Ctl(f, "zg1")
         Dim curves = zg.MasterPane.PaneList(0).CurveList
         Assert.Equal("Average Volume", f.TS_CBO_VARIABLE.Text.Trim) ' the first variable: bars of the average volume per brand
-        Assert.Equal({150000.0, 115000, 100000, 90000, 80000}, Enumerable.Range(0, curves(0).Points.Count).Select(Function(i) curves(0).Points(i).Y)) ' PRIMAX, TERPEL (2 sites), MOBIL, BIOMAX, TEXACO
-        Assert.StartsWith("Market Average - 108,333", curves(1).Label.Text)
+        Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, curves(0).Points.Count).Select(Function(i) curves(0).Points(i).Y)) ' PRIMAX, TERPEL (10 sites), MOBIL, BIOMAX, TEXACO
+        Assert.StartsWith("Market Average - 102,500", curves(1).Label.Text)
     End Sub
 End Class
 
@@ -437,8 +437,8 @@ Public Class TacticReportsTests
         Assert.Equal("Tactic Results: Tac shares", f.Text)
         Dim g As DataTable = f.GridDataBoundGrid1.DataSource
         Dim rows = g.Rows.Cast(Of DataRow).Select(Function(r) r("Brand") & " " & r("# OUTL") & " " & r("OUTL Diff") & " " & r("Tot Vol") & " " & r("MS")).ToArray()
-        ' TERPEL keeps 1 of its 2 base outlets; the new PRIMAX outlet replaces its base one; brands without outlets show 0; then the market.
-        Assert.Equal({"TERPEL 1 -1 100000 66.67", "PRIMAX 1 0 50000 33.33", "BIOMAX 0 -1 0 0", "TEXACO 0 -1 0 0", "MOBIL 0 -1 0 0", "MARKET 2 -4 150000 100"}, rows)
+        ' TERPEL keeps 1 of its 10 base outlets; the new PRIMAX outlet replaces its base one; brands without outlets show 0; then the market.
+        Assert.Equal({"TERPEL 1 -9 100000 66.67", "PRIMAX 1 0 50000 33.33", "BIOMAX 0 -1 0 0", "TEXACO 0 -1 0 0", "MOBIL 0 -1 0 0", "MARKET 2 -12 150000 100"}, rows)
     End Sub
 
     <Fact>
@@ -517,17 +517,17 @@ Public Class ChartsTests
     <Fact>
     Public Sub TrendChartsTheAverageVolumePerBrandAgainstTheMarket()
         Dim f As New frmTrend ' as the main window's Trend opens it; TREND_ANALYSIS names one period (the seed's own VVSR)
-        Ctl(f, "TS_MIN_EDS_BRAND").Text = "1" ' brands with at least one site (10 by default: none on the seed, and the load fails)
+        Ctl(f, "TS_MIN_EDS_BRAND").Text = "1" ' brands with at least one site (10 by default: TERPEL alone on the seed)
         Dim d = Dialogs.Run(Sub() f.Show())
         Assert.Empty(d.Messages)
         d = Dialogs.Run(Sub() Ctl(f, "TS_CBO_VARIABLE").SelectedIndex = 1) ' Volume
         Assert.Empty(d.Messages)
         Dim p = f.zg1.MasterPane.PaneList(0)
-        Assert.Equal({"PRIMAX (1)", "TERPEL (2)", "MOBIL (1)", "BIOMAX (1)", "TEXACO (1)"}, p.XAxis.Scale.TextLabels)
+        Assert.Equal({"PRIMAX (1)", "TERPEL (10)", "MOBIL (1)", "BIOMAX (1)", "TEXACO (1)"}, p.XAxis.Scale.TextLabels)
         Dim avg = p.CurveList.First(Function(c) c.Label.Text = "AVG 2024")
-        Assert.Equal(108333.33, avg.Points(0).Y, 2)
+        Assert.Equal(102500, avg.Points(0).Y, 2)
         Dim bars = p.CurveList.First(Function(c) c.Label.Text = "2024") ' the period's bars
-        Assert.Equal({150000.0, 115000, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
+        Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
     End Sub
     <Fact>
     Public Sub RadarComparesTheTradeAreaAverageWithTheNearestOutlet()
@@ -641,8 +641,8 @@ Public Class MoreTacticScreensTests
             Assert.Empty(d.Messages)
             Dim r = BD.QueryView("select DMD_ID, LATY_NUM, LONX_NUM, GAS_DEMAND, CST_DEMAND from D where TACTIC_ID=9830").Rows
             Assert.Equal(1, r.Count)
-            ' Gas demand: autos x (market volume / base autos) = 2 x 650000/20; C-store: sqrt(income) x households + autos x 10.
-            Assert.Equal({1.0, 4.7, -74.05, 65000, 520}, r(0).ItemArray.Select(Function(v) CDbl(v)).ToArray())
+            ' Gas demand: autos x (market volume / base autos) = 2 x 1435000/20; C-store: sqrt(income) x households + autos x 10.
+            Assert.Equal({1.0, 4.7, -74.05, 143500, 520}, r(0).ItemArray.Select(Function(v) CDbl(v)).ToArray())
             Assert.Equal(n + 1, Utilities.Demographics_Overlay.Markers.Count)
         Finally
             BD.QueryDelete("delete from D where TACTIC_ID between 9800 and 9899")
