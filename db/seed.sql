@@ -195,9 +195,12 @@ INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
   WHERE a.OUTL_ID BETWEEN 7 AND 14 OR b.OUTL_ID BETWEEN 7 AND 14;
 UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
 UPDATE BRAND SET N_Sites = 10 WHERE BR_NAME = 'TERPEL';
--- The operational volume of the base case (Smart Quad's default X axis, the radar) is the surveyed one.
+-- The operational volume of the base case (Smart Quad's default X axis, the radar) is the surveyed one; the base case in
+-- VVSR_TAC (tactic 0) holds the outlets' scores as VVSR does.
 UPDATE VVSR SET OPER_VOL = Survey_Vol;
-UPDATE VVSR_TAC SET OPER_VOL = Survey_Vol WHERE TACTIC_ID = 0;
+UPDATE VVSR_TAC t JOIN VVSR v ON v.OUTL_ID = t.OUTL_ID AND v.Ref_Prod = t.Ref_Prod SET t.OPER_VOL = v.OPER_VOL, t.DMD_SCR = v.DMD_SCR,
+  t.TRAFFIC_SCR = v.TRAFFIC_SCR, t.FAC_SCR = v.FAC_SCR, t.MERCH_SCR = v.MERCH_SCR, t.PRICE_SCR = v.PRICE_SCR, t.AREA_SCR = v.AREA_SCR,
+  t.OPER_SCR = v.OPER_SCR, t.BA_SCR = v.BA_SCR, t.BC_SCR = v.BC_SCR WHERE t.TACTIC_ID = 0;
 -- The market's service and product ratios (percent of volume: all attended; gasoline 70/30 between its two grades,
 -- diesel one grade) and the high/low price bands (times the average) that the LA price scores weigh prices with.
 UPDATE MKT SET SERVICE_RATIO_ATTD_GAS = 100, PRODUCT_RATIO_GAS_GRD1 = 70, PRODUCT_RATIO_GAS_GRD2 = 30, SERVICE_RATIO_ATTD_DSL = 100,
@@ -261,8 +264,9 @@ INSERT INTO FLUJOS_SETTINGS (Taxis_Per_GNV, CTAS_Camperos_Per_GNV, Automobiles_P
   VALUES (0, 0, 0, 0, 5, 0.7);
 -- "Update to Rectangle": the demographic values it writes (the income value is an index 0-12 of its median table).
 INSERT INTO D_UPDATE_FACTORS (MED_HH_INC_AMT, HSEHLD_CNT, POpulation_CNT, AUTO_CNT) VALUES (6, 60, 200, 25);
--- The demand area of the seed demand point, drawn by Areas (icon 1).
-INSERT INTO D_POLYGONS (DMD_ID, AUTO_CNT, MED_HH_INC_AMT, POPULATION_CNT, HSEHLD_CNT, LATY_NUM, LONX_NUM) VALUES (1, 20, 40000, 150, 50, 4.6800, -74.0800);
+-- The demand area of the seed demand point, drawn by the market's demand areas (its income is the 0-12 band the layer colours).
+INSERT INTO D_POLYGONS (DMD_ID, DMD_TXT, AUTO_CNT, MED_HH_INC_AMT, POPULATION_CNT, HSEHLD_CNT, COORDS, LATY_NUM, LONX_NUM) VALUES
+  (1, 'Chico', 20, 6, 150, 50, '4.675 -74.085, 4.685 -74.085, 4.685 -74.075, 4.675 -74.075', 4.6800, -74.0800);
 -- Production: demand-area points (Save DORVANEX_POLY), segments (Segments button) and strata (DrawPolies).
 INSERT INTO AREASPOLIGONOS2 (ID, DMD_ID, Lat, Lon) VALUES (1, 1, 4.67, -74.09), (2, 1, 4.69, -74.09), (3, 1, 4.69, -74.07), (4, 1, 4.67, -74.07), (5, 1, 4.67, -74.09);
 INSERT INTO SEGMENTOS (SEG_ID, COORDS) VALUES (1, '4.64 -74.11, 4.66 -74.11, 4.66 -74.09, 4.64 -74.09');
@@ -271,20 +275,37 @@ INSERT INTO D_ESTRATOS2 (Localidad, Coords) VALUES ('Chapinero', '-74.07 4.63; -
 -- paths take it as a file: address, the local ones as a folder.
 UPDATE DEMO_MARKET.SETTINGS SET PHOTOS_DIR = 'file:///var/lib/zallalia/photos/', PHOTOS_UPLOAD_PATH = '/var/lib/zallalia/photos/', LOCAL_PHOTOS_DIR = '/var/lib/zallalia/photos';
 UPDATE DEMO_JAPAN.SETTINGS SET PHOTOS_DIR = 'file:///var/lib/zallalia/photos/', PHOTOS_UPLOAD_PATH = '/var/lib/zallalia/photos/', LOCAL_PHOTOS_DIR = '/var/lib/zallalia/photos';
--- Each user's saved preferences (ctlUsers.LoadPreferences reads them at login): the program's defaults, with the local photo folder.
+-- Each user's saved preferences (ctlUsers.LoadPreferences reads them at login): the program's defaults, with the local photo folder
+-- and a 5 km trade area (the default 500 is outside the 0.1-10 of the outlet viewer's distance box).
 INSERT INTO DORVANEX_USERS.USER_PREFERENCES (USER_ID, SettingPermissFolder, Last_Lon, Last_Lat, Setting_Language, RO_FORM, Last_Session_Zoom,
   Setting_cluster_Zoom, Last_Session_Maptype, TA_Distance, TA_Format, TA_UNIT, TA_Source, TA_Transparency, Setting_Label_Zoom, First_Ini_load_Script,
   SettingNewSiteID, SettingNewsiteIdmax, DemogOnMseOver, Demog_1, Demog_2, Demog_3, Demog_4, DemogStacked, TrafficStacked, ShowClosedOUTL, ATCF,
   OUTL_FILTER, LOAD_OUTL_atSTART, TA_SUMMARY_RPT, TA_REVIEW_RPT, GET_PHOTOS_WEB_WAY, LOCAL_PHOTOS_DIR, LAST_MODEL_OPEN, LAST_APP_OPEN,
   SettingTrafficGasolina, SettingTrafficDSL, SettingTrafficGNV, SettingTrafficPrevious)
-  SELECT USERS_ID, 'C:\\', 25, -16, 'English', '0', '10', '10', '1', 500, '0', 'Km', 0, 50, 9, 1, 0, 0, 1, 1, '0', '0', '0', 0, 1, 1, 0,
+  SELECT USERS_ID, 'C:\\', 25, -16, 'English', '0', '10', '10', '1', 5, '0', 'Km', 0, 50, 9, 1, 0, 0, 1, 1, '0', '0', '0', 0, 1, 1, 0,
   '', 1, 1, 1, 1, '/var/lib/zallalia/photos/', 0, '0', 1, 1, 0, 0 FROM DORVANEX_USERS.USERS;
 -- DEMO_JAPAN: its brand summary, base-case scores in VVSR_TAC (tactic 0), a thematic label, a second survey period
 -- for the history compare and the trend, and the JP planner's new-store template.
 USE DEMO_JAPAN;
-INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('CVS', 1, 4);
+-- Six more stores, so that the brand has the ten that frmTrend's default minimum per brand asks for.
+INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, CITY, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, Type_Business_LK, P1_BR_NAME, P1_OFFR_ANS, P1_VOL, SRVY_DATE) VALUES
+  (5, 5, 'Nakajima Koen', 'Minami 12 Nishi 4', 'Sapporo', 43.0450, 141.3540, 1, 1, 'CVS', 1, 5500, NOW()),
+  (6, 6, 'Kotoni', 'Kotoni 1-1', 'Sapporo', 43.0810, 141.3070, 1, 1, 'CVS', 1, 4500, NOW()),
+  (7, 7, 'Shiroishi', 'Hongo-dori 1', 'Sapporo', 43.0480, 141.4050, 1, 1, 'CVS', 1, 6500, NOW()),
+  (8, 8, 'Hiragishi', 'Hiragishi 2-5', 'Sapporo', 43.0320, 141.3680, 1, 1, 'CVS', 1, 5000, NOW()),
+  (9, 9, 'Kikusui', 'Kikusui 3-1', 'Sapporo', 43.0560, 141.3780, 1, 1, 'CVS', 1, 6000, NOW()),
+  (10, 10, 'Nishi 11', 'Odori Nishi 11', 'Sapporo', 43.0580, 141.3390, 1, 1, 'CVS', 1, 7000, NOW());
+INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, ACTIVE,
+  DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR)
+  SELECT OUTL_ID, 1, P1_BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, P1_VOL, P1_VOL, P1_VOL, P1_VOL, 1, 100, 100, 100, 100, 100, 100, 100, 25, 1
+  FROM OUTL WHERE OUTL_ID BETWEEN 5 AND 10;
+INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
+  SELECT 0, a.OUTL_ID, b.OUTL_ID, ROUND(GetDistance(a.LATY_NUM, a.LONX_NUM, b.LATY_NUM, b.LONX_NUM), 3), 0, 0 FROM OUTL a, OUTL b
+  WHERE a.OUTL_ID BETWEEN 5 AND 10 OR b.OUTL_ID BETWEEN 5 AND 10;
+UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
+INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('CVS', 1, 10);
 -- The model's intercept for these stores: with every base score 100 the model volume of a store is about
--- exp(b0 + 8.47), so b0 0.2 gives some 5,000-5,800, as the stores' surveys (4,000-7,000); b0 3 gave 93,000-96,000.
+-- exp(b0 + 8.47), so b0 0.2 gives some 5,300-5,900, as the stores' surveys (4,000-7,000); b0 3 gave 93,000-96,000.
 UPDATE RC SET b0 = 0.2 WHERE Ref_Prod = 1;
 UPDATE VVSR SET OPER_VOL = Survey_Vol;
 INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL,
