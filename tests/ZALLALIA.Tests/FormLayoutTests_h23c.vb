@@ -122,7 +122,8 @@ Public Class FormLayoutTests_h23c
         CopyStore(9232)
         BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID=9232")
         BD.QueryUpdate("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (9232, 'JP layout test', NOW(), '', '', 3, 1)")
-        BD.QueryUpdate("INSERT INTO OUTL_TAC SELECT *, 9232, 1, 'JP layout test' FROM OUTL WHERE OUTL_ID=9232")
+        BD.QueryUpdate("INSERT INTO OUTL_TAC SELECT 9232, OUTL.* FROM OUTL WHERE OUTL_ID=9232")
+        BD.QueryUpdate("UPDATE OUTL_TAC SET Tac_Type=1, TACTIC_DESC='JP layout test' WHERE TACTIC_ID=9232")
         Dim f As New frmRO_JP_Planner
         Dim fields = Tagged(f.TabControl1.TabPages.Cast(Of Control))
         Assert.Equal(123, fields.Count)

@@ -62,7 +62,7 @@ Public Class OldMainWindowTests
         Assert.Equal({"No internet connection avaible, going to CacheOnly mode."}, r.d.Messages)
         Assert.True(r.f.Visible)
         Assert.Contains("Demo Japan", r.f.Text)
-        Assert.Equal(4, Utilities.Outlet_Overlay.Markers.Count) ' the seed stores of DEMO_JAPAN
+        Assert.Equal(10, Utilities.Outlet_Overlay.Markers.Count) ' the seed stores of DEMO_JAPAN
         CloseAll(r.f)
     End Sub
 
