@@ -78,7 +78,7 @@ UPDATE OUTL SET GAS_ATTD_GRD1_PRICE = ELT(OUTL_ID, 150, 160, 175, 0, 0, 0), GAS_
 UPDATE MKT SET GAS_PRICE_ATTD_GRD1_AVG = 162, GAS_PRICE_ATTD_GRD2_AVG = 175, DSL_PRICE_ATTD_GRD1_AVG = 145, WSH_VOL_AVG = 400, OIL_CHANGE_AVG = 60,
   QSR_SALES_AVG = 0, GAS_OBS_VOL_AVG = 650000 / 6, DSL_OBS_VOL_AVG = 55000, CST_PRICE_1_AVG = 2000;
 -- The local-server (Japanese survey) path (issue 5): FrmStart's "Local Server Setup" opens only a JPCST market.
--- User 'jp' (password 'jp' -> 'anA=') has one model, DEMO_JAPAN: four convenience stores in Sapporo.
+-- User 'jp' (password 'jp' -> 'anA=') has one model, DEMO_JAPAN: convenience stores in Sapporo (ten, with those below).
 USE DORVANEX_USERS;
 INSERT INTO INFO_ (ID_, Name_, name_Display, SOURCE_, UID_, PWD_, PORT_) VALUES (3, 'DEMO_JAPAN', 'Demo Japan', '127.0.0.1', 'root', '', '3306');
 INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login, user_password, timebomb, user_last_save, user_email) VALUES

@@ -23,8 +23,9 @@ Module Production_Routines
 
             ' Using disposes the response so its connection is released before the next outlet is
             ' checked.
-            Using webRes As HttpWebResponse = DirectCast(webReq.GetResponse(), HttpWebResponse)
-                If webRes.StatusCode = HttpStatusCode.OK Then
+            Using webRes As WebResponse = webReq.GetResponse()
+                ' A file: address (a local photo folder) answers with a FileWebResponse, which has no status: the file is there.
+                If TypeOf webRes IsNot HttpWebResponse OrElse DirectCast(webRes, HttpWebResponse).StatusCode = HttpStatusCode.OK Then
                     Return True
                 Else
                     Return False
