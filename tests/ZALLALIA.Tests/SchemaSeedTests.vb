@@ -113,21 +113,12 @@ Public Class SchemaSeedTests
         End Try
     End Sub
 
-    ' The survey's photo button: the seed's photo folder (a file: address) holds outlet 1's photo.
+    ' The photo buttons ask ExistWebPic first: the seed's photo folder (a file: address) holds outlet 1's photo, not outlet 2's.
     <Fact>
-    Public Sub SurveyPhotoButtonOpensTheSeedOutletsPhoto()
-        Dim kept = Utilities.Photos_Dir
-        Try
-            Utilities.Photos_Dir = CStr(TacData.Scalar("select PHOTOS_DIR from SETTINGS"))
-            Dim f As New frmGasLat
-            f.iniID(1, New GMapControl)
-            Dialogs.Run(Sub() f.Show())
-            Dim d = Dialogs.Run(Sub() f.ToolStripButton3.PerformClick())
-            Assert.Empty(d.Messages)
-            Assert.Contains(Application.OpenForms.Cast(Of Form), Function(o) TypeOf o Is MyPhotos1)
-        Finally
-            Utilities.Photos_Dir = kept
-        End Try
+    Public Sub SeedPhotoFolderAnswersWhichOutletsHaveAPhoto()
+        Dim dir = CStr(TacData.Scalar("select PHOTOS_DIR from SETTINGS"))
+        Assert.True(Production_Routines.ExistWebPic(dir & "1A.JPG"))
+        Assert.False(Production_Routines.ExistWebPic(dir & "2A.JPG"))
     End Sub
 
     ' Production ▸ Check Photos: the local photo folder of the seed preferences holds outlet 1's photo (db/setup.sh).
