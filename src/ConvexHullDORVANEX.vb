@@ -198,7 +198,7 @@ Public Class ConvexHullDORVANEX
 		' top. This loop removes that many entries.
 		Dim size As Integer = h.Count
 		For i = top + 1 To size - 1
-			h.Remove(h(top + 1))
+			h.RemoveAt(top + 1)
 		Next
 		Return top + 1
 	End Function

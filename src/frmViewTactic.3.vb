@@ -137,7 +137,7 @@ Partial Public Class frmViewTactic
             .RowsDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
             .AutoResizeRows()
-            .DataSource = vbNull
+            .DataSource = Nothing
             .DataSource = dt
 
             ' These two columns are only needed for the market-row average, so they stay in the

@@ -610,6 +610,7 @@ Public Class frm_TACTIC_SYNFUSION
                     areaID = BD.QueryView("Select AREA_ID from AREAS where OUTL_ID=" & inputOutl_ID).Rows(0)(0)
                     BD.QueryDelete("Delete from AREAS_COORDINATES where Area_ID=" & areaID)
                     BD.QueryDelete("Delete from AREAS_OUTL where Area_ID=" & areaID)
+                    BD.QueryDelete("Delete from AREAS where Area_ID=" & areaID)
 
                 Else
                     Exit Sub
