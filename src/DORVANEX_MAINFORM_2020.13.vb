@@ -43,6 +43,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         If Active_TACTIC_ID > 0 Then
                             OBJ.set_is_a_Tactic(Active_TACTIC_ID)
                         End If
+                        OBJ.INI(DORVANEXMap, Me)
                         OBJ.iniID(Outlet_Clicked)
                         OBJ.Show()
                     ElseIf _AppID = 4 Then

@@ -152,6 +152,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
                 End If
 
+                frmOpenForm.INI(DORVANEXMap, Me)
                 frmOpenForm.iniID(Outlet_Clicked)
                 frmOpenForm.Show()
             Else

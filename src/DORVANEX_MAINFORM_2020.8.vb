@@ -90,6 +90,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                 ' Set before iniID, so the form already knows the tactic when
                                 ' iniID runs.
                                 If Active_TACTIC_ID > 0 Then frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
+                                frmOpenForm.INI(DORVANEXMap, Me)
                                 frmOpenForm.iniID(Outlet_Clicked)
                                 frmOpenForm.Show(Me)
                             ElseIf Model = "LAGAS" Then

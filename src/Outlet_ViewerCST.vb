@@ -666,6 +666,7 @@ Public Class Outlet_ViewerCST
     End Sub
 
     Private Sub GeneralToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GeneralToolStripMenuItem.Click
+        Entor_Gen.iniID(myOutlID)
         Entor_Gen.Show()
 
 

@@ -6,11 +6,12 @@ Partial Public Class frmOnePAGERNorth
 
 #Region "Properties-iniID-Function Initializr"
     ''' <summary>
-    ''' Only the ID is kept; mymap is not used here. Call this before the form loads so that Load
+    ''' Keeps the ID and the map (Centre map moves it). Call this before the form loads so that Load
     ''' reads the right outlet.
     ''' </summary>
     Public Sub iniID(ByVal Id As Double, ByVal mymap As GMapControl)
         myOutlID = Id
+        _myDORVANEXMap = mymap
     End Sub
     ''' <summary>
     ''' Load reads NEW_RECORD, so call this before the form is shown. The coordinates and map are

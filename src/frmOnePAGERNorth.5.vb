@@ -115,6 +115,26 @@ Partial Public Class frmOnePAGERNorth
         Set_Error_Mesages()
     End Sub
     Private Sub Set_Error_Mesages()
+        ' As the sibling surveys (frmLAGAS_2Tabs): column 0 the message, hidden column 1 the field tag
+        ' that the grid's click handlers look for.
+        QCONTROL_LA.LogicChecks_Lat(dt)
+        If QCONTROL_LA.Error_Index_Lat < 1 Then
+            DataGridView1.Visible = False
+        Else
+            With DataGridView1
+                .Columns.Clear()
+                .ColumnCount = 2 ' Mono: before RowCount, or the rows lack the columns' cells
+                .RowCount = QCONTROL_LA.Error_Index_Lat
+                .Columns(0).Width = 450
+                .Columns(1).Width = .Columns(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
+                For Each myRow As DataGridViewRow In .Rows
+                    myRow.Cells(0).Value = QCONTROL_LA.Errorlist_Lat(myRow.Index, 1)
+                    myRow.Cells(1).Value = QCONTROL_LA.Errorlist_Lat(myRow.Index, 2)
+                Next
+                .Columns(1).Visible = False
+                .Visible = True
+            End With
+        End If
     End Sub
     ' Written from its callers (Save_Click, ToolStripButton4_Click), as in the sibling LA surveys: adds
     ' "column=value, " for one tagged control to Update_Str and copies the value into dr.

@@ -155,7 +155,7 @@ Partial Public Class frmRO_JP_Planner
         BD.QueryUpdate("Update TACTIC set RAN=0 where Tactic_ID=" & myTacticID) ' That means Error check is recomended after save
         Me.Cursor = Cursors.Default
         Set_Error_Mesages()
-        BD.QueryUpdate("Update OUTL_TAC Set QC_ERRORS=" & QCONTROL_LA.Error_Index_Lat & " Where OUTL_ID=" & myOutlID & " And  Tactic_ID=" & myTacticID)
+        BD.QueryUpdate("Update OUTL_TAC Set QC_ERRORS=" & QCONTROL_JP.Error_Index_JP & " Where OUTL_ID=" & myOutlID & " And  Tactic_ID=" & myTacticID)
     End Sub
     Private Sub Set_Error_Mesages()
         Dim dtLogic As DataTable

@@ -144,6 +144,7 @@ Partial Public Class frmRO_JP_Planner
 
 
     Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+        Entor_Gen.iniID(myOutlID)
         Entor_Gen.Show()
     End Sub
 

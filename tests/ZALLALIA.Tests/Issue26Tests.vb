@@ -60,4 +60,60 @@ Public Class Issue26Tests
         Assert.Equal(1, CInt(TacData.Scalar("select count(*) from AREAS where Tactic_ID=9544")))
         Assert.Equal(4, CInt(TacData.Scalar("select count(*) from OUTL, AREAS where Tactic_ID=9544 and OUTL.OUTL_ID in (1, 2, 4, 6) and ST_INTERSECTS(Bounds, POINT(OUTL.LATY_NUM, OUTL.LONX_NUM))")))
     End Sub
+
+    ' Main window on the JPCST market as a planner (AppID 2): RO Data by a store click (.8), the Action button (.13) and the logo
+    ' menu's Data (.17) hand the planner the map (Centre map); its trade-area button and Outlet_ViewerCST's General show the store's own area.
+    <Fact>
+    Public Sub JpPlannerFromTheMainWindowCentresTheMapAndShowsItsStoresTradeArea()
+        Dim m = MainWindowTests.OpenJapan()
+        Utilities._AppID = 2 : Utilities.Active_TACTIC_ID = 0
+        Dim store = Utilities.Outlet_Overlay.Markers.First(Function(k) CStr(k.Tag).StartsWith("OUTLET|1|"))
+        Dim action = MainWindowTests.Item(Of ToolStripComboBox)(m, "cboLogoAction")
+        action.Text = "RO Data"
+        MainWindowTests.Item(Of ToolStripComboBox)(m, "cboOutlets").ComboBox.SelectedValue = "1"
+        For Each opener In {"DORVANEXMap_OnMarkerClick", "Btn_LogoAction_Click", "DataToolStripMenuItem_Click"}
+            Dim args As Object() = If(opener.EndsWith("MarkerClick"), {store, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)}, {Nothing, EventArgs.Empty})
+            Dim d = Dialogs.Run(Sub() MainWindowTests.CallProtected(m, opener, args))
+            Dim f = Application.OpenForms.OfType(Of frmRO_JP_Planner).Last()
+            m.DORVANEXMap.Position = New GMap.NET.PointLatLng(43.0, 141.0)
+            d.Messages.AddRange(Dialogs.Run(Sub() Invoke(f, "CenterMap_Click", Nothing, EventArgs.Empty)).Messages)
+            Assert.True(d.Messages.Count = 0, opener & ": " & String.Join("|", d.Messages))
+            Assert.Equal({43.0605, 141.354}, {m.DORVANEXMap.Position.Lat, m.DORVANEXMap.Position.Lng})
+            If opener.StartsWith("Data") Then Dialogs.Run(Sub() Invoke(f, "ToolStripButton2_Click", Nothing, EventArgs.Empty))
+            Dialogs.Run(Sub() f.Close(), DialogResult.Yes)
+        Next
+        Dim area = Application.OpenForms.OfType(Of Entor_Gen).Single()
+        Assert.StartsWith("Trade Area - EDS: 1 ", area.Text)
+        area.Close()
+        Dim v As New Outlet_ViewerCST ' as the store click's Outlet Review opens it
+        v.setselectedEDS_ID(2) : v.iniID(2, m.DORVANEXMap)
+        Dialogs.Run(Sub() v.Show())
+        Dialogs.Run(Sub() Invoke(v, "GeneralToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+        Assert.StartsWith("Trade Area - EDS: 2 ", Application.OpenForms.OfType(Of Entor_Gen).Single().Text)
+    End Sub
+
+    ' A NAGAS store clicked on the map (DORVANEX_MAINFORM_2020.8: New frmOnePAGERNorth, iniID(outlet, map), Show): Centre map
+    ' moves the map to it, ErrorCheck lists its check message.
+    <Fact>
+    Public Sub NorthSheetFromAStoreClickCentresTheMapAndListsItsErrors()
+        Utilities.Model = "NAGAS" : Utilities._AppID = 1 : Utilities.Language = "English"
+        Utilities.errorTable = BD.queryDataTable("Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=0")
+        BD.QueryDelete("delete from OUTL where OUTL_ID=9545")
+        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL) values (9545, 9545, 'North check', 4.61, -74.12, 1, 0)")
+        Try
+            Dim map As New GMap.NET.WindowsForms.GMapControl
+            Dim f As New frmOnePAGERNorth
+            f.iniID(9545, map)
+            Dialogs.Run(Sub() f.Show())
+            Dim d = Dialogs.Run(Sub()
+                                    Invoke(f, "ToolStripButton1_Click", Nothing, EventArgs.Empty)
+                                    Invoke(f, "ErrorCheck_Click", Nothing, EventArgs.Empty)
+                                End Sub)
+            Assert.Empty(d.Messages)
+            Assert.Equal({4.61, -74.12}, {map.Position.Lat, map.Position.Lng})
+            Assert.Equal({"Warning: Gasoline offered but its volume is 0"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+        Finally
+            BD.QueryDelete("delete from OUTL where OUTL_ID=9545")
+        End Try
+    End Sub
 End Class

@@ -29,13 +29,13 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>A private control of the window (the ribbon's items are built in code).</summary>
-    Private Shared Function Item(Of T)(m As Form, name As String) As T
+    Friend Shared Function Item(Of T)(m As Form, name As String) As T
         Dim fl = m.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
         If fl Is Nothing Then Return CType(m.GetType.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(m), T) ' WithEvents
         Return CType(fl.GetValue(m), T)
     End Function
 
-    Private Shared Sub CallProtected(target As Object, name As String, ParamArray args As Object())
+    Friend Shared Sub CallProtected(target As Object, name As String, ParamArray args As Object())
         Dim t = target.GetType
         While t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly) Is Nothing : t = t.BaseType : End While
         t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).Invoke(target, args)
@@ -66,7 +66,7 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>The window opened as FrmStart opens it on the local-server path, with the stores loaded.</summary>
-    Private Shared Function OpenJapan() As DORVANEX_MAINFORM_2020
+    Friend Shared Function OpenJapan() As DORVANEX_MAINFORM_2020
         Utilities.app_for_JPsurvey = True ' as FrmStart.doIniJP1
         Utilities._AppID = 1
         Utilities.ApplicationEmpresaUser = "DEMO"

@@ -208,6 +208,7 @@ Public Class SurveyTests
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal("Sapporo Plan", Scalar("SELECT OUTL_NAME FROM OUTL_TAC WHERE OUTL_ID=9203 AND TACTIC_ID=9203"))
         Assert.Equal("0", CStr(Scalar("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9203")))
+        Assert.Equal("1", CStr(Scalar("SELECT QC_ERRORS FROM OUTL_TAC WHERE OUTL_ID=9203 AND TACTIC_ID=9203"))) ' the one warning listed
         CloseForm(f)
     End Sub
 
