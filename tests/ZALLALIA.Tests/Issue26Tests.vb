@@ -70,9 +70,11 @@ Public Class Issue26Tests
         Dim store = Utilities.Outlet_Overlay.Markers.First(Function(k) CStr(k.Tag).StartsWith("OUTLET|1|"))
         Dim action = MainWindowTests.Item(Of ToolStripComboBox)(m, "cboLogoAction")
         action.Text = "RO Data"
-        MainWindowTests.Item(Of ToolStripComboBox)(m, "cboOutlets").ComboBox.SelectedValue = "1"
+        Dim outlets = MainWindowTests.Item(Of ToolStripComboBox)(m, "cboOutlets"), sw = Diagnostics.Stopwatch.StartNew()
+        While outlets.Items.Count = 0 AndAlso sw.ElapsedMilliseconds < 8000 : Application.DoEvents() : End While
         For Each opener In {"DORVANEXMap_OnMarkerClick", "Btn_LogoAction_Click", "DataToolStripMenuItem_Click"}
             Dim args As Object() = If(opener.EndsWith("MarkerClick"), {store, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)}, {Nothing, EventArgs.Empty})
+            outlets.ComboBox.SelectedValue = "1" ' the Action button's store
             Dim d = Dialogs.Run(Sub() MainWindowTests.CallProtected(m, opener, args))
             Dim f = Application.OpenForms.OfType(Of frmRO_JP_Planner).Last()
             m.DORVANEXMap.Position = New GMap.NET.PointLatLng(43.0, 141.0)
