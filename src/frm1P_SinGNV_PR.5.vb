@@ -421,7 +421,7 @@ Partial Public Class frm1P_SinGNV_PR
         Me.BackColor = Color.White
         If IprintAll < dtPrintAll.Rows.Count Then
             If formEmpty Then
-                setForm("SELECT * as outl_id from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
+                setForm("SELECT outl_id, OUTL_NAME from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
             Else
                 setForm("SELECT * from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
             End If

@@ -252,7 +252,7 @@ Partial Public Class frmOnePAGERColombia
 
         formEmpty = True
         IprintAll = 0
-        ' With formEmpty set, the row holds only an empty outl_id, giving one blank template page.
+        ' With formEmpty set, the row holds only an empty outl_id and name, giving one blank template page.
         dtPrintAll = BD.QueryView("SELECT  outl_id from OUTL limit 1 ")
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             PrintDocument1.Print()
@@ -290,7 +290,7 @@ Partial Public Class frmOnePAGERColombia
         BackColor = Color.White
         If IprintAll < dtPrintAll.Rows.Count Then
             If formEmpty = True Then
-                Me.setForm("SELECT '' as outl_id from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
+                Me.setForm("SELECT '' as outl_id, '' as Outl_Name from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
             Else
                 setForm("SELECT * from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
             End If

@@ -237,7 +237,7 @@ Partial Public Class frmOnePAGERPrint1
         Me.BackColor = Color.White
         If IprintAll < dtPrintAll.Rows.Count Then
             If formEmpty Then
-                SetForm("SELECT * as outl_id from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0)) 'To Print By Image
+                SetForm("SELECT outl_id, OUTL_NAME from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0)) 'To Print By Image
             Else
                 SetForm("SELECT * from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0)) 'To Print By Image
             End If

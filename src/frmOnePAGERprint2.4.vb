@@ -256,7 +256,7 @@ Partial Public Class frmOnePAGERprint2
         Me.BackColor = Color.White
         If IprintAll < dtPrintAll.Rows.Count Then
             If formEmpty Then
-                setForm("SELECT 0 as ID from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll).Item(0))
+                setForm("SELECT 0 as ID, '' as outl_id, '' as Outl_Name from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll).Item(0))
                 ' The runs of spaces set the gaps between the labels on the blank sheet.
                 txtcomme.Text = "Distancia:                                               Estacion anterior:                                                                            "
             Else

@@ -19,7 +19,7 @@ Partial Public Class frmOnePageNicaragua20
     ''' </summary>
     Private Sub Fill_Form()
         Try
-            For Each ctrl In Panel1.Controls
+            For Each ctrl In Panel1.Controls.Cast(Of Control).Concat(Panel3.Controls.Cast(Of Control)) ' the prices sit in Panel3
 
                 ' This branch comes before the plain ComboBox test, so a control matching both
                 ' types takes the lookup path.

@@ -11,7 +11,7 @@ Partial Public Class frmOnePageNicaragua20
 
     Private Sub Fill_Form_Empty()
         Try
-            For Each ctrl As Object In Panel1.Controls
+            For Each ctrl As Object In Panel1.Controls.Cast(Of Control).Concat(Panel3.Controls.Cast(Of Control))
                 If TypeOf ctrl Is TextBox Then
                     Try
                         If Strings.Left(ctrl.Tag, 1) = "#" Then
@@ -259,7 +259,7 @@ Partial Public Class frmOnePageNicaragua20
         Me.BackColor = Color.White
         If IprintAll < dtPrintAll.Rows.Count Then
             If formEmpty Then
-                setForm("SELECT '' as outl_id from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
+                setForm("SELECT '' as outl_id, '' as Outl_Name from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
             Else
                 setForm("SELECT * from OUTL where outl_id=" & dtPrintAll.Rows(IprintAll)(0))
             End If

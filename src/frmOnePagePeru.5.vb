@@ -291,7 +291,7 @@ Partial Public Class frmOnePagePeru
         Me.BackColor = Color.White
         If Me.IprintAll < Me.dtPrintAll.Rows.Count Then
             If Me.formEmpty = True Then
-                setForm("SELECT '' as outl_id from OUTL where outl_id=" & Me.dtPrintAll.Rows(IprintAll).Item(0))
+                setForm("SELECT '' as outl_id, '' as Outl_Name from OUTL where outl_id=" & Me.dtPrintAll.Rows(IprintAll).Item(0))
             Else
                 setForm("SELECT * from OUTL where outl_id=" & Me.dtPrintAll.Rows(IprintAll).Item(0))
             End If

@@ -136,6 +136,40 @@ Public Class OnePagerTests
         Assert.Single(Pages(Member(f, "PrintDocument1")))
     End Sub
 
+    ' Issue 26: "Print All empty" prints one blank page per listed outlet (frmOnePAGERprint2 lists zona 2) without an error.
+    <Theory>
+    <InlineData("frmOnePAGERPrint1")> <InlineData("frm1P_SinGNV_PR")> <InlineData("frm1P_SinGNV_1")> <InlineData("frmOnePAGERColombia")>
+    <InlineData("frmOnePageNicaragua20")> <InlineData("frmOnePagePeru")> <InlineData("frmOnePAGERprint2")>
+    Public Sub PrintAllEmptyGivesABlankPagePerOutlet(form As String)
+        BD.QueryUpdate("update OUTL set ZONA_ID=2 where OUTL_ID in (5, 6)")
+        Dim photos = {"1L.JPG", "X:\DORVANEX_AREA\Market 2017\Guatemala\L\1L.JPG"} ' frm1P_SinGNV_1 opens with its photo (README)
+        Using bmp As New Bitmap(800, 600)
+            For Each n In photos : bmp.Save(n, Imaging.ImageFormat.Jpeg) : Next
+        End Using
+        Try
+            Dim f = Open(form, 1)
+            Dialogs.Run(Sub() CType(Member(f, "PrintAllEmptyToolStripMenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"DialogForm"})
+            Dim p As List(Of Bitmap) = Nothing
+            Dim d = Dialogs.Run(Sub() p = Pages(Member(f, "PrintDocument1")))
+            Assert.Empty(d.Messages)
+            Assert.Equal(If(form = "frmOnePAGERprint2", 2, 1), p.Count)
+            Assert.Equal("", Tagged(f, "OUTL_NAME").Text)
+        Finally
+            BD.QueryUpdate("update OUTL set ZONA_ID=0 where OUTL_ID in (5, 6)")
+            For Each n In photos : IO.File.Delete(n) : Next
+        End Try
+    End Sub
+
+    ' Issue 26: the Nicaragua sheet's price boxes sit in Panel3; the sheet shows outlet 1's prices and the blank form clears them.
+    <Fact>
+    Public Sub NicaraguaSheetShowsThePricesAndTheBlankFormClearsThem()
+        Dim f = Open("frmOnePageNicaragua20", 1)
+        Dim prices = {"#GAS_ATTD_GRD1_PRICE", "#GAS_ATTD_GRD2_PRICE", "#DSL_ATTD_GRD1_PRICE"}
+        Assert.Equal({"150", "170", "140"}, prices.Select(Function(t) Tagged(f, t).Text))
+        Dialogs.Run(Sub() CType(Member(f, "BlankFormToolStripMenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"DialogForm"})
+        Assert.Equal({"", "", ""}, prices.Select(Function(t) Tagged(f, t).Text))
+    End Sub
+
     <Fact>
     Public Sub MissingStoreIdIsReported()
         Dim d = Dialogs.Run(Sub() Open("frmOnePagePeru", 0))
