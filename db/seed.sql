@@ -205,3 +205,15 @@ INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login
   (25, 1, 'Survey User', 0, 'DEMO', 'survey', 'c3VydmV5', 900000, NOW(), 'survey@example.com'),
   (26, 1, 'Japan Multi User', 0, 'DORVANEX', 'jpmulti', 'anBtdWx0aQ==', 900000, NOW(), 'jpmulti@example.com');
 INSERT INTO USERS_MODEL (USER_ID, MODEL_ID, APP_ID) VALUES (25, 3, 4), (26, 3, 1), (26, 25, 1);
+-- Executive summary (issue 26): the brand summary's figures of the base case, as its by-brand pies read them (the same
+-- sums frmCompare2tactics writes for a tactic); a brand summary without them gives the pies no rows.
+USE DEMO_MARKET;
+UPDATE BRAND b JOIN (SELECT Ref_Prod, BR_NAME, AVG(CALC_AFT_CIERRE) a, SUM(CALC_AFT_CIERRE) t, COUNT(*) n FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod, BR_NAME) v
+  ON v.Ref_Prod = b.Ref_Prod AND v.BR_NAME = b.BR_NAME
+  JOIN (SELECT Ref_Prod, SUM(CALC_AFT_CIERRE) mt, COUNT(*) mn FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod) m ON m.Ref_Prod = b.Ref_Prod
+  SET b.Avg_Vol = v.a, b.Total_Vol = v.t, b.Mkt_Tot_Vol = m.mt, b.Mkt_N_Sites = m.mn, b.MS = 100 * v.t / m.mt, b.OS = 100 * v.n / m.mn, b.Mkt_Efft = (v.t / m.mt) / (v.n / m.mn);
+USE DEMO_JAPAN;
+UPDATE BRAND b JOIN (SELECT Ref_Prod, BR_NAME, AVG(CALC_AFT_CIERRE) a, SUM(CALC_AFT_CIERRE) t, COUNT(*) n FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod, BR_NAME) v
+  ON v.Ref_Prod = b.Ref_Prod AND v.BR_NAME = b.BR_NAME
+  JOIN (SELECT Ref_Prod, SUM(CALC_AFT_CIERRE) mt, COUNT(*) mn FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod) m ON m.Ref_Prod = b.Ref_Prod
+  SET b.Avg_Vol = v.a, b.Total_Vol = v.t, b.Mkt_Tot_Vol = m.mt, b.Mkt_N_Sites = m.mn, b.MS = 100 * v.t / m.mt, b.OS = 100 * v.n / m.mn, b.Mkt_Efft = (v.t / m.mt) / (v.n / m.mn);

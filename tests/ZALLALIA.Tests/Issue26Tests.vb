@@ -118,4 +118,23 @@ Public Class Issue26Tests
             BD.QueryDelete("delete from OUTL where OUTL_ID=9545")
         End Try
     End Sub
+
+    ' Executive Summary (planner ribbon) of an active tactic, PowerPoint button: the template loads and the brand pies
+    ' (the seed's brand summary) and bars make the thirteen slides without an error.
+    <Fact>
+    Public Sub ExecutiveSummaryPowerPointMakesItsSlides()
+        TacData.Tactic(9546, "Tac summary")
+        For Each o In {1, 2, 3, 4}
+            TacData.Result(9546, o, 1, 0, If(o = 2, "PRIMAX", "TERPEL"), 100000, 90000 + o)
+        Next
+        Utilities.ApplicationEmpresaUser = "DORVANEX" : Utilities.Active_TACTIC_ID = 9546
+        Try
+            Dim f As New FrmExecSummary
+            Dialogs.Run(Sub() f.Show())
+            Dim d = Dialogs.Run(Sub() f.TS_btn_PPT.PerformClick())
+            Assert.Equal({"Finished ok..."}, d.Messages)
+        Finally
+            Utilities.Active_TACTIC_ID = 0
+        End Try
+    End Sub
 End Class
