@@ -11,12 +11,14 @@ Public Class Issue26Tests
         TacData.Planner()
         TacData.Clear()
         BD.QueryDelete("delete from AREAS where Tactic_ID=9544")
+        BD.QueryDelete("delete from OUTL where OUTL_ID in (9547, 9548)")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         TacData.Clear()
         BD.QueryDelete("delete from AREAS_COORDINATES where AREA_ID in (select AREA_ID from AREAS where Tactic_ID=9544)")
         BD.QueryDelete("delete from AREAS where Tactic_ID=9544")
+        BD.QueryDelete("delete from OUTL where OUTL_ID in (9547, 9548)")
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
@@ -46,7 +48,9 @@ Public Class Issue26Tests
         ' Outlet 2 rebranded, as the seed's tactic 1 does with another brand: its point comes twice into the hull.
         TacData.Tactic(9544, "Tac area")
         BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, TACTIC_ID, Tac_Type, LATY_NUM, LONX_NUM, P1_BR_NAME, OUTL_NAME) values (2, 9544, 1, 4.702, -74.056, 'TERPEL', 'Autopista Norte')")
-        For Each o In {2, 1, 4, 6}
+        ' Two outlets of this test's own (where seed outlets 4 and 6 stand), so no other test's tactic moves them.
+        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME) values (9547, 9547, 'Area A', 4.645, -74.062, 'TEXACO'), (9548, 9548, 'Area B', 4.72, -74.03, 'MOBIL')")
+        For Each o In {2, 9547, 9548}
             TacData.Result(9544, o, 1, If(o = 2, 1, 0), "TERPEL", 120000, 110000 + o)
         Next
         Dim f As New frm_TACTIC_SYNFUSION
@@ -58,7 +62,7 @@ Public Class Issue26Tests
             Assert.Equal(If(pass = 1, "", "The area associated to this ID already exist, do you want to override it? |") & "Finished creating Trade Area", String.Join("|", d.Messages))
         Next
         Assert.Equal(1, CInt(TacData.Scalar("select count(*) from AREAS where Tactic_ID=9544")))
-        Assert.Equal(4, CInt(TacData.Scalar("select count(*) from OUTL, AREAS where Tactic_ID=9544 and OUTL.OUTL_ID in (1, 2, 4, 6) and ST_INTERSECTS(Bounds, POINT(OUTL.LATY_NUM, OUTL.LONX_NUM))")))
+        Assert.Equal(3, CInt(TacData.Scalar("select count(*) from OUTL, AREAS where Tactic_ID=9544 and OUTL.OUTL_ID in (2, 9547, 9548) and ST_INTERSECTS(Bounds, POINT(OUTL.LATY_NUM, OUTL.LONX_NUM))")))
     End Sub
 
     ' Main window on the JPCST market as a planner (AppID 2): RO Data by a store click (.8), the Action button (.13) and the logo
