@@ -90,7 +90,7 @@ Partial Public Class frmRO_JP_Planner
             ' it is set again.
             IS_THIS_A_TACTIC = False
         Else
-            dt_ROData = BD.QueryView("SELECT *,0 as TAC_TYPE from OUTL where OUTL_ID=" & myOutlID & " Order by OUTL_ID;")
+            dt_ROData = BD.QueryView("SELECT * from OUTL where OUTL_ID=" & myOutlID & " Order by OUTL_ID;")
             Save.Visible = False
             CreateTactic.Visible = True
         End If
