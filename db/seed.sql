@@ -443,3 +443,15 @@ INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_
 INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english, Spanish, Japanese, thematic) VALUES ('OUTL.P1_VOL', 'OUTL.P1_VOL', 'Store sales', 'Ventas de la tienda', '', 1);
 INSERT INTO TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_JAPAN', 1, '2024');
 INSERT INTO OUTL_TEMPLATE (Plantilla_NAME, P1_BR_NAME, P1_OFFR_ANS, TYPE_OF_OPERATION, Type_Business_LK) VALUES ('NEW STORE', 'CVS', 1, 1, 1);
+-- Executive summary (issue 26): the brand summary's figures of the base case, as its by-brand pies read them (the same
+-- sums frmCompare2tactics writes for a tactic); a brand summary without them gives the pies no rows.
+USE DEMO_MARKET;
+UPDATE BRAND b JOIN (SELECT Ref_Prod, BR_NAME, AVG(CALC_AFT_CIERRE) a, SUM(CALC_AFT_CIERRE) t, COUNT(*) n FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod, BR_NAME) v
+  ON v.Ref_Prod = b.Ref_Prod AND v.BR_NAME = b.BR_NAME
+  JOIN (SELECT Ref_Prod, SUM(CALC_AFT_CIERRE) mt, COUNT(*) mn FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod) m ON m.Ref_Prod = b.Ref_Prod
+  SET b.Avg_Vol = v.a, b.Total_Vol = v.t, b.Mkt_Tot_Vol = m.mt, b.Mkt_N_Sites = m.mn, b.MS = 100 * v.t / m.mt, b.OS = 100 * v.n / m.mn, b.Mkt_Efft = (v.t / m.mt) / (v.n / m.mn);
+USE DEMO_JAPAN;
+UPDATE BRAND b JOIN (SELECT Ref_Prod, BR_NAME, AVG(CALC_AFT_CIERRE) a, SUM(CALC_AFT_CIERRE) t, COUNT(*) n FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod, BR_NAME) v
+  ON v.Ref_Prod = b.Ref_Prod AND v.BR_NAME = b.BR_NAME
+  JOIN (SELECT Ref_Prod, SUM(CALC_AFT_CIERRE) mt, COUNT(*) mn FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod) m ON m.Ref_Prod = b.Ref_Prod
+  SET b.Avg_Vol = v.a, b.Total_Vol = v.t, b.Mkt_Tot_Vol = m.mt, b.Mkt_N_Sites = m.mn, b.MS = 100 * v.t / m.mt, b.OS = 100 * v.n / m.mn, b.Mkt_Efft = (v.t / m.mt) / (v.n / m.mn);
