@@ -4,7 +4,7 @@ Imports ZALLALIA
 
 ''' <summary>Issue 27: jobs that failed only under Mono, and the grid stand-in's hidden columns.</summary>
 <Collection("ui")>
-Public Class Issue27Tests
+Public Class MonoTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -11,7 +11,7 @@ Imports ZALLALIA
 ''' (New, iniID(outlet, map), Show) on the LA seed market.
 ''' </summary>
 <Collection("ui")>
-Public Class FormLayoutTests_h23a
+Public Class LaSheetLayoutTests
     Implements IDisposable
 
     Private ReadOnly opened As New List(Of Form)

@@ -7,12 +7,12 @@ Imports Xunit
 Imports ZALLALIA
 
 ''' <summary>
-''' Issue 23, part h23b: frm_1_PageSurv_PrintLat, frm1P_SinGNV_1 and frmQueryGeneratorProd, opened as the program opens
+''' Issue 23: frm_1_PageSurv_PrintLat, frm1P_SinGNV_1 and frmQueryGeneratorProd, opened as the program opens
 ''' them, create every control their code declares; the sheets show each tagged field of an outlet as Fill_Form reads it,
 ''' also at the moment PrintPage draws the panel.
 ''' </summary>
 <Collection("ui")>
-Public Class FormLayoutTests_h23b
+Public Class PrintSheetLayoutTests
     Implements IDisposable
 
     Private ReadOnly opened As New List(Of Form)

@@ -4,7 +4,7 @@ Imports ZALLALIA
 
 ''' <summary>Issue 26: the slips of the tactic reports, the JP planner and the one-page sheets, each through its opener's call.</summary>
 <Collection("ui")>
-Public Class Issue26Tests
+Public Class TacticPlannerSheetTests
     Implements IDisposable
 
     Public Sub New()

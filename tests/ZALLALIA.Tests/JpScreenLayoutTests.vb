@@ -8,7 +8,7 @@ Imports System.Windows.Forms
 ''' Fill_Form walks shows its column of one store, and a Save writes what was changed.
 ''' </summary>
 <Collection("ui")>
-Public Class FormLayoutTests_h23c
+Public Class JpScreenLayoutTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
