@@ -16,6 +16,7 @@ Public Class JpScreenLayoutTests
             BD.ConsultWithOutAlerts("DELETE FROM DEMO_JAPAN." & t & " WHERE OUTL_ID BETWEEN 9231 AND 9233")
         Next
         BD.ConsultWithOutAlerts("DELETE FROM DEMO_JAPAN.TACTIC WHERE TACTIC_ID=9232")
+        Market.UseDemo() : Utilities.Model = "LAGAS"
     End Sub
 
     Private Shared Sub JpMarket(appId As Integer, roForm As Integer)

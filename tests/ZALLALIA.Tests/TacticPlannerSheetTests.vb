@@ -22,6 +22,7 @@ Public Class TacticPlannerSheetTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        Utilities.app_for_JPsurvey = False ' MainWindowTests.OpenJapan sets it, as FrmStart.doIniJP1 does
     End Sub
 
     ' TACTIC_MAIN View results, radio Shares, Button1 (frmViewTactic.3.vb:139).
