@@ -99,8 +99,10 @@ Public Class LaSheetLayoutTests
         Assert.Equal(n.Tagged, n.Equal)
         Assert.Empty(NamedCaptions(f))
         ' PrintPage draws the sheet with the outlet's fields on it (Mono's DrawToBitmap paints them blank; see the README).
-        Dim e As New PrintPageEventArgs(Graphics.FromImage(New Bitmap(850, 1100)), New Rectangle(10, 10, 830, 1080), New Rectangle(0, 0, 850, 1100), New PageSettings)
-        GetType(PrintDocument).GetMethod("OnPrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PrintDocument1, {e})
+        Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp) ' the page lives while it is drawn
+            Dim e As New PrintPageEventArgs(g, New Rectangle(10, 10, 830, 1080), New Rectangle(0, 0, 850, 1100), New PageSettings)
+            GetType(PrintDocument).GetMethod("OnPrintPage", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PrintDocument1, {e})
+        End Using
         Assert.Equal(n.Tagged, Filled(f.TabControl1, 1).Equal)
     End Sub
 End Class

@@ -92,11 +92,13 @@ Public Class PrintSheetLayoutTests
         Dim onPrint = GetType(PrintDocument).GetMethod("OnPrintPage", BindingFlags.NonPublic Or BindingFlags.Instance)
         Dim n = 0
         Do
-            Dim e As New PrintPageEventArgs(Graphics.FromImage(New Bitmap(850, 1100)), New Rectangle(10, 10, 830, 1080), New Rectangle(0, 0, 850, 1100), New PageSettings)
-            onPrint.Invoke(pd, {e})
-            onPage(n)
-            n += 1
-            If Not e.HasMorePages OrElse n > 50 Then Return n
+            Using bmp As New Bitmap(850, 1100), g = Graphics.FromImage(bmp) ' the page lives while it is drawn
+                Dim e As New PrintPageEventArgs(g, New Rectangle(10, 10, 830, 1080), New Rectangle(0, 0, 850, 1100), New PageSettings)
+                onPrint.Invoke(pd, {e})
+                onPage(n)
+                n += 1
+                If Not e.HasMorePages OrElse n > 50 Then Return n
+            End Using
         Loop
     End Function
 
