@@ -198,7 +198,7 @@ Public Class Frm_Smart_Quad2
                 ' the outlet is absent, SUM yields DBNull, the conversion throws, and this pass
                 ' ends at the Catch.
                 myX = Convert.ToInt32(DT_OUTLETS.Compute("SUM([" + Quad_VV_To_Use_lbl + "])", " OUTL_ID=" & _My_Outl_ID))
-                myY = Convert.ToInt32(DT_OUTLETS.Compute("SUM([" + Quad_XAXIS + "])", " OUTL_ID=" & _My_Outl_ID))
+                myY = Convert.ToInt32(DT_OUTLETS.Compute("SUM([" + Quad_XAXIS_lbl + "])", " OUTL_ID=" & _My_Outl_ID))
 
 
             End If

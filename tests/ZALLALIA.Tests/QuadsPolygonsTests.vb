@@ -206,6 +206,23 @@ Public Class QuadsTests
         Assert.Equal(3, f.ChartControl1.Series(0).Points.Count)
         f.Close()
     End Sub
+
+    ' M8 marker action "NEW QUAD": Quadini(1, the outlet's area, outlet) rings the outlet at its own volumes, read back
+    ' from the table under the x-axis label the query gives them.
+    <Fact>
+    Public Sub SmartQuadOfAnOutletRingsItInItsArea()
+        QuadData.Make()
+        Dim f As New Frm_Smart_Quad2
+        Dim d = Dialogs.Run(Sub()
+                                f.Quadini(1, 7401, 7402)
+                                f.IniMap(QuadData.Map())
+                                f.Show()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim ids = CType(GetType(Frm_Smart_Quad2).GetField("ID_ARRAY", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Integer())
+        Assert.Contains(7402, ids)
+        f.Close()
+    End Sub
 End Class
 
 ''' <summary>Areas screens (new and deprecated), outlets control, highway segments.</summary>
