@@ -137,6 +137,7 @@ INSERT INTO LOGIC_ERROR_LA (ID, DORVANEX_PRODUCT, Producto, formula, English, Sp
 -- Tactics and queries (issues 15-16): the tactic-type letters of the result grids (0 base, 1 changed, 2 new, 3 closed).
 USE DEMO_MARKET;
 INSERT INTO TAC_DESCRIPTION (Code, Abbrev) VALUES (0, 'B'), (1, 'M'), (2, 'N'), (3, 'C');
+INSERT INTO DEMO_JAPAN.TAC_DESCRIPTION SELECT * FROM TAC_DESCRIPTION;
 -- Surveys (issues 9-11): Client_ANS is a check box on the LA planner/survey screens (0/1, as they write it).
 USE DEMO_MARKET;
 UPDATE OUTL SET Client_ANS = '0';
@@ -293,13 +294,14 @@ INSERT INTO DEMO_MARKET.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish,
   ('STORE_TYPE', 2, 'QSR', 'QSR', 'Comida rapida', ''), ('STORE_TYPE', 3, 'Convenience', 'Convenience', 'Tienda', '');
 -- Main window and login (issue 25), on the local-server path: 'survey' (password 'survey') is a Survey-edition
 -- (APP_ID 4) user of company DEMO on DEMO_JAPAN; 'jpmulti' (password 'jpmulti', company DORVANEX) has two JPCST
--- models, DEMO_JAPAN and a second entry for it, so the model step and Switch Market show.
+-- models, DEMO_JAPAN and a second entry for it, so the model step and Switch Market show; as Planner (APP_ID 2) it
+-- opens DEMO_JAPAN's store planner and tactics.
 USE DORVANEX_USERS;
 INSERT INTO INFO_ (ID_, Name_, name_Display, SOURCE_, UID_, PWD_, PORT_) VALUES (25, 'DEMO_JAPAN', 'Demo Japan (copy)', '127.0.0.1', 'root', '', '3306');
 INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login, user_password, timebomb, user_last_save, user_email) VALUES
   (25, 1, 'Survey User', 0, 'DEMO', 'survey', 'c3VydmV5', 900000, NOW(), 'survey@example.com'),
   (26, 1, 'Japan Multi User', 0, 'DORVANEX', 'jpmulti', 'anBtdWx0aQ==', 900000, NOW(), 'jpmulti@example.com');
-INSERT INTO USERS_MODEL (USER_ID, MODEL_ID, APP_ID) VALUES (25, 3, 4), (26, 3, 1), (26, 25, 1);
+INSERT INTO USERS_MODEL (USER_ID, MODEL_ID, APP_ID) VALUES (25, 3, 4), (26, 3, 1), (26, 25, 1), (26, 3, 2);
 -- What the jobs read (issue 24). DEMO_MARKET: eight more TERPEL outlets, so one brand has the ten that frmTrend's
 -- default minimum per brand asks for, with their base-case scores and convenience ratings.
 USE DEMO_MARKET;

@@ -279,6 +279,21 @@ Public Class JapanModelTests
         Assert.Equal(1.0, CDbl(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9301").Rows(0)(0)))
     End Sub
 
+    ' JP planner ▸ Create Tactic (Rebrand) on store 2: its alternative holds only the planner's fields (Create_Alter_EDS);
+    ' the run rescores it as an open store, not a closed one.
+    <Fact>
+    Public Sub JapanPlannerAlternativeRunsAsAnOpenStore()
+        MakeAlterTactic(9301, "Tac_Type=1")
+        BD.QueryUpdate("DELETE FROM OUTL_TAC WHERE TACTIC_ID=9301")
+        Utilities._AppID = 2 : Utilities.Active_TACTIC_ID = 0 : Utilities.Tipo_de_Tactica = 1 : Utilities.New_Tactic_id = 9301
+        Dim f As New frmRO_JP_Planner
+        f.iniID(2)
+        Dialogs.Run(Sub() f.Show())
+        Assert.Empty(Dialogs.Run(Sub() TacData.Invoke(f, "Create_Alter_EDS")).Messages)
+        Assert.Equal("Tactic ran successfully.", ModelTests.RunFromTree(9301).Messages.Last())
+        Assert.True(CDbl(BD.QueryView("SELECT CALC_AFT_CIERRE FROM VVSR_TAC WHERE TACTIC_ID=9301 AND OUTL_ID=2 AND Ref_Prod=1").Rows(0)(0)) > 0)
+    End Sub
+
     Private Shared Function StoreRow(column As String, value As Double) As DataRow
         Dim t = BD.queryDataTable("SELECT * FROM OUTL_TAC WHERE 1=0")
         Dim r = t.NewRow()
