@@ -97,10 +97,11 @@ INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID,
 VALUES (0, 'Base Case', NOW(), '', '', 3, 1, 'OSM', 1000, '');
 -- A square around Sapporo.
 INSERT INTO BOUNDARY (SeqNum, Lat, Lon) VALUES (1, 43.00, 141.28), (2, 43.10, 141.28), (3, 43.10, 141.42), (4, 43.00, 141.42), (5, 43.00, 141.28);
+-- Convenience stores (business type 1) selling product 1: the JP model counts a grocery (type 3) under product 2.
 INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, CITY, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, Type_Business_LK, P1_BR_NAME, P1_OFFR_ANS, P1_VOL, SRVY_DATE) VALUES
   (1, 1, 'Odori', 'Odori Nishi 4', 'Sapporo', 43.0605, 141.3540, 1, 1, 'CVS', 1, 5000, NOW()),
   (2, 2, 'Susukino', 'Minami 4 Nishi 3', 'Sapporo', 43.0555, 141.3530, 1, 1, 'CVS', 1, 6000, NOW()),
-  (3, 3, 'Sapporo Station', 'Kita 6 Nishi 4', 'Sapporo', 43.0686, 141.3508, 1, 3, 'CVS', 1, 7000, NOW()),
+  (3, 3, 'Sapporo Station', 'Kita 6 Nishi 4', 'Sapporo', 43.0686, 141.3508, 1, 1, 'CVS', 1, 7000, NOW()),
   (4, 4, 'Maruyama', 'Minami 1 Nishi 27', 'Sapporo', 43.0540, 141.3160, 1, 1, 'CVS', 1, 4000, NOW());
 USE DEMO_MARKET;
 -- One-page reports (issues 12-14): product 4 (CNG, not modeled: the sheets hide its fields), the lookup groups the
