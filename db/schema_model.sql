@@ -1502,7 +1502,6 @@ ALTER TABLE `OUTL_PREV_YR`
 CREATE TABLE `OUTL_TAC` LIKE `OUTL`;
 ALTER TABLE `OUTL_TAC`
   ADD COLUMN `TACTIC_ID` INT NULL DEFAULT 0 FIRST, -- not last: a tactic's copy/paste swaps " TACTIC_ID," in its column list
-  ALTER COLUMN `P1_OFFR_ANS` SET DEFAULT 1, -- the JP planner's alternative writes only its fields: the store keeps its product
   DROP PRIMARY KEY,
   ADD PRIMARY KEY (`OUTL_ID`, `TACTIC_ID`);
 

@@ -98,6 +98,8 @@ VALUES (0, 'Base Case', NOW(), '', '', 3, 1, 'OSM', 1000, '');
 -- A square around Sapporo.
 INSERT INTO BOUNDARY (SeqNum, Lat, Lon) VALUES (1, 43.00, 141.28), (2, 43.10, 141.28), (3, 43.10, 141.42), (4, 43.00, 141.42), (5, 43.00, 141.28);
 -- Convenience stores (business type 1) selling product 1: the JP model counts a grocery (type 3) under product 2.
+-- The JP planner's alternative of a store writes only the screen's fields: the store still sells product 1.
+ALTER TABLE OUTL_TAC ALTER COLUMN P1_OFFR_ANS SET DEFAULT 1;
 INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, CITY, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, Type_Business_LK, P1_BR_NAME, P1_OFFR_ANS, P1_VOL, SRVY_DATE) VALUES
   (1, 1, 'Odori', 'Odori Nishi 4', 'Sapporo', 43.0605, 141.3540, 1, 1, 'CVS', 1, 5000, NOW()),
   (2, 2, 'Susukino', 'Minami 4 Nishi 3', 'Sapporo', 43.0555, 141.3530, 1, 1, 'CVS', 1, 6000, NOW()),

@@ -343,7 +343,7 @@ Namespace Syncfusion.Windows.Forms.Chart
 
         Private Sub DrawSeries(g As Graphics, s As ChartSeries, columns As List(Of ChartSeries))
             Dim si = Series.IndexOf(s)
-            Dim old = g.Clip
+            Dim old = g.Save()
             If Not IsColumnLike(s.Type) Then g.SetClip(_plot)
             If IsColumnLike(s.Type) Then
                 Dim k = Math.Max(1, columns.Count), ci = columns.IndexOf(s)
@@ -397,7 +397,7 @@ Namespace Syncfusion.Windows.Forms.Chart
                     DrawPointText(g, st, s.Points(i), New PointF(pts(i).X, pts(i).Y - sz.Height / 2.0F))
                 Next
             End If
-            g.Clip = old
+            g.Restore(old)
         End Sub
 
         Private Sub DrawPie(g As Graphics, s As ChartSeries, area As Rectangle)

@@ -285,11 +285,13 @@ Public Class JapanModelTests
     Public Sub JapanPlannerAlternativeRunsAsAnOpenStore()
         MakeAlterTactic(9301, "Tac_Type=1")
         BD.QueryUpdate("DELETE FROM OUTL_TAC WHERE TACTIC_ID=9301")
+        Dim app = Utilities._AppID
         Utilities._AppID = 2 : Utilities.Active_TACTIC_ID = 0 : Utilities.Tipo_de_Tactica = 1 : Utilities.New_Tactic_id = 9301
         Dim f As New frmRO_JP_Planner
         f.iniID(2)
         Dialogs.Run(Sub() f.Show())
         Assert.Empty(Dialogs.Run(Sub() TacData.Invoke(f, "Create_Alter_EDS")).Messages)
+        Utilities._AppID = app
         Assert.Equal("Tactic ran successfully.", ModelTests.RunFromTree(9301).Messages.Last())
         Assert.True(CDbl(BD.QueryView("SELECT CALC_AFT_CIERRE FROM VVSR_TAC WHERE TACTIC_ID=9301 AND OUTL_ID=2 AND Ref_Prod=1").Rows(0)(0)) > 0)
     End Sub
