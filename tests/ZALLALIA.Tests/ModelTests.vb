@@ -6,7 +6,7 @@ Imports ZALLALIA
 ''' <summary>
 ''' The scoring models (issue 6) on the seed market DEMO_MARKET (LAGAS, Colombia, MKT version 1) of db/seed.sql:
 ''' the tactic run, the LA scorer, demand, market averages, the rule-table checks and the trade-area grid.
-''' Tactics made here use ids 601-609 and the new outlet 601.
+''' Tactics made here use ids 601-609 and the new outlet 601; each test's tactic rows are removed after it.
 ''' </summary>
 <Collection("ui")>
 Public Class ModelTests
@@ -21,6 +21,15 @@ Public Class ModelTests
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
+        Next
+        For Each db In {"DEMO_JAPAN", "DEMO_MARKET"}
+            Market.UseDemo(db)
+            For Each t In {"OUTL_TAC", "VVSR_TAC", "CR", "TACTIC"}
+                BD.QueryUpdate("DELETE FROM " & t & " WHERE TACTIC_ID BETWEEN 601 AND 609")
+            Next
+            For Each t In {"VVSR_PROCESSING", "Logs", "X_Comp", "To_Table", "COM_IMP", "LatLon_Reference"} ' the run's working rows
+                BD.QueryUpdate("DELETE FROM " & t)
+            Next
         Next
     End Sub
 
