@@ -146,7 +146,7 @@ USE DEMO_MARKET;
 UPDATE OUTL SET Client_ANS = '0';
 -- The Japan model (issue 6) on DEMO_JAPAN: the market averages (the facility points divide by the fixture, area and
 -- parking ones, so they must not be 0; only milk and egg have price averages, the other items score 0), the rating
--- coefficients, base-case scores (every score 100), straight-line convenience ratings,
+-- coefficients, base-case scores (calibrated further below), straight-line convenience ratings,
 -- one demand zone at Odori (CST demand = (households + 0.06 enrolment2 + 0.16 enrolment3 + employees)^0.4 = 1000^0.4)
 -- and one rule of the JP error checks (QCONTROL_JP: message at column 7, field at 8).
 USE DEMO_JAPAN;
@@ -330,6 +330,14 @@ INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
   WHERE a.OUTL_ID BETWEEN 7 AND 14 OR b.OUTL_ID BETWEEN 7 AND 14;
 UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
 UPDATE BRAND SET N_Sites = 10 WHERE BR_NAME = 'TERPEL';
+-- A calibrated base case (issue 32): each outlet's facility, merchandise, price and traffic scores are those the tactic
+-- run's scorer (LatinAmerica.Calc_LA_Scores_2012, MKT version 1) gives its survey; the intercepts b0 put the model at the
+-- outlets' mean log volume, and each outlet's operation score is its residual, 100 x surveyed / model volume, so an
+-- outlet that a tactic leaves unchanged keeps its surveyed volume.
+UPDATE VVSR SET FAC_SCR = 10, MERCH_SCR = 10, TRAFFIC_SCR = 10,
+  PRICE_SCR = IF(Ref_Prod = 1, ELT(OUTL_ID, 197, 83, 27, 10, 10, 10, 93, 127, 60, 93, 160, 60, 93, 93), ELT(OUTL_ID, 147, 50, 10, 10, 10, 10, 100, 126, 66, 100, 147, 87, 108, 76)),
+  OPER_SCR = IF(Ref_Prod = 1, ELT(OUTL_ID, 84, 124, 128, 146, 199, 163, 85, 88, 80, 76, 78, 80, 90, 61), ELT(OUTL_ID, 93, 157, 170, 109, 256, 161, 83, 72, 70, 86, 88, 59, 98, 49));
+UPDATE RC SET b0 = IF(Ref_Prod = 1, 5.404, 4.705);
 -- The operational volume of the base case (Smart Quad's default X axis, the radar) is the surveyed one; the base case in
 -- VVSR_TAC (tactic 0) holds the outlets' scores as VVSR does.
 UPDATE VVSR SET OPER_VOL = Survey_Vol;
@@ -341,7 +349,7 @@ UPDATE VVSR_TAC t JOIN VVSR v ON v.OUTL_ID = t.OUTL_ID AND v.Ref_Prod = t.Ref_Pr
 UPDATE MKT SET SERVICE_RATIO_ATTD_GAS = 100, PRODUCT_RATIO_GAS_GRD1 = 70, PRODUCT_RATIO_GAS_GRD2 = 30, SERVICE_RATIO_ATTD_DSL = 100,
   PRODUCT_RATIO_DSL_GRD1 = 100, GAS_ATTD_GRD1_HI_PCT = 1.1, GAS_ATTD_GRD1_LO_PCT = 0.9, GAS_ATTD_GRD2_HI_PCT = 1.1, GAS_ATTD_GRD2_LO_PCT = 0.9,
   DSL_ATTD_GRD1_HI_PCT = 1.1, DSL_ATTD_GRD1_LO_PCT = 0.9,
-  GAS_PRICE_ATTD_GRD1_AVG = 161, GAS_OBS_VOL_AVG = 1435000 / 14, DSL_OBS_VOL_AVG = 710000 / 14; -- the averages with the eight outlets
+  GAS_PRICE_ATTD_GRD1_AVG = 161, GAS_OBS_VOL_AVG = 1435000 / 14, DSL_OBS_VOL_AVG = 710000e0 / 14; -- the averages with the eight outlets (as doubles, as the program computes them)
 -- Survey values of the free-text ("%") combos: C-store brand and gondola size.
 UPDATE OUTL SET P3_BR_NAME = IF(P1_BR_NAME = 'TERPEL', 'ALTOQUE', 'TIENDA'), CST_GONDOLAS_SIZE = '2';
 -- Lookup groups of the survey, planner and one-page screens' combos (LookUp names), and a third traffic-count type.
@@ -437,9 +445,11 @@ INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
   WHERE a.OUTL_ID BETWEEN 5 AND 10 OR b.OUTL_ID BETWEEN 5 AND 10;
 UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
 INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('CVS', 1, 10);
--- The model's intercept for these stores: with every base score 100 the model volume of a store is about
--- exp(b0 + 8.47), so b0 0.2 gives some 5,300-5,900, as the stores' surveys (4,000-7,000); b0 3 gave 93,000-96,000.
-UPDATE RC SET b0 = 0.2 WHERE Ref_Prod = 1;
+-- A calibrated base case (issue 32), as DEMO_MARKET's: the scores Japan.Calc_JP_Scores_2012 gives each store (these bare
+-- convenience stores: facility 26, merchandise 10, price 141, traffic 10), the intercept b0 at the stores' mean log sales,
+-- and each store's operation score as its residual (100 x surveyed / model sales).
+UPDATE RC SET b0 = 1.771 WHERE Ref_Prod = 1;
+UPDATE VVSR SET FAC_SCR = 26, MERCH_SCR = 10, PRICE_SCR = 141, TRAFFIC_SCR = 10, OPER_SCR = ELT(OUTL_ID, 97, 116, 127, 70, 98, 78, 113, 87, 105, 126);
 UPDATE VVSR SET OPER_VOL = Survey_Vol;
 INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL,
   ACTIVE, DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR)

@@ -99,6 +99,23 @@ Public Class ModelTests
         Assert.Equal(0.0, Value("SELECT RAN FROM TACTIC WHERE TACTIC_ID=603"))
     End Sub
 
+    ' A tactic holding an outlet with no change leaves it at about its surveyed volume, as in a calibrated market
+    ' (LA outlet 2 and JP store 3: each model has its own scorer and closure impact).
+    <Theory>
+    <InlineData("DEMO_MARKET", "LAGAS", 2, 2)>
+    <InlineData("DEMO_JAPAN", "JPCST", 3, 1)>
+    Public Sub UnchangedOutletKeepsItsSurveyedVolume(db As String, model As String, outlId As Integer, products As Integer)
+        Market.UseDemo(db)
+        Utilities.Model = model
+        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (604, 'Models test 604', NOW(), 'Models', 'Tests', 1, 0)")
+        BD.QueryInsert("INSERT INTO OUTL_TAC SELECT 604, OUTL.* FROM OUTL WHERE OUTL_ID=" & outlId)
+        BD.QueryUpdate("UPDATE OUTL_TAC SET Tac_Type=1 WHERE TACTIC_ID=604")
+        Assert.Equal("Tactic ran successfully.", RunFromTree(604).Messages.Last)
+        Dim rows = BD.QueryView("SELECT Survey_Vol, CALC_AFT_CIERRE FROM VVSR_TAC WHERE TACTIC_ID=604 AND OUTL_ID=" & outlId).Rows.Cast(Of DataRow)
+        Assert.Equal(products, rows.Count)
+        Assert.All(rows, Sub(r) Assert.InRange(CDbl(r(1)), 0.85 * CDbl(r(0)), 1.15 * CDbl(r(0))))
+    End Sub
+
     <Fact>
     Public Sub TacticZeroIsRefused()
         Dim d = Dialogs.Run(Sub() Assert.False(Modelo.Run_INI_Convenience_ratings(New Form, New ToolStripProgressBar, New ToolStripStatusLabel, 0, False, 0, "English")))
