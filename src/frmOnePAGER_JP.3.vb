@@ -44,6 +44,8 @@ Partial Public Class frmOnePAGER_JP
             End If
         ElseIf IS_THIS_A_HISTORIC Then
 
+            ' The store's saved snapshots, for the "compare with date" list (cboDates_SelectedValueChanged).
+            FillComboBox(Me.cboDates, QueryParams("select fecha, fecha from OUTL_HISTORIC where OUTL_ID = @p0 order by fecha desc", myOutlID), True, "")
 
             dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
 

@@ -145,6 +145,8 @@ Partial Public Class frmOnePAGER_JP
             ' Handle the case when SelectedValue is a DataRowView object
             Return
         End If
+        ' The list's first, empty entry (value 0) names no date: nothing to load.
+        If Not IsDate(cboDates.SelectedValue) Then Return
         If IS_THIS_A_HISTORIC Then
             ' In historic mode dt2 holds the outlet's current row and dt holds its snapshot for
             ' the chosen date. Fill_Form receives both.

@@ -274,4 +274,32 @@ Public Class OnePagerTests
         Dim d = Dialogs.Run(Sub() Open("frm_OnePG_CST", 987654))
         Assert.Equal("Error: Could not find indicated Outlet", d.Messages.First)
     End Sub
+
+    ' ---- Issue 32: the JP one-pager against history (Compare, the analyzer's History, the planner's Compare History) ----
+
+    ''' <summary>frmOnePAGER_JP on a DEMO_JAPAN store in historic mode, as those buttons open it.</summary>
+    Private Function JpHistoric(id As Integer) As frmOnePAGER_JP
+        Market.UseDemo("DEMO_JAPAN")
+        Dim f As New frmOnePAGER_JP
+        opened.Add(f)
+        f.iniID(id)
+        f.set_is_Historic()
+        Assert.Empty(Dialogs.Run(Sub() f.Show()).Messages)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub JpOnePagerComparesWithTheSnapshotOfThePickedDate()
+        Market.UseDemo("DEMO_JAPAN")
+        BD.QueryInsert("insert into OUTL_HISTORIC (ID, OUTL_ID, OUTL_NAME, P1_VOL, Fecha) values (1, 1, 'Odori', 3210, '2022-03-31')")
+        Try
+            Dim f = JpHistoric(1)
+            Dim i = f.cboDates.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) IsDate(r("ID")) AndAlso CDate(r("ID")) = #3/31/2022#)
+            f.cboDates.SelectedIndex = i
+            Dim vol = Tagged(f.Panel1, "#P1_VOL")
+            Assert.Equal({CDbl(3210).ToString("N0"), "Chocolate"}, {vol.Text, vol.ForeColor.Name}) ' the snapshot, against the store now
+        Finally
+            BD.QueryDelete("delete from OUTL_HISTORIC where OUTL_ID=1 and Fecha='2022-03-31'")
+        End Try
+    End Sub
 End Class
