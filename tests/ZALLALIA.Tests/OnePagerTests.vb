@@ -289,6 +289,14 @@ Public Class OnePagerTests
     End Function
 
     <Fact>
+    Public Sub JpOnePagerMarksWhatDiffersFromTheEarlierPeriod()
+        Dim f = JpHistoric(1) ' store 1 sold 4,500 in the seed's earlier period (TREND_ANALYSIS), 5,000 now
+        Dim vol = Tagged(f.Panel1, "#P1_VOL"), tip As ToolTip = Member(f, "ToolTip1")
+        Assert.Equal({"Chocolate", "4500"}, {vol.ForeColor.Name, tip.GetToolTip(vol)})
+        Assert.Equal(Color.Black, Tagged(f.Panel1, "OUTL_NAME").ForeColor)
+    End Sub
+
+    <Fact>
     Public Sub JpOnePagerComparesWithTheSnapshotOfThePickedDate()
         Market.UseDemo("DEMO_JAPAN")
         BD.QueryInsert("insert into OUTL_HISTORIC (ID, OUTL_ID, OUTL_NAME, P1_VOL, Fecha) values (1, 1, 'Odori', 3210, '2022-03-31')")

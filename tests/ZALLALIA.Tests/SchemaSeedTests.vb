@@ -162,14 +162,14 @@ Public Class SchemaSeedTests
         Assert.Equal("153214", CStr(TacData.Ctl(f, "TS_TX_MKT_AVG").Text)) ' (1435000 + 710000) / 14 outlets
     End Sub
 
-    ' Trend on the Japanese market: its own period (TREND_ANALYSIS) and the ten stores of its brand at the default minimum.
+    ' Trend on the Japanese market: its two periods (TREND_ANALYSIS) and the ten stores of its brand at the default minimum.
     <Fact>
     Public Sub JapaneseTrendOpensOnTheBrandWithTenStores()
         Market.UseDemo("DEMO_JAPAN") : Utilities.Model = "JPCST" : Utilities.Market_Name = "Demo Japan"
         Dim f As New frmTrend
         Dim d = Dialogs.Run(Sub() f.Show())
         Assert.Empty(d.Messages)
-        Assert.Equal({"CVS (10)"}, f.zg1.MasterPane.PaneList(0).XAxis.Scale.TextLabels)
+        Assert.Equal({"CVS (10-10)"}, f.zg1.MasterPane.PaneList(0).XAxis.Scale.TextLabels)
     End Sub
 
     ' Analyzer ▸ Store template: a row with a specific value writes it, a row without one applies its rule.

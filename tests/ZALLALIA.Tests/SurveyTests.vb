@@ -232,9 +232,9 @@ Public Class SurveyTests
             Assert.False(ev.HasMorePages)
         End Using
         Dialogs.Run(Sub() f.Close(), answer:=DialogResult.Yes)
-        ' Against history: the store's row in the database TREND_ANALYSIS names (the seed's own period).
+        ' Against history: the store's row in the database TREND_ANALYSIS names (the seed's earlier period holds store 3).
         Dim h As New frmOnePAGER_JP
-        h.iniID(9204)
+        h.iniID(3)
         h.set_is_Historic()
         d = Dialogs.Run(Sub() h.Show())
         Assert.Empty(d.Messages)
