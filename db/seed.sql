@@ -404,7 +404,7 @@ INSERT INTO D_POLYGONS (DMD_ID, DMD_TXT, AUTO_CNT, MED_HH_INC_AMT, POPULATION_CN
 INSERT INTO AREASPOLIGONOS2 (ID, DMD_ID, Lat, Lon) VALUES (1, 1, 4.67, -74.09), (2, 1, 4.69, -74.09), (3, 1, 4.69, -74.07), (4, 1, 4.67, -74.07), (5, 1, 4.67, -74.09);
 INSERT INTO SEGMENTOS (SEG_ID, COORDS) VALUES (1, '4.64 -74.11, 4.66 -74.11, 4.66 -74.09, 4.64 -74.09');
 INSERT INTO D_ESTRATOS2 (Localidad, Coords) VALUES ('Chapinero', '-74.07 4.63; -74.05 4.63; -74.05 4.66; -74.07 4.66');
--- Photo folders: db/setup.sh makes /var/lib/zallalia/photos with a photo of outlet 1 (1A.JPG). The web-request
+-- Photo folders: db/setup.sh makes /var/lib/zallalia/photos with photos of outlet 1 (1A.JPG, 1L.JPG). The web-request
 -- paths take it as a file: address, the local ones as a folder.
 UPDATE DEMO_MARKET.SETTINGS SET PHOTOS_DIR = 'file:///var/lib/zallalia/photos/', PHOTOS_UPLOAD_PATH = '/var/lib/zallalia/photos/', LOCAL_PHOTOS_DIR = '/var/lib/zallalia/photos';
 UPDATE DEMO_JAPAN.SETTINGS SET PHOTOS_DIR = 'file:///var/lib/zallalia/photos/', PHOTOS_UPLOAD_PATH = '/var/lib/zallalia/photos/', LOCAL_PHOTOS_DIR = '/var/lib/zallalia/photos';

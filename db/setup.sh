@@ -75,7 +75,9 @@ ask < schema_model.sql
 # DEMO_JAPAN, a JPCST market for the local-server (Japanese survey) path: the model part of the schema again, under its name.
 sed -n '/^DROP DATABASE IF EXISTS DEMO_MARKET/,$p' schema_model.sql | sed 's/DEMO_MARKET/DEMO_JAPAN/g' | ask
 ask < seed.sql
-# The photo folder the seed's SETTINGS and preferences name: a blank placeholder photo of outlet 1 (front, "A").
+# The photo folder the seed's SETTINGS and preferences name: blank placeholder photos of outlet 1 (front, "A"; layout, "L",
+# 900x750 so that frm1P_SinGNV_1's largest crop fits in it; gzip-compressed here).
 mkdir -p /var/lib/zallalia/photos
 echo '/9j/4AAQSkZJRgABAQAAAQABAAD/2wBDABALDA4MChAODQ4SERATGCgaGBYWGDEjJR0oOjM9PDkzODdASFxOQERXRTc4UG1RV19iZ2hnPk1xeXBkeFxlZ2P/wAALCAAwAEABAREA/8QAFQABAQAAAAAAAAAAAAAAAAAAAAb/xAAUEAEAAAAAAAAAAAAAAAAAAAAA/9oACAEBAAA/AKgAAAAAAAAAAAAAAAH/2Q==' | base64 -d > /var/lib/zallalia/photos/1A.JPG
+echo 'H4sIAAAAAAACA/t/4/8DBgEvN083BkZGBgZGIGT4f5vBmUGAm4ePh0uAj5dPSFBAWEJDSkJMTMJQWVVWw8rY1sbS2MLcwSPGz8El3NXcIiA3MDw+KT0j3c63sLIgpSImNT35/wEGbg6md8wtjIyCDP+PMIiCzUcBbEBhEQF0UYb/txg4QGrtGVYwjIJRMApGwSgYBaNgFIyCUUA9IP//JgBxZThIAAsAAA==' | base64 -d | gunzip > /var/lib/zallalia/photos/1L.JPG
 echo "MariaDB ready on 127.0.0.1:3306 (root, empty password); databases loaded."

@@ -199,9 +199,11 @@ Partial Public Module Utilities
 
     ''' <summary>
     ''' Written from its callers: True when the photo exists, a local or shared path through the file
-    ''' system, an http address when a HEAD request answers 200. No answer returns False.
+    ''' system, a file: address (a local photo folder) as ExistWebPic finds it, an http address when
+    ''' a HEAD request answers 200. No answer returns False.
     ''' </summary>
     Public Function Web_Exist(ByVal dir As String) As Boolean
+        If dir.ToUpper.StartsWith("FILE:") Then Return ExistWebPic(dir)
         If Not dir.ToUpper.StartsWith("HTTP") Then Return System.IO.File.Exists(dir)
         Try
             Dim request As HttpWebRequest = CType(WebRequest.Create(dir), HttpWebRequest)

@@ -673,3 +673,72 @@ Public Class MediaGapTests
         f.Close()
     End Sub
 End Class
+
+''' <summary>Issues 31/32: the seed's photo folder (SETTINGS.PHOTOS_DIR file:///var/lib/zallalia/photos/, made by db/setup.sh)
+''' as the main window reads it.</summary>
+<Collection("ui")>
+Public Class SeedPhotoFolderTests
+    Implements IDisposable
+
+    Private ReadOnly kept As Object() = {Utilities.Photos_Dir, Utilities.Model, ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR}
+
+    Public Sub New()
+        Market.UseDemo()
+        Utilities.Photos_Dir = CStr(AreasData.Scalar("SELECT PHOTOS_DIR FROM SETTINGS")) ' as DORVANEX_MAINFORM_2020.4 reads it
+        Utilities.Model = "LAGAS"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Utilities.Photos_Dir = CStr(kept(0)) : Utilities.Model = CStr(kept(1)) : ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(kept(2))
+    End Sub
+
+    ' M20 print menu "1  P Sin GNV": iniID + Show on outlet 1; its photo <PHOTOS_DIR>1L.JPG is the seed's, and the crop file is
+    ' the one a user places (README).
+    <Fact>
+    Public Sub SheetWithoutCngOpensOnOutletOneWithTheSeedsLayoutPhoto()
+        Dim crop = "X:\DORVANEX_AREA\Market 2017\Guatemala\L\1L.JPG"
+        Using img = Drawing.Image.FromFile("/var/lib/zallalia/photos/1L.JPG")
+            img.Save(crop) ' GDI+ writes the name as it is (System.IO would read its backslashes as folders)
+        End Using
+        Dim f As New frm1P_SinGNV_1
+        Try
+            f.iniID(1)
+            Dim d = Dialogs.Run(AddressOf f.Show)
+            Assert.Empty(d.Messages)
+            Assert.Equal(New Drawing.Size(490, 240), f.PictureBox3.Image.Size) ' the crop a file under 100 KB gives
+        Finally
+            f.Close()
+            IO.File.Delete(crop)
+        End Try
+    End Sub
+
+    ' M20 logo action "Photo Layout" (DORVANEX): iniID + Show on outlet 1, with the users' local photo folder of the seed.
+    <Fact>
+    Public Sub PhotoLayoutOpensOnOutletOne()
+        ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(AreasData.Scalar("SELECT LOCAL_PHOTOS_DIR FROM DORVANEX_USERS.USER_PREFERENCES WHERE USER_ID = 26"))
+        Dim s As New frmPhotoLayoutShow
+        s.iniID(1)
+        Dim d = Dialogs.Run(AddressOf s.Show)
+        Assert.Empty(d.Messages)
+        Assert.Equal({900, 750}, {s.PictureBox1.Image.Width, s.PictureBox1.Image.Height})
+        s.Close()
+    End Sub
+
+    ' M20 OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show on outlet 1 finds its photo; Pics opens the viewer on it.
+    <Fact>
+    Public Sub OutletReviewFindsOutletOnesPhoto()
+        Dim f As New OUTLET_REVIEW
+        Dim d = Dialogs.Run(Sub()
+                                f.setselectedEDS_ID(1)
+                                f.iniID(1, Nothing)
+                                f.Show()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        d = Dialogs.Run(Sub() f.PicsToolStripMenuItem.PerformClick())
+        Assert.Empty(d.Messages)
+        Dim v = Application.OpenForms.OfType(Of MyPhotos1).Single()
+        Assert.Equal("PHOTOS OF OUTL (1) Calle 26", v.Text)
+        v.Close()
+        f.Close()
+    End Sub
+End Class
