@@ -48,6 +48,7 @@ Friend Module AreasData
         Sql("DELETE FROM FLUJOS WHERE ID BETWEEN 9101 AND 9199")
         Sql("DELETE FROM TEMPLATE_ALTER WHERE Template_ID IN (SELECT template_id FROM TEMPLATES WHERE Template_Name LIKE 'Test tpl%')")
         Sql("DELETE FROM TEMPLATES WHERE Template_Name LIKE 'Test tpl%'")
+        Sql("ALTER TABLE TEMPLATES AUTO_INCREMENT = 1") ' the next id as the seed's
     End Sub
 
     Friend Function Scalar(q As String) As Object
@@ -528,6 +529,7 @@ Public Class MediaTests
         ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir
         Utilities.Photos_Dir = dir
         Utilities.ApplicationEmpresaUser = "DORVANEX"
+        Dim seeded = Market.Keep("DEMO_MARKET.SETTINGS")
         AreasData.Sql("UPDATE SETTINGS SET PHOTOS_UPLOAD_PATH = '/photos/'")
         Dim f As New MyPhotos1
         Dim d As Dialogs
@@ -537,7 +539,7 @@ Public Class MediaTests
                                 f.Show()
                             End Sub)
         Finally
-            AreasData.Sql("UPDATE SETTINGS SET PHOTOS_UPLOAD_PATH = ''")
+            Market.Restore("DEMO_MARKET.SETTINGS", seeded)
         End Try
         Assert.Empty(d.Messages)
         Assert.Equal("PHOTOS OF OUTL (9101) TA Centre", f.Text)
@@ -553,11 +555,14 @@ Public Class MediaTests
     <Fact>
     Public Sub PhotosWithoutAnUploadPathAskForIt()
         AreasData.Outlets()
+        Dim seeded = Market.Keep("DEMO_MARKET.SETTINGS")
+        AreasData.Sql("UPDATE SETTINGS SET PHOTOS_UPLOAD_PATH = ''")
         Dim f As New MyPhotos1
         Dim d = Dialogs.Run(Sub()
                                 f.iniID(9101, Nothing)
                                 f.Show()
                             End Sub)
+        Market.Restore("DEMO_MARKET.SETTINGS", seeded)
         Assert.Equal({"Please set the default path..."}, d.Messages)
         f.Close()
     End Sub

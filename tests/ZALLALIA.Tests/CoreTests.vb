@@ -32,6 +32,8 @@ Public Class CoreTests
         Assert.Equal(before + 1, CInt(Scalar("select count(*) from LOGGED where UserID=2 and ModelID=2")))
         Assert.Equal(CInt(Scalar("select max(ID) from LOGGED where UserID=2")), Utilities.LoggedId)
         Assert.Equal(0, c.autentificarModel(99)) ' a model the user doesn't hold
+        BD.QueryDelete("delete from DORVANEX_USERS.LOGGED where ID=" & Utilities.LoggedId)
+        BD.QueryUpdate("alter table DORVANEX_USERS.LOGGED auto_increment=1")
     End Sub
 
     <Fact>
@@ -94,6 +96,7 @@ Public Class CoreTests
             Assert.Equal("OUTL_ID<>'9'", ZALLALIA.My.MySettings.Default.OUTL_FILTER)
             Assert.Equal(2.5, CDbl(ZALLALIA.My.MySettings.Default.TA_Distance))
         Finally
+            BD.QueryDelete("delete from USER_PREFERENCES where USER_ID=9401")
             ZALLALIA.My.MySettings.Default.OUTL_FILTER = keep
             ZALLALIA.My.MySettings.Default.Save()
         End Try
@@ -102,6 +105,7 @@ Public Class CoreTests
     <Fact>
     Public Sub SettingsAreSavedReadBackAndReset()
         Market.UseDemo()
+        Dim seeded = Market.Keep("DEMO_MARKET.SETTINGS") ' Load writes the local photo folder into MAP_DIR
         Utilities.Model = "LAGAS"
         Dim lbl As New Syncfusion.Windows.Forms.Tools.StatusStripLabel
         Dim f As New frmSettings
@@ -134,6 +138,7 @@ Public Class CoreTests
         Assert.NotEqual(17, CInt(g.NumericUpDown1.Value))
         g.Close()
         Utilities.Language = ZALLALIA.My.MySettings.Default.Setting_Language ' as the main window reads it at load
+        Market.Restore("DEMO_MARKET.SETTINGS", seeded)
     End Sub
 
     <Fact>
@@ -174,6 +179,7 @@ Public Class CoreTests
         Assert.Equal({"saved"}, d.Messages)
         Assert.Equal("Hola", CStr(Scalar("select SPANISH from TRANSLATIONS where ID=9401")))
         f.Close()
+        BD.QueryDelete("delete from TRANSLATIONS where ID=9401")
     End Sub
 
     <Fact>
@@ -216,6 +222,9 @@ Public Class CoreTests
         Assert.Equal(miles, CDbl(dt.Rows(0)("CONV_RATE")), 4)
         Assert.InRange(miles, 1.4, 1.7)
         Assert.Equal(2, CInt(Scalar("select count(*) from CR where TACTIC_ID=9411 and FR_OUTL_ID=TO_OUTL_ID and CONV_RATE=0")))
+        For Each t In {"CR", "OUTL_TAC", "TACTIC"}
+            BD.QueryDelete("delete from " & t & " where TACTIC_ID=9411")
+        Next
     End Sub
 
     <Fact>
@@ -302,6 +311,8 @@ Public Class CoreTests
         Assert.Equal({200.0, 2.0, 200.0}, {CDbl(dt.Rows(0)("TAC_RES")), CDbl(dt.Rows(0)("CO_ID")), CDbl(dt.Rows(0)("VOL_CHANGE"))}) ' loses 200 to outlet 2
         Assert.Equal({500.0, 1.0, 999999.0}, {CDbl(dt.Rows(1)("TAC_RES")), CDbl(dt.Rows(1)("CO_ID")), CDbl(dt.Rows(1)("VOL_CHANGE"))}) ' its own cut
         BD.QueryDelete("delete from TACTIC where TACTIC_ID in (9401, 9402)")
+        BD.QueryDelete("delete from VVSR_TAC where TACTIC_ID in (9401, 9402)")
+        BD.QueryDelete("delete from PRICE_TACTICS where SO_ID in (1, 2)")
     End Sub
 
     <Fact>

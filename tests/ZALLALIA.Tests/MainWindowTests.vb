@@ -13,6 +13,10 @@ Public Class MainWindowTests
     Implements IDisposable
 
     Private ReadOnly saved As Object() = {S.Setting_Language, S.RO_FORM, S.First_Ini_load_Script, S.TA_UNIT}
+    ' What a login, the window's exit, its Settings and a store's trade area write: the login rows, the users' preferences,
+    ' SETTINGS.MAP_DIR, the distances from the store.
+    Private ReadOnly seeded As String() = {"DORVANEX_USERS.LOGGED", "DORVANEX_USERS.USER_PREFERENCES", "DEMO_MARKET.SETTINGS", "DEMO_JAPAN.SETTINGS", "DEMO_JAPAN.LatLon_Reference"}
+    Private ReadOnly seededRows As DataTable() = seeded.Select(AddressOf Market.Keep).ToArray()
 
     Private Shared Function S() As ZALLALIA.My.MySettings
         Return ZALLALIA.My.MySettings.Default
@@ -26,6 +30,7 @@ Public Class MainWindowTests
             f.Dispose()
         Next
         Utilities.Outlet_Overlay.Markers.Clear()
+        For i = 0 To seeded.Length - 1 : Market.Restore(seeded(i), seededRows(i)) : Next
     End Sub
 
     ''' <summary>A private control of the window (the ribbon's items are built in code).</summary>

@@ -54,6 +54,7 @@ Public Class OldMainWindowTests
         BD.QueryUpdate("DELETE FROM VVSR_TAC WHERE TACTIC_ID IN (7101, 7102)")
         BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID IN (7101, 7102)")
         BD.QueryUpdate("DELETE FROM PRICE_TACTICS")
+        BD.QueryUpdate("DELETE FROM PRICE_PZ") ' the zones that Create Price Zones builds from them
     End Sub
 
     <Fact>

@@ -6,12 +6,13 @@ Imports ZALLALIA
 Friend Module PhotoData
     Friend ReadOnly Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "photos_streetview") & IO.Path.DirectorySeparatorChar
 
-    Private kept As Object() ' Photos_Dir, SettingPermissFolder, LOCAL_PHOTOS_DIR, Model as they were before Setup
+    Private kept As Object() ' Photos_Dir, SettingPermissFolder, LOCAL_PHOTOS_DIR, Model, SETTINGS.PHOTOS_UPLOAD_PATH as they were before Setup
 
     Friend Sub Setup()
         Market.UseDemo()
-        If kept Is Nothing Then kept = {Utilities.Photos_Dir, ZALLALIA.My.MySettings.Default.SettingPermissFolder, ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR, Utilities.Model}
+        If kept Is Nothing Then kept = {Utilities.Photos_Dir, ZALLALIA.My.MySettings.Default.SettingPermissFolder, ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR, Utilities.Model, AreasData.Scalar("SELECT PHOTOS_UPLOAD_PATH FROM SETTINGS")}
         Clear()
+        UploadPath("")
         IO.Directory.CreateDirectory(Dir)
         AreasData.Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, P1_BR_NAME, Address, Municipio, Departamento) VALUES " &
                       "(7501,7501,'PS One',4.56,-74.19,1,'TERPEL','','',''),(7502,7502,'PS Two',4.57,-74.18,1,'PRIMAX','','','')")
@@ -37,9 +38,9 @@ Friend Module PhotoData
         AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7500 AND 7599")
         AreasData.Sql("DELETE FROM FORM_PHOTO_LAYOUT WHERE OUTL_ID BETWEEN 7500 AND 7599")
         AreasData.Sql("DELETE FROM PICTURESOVERLAY WHERE ID BETWEEN 7500 AND 7599")
-        UploadPath("")
         If IO.Directory.Exists(Dir) Then IO.Directory.Delete(Dir, True)
         If kept Is Nothing Then Return
+        UploadPath(CStr(kept(4)))
         Utilities.Photos_Dir = CStr(kept(0))
         ZALLALIA.My.MySettings.Default.SettingPermissFolder = CStr(kept(1))
         ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(kept(2))
@@ -675,7 +676,7 @@ Public Class MediaGapTests
 End Class
 
 ''' <summary>Issues 31/32: the seed's photo folder (SETTINGS.PHOTOS_DIR file:///var/lib/zallalia/photos/, made by db/setup.sh)
-''' as the main window reads it.</summary>
+''' as the main window reads it, and the photo tests' clean-up of SETTINGS.</summary>
 <Collection("ui")>
 Public Class SeedPhotoFolderTests
     Implements IDisposable
@@ -739,6 +740,24 @@ Public Class SeedPhotoFolderTests
         Dim v = Application.OpenForms.OfType(Of MyPhotos1).Single()
         Assert.Equal("PHOTOS OF OUTL (1) Calle 26", v.Text)
         v.Close()
+        f.Close()
+    End Sub
+
+    ' Issue 32: the photo tests change SETTINGS.PHOTOS_UPLOAD_PATH; their clean-up puts back the value they found, so that after
+    ' a test run the LA photo viewer (M20 photo menu: iniID + Show) still opens instead of asking for the upload path.
+    <Fact>
+    Public Sub PhotoTestsLeaveSettingsAsTheyFoundThem()
+        Dim before = BD.queryDataTable("SELECT * FROM SETTINGS").Rows(0).ItemArray
+        PhotoData.Setup()
+        PhotoData.UploadPath("/photos/")
+        PhotoData.Clear()
+        Assert.Equal(before, BD.queryDataTable("SELECT * FROM SETTINGS").Rows(0).ItemArray)
+        Dim f As New MyPhotos1
+        Dim d = Dialogs.Run(Sub()
+                                f.iniID(1, Nothing)
+                                f.Show()
+                            End Sub)
+        Assert.DoesNotContain("Please set the default path...", d.Messages)
         f.Close()
     End Sub
 End Class

@@ -16,6 +16,7 @@ Public Class SurveyTests
             For Each t In {"OUTL", "OUTL_HISTORIC", "OUTL_TAC"}
                 BD.ConsultWithOutAlerts("DELETE FROM " & p(0) & "." & t & " WHERE OUTL_ID=" & p(1))
             Next
+            BD.ConsultWithOutAlerts("DELETE FROM " & p(0) & ".TACTIC WHERE TACTIC_ID=" & p(1)) ' the tactic tests name their tactic as their outlet
         Next
         made.Clear()
     End Sub

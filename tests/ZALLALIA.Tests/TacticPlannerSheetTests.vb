@@ -6,6 +6,10 @@ Imports ZALLALIA
 <Collection("ui")>
 Public Class TacticPlannerSheetTests
     Implements IDisposable
+    ' What the screens write besides their own rows: the shares view's brand summary, the store's trade-area distances, the
+    ' executive summary's first brand colours.
+    Private ReadOnly seeded As String() = {"DEMO_MARKET.BRAND", "DEMO_JAPAN.LatLon_Reference", "DEMO_MARKET.BRAND_COLORS"}
+    Private ReadOnly seededRows As DataTable() = seeded.Select(AddressOf Market.Keep).ToArray()
 
     Public Sub New()
         TacData.Planner()
@@ -22,6 +26,7 @@ Public Class TacticPlannerSheetTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        For i = 0 To seeded.Length - 1 : Market.Restore(seeded(i), seededRows(i)) : Next
         Utilities.app_for_JPsurvey = False ' MainWindowTests.OpenJapan sets it, as FrmStart.doIniJP1 does
     End Sub
 

@@ -55,6 +55,7 @@ End Module
 <Collection("ui")>
 Public Class TacticsTests
     Implements IDisposable
+    Private ReadOnly seeded As DataTable = Market.Keep("DEMO_MARKET.BRAND") ' the compare's brand summary (product 5)
 
     Public Sub New()
         TacData.Planner()
@@ -66,6 +67,7 @@ Public Class TacticsTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        Market.Restore("DEMO_MARKET.BRAND", seeded)
     End Sub
 
     <Fact>
@@ -202,8 +204,10 @@ Public Class TacticsTests
         TacData.Result(9580, 1, 1, 0, "TERPEL", 120000, 110000)
         TacData.Result(9580, 9580, 1, 2, "PRIMAX", 0, 30000)
         TacData.Result(9580, 9580, 2, 2, "PRIMAX", 0, 9000) ' diesel: one row per outlet
+        Dim seeded = Market.Keep("DEMO_MARKET.QUERY_FIELDS") ' Load lists the grid's fields there the first time
         Dim f As New Frm_Query_Tactic With {._TACTIC_ID = 9580} ' as TACTIC_MAIN's "Query Outlet Data" opens it
         Dim d = Dialogs.Run(Sub() f.Show())
+        Market.Restore("DEMO_MARKET.QUERY_FIELDS", seeded)
         Assert.Empty(d.Messages)
         Assert.Equal("Tac query", f.Text)
         Dim t As DataTable = f.GridGroupingControl1.DataSource
@@ -321,8 +325,10 @@ Public Class QueriesTests
 
     <Fact>
     Public Sub ExecutiveSummaryChartsTheBaseCaseByBrand()
+        Dim seeded = Market.Keep("DEMO_MARKET.BRAND_COLORS") ' Load gives the brands their first colours
         Dim f As New FrmExecSummary
         Dim d = Dialogs.Run(Sub() f.Show())
+        Market.Restore("DEMO_MARKET.BRAND_COLORS", seeded)
         Assert.Empty(d.Messages)
         Dim zg As ZedGraph.ZedGraphControl = Ctl(f, "zg1")
         Dim curves = zg.MasterPane.PaneList(0).CurveList

@@ -6,6 +6,7 @@ Imports ZALLALIA
 <Collection("ui")>
 Public Class ThemesMigrateTests
     Implements IDisposable
+    Private ReadOnly seeded As DataTable = Market.Keep("DEMO_MARKET.SETTINGS") ' MIGRATE_TACTIC_FROM as seeded
 
     Public Sub New()
         Market.UseDemo()
@@ -14,6 +15,8 @@ Public Class ThemesMigrateTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Clear()
+        Market.Restore("DEMO_MARKET.SETTINGS", seeded)
+        AreasData.Sql("ALTER TABLE TEMPLATES AUTO_INCREMENT = 1") ' the next id as the seed's
     End Sub
 
     Private Shared Sub Clear()
