@@ -6,12 +6,13 @@ Imports ZALLALIA
 Friend Module PhotoData
     Friend ReadOnly Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "photos_streetview") & IO.Path.DirectorySeparatorChar
 
-    Private kept As Object() ' Photos_Dir, SettingPermissFolder, LOCAL_PHOTOS_DIR, Model as they were before Setup
+    Private kept As Object() ' Photos_Dir, SettingPermissFolder, LOCAL_PHOTOS_DIR, Model, SETTINGS.PHOTOS_UPLOAD_PATH as they were before Setup
 
     Friend Sub Setup()
         Market.UseDemo()
-        If kept Is Nothing Then kept = {Utilities.Photos_Dir, ZALLALIA.My.MySettings.Default.SettingPermissFolder, ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR, Utilities.Model}
+        If kept Is Nothing Then kept = {Utilities.Photos_Dir, ZALLALIA.My.MySettings.Default.SettingPermissFolder, ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR, Utilities.Model, AreasData.Scalar("SELECT PHOTOS_UPLOAD_PATH FROM SETTINGS")}
         Clear()
+        UploadPath("")
         IO.Directory.CreateDirectory(Dir)
         AreasData.Sql("INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, P1_BR_NAME, Address, Municipio, Departamento) VALUES " &
                       "(7501,7501,'PS One',4.56,-74.19,1,'TERPEL','','',''),(7502,7502,'PS Two',4.57,-74.18,1,'PRIMAX','','','')")
@@ -37,9 +38,9 @@ Friend Module PhotoData
         AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7500 AND 7599")
         AreasData.Sql("DELETE FROM FORM_PHOTO_LAYOUT WHERE OUTL_ID BETWEEN 7500 AND 7599")
         AreasData.Sql("DELETE FROM PICTURESOVERLAY WHERE ID BETWEEN 7500 AND 7599")
-        UploadPath("")
         If IO.Directory.Exists(Dir) Then IO.Directory.Delete(Dir, True)
         If kept Is Nothing Then Return
+        UploadPath(CStr(kept(4)))
         Utilities.Photos_Dir = CStr(kept(0))
         ZALLALIA.My.MySettings.Default.SettingPermissFolder = CStr(kept(1))
         ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(kept(2))
@@ -670,6 +671,93 @@ Public Class MediaGapTests
         GetType(MyPhotos1).GetField("files", flags).SetValue(f, New String() {PhotoData.Dir & "notes.txt", Nothing})
         d = Dialogs.Run(Sub() f.Upload(PhotoData.Dir & "notes.txt"))
         Assert.Equal({"Please change the file name to one without this characters ' "" /", "THERE IS A FILE THAT IS NOT AN IMAGE"}, d.Messages)
+        f.Close()
+    End Sub
+End Class
+
+''' <summary>Issues 31/32: the seed's photo folder (SETTINGS.PHOTOS_DIR file:///var/lib/zallalia/photos/, made by db/setup.sh)
+''' as the main window reads it, and the photo tests' clean-up of SETTINGS.</summary>
+<Collection("ui")>
+Public Class SeedPhotoFolderTests
+    Implements IDisposable
+
+    Private ReadOnly kept As Object() = {Utilities.Photos_Dir, Utilities.Model, ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR}
+
+    Public Sub New()
+        Market.UseDemo()
+        Utilities.Photos_Dir = CStr(AreasData.Scalar("SELECT PHOTOS_DIR FROM SETTINGS")) ' as DORVANEX_MAINFORM_2020.4 reads it
+        Utilities.Model = "LAGAS"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Utilities.Photos_Dir = CStr(kept(0)) : Utilities.Model = CStr(kept(1)) : ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(kept(2))
+    End Sub
+
+    ' M20 print menu "1  P Sin GNV": iniID + Show on outlet 1; its photo <PHOTOS_DIR>1L.JPG is the seed's, and the crop file is
+    ' the one a user places (README).
+    <Fact>
+    Public Sub SheetWithoutCngOpensOnOutletOneWithTheSeedsLayoutPhoto()
+        Dim crop = "X:\DORVANEX_AREA\Market 2017\Guatemala\L\1L.JPG"
+        Using img = Drawing.Image.FromFile("/var/lib/zallalia/photos/1L.JPG")
+            img.Save(crop) ' GDI+ writes the name as it is (System.IO would read its backslashes as folders)
+        End Using
+        Dim f As New frm1P_SinGNV_1
+        Try
+            f.iniID(1)
+            Dim d = Dialogs.Run(AddressOf f.Show)
+            Assert.Empty(d.Messages)
+            Assert.Equal(New Drawing.Size(490, 240), f.PictureBox3.Image.Size) ' the crop a file under 100 KB gives
+        Finally
+            f.Close()
+            IO.File.Delete(crop)
+        End Try
+    End Sub
+
+    ' M20 logo action "Photo Layout" (DORVANEX): iniID + Show on outlet 1, with the users' local photo folder of the seed.
+    <Fact>
+    Public Sub PhotoLayoutOpensOnOutletOne()
+        ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(AreasData.Scalar("SELECT LOCAL_PHOTOS_DIR FROM DORVANEX_USERS.USER_PREFERENCES WHERE USER_ID = 26"))
+        Dim s As New frmPhotoLayoutShow
+        s.iniID(1)
+        Dim d = Dialogs.Run(AddressOf s.Show)
+        Assert.Empty(d.Messages)
+        Assert.Equal({900, 750}, {s.PictureBox1.Image.Width, s.PictureBox1.Image.Height})
+        s.Close()
+    End Sub
+
+    ' M20 OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show on outlet 1 finds its photo; Pics opens the viewer on it.
+    <Fact>
+    Public Sub OutletReviewFindsOutletOnesPhoto()
+        Dim f As New OUTLET_REVIEW
+        Dim d = Dialogs.Run(Sub()
+                                f.setselectedEDS_ID(1)
+                                f.iniID(1, Nothing)
+                                f.Show()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        d = Dialogs.Run(Sub() f.PicsToolStripMenuItem.PerformClick())
+        Assert.Empty(d.Messages)
+        Dim v = Application.OpenForms.OfType(Of MyPhotos1).Single()
+        Assert.Equal("PHOTOS OF OUTL (1) Calle 26", v.Text)
+        v.Close()
+        f.Close()
+    End Sub
+
+    ' Issue 32: the photo tests change SETTINGS.PHOTOS_UPLOAD_PATH; their clean-up puts back the value they found, so that after
+    ' a test run the LA photo viewer (M20 photo menu: iniID + Show) still opens instead of asking for the upload path.
+    <Fact>
+    Public Sub PhotoTestsLeaveSettingsAsTheyFoundThem()
+        Dim before = BD.queryDataTable("SELECT * FROM SETTINGS").Rows(0).ItemArray
+        PhotoData.Setup()
+        PhotoData.UploadPath("/photos/")
+        PhotoData.Clear()
+        Assert.Equal(before, BD.queryDataTable("SELECT * FROM SETTINGS").Rows(0).ItemArray)
+        Dim f As New MyPhotos1
+        Dim d = Dialogs.Run(Sub()
+                                f.iniID(1, Nothing)
+                                f.Show()
+                            End Sub)
+        Assert.DoesNotContain("Please set the default path...", d.Messages)
         f.Close()
     End Sub
 End Class
