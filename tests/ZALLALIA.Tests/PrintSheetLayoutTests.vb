@@ -151,6 +151,31 @@ Public Class PrintSheetLayoutTests
         End Try
     End Sub
 
+    ' Issue 32: "Print all empty" on the Paraguay and PR Reduced sheets prints a blank page, with no message.
+    <Theory> <InlineData("frm1P_Paraguay")> <InlineData("frm1P_PRReduced")>
+    Public Sub PrintAllEmptyPrintsABlankSheet(name As String)
+        ' As the main window's PgParaguay menu and PR_Reduced button open them for the outlet chosen in its list.
+        Dim f As Form = Activator.CreateInstance(GetType(Utilities).Assembly.GetType("ZALLALIA." & name))
+        CallByName(f, "iniID", CallType.Method, 1)
+        Open(f)
+        Dialogs.Run(Sub() CType(Member(f, "PrintAllEmptyToolStripMenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"DialogForm"})
+        Dim shown As New List(Of String)
+        Dim d = Dialogs.Run(Sub() Assert.Equal(1, Pages(Member(f, "PrintDocument1"), Sub(p) shown.AddRange(Filled(Member(f, "Panel1"))))))
+        Assert.Empty(d.Messages)
+        Assert.Empty(shown)
+        Assert.Equal("Atributos EDS:  / ", f.Text)
+    End Sub
+
+    ''' <summary>The form's control or component of that name.</summary>
+    Private Shared Function Member(f As Form, name As String) As Object
+        Return f.GetType.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
+    End Function
+
+    ''' <summary>The tagged text boxes (any depth) that show a text.</summary>
+    Private Shared Function Filled(c As Control) As String()
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) If(TypeOf x Is TextBox AndAlso CStr(x.Tag) <> "" AndAlso x.Text.Trim <> "", {x.Name & " '" & x.Text & "'"}, Filled(x))).ToArray()
+    End Function
+
     <Fact>
     Public Sub AreaQueryScreenCaptionsEachClauseBox()
         ' As the areas window's "Query Generator" opens it: From OUTL, Where the area holds the outlet.
