@@ -119,6 +119,8 @@ INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) V
   ('TACTIC_TYPE', 0, 'Change', 'Change', 'Cambio', ''), ('TACTIC_TYPE', 1, 'Rebrand', 'Rebrand', 'Cambio de marca', ''),
   ('TACTIC_TYPE', 2, 'New Build', 'New Build', 'Nueva EDS', '');
 INSERT INTO AREAS_OUTL (Area_ID, OUTL_ID) VALUES (25909, 1), (25909, 2), (376, 3);
+-- The DORTAVEX sheet's blank pages list the outlets of region 'Troncal 40'.
+UPDATE OUTL SET REGION = 'Troncal 40' WHERE OUTL_ID = 6;
 INSERT INTO OUTL_PREV_YR SELECT * FROM OUTL;
 UPDATE OUTL_PREV_YR SET P1_BR_NAME = 'PRIMAX', P1_VOL = 100000 WHERE OUTL_ID = 1;
 INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN, ROUTING_METHOD, VOLUME_LIMIT, RUN_ERROR)

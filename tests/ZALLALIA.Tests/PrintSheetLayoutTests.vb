@@ -173,8 +173,24 @@ Public Class PrintSheetLayoutTests
 
     ''' <summary>The tagged text boxes (any depth) that show a text.</summary>
     Private Shared Function Filled(c As Control) As String()
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) If(TypeOf x Is TextBox AndAlso CStr(x.Tag) <> "" AndAlso x.Text.Trim <> "", {x.Name & " '" & x.Text & "'"}, Filled(x))).ToArray()
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) If(TypeOf x Is TextBox AndAlso CStr(x.Tag) <> "" AndAlso x.Text.Trim <> "", {CStr(x.Tag) & " '" & x.Text & "'"}, Filled(x))).ToArray()
     End Function
+
+    ' Issue 32: the DORTAVEX sheet's "Print all empty" prints the identity fields of region 'Troncal 40' (a seed outlet), nothing else.
+    <Fact>
+    Public Sub DortavexPrintAllEmptyPrintsTheOutletsOfItsRegion()
+        ' As the main window's "one pager Dortavex" opens it for the outlet chosen in its list.
+        Dim f As New frmOnePAGERprintDortavex
+        f.iniID(1)
+        Open(f)
+        Dialogs.Run(Sub() f.PrintAllEmptyToolStripMenuItem.PerformClick(), closeTypes:={"DialogForm"})
+        Dim cols = {"OUTL_ID", "OUTL_NAME", "P1_BR_NAME", "TYPE_LOCATION", "LATY_NUM", "LONX_NUM", "ADDRESS", "CITY", "SUBURB"}
+        Dim shown As New List(Of String)
+        Assert.Equal(1, Pages(f.PrintDocument1, Sub(p) shown.AddRange({f.Text}.Concat(Filled(f.Panel1)))))
+        Assert.Equal("Atributos EDS: 6 / Usaquen", shown(0))
+        Assert.Contains("OUTL_NAME 'Usaquen'", shown)
+        Assert.Empty(shown.Skip(1).Where(Function(s) Not cols.Contains(s.Split(" "c)(0).TrimStart("#"c).ToUpper)))
+    End Sub
 
     <Fact>
     Public Sub AreaQueryScreenCaptionsEachClauseBox()
