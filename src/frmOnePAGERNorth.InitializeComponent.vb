@@ -2851,7 +2851,7 @@ Partial Class frmOnePAGERNorth
         Me.TextBox60.Name = "TextBox60"
         Me.TextBox60.Size = New System.Drawing.Size(70, 20)
         Me.TextBox60.TabIndex = 270
-        Me.TextBox60.Tag = "CST_PRICE_RATE"
+        Me.TextBox60.Tag = "#CST_PRICE_RATE"
         Me.TextBox60.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'TextBox105

@@ -348,4 +348,23 @@ Public Class SurveyTests
         Assert.Equal({"El OUTL ID debe ser un numero."}, d.Messages)
         CloseForm(f)
     End Sub
+
+    ' Issue 32: a NAGAS outlet made by a map click (DORVANEX_MAINFORM_2020.9: INI_(True, lat, lng, map), Show) saves the
+    ' outlet and its history row with what was typed; the chain names are text, the C-store price rating a code.
+    <Fact>
+    Public Sub NorthSurveySavesANewOutletFromTheMap()
+        LaMarket(1, 1) : Utilities.Model = "NAGAS"
+        made.Add("demo_market|9110")
+        Dim f As New frmOnePAGERNorth
+        f.INI_(True, 4.68F, -74.08F, New GMapControl)
+        Assert.Empty(Dialogs.Run(Sub() f.Show()).Messages)
+        f.txtOUTL_ID.Text = "9110" : f.cbRegion.Text = "Troncal 40" : f.TextBox62.Text = "Frisby"
+        Dim d = Dialogs.Run(Sub() f.Save.PerformClick())
+        Assert.Equal({"Store attributes have been saved"}, d.Messages)
+        For Each t In {"OUTL", "OUTL_HISTORIC"}
+            Dim r = BD.QueryView("SELECT REGION, QSR_CHAIN1, QSR_CHAIN2, CST_PRICE_RATE FROM " & t & " WHERE OUTL_ID=9110").Rows(0)
+            Assert.Equal({"Troncal 40", "Frisby", "", "0"}, {CStr(r(0)), CStr(r(1)), CStr(r(2)), CStr(r(3))})
+        Next
+        CloseForm(f)
+    End Sub
 End Class
