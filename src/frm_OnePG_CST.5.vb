@@ -163,7 +163,7 @@ Partial Public Class frm_OnePG_CST
             .RowCount = Error_Index_Lat
             .ColumnCount = 2
             .Columns.Item(0).Width = 450
-            .Columns.Item(1).Width = 0
+            .Columns.Item(1).Width = .Columns.Item(1).MinimumWidth ' Mono: a width below MinimumWidth throws; the column is hidden below
             For Each row As DataGridViewRow In .Rows
                 row.Cells(0).Value = Errorlist_Lat(row.Index, 1)
                 row.Cells(1).Value = Errorlist_Lat(row.Index, 2)

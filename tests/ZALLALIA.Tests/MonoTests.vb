@@ -92,6 +92,16 @@ Public Class MonoTests
         Assert.Equal("3 2 2", CStr(TacData.Scalar("select concat(CST_STORE_TYPE, ' ', TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) from OUTL_TAC where OUTL_ID=92701 and TACTIC_ID=92701")))
     End Sub
 
+    ' Issue 31: the C-store sheet on seed outlet 4 (DODO, diesel 30,000) opens and lists its check message.
+    <Fact>
+    Public Sub CstSheetOpensAndListsTheOutletsCheck()
+        Market.UseDemo()
+        Utilities.errorTable = BD.queryDataTable("Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=0")
+        Dim f = CType(Sheet("frm_OnePG_CST", 4), frm_OnePG_CST)
+        Assert.True(f.Visible)
+        Assert.Equal({"Warning: DODO outlet with a diesel volume below 35000"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+    End Sub
+
     ' Tactic results, NEB view (TACTIC_MAIN / process tactic: INI + Show, then NEB and Refresh): the brands with the market row.
     <Fact>
     Public Sub TacticSharesNebViewListsItsRows()
