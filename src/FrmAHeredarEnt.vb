@@ -102,7 +102,7 @@ Public Class FrmAHeredarEnt
             .ColumnHeadersHeightSizeMode = grillaRef.ColumnHeadersHeightSizeMode
             .ColumnHeadersVisible = grillaRef.ColumnHeadersVisible
             .DefaultCellStyle = grillaRef.DefaultCellStyle
-            .Enabled = grillaRef.Enabled
+            .Enabled = grillaRef.Enabled OrElse Not grillaRef.FindForm().Enabled ' Mono disables the owner's form while this dialog is up (.NET keeps its Enabled)
             .Font = grillaRef.Font
             .ForeColor = grillaRef.ForeColor
             .GridColor = grillaRef.GridColor

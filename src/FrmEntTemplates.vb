@@ -208,7 +208,9 @@ Public Class FrmEntTemplates
             If Not tabla Is Nothing Then
                 Dim nr As Data.DataRow = tabla.NewRow()
                 nr(1) = strcampos
+                dgvAccess.AllowUserToAddRows = False ' Mono: a first row added to the empty table moves the grid onto its new-entry row, which hides the added row
                 tabla.Rows.Add(nr)
+                dgvAccess.AllowUserToAddRows = True
             End If
         Catch ex As Exception
 

@@ -19,6 +19,7 @@ Public Class ThemesMigrateTests
     Private Shared Sub Clear()
         AreasData.Sql("DELETE FROM TEMPLATE_ALTER WHERE Template_ID IN (SELECT template_id FROM TEMPLATES WHERE Template_Name LIKE 'h6 tpl%')")
         AreasData.Sql("DELETE FROM TEMPLATES WHERE Template_Name LIKE 'h6 tpl%'")
+        AreasData.Sql("DELETE FROM OUTL_LABEL WHERE english LIKE 'h6 %'")
         AreasData.Sql("DELETE FROM OUTL_TAC WHERE TACTIC_ID IN (SELECT TACTIC_ID FROM TACTIC WHERE LEVEL2 LIKE 'h6 %')")
         AreasData.Sql("DELETE FROM TACTIC WHERE LEVEL2 LIKE 'h6 %'")
         AreasData.Sql("DELETE FROM VVSR_TAC WHERE OUTL_ID BETWEEN 7600 AND 7699")
@@ -109,6 +110,50 @@ Public Class ThemesMigrateTests
         Assert.Equal(1L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATE_ALTER WHERE Template_ID = 7600")))
         f.Close()
     End Sub
+
+    ''' <summary>Clicks button (New or Modify of FrmTemplates); in the FrmEntTemplates it opens, runs act, Save, and closes it.</summary>
+    Private Shared Function InEditor(button As ToolStripItem, act As Action(Of FrmEntTemplates)) As String
+        Dim seen = "", t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.OfType(Of FrmEntTemplates).FirstOrDefault()
+                               If f Is Nothing OrElse Not f.Visible Then Return
+                               t.Stop()
+                               seen = "enabled " & f.dgvAccess.Enabled
+                               act(f)
+                               seen &= " " & String.Join("|", Dialogs.Run(AddressOf f.butSave.PerformClick).Messages)
+                               f.Close()
+                           End Sub
+        t.Start()
+        button.PerformClick()
+        Return seen
+    End Function
+
+    ' Issue 31: M20 Templates, New: two variables picked in "Choose variable" are saved as the template's rows (the
+    ' grid, enabled, shows them); Modify changes one value in the grid.
+    <Fact>
+    Public Sub TemplateGetsTwoChosenFieldsAndModifyChangesOne()
+        AreasData.Sql("INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english) VALUES ('OUTL.P2_VOL', 'OUTL.P2_VOL', 'h6 Diesel volume')")
+        Dim t As New FrmTemplates
+        Dialogs.Run(AddressOf t.Show)
+        Dim seen = InEditor(t.butNuevo, Sub(f)
+                                            f.txtDescription.Text = "h6 tpl Two"
+                                            f.ComboBox1.SelectedValue = "OUTL.P1_VOL"
+                                            f.ComboBox1.SelectedValue = "OUTL.P2_VOL"
+                                        End Sub)
+        Assert.Equal("enabled True Data saved.", seen)
+        Dim id = CInt(AreasData.Scalar("SELECT template_id FROM TEMPLATES WHERE Template_Name = 'h6 tpl Two'"))
+        Assert.Equal("P1_VOL,P2_VOL", CStr(AreasData.Scalar("SELECT GROUP_CONCAT(field ORDER BY field) FROM TEMPLATE_ALTER WHERE Template_ID = " & id)))
+        t.GeneralBindingSource.Position = Rows(t.dgvTemplates, "Template_Name").IndexOf("h6 tpl Two")
+        seen = InEditor(t.butModificar, Sub(f)
+                                            Dim g = f.dgvAccess
+                                            g.CurrentCell = g.Rows(Rows(g, "field").IndexOf("P2_VOL")).Cells(2)
+                                            g.BeginEdit(False) : g.EditingControl.Text = "7" : g.EndEdit()
+                                        End Sub)
+        Assert.Equal("enabled True Data saved.", seen)
+        Assert.Equal("P1_VOL=,P2_VOL=7", CStr(AreasData.Scalar("SELECT GROUP_CONCAT(field, '=', IFNULL(SpecificValue, '') ORDER BY field) FROM TEMPLATE_ALTER WHERE Template_ID = " & id)))
+        t.Close()
+    End Sub
+
     ' Source tactic 7600 in folder Tests/"h6 source" with two outlets, in the database SETTINGS.MIGRATE_TACTIC_FROM names.
     Private Shared Sub SourceTactic()
         AreasData.Sql("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, LEVEL1, LEVEL2, RAN, UserID, RUN_ERROR) VALUES (7600, 'h6 tactic', NOW(), 'Tests', 'h6 source', 0, 1, '')")
