@@ -235,6 +235,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Dim objuser = New ctlUsers
                 objuser.savePreferencies(ApplicationUserID)
                 FrmStart.Close()
+                ' Mono ignores Close on FrmStart while this window's ShowDialog disables it: closing this window (with no second
+                ' question) lets FrmStart's ShowDialog return, and FrmStart then closes and the program ends (FrmStart.vb:64).
+                RemoveHandler FormClosing, AddressOf Frm_Main_FormClosing
+                Close()
             Else
                 ' Answering No leaves the application open with nothing saved.
                 Return

@@ -135,6 +135,18 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ExitYesClosesTheWindowAndTheStartForm()
+        Dim f = Login("jp", localServer:=True)
+        WhenLoaded(Sub(m)
+                       Item(Of ToolStripButton)(m, "TS_BTN_ExitPGM").PerformClick()
+                       If m.DialogResult = DialogResult.None Then m.Close() ' still open (issue 31): only a second close and question end it
+                   End Sub)
+        Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.Yes)
+        Assert.Single(d.Messages) ' the one exit question
+        Assert.True(f.IsDisposed) ' then FrmStart closes, which ends the program
+    End Sub
+
+    <Fact>
     Public Sub FindAddressOpensItsScreen()
         Dim m = OpenJapan()
         Item(Of ToolStripButton)(m, "TSBtn_FindAddress").PerformClick()
