@@ -100,6 +100,12 @@ Public Class frmTranslation
     ''' save.
     ''' </summary>
     Private Sub DataGridView1_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles DataGridView1.CellBeginEdit
+        If e.RowIndex >= DataGridView1.BindingContext(DataGridView1.DataSource).Count Then
+            ' Mono: a later entry into the new row adds no table row (only the first does): add it, then edit it instead.
+            DataGridView1.BindingContext(DataGridView1.DataSource).AddNew()
+            e.Cancel = DataGridView1.BeginEdit(True)
+            Return
+        End If
         DataGridView1.Rows(e.RowIndex).Cells("changed").Value = "1"
     End Sub
 
