@@ -103,12 +103,12 @@ Module Production_Routines
                     L = L & ",	 " & requestDR("COMMENTS").ToString.Replace(vbCr, "").Replace(vbLf, "")
                     streamwriter.WriteLine(L)
                 Else
-                    If File.Exists(PHOTO_DIR & "\" & requestDR("OUTL_ID").ToString & "A.JPG") = False Then
+                    If File.Exists(Path.Combine(PHOTO_DIR, requestDR("OUTL_ID").ToString & "A.JPG")) = False Then
                         L = L & ",	 sin"
                     Else
                         L = L & ",	 con"
                     End If
-                    If File.Exists(PHOTO_DIR & "\" & requestDR("OUTL_ID").ToString & "L.JPG") = False Then
+                    If File.Exists(Path.Combine(PHOTO_DIR, requestDR("OUTL_ID").ToString & "L.JPG")) = False Then
                         L = L & ",	 sin"
                     Else
                         L = L & ",	 con"

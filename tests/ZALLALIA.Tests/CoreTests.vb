@@ -201,6 +201,25 @@ Public Class CoreTests
         End Try
     End Sub
 
+    ' DORVANEX Prod > Missing Items (issue 31): outlet 1's photo in the seed's local photo folder (db/setup.sh) is found.
+    <Fact>
+    Public Sub MissingItemsFindsOutlet1sLocalPhoto()
+        Dim s = ZALLALIA.My.MySettings.Default, photos = s.LOCAL_PHOTOS_DIR, folder = s.SettingPermissFolder
+        Try
+            Market.UseDemo("DEMO_JAPAN")
+            s.LOCAL_PHOTOS_DIR = "/var/lib/zallalia/photos/" ' as the seed's preferences set it at login
+            s.SettingPermissFolder = TempDir()
+            Try
+                Production_Routines.Check_Web_Items(New ToolStripProgressBar)
+            Catch ex As System.ComponentModel.Win32Exception ' the report is written; no program opens a .csv here
+            End Try
+            Dim line = File.ReadAllLines(s.SettingPermissFolder & "Missing Photos " & Utilities.Market_Name & ".csv").First(Function(l) l.StartsWith("1,"))
+            Assert.Equal("con", line.Split(","c)(12).Trim()) ' Foto
+        Finally
+            s.LOCAL_PHOTOS_DIR = photos : s.SettingPermissFolder = folder
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DistanceToolSumsTheLegs()
         Dim unit = ZALLALIA.My.MySettings.Default.TA_UNIT
