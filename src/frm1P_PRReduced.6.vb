@@ -67,8 +67,8 @@ Partial Public Class frm1P_PRReduced
                 'LOAD PICTURE 'A' HERE
                 myOutlID = dr("OUTL_ID")
                 If Utilities.Web_Exist(Utilities.Photos_Dir & myOutlID & "A.JPG") Then
-                    Dim request As Net.FtpWebRequest = DirectCast(WebRequest.Create(Utilities.Photos_Dir & myOutlID & "A.JPG"), FtpWebRequest)
-                    Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+                    Dim request As Net.WebRequest = WebRequest.Create(Utilities.Photos_Dir & myOutlID & "A.JPG") ' an ftp:, http: or file: photo folder
+                    Dim response As Net.WebResponse = request.GetResponse()
                     Dim responseStream As Stream = response.GetResponseStream()
                     img = New Bitmap(responseStream)
                     PictureBox3.Image = img

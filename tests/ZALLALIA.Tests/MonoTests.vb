@@ -109,7 +109,7 @@ Public Class MonoTests
         TacData.Tactic(9540, "Tac NEB", 9540)
         TacData.Result(9540, 1, 1, 0, "TERPEL", 120000, 100000)
         TacData.Result(9540, 9540, 1, 2, "PRIMAX", 0, 50000)
-        Dim seeded = Market.Keep("DEMO_MARKET.BRAND") ' the brand summary (product 5) the view writes
+        Dim seeded = Market.Keep("DEMO_MARKET.BRAND"), seededTac = Market.Keep("DEMO_MARKET.BRAND_TAC") ' the brand summaries the view writes
         Dim f As New Frm_TACTIC_SHARES
         f.INI(Nothing, 9540, 255, New ImageList)
         Dim d = Dialogs.Run(Sub()
@@ -117,7 +117,7 @@ Public Class MonoTests
                                 f.TS_RADIO_NEB.Checked = True
                                 f.ToolStripPanelItem1.PerformClick() ' its refresh button
                             End Sub)
-        Market.Restore("DEMO_MARKET.BRAND", seeded)
+        Market.Restore("DEMO_MARKET.BRAND", seeded) : Market.Restore("DEMO_MARKET.BRAND_TAC", seededTac)
         Assert.Empty(d.Messages)
         Dim g As DataTable = f.GridDataBoundGrid1.DataSource
         ' Per brand and operation type (the seed outlets and the tactic's new PRIMAX), then the market row.

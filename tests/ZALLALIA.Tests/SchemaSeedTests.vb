@@ -121,7 +121,7 @@ Public Class SchemaSeedTests
         Assert.False(Production_Routines.ExistWebPic(dir & "2A.JPG"))
     End Sub
 
-    ' Production ▸ Check Photos: the local photo folder of the seed preferences holds outlet 1's photo (db/setup.sh).
+    ' Production ▸ Check Photos: the local photo folder of the seed preferences holds outlet 1's front and layout photos (db/setup.sh).
     <Fact>
     Public Sub CheckPhotosFindsTheSeedOutletsPhoto()
         Dim s = ZALLALIA.My.MySettings.Default, kept = {s.SettingPermissFolder, s.LOCAL_PHOTOS_DIR, Utilities.Photos_Dir, Utilities.Market_Name}
@@ -134,7 +134,7 @@ Public Class SchemaSeedTests
             Dim d = Dialogs.Run(Sub() TacData.Invoke(Main(), "TS_BTN_CheckFotos_Click", Nothing, EventArgs.Empty))
             Assert.Single(d.Messages)
             Dim lines = IO.File.ReadAllLines(dir & "Missing Photos Demo Market.txt")
-            Assert.EndsWith("|CODO||sin L|", lines.Single(Function(l) l.StartsWith("1|")))
+            Assert.EndsWith("|CODO|||", lines.Single(Function(l) l.StartsWith("1|")))
             Assert.Contains("|sin Foto|", lines.Single(Function(l) l.StartsWith("2|")))
         Finally
             s.SettingPermissFolder = kept(0) : s.LOCAL_PHOTOS_DIR = kept(1) : Utilities.Photos_Dir = kept(2) : Utilities.Market_Name = kept(3)

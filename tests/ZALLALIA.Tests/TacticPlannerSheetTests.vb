@@ -8,7 +8,7 @@ Public Class TacticPlannerSheetTests
     Implements IDisposable
     ' What the screens write besides their own rows: the shares view's brand summary, the store's trade-area distances, the
     ' executive summary's first brand colours.
-    Private ReadOnly seeded As String() = {"DEMO_MARKET.BRAND", "DEMO_JAPAN.LatLon_Reference", "DEMO_MARKET.BRAND_COLORS"}
+    Private ReadOnly seeded As String() = {"DEMO_MARKET.BRAND", "DEMO_MARKET.BRAND_TAC", "DEMO_JAPAN.LatLon_Reference", "DEMO_MARKET.BRAND_COLORS"}
     Private ReadOnly seededRows As DataTable() = seeded.Select(AddressOf Market.Keep).ToArray()
 
     Public Sub New()

@@ -342,6 +342,8 @@ End Class
 <Collection("ui")>
 Public Class TacticReportsTests
     Implements IDisposable
+    Private ReadOnly seeded As String() = {"DEMO_MARKET.BRAND", "DEMO_MARKET.BRAND_TAC"} ' the shares' brand summaries
+    Private ReadOnly seededRows As DataTable() = seeded.Select(AddressOf Market.Keep).ToArray()
 
     Public Sub New()
         TacData.Planner()
@@ -359,6 +361,7 @@ Public Class TacticReportsTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
+        For i = 0 To seeded.Length - 1 : Market.Restore(seeded(i), seededRows(i)) : Next
     End Sub
 
     Private Shared Function Node(nodes As IEnumerable, tag As String, level As Integer) As Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv
