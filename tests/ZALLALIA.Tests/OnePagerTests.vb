@@ -45,7 +45,7 @@ Public Class OnePagerTests
         Return f
     End Function
 
-    Private Shared Function Member(f As Form, name As String) As Object
+    Friend Shared Function Member(f As Form, name As String) As Object
         Dim p = f.GetType.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
         Return If(p IsNot Nothing, p.GetValue(f), f.GetType.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f))
     End Function

@@ -158,18 +158,13 @@ Public Class PrintSheetLayoutTests
         Dim f As Form = Activator.CreateInstance(GetType(Utilities).Assembly.GetType("ZALLALIA." & name))
         CallByName(f, "iniID", CallType.Method, 1)
         Open(f)
-        Dialogs.Run(Sub() CType(Member(f, "PrintAllEmptyToolStripMenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"DialogForm"})
+        Dialogs.Run(Sub() CType(OnePagerTests.Member(f, "PrintAllEmptyToolStripMenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"DialogForm"})
         Dim shown As New List(Of String)
-        Dim d = Dialogs.Run(Sub() Assert.Equal(1, Pages(Member(f, "PrintDocument1"), Sub(p) shown.AddRange(Filled(Member(f, "Panel1"))))))
+        Dim d = Dialogs.Run(Sub() Assert.Equal(1, Pages(OnePagerTests.Member(f, "PrintDocument1"), Sub(p) shown.AddRange(Filled(OnePagerTests.Member(f, "Panel1"))))))
         Assert.Empty(d.Messages)
         Assert.Empty(shown)
         Assert.Equal("Atributos EDS:  / ", f.Text)
     End Sub
-
-    ''' <summary>The form's control or component of that name.</summary>
-    Private Shared Function Member(f As Form, name As String) As Object
-        Return f.GetType.GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(f)
-    End Function
 
     ''' <summary>The tagged text boxes (any depth) that show a text.</summary>
     Private Shared Function Filled(c As Control) As String()
