@@ -109,6 +109,11 @@ Public Class frmTranslation
         DataGridView1.Rows(e.RowIndex).Cells("changed").Value = "1"
     End Sub
 
+    Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
+        ' Mono commits a new row only when the next is added: a click into the new row after Enter cancelled it, and below listed rows the next cell went to a further row. Commit each cell's edit.
+        DataGridView1.BindingContext(DataGridView1.DataSource).EndCurrentEdit()
+    End Sub
+
     Private Sub DataGridViewLabels_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles DataGridViewLabels.CellBeginEdit
         DataGridViewLabels.Rows(e.RowIndex).Cells("changed").Value = "1"
     End Sub

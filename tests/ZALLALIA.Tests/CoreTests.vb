@@ -207,6 +207,32 @@ Public Class CoreTests
         End Try
     End Sub
 
+    ' Support > Translations (issue 35): keys and texts typed into the new (*) row with Enter after each text are all saved.
+    <Fact>
+    Public Sub NewTranslationsEndedWithEnterAreAllSaved()
+        Market.UseDemo()
+        Utilities.Model = "LAGAS"
+        Dim f As New frmTranslation
+        Try
+            f.Show()
+            f.ComboBox1.Text = "English"
+            Dim g = f.DataGridView1
+            For Each k In {"ISSUE35_A", "ISSUE35_B"}
+                g.CurrentCell = g.Rows(g.NewRowIndex).Cells(1) ' a click in the new row
+                g.BeginEdit(False) : g.EditingControl.Text = k : g.EndEdit()
+                g.CurrentCell = g.Rows(g.CurrentCell.RowIndex).Cells(2) ' Tab
+                g.BeginEdit(False) : g.EditingControl.Text = k & " text" : g.EndEdit()
+                g.CurrentCell = g.Rows(g.CurrentCell.RowIndex + 1).Cells(2) ' Enter
+            Next
+            Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
+            Assert.Equal({"saved"}, d.Messages)
+            Assert.Equal({"ISSUE35_A=ISSUE35_A text", "ISSUE35_B=ISSUE35_B text"}, BD.QueryView("select TEXTO, English from TRANSLATIONS where TEXTO like 'ISSUE35_%' or English like 'ISSUE35_%' order by TEXTO").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1)))
+        Finally
+            f.Close()
+            BD.QueryDelete("delete from TRANSLATIONS where TEXTO like 'ISSUE35_%' or English like 'ISSUE35_%'")
+        End Try
+    End Sub
+
     ' DORVANEX Prod > Missing Items (issue 31): outlet 1's photo in the seed's local photo folder (db/setup.sh) is found.
     <Fact>
     Public Sub MissingItemsFindsOutlet1sLocalPhoto()
