@@ -499,8 +499,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         If Field_Exits_in_Table("SETTINGS", "DRIVE_LETTER") Then
                             Dim tbDrive As DataTable = BD.queryDataTable("Select SETTINGS.LOCAL_PHOTOS_DIR, SETTINGS.MAP_DIR, SETTINGS.DRIVE_LETTER From SETTINGS")
                             ' A non-empty LOCAL_PHOTOS_DIR replaces the folder read from SETTINGS,
-                            ' with a backslash appended.
-                            If tbDrive.Rows(0)(0) <> "" Then Photos_Dir = tbDrive.Rows(0)(0) & "\"
+                            ' with a path separator appended ("\" on Windows).
+                            If tbDrive.Rows(0)(0) <> "" Then Photos_Dir = tbDrive.Rows(0)(0) & Path.DirectorySeparatorChar
                             ' DRIVE_LETTER must begin with a letter before it is used as a drive
                             ' root such as "X:\".
                             If tbDrive.Rows(0)(2) <> "" And Char.IsLetter(tbDrive.Rows(0)(2)) Then

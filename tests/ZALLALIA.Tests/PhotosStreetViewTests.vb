@@ -743,6 +743,26 @@ Public Class SeedPhotoFolderTests
         f.Close()
     End Sub
 
+    ' Issue 35: the Demo Japan main window (local server) ends its photo folder, SETTINGS.LOCAL_PHOTOS_DIR, with a separator;
+    ' the outlet review of store 1 (M20 Out Review: setselectedEDS_ID + iniID + Show) finds its photo there, and Pics opens it.
+    <Fact>
+    Public Sub OutletReviewFindsStoreOnesPhotoOnDemoJapan()
+        Dim m = MainWindowTests.OpenJapan()
+        Dim f As New OUTLET_REVIEW
+        Try
+            f.setselectedEDS_ID(1)
+            f.iniID(1, m.DORVANEXMap)
+            Dim d = Dialogs.Run(Sub()
+                                    f.Show()
+                                    f.PicsToolStripMenuItem.PerformClick()
+                                End Sub)
+            Assert.Empty(d.Messages)
+        Finally
+            For Each o In Application.OpenForms.Cast(Of Form).ToList() : o.Dispose() : Next
+            Utilities.app_for_JPsurvey = False ' OpenJapan sets it, as FrmStart.doIniJP1 does
+        End Try
+    End Sub
+
     ' Issue 32: the photo tests change SETTINGS.PHOTOS_UPLOAD_PATH; their clean-up puts back the value they found, so that after
     ' a test run the LA photo viewer (M20 photo menu: iniID + Show) still opens instead of asking for the upload path.
     <Fact>
