@@ -61,6 +61,9 @@ Public Class FrmStart
                 Dim frmP As New DORVANEX_MAINFORM_2020
                 frmP.SetDORVANEXUserID(ID_Logged, chbLocalServer.Checked) 'asignamos permisos para cada item.
                 frmP.ShowDialog()
+                ' Under Mono an error no handler catches ends in Application.Exit, which disposes this form (My.Application's main form)
+                ' inside the ShowDialog: the application's loop then waits for a quit sent to the lost window, so it lets the form go and ends.
+                If IsDisposed Then My.Application.ApplicationContext.MainForm = Nothing : My.Application.ApplicationContext.ExitThread()
                 Me.Close()
                 ' Forms are closed from the last index down because each Close removes one from
                 ' OpenForms. Going forward would skip entries.
@@ -127,6 +130,7 @@ Public Class FrmStart
                     Me.Show()
                     swtiching_markets = False
                 Else
+                    If IsDisposed Then My.Application.ApplicationContext.MainForm = Nothing : My.Application.ApplicationContext.ExitThread() ' as in ini_Login
                     Me.Close()
                     For i = My.Application.OpenForms.Count - 1 To 0 Step -1
                         My.Application.OpenForms(i).Close()

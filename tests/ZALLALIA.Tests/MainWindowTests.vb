@@ -151,6 +151,33 @@ Public Class MainWindowTests
         Assert.True(f.IsDisposed) ' then FrmStart closes, which ends the program
     End Sub
 
+    ''' <summary>An error no handler catches (as an export's Process.Start that finds no program): Mono's Application.Exit
+    ''' asks the exit question; after Yes, the loop My.Application runs on FrmStart (Application.Run) ends.</summary>
+    <Fact>
+    Public Sub ExitYesAfterAnErrorEndsTheApplication()
+        Dim f = Login("jp", localServer:=True), thrown = False, ended = True
+        Dim app = Global.ZALLALIA.My.Application.ApplicationContext
+        app.MainForm = f
+        WhenLoaded(Sub(m)
+                       AddHandler m.Paint, Sub() If Not thrown Then thrown = True : Throw New System.ComponentModel.Win32Exception(2)
+                       m.Invalidate() ' the error comes from the paint message, which Mono's NativeWindow catches
+                   End Sub)
+        Dim watchdog As New Timer With {.Interval = 3000}
+        AddHandler watchdog.Tick, Sub()
+                                      ended = False ' still waiting, 3 s after the login's window closed
+                                      watchdog.Stop()
+                                      app.MainForm = Nothing : app.ExitThread()
+                                  End Sub
+        f.BeginInvoke(New Action(Sub()
+                                     f.Login1() ' as the Log In button
+                                     watchdog.Start()
+                                 End Sub))
+        Dim d = Dialogs.Run(Sub() Application.Run(app), answer:=DialogResult.Yes)
+        watchdog.Dispose()
+        Assert.Single(d.Messages) ' the exit question
+        Assert.True(ended)
+    End Sub
+
     <Fact>
     Public Sub FindAddressOpensItsScreen()
         Dim m = OpenJapan()
