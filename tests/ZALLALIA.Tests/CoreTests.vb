@@ -182,32 +182,7 @@ Public Class CoreTests
         BD.QueryDelete("delete from TRANSLATIONS where ID=9401")
     End Sub
 
-    ' Support > Translations (issue 31): two keys and texts typed into the new (*) row, one after the other, are both saved.
-    <Fact>
-    Public Sub TwoNewTranslationsTypedInOneGoAreBothSaved()
-        Market.UseDemo()
-        Utilities.Model = "LAGAS"
-        Dim f As New frmTranslation
-        Try
-            f.Show()
-            f.ComboBox1.Text = "English"
-            Dim g = f.DataGridView1
-            For Each k In {"ISSUE31_A", "ISSUE31_B"}
-                g.CurrentCell = g.Rows(g.NewRowIndex).Cells(1) ' a click in the new row
-                g.BeginEdit(False) : g.EditingControl.Text = k : g.EndEdit()
-                g.CurrentCell = g.Rows(g.CurrentCell.RowIndex).Cells(2) ' Tab
-                g.BeginEdit(False) : g.EditingControl.Text = k & " text" : g.EndEdit()
-            Next
-            Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
-            Assert.Equal({"saved"}, d.Messages)
-            Assert.Equal({"ISSUE31_A text", "ISSUE31_B text"}, BD.QueryView("select English from TRANSLATIONS where TEXTO like 'ISSUE31_%' order by TEXTO").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
-        Finally
-            f.Close()
-            BD.QueryDelete("delete from TRANSLATIONS where TEXTO like 'ISSUE31_%'")
-        End Try
-    End Sub
-
-    ' Support > Translations (issue 35): keys and texts typed into the new (*) row with Enter after each text are all saved.
+    ' Support > Translations (issues 31, 35): keys and texts typed into the new (*) row, Tab between them and Enter after each text, are all saved.
     <Fact>
     Public Sub NewTranslationsEndedWithEnterAreAllSaved()
         Market.UseDemo()
