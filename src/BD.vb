@@ -128,24 +128,25 @@ Public Module BD
     ''' statement still returns True here.
     ''' </summary>
     Public Function workWithTheNewConnecionString(query As String, Optional ByRef tb As DataTable = Nothing) As Boolean
+        ' These copies are what ChangeBD restores after INI1 overwrites the fields.
+        Dim bd0 As String = bdName
+        Dim SOURCE0 As String = SOURCE
+        Dim UID0 As String = UID
+        Dim PWD0 As String = PWD
+        Dim PORT0 As Integer = PORT
         Try
-            ' These copies are what ChangeBD restores after INI1 overwrites the fields.
-            Dim bd0 As String = bdName
-            Dim SOURCE0 As String = SOURCE
-            Dim UID0 As String = UID
-            Dim PWD0 As String = PWD
-            Dim PORT0 As Integer = PORT
             INI1()
             If query.Substring(0, 3).ToUpper = "UPD" Then
                 QueryUpdate(query)
             ElseIf query.Substring(0, 3).ToUpper = "SEL" Then
                 tb = QueryView(query)
             End If
+        Catch ex As Exception
+            Return False
+        Finally
             ' Only the fields are restored. s still holds the string built during the switched
             ' call until the next query rebuilds it.
             ChangeBD(bd0, SOURCE0, UID0, PWD0, PORT0)
-        Catch ex As Exception
-            Return False
         End Try
         Return True
     End Function
@@ -209,10 +210,9 @@ Public Module BD
     End Function
     Public Function queryDataTable(Cadena As String) As DataTable
         Try
-            ' With an empty password the string leaves out both Password and Allow User Variables,
-            ' so queries that use @ user variables fail on that setting. PWD must already be set
+            ' With an empty password the string leaves out Password. PWD must already be set
             ' through INI1, ChangeBD or _PWD; Nothing throws here and leads to an empty table.
-            If PWD.Length > 0 Then s = "Data Source=" & SOURCE & ";uid=" & UID & ";Password=" & PWD & ";Database=" & bdName & ";default command timeout=300;Port=" & PORT & ";character set=utf8;Connection Timeout=60;Allow User Variables=True;" Else s = "Data Source=" & SOURCE & ";uid=" & UID & ";Database=" & bdName & ";default command timeout=300;Port=" & PORT & ";character set=utf8;Connection Timeout=60;"
+            If PWD.Length > 0 Then s = "Data Source=" & SOURCE & ";uid=" & UID & ";Password=" & PWD & ";Database=" & bdName & ";default command timeout=300;Port=" & PORT & ";character set=utf8;Connection Timeout=60;Allow User Variables=True;" Else s = "Data Source=" & SOURCE & ";uid=" & UID & ";Database=" & bdName & ";default command timeout=300;Port=" & PORT & ";character set=utf8;Connection Timeout=60;Allow User Variables=True;"
             Dim objAdaptador As MySqlDataAdapter
             Dim dsTabla As New DataSet()
             Using conx As New MySqlConnection(s)
