@@ -70,8 +70,11 @@ Public Module BD_ACCESS
             Connect(db)
         End If
         ' This call has no handler, so query errors reach the caller.
-        ds = ExecuteQueryDataSet(Cadena)
-        Close()
+        Try
+            ds = ExecuteQueryDataSet(Cadena)
+        Finally
+            Close()
+        End Try
         Return ds
     End Function
 
@@ -126,8 +129,12 @@ Public Module BD_ACCESS
         Dim cmdQuery As New OleDbCommand(strRealizarConsult, Cnx)
         Dim adaptador As New OleDbDataAdapter(cmdQuery)
         ' Rows are added to whatever the caller's DataSet already holds.
-        adaptador.Fill(dts)
-        cmdQuery.Dispose()
+        Try
+            adaptador.Fill(dts)
+        Finally
+            cmdQuery.Dispose()
+            Close()
+        End Try
 
     End Sub
 
