@@ -195,6 +195,7 @@ Public Class BDindependent
             Catch ex As Exception
                 Dim str As String = "Error: " + Convert.ToString(ex)
                 Console.WriteLine(str)
+                Throw
             Finally
 
                 sqlConnection1.Close()
