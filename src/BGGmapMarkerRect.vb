@@ -81,9 +81,21 @@ Public Class BGGmapMarkerRect
             ' The fill is drawn even when the caption is empty; only the text is skipped.
             If Not Captions_TOP = "" Then g.DrawString(Captions_TOP, SF_TOP, Brush, R2, StringF1)
 
+            SF_TOP.Dispose()
+            B2.Dispose()
+            B1.Dispose()
+            StringF1.Dispose()
+            Brush.Dispose()
+
         Catch ex As Exception
             ' A drawing error ends this marker's render. Anything not yet drawn is skipped.
             g.ResetTransform()
+        Finally
+            SF.Dispose()
+            SF2.Dispose()
+            SB_RED.Dispose()
+            SB_BLu.Dispose()
+            SB_White.Dispose()
         End Try
 
     End Sub
@@ -113,6 +125,23 @@ Public Class BGGmapMarkerRect
 
     Protected Sub New(info As SerializationInfo, context As StreamingContext)
         MyBase.New(info, context)
+        For Each entry As SerializationEntry In info
+            Select Case entry.Name
+                Case "Captions_TOP"
+                    Captions_TOP = CStr(entry.Value)
+                Case "Captions_BOT"
+                    Captions_BOT = CStr(entry.Value)
+                Case "Color_Tranp_Code"
+                    Color_Tranp_Code = CInt(entry.Value)
+            End Select
+        Next
+    End Sub
+
+    Public Overrides Sub GetObjectData(info As SerializationInfo, context As StreamingContext)
+        MyBase.GetObjectData(info, context)
+        info.AddValue("Captions_TOP", Captions_TOP)
+        info.AddValue("Captions_BOT", Captions_BOT)
+        info.AddValue("Color_Tranp_Code", Color_Tranp_Code)
     End Sub
 
 End Class
