@@ -138,18 +138,22 @@ Public Module CHILE__SUPER
 
         If dt.Rows.Count > 0 Then
             drVarScr = dt.Rows(0)
-            InitGlobalVars()
+            Try
+                InitGlobalVars()
+            Catch Exc As Exception
+                ' The loop below reports this outlet's error.
+            End Try
 
 
             If dt.Rows.Count > 0 Then
                 For Z = 0 To dt.Rows.Count - 1
                     drVarScr = dt.Rows(Z)
-                    ' The score functions read the module fields rather than the row, so this call
-                    ' must come before them for every outlet.
-                    InitGlobalVars()
                     ' A failure on one outlet shows a message and the loop goes on. That outlet's
                     ' VVSR row keeps its earlier values.
                     Try
+                        ' The score functions read the module fields rather than the row, so this call
+                        ' must come before them for every outlet.
+                        InitGlobalVars()
 
                         If P1_OFFR_ANS = 1 Then
                             a = SUPER_Fac_Score_CL()
