@@ -146,6 +146,7 @@ Module Cierre
 
             Sum_Vol_Lost = NZ(Rw2("Calc_Vol"), 0) - NZ(Rw2("Survey_Vol"), 0)
 
+            Sum_Not_Realized = 0
             Sum_CI = NZ(BD.QueryView("SELECT Sum(COM_IMP.CI_X) AS SUM_CI_X FROM COM_IMP").Rows(0)(0), 0)
             ' Sum_CI is 0 when no neighbour lies within Rp, and then no share is computed,
             ' avoiding the division.
@@ -381,6 +382,7 @@ Module Cierre
             MyProgessBar.Value = 0
             For Each Rw2 As DataRow In MyVVSR.Rows
                 MyProgessBar.Value += 1
+                Rp = 12.0
                 ' This lets the status text and the progress bar repaint during the long loop.
                 Application.DoEvents()
                 BD.QueryDelete("Delete from COM_IMP;")
@@ -494,6 +496,7 @@ Module Cierre
                 BD.QueryInsert(Sql_Cierre)
 
                 Sum_Vol_Lost = NZ(Rw2("Calc_Vol"), 0) - NZ(Rw2("Survey_Vol"), 0)
+                Sum_Not_Realized = 0
                 Sum_CI = NZ(BD.QueryView("SELECT Sum(COM_IMP.CI_X) AS SUM_CI_X FROM COM_IMP Where Ref_prod=" & Rw2("Ref_Prod")).Rows(0)(0), 0)
                 If Sum_CI <> 0 Then
                     BD.QueryUpdate("UPDATE COM_IMP Set CI_MAX=COM_IMP.CI_X*-" & Str(Sum_Vol_Lost) & "/" & Str(Sum_CI) & " Where Ref_prod=" & Rw2("Ref_Prod") & ";")
