@@ -195,7 +195,7 @@ Partial Public Module Utilities
                     ' The logo is found by its tag and moved, so repeated calls keep a single logo
                     ' marker.
                     If NZ(objects.Markers(i).Tag(), "") = "BCGMAPLOGO" Then
-                        objects.Markers(i).Position = New PointLatLng(ptr.Lat - 0 / Math.Pow(2, _zoom - 1), ptr.Lng + 0 / Math.Pow(2, _zoom - 1))
+                        objects.Markers(i).Position = New PointLatLng(ptr.Lat - 0.1 / Math.Pow(2, _zoom - 1), ptr.Lng + 20 / Math.Pow(2, _zoom - 1))
                         bolFound = True
                     End If
                 Next
