@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Module Combine_CSV
     ''' <summary>
-    ''' If the desktop is the chosen folder, an earlier output file is read back as an input.
+    ''' The output file is written to the desktop and is never read back as an input.
     ''' </summary>
     Dim OUTpath As String = Path.Combine(My.Computer.FileSystem.SpecialDirectories.Desktop, "OUTcsv.csv")
 
@@ -26,6 +26,7 @@ Module Combine_CSV
         ' Empty only when the dialog was not confirmed with OK.
         If pathstring = "" Then Return
         Dim l = System.IO.Directory.GetFiles(pathstring, "*.csv").ToList()
+        l.RemoveAll(Function(p) String.Equals(Path.GetFullPath(p), Path.GetFullPath(OUTpath), StringComparison.OrdinalIgnoreCase))
         If l.Count = 0 Then Return
         Dim OUTl = File.ReadAllLines(l(0)).ToList()
         l.RemoveAt(0)
@@ -34,8 +35,9 @@ Module Combine_CSV
             Dim i As Integer = 0
             For Each record In File.ReadAllLines(f)
                 Dim a = Split(record, ",")
-                ' Rows pair by position: a file longer than the first throws on OUTl(i), and a
+                ' Rows pair by position: rows past the end of the first file are skipped, and a
                 ' shorter one leaves the later rows unchanged.
+                If i >= OUTl.Count Then Exit For
                 OUTl(i) = OUTl(i) & "," & a(a.Length - 1)
                 i = i + 1
             Next
