@@ -46,13 +46,14 @@ Public Class ComboDORVANEX
 
     Protected Overrides Sub OnKeyPress(ByVal e As KeyPressEventArgs)
         Try
-            ' Enter (character 13) is turned into Tab. The base method is not called, so KeyPress
-            ' handlers on this control do not run.
+            ' Enter (character 13) is turned into Tab. The base method is then called, so KeyPress
+            ' handlers on this control still run.
             If e.KeyChar = Chr(13) Then
                 SendKeys.Send("{TAB}")
 
 
             End If
+            MyBase.OnKeyPress(e)
         Catch ex As Exception
             MsgBox("Error OnKeyPress")
         End Try
@@ -96,6 +97,7 @@ Public Class ComboIcon
         Dim bounds As New Rectangle
         bounds = e.Bounds
 
+        Using textBrush As New SolidBrush(e.ForeColor)
         Try
             ' Items should be ComboBoxIconItem. Any other type, or index -1 with nothing selected,
             ' throws, and the catch draws plain text instead.
@@ -105,20 +107,21 @@ Public Class ComboIcon
                 ImageList.Draw(e.Graphics, bounds.Left, bounds.Top, item.ImageIndex)
 
                 ' The text is shifted right by the image width so it does not overlap the image.
-                e.Graphics.DrawString(item.Text, e.Font, New SolidBrush(e.ForeColor), bounds.Left + imageSize.Width, bounds.Top)
+                e.Graphics.DrawString(item.Text, e.Font, textBrush, bounds.Left + imageSize.Width, bounds.Top)
 
             Else
 
-                e.Graphics.DrawString(item.Text, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
+                e.Graphics.DrawString(item.Text, e.Font, textBrush, bounds.Left, bounds.Top)
 
             End If
         Catch ex As Exception
             If Not e.Index = -1 Then
-                e.Graphics.DrawString(Me.Items(e.Index).ToString, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
+                e.Graphics.DrawString(Me.Items(e.Index).ToString, e.Font, textBrush, bounds.Left, bounds.Top)
             Else
-                e.Graphics.DrawString(Me.Text, e.Font, New SolidBrush(e.ForeColor), bounds.Left, bounds.Top)
+                e.Graphics.DrawString(Me.Text, e.Font, textBrush, bounds.Left, bounds.Top)
             End If
         End Try
+        End Using
 
         MyBase.OnDrawItem(e)
     End Sub
