@@ -67,6 +67,15 @@ Public Class CuadroDeTexto
     Dim band As Boolean = True
     Dim bandera As Boolean = False
     Dim bandera2 As Boolean = False
+    Dim textoFormateado As String = ""
+
+    ' Text this control formatted is read as en-US; any other text is read in the current culture.
+    Private Function LeerNumero(texto As String, ByRef valor As Double) As Boolean
+        If texto = textoFormateado Then
+            Return Double.TryParse(texto, NumberStyles.Number, New CultureInfo("en-Us", False).NumberFormat, valor)
+        End If
+        Return Double.TryParse(texto, valor)
+    End Function
     Protected Overrides Sub OnTextChanged(e As EventArgs)
         ' Setting Text below raises TextChanged again. The flag stops that nested call from
         ' formatting a second time.
@@ -85,6 +94,7 @@ Public Class CuadroDeTexto
                     miFormato = "N" & Local_cantDecimales.ToString.Trim
                     If Local_Numerico_SeparadorMiles Then
                         Me.Text = myNumber.ToString(miFormato, nfi)
+                        textoFormateado = Me.Text
                     Else
                     End If
                 End If
@@ -115,12 +125,13 @@ Public Class CuadroDeTexto
             Dim nfi As System.Globalization.NumberFormatInfo = New System.Globalization.CultureInfo("en-Us", False).NumberFormat
             Dim myNumber As Double
             If Me.Text <> "" Then
-                Text = Text.Replace(".", "")
-                myNumber = Double.Parse("" & Text)
+                If Text <> textoFormateado Then Text = Text.Replace(".", "")
+                Dim valido As Boolean = LeerNumero(Text, myNumber)
                 Dim miFormato As String
                 miFormato = "N" & Local_cantDecimales.ToString.Trim
-                If Local_Numerico_SeparadorMiles Then
+                If valido AndAlso Local_Numerico_SeparadorMiles Then
                     Me.Text = myNumber.ToString(miFormato, nfi)
+                    textoFormateado = Me.Text
                 Else
                 End If
             End If
@@ -134,6 +145,7 @@ Public Class CuadroDeTexto
     Protected Overrides Sub OnValidating(e As CancelEventArgs)
         bandera = False
         Dim mensaje As String = ""
+        Dim valorTexto As Double
 
         If Local_Obligatorio Then
             If Me.Text = "" Then
@@ -158,7 +170,7 @@ Public Class CuadroDeTexto
                 e.Cancel = True
                 mensaje = mensaje & " This field only allows a minimum value of  " & Local_ValorMinimo & ", and can not be empty"
 
-            ElseIf Me.Text < Local_ValorMinimo Then
+            ElseIf LeerNumero(Me.Text, valorTexto) AndAlso valorTexto < Local_ValorMinimo Then
                 e.Cancel = True
                 mensaje = mensaje & " This field only allows a minimum value of " & Local_ValorMinimo & "."
 
@@ -172,7 +184,7 @@ Public Class CuadroDeTexto
                 ' An empty field becomes "0" and keeps focus, but no message is added.
                 Me.Text = 0
                 e.Cancel = True
-            ElseIf Me.Text > Local_ValorMaximo Then
+            ElseIf LeerNumero(Me.Text, valorTexto) AndAlso valorTexto > Local_ValorMaximo Then
                 e.Cancel = True
                 mensaje = mensaje & " This field only allows a maximum value of " & Local_ValorMaximo & "."
 
