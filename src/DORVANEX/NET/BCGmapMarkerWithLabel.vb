@@ -37,7 +37,7 @@ Namespace DORVANEX.NET
 
                 If DsiplayTXT = True Then
 
-                    _font = New Font("Arial", 8)
+                    If _font Is Nothing Then _font = New Font("Arial", 8)
 
                     'Measure Caption size
                     Dim size As Size = g.MeasureString(Caption, _font).ToSize()
@@ -53,6 +53,10 @@ Namespace DORVANEX.NET
 
                     'Draw Caption at above points
                     g.DrawString(Caption, _font, brush1, rect, drawFormat)
+                    sb.Dispose()
+                    brush1.Dispose()
+                    drawFormat.Dispose()
+                    back.Dispose()
 
                 End If
             Catch ex As Exception
@@ -65,6 +69,11 @@ Namespace DORVANEX.NET
                 Image.Dispose()
                 Image = Nothing
 
+            End If
+
+            If _font IsNot Nothing Then
+                _font.Dispose()
+                _font = Nothing
             End If
 
             MyBase.Dispose()
