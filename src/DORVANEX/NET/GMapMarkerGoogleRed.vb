@@ -15,6 +15,8 @@ Namespace DORVANEX.NET
 
         Public Bearing As Single?
 
+        Private Shared ReadOnly GpsImage As Image = My.Resources.GPS
+
         Private Shared ReadOnly Arrow As Point() = New Point() {
             New Point(-5, 5),
             New Point(0, -20),
@@ -23,14 +25,14 @@ Namespace DORVANEX.NET
         }
 
         Public Overrides Sub OnRender(g As Graphics)
-            g.DrawImageUnscaled(My.Resources.GPS, Me.LocalPosition.X, Me.LocalPosition.Y)
+            g.DrawImageUnscaled(GpsImage, Me.LocalPosition.X, Me.LocalPosition.Y)
             If (Bearing.HasValue) Then
                 g.TranslateTransform(Me.ToolTipPosition.X, Me.ToolTipPosition.Y)
                 g.RotateTransform(Bearing.Value)
                 g.FillPolygon(Brushes.Red, Arrow)
                 g.ResetTransform()
             End If
-            g.DrawImageUnscaled(My.Resources.GPS, Me.LocalPosition.X, Me.LocalPosition.Y)
+            g.DrawImageUnscaled(GpsImage, Me.LocalPosition.X, Me.LocalPosition.Y)
         End Sub
 
         Protected Sub Rotate_Image(pe As Graphics, img As Image, ptImg As Point, ptRot As Point, angle_deg As Single, scaleFactor As Single)
