@@ -73,6 +73,7 @@ Module DORVANEXInputBox
 
         ' DialogResult is not checked, so closing the window also returns the typed text.
         DORVANEXCollectDataInput1 = txt.Text
+        frm.Dispose()
 
     End Function
 
