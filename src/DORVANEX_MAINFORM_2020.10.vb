@@ -65,7 +65,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         Dim POLY As New List(Of PointLatLng)
 
         POLY = Isochrone.Generate_Isocrone(currentOutlet.Position.Lat, currentOutlet.Position.Lng,
-                                           If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance / 1.609344 * 1000))
+                                           If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance * 1.609344 * 1000))
         Dim myPoly As New GMapPolygon(POLY, "polygons")
 
         With myPoly
@@ -78,7 +78,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         Dim STR_POLY As String = " ST_GEOMFROMTEXT('POLYGON(("
         For I = 0 To POLY.Count - 1
-            STR_POLY = STR_POLY & POLY.Item(I).Lat & " " & POLY.Item(I).Lng & ","
+            STR_POLY = STR_POLY & POLY.Item(I).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & POLY.Item(I).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
 
         Next
         STR_POLY = Strings.Left(STR_POLY, Len(STR_POLY) - 1)
@@ -97,7 +97,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                                 "where  ST_CONTAINS((Select " & STR_POLY & "), point( LATY_NUM, LONX_NUM)) ;")
 
 
-        myPoly.Name = " HHLD: " & DT_DEMOG.Rows(0).Item(0) & " POP:   " & ControlChars.Lf & DT_DEMOG.Rows(0).Item(1) & ControlChars.Lf & " Cars:  " & DT_DEMOG.Rows(0).Item(3)
+        myPoly.Name = " POP: " & DT_DEMOG.Rows(0).Item(0) & " HHLD:   " & ControlChars.Lf & DT_DEMOG.Rows(0).Item(1) & ControlChars.Lf & " Cars:  " & DT_DEMOG.Rows(0).Item(3)
 
         polygons.Polygons.Add(myPoly)
         DORVANEXMap.Refresh()
@@ -140,6 +140,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             msgValue = defaultValue
         Else
             If Not IsNumeric(msgValue) Then Exit Sub
+            If DMD_BARRIOS.Rows.Count = 0 Then Exit Sub
             Dim sqlUPD As String = "Update D  Set D.MED_HH_INC_AMT =" & msgValue & " where DMD_ID In ( "
             For I = 0 To DMD_BARRIOS.Rows.Count - 2
                 sqlUPD = sqlUPD & "'" & DMD_BARRIOS.Rows(I).Item(0) & "'," & ControlChars.NewLine
