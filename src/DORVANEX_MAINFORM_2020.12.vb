@@ -33,13 +33,13 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     ' Outlets with a CALC_VOL of zero or less get no marker.
                     If row("CALC_VOL") > 0 Then
                         ' NZ turns null values into 0, so they are placed in the lowest band.
-                        If Class1.NZ(row(squareVar), 0) < Utilities.DORVANEX_RANGO(4) Then
+                        If Class1.NZ(row(squareVar), 0) <= Utilities.DORVANEX_RANGO(4) Then
                             markerColor = Color.Blue
-                        ElseIf Class1.NZ(row(squareVar), 0) >= Utilities.DORVANEX_RANGO(4) And Class1.NZ(row(squareVar), 0) < Utilities.DORVANEX_RANGO(3) Then
+                        ElseIf Class1.NZ(row(squareVar), 0) > Utilities.DORVANEX_RANGO(4) And Class1.NZ(row(squareVar), 0) <= Utilities.DORVANEX_RANGO(3) Then
                             markerColor = Color.Green
-                        ElseIf Class1.NZ(row(squareVar), 0) >= Utilities.DORVANEX_RANGO(3) And Class1.NZ(row(squareVar), 0) < Utilities.DORVANEX_RANGO(2) Then
+                        ElseIf Class1.NZ(row(squareVar), 0) > Utilities.DORVANEX_RANGO(3) And Class1.NZ(row(squareVar), 0) <= Utilities.DORVANEX_RANGO(2) Then
                             markerColor = Color.Yellow
-                        ElseIf Class1.NZ(row(squareVar), 0) >= Utilities.DORVANEX_RANGO(2) And Class1.NZ(row(squareVar), 0) < Utilities.DORVANEX_RANGO(1) Then
+                        ElseIf Class1.NZ(row(squareVar), 0) > Utilities.DORVANEX_RANGO(2) And Class1.NZ(row(squareVar), 0) <= Utilities.DORVANEX_RANGO(1) Then
                             markerColor = Color.Orange
                         ElseIf Class1.NZ(row(squareVar), 0) > Utilities.DORVANEX_RANGO(1) Then
                             markerColor = Color.Red
