@@ -79,8 +79,15 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
             ' The delta is target minus source. For "10,20,10.5,19.8", Delta_lat is 0.5 and
             ' Delta_Long is -0.2.
-            Dim Delta_lat = CDbl(lat_from(2)) - CDbl(lat_from(0))
-            Dim Delta_Long = CDbl(lat_from(3)) - CDbl(lat_from(1))
+            Dim coords(3) As Double
+            For k As Integer = 0 To 3
+                If Not Double.TryParse(lat_from(k), coords(k)) Then
+                    MsgBox("Coordinates were Not Set correctly")
+                    Return
+                End If
+            Next
+            Dim Delta_lat = coords(2) - coords(0)
+            Dim Delta_Long = coords(3) - coords(1)
             Dim area As RectLatLng? = New RectLatLng?
             area = DORVANEXMap.SelectedArea
             ' SelectedArea stays empty until the user Shift-drags a region, so there would be
