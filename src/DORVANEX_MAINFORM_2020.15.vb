@@ -171,6 +171,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
         If Nothing Is item.Tag Then
+            Tag = ""
         Else
             Tag = Convert.ToString(Class1.NZ(item.Tag, "").ToString().Replace(vbCrLf, " "))
         End If
@@ -196,12 +197,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
         For Each Mark As GMap.NET.WindowsForms.GMapMarker In objects.Markers
             If TypeOf Mark Is BGGmapMarkerRect Then
                 Dim Pointer As BGGmapMarkerRect = TryCast(Mark, BGGmapMarkerRect)
-                Pointer.Pen.Color = Color.Red
                 With Pointer
                     If Pointer.Pen.Color = Color.Red Then
-                        Pointer.Pen.Color = Color.Red
-                    Else
                         Pointer.Pen.Color = Color.Blue
+                    Else
+                        Pointer.Pen.Color = Color.Red
                     End If
 
 
@@ -481,6 +481,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         _screenGraph.CopyFromScreen(PointToScreen(New Point()).X, PointToScreen(New Point()).Y, 0, 0, New Size(Width, Height))
                     End Using
                 End Using
+                result = New Bitmap(_screenBit)
             End Using
         Catch
             result = Nothing
