@@ -20,6 +20,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         Dim irow, vi, i1 As Integer
         Dim vNatAcc As String
+        Dim fStream As System.IO.FileStream = Nothing
+        Dim fWrite As System.IO.StreamWriter = Nothing
         Try
 
 
@@ -32,9 +34,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
             Dim drow As DataRow
 
             ' FileMode.Create overwrites any earlier run for the same market and date stamp.
-            Dim fStream = New System.IO.FileStream(My.Settings.SettingPermissFolder + "Quality_Control_Run " + Market_Name + " " + AssembleDate(Now) + " .CSV", IO.FileMode.Create, IO.FileAccess.Write)
+            fStream = New System.IO.FileStream(My.Settings.SettingPermissFolder + "Quality_Control_Run " + Market_Name + " " + AssembleDate(Now) + " .CSV", IO.FileMode.Create, IO.FileAccess.Write)
             ' Encoding.Unicode writes UTF-16 with a byte order mark.
-            Dim fWrite = New System.IO.StreamWriter(fStream, System.Text.Encoding.Unicode) 'create file
+            fWrite = New System.IO.StreamWriter(fStream, System.Text.Encoding.Unicode) 'create file
 
             ' Excel reads a leading "sep=," line as the delimiter hint, so this must stay the
             ' first line written.
@@ -78,11 +80,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     End If
                 ElseIf Model = "JPCST" Then
                     i1 = CInt(drow.Item("outl_id"))
-                    vNatAcc = (drow("Type_Business_LK") > 0)
+                    vNatAcc = (NZ(drow("Type_Business_LK"), 0) > 0)
                     ' Outlets are checked only with P1_Vol above 0, an operation type other than 6
                     ' and a business type other than 2 or 3. "And" evaluates every comparison,
                     ' even when an earlier one is false.
-                    If drow.Item("P1_Vol") > 0 And drow.Item("Type_Of_Operation") <> 6 And drow.Item("Type_Business_LK") <> 2 And drow.Item("Type_Business_LK") <> 3 Then
+                    If NZ(drow.Item("P1_Vol"), 0) > 0 And NZ(drow.Item("Type_Of_Operation"), 6) <> 6 And NZ(drow.Item("Type_Business_LK"), 0) <> 2 And NZ(drow.Item("Type_Business_LK"), 0) <> 3 Then
                         LogicChecks_Japan(drow("outl_ID"), dtGeneric, dtOutletsAll)
                         For vi = 0 To (Error_Index_JP - 1)
                             ' Columns are row index, outlet id, store type, outlet id again, then
@@ -98,6 +100,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
             ' irow and i1 show where the run stopped. i1 is only set on the JPCST path.
+            If fWrite IsNot Nothing Then
+                fWrite.Close()
+            ElseIf fStream IsNot Nothing Then
+                fStream.Close()
+            End If
             MsgBox(ex.Message & vbCrLf & irow & " - " & i1)
         End Try
 
@@ -111,6 +118,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         Dim fStream = New System.IO.FileStream(My.Settings.SettingPermissFolder + "Missing Photos " + Market_Name + ".txt", IO.FileMode.Create, IO.FileAccess.Write)
 
         Dim l As New System.IO.StreamWriter(fStream, System.Text.Encoding.UTF8) 'create file
+        Try
         dt = queryDataTable("Select OUTL.*,LK1.Spanish as TipoOper, LK.Spanish as JefeZona from (OUTL left join LK on LK.BASE_CODE=OUTL.JEFE_ZONA_ID and LK.LK_GRP_NAME like 'JEFE_ZONA') " +
                          " left join LK as LK1 on LK1.BASE_CODE=OUTL.TYPE_OF_OPERATION and LK1.LK_GRP_NAME like 'TYPE_OF_OPERATION' " _
                          + " order by OUTL_ID")
@@ -135,7 +143,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 sLine = sLine & "|" & NZ(drow.Item("TipoOper"), 0)
                 ' Web photos are checked only when Photos_Dir starts with "HTTP" and no local
                 ' folder is set. Otherwise the local folder is used.
-                If Photos_Dir.Substring(0, 4).ToUpper = "HTTP" And My.Settings.LOCAL_PHOTOS_DIR = "" Then
+                If Photos_Dir.ToUpper.StartsWith("HTTP") And My.Settings.LOCAL_PHOTOS_DIR = "" Then
                     If Not ExistWebPic(Photos_Dir + drow.Item("OUTL_ID").ToString + "A.JPG") Then
                         sLine = sLine + "|sin A"
                     Else
@@ -181,7 +189,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 End If
             Next
         End If
-        l.Close()
+        Finally
+            l.Close()
+        End Try
 
         MsgBox("END! please chek the file: C:\Missing Photos.txt")
     End Sub
