@@ -245,6 +245,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 photoList.Images.Clear()
                 logoCount = 0
                 For Each fileName As String In My.Computer.FileSystem.GetFiles(Logos_Dir, FileIO.SearchOption.SearchTopLevelOnly)
+                    If Not (UCase(fileName) Like "*.PNG" Or UCase(fileName) Like "*.BMP" Or UCase(fileName) Like "*.JPG") Then Continue For
                     Dim brandView As DataView = tbBrands.DefaultView.Table.DefaultView
                     Dim brandName As String = fileName.Substring(fileName.LastIndexOf(Path.DirectorySeparatorChar) + 1).ToString()
                     brandName = brandName.Substring(0, brandName.Length - 4)
@@ -273,7 +274,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         brandName.ToUpper() = "SUBFOLDER" Or
                         brandName.ToUpper() = "SUBFOLDER_OPEN" Or
                         brandName.ToUpper() = "TAC_EDIT" Or
-                        brandName.ToUpper() = "PUMPICON" Or
+                        brandName.ToUpper() = "PUMP" Or
                         brandName.ToUpper() = "SUPER" Or
                         brandName.ToUpper() = "FIRSTICON" Or
                         brandName.ToUpper() = "TORVATOR" Or
@@ -535,7 +536,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             End With
 
             If is_Offline_mode Then
-                DORVANEXMap.Manager.Mode = AccessMode.ServerAndCache
+                DORVANEXMap.Manager.Mode = AccessMode.CacheOnly
             Else
                 Try
                     DORVANEXMap.Manager.Mode = AccessMode.ServerAndCache
