@@ -15,9 +15,14 @@ Partial Public Class DORVANEX_MAINFORM_2020
             ' means the base case.
             Active_TACTIC_ID = NZ(BD.QueryView("select MAIN_TACTIC_ID from SETTINGS").Rows(0).Item(0), 0)
             If Active_TACTIC_ID > 0 Then
-                ' Rows(0) requires a TACTIC row for this id; the reload handler checks the row
-                ' count instead.
-                TS_TXT_ACTIVE_CASE.Text = BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Active_TACTIC_ID).Rows(0).Item(0)
+                ' A missing TACTIC row for this id shows the base case label, as in the reload
+                ' handler.
+                Dim rstact As DataTable = BD.queryDataTable("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Active_TACTIC_ID)
+                If rstact.Rows.Count > 0 Then
+                    TS_TXT_ACTIVE_CASE.Text = rstact.Rows(0).Item(0)
+                Else
+                    TS_TXT_ACTIVE_CASE.Text = "BASE CASE"
+                End If
                 Visualize_Markers(Active_Product, tbAutoComplete, cboOutlets, Me.ImageList1, , Utilities.Active_TACTIC_ID)
             Else
                 TS_TXT_ACTIVE_CASE.Text = "BASE CASE"
