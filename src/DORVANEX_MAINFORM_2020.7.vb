@@ -49,7 +49,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Catch ex As Exception
                             MsgBox(ex.Message)
                         End Try
-                        For Each z As ToolStripMenuItem In d.DropDownItems
+                        For Each z As ToolStripItem In d.DropDownItems
                             Try
                                 z.Text = Translated_Str(z.Text)
                             Catch ex As Exception
@@ -359,6 +359,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
         f.ShowDialog()
+        f.Dispose()
 
 
     End Sub   'DORVANEX-367
