@@ -211,6 +211,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             End With
                         Else
                             MsgBox("This EDS doesn't have an Area set up.")
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End If
 
@@ -228,6 +229,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             End With
                         Else
                             MsgBox("This EDS doesn't have an Area set up.")
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End If
 
@@ -298,7 +300,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                 ElseIf Active_TACTIC_ID = 0 Then
                                     DTOutlet = BD.queryDataTable("Select CR.FR_OUTL_ID , CR.TO_OUTL_ID As OUTL_ID, OUTL_NAME, CR.CONV_RATE, OUTL.LATY_NUM, OUTL.LONX_NUM  " &
                                         "from OUTL Inner Join CR On OUTL.OUTL_ID=CR.TO_OUTL_ID  " &
-                                        "Where CR.FR_OUTL_ID=" & Outlet_Clicked & " And CR.CONV_RATE <= " & distance & " ORDER BY CONV_RATE")
+                                        "Where CR.FR_OUTL_ID=" & Outlet_Clicked & " And CR.CONV_RATE <= " & distance & " And CR.TACTIC_ID=0 ORDER BY CONV_RATE")
 
                                 End If
 
@@ -384,14 +386,16 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                                 If Sumar.Length = 0 Then
                                     MsgBox("T.A. summary doesn't have any fields selected.")
+                                    Me.Cursor = Cursors.Default
                                     Exit Sub
                                 End If
                                 Dim cadenaSQL As String = ""
                                 If TA_source = 2 Then 'Defined
-                                    ' Dist is measured from DTOutlet's first row. In radial mode
-                                    ' that is the clicked outlet; in the other modes it is the
-                                    ' first row of that query's ORDER BY.
-                                    cadenaSQL = "Select 1 As Row, " & Sumar & ", GetDistance(" & DTOutlet.Rows(0).Item("laty_num") & ", " & DTOutlet.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  As Dist " &
+                                    ' Dist is measured from the clicked outlet, using the active
+                                    ' tactic's copy of it when there is one.
+                                    Dim DTCentre As DataTable = BD.queryDataTable("Select laty_num, lonx_num From (Select outl_id, laty_num, lonx_num From OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & ") " &
+                                        " UNION Select outl_id, laty_num, lonx_num From OUTL_TAC Where TACTIC_ID = " & Active_TACTIC_ID & ") As TB1 Where OUTL_ID=" & Outlet_Clicked)
+                                    cadenaSQL = "Select 1 As Row, " & Sumar & ", GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  As Dist " &
                                     " from OUTL where  ST_CONTAINS((Select AREAS.BOUNDS From AREAS where OUTL_ID=" & Outlet_Clicked & "), " &
                                     "point( OUTL.LATY_NUM, " &
                                     "OUTL.LONX_NUM)) "
@@ -401,12 +405,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                     ' back to a radial search within the T.A. distance, using
                                     ' VVSR_TAC rows of tactic 0.
                                     If DT1.Rows.Count = 0 Then
-                                        cadenaSQL = "Select 1 as Row, " & Sumar & ", GetDistance(" & DTOutlet.Rows(0).Item("laty_num") & ", " & DTOutlet.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
+                                        cadenaSQL = "Select 1 as Row, " & Sumar & ", GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
                                         " As Dist " &
                                             " FROM OUTL LEFT join VVSR_TAC on (OUTL.OUTL_ID=VVSR_TAC.OUTL_ID " &
                                         " And VVSR_TAC.Ref_Prod=" & Active_Product & " And VVSR_TAC.Tactic_ID=0) " &
-                                        " where(GetDistance(" & DTOutlet.Rows(0).Item("laty_num") & ", " & DTOutlet.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < " & If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344) & ") " &
-                                            " Order by GetDistance(" & DTOutlet.Rows(0).Item("laty_num") & ", " & DTOutlet.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
+                                        " where(GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < " & If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344) & ") " &
+                                            " Order by GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
                                         DT1 = BD.queryDataTable(cadenaSQL)
                                     End If
                                 ElseIf TA_source = 1 Then
@@ -423,9 +427,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                              "ORDER BY CONV_RATE"
                                         DT1 = BD.queryDataTable(cadenaSQL)
                                     ElseIf Active_TACTIC_ID = 0 Then
-                                        cadenaSQL = "Select CR.FR_OUTL_ID, CR.TO_OUTL_ID,OUTL_NAME, CR.CONV_RATE, OUTL.LATY_NUM, OUTL.LONX_NUM  " &
+                                        cadenaSQL = "Select 1 as Row, " & Sumar & ", CR.CONV_RATE " &
                                             "from OUTL Inner Join CR On OUTL.OUTL_ID=CR.TO_OUTL_ID  " &
-                                            "Where CR.FR_OUTL_ID=" & Outlet_Clicked & " And CR.CONV_RATE <= " & distance & " ORDER BY CONV_RATE"
+                                            "Where CR.FR_OUTL_ID=" & Outlet_Clicked & " And CR.CONV_RATE <= " & distance & " And CR.TACTIC_ID=0 ORDER BY CONV_RATE"
                                         DT1 = BD.queryDataTable(cadenaSQL)
                                     End If
 
@@ -480,7 +484,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                     "(SELECT  LATY_NUM, LONX_NUM, OUTL_ID FROM OUTL " &
                                     "WHERE OUTL_ID Not IN " &
                                     "(SELECT Distinct OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID=" & Active_TACTIC_ID & ") " &
-                                    " UNION  Select LATY_NUM, LONX_NUM, OUTL_ID FROM OUTL_TAC) As tbl " &
+                                    " UNION  Select LATY_NUM, LONX_NUM, OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID=" & Active_TACTIC_ID & ") As tbl " &
                                    "WHERE tbl.OUTL_ID =" & Outlet_Clicked
                                 DTOutlet = BD.queryDataTable(SQL)
 
@@ -541,6 +545,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Dim DTOutlet As DataTable = BD.queryDataTable("Select LATY_NUM, LONX_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked)
                         If DTOutlet.Rows.Count = 0 Then
                             MsgBox("No coordinates found for this Outlet")
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End If
                         Dim distance As Double
@@ -601,18 +606,18 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Dim coloRC As Color
                         For Ido As Integer = 0 To Rt.Rows.Count - 1
                             Dim valor1 = Rt.Rows(Ido).Item("MED_HH_INC_AMT")
-                            ' MED_HH_INC_AMT bands: below 2 gray, 3 to 5 blue, 6 to 8 yellow, 9 to
-                            ' 11 orange, above 11 red.
-                            If valor1 < 2 Then 'Bajo Ext
+                            ' MED_HH_INC_AMT bands: below 3 gray, 3 to below 6 blue, 6 to below 9
+                            ' yellow, 9 to 11 orange, above 11 red.
+                            If valor1 < 3 Then 'Bajo Ext
                                 secLEV = "Bajo Ext."
                                 coloRC = Color.Gray
-                            ElseIf valor1 >= 3 AndAlso valor1 <= 5 Then 'low
+                            ElseIf valor1 < 6 Then 'low
                                 secLEV = "Bajo"
                                 coloRC = Color.Blue
-                            ElseIf valor1 >= 6 AndAlso valor1 <= 8 Then 'Medium
+                            ElseIf valor1 < 9 Then 'Medium
                                 coloRC = Color.Yellow
                                 secLEV = "Medio"
-                            ElseIf valor1 >= 9 AndAlso valor1 <= 11 Then 'High
+                            ElseIf valor1 <= 11 Then 'High
                                 coloRC = Color.Orange
                                 secLEV = "Medio Alto"
                             ElseIf valor1 > 11 Then 'very high
@@ -841,7 +846,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     Recalc_Dist1(TS_LBL_STATUS, DORVANEXMap)
                     DORVANEXMap.Refresh()
                 End If
-            ElseIf Marker_Type(0).ToString().ToUpper() = "POLYGON_VERTICE" Or Marker_Type(0) Like "%POLYGON%" Then
+            ElseIf Marker_Type(0).ToString().ToUpper() = "POLYGON_VERTICE" Or Marker_Type(0) Like "*POLYGON*" Then
                 If Draw_Poly_Flag Then
                     ' Removes the vertex and rebuilds the polygon from the vertices left.
                     polygons.Markers.Remove(item)
