@@ -24,6 +24,7 @@ Imports Syncfusion.XlsIO.Implementation
 Imports System.Device.Location
 Imports Catfood.Shapefile
 Imports System.Dynamic
+Imports System.Globalization
 Imports Microsoft.Web.WebView2.WinForms
 Imports StreetView
 Imports System.Text.RegularExpressions.RegexOptions
@@ -48,10 +49,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
             If isCreateNewDemographic Then
                 If _AppID = 1 Then
-                    Dim newDemo_ID As String = BD.QueryView("Select MAX(DMD_ID)+1 From D").Rows(0).Item(0)
+                    Dim newDemo_ID As String = BD.QueryView("Select COALESCE(MAX(DMD_ID),0)+1 From D").Rows(0).Item(0)
 
 
-                    BD.QueryUpdate("Insert Into D (DMD_ID, TYPE_OF_D,TACTIC_ID, LATY_NUM, LONX_NUM)  Values( '" & newDemo_ID & "',0, 0," & lat & ", " & lng & ")") ' TYPE_OF_D=0 Aqui se crean los Demograficos por default
+                    BD.QueryUpdate("Insert Into D (DMD_ID, TYPE_OF_D,TACTIC_ID, LATY_NUM, LONX_NUM)  Values( '" & newDemo_ID & "',0, 0," & Convert.ToString(lat, CultureInfo.InvariantCulture) & ", " & Convert.ToString(lng, CultureInfo.InvariantCulture) & ")") ' TYPE_OF_D=0 Aqui se crean los Demograficos por default
 
                     Dim FrmNewDemographic As New FrmEditDemographic
                     With FrmNewDemographic
@@ -132,7 +133,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Dim p As PointLatLng = New PointLatLng(lat, lng)
                 Dim gpOL As GMapPolygon = New GMapPolygon(DrawCircleSCB(p, 2), "Circle")
                 Circle_Overlay.Polygons.Add(gpOL)
-                DORVANEXMap.Overlays.Add(Circle_Overlay)
+                If Not DORVANEXMap.Overlays.Contains(Circle_Overlay) Then
+                    DORVANEXMap.Overlays.Add(Circle_Overlay)
+                End If
                 Draw_Circle_Flag = False
             End If
 
@@ -372,8 +375,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     Next
                 End If
             ElseIf isMoveOutl = True Then
-                Dim lat As New Single
-                Dim lng As New Single
+                Dim lat As New Double
+                Dim lng As New Double
                 lat = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lat
                 lng = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng
                 If Outlet_ToMove <> "" Then
@@ -382,7 +385,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Dim marker As GMapMarker = objectsSquare.Markers.Item(OUTL_POS)
                         marker.Position = New PointLatLng(Double.Parse(lat), Double.Parse(lng))
                     End If
-                    BD.QueryUpdate("Update OUTL set  Moved=1, last_modified='" & Utilities.AssembleDateTime(Now()) & "', LONX_NUM=" & currentOutlet.Position.Lng & ", LATY_NUM=" & currentOutlet.Position.Lat & " Where OUTL_ID=" & Outlet_ToMove.ToString & ";")
+                    BD.QueryUpdate("Update OUTL set  Moved=1, last_modified='" & Utilities.AssembleDateTime(Now()) & "', LONX_NUM=" & currentOutlet.Position.Lng.ToString(CultureInfo.InvariantCulture) & ", LATY_NUM=" & currentOutlet.Position.Lat.ToString(CultureInfo.InvariantCulture) & " Where OUTL_ID=" & Outlet_ToMove.ToString & ";")
                     currentOutlet = Nothing
                     isMoveOutl = False
                     Outlet_ToMove = ""
