@@ -33,11 +33,11 @@ Public Module Demand
         ' HOCST, products 1 and 2 both read CST_DEMAND.
         Dim ProdName() As String = {"", "", "", "", ""}
         If Model = "JPCST" OrElse Model = "HOCST" Then
-            ProdName = {"", "CST_DEMAND", "CST_DEMAND"}
+            ProdName = {"", "CST_DEMAND", "CST_DEMAND", "", ""}
         ElseIf Model = "NAGAS" Then
             ProdName = {"", "GAS_DEMAND", "CST_DEMAND"}
         ElseIf Model = "CLSUPER" Then
-            ProdName = {"", "SUPER_DEMAND"}
+            ProdName = {"", "SUPER_DEMAND", "", "", ""}
         Else
             ProdName = {"", "GAS_DEMAND", "DSL_DEMAND", "CST_DEMAND", "GNC_DEMAND"}
         End If
@@ -49,7 +49,7 @@ Public Module Demand
                 ' 2000, so each value is multiplied by 2.5.
                 VOLSUM = dsO.Tables(0).Compute("Sum(P1_VOL)", "P1_VOL>0")
                 DMDSUM = dsDMD_TAC1.Tables(0).Compute("Sum(CST_DEMAND)", "")
-                Dim Update = "Update D Set CST_DEMAND=CST_DEMAND*" & VOLSUM / DMDSUM & ";"
+                Dim Update = "Update D Set CST_DEMAND=CST_DEMAND*" & (VOLSUM / DMDSUM).ToString(System.Globalization.CultureInfo.InvariantCulture) & ";"
                 queryUpdate(Update)
             ElseIf Model = "LAGAS" Then
                 For prodnum As Integer = 1 To 2
@@ -66,7 +66,7 @@ Public Module Demand
                         Dim Sum = "Sum(" & ProdName(prodnum) & ")"
                         DMDSUM = queryView("Select Sum(" & ProdName(prodnum) & ") From D;").Rows(0).Item(0)
 
-                        Dim Update2 = "Update D Set " & ProdName(prodnum) & "=" & ProdName(prodnum) & "*" & VOLSUM / DMDSUM & ";"
+                        Dim Update2 = "Update D Set " & ProdName(prodnum) & "=" & ProdName(prodnum) & "*" & (VOLSUM / DMDSUM).ToString(System.Globalization.CultureInfo.InvariantCulture) & ";"
                         queryUpdate(Update2)
                     End If
                 Next
@@ -93,7 +93,7 @@ Public Module Demand
         If Model = "JPCST" OrElse Model = "HOCST" Then
             ' Reloaded after scaling so the scores below read the adjusted demand.
             dsDMD_TAC1 = queryDataSet("Select DMD_ID,POPULATION_CNT,EMP_CNT,CST_Demand,LATY_NUM,LONX_NUM from D;")
-        ElseIf Model = "LAGAS" Then
+        ElseIf Model = "LAGAS" OrElse Model = "NAGAS" Then
             dsDMD_TAC1 = queryDataSet("Select DMD_ID,POPULATION_CNT,EMP_CNT,CST_Demand,LATY_NUM,LONX_NUM,GAS_Demand,DSL_Demand from D;")
         End If
 
