@@ -141,14 +141,14 @@ Public Class Ejecutar_Estrategia
                 subnodo.SelectedImageKey = "FOLDER_OPEN.BMP"
                 subnodo.ImageKey = "FOLDER.BMP"
 
-                For Each lev2 As DataRow In tac_niveles2.Select("level1='" & lev1.Item("Level1") & "'", "Level2")
+                For Each lev2 As DataRow In tac_niveles2.Select("level1='" & lev1.Item("Level1").ToString().Replace("'", "''") & "'", "Level2")
                     Dim subnodo2 As TreeNode
                     subnodo2 = subnodo.Nodes.Add(lev2.Item("Level2"))
                     subnodo2.Tag = lev2.Item("Level2")
                     subnodo2.SelectedImageKey = "SUBFOLDER_OPEN.BMP"
                     subnodo2.ImageKey = "SUBFOLDER.BMP"
                     'Search tactics with lev1 and lev2
-                    For Each w2 As DataRow In olev3.Select("level1='" & lev2.Item("Level1") & "' and level2='" & lev2.Item("Level2") & "'")
+                    For Each w2 As DataRow In olev3.Select("level1='" & lev2.Item("Level1").ToString().Replace("'", "''") & "' and level2='" & lev2.Item("Level2").ToString().Replace("'", "''") & "'")
                         Dim subnodo3 As TreeNode
                         subnodo3 = subnodo2.Nodes.Add(w2.Item("TACTIC_DESC"))
                         subnodo3.Tag = w2.Item("TACTIC_ID")
@@ -432,6 +432,10 @@ Public Class Ejecutar_Estrategia
         MAx_outl_id = OUTL_source
         TACTIC_ID = TAC_ID_SOURCE
         otable = BD.queryDataTable("Select TACTIC_ID, outl_id, laty_num, lonx_num, Tac_Type From OUTL_TAC Where OUTL_ID=" & OUTL_ID & " And TACTIC_ID=" & TACTIC_ID)
+        If otable.Rows.Count = 0 Then
+            MsgBox("Error: Outlet " & OUTL_ID & " no longer exists in the source tactic...Outlet was not pasted.")
+            Exit Sub
+        End If
         InsertTable = BD.queryDataTable("Select count(*) From OUTL_TAC Where laty_num=" & otable.Rows(0).Item("laty_num") & " and lonx_num =" & otable.Rows(0).Item("lonx_num") & " And TACTIC_ID=" & MY_TACTIC_ID)
         If InsertTable.Rows(0).Item(0) > 0 Then
             MsgBox("Error: You are trying to add an outlet with duplicate coordinates...Outlet " & OUTL_ID & " was not pasted.")
@@ -485,7 +489,7 @@ Public Class Ejecutar_Estrategia
             OUTLPastedInTable2 = BD.QueryView("select * from OUTL_TAC limit 0")
             myfields = ""
             For Each column As DataColumn In OUTLPastedInTable2.Columns
-                myfields = myfields & " " & column.ColumnName & ","
+                If column.ColumnName <> "ID" Then myfields = myfields & " " & column.ColumnName & ","
             Next
             myfields = myfields.Substring(0, myfields.Length - 1).ToUpper
             BD.QueryInsert("Insert Into OUTL_TAC  (" & myfields & ") " & " Select " & myfields.Replace(" TACTIC_ID,", MY_TACTIC_ID & ",").Replace(" OUTL_ID,", OUTL_ID & ",") & "  From OUTL_TAC where TACTIC_ID=" & TAC_ID_SOURCE & " And OUTL_ID=" & OUTL_source & ";")
@@ -524,13 +528,14 @@ Public Class Ejecutar_Estrategia
             body_ = Body
             eval = mailto.IsMatch(to_)
             If Not (eval) Then Return ("Invalid Email Address.")
-            Dim Email As New System.Net.Mail.MailMessage(from_, to_, subject_, body_)
-            Dim attachments As New System.Net.Mail.Attachment(AttachmentPath)
-            Email.Attachments.Add(attachments)
-            Email.Bcc.Add(from_)
-            Dim SMTP As New System.Net.Mail.SmtpClient
-            SMTP.Host = "localhost"
-            SMTP.Send(Email)
+            Using Email As New System.Net.Mail.MailMessage(from_, to_, subject_, body_)
+                Dim attachments As New System.Net.Mail.Attachment(AttachmentPath)
+                Email.Attachments.Add(attachments)
+                Email.Bcc.Add(from_)
+                Dim SMTP As New System.Net.Mail.SmtpClient
+                SMTP.Host = "localhost"
+                SMTP.Send(Email)
+            End Using
             Return ("")
         Catch ex As Exception
             Return ex.Message
@@ -647,7 +652,7 @@ Public Class Ejecutar_Estrategia
     Private Sub ChangeFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeFolderToolStripMenuItem.Click
         Dim form As New frmTacticChangeFolder
         form.ini_(Tactic_Name_Exe, MY_TACTIC_ID)
-        form.Show()
+        form.ShowDialog(Me)
         Load_Tree("TACTIC_DATE")
     End Sub
     Public Sub GetSelectedNodesRun(ByVal nodes As TreeNodeCollection)
