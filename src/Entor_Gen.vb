@@ -1,4 +1,5 @@
 Imports System.Data.Odbc
+Imports System.Globalization
 
 ''' <summary>
 ''' Trade Area form. It lists the stations within the configured radius of myOutlID for the chosen
@@ -173,7 +174,7 @@ Public Class Entor_Gen
                                         "Round(LatLon_Reference.Distance,2) AS Dist " &
                                         "FROM (VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID) " &
                                         "INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod " &
-                                        " WHERE ((LatLon_Reference.Distance<=" & Distancia & ")" &
+                                        " WHERE ((LatLon_Reference.Distance<=" & Distancia.ToString(CultureInfo.InvariantCulture) & ")" &
                                         " and (VVSR.Ref_Prod=" & Producto.SelectedValue & Ref_prods & "))" &
                                     " Order by LatLon_Reference.Distance, PRODS.ref_prod;"
         ' The Facility view for product 1 shows the rating, lot and layout codes as labels from
@@ -194,7 +195,7 @@ Public Class Entor_Gen
                     " left join LK as LK_Lot on (OUTL.LotFront = LK_Lot.BASE_CODE and LK_Lot.LK_GRP_NAME='LOT') " &
                     " left join LK as LK_Dep on (OUTL.LotDepth = LK_Dep.BASE_CODE and LK_Dep.LK_GRP_NAME='LOT') " &
                     " left join LK as LK_For on (OUTL.FORECOURT_LAYOUT = LK_For.BASE_CODE and LK_For.LK_GRP_NAME='FORECOURT_LAYOUT') " &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & ")) " &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & ")) " &
                     " ORDER BY VVSR.Fac_SCR Desc, PRODS.ref_prod; "
         ' Products 2 and 4 show the raw codes instead of labels, and product 3 shows no facility
         ' columns.
@@ -209,7 +210,7 @@ Public Class Entor_Gen
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Fac_SCR Desc, PRODS.ref_prod;"
 
 
@@ -219,7 +220,7 @@ Public Class Entor_Gen
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Fac_SCR Desc, PRODS.ref_prod;"
 
 
@@ -233,7 +234,7 @@ Public Class Entor_Gen
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Fac_SCR Desc, PRODS.ref_prod;"
 
 
@@ -262,7 +263,7 @@ Public Class Entor_Gen
                                             " left join LK as LK_2Prim on (OUTL.ACCESS_2_PRIMARY_ST = LK_2Prim.BASE_CODE and LK_2Prim.LK_GRP_NAME='Yes_NO') " &
                                             " left join LK as LK_BPrim on (OUTL.ADDRESS1_BARRIER = LK_BPrim.BASE_CODE and LK_BPrim.LK_GRP_NAME='ADDRESS_BARRIER') " &
                                            " left join LK as LK_BSec on (OUTL.ADDRESS2_BARRIER = LK_BSec.BASE_CODE and LK_BSec.LK_GRP_NAME='ADDRESS_BARRIER') " &
-                                            " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                                            " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                                            " ORDER BY VVSR.LOC_VOL Desc, PRODS.ref_prod;"
 
         ' Null self-service prices come back as 0. The average skips them, but the colouring sees
@@ -277,7 +278,7 @@ Public Class Entor_Gen
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Price_SCR Desc, PRODS.ref_prod;"
 
 
@@ -288,19 +289,19 @@ Public Class Entor_Gen
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Price_SCR Desc, PRODS.ref_prod;"
 
         Sql(3, 3) = "SELECT 1 as `Row`, VVSR.OUTL_ID as `STORE ID`, VVSR.BR_Name AS `Brand`," &
                     " VVSR.OUTL_NAME AS Name, PRODS.Abreviacion AS Prod, " &
                     " VVSR.CALC_VOL AS `Vol Actual`, VVSR.Price_SCR AS `Var Price`," &
                     " OUTL.GAS_ATTD_GRD1_PRICE AS Corriente, OUTL.GAS_ATTD_GRD2_PRICE AS Super, " &
-                    " OUTL.GAS_Self_GRD1_PRICE AS `Corr AS`, OUTL.GAS_Self_GRD3_PRICE AS `Super AS`, " &
+                    " OUTL.GAS_Self_GRD1_PRICE AS `Corr AS`, OUTL.GAS_Self_GRD2_PRICE AS `Super AS`, " &
                     " OUTL.DSL_ATTD_GRD1_PRICE AS ACPM, OUTL.DSL_SELF_GRD1_PRICE AS `ACPM AS`, OUTL.CNG_PRICE AS GNV, " &
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Price_SCR Desc, PRODS.ref_prod;"
 
         Sql(3, 4) = "SELECT 1 as `Row`, VVSR.OUTL_ID as `STORE ID`, VVSR.BR_Name AS `Brand`," &
@@ -310,7 +311,7 @@ Public Class Entor_Gen
                     " Round(LatLon_Reference.Distance,2) AS Dist " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.Price_SCR Desc, PRODS.ref_prod;"
 
 
@@ -330,7 +331,7 @@ Public Class Entor_Gen
                     " OUTL.SERV_RESTAURANT as `Restaurante` " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.MERCH_SCR Desc, PRODS.ref_prod;"
 
 
@@ -347,7 +348,7 @@ Public Class Entor_Gen
                     " SERV_RESTAURANT as `Restaurante` " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.MERCH_SCR Desc, PRODS.ref_prod;"
 
 
@@ -361,7 +362,7 @@ Public Class Entor_Gen
                     " SERV_RESTAURANT as `Restaurante` " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.MERCH_SCR Desc, PRODS.ref_prod;"
 
         Sql(4, 4) = "SELECT 1 as `Row`, VVSR.OUTL_ID as `EDS ID`, VVSR.BR_Name AS `Brand`," &
@@ -377,7 +378,7 @@ Public Class Entor_Gen
                     " SERV_RESTAURANT as `Restaurante` " &
                     " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" &
                     " INNER JOIN PRODS ON VVSR.Ref_Prod = PRODS.Ref_Prod) INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID" &
-                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
+                    " WHERE(((LatLon_Reference.Distance) <= " & Distancia.ToString(CultureInfo.InvariantCulture) & ") And ((VVSR.Ref_Prod) = " & Producto.SelectedValue & "))" &
                     " ORDER BY VVSR.MERCH_SCR Desc, PRODS.ref_prod;"
 
         Debug.Print(Sql(Indice, LAPROd))
@@ -428,6 +429,7 @@ Public Class Entor_Gen
             ' the positions used below.
             .Columns.Clear()
             .DataSource = Resultados.Tables.Item(0)
+            IndiceI = Indice
         End With
 
         If Indice = 0 Then
@@ -645,16 +647,24 @@ Public Class Entor_Gen
         End With
     End Sub
 
+    Private Function FilaPromedios() As Integer
+        ' Sorting can move the averages row, so it is located by the label set in Populate_Grid.
+        For Each Fila As DataGridViewRow In DataGridView1.Rows
+            If "Averages".Equals(Fila.Cells("Brand").Value) Then Return Fila.Index
+        Next
+        Return DataGridView1.Rows.Count - 1
+    End Function
+
     ''' <summary>
     ''' Clicking a header sorts the grid, so the row numbers and cell colours are applied again
-    ''' here. The last grid row is taken as the averages row.
+    ''' here. The averages row is found by its Brand label, wherever the sort put it.
     ''' </summary>
     Private Sub DataGridView1_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
         Try
 
 
-            ' IndiceI is set only in Button1_Click. This branch therefore follows the view last
-            ' loaded through the button, and it is 0 until the button is used.
+            Dim AvIdx As Integer = FilaPromedios()
+            ' IndiceI is set by Populate_Grid, so this branch follows the view last loaded.
             If IndiceI = 0 Then
 
                 With DataGridView1
@@ -665,34 +675,36 @@ Public Class Entor_Gen
                     .Columns(5).HeaderCell.Style.BackColor = Color.MediumSeaGreen
                     .Columns(6).HeaderCell.Style.BackColor = Color.Yellow
                     .Columns(7).HeaderCell.Style.BackColor = Color.Tomato
-                    .Columns(8).HeaderCell.Style.BackColor = Color.LightBlue
-                    .Columns(9).HeaderCell.Style.BackColor = Color.Black
-                    .Columns(9).HeaderCell.Style.ForeColor = Color.White
-                    .Columns(10).HeaderCell.Style.BackColor = Color.MediumSeaGreen
-                    .Columns(10).ToolTipText = "Residential Support"
+                    .Columns(8).HeaderCell.Style.BackColor = Color.Orange
+                    .Columns(9).HeaderCell.Style.BackColor = Color.LightBlue
+                    .Columns(10).HeaderCell.Style.BackColor = Color.Black
+                    .Columns(10).HeaderCell.Style.ForeColor = Color.White
                     .Columns(11).HeaderCell.Style.BackColor = Color.MediumSeaGreen
-                    .Columns(11).ToolTipText = "Traffic"
-                    .Columns(12).HeaderCell.Style.BackColor = Color.Yellow
-                    .Columns(12).ToolTipText = "Facilities"
-                    .Columns(13).HeaderCell.Style.BackColor = Color.LightSalmon
-                    .Columns(13).ToolTipText = "Brand acceptance"
+                    .Columns(11).ToolTipText = "Residential Support"
+                    .Columns(12).HeaderCell.Style.BackColor = Color.MediumSeaGreen
+                    .Columns(12).ToolTipText = "Traffic"
+                    .Columns(13).HeaderCell.Style.BackColor = Color.Yellow
+                    .Columns(13).ToolTipText = "Facilities"
                     .Columns(14).HeaderCell.Style.BackColor = Color.LightSalmon
-                    .Columns(14).ToolTipText = "Brand concept"
-                    .Columns(15).HeaderCell.Style.BackColor = Color.Orange
-                    .Columns(15).ToolTipText = "Price"
-                    .Columns(16).HeaderCell.Style.BackColor = Color.LightBlue
-                    .Columns(16).ToolTipText = "Merchandising"
+                    .Columns(14).ToolTipText = "Brand acceptance"
+                    .Columns(15).HeaderCell.Style.BackColor = Color.LightSalmon
+                    .Columns(15).ToolTipText = "Brand concept"
+                    .Columns(16).HeaderCell.Style.BackColor = Color.Orange
+                    .Columns(16).ToolTipText = "Price"
                     .Columns(17).HeaderCell.Style.BackColor = Color.LightBlue
-                    .Columns(17).ToolTipText = "Area Score"
-                    .Columns(18).HeaderCell.Style.BackColor = Color.Black
-                    .Columns(18).HeaderCell.Style.ForeColor = Color.White
-                    .Columns(18).ToolTipText = "operation"
-                    For Ro1 = 0 To .Rows.Count - 2
-                        .Rows.Item(Ro1).Cells(0).Value = Ro1 + 1
+                    .Columns(17).ToolTipText = "Merchandising"
+                    .Columns(18).HeaderCell.Style.BackColor = Color.LightBlue
+                    .Columns(18).ToolTipText = "Area Score"
+                    .Columns(19).HeaderCell.Style.BackColor = Color.Black
+                    .Columns(19).HeaderCell.Style.ForeColor = Color.White
+                    .Columns(19).ToolTipText = "operation"
+                    For Ro1 = 0 To .Rows.Count - 1
+                        If Ro1 <> AvIdx Then .Rows.Item(Ro1).Cells(0).Value = If(Ro1 < AvIdx, Ro1 + 1, Ro1)
                     Next
 
                     For Columna As Integer = 6 To 10
-                        For Row As Integer = 0 To .RowCount - 2
+                        For Row As Integer = 0 To .RowCount - 1
+                            If Row = AvIdx Then Continue For
 
 
                             If IsNumeric(.Item(Columna, Row).Value) Then
@@ -717,9 +729,9 @@ Public Class Entor_Gen
                         For Row As Integer = 0 To .RowCount - 1
                             If IsNumeric(.Item(Columna, Row).Value) Then
                                 If Not Columna = .ColumnCount - 1 Then
-                                    If NZ(.Item(Columna, Row).Value, 0) < NZ(.Item(Columna, .Rows.Count - 1).Value, 0) Then
+                                    If NZ(.Item(Columna, Row).Value, 0) < NZ(.Item(Columna, AvIdx).Value, 0) Then
                                         .Item(Columna, Row).Style.ForeColor = Color.Red
-                                    ElseIf NZ(.Item(Columna, Row).Value, 0) > NZ(.Item(Columna, .Rows.Count - 1).Value, 0) Then
+                                    ElseIf NZ(.Item(Columna, Row).Value, 0) > NZ(.Item(Columna, AvIdx).Value, 0) Then
                                         .Item(Columna, Row).Style.ForeColor = Color.Blue
                                     Else
                                         .Item(Columna, Row).Style.ForeColor = Color.Black
@@ -735,22 +747,22 @@ Public Class Entor_Gen
                 End With
             Else
                 With DataGridView1
-                    For Ro1 = 0 To .Rows.Count - 2
-                        .Rows.Item(Ro1).Cells(0).Value = Ro1 + 1
+                    For Ro1 = 0 To .Rows.Count - 1
+                        If Ro1 <> AvIdx Then .Rows.Item(Ro1).Cells(0).Value = If(Ro1 < AvIdx, Ro1 + 1, Ro1)
                     Next
                     For Columna As Integer = 6 To .ColumnCount - 1
 
                         For Row As Integer = 0 To .RowCount - 1
                             If IsNumeric(.Item(Columna, Row).Value) Then
                                 If Not Columna = .ColumnCount - 1 Then
-                                    If NZ(.Item(Columna, Row).Value, 0) < NZ(.Item(Columna, .Rows.Count - 1).Value, 0) Then
+                                    If NZ(.Item(Columna, Row).Value, 0) < NZ(.Item(Columna, AvIdx).Value, 0) Then
                                         If IndiceI = 3 And Columna > 6 Then
                                             .Item(Columna, Row).Style.ForeColor = Color.Blue
                                         Else
                                             .Item(Columna, Row).Style.ForeColor = Color.Red
                                         End If
 
-                                    ElseIf NZ(.Item(Columna, Row).Value, 0) > NZ(.Item(Columna, .Rows.Count - 1).Value, 0) Then
+                                    ElseIf NZ(.Item(Columna, Row).Value, 0) > NZ(.Item(Columna, AvIdx).Value, 0) Then
                                         If IndiceI = 3 And Columna > 6 Then
                                             .Item(Columna, Row).Style.ForeColor = Color.Red
                                         Else
