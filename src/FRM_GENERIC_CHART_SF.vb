@@ -110,7 +110,9 @@ Public Class Frm_Generic_Chart_SF
 
         ' PrepareStyle runs per point of the column series, so each brand column gets its own
         ' colour.
-        AddHandler Chart.Series(0).PrepareStyle, AddressOf Form1_PrepareStyle
+        If Chart.Series.Count > 0 Then
+            AddHandler Chart.Series(0).PrepareStyle, AddressOf Form1_PrepareStyle
+        End If
         AddHandler Chart.ChartFormatAxisLabel, AddressOf chartControl1_ChartFormatAxisLabelEventHandler
 
     End Sub
@@ -131,16 +133,22 @@ Public Class Frm_Generic_Chart_SF
     Private Sub ChartControl1_ChartAreaPaint(sender As Object, e As PaintEventArgs) Handles Chart.ChartAreaPaint
 
 
-        Dim paintFont As New Font("ARIAL", 12, FontStyle.Bold)
+        Using paintFont As New Font("ARIAL", 12, FontStyle.Bold)
         Dim location = Chart.ChartArea.GetPointByValue(New ChartPoint(Chart.PrimaryXAxis.Range.Max, Chart.PrimaryYAxis.Range.Min))
 
         'Logo
         e.Graphics.DrawImage(img2, New PointF(9, 3))
+        End Using
 
     End Sub
 
     Private Sub chartControl1_ChartFormatAxisLabelEventHandler(sender As Object, args As ChartFormatAxisLabelEventArgs)
 
+    End Sub
+
+    Private Sub Frm_Generic_Chart_SF_Disposed(sender As Object, e As EventArgs) Handles MyBase.Disposed
+        img2.Dispose()
+        img.Dispose()
     End Sub
 
 End Class
