@@ -93,7 +93,7 @@ Partial Public Class FRM_Instant_Streetview
         webBrowser1.Name = "webBrowser"
         ' With scroll bars off, page content larger than the control is cut off.
         webBrowser1.ScrollBarsEnabled = False
-        webBrowser1.Size = New System.Drawing.Size(Me.Width, Me.Height)
+        webBrowser1.Size = New System.Drawing.Size(Me.ClientSize.Width, Me.ClientSize.Height)
         webBrowser1.TabIndex = 39
         ' The browser joins the form only at Load, though its page began loading in the
         ' constructor.
