@@ -153,10 +153,12 @@ Public Class FRM_NB_SUMMARY
             If System.IO.File.Exists(Logos_Dir & DataGridView1(4, i).Value & ".png") Then
                 ' Each logo is reduced to 16 by 16 to fit the 25-pixel column set later. A brand
                 ' with no matching .png falls back to the INDEPENDIENTE bitmap.
-                myBmp = ((System.Drawing.Image.FromFile(Logos_Dir & DataGridView1(4, i).Value & ".png")).GetThumbnailImage(16, 16, CallBack, New IntPtr))
+                Using srcImg As System.Drawing.Image = System.Drawing.Image.FromFile(Logos_Dir & DataGridView1(4, i).Value & ".png")
+                    myBmp = (srcImg.GetThumbnailImage(16, 16, CallBack, New IntPtr))
+                End Using
                 DataGridView1(3, i).Value = myBmp
             Else
-                myBmp = ((System.Drawing.Image.FromFile(Logos_Dir & "INDEPENDIENTE.BMP")).GetThumbnailImage(16, 16, CallBack, New IntPtr))
+                myBmp = (i_.GetThumbnailImage(16, 16, CallBack, New IntPtr))
                 DataGridView1(3, i).Value = myBmp
             End If
 
@@ -182,7 +184,7 @@ Public Class FRM_NB_SUMMARY
         If Model = "LAGAS" Or Model = "NAGAS" Then
             off = 2
         Else
-            off = 0
+            off = 2
         End If
 
         Dim j As Integer
