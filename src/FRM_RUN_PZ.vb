@@ -13,8 +13,12 @@ Public Class FRM_RUN_PZ
         Dim response As Boolean
         Dim PriceZones As New clsPriceAreas
 
-        ' TextBox2 must hold text that converts to an Integer, or CInt throws before the model
+        ' TextBox2 must hold a number, or the run stops here with a message before the model
         ' runs.
+        If Not IsNumeric(Me.TextBox2.Text) Then
+            MsgBox("Input Must be numeric")
+            Exit Sub
+        End If
         response = PriceZones.Run_PriceAreas(CInt(Me.NumericUpDown1.Value), CInt(Me.TextBox2.Text), Me.StatusStripProgressBar1, Me.CkBx_Consider_Overlaps.Checked)
 
         If response = True Then
@@ -29,7 +33,7 @@ Public Class FRM_RUN_PZ
     Private Sub FRM_RUN_PZ_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DORVANEX_SKIN.DORVANEX_background(Me, "")
 
-        ' Both stay hidden until a run for all outlets shows them.
+        ' Both stay hidden until a run shows them.
         Me.StatusStripProgressBar1.Visible = False
         Me.ToolStripStatusLabel1.Visible = False
 
@@ -44,11 +48,13 @@ Public Class FRM_RUN_PZ
         Dim siteID As String
         siteID = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input the DORVANEX ID of the outlet you want tocreate the model for:", "")
 
-        If Not IsNumeric(siteID) Then
+        If Not IsNumeric(siteID) OrElse Not IsNumeric(Me.TextBox2.Text) Then
             MsgBox("Input Must be numeric")
         Else
             Dim response As Boolean
             Dim PriceZones As New clsPriceAreas
+
+            ToolStripStatusLabel1.Visible = True
 
             response = PriceZones.Create_One_Site_Price_Model(CInt(Me.NumericUpDown1.Value), CInt(Me.TextBox2.Text), CInt(siteID.ToString()), Me.CkBx_Consider_Overlaps.Checked)
 
