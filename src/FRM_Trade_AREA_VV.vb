@@ -85,7 +85,7 @@ Public Class FRM_Trade_AREA_VV
                 .Clear()
                 .Add("General") 'Total == 0
                 If Model = "LAGAS" Or Model = "NAGAS" Then
-                    If Language = "SPANISH" Then
+                    If UCase(Language) = "SPANISH" Then
                         .Add("Inversión")   'Total == 1
                         .Add("Ubicación")   'Total == 2
                         .Add("Precio")   'Total == 3
@@ -122,6 +122,7 @@ Public Class FRM_Trade_AREA_VV
 
             Text = "Trade Area - EDS: " & myOutlID & " - " & Product.Text
 
+            IndiceI = Indice
             Dim My_own_vol As Single = 0
             Dim strAreas As String = ""
             Dim c As String = ""
@@ -222,11 +223,11 @@ Public Class FRM_Trade_AREA_VV
                     ' myOUTL takes an outlet's row from OUTL_TAC when one exists for the active
                     ' tactic and from OUTL otherwise, so tactic data replaces base data without
                     ' duplicating outlets. The left join keeps competitors found in neither table,
-                    ' with empty attribute columns. Dist here is the TA_Distance setting (divided
-                    ' by 1.609344 when TA_UNIT equals "Km") times CR.c. For example, 5 Km and a CR
-                    ' value of 0.4 give 5 / 1.609344 * 0.4 = 1.24.
+                    ' with empty attribute columns. Dist here is CR.c, multiplied by 1.609344 when
+                    ' TA_UNIT equals "KM", as in the General view. For example, a CR value of 2.5
+                    ' gives 4.02.
                     SqlCadena +=
-                    " Round(" & If(My.Settings.TA_UNIT = "Km", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "*CR." & c & " ,2) As Dist " _
+                    " Round(" & If(My.Settings.TA_UNIT = "KM", "1.609344*", "1*") & "CR." & c & " ,2) As Dist " _
                      & " FROM VVSR_TAC INNER JOIN CR On VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID " _
                      & " And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " And (CR.TACTIC_ID = 0 Or CR.TACTIC_ID = " & Active_TACTIC_ID & ") " _
                      & " And CR.FR_OUTL_ID = " & myOutlID _
@@ -287,7 +288,7 @@ Public Class FRM_Trade_AREA_VV
                     End Select
 
 
-                    SqlCadena += " Round(" & If(My.Settings.TA_UNIT = "Km", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "*CR." & c & " ,2) As Dist " _
+                    SqlCadena += " Round(" & If(My.Settings.TA_UNIT = "KM", "1.609344*", "1*") & "CR." & c & " ,2) As Dist " _
                             & " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID " _
                             & " AND VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " And (CR.TACTIC_ID = 0 Or CR.TACTIC_ID = " & Active_TACTIC_ID & ") " _
                             & " And CR.FR_OUTL_ID = " & myOutlID _
@@ -327,7 +328,7 @@ Public Class FRM_Trade_AREA_VV
                         Case Else
                     End Select
 
-                    SqlCadena += " Round(" & If(My.Settings.TA_UNIT = "Km", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "*CR." & c & " ,2) As Dist " _
+                    SqlCadena += " Round(" & If(My.Settings.TA_UNIT = "KM", "1.609344*", "1*") & "CR." & c & " ,2) As Dist " _
                      & " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID " _
                      & " AND VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " And (CR.TACTIC_ID = 0 Or CR.TACTIC_ID = " & Active_TACTIC_ID & ") " _
                      & " And CR.FR_OUTL_ID = " & myOutlID _
@@ -361,7 +362,7 @@ Public Class FRM_Trade_AREA_VV
                         Case 2
                             'HOURS_OPEN_MON_FRI,	HOURS_OPEN_SAt,	HOURS_OPEN_SUN,	 DSL_BSNS_CREDIT_DAYS, DSL_BSNS_CREDIT_PCT, CREDIT_CARD_BANK, SERV_ATM, SERV_KIOSK, SERV_RESTAURANT
 
-                            SqlCadena += " Round(((`HOURS_OPEN_MON_FRI`*5)+(`HOURS_OPEN_SAt`)+(`HOURS_OPEN_SUN`))/7,0) As `Horas prom`, DSL_BSNS_CREDIT_DAYS As `Crédito %`, " _
+                            SqlCadena += " Round(((`HOURS_OPEN_MON_FRI`*5)+(`HOURS_OPEN_SAt`)+(`HOURS_OPEN_SUN`))/7,0) As `Horas prom`, DSL_BSNS_CREDIT_PCT As `Crédito %`, " _
                                 & " DSL_BSNS_CREDIT_DAYS As `Crédito dias`, WSH_VOL As `# Lav`, OIL_CHANGE_VOL As `# Cambios`, P3_VOL As `Ventas T-C` ," _
                                 & " Credit_Card_Bank As `T Cred`, SERV_ATM As `Cajero`, SERV_KIOSK As `Kiosco`, SERV_RESTAURANT As `Restaurante`, "
 
@@ -377,7 +378,7 @@ Public Class FRM_Trade_AREA_VV
                     End Select
 
 
-                    SqlCadena += " Round(" & If(My.Settings.TA_UNIT = "Km", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "*CR." & c & " ,2) As Dist " _
+                    SqlCadena += " Round(" & If(My.Settings.TA_UNIT = "KM", "1.609344*", "1*") & "CR." & c & " ,2) As Dist " _
                              & " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID " _
                              & " AND VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " And (CR.TACTIC_ID = 0 Or CR.TACTIC_ID = " & Active_TACTIC_ID & ") " _
                              & " And CR.FR_OUTL_ID = " & myOutlID _
@@ -663,8 +664,8 @@ Public Class FRM_Trade_AREA_VV
     End Sub
 
     ''' <summary>
-    ''' IndiceI is set only here, and the header-click recolouring reads it to decide whether the
-    ''' Price colour swap applies.
+    ''' IndiceI is set here and in Populate_Grid, and the header-click recolouring reads it to decide
+    ''' whether the Price colour swap applies.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton2.Click
 
@@ -732,9 +733,10 @@ Public Class FRM_Trade_AREA_VV
 
                 ' Ahora ya podemos cambiar los colores de las columnas
                 ' a nuestro gusto.
-                MyDataGridView.Columns(5).HeaderCell.Style.BackColor = System.Drawing.Color.MediumSeaGreen
-                MyDataGridView.Columns(6).HeaderCell.Style.BackColor = System.Drawing.Color.Yellow
-                MyDataGridView.Columns(7).HeaderCell.Style.BackColor = System.Drawing.Color.Tomato
+                MyDataGridView.Columns(4).HeaderCell.Style.BackColor = System.Drawing.Color.MediumSeaGreen
+                MyDataGridView.Columns(5).HeaderCell.Style.BackColor = System.Drawing.Color.Yellow
+                MyDataGridView.Columns(6).HeaderCell.Style.BackColor = System.Drawing.Color.Tomato
+                MyDataGridView.Columns(7).HeaderCell.Style.BackColor = System.Drawing.Color.Orange
                 MyDataGridView.Columns(8).HeaderCell.Style.BackColor = System.Drawing.Color.LightBlue
                 MyDataGridView.Columns(9).HeaderCell.Style.BackColor = System.Drawing.Color.Black
                 MyDataGridView.Columns(9).HeaderCell.Style.ForeColor = System.Drawing.Color.White
