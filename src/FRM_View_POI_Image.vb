@@ -31,8 +31,7 @@ Public Class FRM_View_POI_Image
 
         Try
 
-            ' An empty path stops the load before the lookup. A failing query only shows the
-            ' message, and the lookup still runs.
+            ' An empty path or a failing query stops the load before the lookup.
             Path = Class1.NZ(BD.QueryView("Select PHOTOS_UPLOAD_PATH FROM SETTINGS").Rows(0).Item(0), "")
 
             If Path = "" Then
@@ -41,16 +40,18 @@ Public Class FRM_View_POI_Image
             End If
         Catch ex As Exception
             MsgBox("Please set the default path")
+            Exit Sub
         End Try
 
         ' The radius is in metres, and the XML output is parsed below.
-        Dim fileUrl As String = "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & _lat & "," & _lng & "&radius=240&type=gas_station&key=YOUR_GOOGLE_API_KEY"
+        Dim fileUrl As String = "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & _lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "&radius=240&type=gas_station&key=YOUR_GOOGLE_API_KEY"
 
         Dim reader As XmlReader = XmlReader.Create(fileUrl)
 
 
         Dim doc As XmlDocument = New XmlDocument()
         doc.Load(reader)
+        reader.Close()
 
         Dim nodes As XmlNodeList = doc.SelectNodes("/PlaceSearchResponse/result")
 
@@ -172,7 +173,7 @@ Public Class FRM_View_POI_Image
             Catch ex As WebException
 
                 ' With no response at all, such as a timeout or a DNS failure, this returns False.
-                ' A 404 also returns False. Any other error status returns True.
+                ' A 404 or any other error status also returns False.
                 Dim errorResponse As HttpWebResponse = CType(ex.Response, HttpWebResponse)
 
                 If errorResponse Is Nothing Then
@@ -183,7 +184,7 @@ Public Class FRM_View_POI_Image
                     Return False
                 End If
 
-                Return True
+                Return False
 
             Catch ex As Exception
                 Return False
@@ -305,9 +306,9 @@ Public Class FRM_View_POI_Image
                     End If
 
 
-                    ' The remote name is Path + TextBox5 + ".JPG", so the default "42A.JPG"
-                    ' becomes "42A.JPG.JPG".
-                    ftpclient.Upload(My.Settings.SettingPermissFolder & "NEWIMAGE.JPG", Path + TextBox5.Text + ".JPG")
+                    ' The remote name is Path + TextBox5, with ".JPG" added only when missing, so
+                    ' the default "42A.JPG" stays "42A.JPG".
+                    ftpclient.Upload(My.Settings.SettingPermissFolder & "NEWIMAGE.JPG", Path + If(TextBox5.Text.ToUpper.EndsWith(".JPG"), TextBox5.Text, TextBox5.Text + ".JPG"))
 
                     Dim file1 As IO.FileInfo = New IO.FileInfo(My.Settings.SettingPermissFolder & "NEWIMAGE.JPG")
 
@@ -352,9 +353,9 @@ Public Class FRM_View_POI_Image
                     grphc.DrawImage(_MyPictureBox2, New Rectangle(0, 0, image_width, image_height), New Rectangle(0, 0, _MyPictureBox2.Width, _MyPictureBox2.Height), GraphicsUnit.Pixel)
                     grphc.Dispose()
 
-                    ' The local file name is taken from PictureBox1.Text and appended to
+                    ' The local file name is taken from TextBox5.Text and appended to
                     ' SettingPermissFolder.
-                    newImage.Save(My.Settings.SettingPermissFolder & PictureBox1.Text, Imaging.ImageFormat.Jpeg)
+                    newImage.Save(My.Settings.SettingPermissFolder & TextBox5.Text, Imaging.ImageFormat.Jpeg)
                     _MyPictureBox2.Dispose()
                     newImage.Dispose()
 
