@@ -1,3 +1,5 @@
+Imports System.Collections.Generic
+
 Public Class FrmAHeredarEnt
     ''' <summary>
     ''' Runs only after every field kept focus through the save sweep.
@@ -127,6 +129,7 @@ Public Class FrmAHeredarEnt
 
     Private Sub butSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles butSave.Click
         Dim mycontrol As Control
+        Dim originales As New Dictionary(Of Control, String)
 
 
         ' Set before the focus sweep so the BackColorChanged handler below leaves focus where the
@@ -145,10 +148,12 @@ Public Class FrmAHeredarEnt
 
                 If TypeName(mycontrol) = "CuadroDeTexto" Then
                     ' Doubles single quotes in the text, so it's becomes it''s.
+                    originales(mycontrol) = mycontrol.Text
                     mycontrol.Text = Replace(mycontrol.Text, "'", "''")
                 End If
 
                 If Not mycontrol.Focused Then
+                    RestaurarTextos(originales)
                     ParaSave = False
                     Exit Sub
                 End If
@@ -164,8 +169,10 @@ Public Class FrmAHeredarEnt
 
                         If TypeName(mycontrol2) = "CuadroDeTexto" Then
                             mycontrol2.Focus()
+                            originales(mycontrol2) = mycontrol2.Text
                             mycontrol2.Text = Replace(mycontrol2.Text, "'", "''")
                             If Not mycontrol2.Focused Then
+                                RestaurarTextos(originales)
                                 ParaSave = False
                                 Exit Sub
                             End If
@@ -184,7 +191,14 @@ Public Class FrmAHeredarEnt
             Save()
         End If
 
+        RestaurarTextos(originales)
         ParaSave = False
+    End Sub
+
+    Private Sub RestaurarTextos(ByVal originales As Dictionary(Of Control, String))
+        For Each par As KeyValuePair(Of Control, String) In originales
+            If Not par.Key.IsDisposed Then par.Key.Text = par.Value
+        Next
     End Sub
 
     ''' <summary>
