@@ -386,8 +386,8 @@ Partial Public Class FrmDORVANEXMain
 
             ElseIf isMoveOutl = True Then
 
-                Dim ForLat = CSng(DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lat)
-                Dim ForLng = CSng(DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng)
+                Dim ForLat = CDbl(DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lat)
+                Dim ForLng = CDbl(DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng)
                 If Outlet_ToMove <> "" Then
 
 
@@ -401,7 +401,7 @@ Partial Public Class FrmDORVANEXMain
 
 
                     'Save New Coordinates
-                    Dim sqlStringFirma As String = "Update OUTL set  Moved=1, last_modified='" & AssembleDateTime(Now) & "', LONX_NUM=" & currentOutlet.Position.Lng & ", LATY_NUM=" & currentOutlet.Position.Lat & " Where OUTL_ID=" & Outlet_ToMove.ToString & ";"
+                    Dim sqlStringFirma As String = "Update OUTL set  Moved=1, last_modified='" & AssembleDateTime(Now) & "', LONX_NUM=" & currentOutlet.Position.Lng.ToString("R", CultureInfo.InvariantCulture) & ", LATY_NUM=" & currentOutlet.Position.Lat.ToString("R", CultureInfo.InvariantCulture) & " Where OUTL_ID=" & Outlet_ToMove.ToString & ";"
                     BD.QueryUpdate(sqlStringFirma)
                     currentOutlet = Nothing
                     isMoveOutl = False
@@ -420,7 +420,7 @@ Partial Public Class FrmDORVANEXMain
                 If (Traffic_ToMove <> "") And (Not currentTraffic Is Nothing) Then
 
                     currentTraffic.Position = New PointLatLng(Double.Parse(lat), Double.Parse(lng))
-                    Dim sqlStringTraffic As String = "Update FLUJOS set LongX=" & currentTraffic.Position.Lng & ", LatiY=" & currentTraffic.Position.Lat & " Where ID=" & Traffic_ToMove.ToString & ";"
+                    Dim sqlStringTraffic As String = "Update FLUJOS set LongX=" & currentTraffic.Position.Lng.ToString("R", CultureInfo.InvariantCulture) & ", LatiY=" & currentTraffic.Position.Lat.ToString("R", CultureInfo.InvariantCulture) & " Where ID=" & Traffic_ToMove.ToString & ";"
                     currentTraffic = Nothing
                     BD.QueryUpdate(sqlStringTraffic)
                     Traffic_ToMove = ""
@@ -436,7 +436,7 @@ Partial Public Class FrmDORVANEXMain
 
                     currentDemographic.Position = New PointLatLng(Double.Parse(lat), Double.Parse(lng))
                     Dim currentPositionDemographic = currentDemographic.Position
-                    Dim sqlStringDemographic As String = "Update D set LONX_NUM=" & currentPositionDemographic.Lng & ", LATY_NUM=" & currentPositionDemographic.Lat & " Where DMD_ID='" & Demographic_ToMove.ToString & "';"
+                    Dim sqlStringDemographic As String = "Update D set LONX_NUM=" & currentPositionDemographic.Lng.ToString("R", CultureInfo.InvariantCulture) & ", LATY_NUM=" & currentPositionDemographic.Lat.ToString("R", CultureInfo.InvariantCulture) & " Where DMD_ID='" & Demographic_ToMove.ToString & "';"
                     currentDemographic = Nothing
                     BD.QueryUpdate(sqlStringDemographic)
                     isMoveDemo = False
