@@ -86,7 +86,7 @@ Partial Public Class FrmDORVANEXMain
         ' While the combo is being data-bound, Text and SelectedValue can hold a DataRowView's
         ' type name. Those events are ignored.
         If cbo_ACTIVEPROD.ComboBox.Text = "System.Data.DataRowView" Then Exit Sub
-        If cbo_ACTIVEPROD.ComboBox.SelectedValue.ToString = "System.Data.DataRowView" Then Exit Sub
+        If cbo_ACTIVEPROD.ComboBox.SelectedValue Is Nothing OrElse cbo_ACTIVEPROD.ComboBox.SelectedValue.ToString = "System.Data.DataRowView" Then Exit Sub
 
         ' Only a positive product id switches the active product. Any other value leaves
         ' everything as it was.
@@ -278,12 +278,13 @@ Partial Public Class FrmDORVANEXMain
     End Sub
 
     Private Sub ToolStripEx5_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs)
+        Dim myStreamWriter As StreamWriter = Nothing
         Try
             Dim mydt As DataTable = BD.queryDataTable("Select * From OUTL_ORIG Right Join OUTL On OUTL.OUTL_ID=OUTL_ORIG.OUTL_ID;")
             Dim fs As FileStream = New FileStream(My.Settings.SettingPermissFolder & "Survey_Changes " + Utilities.Market_Name + " " + Utilities.AssembleDate(Now) + " .CSV", FileMode.Create, FileAccess.Write)
 
             ' Write the data to the file, byte by byte.
-            Dim myStreamWriter As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
+            myStreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
             Dim mystring As String = "           "
             For i = 0 To mydt.Rows.Count - 1
 
@@ -307,7 +308,8 @@ Partial Public Class FrmDORVANEXMain
                             End If
 
                         ElseIf mydt.Columns(j).DataType.Name = "DateTime" Then
-                            If NZ(mydt.Rows(i)(j), Now) <> NZ(mydt.Rows(i)(j + 208), Now) Then
+                            Dim tmpNow As Date = Now
+                            If NZ(mydt.Rows(i)(j), tmpNow) <> NZ(mydt.Rows(i)(j + 208), tmpNow) Then
                                 myStreamWriter.WriteLine("," & mydt.Columns(j).ColumnName & "," & mydt.Rows(i)(j + 208) & "," & mydt.Rows(i)(j))
                             End If
                         Else
@@ -325,7 +327,9 @@ Partial Public Class FrmDORVANEXMain
             myStreamWriter.Close()
             MsgBox("Finished...")
         Catch tmoEx As Exception
-
+            MsgBox(tmoEx.Message)
+        Finally
+            If myStreamWriter IsNot Nothing Then myStreamWriter.Close()
         End Try
 
     End Sub
