@@ -50,7 +50,7 @@ Partial Public Class FrmDORVANEXMain
                         ElseIf _AppID = 2 Then
                             Dim Frm_Planner As New frmRO_JP_Planner
                             If Active_TACTIC_ID > 0 Then
-                                frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
+                                Frm_Planner.set_is_a_Tactic(Active_TACTIC_ID)
                             End If
                             Frm_Planner.iniID(Outlet_Clicked)
                             Frm_Planner.Show()
@@ -99,7 +99,8 @@ Partial Public Class FrmDORVANEXMain
 
                         End If
 
-                    Else
+                    End If
+                Case "Review"
                         ' Review only opens in app 2; LAGAS and NAGAS get OUTLET_REVIEW, other
                         ' models Outlet_ViewerCST.
                         If cboLogoAction.Text = "Review" And _AppID = 2 Then
@@ -116,7 +117,6 @@ Partial Public Class FrmDORVANEXMain
                             End If
                         End If
 
-                    End If
                 Case "Trade Area"
                     If _AppID = 1 Then
                         Dim OutlData As DataTable
@@ -203,8 +203,9 @@ Partial Public Class FrmDORVANEXMain
                         ' Only tactic 10 rows linked from the chosen outlet for the active product
                         ' are returned.
                         OutlData = QueryView("Select OUTL_ID, LATY_NUM, LONX_NUM   FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID     Where(VVSR_TAC.TACTIC_ID = 10)  AND CR." & TA_Field & "<=" & CStr(If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344)) & " And CR.FR_OUTL_ID=" & Outlet_Clicked & " AND REF_PROD =" & CStr(Active_Product) & "; ")
-                        ' The circle is centred on the first row this query returns.
-                        Dim coord As New GMap.NET.PointLatLng(OutlData.Rows(0)("laty_num"), OutlData.Rows(0)("lonx_num"))
+                        ' The circle is centred on the chosen outlet.
+                        Dim CentreData As DataTable = QueryView("Select laty_num, lonx_num From OUTL Where OUTL_ID=" & Outlet_Clicked)
+                        Dim coord As New GMap.NET.PointLatLng(CentreData.Rows(0)("laty_num"), CentreData.Rows(0)("lonx_num"))
                         Dim _ProductPoly As GMapPolygon
 
                         _ProductPoly = New GMapPolygon(DrawCircleSCB(coord, If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344)), "polygon")
