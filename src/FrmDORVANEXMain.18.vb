@@ -66,6 +66,7 @@ Partial Public Class FrmDORVANEXMain
 
 
         TS_ProgressBar1.Visible = True
+        TS_btn_POI.Enabled = False
 
         ' East-west span is measured along the top edge at a single latitude, and north-south span
         ' along the left edge.
@@ -157,7 +158,7 @@ Partial Public Class FrmDORVANEXMain
                 marker.ToolTipText = "Point " & i & "," & ii
                 objectsPoi.Markers.Add(marker)
                 ' This lets the map and progress bar repaint during the long search. It also lets
-                ' other UI events, including this button, run before the loop ends.
+                ' other UI events run before the loop ends; this button stays disabled meanwhile.
                 Application.DoEvents()
                 If POI_found.Rows.Count > 0 Then
                     For Each POI As DataRow In POI_found.Rows
@@ -181,6 +182,7 @@ Partial Public Class FrmDORVANEXMain
             Next
         Next
         TS_ProgressBar1.Visible = False
+        TS_btn_POI.Enabled = True
         MsgBox("Done")
     End Sub
 
@@ -193,8 +195,8 @@ Partial Public Class FrmDORVANEXMain
         If DORVANEXMap.Zoom >= My.Settings.Setting_Label_Zoom And Not cbo_Square_vars.SelectedIndex = -1 Then
             Dim Dv As Color
 
-            ' The bands below assume DORVANEX_RANGO(1) > (2) > (3) > (4). A value exactly equal to
-            ' DORVANEX_RANGO(1) matches no band and is drawn black. Null values count as 0.
+            ' The bands below assume DORVANEX_RANGO(1) > (2) > (3) > (4). Each upper limit is
+            ' inclusive, as in the legend. Null values count as 0.
             Create_DORVANEX_RANGO(Costumer_Var(cbo_Square_vars.SelectedIndex))
             Dim Search_Variable_Discrete As String = Costumer_Var(cbo_Square_vars.SelectedIndex)
 
@@ -207,13 +209,13 @@ Partial Public Class FrmDORVANEXMain
                     ' Only outlets with a positive CALC_VOL are drawn.
                     If r.Item("CALC_VOL") > 0 Then
                         'High_Volume
-                        If (Class1.NZ(r.Item(Search_Variable_Discrete), 0) < DORVANEX_RANGO(4)) Then
+                        If (Class1.NZ(r.Item(Search_Variable_Discrete), 0) <= DORVANEX_RANGO(4)) Then
                             Dv = Color.Blue
-                        ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) >= DORVANEX_RANGO(4) And Class1.NZ(r.Item(Search_Variable_Discrete), 0) < DORVANEX_RANGO(3)) Then
+                        ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) > DORVANEX_RANGO(4) And Class1.NZ(r.Item(Search_Variable_Discrete), 0) <= DORVANEX_RANGO(3)) Then
                             Dv = Color.Green
-                        ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) >= DORVANEX_RANGO(3) And Class1.NZ(r.Item(Search_Variable_Discrete), 0) < DORVANEX_RANGO(2)) Then
+                        ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) > DORVANEX_RANGO(3) And Class1.NZ(r.Item(Search_Variable_Discrete), 0) <= DORVANEX_RANGO(2)) Then
                             Dv = Color.Yellow
-                        ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) >= DORVANEX_RANGO(2) And Class1.NZ(r.Item(Search_Variable_Discrete), 0) < DORVANEX_RANGO(1)) Then
+                        ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) > DORVANEX_RANGO(2) And Class1.NZ(r.Item(Search_Variable_Discrete), 0) <= DORVANEX_RANGO(1)) Then
                             Dv = Color.Orange
                         ElseIf (Class1.NZ(r.Item(Search_Variable_Discrete), 0) > DORVANEX_RANGO(1)) Then
                             Dv = Color.Red
@@ -269,8 +271,10 @@ Partial Public Class FrmDORVANEXMain
         Dim average_To_update As DataTable = Nothing
         ' The area is estimated from nearby areas with a positive income, excluding itself. Str
         ' always formats with a period decimal separator.
-        average_To_update = BD.queryDataTable("Select round(Avg(MED_HH_INC_AMT),0),round(avg(HSEHLD_CNT),0), round(POpulation_CNT,0), round(avg(AUTO_CNT),0) From D Where (GETDISTANCE(" & Str(LATY_NUM) & "," & Str(LONX_NUM) & ",LATY_NUM,LONX_NUM)/ 1.609344*1000) < 50 and MED_HH_INC_AMT>0 and DMD_ID<>'" + EscapeSqlText(Demographic_ToEstimate) + "';")
-        BD.QueryUpdate("Update D Set MED_HH_INC_AMT=" & average_To_update.Rows(0)(0) & ", HSEHLD_CNT=" & average_To_update.Rows(0)(1) & ", POpulation_CNT=" & average_To_update.Rows(0)(2) & ", AUTO_CNT=" & average_To_update.Rows(0)(3) & " Where DMD_ID='" & EscapeSqlText(Demographic_ToEstimate) & "';")
+        average_To_update = BD.queryDataTable("Select round(Avg(MED_HH_INC_AMT),0),round(avg(HSEHLD_CNT),0), round(avg(POpulation_CNT),0), round(avg(AUTO_CNT),0) From D Where (GETDISTANCE(" & Str(LATY_NUM) & "," & Str(LONX_NUM) & ",LATY_NUM,LONX_NUM)/ 1.609344*1000) < 50 and MED_HH_INC_AMT>0 and DMD_ID<>'" + EscapeSqlText(Demographic_ToEstimate) + "';")
+        If Not IsDBNull(average_To_update.Rows(0)(0)) Then
+            BD.QueryUpdate("Update D Set MED_HH_INC_AMT=" & average_To_update.Rows(0)(0) & ", HSEHLD_CNT=" & average_To_update.Rows(0)(1) & ", POpulation_CNT=" & average_To_update.Rows(0)(2) & ", AUTO_CNT=" & average_To_update.Rows(0)(3) & " Where DMD_ID='" & EscapeSqlText(Demographic_ToEstimate) & "';")
+        End If
 
     End Sub
 
@@ -339,7 +343,7 @@ Partial Public Class FrmDORVANEXMain
                 ' is average_factors indexed by the income value. MySQL applies single-table SET
                 ' assignments left to right, so HSEHLD_CNT here is the value just set. With income
                 ' 4 and 100 households this gives 3 * RAND() + 29.1, which rounds to 29 to 32.
-                Dim q As String = "Update D Set MED_HH_INC_AMT=" & stratas_D.Rows(0)("MED_HH_INC_AMT") & ", HSEHLD_CNT=" & stratas_D.Rows(0)("HSEHLD_CNT") & ", POpulation_CNT=" & stratas_D.Rows(0)("Population_CNT") & ", AUTO_CNT=ROUND(" & strata_Auto & "* RAND() + HSEHLD_CNT*" & average_factors(stratas_D.Rows(0)("MED_HH_INC_AMT"))
+                Dim q As String = "Update D Set MED_HH_INC_AMT=" & stratas_D.Rows(0)("MED_HH_INC_AMT") & ", HSEHLD_CNT=" & stratas_D.Rows(0)("HSEHLD_CNT") & ", POpulation_CNT=" & stratas_D.Rows(0)("Population_CNT") & ", AUTO_CNT=ROUND(" & strata_Auto & "* RAND() + HSEHLD_CNT*" & SqlNumber(average_factors(stratas_D.Rows(0)("MED_HH_INC_AMT")))
 
 
                 q = q + ")"
