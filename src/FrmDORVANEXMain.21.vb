@@ -27,7 +27,7 @@ Partial Public Class FrmDORVANEXMain
         BD.QueryInsert("insert into AREAS(AREA_ID, Deletable, Area_Name,LEVEL1,LEVEL2, TACTIC_ID) values (" & Lastid & ",1,'" & level1 & "','TC','',0)")
         Dim seq As Integer = 1
         For Each point As PointLatLng In poly
-            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & seq & "," & point.Lat & "," & point.Lng & "," & Lastid & ")")
+            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & seq & "," & point.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & point.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Lastid & ")")
             seq = seq + 1
         Next
         Dim sqlupdate As String
@@ -37,7 +37,7 @@ Partial Public Class FrmDORVANEXMain
                      "Update AREAS  " &
                      "Set Bounds=( " &
                      "Select  " &
-                      " ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) ) " &
+                      " ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY seqNum) ,'))' ) ) " &
                       " From(AREAS_COORDINATES) " &
                       " Where(AREA_ID = @ID) " &
                       " Group by  AREAS_COORDINATES.AREA_ID) " &
