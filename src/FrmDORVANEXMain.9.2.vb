@@ -290,6 +290,7 @@ Partial Public Class frmDORVANEXMain
         ' is joined directly, so it must end with a path separator.
         Dim FS As FileStream = New FileStream(My.Settings.SettingPermissFolder & "Missing Photos " & Market_Name & ".txt", FileMode.Create, FileAccess.Write)
         Dim swFromFile As StreamWriter = New StreamWriter(FS, Encoding.UTF8)
+        Try
         ' The LIKE patterns hold no wildcards, so each join matches one lookup group. The left
         ' joins keep outlets that have no zone chief or operation type, and those columns come
         ' back null.
@@ -335,9 +336,9 @@ Partial Public Class frmDORVANEXMain
                     Linea = Linea & "|" & rw("COMMENTS").ToString.Replace(vbCr, "").Replace(vbLf, "")
                     swFromFile.WriteLine(Linea)
                 Else
-                    ' This overwrites the shared Photos_Dir, so the local folder stays in it
+                    ' When a local photo folder is set, this overwrites the shared Photos_Dir, so the local folder stays in it
                     ' after this method returns and for every later row.
-                    Photos_Dir = My.Settings.LOCAL_PHOTOS_DIR
+                    If My.Settings.LOCAL_PHOTOS_DIR <> "" Then Photos_Dir = My.Settings.LOCAL_PHOTOS_DIR
                     ' Locally, any one of the A, B or C pictures counts as a photo, and "sin
                     ' Foto" is written only when all three are absent. The web branch looks
                     ' for A alone.
@@ -366,7 +367,9 @@ Partial Public Class frmDORVANEXMain
 
             Next
         End If
-        swFromFile.Close()
+        Finally
+            swFromFile.Close()
+        End Try
         MsgBox("END! please chek the file: C:\Missing Photos.txt")
     End Sub
 
