@@ -104,7 +104,7 @@ Partial Public Class FrmDORVANEXMain : Inherits Syncfusion.Windows.Forms.Tools.R
     ''' read the Win32 error with Marshal.GetLastWin32Error right after the call, before any other
     ''' interop call overwrites it.
     ''' </summary>
-    <DllImport("user32.dll", EntryPoint:="SendMessage", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)>
+    <DllImport("user32.dll", EntryPoint:="SendMessageA", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)>
     Private Shared Function SendMessage(hWnd As IntPtr, wMsg As Integer, wParam As Boolean, lParam As Integer) As Integer
     End Function
 
