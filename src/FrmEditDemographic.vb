@@ -30,7 +30,7 @@ Public Class FrmEditDemographic
     Public Sub Create_TAC_DMD(DMD_TAC As Boolean)
         edit = True
         Is_tactic = True
-        _DMD_ID = BD.QueryView("Select MAX(DMD_ID)+1 From D").Rows(0).Item(0)
+        _DMD_ID = Class1.NZ(BD.QueryView("Select MAX(CAST(DMD_ID AS UNSIGNED)) From D where dmd_id REGEXP '^[0-9]+$'").Rows(0).Item(0), 0) + 1
     End Sub
 
     Public Function getDMD_ID() As String
@@ -155,7 +155,9 @@ Public Class FrmEditDemographic
         ' the caller.
         If Is_tactic Then
 
-            BD.QueryInsert("Insert Into D (DMD_TXT, MED_HH_INC_AMT, HSEHLD_CNT, Municipio,Departamento, TYPE_OF_D, POPULATION_CNT, AUTO_CNT, DMD_ID, TACTIC_ID, LATY_NUM, LONX_NUM) Values( '" & Esc(Me.txtDMD_TXT.Text) & "'," & Num(Me.txtMED_HH_INC_AMT.Text) & ", " & Num(Me.txtHSEHLD_CNT.Text) & ", '" & Esc(Me.txtMuni.Text) & "', '" & Esc(Me.txtDepto.Text) & "',  " & Me.ComboDORVANEX1.SelectedIndex & ",  " & Num(Me.txtPOPULATION_CNT.Text) & ",  " & Num(Me.txtAUTO_CNT.Text) & ", '" & Esc(_DMD_ID) & "', " & Utilities.Active_TACTIC_ID & ", " & lat & ", " & lon & ")")
+            BD.QueryInsert("Insert Into D (DMD_TXT, MED_HH_INC_AMT, HSEHLD_CNT, Municipio,Departamento, TYPE_OF_D, POPULATION_CNT, AUTO_CNT, DMD_ID, TACTIC_ID, LATY_NUM, LONX_NUM) Values( '" & Esc(Me.txtDMD_TXT.Text) & "'," & Num(Me.txtMED_HH_INC_AMT.Text) & ", " & Num(Me.txtHSEHLD_CNT.Text) & ", '" & Esc(Me.txtMuni.Text) & "', '" & Esc(Me.txtDepto.Text) & "',  " & Me.ComboDORVANEX1.SelectedIndex & ",  " & Num(Me.txtPOPULATION_CNT.Text) & ",  " & Num(Me.txtAUTO_CNT.Text) & ", '" & Esc(_DMD_ID) & "', " & Utilities.Active_TACTIC_ID & ", " & lat.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ", " & lon.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & ")")
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
         Else
             Try
                 ' Blank counts become 0 so Num accepts them; only this branch does this.
@@ -170,13 +172,13 @@ Public Class FrmEditDemographic
                     If txtID.Text = "" Then
                         ' Only all-digit IDs count here, so suffixed IDs such as "-2" ones are
                         ' ignored; an empty table gives NZ 0, so the first ID is 1.
-                        _DMD_ID = Class1.NZ(BD.QueryView("select max(DMD_ID) from D where dmd_id REGEXP '^[0-9]+$'").Rows(0)(0), 0) + 1
+                        _DMD_ID = Class1.NZ(BD.QueryView("select max(CAST(DMD_ID AS UNSIGNED)) from D where dmd_id REGEXP '^[0-9]+$'").Rows(0)(0), 0) + 1
                         txtID.Text = _DMD_ID
                     Else
                         _DMD_ID = txtID.Text
                     End If
 
-                    Dim q As String = "insert into D(DMD_ID,DMD_TXT, lonx_num,Laty_num,MED_HH_INC_AMT,HSEHLD_CNT,POPULATION_CNT,AUTO_CNT, departamento, municipio,TYPE_OF_D) values ('" & Esc(_DMD_ID) & "', '" & Esc(Me.txtDMD_TXT.Text) & "'," & lon & "," & lat & ",'" & Esc(txtMED_HH_INC_AMT.Text) & "'," & Num(txtHSEHLD_CNT.Text) & "," & Num(txtPOPULATION_CNT.Text) & "," & Num(txtAUTO_CNT.Text) & ",'" & Esc(txtDepto.Text) & "','" & Esc(txtMuni.Text) & "'," & ComboDORVANEX1.SelectedIndex & ")"
+                    Dim q As String = "insert into D(DMD_ID,DMD_TXT, lonx_num,Laty_num,MED_HH_INC_AMT,HSEHLD_CNT,POPULATION_CNT,AUTO_CNT, departamento, municipio,TYPE_OF_D) values ('" & Esc(_DMD_ID) & "', '" & Esc(Me.txtDMD_TXT.Text) & "'," & lon & "," & lat & "," & Num(txtMED_HH_INC_AMT.Text) & "," & Num(txtHSEHLD_CNT.Text) & "," & Num(txtPOPULATION_CNT.Text) & "," & Num(txtAUTO_CNT.Text) & ",'" & Esc(txtDepto.Text) & "','" & Esc(txtMuni.Text) & "'," & ComboDORVANEX1.SelectedIndex & ")"
 
                     BD.QueryInsert(q)
                 End If
