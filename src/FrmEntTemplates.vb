@@ -43,6 +43,9 @@ Public Class FrmEntTemplates
         End If
 
         lblTypeUserID.Text = id
+        If Me.Text.Substring(0, 6) = "Insert" Then
+            templateID = 0
+        End If
         txtDescription.Text = name
         chbNew.Checked = New_tactica
         grilla = gri
@@ -100,7 +103,8 @@ Public Class FrmEntTemplates
     ''' </summary>
     Private Sub lblTypeUserID_TextChanged(sender As Object, e As EventArgs) Handles lblTypeUserID.TextChanged
         templateID = lblTypeUserID.Text
-        dgvAccess.DataSource = BD.QueryView("select * from TEMPLATE_ALTER where template_id=" & templateID)
+        tabla = BD.QueryView("select * from TEMPLATE_ALTER where template_id=" & templateID)
+        dgvAccess.DataSource = tabla
     End Sub
 
     Private Function EscapeSql(ByVal value As String) As String
@@ -128,22 +132,31 @@ Public Class FrmEntTemplates
 
             ' The name must be unique among the other templates. With templateID at 0 or -1, no
             ' existing row is excluded.
-            If NZ(BD.QueryView("select count(*) from TEMPLATES where Template_Name like '" & EscapeSql(txtDescription.Text) & "' and      template_id <> " & templateID).Rows(0)(0), 0) > 0 Then
+            If NZ(BD.QueryView("select count(*) from TEMPLATES where Template_Name = '" & EscapeSql(txtDescription.Text) & "' and      template_id <> " & templateID).Rows(0)(0), 0) > 0 Then
                 MsgBox("this name is already created. You can not duplicate the name")
                 Exit Sub
             End If
 
             i = 0
+            While i < dgvAccess.RowCount - 1
+                If dgvAccess.Rows(i).Cells(1).Value.ToString.Length = 0 Then
+                    MsgBox("you can't leave the field empty")
+                    Exit Sub
+                End If
+                i = i + 1
+            End While
+
+            i = 0
             If templateID = 0 Then
                 ' Concatenating a Boolean writes True or False, which MySQL reads as 1 or 0.
                 BD.QueryUpdate("insert into TEMPLATES (Template_Name, New_tactica,For_Tactics,Area_RO) values('" & EscapeSql(txtDescription.Text) & "', " & chbNew.Checked & ", " & RadioButton1.Checked & ",'" & EscapeSql(cboArea_RO.Text) & "')")
-                ' The new template's ID is taken as the highest template_id right after the
-                ' insert.
-                templateID = BD.QueryView("select max(template_id) from TEMPLATES").Rows(0)(0)
+                ' The new template's ID is taken as the highest template_id with this name right
+                ' after the insert.
+                templateID = BD.QueryView("select max(template_id) from TEMPLATES where Template_Name = '" & EscapeSql(txtDescription.Text) & "'").Rows(0)(0)
                 Me.Text = "Save Template"
             ElseIf templateID = -1 Then
                 BD.QueryUpdate("insert into TEMPLATES (Template_Name, New_tactica,For_Tactics,Area_RO) values('" & EscapeSql(txtDescription.Text) & "', " & chbNew.Checked & ", " & RadioButton1.Checked & ",'" & EscapeSql(cboArea_RO.Text) & "')")
-                templateID = BD.QueryView("select max(template_id) from TEMPLATES").Rows(0)(0)
+                templateID = BD.QueryView("select max(template_id) from TEMPLATES where Template_Name = '" & EscapeSql(txtDescription.Text) & "'").Rows(0)(0)
 
                 Me.Text = "Save Template"
             Else
@@ -169,7 +182,7 @@ Public Class FrmEntTemplates
                     Rule = "'" & EscapeSql(dgvAccess.Rows(i).Cells(3).Value.ToString) & "'"
                 End If
 
-                ' Rows before this one are already stored when an empty field stops the save.
+                ' Empty fields were already rejected before anything was stored.
                 If dgvAccess.Rows(i).Cells(1).Value.ToString.Length = 0 Then
 
                     MsgBox("you can't leave the field empty")
