@@ -116,15 +116,15 @@ Partial Public Class FrmExecSummary
                          & "Select  """ & (IIf(Language = "Spanish", "Otros", "Other")) & """ As X, " _
                          & " format(Sum(`Total_Vol`),0) As `TOTAL VOL`," _
                          & " Round( ((Select Avg(" & Vol_TO_USE & ") As AvgCalc_VOL" _
-                         & " FROM VVSR_TAC WHERE CALC_VOL>0 GROUP BY Ref_Prod HAVING (Ref_Prod)=" & prod_code & ")) ,0)" _
+                         & " FROM VVSR_TAC WHERE CALC_VOL>0 And TACTIC_ID=" & Active_TACTIC_ID & " GROUP BY Ref_Prod HAVING (Ref_Prod)=" & prod_code & ")) ,0)" _
                          & " As `Mkt Avg` , " _
                          & " SUM(`N_Sites`) As `Outlets` " _
                          & " FROM Brand WHERE  `Total_Vol` >0 And Ref_Prod= " & prod_code & "  And `N_Sites`<=" & Min_Outlets_Per_Brand _
-                         & " Order By cast(`Total_Vol` as unsigned) Desc"
+                         & " Order By cast(replace(`Total_Vol`, ',', '') as unsigned) Desc"
 
                 Else
 
-                    Sql_Vector(2) = Sql_Vector(2).ToString & " Order By  cast(format(Sum(" & Vol_TO_USE & "),0)  as unsigned) Desc Limit 0," & N_brands & ";"
+                    Sql_Vector(2) = Sql_Vector(2).ToString & " Order By  Sum(" & Vol_TO_USE & ") Desc Limit 0," & N_brands & ";"
 
                 End If
 
@@ -151,7 +151,7 @@ Partial Public Class FrmExecSummary
             Case 5
                 'Location
                 Sql_Vector(5) = "Select `BR_NAME`, Format(Avg(loc_VOL),'###,###') AS `Location Vol`, " _
-                     & " Round(((SELECT Avg(" & Vol_TO_USE & ") AS AvgCalc_VOL " _
+                     & " Round(((SELECT Avg(loc_VOL) AS AvgCalc_VOL " _
                      & " FROM VVSR_TAC WHERE loc_VOL>0 And TACTIC_ID=" & Active_TACTIC_ID & " GROUP BY Ref_Prod HAVING (((Ref_Prod)=" & prod_code & ")))),0)" _
                      & " AS `Market Average- " & Format(Mkt_Avg(1), "###,###") & "`," _
                      & " Count(" & Vol_TO_USE & ") As `# Outlets` " _
@@ -173,7 +173,7 @@ Partial Public Class FrmExecSummary
 
             Case 7
                 'Facility 
-                Sql_Vector(7) = "Select BR_NAME, format(Avg(FAC_SCR), '###,###') AS Facility, Round((SELECT Avg(FAC_SCR) AS `AvgFac` FROM VVSR_TAC where CALC_VOL>0),0)" _
+                Sql_Vector(7) = "Select BR_NAME, format(Avg(FAC_SCR), '###,###') AS Facility, Round((SELECT Avg(FAC_SCR) AS `AvgFac` FROM VVSR_TAC where CALC_VOL>0 and Ref_Prod = " & prod_code & " And TACTIC_ID=" & Active_TACTIC_ID & "),0)" _
                     & " AS `Mkt Avg - " & Format(Mkt_Avg(2), "###,###") & "`, " _
                     & " Count(" & Vol_TO_USE & ") As `# Outlets` " _
                     & " FROM VVSR_TAC where " & Vol_TO_USE & " > 0 and Ref_Prod = " & prod_code & " And TACTIC_ID=" & Active_TACTIC_ID _
@@ -210,7 +210,7 @@ Partial Public Class FrmExecSummary
 
 
                 Sql_Vector(10) = "SELECT BR_NAME, format(Avg(Price_SCR), '###,###') AS `Price Score`," _
-                     & " Round((SELECT Avg(Price_SCR) AS `AvgPrice` FROM VVSR_TAC where CALC_VOL>0 And TACTIC_ID=" & Active_TACTIC_ID & "),0)" _
+                     & " Round((SELECT Avg(Price_SCR) AS `AvgPrice` FROM VVSR_TAC where CALC_VOL>0 and Ref_Prod =" & prod_code & " And TACTIC_ID=" & Active_TACTIC_ID & "),0)" _
                      & " AS `Mkt Avg " & Format(Mkt_Avg(5), "###,###") & "`," _
                      & " Count(CALC_VOL) As `# Outlets`" _
                      & " FROM VVSR_TAC where " & Vol_TO_USE & " > 0 and Ref_Prod =" & prod_code & " And TACTIC_ID=" & Active_TACTIC_ID & "" _
@@ -235,7 +235,7 @@ Partial Public Class FrmExecSummary
                 Sql_Vector(12) = "Select  BR_NAME, format(Avg(loc_VOL),'###,###') AS `LOC`," _
                         & " format(Avg(FL_VOL),'###,###')  AS `FAC/LOC`," _
                         & " format(Avg(BRD_VOL),0) AS `Brand`," _
-                        & " format(Avg(PRICE_VOL),0) AS" & (If(Language = "SPANISH", "Precio", "Price")) & "," _
+                        & " format(Avg(PRICE_VOL),0) AS" & (If(Language = "Spanish", "Precio", "Price")) & "," _
                         & " format(Avg(OPER_VOL),0) AS `OPER`, " _
                         & " format(Avg(" & Vol_TO_USE & "),0) AS `CALC`, " _
                         & Format(Mkt_Avg(1), 0) & " AS `Mkt Avg - " & Format(Mkt_Avg(1), "###,###") & "` , count(loc_VOL) " _
