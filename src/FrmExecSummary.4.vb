@@ -187,9 +187,9 @@ Partial Public Class FrmExecSummary
 
             ' Every row carries the same average, so reading the last row gives that value for the
             ' legend text.
-            Average_Variable_name = IIf(Language = "Spanish", "Promedio Mercado - ", "Market Average - ") & Format(scr_price(dtable.Rows.Count - 1), Formato(TS_CBO_VARIABLE.SelectedIndex))
+            Average_Variable_name = IIf(Language = "Spanish", "Promedio Mercado - ", "Market Average - ") & Format(If(dtable.Rows.Count > 0, scr_price(dtable.Rows.Count - 1), 0.0), Formato(TS_CBO_VARIABLE.SelectedIndex))
 
-            Dim Price_Eff_Name As String = BD.QueryView("Select " & Language & " From LK Where LK.LK_GRP_NAME='TYPE_OF_OPERATION' and base_code=2").Rows(0)(0)
+            Dim Price_Eff_Name As String = BD.QueryView("Select " & Language & " From LK Where LK.LK_GRP_NAME='TYPE_OF_OPERATION' and base_code=1").Rows(0)(0)
 
             bar = MyPane1.AddBar(If(Language = "Spanish", Price_Eff_Name, Price_Eff_Name), other_var, Codo, Color.Red)
 
