@@ -38,6 +38,9 @@ Partial Public Class FrmExecSummary
         myPane.Title.Text = myPane.Title.Text.ToUpper()
         Dim myPane2 As New GraphPane
         myPane2.CurveList.Clear()
+        For Each obj As GraphObj In myPane.GraphObjList
+            If TypeOf obj Is ImageObj AndAlso DirectCast(obj, ImageObj).Image IsNot Nothing Then DirectCast(obj, ImageObj).Image.Dispose()
+        Next
         myPane.GraphObjList.Clear()
         Dim Values_dt As New DataTable
         Dim myRow As DataRow
@@ -52,8 +55,9 @@ Partial Public Class FrmExecSummary
             Values_dt = BD.queryDataTable(Sql_Strg)
 
         Catch ex As Exception
-            ' After a failed query the method carries on with the empty table.
+            ' After a failed query the method stops without drawing.
             MsgBox("Error In query " & Var_Name(TS_CBO_VARIABLE.SelectedIndex))
+            Exit Sub
         End Try
         ReDim Final_Values(Values_dt.Rows.Count - 1)
         ReDim Variable_Values(Values_dt.Rows.Count - 1)
@@ -176,9 +180,11 @@ Partial Public Class FrmExecSummary
         myPane2.Y2Axis.Scale.Format = Formato(TS_CBO_VARIABLE.SelectedIndex)
 
         Dim I_MI2 As System.Drawing.Image
-        ' The logo file is read on every redraw. FromFile throws if it is missing and keeps the
-        ' file open while the image is in use.
-        I_MI2 = System.Drawing.Image.FromFile(Utilities.Logos_Dir & "Planner.jpg")
+        ' The logo file is read on every redraw. FromFile throws if it is missing; a copy is
+        ' kept so the file is closed straight away.
+        Using logoFile As System.Drawing.Image = System.Drawing.Image.FromFile(Utilities.Logos_Dir & "Planner.jpg")
+            I_MI2 = New System.Drawing.Bitmap(logoFile)
+        End Using
 
         ' The rectangle is in pane fractions, with its right edge and top pinned near the
         ' bottom-right corner.
@@ -228,8 +234,8 @@ Partial Public Class FrmExecSummary
             Return curve.Label.Text
         End If
 
-        ' For any other curve the Boolean True is returned and converted to a string.
-        Return True
+        ' For any other curve the point's value is returned as the tooltip.
+        Return curve.Points(iPt).Y.ToString()
 
     End Function
 
