@@ -16,6 +16,7 @@ Partial Public Class FrmExecSummary
     Private Sub CreatePieGraph(ByVal zgc As ZedGraphControl)
         Dim masterPane As MasterPane = zgc.MasterPane
         masterPane.PaneList.Clear()
+        DisposeLogoImages(masterPane)
         masterPane.GraphObjList.Clear()
 
         masterPane.Title.IsVisible = False 'WE SET THE TITLE FOR THE MASTER PANE (NOT NEEDED WITH NEW GRAPH PANE) 
@@ -199,8 +200,11 @@ Partial Public Class FrmExecSummary
         End If
 
         masterPane.Title.Text = masterPane.Title.Text.ToUpper
-        ' The image keeps the file open for as long as it is held. A missing file throws here.
-        Dim LogoImage As Image = Image.FromFile(Logos_Dir & "Planner.jpg")
+        ' The image is copied from the file, so the file is closed straight away. A missing file throws here.
+        Dim LogoImage As Image
+        Using LogoFile As Image = Image.FromFile(Logos_Dir & "Planner.jpg")
+            LogoImage = New Bitmap(LogoFile)
+        End Using
         ' The rectangle is in fractions of the master pane, so the logo keeps its corner position
         ' when the window is resized.
         Dim LogoObject As New ImageObj(LogoImage, New RectangleF(0.92F, 0.89F, 0.07F, 0.09F), CoordType.PaneFraction, AlignH.Right, AlignV.Top)
@@ -231,6 +235,7 @@ Partial Public Class FrmExecSummary
     Private Sub CreatePieGraph_New(ByVal zgc As ZedGraphControl, ByVal Var_To_USE As Integer)
         Dim masterPane As MasterPane = zgc.MasterPane
         masterPane.PaneList.Clear()
+        DisposeLogoImages(masterPane)
         masterPane.GraphObjList.Clear()
 
         masterPane.Title.IsVisible = False ' For multiple Graphpanes/Plots
@@ -325,7 +330,10 @@ Partial Public Class FrmExecSummary
 
 
         masterPane.Title.Text = masterPane.Title.Text.ToUpper
-        Dim LogoImage As Image = Image.FromFile(Logos_Dir & "Planner.jpg")
+        Dim LogoImage As Image
+        Using LogoFile As Image = Image.FromFile(Logos_Dir & "Planner.jpg")
+            LogoImage = New Bitmap(LogoFile)
+        End Using
         Dim LogoObject As New ImageObj(LogoImage, New RectangleF(0.917F, 0.876F, 0.07F, 0.09F), CoordType.PaneFraction, AlignH.Right, AlignV.Top)
         masterPane.GraphObjList.Add(LogoObject)
 
@@ -336,6 +344,15 @@ Partial Public Class FrmExecSummary
 
         zgc.AxisChange()
         zgc.Invalidate()
+    End Sub
+
+    Private Sub DisposeLogoImages(ByVal pane As MasterPane)
+        For Each obj As GraphObj In pane.GraphObjList
+            Dim imgObj As ImageObj = TryCast(obj, ImageObj)
+            If imgObj IsNot Nothing AndAlso imgObj.Image IsNot Nothing Then
+                imgObj.Image.Dispose()
+            End If
+        Next
     End Sub
 
 #End Region
