@@ -677,7 +677,7 @@ Partial Public Class FrmExecSummary
             Dim myPieitem11 As PieItem = mypane.AddPieSlice(pie_val(10), Brand_Color(Pie_Title(10)), Brand_Color(Pie_Title(10)), 30, Displacement(10), Pie_Title(10) + " - " + Format(pie_val(10), "###,###"))
             ' The slice label text also feeds the pane legend, so every change to the label format
             ' shows there too.
-            Dim myPieitem12 As PieItem = mypane.AddPieSlice(pie_val(11), Brand_Color(Pie_Title(11)), Brand_Color(Pie_Title(0)), 30, Displacement(11), Pie_Title(11) + " - " + Format(pie_val(11), "###,###"))
+            Dim myPieitem12 As PieItem = mypane.AddPieSlice(pie_val(11), Brand_Color(Pie_Title(11)), Brand_Color(Pie_Title(11)), 30, Displacement(11), Pie_Title(11) + " - " + Format(pie_val(11), "###,###"))
 
 
             'Draw Labels here...
