@@ -61,7 +61,21 @@ Partial Public Class FrmExecSummary
 
     Dim dsAvgs As New DataSet
 
-    Dim unit As String
+    Dim unit_ As String
+
+    Private Property unit As String
+        Get
+            Return unit_
+        End Get
+        Set(value As String)
+            unit_ = value
+            Var_Name(2) = "Total Volume " & value
+            Var_Name(4) = "Average Volume " & value
+            Var_Name(5) = "Location Volume " & value
+            Var_Name(8) = "Brand Contribution " & value
+            Var_Name(12) = "Network Performance " & value
+        End Set
+    End Property
 
     ''' <summary>
     ''' Field initializers run in declaration order before the constructor, so unit is still Nothing
