@@ -4,6 +4,11 @@ Imports ZALLALIA.Utilities
 Public Class FrmStart
     Dim ctrSes As New ctlUsers
     Dim count As Integer = 0
+    Dim loginForcedLocal As Boolean = False
+    Dim radio1BeforeForce As Boolean
+    Dim radio2BeforeForce As Boolean
+    Dim serverBeforeForce As Integer
+    Dim offlineBeforeForce As Boolean
 
     ''' <summary>
     ''' These settings are saved, so the Japanese language, RO_FORM 2 and the reset load-script flag
@@ -418,13 +423,36 @@ Public Class FrmStart
             ' Typing either of these logins switches to Local mode at once, before any button is
             ' pressed.
             If txtLogin.Text = "fieldtab1" Or txtLogin.Text = "user" Then
+                If Not loginForcedLocal Then
+                    radio1BeforeForce = RadioButton1.Checked
+                    radio2BeforeForce = RadioButton2.Checked
+                    serverBeforeForce = BD.gServer
+                    offlineBeforeForce = Is_Offline_mode
+                    loginForcedLocal = True
+                End If
                 RadioButton2.Checked = True
                 BD.gServer = 2 '1: Web-Mysql / 2: Local
                 Is_Offline_mode = True
 
 
                 ChangeBD("DORVANEX_USERS", My.Settings.DefaultBDsource, My.Settings.DefaultBDUID, My.Settings.DefaultBDpwd, My.Settings.DefaultBDport)
-
+                Return
+            End If
+        End If
+        ' Once the text no longer matches, the mode in place before the match comes back.
+        If loginForcedLocal Then
+            loginForcedLocal = False
+            If radio1BeforeForce Then
+                RadioButton1.Checked = True
+            ElseIf Not radio2BeforeForce Then
+                RadioButton2.Checked = False
+                BD.gServer = serverBeforeForce
+                Is_Offline_mode = offlineBeforeForce
+                If BD.gServer = 2 Then
+                    ChangeBD("DORVANEX_USERS", My.Settings.DefaultBDsource, My.Settings.DefaultBDUID, My.Settings.DefaultBDpwd, My.Settings.DefaultBDport)
+                Else
+                    BD.INI1()
+                End If
             End If
         End If
     End Sub
