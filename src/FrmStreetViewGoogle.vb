@@ -153,7 +153,9 @@ Public Class FrmStreetViewGoogle
 
     Private Sub TS_MI_NEXT_Click(sender As Object, e As EventArgs) Handles TS_MI_NEXT.Click
         'Retrieves the next outlet id from OUTL.
-        _OUTLID = NZ(BD.QueryView("select Min(OUTL_ID) from OUTL Where OUTL_ID>" & _OUTLID & " Order by OUTL_ID;").Rows(0).Item(0), 0)
+        Dim nextId As Integer = NZ(BD.QueryView("select Min(OUTL_ID) from OUTL Where OUTL_ID>" & _OUTLID & " Order by OUTL_ID;").Rows(0).Item(0), 0)
+        If nextId = 0 Then Exit Sub
+        _OUTLID = nextId
 
         Dim dt As DataTable = BD.queryDataTable("select LATY_NUM, LONX_NUM from OUTL Where OUTL_ID=" & _OUTLID & " ;")
         _Latitudes = dt.Rows(0).Item(0)
@@ -163,7 +165,9 @@ Public Class FrmStreetViewGoogle
 
     Private Sub TS_MI_PREV_Click(sender As Object, e As EventArgs) Handles TS_MI_PREV.Click
         'Retrieves the previous outlet id from OUTL.
-        _OUTLID = NZ(BD.QueryView("select Max(OUTL_ID) from OUTL Where OUTL_ID<" & _OUTLID & "  Order by OUTL_ID;").Rows(0).Item(0), 0)
+        Dim prevId As Integer = NZ(BD.QueryView("select Max(OUTL_ID) from OUTL Where OUTL_ID<" & _OUTLID & "  Order by OUTL_ID;").Rows(0).Item(0), 0)
+        If prevId = 0 Then Exit Sub
+        _OUTLID = prevId
         Dim dt As DataTable = BD.queryDataTable("select LATY_NUM, LONX_NUM from OUTL Where OUTL_ID=" & _OUTLID & " ;")
         _Latitudes = dt.Rows(0).Item(0)
         _Longitudes = dt.Rows(0).Item(1)
