@@ -14,6 +14,7 @@ Public Class FrmTacDemographic
     Private _tac_desc As String
     Private Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
     Private DORVANEX_Tooltip_Font As Font = New Font("Times New Roman", 10, FontStyle.Bold)
+    Private DMD_Markers As New System.Collections.Generic.Dictionary(Of String, GMapMarker)
     ''' <summary>
     ''' Evaluated once, when the form is built and before Load runs. The ratio is total positive
     ''' P1_VOL over total AUTO_CNT of rows that belong to no tactic. GAS_DEMAND is then autos times
@@ -94,6 +95,7 @@ Public Class FrmTacDemographic
                     marker2.ToolTipText = "Dmd ID: " & dt.Rows(i).Item("DMD_ID") & vbNewLine & "Pop: " & dt.Rows(i).Item("POPULATION_CNT") & vbNewLine & "HH: " & dt.Rows(i).Item("HSEHLD_CNT") & vbNewLine & "Income: " & dt.Rows(i).Item("MED_HH_INC_AMT") & vbNewLine & "Autos: " & dt.Rows(i).Item("AUTO_CNT")
                     marker2.Size = New System.Drawing.Size(18, 18)
                     marker2.IsVisible = True
+                    DMD_Markers(CStr(dt.Rows(i).Item("DMD_ID"))) = marker2
                 End If
             Next
             ' Update and Delete stay hidden until a non-blank entry is picked in the combo.
@@ -171,11 +173,16 @@ Public Class FrmTacDemographic
                     "TYPE_OF_D = " & ComboDORVANEX1.SelectedIndex &
                     ",POPULATION_CNT = " & SqlNumber(txtPOPULATION_CNT.Text) &
                     ",AUTO_CNT = " & SqlNumber(txtAUTO_CNT.Text) &
-                    ",GAS_DEMAND = " & Val(txtAUTO_CNT.Text) * DMD_Ratio &
-                    ",CST_DEMAND = " & CStr(Math.Pow(txtMED_HH_INC_AMT.Text, 0.5) * txtHSEHLD_CNT.Text + txtAUTO_CNT.Text * 10) &
-                    ",LATY_NUM = " & _myBCGmap.Position.Lat &
-                    ",LONX_NUM = " & _myBCGmap.Position.Lng &
+                    ",GAS_DEMAND = " & (Val(txtAUTO_CNT.Text) * DMD_Ratio).ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                    ",CST_DEMAND = " & (Math.Pow(txtMED_HH_INC_AMT.Text, 0.5) * txtHSEHLD_CNT.Text + txtAUTO_CNT.Text * 10).ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                    ",LATY_NUM = " & _myBCGmap.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) &
+                    ",LONX_NUM = " & _myBCGmap.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                     " Where DMD_ID='" & _DMD_ID & "' and Tactic_ID=" & Active_TACTIC_ID)
+                If DMD_Markers.ContainsKey(_DMD_ID) Then
+                    Dim movedMarker As GMapMarker = DMD_Markers(_DMD_ID)
+                    movedMarker.Position = _myBCGmap.Position
+                    movedMarker.ToolTipText = "Dmd ID: " & _DMD_ID & vbNewLine & "Pop: " & txtPOPULATION_CNT.Text & vbNewLine & "HH: " & txtHSEHLD_CNT.Text & vbNewLine & "Income: " & txtMED_HH_INC_AMT.Text & vbNewLine & "Autos: " & txtAUTO_CNT.Text
+                End If
             End If
 
             ' Reloads so the combo and dt show the saved values; the blank row is included again.
@@ -247,13 +254,13 @@ Public Class FrmTacDemographic
             "" & SqlNumber(txtPOPULATION_CNT.Text) & ", " &
             "" & SqlNumber(txtAUTO_CNT.Text) & ", " &
             "" & SqlNumber(txtMED_HH_INC_AMT.Text) & ", " &
-            "" & _myBCGmap.Position.Lat & ", " &
-            "" & _myBCGmap.Position.Lng & ", " &
+            "" & _myBCGmap.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
+            "" & _myBCGmap.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "" & ComboDORVANEX1.SelectedIndex & ", " &
             "" & Active_TACTIC_ID & ", " &
-            "" & Val(txtAUTO_CNT.Text) * DMD_Ratio & ", " &
+            "" & (Val(txtAUTO_CNT.Text) * DMD_Ratio).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " &
             "" & (Math.Pow(Val(txtMED_HH_INC_AMT.Text), 0.5) *
-                        Val(txtHSEHLD_CNT.Text) + Val(txtAUTO_CNT.Text) * 10) & ");"
+                        Val(txtHSEHLD_CNT.Text) + Val(txtAUTO_CNT.Text) * 10).ToString(System.Globalization.CultureInfo.InvariantCulture) & ");"
             BD.QueryInsert(_myString)
 
             'Add a display marker for the newly created demand source.
@@ -279,6 +286,7 @@ Public Class FrmTacDemographic
             marker2.ToolTipText = "Dmd ID: " & DMD_ID & vbNewLine & "Pop: " & txtPOPULATION_CNT.Text & vbNewLine & "HH: " & txtHSEHLD_CNT.Text & vbNewLine & "Income: " & txtMED_HH_INC_AMT.Text & vbNewLine & "Autos: " & txtAUTO_CNT.Text
             marker2.Size = New System.Drawing.Size(18, 18)
             marker2.IsVisible = True
+            DMD_Markers(CStr(DMD_ID)) = marker2
 
             ' The row is appended locally instead of reloading. TYPE_OF_D and Tactic_ID are left
             ' unset in dt.
@@ -292,8 +300,8 @@ Public Class FrmTacDemographic
             NewRow("POPULATION_CNT") = txtPOPULATION_CNT.Text
             NewRow("AUTO_CNT") = txtAUTO_CNT.Text
             NewRow("MED_HH_INC_AMT") = txtMED_HH_INC_AMT.Text
-            NewRow("LATY_NUM") = txt_lat.Text
-            NewRow("LONX_NUM") = txt_lon.Text
+            NewRow("LATY_NUM") = _myBCGmap.Position.Lat
+            NewRow("LONX_NUM") = _myBCGmap.Position.Lng
             dt.Rows.Add(NewRow)
             FillComboBox(cbo_DMD_ID, dt, False, "")
             ' Assumes the combo lists dt rows in the same order, so the last index is the new row.
@@ -341,10 +349,15 @@ Public Class FrmTacDemographic
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Delete_Btn.Click
         If Active_TACTIC_ID > 0 Then
             BD.QueryDelete("Delete from D where DMD_ID='" & cbo_DMD_ID.SelectedValue & "' And Tactic_ID=" & Active_TACTIC_ID)
+            Dim markerKey As String = "" & cbo_DMD_ID.SelectedValue
+            If DMD_Markers.ContainsKey(markerKey) Then
+                Demographics_Overlay.Markers.Remove(DMD_Markers(markerKey))
+                DMD_Markers.Remove(markerKey)
+            End If
             Dim ii As Integer
             ' Rows loaded from the query stay in the collection, marked Deleted, until
-            ' AcceptChanges. Because of that, the indices in this loop do not shift.
-            For ii = 0 To dt.Rows.Count - 1
+            ' AcceptChanges. Added rows are removed at once, so the loop runs backwards.
+            For ii = dt.Rows.Count - 1 To 0 Step -1
                 Dim row As DataRow = DirectCast(dt.Rows(ii), DataRow)
                 If row("DMD_ID") = cbo_DMD_ID.SelectedValue Then
                     row.Delete()
