@@ -152,11 +152,9 @@ Public Class FrmTemplates
                     GeneralBindingSource.Position = 0
 
                 End If
+            Else
+                MsgBox("Select a cell")
             End If
-        Else
-
-            MsgBox("Select a cell")
-
         End If
     End Sub
 
