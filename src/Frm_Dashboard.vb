@@ -67,8 +67,8 @@ Public Class Frm_Dashboard
                 ' Each vertex is written as "lat lng", the same order the queries use in
                 ' point(LATY_NUM, LONX_NUM). Both orders must change together, or ST_CONTAINS
                 ' tests swapped axes.
-                mypoly = mypoly & gpoints(i).Lat & " " & gpoints(i).Lng & ","
-                mypoly2 = mypoly2 & gpoints(i).Lat & " " & gpoints(i).Lng & ","
+                mypoly = mypoly & gpoints(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & gpoints(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+                mypoly2 = mypoly2 & gpoints(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & gpoints(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
             Next
 
             ' This trims the trailing comma. Points (1.5, 2.5) and (3, 4) become "POLYGON((1.5
@@ -364,6 +364,7 @@ Public Class Frm_Dashboard
 
         Me.Cursor = Cursors.WaitCursor
 
+        Try
 
         Grid_dt = BD.queryDataTable(cQ)
 
@@ -374,7 +375,6 @@ Public Class Frm_Dashboard
         GridGroupingControl1.DataSource = Grid_dt
 
 
-        Try
 
 
             GridGroupingControl1.TopLevelGroupOptions.ShowAddNewRecordBeforeDetails = False
@@ -479,9 +479,9 @@ Public Class Frm_Dashboard
                 colx.AllowFilter = True
             Loop
 
-            ' If no row has Calc Vol > 0, Compute returns DBNull and CDbl throws. Control then
-            ' jumps to the Catch, and the context menu and the "Sum" group row are never set up.
-            avg_loc = CDbl(Grid_dt.Compute("Avg([Loc Vol])", "[Calc Vol]>0"))
+            ' If no row has Calc Vol > 0, Compute returns DBNull and avg_loc keeps its value.
+            Dim avgObj As Object = Grid_dt.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
+            If Not IsDBNull(avgObj) Then avg_loc = CDbl(avgObj)
 
             GridGroupingControl1.ContextMenuStrip = contextMenuStrip1
 
