@@ -39,7 +39,7 @@ Public Class Frm_FAC_MERCH
                               " Where OUTL_ID Not In (Select OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID= " & Active_TACTIC_ID & ")  " &
                               " Union  " &
                               " Select OUTL_ID, (`GAS_ATTD_PUMPS` + `GAS_SELF_PUMPS` ) As Pumps,  (`GAS_ATTD_CANOPY_FP` + `GAS_ATTD_NO_CANOPY_FP` + `GAS_SELF_CANOPY_FP` + `GAS_SELF_NO_CANOPY_FP`) As FP,   `LOTDEPTH`, `LOTFRONT`, ACCESSIBILITY_RATING, APPEARANCE_RATING, VISIBILITY_RATING  " &
-                              " From OUTL_TAC  " &
+                              " From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & "  " &
                               " ) OUTL_TBL  On VVSR_TAC.TACTIC_ID =" & Active_TACTIC_ID & " And VVSR_TAC.OUTL_ID=OUTL_TBL.OUTL_ID And VVSR_TAC.CALC_AFT_CIERRE>0 And REF_PROD=" & product & " GROUP BY " & grouping & " ORDER BY Avg(VVSR_TAC.FAC_SCR) DESC;"
 
         Dim dSet As DataSet = queryDataSet(cmdStr)
@@ -61,7 +61,7 @@ Public Class Frm_FAC_MERCH
                               " Where OUTL_ID Not In (Select OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID= " & Active_TACTIC_ID & ")  " &
                               " Union  " &
                               " Select OUTL_ID, TYPE_OF_OPERATION, (`GAS_ATTD_PUMPS` + `GAS_SELF_PUMPS` ) As Pumps,  (`GAS_ATTD_CANOPY_FP` + `GAS_ATTD_NO_CANOPY_FP` + `GAS_SELF_CANOPY_FP` + `GAS_SELF_NO_CANOPY_FP`) As FP,   `LOTDEPTH`, `LOTFRONT`, ACCESSIBILITY_RATING, APPEARANCE_RATING, VISIBILITY_RATING  " &
-                              " From OUTL_TAC  " &
+                              " From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & "  " &
                               " ) OUTL_TBL  On VVSR_TAC.TACTIC_ID =" & Active_TACTIC_ID & " And VVSR_TAC.OUTL_ID=OUTL_TBL.OUTL_ID And VVSR_TAC.CALC_AFT_CIERRE>0 And REF_PROD=" & product & " GROUP BY VVSR_TAC.REF_PROD  ORDER BY Avg(VVSR_TAC.FAC_SCR) DESC;"
         dTable = queryDataTable(mQuery)
         ' With no market data the method returns before touching the grid, so the previous result
@@ -170,7 +170,7 @@ Public Class Frm_FAC_MERCH
                 " Where OUTL_ID Not In (Select OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID= " & Active_TACTIC_ID & ")  " &
                 " Union  " &
                 " Select OUTL_ID, HOURS_OPEN_MON_FRI, HOURS_OPEN_SAT, HOURS_OPEN_SUN, GAS_CREDIT_PCT, GAS_CREDIT_DAYS, DSL_BSNS_CREDIT_DAYS, DSL_BSNS_CREDIT_PCT, P3_VOL, OIL_CHANGE_VOL, WSH_VOL, QSR_SALES, P3_OFFR_ANS " &
-                " From OUTL_TAC  " &
+                " From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & "  " &
                 " ) OUTL_TBL  On VVSR_TAC.TACTIC_ID =" & Active_TACTIC_ID & " And VVSR_TAC.OUTL_ID=OUTL_TBL.OUTL_ID And VVSR_TAC.CALC_AFT_CIERRE>0 And REF_PROD=" & product & " GROUP BY " & grouping & " ORDER BY Avg(VVSR_TAC.Merch_SCR) DESC;"
         Dim dSet As DataSet = queryDataSet(cmdStr)
         Dim dTable As New DataTable
@@ -188,11 +188,15 @@ Public Class Frm_FAC_MERCH
                 " Where OUTL_ID Not In (Select OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID= " & Active_TACTIC_ID & ")  " &
                 " Union  " &
                 " Select OUTL_ID, HOURS_OPEN_MON_FRI, HOURS_OPEN_SAT, HOURS_OPEN_SUN, GAS_CREDIT_PCT, GAS_CREDIT_DAYS, DSL_BSNS_CREDIT_DAYS, DSL_BSNS_CREDIT_PCT, P3_VOL, OIL_CHANGE_VOL, WSH_VOL, QSR_SALES, P3_OFFR_ANS " &
-                " From OUTL_TAC  " &
+                " From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & "  " &
                 " ) OUTL_TBL  On VVSR_TAC.TACTIC_ID =" & Active_TACTIC_ID & " And VVSR_TAC.OUTL_ID=OUTL_TBL.OUTL_ID And VVSR_TAC.CALC_AFT_CIERRE>0 And REF_PROD=" & product & " GROUP BY VVSR_TAC.Ref_Prod  ORDER BY Avg(VVSR_TAC.Merch_SCR) DESC;"
 
         dTable = queryDataTable(cmdStr)
-        If dTable.Rows.Count > 0 Then FDRow = dTable.Rows(0)
+        If dTable.Rows.Count = 0 Then
+            MsgBox("There is not info por that product")
+            Return
+        End If
+        FDRow = dTable.Rows(0)
 
         Dim dRed As New DataTable
         Dim rw As DataRow = dSet.Tables(0).NewRow
@@ -268,7 +272,7 @@ Public Class Frm_FAC_MERCH
         Next
 
 
-        Me.Text = Utilities.Market_Name & IIf(Language = "Spanish", " | Detalle Variable P. Comerciales ", " | Merchandising Summary  |  ") & QueryView("Select Prod_desc_txt From PRODS Where REF_PROD=" & Producto.SelectedValue & ";").Rows(0)(0)
+        Me.Text = Utilities.Market_Name & IIf(Language = "Spanish", " |  Detalle Variable Inversión  |  ", " | Facility Summary ") & QueryView("Select Prod_desc_txt From PRODS Where REF_PROD=" & Producto.SelectedValue & ";").Rows(0)(0)
 
         DataGridView1.ClearSelection()
         DataGridView1.CurrentCell = Nothing
@@ -329,7 +333,7 @@ Public Class Frm_FAC_MERCH
         If TypeOf (Producto.SelectedValue) Is DataRowView Then
             Return
         Else
-            Me.Text = Utilities.Market_Name & IIf(Language = "Spanish", " |  Detalle Variable Inversión  |  ", " | Facility Summary ") & QueryView("Select Prod_Desc_txt From PRODS Where REF_PROD=" & Producto.SelectedValue & ";").Rows(0)(0)
+            Me.Text = Utilities.Market_Name & IIf(ComboBox1.SelectedIndex = 1, IIf(Language = "Spanish", " | Detalle Variable P. Comerciales ", " | Merchandising Summary  |  "), IIf(Language = "Spanish", " |  Detalle Variable Inversión  |  ", " | Facility Summary ")) & QueryView("Select Prod_Desc_txt From PRODS Where REF_PROD=" & Producto.SelectedValue & ";").Rows(0)(0)
         End If
 
         DataGridView1.ClearSelection()
@@ -345,6 +349,7 @@ Public Class Frm_FAC_MERCH
         Dim formGraphics As Graphics = Me.CreateGraphics
         Dim s As Size
         s = Me.Size
+        If formImage IsNot Nothing Then formImage.Dispose()
         formImage = New Bitmap(s.Width, s.Height, formGraphics)
         Dim memoryImageGraphics As Graphics = Graphics.FromImage(formImage)
         Dim dc1 As IntPtr = formGraphics.GetHdc
@@ -364,6 +369,8 @@ Public Class Frm_FAC_MERCH
         BitBlt(dc2, 0, 0, Me.ClientRectangle.Width + width, Me.ClientRectangle.Height + height, dc1, -wFrame, -hTitle, &HCC0020)
         formGraphics.ReleaseHdc(dc1)
         memoryImageGraphics.ReleaseHdc(dc2)
+        memoryImageGraphics.Dispose()
+        formGraphics.Dispose()
     End Sub
     Private Sub GetFormImageNoTitle()
         Dim formGraphics As Graphics = Me.CreateGraphics
@@ -402,10 +409,12 @@ Public Class Frm_FAC_MERCH
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
-        If CheckBox2.Checked Then
+        If CheckBox2.Checked And CheckBox1.Checked Then
             ' The two split options are exclusive. Unchecking CheckBox1 raises its CheckedChanged
-            ' event, which refreshes the grid; CheckBox2 does not refresh it otherwise.
+            ' event, which refreshes the grid; otherwise CheckBox2 refreshes it here.
             CheckBox1.Checked = False
+        Else
+            doIt()
         End If
 
     End Sub
