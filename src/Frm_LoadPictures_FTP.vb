@@ -19,13 +19,14 @@ Public Class Frm_LoadPictures_FTP
 
     Sub Process()
         ' This only warns; the upload still goes ahead.
-        If txtfile.Text.ToString.Contains("'") Or txtfile.Text.ToString.Contains("""") Or txtfile.Text.ToString.Contains("/") Then
+        Dim fileText As String = CStr(Me.Invoke(New Func(Of String)(Function() txtfile.Text)))
+        If fileText.Contains("'") Or fileText.Contains("""") Or fileText.Contains("/") Then
             MsgBox("Please change the file name to one without this characters ' "" /")
         End If
 
         Try
 
-            If txtfile.Text.Length > 0 Then
+            If fileText.Length > 0 Then
                 Dim client As New Utility.FTP.FTPclient("ftp://uploads.example", "<FTP_USER>", "<FTP_PASSWORD>") 'create FTP connect
                 For Icount = 0 To filesCount - 1
 
@@ -63,9 +64,12 @@ Public Class Frm_LoadPictures_FTP
                         ' The folder is joined straight to the name, so it has to end with a
                         ' backslash. Every image reuses this one temp file, which is deleted after
                         ' its upload.
-                        Bm_new.Save(My.Settings.SettingPermissFolder & "NEWIMAGE.JPG", Imaging.ImageFormat.Jpeg) 'save
-                        short_image.Dispose()
-                        Bm_new.Dispose()
+                        Try
+                            Bm_new.Save(My.Settings.SettingPermissFolder & "NEWIMAGE.JPG", Imaging.ImageFormat.Jpeg) 'save
+                        Finally
+                            short_image.Dispose()
+                            Bm_new.Dispose()
+                        End Try
                         If File.Exists(My.Settings.SettingPermissFolder & "NEWIMAGE.JPG") = False Then
                             MsgBox("the temp file can't be found, please check in the settings form if the public folder is correct and have admin permiss")
                             ' Leaving here skips the remaining files and the "Uploaded" message.
@@ -195,7 +199,8 @@ Public Class Frm_LoadPictures_FTP
 
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        If BackgroundWorker1.IsBusy Then Return
         BackgroundWorker1.RunWorkerAsync()
-        ProgressBar1.Value = Icount
+        ProgressBar1.Value = Math.Min(Icount, ProgressBar1.Maximum)
     End Sub
 End Class
