@@ -45,12 +45,15 @@ Partial Public Class Frm_NewQuery
         Catch ex As Exception
             ' On any failure only a message is shown, and the grid keeps whatever source it had.
             MsgBox("Something Is Not quite right: " & ex.Message)
+        Finally
+            conn.Close()
         End Try
 
 
     End Sub
 
     Private Sub TS_btn_Collapse_Click(sender As Object, e As EventArgs) Handles TS_btn_Collapse.Click
+        Dim oldImage As System.Drawing.Image = TS_btn_Collapse.Image
         ' Tag 1 means the panel is shown. An unset Tag fails this test, so the first click expands
         ' the panel and sets Tag to 1.
         If TS_btn_Collapse.Tag = 1 Then
@@ -63,6 +66,7 @@ Partial Public Class Frm_NewQuery
             TS_btn_Collapse.Image = System.Drawing.Image.FromFile(Resources_Dir & "collapse.png")
             TS_btn_Collapse.Tag = 1
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot TS_btn_Collapse.Image Then oldImage.Dispose()
 
     End Sub
 
