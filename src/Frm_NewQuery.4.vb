@@ -253,13 +253,13 @@ Partial Public Class Frm_NewQuery
             Query_str = "insert into QUERIES values(" _
                 & newCodeQuery _
                 & "," & Chr(34) & MySqlHelper.EscapeString(name) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(Select_str_RT.Text.Replace(Chr(34), "'")) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(FROM_STR_RT.Text.Replace(Chr(34), "'")) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(Where_str.Text.Replace(Chr(34), "'")) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(Orderby_str.Text.Replace(Chr(34), "'")) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(Groupby_str.Text.Replace(Chr(34), "'")) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(SET_VAR_TXT.Text.Replace(Chr(34), "'")) & Chr(34) _
-                & "," & Chr(34) & MySqlHelper.EscapeString(having_Str.Text.Replace(Chr(34), "'")) & Chr(34) & ")"
+                & "," & Chr(34) & MySqlHelper.EscapeString(Select_str_RT.Text) & Chr(34) _
+                & "," & Chr(34) & MySqlHelper.EscapeString(FROM_STR_RT.Text) & Chr(34) _
+                & "," & Chr(34) & MySqlHelper.EscapeString(Where_str.Text) & Chr(34) _
+                & "," & Chr(34) & MySqlHelper.EscapeString(Orderby_str.Text) & Chr(34) _
+                & "," & Chr(34) & MySqlHelper.EscapeString(Groupby_str.Text) & Chr(34) _
+                & "," & Chr(34) & MySqlHelper.EscapeString(SET_VAR_TXT.Text) & Chr(34) _
+                & "," & Chr(34) & MySqlHelper.EscapeString(having_Str.Text) & Chr(34) & ")"
 
 
             BD.QueryInsert(Query_str)
@@ -330,11 +330,11 @@ Partial Public Class Frm_NewQuery
             ' Commits the cell edit still in progress so that da.Update sends it too.
             DataGridView1.BindingContext(dt).EndCurrentEdit()
             da.Update(dt)
+            TS_StatusLabel1.Text = "Table Has been saved..."
 
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        TS_StatusLabel1.Text = "Table Has been saved..."
     End Sub
 
     Private Sub TS_MENU_HIGHWAY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TS_MENU_HIGHWAY.Click
@@ -369,7 +369,7 @@ Partial Public Class Frm_NewQuery
                 If status = GMap.NET.DirectionsStatusCode.OK Then
                     ' For KM the raw DistanceValue is stored; otherwise it is divided by 1609.344
                     ' and rounded to 3 decimals, e.g. 16093.44 gives 10.
-                    BD.QueryUpdate("Update HIGHWAY_OUTL SET HIGHWAY_OUTL.DISTANCE_PREV =" & (If(My.Settings.TA_UNIT = "KM", dTRAVEL_INFO.DistanceValue, LA_DEMAND.DORVANEXRound(dTRAVEL_INFO.DistanceValue / 1609.344, 3))).ToString & " Where OUTL_ID=" & dt.Rows(i)("OUTL_ID") & "; ")
+                    BD.QueryUpdate("Update HIGHWAY_OUTL SET HIGHWAY_OUTL.DISTANCE_PREV =" & Convert.ToString(If(My.Settings.TA_UNIT = "KM", dTRAVEL_INFO.DistanceValue, LA_DEMAND.DORVANEXRound(dTRAVEL_INFO.DistanceValue / 1609.344, 3)), CultureInfo.InvariantCulture) & " Where OUTL_ID=" & dt.Rows(i)("OUTL_ID") & "; ")
                 End If
 
             Next
@@ -402,7 +402,7 @@ Partial Public Class Frm_NewQuery
                         Dim words() As String = esd.Split(New Char() {","c})
 
                         CenterMap(Double.Parse(words(0), CultureInfo.InvariantCulture), Double.Parse(words(1), CultureInfo.InvariantCulture))
-                        Dim _myDORVANEXMarker1 = New GMap.NET.WindowsForms.Markers.GMarkerGoogle((New GMap.NET.PointLatLng(words(0), words(1))), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green) With {
+                        Dim _myDORVANEXMarker1 = New GMap.NET.WindowsForms.Markers.GMarkerGoogle((New GMap.NET.PointLatLng(Double.Parse(words(0), CultureInfo.InvariantCulture), Double.Parse(words(1), CultureInfo.InvariantCulture))), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green) With {
                             .ToolTipText = row.Cells("Address").Value
                         }
                         objectsMark.Markers.Add(_myDORVANEXMarker1)
