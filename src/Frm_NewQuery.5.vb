@@ -12,6 +12,8 @@ Partial Public Class Frm_NewQuery
         Dim K As Integer
         Dim MyImage As Image
         Dim DBox_Num As Integer
+        Dim LoadedImages As New List(Of Image)
+        Dim UsedImages As New List(Of Image)
 
         Try
             K = 0
@@ -57,6 +59,7 @@ Partial Public Class Frm_NewQuery
             Dim MyOrange As System.Drawing.Bitmap = Bitmap.FromFile(Resources_Dir & "orange.png")
             Dim MyRed As System.Drawing.Bitmap = Bitmap.FromFile(Resources_Dir & "red.png")
             Dim MyBlack As System.Drawing.Bitmap = Bitmap.FromFile(Resources_Dir & "black_small.png")
+            LoadedImages.AddRange({MyBlue, MyGray, MyGreen, MyYellow, MyOrange, MyRed, MyBlack})
 
             ' Five entries so slots 1 to 4 can be indexed directly. Index 0 is never used.
             Dim TMP_Layer(4) As Boolean
@@ -66,7 +69,7 @@ Partial Public Class Frm_NewQuery
             ' Looks for an existing temp layer that has no markers so it can be reused, and
             ' records which slots already exist.
             For X As Integer = 0 To _myDORVANEXMap.Overlays.Count - 1
-                If _myDORVANEXMap.Overlays(X).Id = "TMP_Layer_1" And _myDORVANEXMap.Overlays(X).Markers.Count = 0 Then
+                If _myDORVANEXMap.Overlays(X).Id = "TMP_LAYER_1" Then
                     OverLay_id = X
                     TMP_Layer(1) = True
                     If _myDORVANEXMap.Overlays(X).Markers.Count = 0 Then
@@ -251,6 +254,7 @@ Partial Public Class Frm_NewQuery
 
                         End With
                         _myDORVANEXMap.Overlays(OverLay_id).Markers.Add(marker1)
+                        UsedImages.Add(MyImage)
                         Dim myColor As System.Drawing.Color = Drawing.Color.Red
                         Dim IsCustomPolygonVisible = False
                         myColor = Drawing.Color.Blue
@@ -266,6 +270,10 @@ Partial Public Class Frm_NewQuery
             ' II counts selected rows processed since the form opened, not the grid row index.
             MessageBox.Show(ex.Message & vbCrLf & " Error occcured at row:" & II.ToString)
             Exit Sub
+        Finally
+            For Each Img As Image In LoadedImages
+                If Not UsedImages.Contains(Img) Then Img.Dispose()
+            Next
         End Try
 
         MessageBox.Show("New Layer has been created...")
@@ -360,6 +368,8 @@ Partial Public Class Frm_NewQuery
         _Occurences = 0
         FindAll(0, "'", Select_str_RT)
     End Sub
+    ' One font for every keystroke: the box keeps using the font it is given, so it is not disposed here.
+    Private Shared ReadOnly FromBoxFont As New Font("Arial", 12.5, FontStyle.Regular)
     Private Sub From_str_RT_TextChanged(sender As Object, e As EventArgs) Handles FROM_STR_RT.TextChanged
         If Utilities.ApplicationEmpresaUser = "DORVANEX" Then
             ' The save option is only managed for the DORVANEX company user, and for other users
@@ -409,7 +419,7 @@ Partial Public Class Frm_NewQuery
         FROM_STR_RT.Select(NUM, 0)
         FROM_STR_RT.SelectionColor = Color.Black
         ' The FROM box uses 12.5 pt, while the SELECT box uses 9.25 pt.
-        FROM_STR_RT.SelectionFont = New Font("Arial", 12.5, FontStyle.Regular)
+        FROM_STR_RT.SelectionFont = FromBoxFont
     End Sub
 
 
