@@ -35,9 +35,8 @@ Partial Public Class Frm_NewQuery
             iFoundPos = Rich_txtbox.Find(SearchText, StartPosition, RichTextBoxFinds.WholeWord)
         End If
 
-        ' Find returns -1 when nothing is left. A match exactly at StartPosition also fails this
-        ' test, so it is not styled and ends the search.
-        If iFoundPos > StartPosition Then
+        ' Find returns -1 when nothing is left, which ends the search.
+        If iFoundPos >= StartPosition Then
             ' Counts across calls and is not reset here.
             _Occurences += 1
             If SearchText = "," Then
@@ -74,7 +73,7 @@ Partial Public Class Frm_NewQuery
                 Rich_txtbox.SelectionFont = New Font("Arial", 12.5, FontStyle.Bold)
             End If
             'Recursively call this method
-            FindAll(iFoundPos + Rich_txtbox.SelectionLength, SearchText, Rich_txtbox)
+            FindAll(iFoundPos + SearchText.Length, SearchText, Rich_txtbox)
         End If
     End Sub
 
@@ -134,8 +133,12 @@ Partial Public Class Frm_NewQuery
         Dim MySql = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & My_id.ToString & ";"
         Dim DT As DataTable
         DT = BD.queryDataTable(MySql)
+        If DT.Rows.Count = 0 Then
+            MsgBox("Outlet is missing geo coordinates...")
+            Exit Sub
+        End If
         Dim myst As FrmStreetViewGoogle = New FrmStreetViewGoogle
-        ' Rows(0) assumes OUTL has a row for this id.
+        ' Rows(0) is the OUTL row for this id.
         myst.ini_(DT.Rows(0)("LATY_NUM"), DT.Rows(0)("LONX_NUM"), My_id.ToString)
         ' The street view window opens with the same size and position as this form.
         myst.Width = Width
