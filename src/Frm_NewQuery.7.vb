@@ -50,8 +50,8 @@ Partial Public Class Frm_NewQuery
             ' A DBNull cell's ToString is empty, so rows without coordinates land in the message
             ' branch.
             If DataGridView1.Rows(mouseLocation.RowIndex).Cells("LATY_NUM").Value.ToString <> "" Then
-                dLat = DataGridView1.Rows(mouseLocation.RowIndex).Cells("LATY_NUM").Value
-                dLng = DataGridView1.Rows(mouseLocation.RowIndex).Cells("LONX_NUM").Value
+                dLat = Convert.ToString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("LATY_NUM").Value, CultureInfo.InvariantCulture)
+                dLng = Convert.ToString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("LONX_NUM").Value, CultureInfo.InvariantCulture)
                 ' InvariantCulture parsing reads "51.5" the same way whatever the user's locale.
                 _myDORVANEXMap.Position = New GMap.NET.PointLatLng(Double.Parse(dLat, CultureInfo.InvariantCulture), Double.Parse(dLng, CultureInfo.InvariantCulture))
             Else
@@ -103,7 +103,7 @@ Partial Public Class Frm_NewQuery
 
     Private Sub DataGridView1_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged
         Try
-            If DataGridView1.Columns(DataGridView1.CurrentCellAddress.X).Name = "Select" Then
+            If DataGridView1.Columns(DataGridView1.CurrentCellAddress.X).Name = "Selected_Item" Then
                 Dim checkCell As DataGridViewCheckBoxCell =
                 DirectCast(DataGridView1.CurrentRow.Cells(DataGridView1.CurrentCellAddress.X), DataGridViewCheckBoxCell)
                 If DataGridView1.IsCurrentCellDirty Then
@@ -129,6 +129,7 @@ Partial Public Class Frm_NewQuery
 
     Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles TS_btn_CollapseGrid.Click
         ' Tag 1 means the grid panel is shown, and each click flips Tag between 1 and 0.
+        Dim oldImage As Image = TS_btn_CollapseGrid.Image
         If TS_btn_CollapseGrid.Tag = 1 Then
             SplitContainerAdv1.Panel2Collapsed = True
             ' The file name is appended directly, so Resources_Dir must end with a path separator.
@@ -140,6 +141,7 @@ Partial Public Class Frm_NewQuery
             TS_btn_CollapseGrid.Tag = 1
 
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub frmquery_FormClosing(sender As System.Object, e As FormClosingEventArgs) _
@@ -198,7 +200,7 @@ Partial Public Class Frm_NewQuery
                             ' decimals, e.g. 1234567 shows as "1,234,567". With "#" placeholders a
                             ' zero shows as blank.
                             .Columns(i).DefaultCellStyle.Format = "###,###,###"
-                        ElseIf .Columns(i).ValueType.Name = "Double" Or .Columns(i).ValueType.Name = "Decimal" And .Columns(i).Name <> "LATY_NUM" And .Columns(i).Name <> "LONX_NUM" Then
+                        ElseIf (.Columns(i).ValueType.Name = "Double" Or .Columns(i).ValueType.Name = "Decimal") And .Columns(i).Name <> "LATY_NUM" And .Columns(i).Name <> "LONX_NUM" Then
                             ' Shows up to four decimals, e.g. 1234.56789 shows as "1,234.5679".
                             .Columns(i).DefaultCellStyle.Format = "###,###,###.####"
                         End If
@@ -278,10 +280,10 @@ Partial Public Class Frm_NewQuery
             ' value is saved too.
             Me.DataGridView1.BindingContext(table).EndCurrentEdit()
             da.Update(table)
+            TS_StatusLabel1.Text = "Table Has been saved..."
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        TS_StatusLabel1.Text = "Table Has been saved..."
 
     End Sub
 
@@ -424,7 +426,7 @@ Partial Public Class Frm_NewQuery
                         myCoords = Geocode.GetLatLon(row.Cells("Address").Value)
                         myCoordsArray = myCoords.Split(",")
                         CenterMap(Double.Parse(myCoordsArray(0), CultureInfo.InvariantCulture), Double.Parse(myCoordsArray(1), CultureInfo.InvariantCulture))
-                        Dim marker As GMarkerGoogle = New GMarkerGoogle(New GMap.NET.PointLatLng(myCoordsArray(0), myCoordsArray(1)), GMarkerGoogleType.green)
+                        Dim marker As GMarkerGoogle = New GMarkerGoogle(New GMap.NET.PointLatLng(Double.Parse(myCoordsArray(0), CultureInfo.InvariantCulture), Double.Parse(myCoordsArray(1), CultureInfo.InvariantCulture)), GMarkerGoogleType.green)
                         marker.ToolTipText = row.Cells("Address").Value
                         Utilities.objectsMark.Markers.Add(marker)
                         ' Only the first selected row with a non-empty Address is geocoded and
@@ -527,7 +529,7 @@ Partial Public Class Frm_NewQuery
             For Each row As DataGridViewRow In DataGridView1.Rows
                 Dim tempBool As Boolean = CType(row.Cells("Selected_Item").Value, Boolean)
                 If tempBool = True Then
-                    If (row.Cells("Address").Value.Length <> 0) Then
+                    If (Convert.ToString(row.Cells("Address").Value).Length <> 0) Then
                         ' Unlike the routing handler, every selected row is geocoded, and rows
                         ' where the lookup returns Nothing are skipped. Coordinates go into the
                         ' grid only, not the database.
@@ -538,7 +540,7 @@ Partial Public Class Frm_NewQuery
                             row.Cells("LATY_NUM").Value = myCoordsArray(0)
                             row.Cells("LONX_NUM").Value = myCoordsArray(1)
                             CenterMap(Double.Parse(myCoordsArray(0), CultureInfo.InvariantCulture), Double.Parse(myCoordsArray(1), CultureInfo.InvariantCulture))
-                            Dim marker As GMarkerGoogle = New GMarkerGoogle(New GMap.NET.PointLatLng(myCoordsArray(0), myCoordsArray(1)), GMarkerGoogleType.green)
+                            Dim marker As GMarkerGoogle = New GMarkerGoogle(New GMap.NET.PointLatLng(Double.Parse(myCoordsArray(0), CultureInfo.InvariantCulture), Double.Parse(myCoordsArray(1), CultureInfo.InvariantCulture)), GMarkerGoogleType.green)
                             marker.ToolTipText = row.Cells("Address").Value
                             Utilities.objectsMark.Markers.Add(marker)
                         End If
