@@ -19,7 +19,7 @@ Partial Public Class Frm_NewQuery
 
 
             Dim Address As String = DataGridView1.Rows(mouseLocation.RowIndex).Cells("ADDRESS").Value & "," & DataGridView1.Rows(mouseLocation.RowIndex).Cells("City").Value & "," & DataGridView1.Rows(mouseLocation.RowIndex).Cells("State").Value & "," & DataGridView1.Rows(mouseLocation.RowIndex).Cells("Country").Value
-            If Address = "" Then
+            If Address.Replace(",", "").Trim() = "" Then
                 MsgBox("Outlet's Address is missing...")
                 Return
             End If
@@ -61,7 +61,7 @@ Partial Public Class Frm_NewQuery
                 End If
             End If
 
-            _myDORVANEXMap.Position = New PointLatLng(Double.Parse(pointLatLng.Value.Lat, System.Globalization.CultureInfo.InvariantCulture), Double.Parse(pointLatLng.Value.Lng, System.Globalization.CultureInfo.InvariantCulture))
+            _myDORVANEXMap.Position = New PointLatLng(pointLatLng.Value.Lat, pointLatLng.Value.Lng)
 
 
             ' Each successful plot adds two markers at the same point, a green one and a blue dot.
@@ -92,14 +92,16 @@ Partial Public Class Frm_NewQuery
         Create_New_EDS()
     End Sub
     Private Sub Create_New_EDS()
+        Dim sw As System.IO.StreamWriter = Nothing
+        Dim swOutlets As System.IO.StreamWriter = Nothing
             Try
             ' FileMode.Create overwrites any earlier export for the same Market_Name. The setting
             ' is joined to the file name with no separator added, so it must end with one.
             Dim fs As New System.IO.FileStream(My.Settings.SettingPermissFolder & "NSS_TACTIC " & Market_Name & ".csv", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Dim sw As New System.IO.StreamWriter(fs, System.Text.Encoding.UTF8)
+            sw = New System.IO.StreamWriter(fs, System.Text.Encoding.UTF8)
 
             Dim fsOutlets As New System.IO.FileStream(My.Settings.SettingPermissFolder & "NSS_OUTL_TAC " & Market_Name & ".csv", System.IO.FileMode.Create, System.IO.FileAccess.Write)
-            Dim swOutlets As New System.IO.StreamWriter(fsOutlets, System.Text.Encoding.UTF8)
+            swOutlets = New System.IO.StreamWriter(fsOutlets, System.Text.Encoding.UTF8)
             Dim tbTemplate = New DataTable
             tbTemplate = queryDataTable("SELECT * from OUTL_TEMPLATE Where PLantilla_Name=""NEW SITE SEARCH"";")
             ' Both files have already been created or truncated at this point, so an empty
@@ -134,7 +136,7 @@ Partial Public Class Frm_NewQuery
 
                     ' TACTIC_DESC is 'NSS_' followed by the new OUTL_ID, which ties each tactic
                     ' row to its outlet row.
-                    sw.WriteLine("(" & ApplicationUserID & ", " & New_TACTIC_ID & ", 'NSS_" & New_EDS_ID & "', 'NewSiteSearch','NSS'),")
+                    sw.WriteLine(If(num = 1, "", ",") & "(" & ApplicationUserID & ", " & New_TACTIC_ID & ", 'NSS_" & New_EDS_ID & "', 'NewSiteSearch','NSS')")
 
                     Dim tmpSTR = " Insert Into OUTL_TAC ("
                     Dim BaseSTR As String = "("
@@ -188,14 +190,14 @@ Partial Public Class Frm_NewQuery
                     tmpSTR += " LONX_NUM,"
                     ' Coordinates are read from the grid rather than the template, so points set
                     ' with Plot or Get Coords are the ones exported.
-                    BaseSTR &= CDbl(dgr.Cells("LONX_NUM").Value) & ","
+                    BaseSTR &= CDbl(dgr.Cells("LONX_NUM").Value).ToString(CultureInfo.InvariantCulture) & ","
                     tmpSTR += " LATY_NUM"
-                    BaseSTR &= CDbl(dgr.Cells("LATY_NUM").Value)
+                    BaseSTR &= CDbl(dgr.Cells("LATY_NUM").Value).ToString(CultureInfo.InvariantCulture)
 
                     ' num counts checked rows, so the OUTL_TAC column list is written only once,
                     ' just before the first value row.
                     If num = 1 Then swOutlets.WriteLine(tmpSTR & ") Values ")
-                    swOutlets.WriteLine(BaseSTR & "),")
+                    swOutlets.WriteLine(If(num = 1, "", ",") & BaseSTR & ")")
                 End If
             Next
             sw.Close()
@@ -204,6 +206,8 @@ Partial Public Class Frm_NewQuery
             MsgBox("get new msgbox")
             Me.Cursor = Cursors.Default
         Catch ex As Exception
+            If sw IsNot Nothing Then sw.Close()
+            If swOutlets IsNot Nothing Then swOutlets.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -334,9 +338,9 @@ Partial Public Class Frm_NewQuery
         ListBox1.Items.Clear()
 
         ' The match count is taken separately here, and it sets the list height below.
-        Dim Found As Integer = tbAutoComplete.Select("word like '%" & SelectedItems.Text & "%'", "word asc").Count
+        Dim Found As Integer = tbAutoComplete.Select("word like '%" & SelectedItems.Text.Replace("'", "''") & "%'", "word asc").Count
 
-        For Each row As DataRow In tbAutoComplete.Select("word like '%" & SelectedItems.Text & "%'", "word asc")
+        For Each row As DataRow In tbAutoComplete.Select("word like '%" & SelectedItems.Text.Replace("'", "''") & "%'", "word asc")
             ListBox1.Items.Add(New ListBoxIconItem(row("word"), Key_Num(NZ(row("brand"), ""), Active_Product)))
         Next
         ' The list is made 20 pixels wider than the combo's dropdown.
@@ -433,7 +437,7 @@ Partial Public Class Frm_NewQuery
             DataGridView1.Rows(CInt(nIndex)).Selected = True
 
             ' The grid must contain LATY_NUM and LONX_NUM columns.
-            _myDORVANEXMap.Position = New PointLatLng(Double.Parse(DataGridView1.Rows(CInt(nIndex)).Cells("LATY_NUM").Value, System.Globalization.CultureInfo.InvariantCulture), Double.Parse(DataGridView1.Rows(CInt(nIndex)).Cells("LONX_NUM").Value, System.Globalization.CultureInfo.InvariantCulture))
+            _myDORVANEXMap.Position = New PointLatLng(Convert.ToDouble(DataGridView1.Rows(CInt(nIndex)).Cells("LATY_NUM").Value, System.Globalization.CultureInfo.InvariantCulture), Convert.ToDouble(DataGridView1.Rows(CInt(nIndex)).Cells("LONX_NUM").Value, System.Globalization.CultureInfo.InvariantCulture))
         End If
 
     End Sub
@@ -444,13 +448,13 @@ Partial Public Class Frm_NewQuery
             Dim New_OUTL_ID As String = NZ(QueryView("select max(ID) from OUTL ").Rows(0).Item(0), 0) + 1
             Dim brand As String = ""
             If DataGridView1.Columns.Contains("Brand") Then
-                brand = DataGridView1.Rows(mouseLocation.RowIndex).Cells("Brand").Value
+                brand = Convert.ToString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("Brand").Value)
             End If
             Dim safeAddress As String = MySqlHelper.EscapeString(Convert.ToString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("Address").Value))
             ' A missing brand is written as an empty string into both brand columns.
             Dim safeBrand As String = MySqlHelper.EscapeString(If(brand, ""))
             ' The new outlet is placed at the current map centre.
-            Dim sQuery = "Insert into OUTL (OUTL_ID, Address, P1_BR_NAME, P2_BR_NAME, LATY_NUM, LONX_NUM) VALUES (" & New_OUTL_ID & " , " & "'" & safeAddress & "'" & " , " & "'" & safeBrand & "'" & " , " & "'" & safeBrand & "'" & " , " & _myDORVANEXMap.Position.Lat & " , " & _myDORVANEXMap.Position.Lng & ");"
+            Dim sQuery = "Insert into OUTL (OUTL_ID, Address, P1_BR_NAME, P2_BR_NAME, LATY_NUM, LONX_NUM) VALUES (" & New_OUTL_ID & " , " & "'" & safeAddress & "'" & " , " & "'" & safeBrand & "'" & " , " & "'" & safeBrand & "'" & " , " & _myDORVANEXMap.Position.Lat.ToString(CultureInfo.InvariantCulture) & " , " & _myDORVANEXMap.Position.Lng.ToString(CultureInfo.InvariantCulture) & ");"
             QueryInsert(sQuery)
 
             Dim im As Bitmap
