@@ -16,7 +16,7 @@ Public Class Frm_Overlay_Control
     Dim Resources_Dir As String = "Resources" & IO.Path.DirectorySeparatorChar
     ''' <summary>
     ''' Stays True until Load has built the columns, filled the grid and read the custom layers. It
-    ''' is cleared only at the end of Load.
+    ''' is cleared at the end of Load, and set again briefly while code fills grid rows.
     ''' </summary>
     Dim loading As Boolean = True
 
@@ -139,6 +139,8 @@ Public Class Frm_Overlay_Control
     ''' </summary>
     Private Sub Load_Grid()
         Dim Loaded As Integer = 0
+        Dim wasLoading As Boolean = loading
+        loading = True
         If DataGridView1.Rows.Count >= 0 Then DataGridView1.Rows.Clear()
 
         Dim tempname As String = "Oulets"
@@ -170,7 +172,7 @@ Public Class Frm_Overlay_Control
                 DataGridView1.Rows.Add()
                 DataGridView1.Rows(Loaded).Cells(0).Value = myBCGmap.Overlays(i).Id
                 DataGridView1.Rows(Loaded).Cells(1).Value = "Polygons"
-                DataGridView1.Rows(Loaded).Cells(3).Value = myBCGmap.Overlays(i).IsVisibile
+                DataGridView1.Rows(Loaded).Cells(2).Value = myBCGmap.Overlays(i).IsVisibile
                 DataGridView1.Rows(Loaded).Cells(4).Value = myBCGmap.Overlays(i).Polygons.Count
                 DataGridView1.Rows(Loaded).Cells(5).Value = i  'Property Overlay
                 Loaded += 1
@@ -185,6 +187,7 @@ Public Class Frm_Overlay_Control
             End If
         Next
         adjust_grid()
+        loading = wasLoading
     End Sub
 
     ''' <summary>
@@ -456,9 +459,12 @@ Public Class Frm_Overlay_Control
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(0).Value = TS_cbo_Layers.SelectedItem
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(1).Value = "Markers"
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(1).Tag = "Layers"
+        Dim wasLoading As Boolean = loading
+        loading = True
         DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(2).Value = True
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(2).Tag = myBCGmap.Overlays.Count - 1 'Overlay id
-        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(5).Value = myBCGmap.Overlays.Count - 1 'Overlay id
+        loading = wasLoading
+        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(2).Tag = myBCGmap.Overlays.Count 'Overlay id
+        DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(5).Value = myBCGmap.Overlays.Count 'Overlay id
 
         ' Rows(0) needs the name to match a LAYERS row. Quotes in the name are escaped before it
         ' goes into the SQL.
@@ -475,7 +481,7 @@ Public Class Frm_Overlay_Control
                 If Layer_Data.Rows.Count > 0 Then
                     myBCGmap.Overlays.Add(tmp)
                     tmp.IsVisibile = True
-                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count - 1  'Property  
+                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count  'Property  
                     For i As Integer = 0 To Layer_Data.Rows.Count - 1
                         Dim p1 As String = ""
                         ' Icon lookup order is Logos_Dir, then Resources_Dir, then a default
