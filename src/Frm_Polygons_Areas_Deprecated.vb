@@ -81,6 +81,7 @@ Public Class Frm_Polygons_Areas_Deprecated
         Dim color_areas = BD.QueryView("select distinct color from AREAS where color <>''")
         Dim color_node As TreeNode
 
+        photoList1.Images.Clear()
         photoList1.Images.Add("white", PintarWhite())
 
         For fai As Integer = 0 To color_areas.Rows.Count - 1
@@ -129,14 +130,14 @@ Public Class Frm_Polygons_Areas_Deprecated
                 Site_node.SelectedImageKey = "white"
                 Site_node.ImageKey = "white"
 
-                For Each dr As DataRow In dta.Select("level1='" & dr1("Level1") & "'")
+                For Each dr As DataRow In dta.Select("level1='" & dr1("Level1").ToString.Replace("'", "''") & "'")
 
                     color_node = Site_node.Nodes.Add(dr("Level2"))
                     color_node.Tag = dr("Level2")
                     color_node.SelectedImageKey = "white"
                     color_node.ImageKey = "white"
 
-                    For Each dr_area As DataRow In myAREAs.Select("level1='" & dr("Level1") & "' and level2='" & dr("Level2") & "'")
+                    For Each dr_area As DataRow In myAREAs.Select("level1='" & dr("Level1").ToString.Replace("'", "''") & "' and level2='" & dr("Level2").ToString.Replace("'", "''") & "'")
 
                         nodeList = color_node.Nodes.Add(NZ(dr_area("Area_name"), 0))
                         nodeList.Tag = dr_area("AREA_ID").ToString
@@ -184,6 +185,7 @@ Public Class Frm_Polygons_Areas_Deprecated
             End If
         Catch ex As Exception
         End Try
+        g.Dispose()
         Return imagen
     End Function
 
@@ -191,6 +193,7 @@ Public Class Frm_Polygons_Areas_Deprecated
         Dim imagen As New Bitmap(16, 16)
         Dim g As Graphics = Graphics.FromImage(imagen)
         g.FillRectangle(New SolidBrush(Color.White), New Rectangle(1, 1, 16, 16))
+        g.Dispose()
         Return imagen
     End Function
 
@@ -446,7 +449,7 @@ Public Class Frm_Polygons_Areas_Deprecated
 
 
                     Dim Color_1 As String = NZ(colorApoli_sta, "").trim
-
+                    If (Color_1 <> "") Then
                     Dim prev_ As SolidBrush
 
 
@@ -456,9 +459,11 @@ Public Class Frm_Polygons_Areas_Deprecated
                         prev_ = New SolidBrush(ColorTranslator.FromHtml(CStr(Color_1)))
                     End If
 
-                    ' The stored colour is used with its own alpha here; tran_ applies only in the
-                    ' red fallback.
-                    pol_stay.Fill = prev_
+                    ' The stored colour takes the area's transparencia as its alpha.
+                    pol_stay.Fill = New SolidBrush(Color.FromArgb(tran_, prev_.Color))
+                    Else
+                        pol_stay.Fill = New SolidBrush(Color.FromArgb(40, Color.Red))
+                    End If
                 Catch ex As Exception
                     pol_stay.Fill = New SolidBrush(Color.FromArgb(tran_, Color.Red))
 
@@ -798,8 +803,8 @@ Public Class Frm_Polygons_Areas_Deprecated
                    myareaPolygon.Rows(0).Item("LON") <> myareaPolygon.Rows(myareaPolygon.Rows.Count - 1).Item("LON") Then
 
                 BD.QueryInsert("Insert into AREAS_COORDINATES (Seqnum, LAT, LON, Area_ID) Values (" & (myareaPolygon.Rows(myareaPolygon.Rows.Count - 1).Item("Seqnum") + 1) & ", " &
-                               myareaPolygon.Rows(0).Item("LAT") & ", " &
-                               myareaPolygon.Rows(0).Item("LON") & ", " &
+                               Convert.ToString(myareaPolygon.Rows(0).Item("LAT"), System.Globalization.CultureInfo.InvariantCulture) & ", " &
+                               Convert.ToString(myareaPolygon.Rows(0).Item("LON"), System.Globalization.CultureInfo.InvariantCulture) & ", " &
                                Clicked_Polygon_Node & " )")
             End If
 
@@ -810,7 +815,7 @@ Public Class Frm_Polygons_Areas_Deprecated
         ' the vertices with commas, so (10 20),(10 21),(11 21),(10 20) becomes POLYGON((10 20,10
         ' 21,11 21,10 20)). The length limit is raised so that long vertex lists are not cut off.
         sql = "SET group_concat_max_len=4294967295;  SET @ID=" & Clicked_Polygon_Node & ";" +
-            " Update AREAS  Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) )" +
+            " Update AREAS  Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY SeqNum) ,'))' ) )" +
             "  From(AREAS_COORDINATES)  Where(AREA_ID = @ID)  Group by  AREAS_COORDINATES.AREA_ID)  where AREA_ID=@ID;"
 
         BD.ExecuteQuerytAlter(sql)
@@ -840,21 +845,22 @@ Public Class Frm_Polygons_Areas_Deprecated
                 Dim OUTL_ID As Integer = BD.QueryView("Select OUTL_ID FROM AREAS Where AREA_ID=" & i.Tag).Rows(0).Item(0)
 
                 Dim Area_query = "Select  AVG(CALC_VOL) As AVG_Vol , AVG(Loc_Vol) As AVG_LVol  From VVSR_TAC  Where Tactic_ID = 0 And (VVSR_TAC.CALC_VOL > 0) And (VVSR_TAC.`Ref_Prod`=" & Active_Product &
-                        ")  And VVSR_TAC.OUTL_ID In (Select OUTL_ID  From OUTL Where ST_CONTAINS((Select AREAS.BOUNDS From AREAS where OUTL_ID=" &
-                        OUTL_ID & "), point(OUTL.LATY_NUM, OUTL.LONX_NUM))); "
+                        ")  And VVSR_TAC.OUTL_ID In (Select OUTL_ID  From OUTL Where ST_CONTAINS((Select AREAS.BOUNDS From AREAS where AREA_ID=" &
+                        i.Tag & "), point(OUTL.LATY_NUM, OUTL.LONX_NUM))); "
 
                 Dim dt_avg_area As DataTable = BD.queryDataTable(Area_query)
 
-                ' With no qualifying outlets, the averages come back null.
+                ' With no qualifying outlets, the averages come back null and the area keeps its colour.
+                If Not IsDBNull(dt_avg_area.Rows(0).Item(0)) AndAlso Not IsDBNull(dt_avg_area.Rows(0).Item(1)) Then
                 Dim AREA_AVG_CALC_VOL As Double = dt_avg_area.Rows(0).Item(0)
                 Dim AREA_AVG_LOC_VOL As Double = dt_avg_area.Rows(0).Item(1)
 
                 Dim dt_out = BD.queryDataTable("Select CALC_VOL, LOC_VOL FROM VVSR Where OUTL_ID=" & OUTL_ID & " And VVSR.`Ref_Prod`=" & Active_Product)
 
-                ' Retail volumes are converted to Integer before they are compared with the
+                ' Retail volumes are converted to Double before they are compared with the
                 ' averages. At least one VVSR row is needed for the active product.
-                Dim RETAIL_CALC_VOL As Integer = dt_out.Rows(0).Item(0)
-                Dim RETAIL_LOC_VOL As Integer = dt_out.Rows(0).Item(1)
+                Dim RETAIL_CALC_VOL As Double = dt_out.Rows(0).Item(0)
+                Dim RETAIL_LOC_VOL As Double = dt_out.Rows(0).Item(1)
 
                 ' Both volumes above the area average give red, only Loc_Vol above gives orange,
                 ' only CALC_VOL above gives green, and both below give blue. CALC_VOL equal to its
@@ -870,6 +876,7 @@ Public Class Frm_Polygons_Areas_Deprecated
                     BD.QueryUpdate("update AREAS Set Color='" & ColorTranslator.ToHtml(Color.Green) & "' where OUTL_ID=" & OUTL_ID)
                 ElseIf RETAIL_CALC_VOL < AREA_AVG_CALC_VOL And RETAIL_LOC_VOL < AREA_AVG_LOC_VOL Then
                     BD.QueryUpdate("update AREAS set Color='" & ColorTranslator.ToHtml(Color.Blue) & "' where OUTL_ID=" & OUTL_ID)
+                End If
                 End If
 
             End If
