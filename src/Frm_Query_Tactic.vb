@@ -31,7 +31,7 @@ Public Class Frm_Query_Tactic
 
     ''' <summary>
     ''' The theme is chosen from the application colour before the grid is loaded. Any exception in
-    ''' this handler is caught and discarded, so the form can open with loading unfinished.
+    ''' this handler is caught and shown in a message box, so the form can open with loading unfinished.
     ''' </summary>
     Private Sub Frm_New_Query_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
@@ -70,6 +70,7 @@ Public Class Frm_Query_Tactic
             AddHandler GridGroupingControl1.TableControlCellDoubleClick, AddressOf gridGroupingControl1_TableControlCellDoubleClick
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -170,6 +171,9 @@ Public Class Frm_Query_Tactic
                 Next
             Next
         Catch ex As Exception
+            MsgBox(ex.Message)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
 
         'DELEGATES & OTHER STUFF
@@ -200,8 +204,9 @@ Public Class Frm_Query_Tactic
         Next
         ' This is the average Loc Vol over rows whose Calc Vol is above zero. For example, Loc Vol
         ' 100 and 200 with Calc Vol above zero, plus 50 with Calc Vol 0, gives 150. If no row
-        ' matches, Compute returns DBNull, and converting that to Double throws.
-        avg_loc = Grid_dt.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
+        ' matches, Compute returns DBNull, and the average is taken as 0.
+        Dim avgLocValue As Object = Grid_dt.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
+        avg_loc = If(IsDBNull(avgLocValue), 0, CDbl(avgLocValue))
 
         GridGroupingControl1.ContextMenuStrip = contextMenuStrip1
         Dim ROToolStripMenuItem_fUN As New ToolStripMenuItem() With {.Name = "ROData", .Size = New System.Drawing.Size(175, 24), .Text = "RO DATA"}
@@ -422,7 +427,7 @@ Public Class Frm_Query_Tactic
         If e.TableCellIdentity.ColIndex = 0 AndAlso e.Style.TableCellIdentity.DisplayElement.Kind = DisplayElementKind.Record Then
 
             If e.Style.TableCellIdentity.DisplayElement.Kind = DisplayElementKind.Record Then
-                If e.TableCellIdentity.RowIndex < Grid_dt.Rows.Count Then
+                If e.TableCellIdentity.DisplayElement.ParentRecord IsNot Nothing Then
                     Dim valueImage As String = e.TableCellIdentity.DisplayElement.ParentRecord.GetValue("Brand").ToString()
                     e.Style.CellType = GridCellTypeName.Image
                     e.Style.ImageList = _ImageList
