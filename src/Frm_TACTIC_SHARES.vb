@@ -274,9 +274,11 @@ Public Class Frm_TACTIC_SHARES
         workRow("Vol Diff") = 0
         ' Example: 8,000,000 over 200 outlets gives Avg Vol 40,000; with a base of 7,220,000 over
         ' 190 outlets (38,000) the next line sets Vol Diff to 2,000. On an empty table Compute
-        ' returns DBNull and the division throws.
-        workRow("Avg Vol") = tabla_TAC_BRAND.Compute("Sum(`Tot Vol`)", "") / tabla_TAC_BRAND.Compute("Sum(`# OUTL`)", String.Empty)
-        workRow("Vol Diff") = tabla_TAC_BRAND.Compute("Sum(`Tot Vol`)", "") / tabla_TAC_BRAND.Compute("Sum(`# OUTL`)", String.Empty) - tabla_TAC_BRAND.Compute("Sum(`Base Total Vol`)", "") / tabla_TAC_BRAND.Compute("Sum(`# OUTL Base`)", String.Empty)
+        ' returns DBNull, so Avg Vol stays blank and Vol Diff keeps 0.
+        If tabla_TAC_BRAND.Rows.Count > 0 Then
+            workRow("Avg Vol") = tabla_TAC_BRAND.Compute("Sum(`Tot Vol`)", "") / tabla_TAC_BRAND.Compute("Sum(`# OUTL`)", String.Empty)
+            workRow("Vol Diff") = tabla_TAC_BRAND.Compute("Sum(`Tot Vol`)", "") / tabla_TAC_BRAND.Compute("Sum(`# OUTL`)", String.Empty) - tabla_TAC_BRAND.Compute("Sum(`Base Total Vol`)", "") / tabla_TAC_BRAND.Compute("Sum(`# OUTL Base`)", String.Empty)
+        End If
         workRow("MS") = 100
         ' DataTable column lookup falls back to a case-insensitive match, so "MS DIFF" sets the
         ' "MS Diff" column.
@@ -399,8 +401,8 @@ Public Class Frm_TACTIC_SHARES
                  & " `Avg Vol Aft`, `Avg Vol Bef`, `Avg Vol Diff` ,`MS Bef`, `MS Aft`, `MS Diff`, `OS Bef`,`OS Aft`, `OS Diff`" _
                  & " from (select tab1.BR_Name as Brand, tab1.TYPE_OF_Operation, tab1.Ref_Prod,	 	" _
                  & "tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',	 	" _
-                 & "tab1.TotVol as 'Tot Vol Aft', tab2.TotVol as 'Tot Vol Bef', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 	" _
-                 & "tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 	" _
+                 & "tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 	" _
+                 & "tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 	" _
                  & "tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,	 	" _
                  & "tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff'	 	" _
                  & "from	 	" _
@@ -431,7 +433,7 @@ Public Class Frm_TACTIC_SHARES
                  & "Sum(VVSR_TAC.CALC_VOL)/(select sum(CALC_VOL) from VVSR_TAC where CALC_VOL>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=0)*100 AS MS,	 	" _
                  & "Count(VVSR_TAC.CALC_VOL)/(select count(CALC_VOL) from VVSR_TAC where CALC_VOL>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=0)*100 AS OS	 	" _
                  & "From VVSR_TAC	 	" _
-                 & "Where Ref_Prod=1 or Ref_Prod=2 and Tactic_ID=0 and CALC_VOL>0	 	" _
+                 & "Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=0 and CALC_VOL>0	 	" _
                  & "Group By Ref_Prod,BR_Name, TYPE_OF_Operation) as tab1	 	" _
                  & "right join	 	" _
                  & "(Select tactic_ID,BR_Name, TYPE_OF_Operation, Ref_Prod, count(VVSR_TAC.OUTL_ID) as 'NEDS', sum(CALC_AFT_CIERRE) as 'TotVol', avg(CALC_AFT_CIERRE) as 'Avg_Vol'  ,	 	" _
@@ -462,7 +464,7 @@ Public Class Frm_TACTIC_SHARES
                 & " from (select tab1.BR_Name as Brand, tab1.TYPE_OF_Operation, tab1.Ref_Prod,	 	" _
                 & "tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',	 	" _
                 & "tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 	" _
-                & "tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 	" _
+                & "tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 	" _
                 & "tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,	 	" _
                 & "tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff'	 	" _
                 & "from	 	" _
@@ -510,7 +512,7 @@ Public Class Frm_TACTIC_SHARES
                 & "round((tab3.`MS Bef`/ tab3.`OS Bef`),2) as `ME Bef`,round((tab3.`MS Aft`/ tab3.`OS Aft`),2) as `ME Aft`, round((tab3.`MS Diff`/ tab3.`OS Diff`),2) as `ME Diff` " _
                 & "from (select tab1.BR_Name as Brand, 'tipo oper', tab1.Ref_Prod, tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', " _
                 & "if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',  tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', " _
-                & "if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',   tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', " _
+                & "if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',   tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', " _
                 & "if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,    tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', " _
                 & "if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,  tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', " _
                 & "if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff' " _
@@ -569,7 +571,7 @@ Public Class Frm_TACTIC_SHARES
                   & " from (select tab1.BR_Name as Brand, tab1.TYPE_OF_Operation, tab1.Ref_Prod,	 	" _
                   & "tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',	 	" _
                   & "tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 	" _
-                  & "tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 	" _
+                  & "tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 	" _
                   & "tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,	 	" _
                   & "tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff'	 	" _
                   & "from	 	" _
@@ -627,6 +629,7 @@ Public Class Frm_TACTIC_SHARES
             Dim workRow As DataRow = dt.NewRow
             workRow(0) = "MARKET"
             workRow("T Oper") = "ALL"
+            workRow("EDS Bef") = dt.Compute("Sum(`EDS Bef`)", "[T Oper] <> 'All'")
             workRow("EDS Aft") = dt.Compute("Sum(`EDS Aft`)", "[T Oper] <> 'All'")
             workRow("EDS Diff") = dt.Compute("Sum(`EDS Diff`)", "[T Oper] <> 'All'")
             workRow("Tot Vol Bef") = dt.Compute("Sum(`Tot Vol Bef`)", "[T Oper] <> 'All'")
@@ -644,9 +647,11 @@ Public Class Frm_TACTIC_SHARES
             workRow("OS Bef") = 100
             workRow("OS Aft") = 100
             workRow("OS Diff") = 0.0
-            workRow("ME Bef") = 1.0
-            workRow("ME Aft") = 1.0
-            workRow("ME Diff") = 0
+            If dt.Columns.Contains("ME Bef") Then
+                workRow("ME Bef") = 1.0
+                workRow("ME Aft") = 1.0
+                workRow("ME Diff") = 0
+            End If
             dt.Rows.Add(workRow)
 
             With GridDataBoundGrid1
@@ -1133,7 +1138,7 @@ Public Class Frm_TACTIC_SHARES
                 Dim converterControl As New Syncfusion.GridExcelConverter.GridExcelConverterControl()
 
                 ' Convert the grid to Excel 
-                converterControl.GridToExcel(wlstpModel, "Sample.xlsx")
+                converterControl.GridToExcel(wlstpModel, workBook.Worksheets(0))
 
                 ' Save the workbook in the given path 
                 workBook.SaveAs(Sv.FileName, Syncfusion.XlsIO.ExcelSaveType.SaveAsXLS)
