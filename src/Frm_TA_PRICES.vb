@@ -174,7 +174,7 @@ Public Class Frm_TA_PRICES
                 End If
             End If
             Dim recN_Ene As Integer = nquery.Rows.Count, num_Outls As Integer = 0, myQuerySore As String = ""
-            If chbSO.Checked Then
+            If chbSO.Checked Or chbVolume.Checked Or chbVolumeLastYear.Checked Then
                 If where.Length > 0 Then
                     If Level_Click = 0 Then
                         prices_SO = BD.QueryViewDataSet(" select avg(price) as price,Fecha, brand , count(*) as countTot  from (SELECT distinct PRICE.OUTL_ID, (PRICE.Date1) as Fecha, PRICE.PRICE as Price, OUTL.OUTL_NAME as name, OUTL.P1_BR_NAME as brand  FROM PRICE inner join OUTL on PRICE.OUTL_ID=OUTL.OUTL_ID  " &
@@ -562,6 +562,7 @@ Public Class Frm_TA_PRICES
                                                 curv.Symbol.Size = 7
                                             End If
                                             curv.IsY2Axis = True
+                                            KC6.Text = oldBrand
                                         End If
                                     Case 7
                                         If KC7.Checked Then
@@ -964,7 +965,7 @@ Public Class Frm_TA_PRICES
     End Sub
 
     Private Sub Refresh_Graph_Click(sender As Object, e As EventArgs) Handles Refresh_Graph.Click
-        DrawPriceGraph(zg1, 2, cboProduct.SelectedValue, "", MyOutlId)
+        DrawPriceGraph(zg1, levelNode, cboProduct.SelectedValue, "", If(levelNode = 2, MyOutlId.ToString, MY_BRAND))
     End Sub
 
     Private Sub tsbCollapse_Click(sender As Object, e As EventArgs) Handles tsbCollapse.Click
@@ -1016,6 +1017,9 @@ Public Class Frm_TA_PRICES
     Private Sub tsbFirstNode_Click(sender As Object, e As EventArgs) Handles tsbFirstNode.Click
         ClearAll()
 
+        If TreeView1.SelectedNode Is Nothing OrElse TreeView1.SelectedNode.Parent Is Nothing Then
+            Return
+        End If
         TreeView1.SelectedNode = TreeView1.SelectedNode.Parent.FirstNode
         TreeView1.Focus()
         If TreeView1.SelectedNode.Level = 2 Then
@@ -1051,6 +1055,9 @@ Public Class Frm_TA_PRICES
         ClearAll()
 
 
+        If TreeView1.SelectedNode Is Nothing OrElse TreeView1.SelectedNode.Parent Is Nothing Then
+            Return
+        End If
         TreeView1.SelectedNode = TreeView1.SelectedNode.Parent.LastNode
         TreeView1.Focus()
         If TreeView1.SelectedNode.Level = 2 Then
@@ -1175,7 +1182,7 @@ Public Class Frm_TA_PRICES
                 dtNO_zona.Rows.Add(row1)
             Next
 
-            Draw_Center_Polygon_Hull(_myBCGmap, False, dtNO_zona, polygons, "Zone " & dt.Rows(0).Item("ZONE_ID"), "Zone")
+            Draw_Center_Polygon_Hull(_myBCGmap, False, dtNO_zona, polygons, "Zone " & dtareas.Rows(junk).Item("ZONE_ID"), "Zone")
 
         Next
 
@@ -1240,7 +1247,7 @@ Public Class Frm_TA_PRICES
 
                     Dim polygon As New GMap.NET.WindowsForms.GMapPolygon(activePolygonList, "polygon")
                     polygon.Fill = New SolidBrush(Color.FromArgb(40, Color.Red))
-                    polygon.Name = Row2("ZONE_ID")
+                    polygon.Name = activeZone.ToString
 
                     polygon.Stroke = New Pen(Color.Black, 5)
                     polygon.Tag = activeZone
