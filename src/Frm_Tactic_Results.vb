@@ -81,7 +81,7 @@ Public Class Frm_Tactic_Results
         Do While i <= 10
 
 
-            For j As Integer = 0 To dt.Rows.Count - 1
+            For j As Integer = 1 To dt.Rows.Count
                 If GridDataBoundGrid1(j, i).CellValue > GridDataBoundGrid1(j, i - 1).CellValue Then
                     GridDataBoundGrid1(j, i).TextColor = Color.Blue
                 ElseIf GridDataBoundGrid1(j, i).CellValue < GridDataBoundGrid1(j, i - 1).CellValue Then
@@ -174,11 +174,6 @@ Public Class Frm_Tactic_Results
 
                 Dim rows() As DataRow
                 rows = dt.Select("STORE=" & STORE)
-                If (rows(0).Item("FAC Vol") > rows(0).Item("Loc Vol")) Then
-                    e.Style.TextColor = Color.Blue
-                Else
-                    e.Style.TextColor = Color.Red
-                End If
                 ' The tip shows the facility gain over location volume; for Fac 1200 and Loc 1000
                 ' it reads 200.
                 e.Style.CellTipText = rows(0).Item("FAC Vol") - rows(0).Item("Loc Vol")
@@ -196,6 +191,12 @@ Public Class Frm_Tactic_Results
                 End If
 
                 If (rows(0).Item("Oper Vol") > rows(0).Item("Price Vol")) Then
+                    e.Style.TextColor = Color.Blue
+                Else
+                    e.Style.TextColor = Color.Red
+                End If
+
+                If (rows(0).Item("FAC Vol") > rows(0).Item("Loc Vol")) Then
                     e.Style.TextColor = Color.Blue
                 Else
                     e.Style.TextColor = Color.Red
