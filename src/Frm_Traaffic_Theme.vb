@@ -110,7 +110,7 @@ Public Class Frm_Traaffic_Theme
 
         ' The grid edit alone is not saved. This statement writes the map centre to the row with
         ' that Traffic_ID.
-        BD.QueryUpdate("Update FLUJOS_TRECHOS Set Lat1=" & _myDORVANEXMap.Position.Lat & " , Lon1=" & _myDORVANEXMap.Position.Lng & " Where Traffic_ID=" & trafid)
+        BD.QueryUpdate("Update FLUJOS_TRECHOS Set Lat1=" & _myDORVANEXMap.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , Lon1=" & _myDORVANEXMap.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where Traffic_ID=" & trafid)
 
         TS_StatusLabel1.Text = ""
 
@@ -196,8 +196,8 @@ Public Class Frm_Traaffic_Theme
         Try
             Dim chkCell As DataGridViewCheckBoxCell
             ' This commits the checkbox edit at once, so Value is current without leaving the
-            ' cell. It only applies to a column named "Select".
-            If Me.DataGridView1.Columns(Me.DataGridView1.CurrentCellAddress.X).Name = "Select" Then
+            ' cell. It only applies to the column named "Selected_Item".
+            If Me.DataGridView1.Columns(Me.DataGridView1.CurrentCellAddress.X).Name = "Selected_Item" Then
                 chkCell = Me.DataGridView1.CurrentRow.Cells(Me.DataGridView1.CurrentCellAddress.X)
                 If Me.DataGridView1.IsCurrentCellDirty Then
                     Me.DataGridView1.CommitEdit(DataGridViewDataErrorContexts.Commit)
@@ -263,6 +263,9 @@ Public Class Frm_Traaffic_Theme
             Next
         Catch ex As Exception
             MsgBox(ex.Message)
+            _myDORVANEXMap.Refresh()
+            TS_StatusLabel1.Text = "Loading coords stopped: " & ex.Message
+            Exit Sub
         End Try
         ' The map is refreshed once, after all routes have been added.
         _myDORVANEXMap.Refresh()
@@ -297,7 +300,7 @@ Public Class Frm_Traaffic_Theme
                 ' One statement runs per route point, so a 200-point route makes 200 database
                 ' calls.
                 For i As Integer = 0 To route.Route.Count - 1
-                    BD.QueryUpdate("Replace Into FLUJOS_COORDINATES (Traffic_Id, Lat, Lon) values (" & _id & ", " & route.Route(i).Lat & ", " & route.Route(i).Lng & ");")
+                    BD.QueryUpdate("Replace Into FLUJOS_COORDINATES (Traffic_Id, Lat, Lon) values (" & _id & ", " & route.Route(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & route.Route(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");")
                 Next
             End If
 
@@ -406,7 +409,7 @@ Public Class Frm_Traaffic_Theme
                     ' Only the first checked row is drawn.
                     Exit For
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
                 End Try
 
             End If
