@@ -209,6 +209,7 @@ Public Class Frm_Traffic_Entry
             MsgBox("There are " & dt.Rows.Count & " counts that aren't in the Traffic Markers")
             Dim sqlstring As String = ""
             sqlstring = "Select ID, DAY_OF_COUNT,`ORDER`,TrafficID,SiteID_1,PrimSec_1,Nombre_EDS,StreetName,ST_TYPE,TYPE_COUNT,START_TIME,END_TIME,GAS_COUNT,DSL_COUNT,TAXIS_COUNT,CAMPEROS_COUNT,MOTOS_COUNT,Ready_To_Use,GASOLINE_TRAFFIC,DSL_TRAFFIC,GNV_TRAFFIC  From FLUJOS_INPUT_DATA  Where trafficID not in (select TrafficID from FLUJOS ) Order by  SiteID_1, StreetName, DAY_OF_COUNT"
+            calc_traffic = False
             GridGroupingControl1.DataSource = Nothing
             dt_TAC = BD.queryDataTable(sqlstring)
             GridGroupingControl1.DataSource = dt_TAC
