@@ -45,7 +45,7 @@ Public Class Frm_Traffic_Settings
                 If (cntl.Tag <> "" And cntl.Tag <> "#") Then
                     If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
                         valor = Double.Parse(NZ(dr(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0))
-                        cntl.Text = valor
+                        cntl.Text = valor.ToString(Globalization.CultureInfo.InvariantCulture)
                     Else
                         cntl.Text = NZ(dr.Item(cntl.Tag), "")
                     End If
@@ -102,11 +102,11 @@ Public Class Frm_Traffic_Settings
                 End If
             ElseIf TypeOf cntl Is TextBox Then
                 If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
-                    ' Empty text is saved as 0. Double.Parse reads the text with the current
+                    ' Empty text is saved as 0. Double.Parse reads the text with the invariant
                     ' culture, while Str always writes a period and a leading space for
                     ' non-negative values, e.g. "0.70" becomes "CTAS_Camperos_Per_Gasoline= .7, ".
-                    Update_Str = Update_Str & Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(If(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text))) & ", "
-                    dr.Item(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(If(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text)))
+                    Update_Str = Update_Str & Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(If(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text, Globalization.CultureInfo.InvariantCulture))) & ", "
+                    dr.Item(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(If(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text, Globalization.CultureInfo.InvariantCulture)))
                 Else
                     Update_Str = Update_Str & cntl.Tag & "=""" & cntl.Text & """, "
                     dr.Item(cntl.Tag) = cntl.Text.Trim.ToUpper
