@@ -762,7 +762,7 @@ Public Module Funciones_Distancia
             Exit Function
         End Try
 
-        calcNewOSM_2021 = True
+        calcNewOSM_2021 = False
 
     End Function
 
