@@ -180,7 +180,7 @@ Public Class Frm_Overlay_Control
                 DataGridView1.Rows.Add()
                 DataGridView1.Rows(Loaded).Cells(0).Value = myBCGmap.Overlays(i).Id
                 DataGridView1.Rows(Loaded).Cells(1).Value = "Markers"
-                DataGridView1.Rows(Loaded).Cells(3).Value = myBCGmap.Overlays(i).IsVisibile
+                DataGridView1.Rows(Loaded).Cells(2).Value = myBCGmap.Overlays(i).IsVisibile
                 DataGridView1.Rows(Loaded).Cells(4).Value = myBCGmap.Overlays(i).Polygons.Count
                 DataGridView1.Rows(Loaded).Cells(5).Value = i  'Property Overlay
                 Loaded += 1
@@ -531,7 +531,7 @@ Public Class Frm_Overlay_Control
                 Dim tmp As New GMap.NET.WindowsForms.GMapOverlay(TS_cbo_Layers.SelectedItem)
                 If Layer_Data.Rows.Count > 0 Then
                     myBCGmap.Overlays.Add(tmp)
-                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count - 1  'Property
+                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count  'Property
 
                     For i As Integer = 0 To Layer_Data.Rows.Count - 1
                         Dim p1 As String = ""
@@ -573,7 +573,7 @@ Public Class Frm_Overlay_Control
                 Dim tmp As New GMap.NET.WindowsForms.GMapOverlay(TS_cbo_Layers.SelectedItem)
                 If Layer_Data.Rows.Count > 0 Then
                     myBCGmap.Overlays.Add(tmp)
-                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count - 1  'Property
+                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count  'Property
 
                     For i As Integer = 0 To Layer_Data.Rows.Count - 1
                         Dim p1 As String = ""
@@ -618,7 +618,7 @@ Public Class Frm_Overlay_Control
                 Dim tmp As New GMap.NET.WindowsForms.GMapOverlay(TS_cbo_Layers.SelectedItem)
                 If Layer_Data.Rows.Count > 0 Then
                     myBCGmap.Overlays.Add(tmp)
-                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count - 1  'Property
+                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count  'Property
 
                     For i As Integer = 0 To Layer_Data.Rows.Count - 1
                         Dim p1 As String = ""
@@ -659,7 +659,7 @@ Public Class Frm_Overlay_Control
                 Dim tmp As New GMap.NET.WindowsForms.GMapOverlay(TS_cbo_Layers.SelectedItem)
                 If Layer_Data.Rows.Count > 0 Then
                     myBCGmap.Overlays.Add(tmp)
-                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count - 1  'Property
+                    DataGridView1.Rows(DataGridView1.Rows.Count - 1).Cells(4).Value = Layer_Data.Rows.Count  'Property
                     For i As Integer = 0 To Layer_Data.Rows.Count - 1
                         Dim p1 As String = ""
                         If System.IO.File.Exists(Logos_Dir & Layer_Data.Rows(i)("LOGO").ToString & ".png") Then
