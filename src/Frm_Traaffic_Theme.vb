@@ -240,7 +240,7 @@ Public Class Frm_Traaffic_Theme
             Next
         End If
 
-        BD.QueryUpdate("Update FLUJOS_TRECHOS Set Lat2=" & _myDORVANEXMap.Position.Lat & " , Lon2=" & _myDORVANEXMap.Position.Lng & " Where Traffic_ID=" & trafid)
+        BD.QueryUpdate("Update FLUJOS_TRECHOS Set Lat2=" & _myDORVANEXMap.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , Lon2=" & _myDORVANEXMap.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where Traffic_ID=" & trafid)
         TS_StatusLabel1.Text = "Coordinates Have been saved..." & Now()
     End Sub
 
