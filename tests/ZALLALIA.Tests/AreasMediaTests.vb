@@ -274,6 +274,23 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
+    ' Issue 38: the refresh button rebuilds the rows; each row's tick stays on its own overlay (a hidden layer does not hide the outlets).
+    <Fact>
+    Public Sub LayerControlRefreshKeepsEachOverlaysVisibility()
+        Dim map As New GMap.NET.WindowsForms.GMapControl
+        Dim outl As New GMap.NET.WindowsForms.GMapOverlay("outlets"), poi As New GMap.NET.WindowsForms.GMapOverlay("poi") With {.IsVisibile = False}
+        outl.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerCross(New GMap.NET.PointLatLng(4.5, -74)))
+        poi.Markers.Add(New GMap.NET.WindowsForms.Markers.GMarkerCross(New GMap.NET.PointLatLng(4.6, -74)))
+        map.Overlays.Add(outl) : map.Overlays.Add(poi)
+        Dim f As New Frm_Overlay_Control
+        f.ini_(map, Nothing)
+        Dialogs.Run(AddressOf f.Show)
+        f.TS_btn_refresh.PerformClick()
+        Assert.True(outl.IsVisibile)
+        Assert.False(poi.IsVisibile)
+        f.Close()
+    End Sub
+
     ' M20 TS_BTN_QuadRank_Click: ini(tactic) + Show, then Run on "GAS & DSL" places each outlet against the mean location volume.
     <Fact>
     Public Sub QuadRankListPlacesOutletsAgainstTheMeanLocationVolume()
