@@ -623,6 +623,25 @@ Public Class AreasMediaMoreTests
         End Try
     End Sub
 
+    ' Issue 38: after "Calc traffic", "Assign" lists the counts without a marker; a correction typed there is written to the count.
+    <Fact>
+    Public Sub TrafficEntryWritesACorrectionToACountListedByAssign()
+        Market.UseDemo()
+        AreasData.Sql("INSERT INTO FLUJOS_INPUT_DATA (ID, TCT_NUM, DAY_OF_COUNT, TrafficID, SiteID_1, GASOLINE_TRAFFIC, USE_IN_AVG) VALUES (9804,98,1,9899,9801,100,1)")
+        Dim f As New Frm_Traffic_Entry
+        Dialogs.Run(Sub()
+                        f.Show()
+                        f.TS_CBO_TERRITORY.Text = "98"
+                        f.tsbCalcTraffic.PerformClick()
+                        f.tsbAssignTraffic.PerformClick()
+                    End Sub)
+        Dim g As DataGridView = f.GridGroupingControl1.TableControl
+        g.CurrentCell = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("ID").Value) = 9804).Cells("GASOLINE_TRAFFIC")
+        g.BeginEdit(False) : g.EditingControl.Text = "777" : g.EndEdit()
+        Assert.Equal(777, CInt(AreasData.Scalar("SELECT GASOLINE_TRAFFIC FROM FLUJOS_INPUT_DATA WHERE ID = 9804")))
+        f.Close()
+    End Sub
+
     ' M10 DataEntryToolStripMenuItem_Click: Show lists the territories; "Calc traffic" averages the counts marked for use.
     <Fact>
     Public Sub TrafficEntryAveragesTheCountsOfATerritory()
