@@ -171,6 +171,18 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
+    ' Issue 38: a numeric box of the JP survey (as TextBox15, at most 24) left holding only a minus sign keeps it, with no error.
+    <Fact>
+    Public Sub NumericBoxLeftWithOnlyAMinusSignKeepsIt()
+        Dim box As New CuadroDeTexto With {.Numerico_EsNumerico = True, .ValorMaximo = 24}
+        Dim raise = Sub(name As String, arg As EventArgs) GetType(CuadroDeTexto).GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {arg})
+        raise("OnGotFocus", EventArgs.Empty)
+        box.Text = "-"
+        raise("OnValidating", New System.ComponentModel.CancelEventArgs)
+        raise("OnLostFocus", EventArgs.Empty)
+        Assert.Equal("-", box.Text)
+    End Sub
+
     <Fact>
     Public Sub JpAnalyzerOpensEditsAndSavesAStore()
         JpMarket(1, 0)
