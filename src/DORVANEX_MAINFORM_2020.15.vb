@@ -456,7 +456,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             Dim Lat As Double = QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows(0).Item(0)
             Dim Lon As Double = QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows(0).Item(0)
 
-            Dim MyisoLine As New GMap.NET.WindowsForms.GMapPolygon(Generate_Isocrone(Lat, Lon, If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, (My.Settings.TA_Distance / 1.609344) * 1000)), "polygons")
+            Dim MyisoLine As New GMap.NET.WindowsForms.GMapPolygon(Generate_Isocrone(Lat, Lon, If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, (My.Settings.TA_Distance * 1.609344) * 1000)), "polygons")
             With MyisoLine
                 .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50, My.Settings.TA_Transparency), My.Settings.TA_COLOR))
                 .Name = "Isoline"
