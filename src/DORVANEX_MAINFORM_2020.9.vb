@@ -401,7 +401,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                     currentTraffic.Position = New PointLatLng(Double.Parse(lat), Double.Parse(lng))
 
-                    Dim query As String = "Update FLUJOS set LongX=" & currentTraffic.Position.Lng & ", LatiY=" & currentTraffic.Position.Lat & " Where ID=" & Traffic_ToMove.ToString & ";"
+                    Dim query As String = "Update FLUJOS set LongX=" & currentTraffic.Position.Lng.ToString(CultureInfo.InvariantCulture) & ", LatiY=" & currentTraffic.Position.Lat.ToString(CultureInfo.InvariantCulture) & " Where ID=" & Traffic_ToMove.ToString & ";"
 
                     currentTraffic = Nothing
                     BD.QueryUpdate(query)
@@ -417,7 +417,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 If Demographic_ToMove <> "" And currentDemographic IsNot Nothing Then
 
                     currentDemographic.Position = New PointLatLng(Double.Parse(lat), Double.Parse(lng))
-                    Dim query As String = "Update D set LONX_NUM=" & currentDemographic.Position.Lng & ", LATY_NUM=" & currentDemographic.Position.Lat & " Where DMD_ID='" & Demographic_ToMove.ToString & "';"
+                    Dim query As String = "Update D set LONX_NUM=" & currentDemographic.Position.Lng.ToString(CultureInfo.InvariantCulture) & ", LATY_NUM=" & currentDemographic.Position.Lat.ToString(CultureInfo.InvariantCulture) & " Where DMD_ID='" & Demographic_ToMove.ToString & "';"
                     currentDemographic = Nothing
                     BD.QueryUpdate(query)
                     isMoveDemo = False
