@@ -129,7 +129,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         Dim POLY As List(Of PointLatLng) = pp
         Dim sql As String = "Select DMD_ID From " & _
-         " (Select DMD_ID  From D  where  ST_CONTAINS( ST_GEOMFROMTEXT('POLYGON(  (" & POLY.Item(0).Lat & " " & POLY.Item(0).Lng & " , " & POLY.Item(1).Lat & " " & POLY.Item(1).Lng & " , " & POLY.Item(2).Lat & " " & POLY.Item(2).Lng & " , " & POLY.Item(3).Lat & " " & POLY.Item(3).Lng & " , " & POLY.Item(0).Lat & " " & POLY.Item(0).Lng & ")   )'), point( LATY_NUM, LONX_NUM))  ) As C"
+         " (Select DMD_ID  From D  where  ST_CONTAINS( ST_GEOMFROMTEXT('POLYGON(  (" & POLY.Item(0).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & POLY.Item(0).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & POLY.Item(1).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & POLY.Item(1).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & POLY.Item(2).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & POLY.Item(2).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & POLY.Item(3).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & POLY.Item(3).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & POLY.Item(0).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & POLY.Item(0).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")   )'), point( LATY_NUM, LONX_NUM))  ) As C"
         Dim DMD_BARRIOS As DataTable = BD.queryDataTable(sql)
         Dim message = "Enter an income code between 1 And 12"
         Dim caption = "Income Setting"
