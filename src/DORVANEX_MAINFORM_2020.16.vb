@@ -572,6 +572,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
         Dim dt_PRODS As New DataTable
         Dim RowCount As Integer
         Dim OUTL_ID As Integer
+        Dim fs As IO.FileStream = Nothing
+        Dim ST As StreamWriter = Nothing
         Try
 
 
@@ -581,8 +583,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 dt_PRODS = BD.queryDataTable("Select OUTL.* From OUTL")
             End If
 
-            Dim fs As New IO.FileStream(My.Settings.SettingPermissFolder & "Quality_Control_Run " & Market_Name & " " & AssembleDate(Now) & " .CSV", IO.FileMode.Create, IO.FileAccess.Write)
-            Dim ST As New StreamWriter(fs, Encoding.Unicode)
+            fs = New IO.FileStream(My.Settings.SettingPermissFolder & "Quality_Control_Run " & Market_Name & " " & AssembleDate(Now) & " .CSV", IO.FileMode.Create, IO.FileAccess.Write)
+            ST = New StreamWriter(fs, Encoding.Unicode)
             ST.WriteLine("sep=,")
 
             Dim dt_logic_qc As DataTable = BD.queryDataTable("select formula,focusField,if(" & Language & " = '',ErrorMessage," & Language & ") as ErrorMessage from " & IIf(Model = "JPCST", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA") & " where(producto = 0) or Producto in (select REF_PROD from PRODS where Modeled=1)")
@@ -606,9 +608,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ElseIf Model = "JPCST" Then
                     OUTL_ID = dr.Item("outl_id")
 
-                    Dim Store_TypeLK As String = dr.Item("Type_Business_LK") > 0
+                    Dim Store_TypeLK As String = NZ(dr.Item("Type_Business_LK"), 0) > 0
 
-                    If dr.Item("P1_Vol") > 0 And dr.Item("Type_Of_Operation") <> 6 And dr.Item("Type_Business_LK") <> 2 And dr.Item("Type_Business_LK") <> 3 Then
+                    If NZ(dr.Item("P1_Vol"), 0) > 0 And NZ(dr.Item("Type_Of_Operation"), 6) <> 6 And NZ(dr.Item("Type_Business_LK"), 0) <> 2 And NZ(dr.Item("Type_Business_LK"), 0) <> 3 Then
                         QCONTROL_JP.LogicChecks_Japan(dr.Item("outl_ID"), dt_logic_qc, dt_OUTL_QC)
                         For ind As Integer = 0 To QCONTROL_JP.Error_Index_JP - 1
                             ST.WriteLine(RowCount & "," & dr.Item("OUTL_ID") & "," & dr.Item("LK_TYPE_STORE") & "," & dr.Item("OUTL_ID") & "," & QCONTROL_JP.Errorlist_JP(ind, 1) & "," & QCONTROL_JP.Errorlist_JP(ind, 2))
@@ -621,6 +623,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
             MsgBox("Error cheched has finished.")
         Catch ex As Exception
+            If ST IsNot Nothing Then
+                ST.Close()
+            ElseIf fs IsNot Nothing Then
+                fs.Close()
+            End If
             MsgBox(ex.Message & vbCrLf & RowCount & " - " & OUTL_ID)
         End Try
     End Sub
@@ -1222,7 +1229,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         Dim fs As New FileStream(My.Settings.SettingPermissFolder + "Missing Photos " + Utilities.Market_Name + ".txt", FileMode.Create, FileAccess.Write)
         Dim g As New StreamWriter(fs, System.Text.Encoding.UTF8)
 
-
+        Try
         ' The left joins keep stations that have no matching lookup row; TipoOper or JefeZona is
         ' then null. LIKE without wildcards matches the whole group name only.
         dt1 = BD.queryDataTable("Select OUTL.*,LK1.Spanish as TipoOper, LK.Spanish as JefeZona from (OUTL left join LK on LK.BASE_CODE=OUTL.JEFE_ZONA_ID and LK.LK_GRP_NAME like 'JEFE_ZONA') " & _
@@ -1250,7 +1257,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                 ' The web check runs only when the photo directory is a URL and no local photo
                 ' folder is configured. Otherwise the report checks the local folder.
-                If Utilities.Photos_Dir.Substring(0, 4).ToUpper = "HTTP" And My.Settings.LOCAL_PHOTOS_DIR = "" Then
+                If Utilities.Photos_Dir.ToUpper.StartsWith("HTTP") And My.Settings.LOCAL_PHOTOS_DIR = "" Then
                     If Production_Routines.ExistWebPic(Utilities.Photos_Dir + r1("OUTL_ID").ToString + "A.JPG") = False Then line = line & "|" + "sin A" Else line = line & "|"
                     If Production_Routines.ExistWebPic(Utilities.Photos_Dir + r1("OUTL_ID").ToString + "L.JPG") = False Then line = line & "|" + "sin L" Else line = line & "|"
                     ' Line breaks are removed from the comments so each station stays on a single
@@ -1286,7 +1293,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
             Next
         End If
-        g.Close()
+        Finally
+            g.Close()
+        End Try
 
         MsgBox("END! please chek the file: C:\Missing Photos.txt")
     End Sub
