@@ -370,6 +370,24 @@ Public Class JapanModelTests
         Assert.Equal({"3,4,,4,Warning: store sales below 4500,P1_VOL"}, lines.Skip(1).Where(Function(l) l.Split(","c)(1).Length = 1))
     End Sub
 
+    ''' <summary>A store with no sales, operation or business type recorded is passed over; the run goes on to the end.</summary>
+    <Fact>
+    Public Sub JapanErrorChecksPassOverAStoreWithNullFields()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "modeltests_qc_jpnull") & IO.Path.DirectorySeparatorChar
+        If IO.Directory.Exists(dir) Then IO.Directory.Delete(dir, True)
+        IO.Directory.CreateDirectory(dir)
+        ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir
+        BD.QueryUpdate("UPDATE OUTL SET P1_VOL=NULL, TYPE_OF_OPERATION=NULL, Type_Business_LK=NULL WHERE OUTL_ID=1")
+        Try
+            Dim handler = GetType(DORVANEX_MAINFORM_2020).GetMethod("TS_BTNB_CheckMarketErrors_Click", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim d = Dialogs.Run(Sub() handler.Invoke(New DORVANEX_MAINFORM_2020, {Nothing, EventArgs.Empty}))
+            Assert.Equal({"Error cheched has finished."}, d.Messages)
+            Assert.Contains("3,4,,4,Warning: store sales below 4500,P1_VOL", IO.File.ReadAllLines(IO.Directory.GetFiles(dir).Single()))
+        Finally
+            BD.QueryUpdate("UPDATE OUTL SET P1_VOL=5000, TYPE_OF_OPERATION=1, Type_Business_LK=1 WHERE OUTL_ID=1")
+        End Try
+    End Sub
+
     ' A missing rule table gives no entries; a rule that does not parse ends the pass quietly, keeping what was found.
     <Fact>
     Public Sub JapanRuleChecksOnOneStore()
