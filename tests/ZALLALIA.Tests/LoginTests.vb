@@ -50,4 +50,17 @@ Public Class LoginTests
         f.cboProducts.SelectedIndex = 0 ' Analyzer: both seed models
         Assert.Equal(2, f.cboModels.Items.Count)
     End Sub
+
+    ''' <summary>Typing a longer login through "user" (which switches to Local) gives back the Web mode once it reads "user1".</summary>
+    <Fact>
+    Public Sub ALoginLongerThanUserKeepsTheChosenMode()
+        Dim f As New FrmStart()
+        f.Show()
+        f.txtLogin.Text = "user"
+        Assert.True(f.RadioButton2.Checked)
+        f.txtLogin.Text = "user1"
+        Assert.True(f.RadioButton1.Checked)
+        Assert.False(Utilities.Is_Offline_mode)
+        f.Dispose()
+    End Sub
 End Class
