@@ -644,6 +644,19 @@ Public Class MediaGapTests
         g.Close()
     End Sub
 
+    ' Previous at the market's first outlet (seed outlet 1): there is no lower id, and the outlet stays shown.
+    <Fact>
+    Public Sub GoogleStreetViewPreviousAtTheFirstOutletStaysThere()
+        Dim g As New FrmStreetViewGoogle
+        g.ini_(4.51F, -74.11F, 1)
+        Dialogs.Run(Sub()
+                        g.Show()
+                        g.TS_MI_PREV.PerformClick()
+                    End Sub)
+        Assert.Equal({4.51F, -74.11F}, {g._Latitudes, g._Longitudes})
+        g.Close()
+    End Sub
+
     ' M20 PhotoToolStripMenuItem_Click, then Import: the chosen JPG (what Selectfile fills) goes resized into the next free letter,
     ' the source is deleted; a file that is not a JPG is refused.
     <Fact>
