@@ -331,6 +331,21 @@ Public Class StreetViewScreensTests
         p.Close()
     End Sub
 
+    ' FRM_View_POI_Image's Save with a local photo folder writes the picture under the name typed in the box.
+    <Fact>
+    Public Sub NearbyPhotoIsSavedLocallyUnderItsName()
+        PhotoData.Setup()
+        Dim p As New FRM_View_POI_Image
+        p.iniID(7501, 4.56, -74.19, New GMap.NET.WindowsForms.GMapControl)
+        Dialogs.Run(AddressOf p.Show) ' no upload path: Load stops before the web search
+        p.PictureBox1.Image = New Drawing.Bitmap(40, 30)
+        p.TextBox5.Text = "7501A.JPG"
+        Dim d = Dialogs.Run(Sub() p.Button1.PerformClick())
+        Assert.Equal({"File Uploaded"}, d.Messages)
+        Assert.True(IO.File.Exists(PhotoData.Dir & "7501A.JPG"))
+        p.Close()
+    End Sub
+
     ' Old main ImageControlToolStripMenuItem1_Click: Show; an opened image (what btnOpenFile sets) is rotated, zoomed, cleared.
     <Fact>
     Public Sub ImageViewerRotatesZoomsAndClears()
