@@ -332,7 +332,7 @@ Public Class QueriesTests
         Assert.Empty(d.Messages)
         Dim zg As ZedGraph.ZedGraphControl = Ctl(f, "zg1")
         Dim curves = zg.MasterPane.PaneList(0).CurveList
-        Assert.Equal("Average Volume", f.TS_CBO_VARIABLE.Text.Trim) ' the first variable: bars of the average volume per brand
+        Assert.Equal("Average Volume GAL", f.TS_CBO_VARIABLE.Text.Trim) ' the first variable: bars of the average volume per brand
         Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, curves(0).Points.Count).Select(Function(i) curves(0).Points(i).Y)) ' PRIMAX, TERPEL (10 sites), MOBIL, BIOMAX, TEXACO
         Assert.StartsWith("Market Average - 102,500", curves(1).Label.Text)
     End Sub
