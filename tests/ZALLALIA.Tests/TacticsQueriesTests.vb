@@ -336,6 +336,19 @@ Public Class QueriesTests
         Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, curves(0).Points.Count).Select(Function(i) curves(0).Points(i).Y)) ' PRIMAX, TERPEL (10 sites), MOBIL, BIOMAX, TEXACO
         Assert.StartsWith("Market Average - 102,500", curves(1).Label.Text)
     End Sub
+
+    <Fact>
+    Public Sub ExecutiveSummaryTotalVolumeBarsStartAtTheLargestBrand()
+        Dim seeded = Market.Keep("DEMO_MARKET.BRAND_COLORS")
+        Dim f As New FrmExecSummary
+        Dialogs.Run(Sub() f.Show())
+        Market.Restore("DEMO_MARKET.BRAND_COLORS", seeded)
+        f.TS_CBO_VARIABLE.SelectedIndex = 2 ' Total Volume
+        Dim d = Dialogs.Run(Sub() f.TS_btn_Refresh.PerformClick())
+        Assert.Empty(d.Messages)
+        Dim bars = CType(Ctl(f, "zg1"), ZedGraph.ZedGraphControl).MasterPane.PaneList(0).CurveList(0)
+        Assert.Equal({1015000.0, 150000, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y)) ' TERPEL's 1,015,000 first
+    End Sub
 End Class
 
 ''' <summary>Merging, shares, overrides and charts of tactics (TACTIC_MAIN's other windows): tactics and outlets 96xx.</summary>
