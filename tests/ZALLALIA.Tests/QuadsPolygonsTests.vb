@@ -596,6 +596,17 @@ Public Class AreaJobsTests
         Assert.Equal({"Input Must be numeric"}, d.Messages)
         f.Close()
     End Sub
+    ' FRM_RUN_PZ "Run" with the volume-change box cleared stops at the message.
+    <Fact>
+    Public Sub PriceZonesRunNeedsANumericVolumeChange()
+        TacData.Planner()
+        Dim f As New FRM_RUN_PZ
+        Dialogs.Run(AddressOf f.Show)
+        f.TextBox2.Text = ""
+        Dim d = Dialogs.Run(Sub() f.Run.PerformClick())
+        Assert.Equal({"Input Must be numeric"}, d.Messages)
+        f.Close()
+    End Sub
     ' FRM_AREAS_POLYGONS_NEW "Rename" (InputBox) renames the clicked area and reloads the tree; a blank name is ignored.
     ' "Filter" saves the outlet filter of that area.
     <Fact>
