@@ -178,7 +178,7 @@ Public Class FrmEditDemographic
                         _DMD_ID = txtID.Text
                     End If
 
-                    Dim q As String = "insert into D(DMD_ID,DMD_TXT, lonx_num,Laty_num,MED_HH_INC_AMT,HSEHLD_CNT,POPULATION_CNT,AUTO_CNT, departamento, municipio,TYPE_OF_D) values ('" & Esc(_DMD_ID) & "', '" & Esc(Me.txtDMD_TXT.Text) & "'," & lon & "," & lat & "," & Num(txtMED_HH_INC_AMT.Text) & "," & Num(txtHSEHLD_CNT.Text) & "," & Num(txtPOPULATION_CNT.Text) & "," & Num(txtAUTO_CNT.Text) & ",'" & Esc(txtDepto.Text) & "','" & Esc(txtMuni.Text) & "'," & ComboDORVANEX1.SelectedIndex & ")"
+                    Dim q As String = "insert into D(DMD_ID,DMD_TXT, lonx_num,Laty_num,MED_HH_INC_AMT,HSEHLD_CNT,POPULATION_CNT,AUTO_CNT, departamento, municipio,TYPE_OF_D) values ('" & Esc(_DMD_ID) & "', '" & Esc(Me.txtDMD_TXT.Text) & "'," & lon.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & "," & lat.ToString(Global.System.Globalization.CultureInfo.InvariantCulture) & "," & Num(txtMED_HH_INC_AMT.Text) & "," & Num(txtHSEHLD_CNT.Text) & "," & Num(txtPOPULATION_CNT.Text) & "," & Num(txtAUTO_CNT.Text) & ",'" & Esc(txtDepto.Text) & "','" & Esc(txtMuni.Text) & "'," & ComboDORVANEX1.SelectedIndex & ")"
 
                     BD.QueryInsert(q)
                 End If
