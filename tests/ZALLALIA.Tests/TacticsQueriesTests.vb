@@ -464,6 +464,26 @@ Public Class TacticReportsTests
     End Sub
 
     <Fact>
+    Public Sub SharesNebOfGasAndDieselPutsTheBaseCaseBeforeTheTactic()
+        TacData.Tactic(9621, "Tac NEB both", 9621)
+        TacData.Result(9621, 9621, 1, 2, "MOBIL", 0, 60000)
+        Dim f As New Frm_TACTIC_SHARES
+        f.INI(Nothing, 9621, 255, New ImageList)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.TS_CBO_PRODUCT.ComboBox.SelectedValue = "5" ' GAS & DSL
+                                f.TS_RADIO_NEB.Checked = True
+                                f.ToolStripPanelItem1.PerformClick() ' its refresh button
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim g As DataTable = f.GridDataBoundGrid1.DataSource
+        ' MOBIL's base outlets (gas 100000, diesel 50000) before, the tactic's MOBIL outlet after; the market row counts the 28 base outlets.
+        Assert.Equal({"100000 60000", "50000 60000"}, g.Select("Brand = 'MOBIL'", "[Tot Vol Bef] desc").Select(Function(r) r("Tot Vol Bef") & " " & r("Tot Vol Aft")).ToArray())
+        Dim m = g.Rows(g.Rows.Count - 1)
+        Assert.Equal("MARKET 28", m(0) & " " & Convert.ToString(m("EDS Bef")))
+    End Sub
+
+    <Fact>
     Public Sub NewBuildsChartShowsGasAndDieselPerNewOutletBiggestFirst()
         TacData.Tactic(9630, "Tac chart", 9630, 9631)
         TacData.Result(9630, 9630, 1, 2, "TERPEL", 0, 40000) : TacData.Result(9630, 9630, 2, 2, "TERPEL", 0, 9000)
