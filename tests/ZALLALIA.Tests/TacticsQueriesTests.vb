@@ -691,4 +691,28 @@ Public Class MoreTacticScreensTests
             While Utilities.Demographics_Overlay.Markers.Count > n : Utilities.Demographics_Overlay.Markers.RemoveAt(n) : End While
         End Try
     End Sub
+
+    <Fact>
+    Public Sub DeletingTheFirstOfTwoNewGrowthAreasRemovesItAndItsMarker()
+        TacData.Tactic(9831, "Tac growth two")
+        Utilities.Active_TACTIC_ID = 9831
+        Dim map As New GMap.NET.WindowsForms.GMapControl With {.Position = New GMap.NET.PointLatLng(4.7, -74.05)}
+        Dim n = Utilities.Demographics_Overlay.Markers.Count
+        Try
+            Dim f As New FrmTacDemographic
+            f.INI(map, "Tac growth two")
+            Dialogs.Run(Sub() f.Show())
+            Ctl(f, "txtAUTO_CNT").Text = "2" : f.txtMED_HH_INC_AMT.Text = "100" : f.txtHSEHLD_CNT.Text = "50"
+            Dialogs.Run(Sub() Invoke(f, "Btn_create_Click", Nothing, EventArgs.Empty))
+            Dialogs.Run(Sub() Invoke(f, "Btn_create_Click", Nothing, EventArgs.Empty))
+            f.cbo_DMD_ID.SelectedIndex = 1 ' the first one (0 is the blank entry)
+            Dim d = Dialogs.Run(Sub() f.Delete_Btn.PerformClick())
+            Assert.Equal({"Growth area has been deleted!!!!"}, d.Messages)
+            Assert.Equal("2", Convert.ToString(TacData.Scalar("select group_concat(DMD_ID) from D where TACTIC_ID=9831")))
+            Assert.Equal(n + 1, Utilities.Demographics_Overlay.Markers.Count)
+        Finally
+            BD.QueryDelete("delete from D where TACTIC_ID between 9800 and 9899")
+            While Utilities.Demographics_Overlay.Markers.Count > n : Utilities.Demographics_Overlay.Markers.RemoveAt(n) : End While
+        End Try
+    End Sub
 End Class
