@@ -100,6 +100,23 @@ Public Class AreasTests
         f.Close()
     End Sub
 
+    ' The view combo's Facility view: the distances are the General view's (CR, here in miles).
+    <Fact>
+    Public Sub TradeAreaFacilityViewShowsTheGeneralViewsDistances()
+        AreasData.Outlets()
+        Dim f As New FRM_Trade_AREA_VV
+        Dim d = Dialogs.Run(Sub()
+                                f.IniID(9101)
+                                f.TA_LIST("OUTL_ID In (9101,9102,9103)")
+                                f.Show()
+                                f.Entornos.SelectedIndex = 1
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim dist = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Convert.ToString(r.Cells("EDS ID").Value) <> "").ToDictionary(Function(r) CInt(r.Cells("EDS ID").Value), Function(r) CDbl(r.Cells("Dist").Value))
+        Assert.Equal({0.0, 1, 3}, {dist(9101), dist(9102), dist(9103)})
+        f.Close()
+    End Sub
+
     ' M20 logo action "QUAD" / areas screen "Quadrant": set_is_an_Area + INI + Show draws the matrix.
     <Fact>
     Public Sub QuadrantOfAnAreaPlotsTheAreaOutlets()
