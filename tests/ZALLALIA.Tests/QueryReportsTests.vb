@@ -380,6 +380,14 @@ Public Class NewQueryMoreTests
     End Sub
 
     <Fact>
+    Public Sub TypingInTheFromBoxReachesEveryQuoteOfTheSelectBoxFromTheFirst()
+        Dim f = Query("")
+        f.Select_str_RT.Text = "'NQ' as Tag, OUTL_NAME"
+        f.FROM_STR_RT.Text = "OUTL " ' re-colours the SELECT box's quotes last
+        Assert.Equal(2, CInt(GetType(Frm_NewQuery).GetField("_Occurences", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+    End Sub
+
+    <Fact>
     Public Sub SaveTableWritesTheEditedCellBackToTheQueriedTable()
         Utilities.ApplicationEmpresaUser = "DORVANEX" ' the company's users have "Save Table"
         Dim f = Query("OUTL_ID = 7950")
