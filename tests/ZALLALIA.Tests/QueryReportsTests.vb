@@ -482,12 +482,12 @@ Public Class NewQueryMoreTests
             d = Dialogs.Run(Sub() Invoke(f, "NewSiteSearchToolStripMenuItem_Click", Nothing, EventArgs.Empty))
             Assert.Equal({"get new msgbox"}, d.Messages)
             Dim tac = IO.File.ReadAllLines(dir & "NSS_TACTIC " & Utilities.Market_Name & ".csv")
-            Assert.Equal({"Replace Into TACTIC (UserID, TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2) Values ", "(" & Utilities.ApplicationUserID & ", " & t & ", 'NSS_" & o & "', 'NewSiteSearch','NSS'),"}, tac)
+            Assert.Equal({"Replace Into TACTIC (UserID, TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2) Values ", "(" & Utilities.ApplicationUserID & ", " & t & ", 'NSS_" & o & "', 'NewSiteSearch','NSS')"}, tac)
             Dim outl = IO.File.ReadAllLines(dir & "NSS_OUTL_TAC " & Utilities.Market_Name & ".csv")
             Assert.Equal(2, outl.Length)
             Assert.StartsWith(" Insert Into OUTL_TAC (", outl(0))
             Assert.EndsWith("OUTL_ID,TACTIC_ID, LONX_NUM, LATY_NUM) Values ", outl(0))
-            Assert.EndsWith("," & o & "," & t & ",-74.1,4.61),", outl(1))
+            Assert.EndsWith("," & o & "," & t & ",-74.1,4.61)", outl(1))
             Assert.Contains("'Calle 1',", outl(1)) ' the grid's address, traffic and barrier
             Assert.Contains("900, ", outl(1)) : Assert.Contains("NULL, ", outl(1)) ' a traffic that is not a number
             Assert.Contains("'TERPEL',", outl(1)) ' the template's own values
