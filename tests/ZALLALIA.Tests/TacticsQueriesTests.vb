@@ -215,6 +215,18 @@ Public Class TacticsTests
     End Sub
 
     <Fact>
+    Public Sub QueryOutletDataOfATacticWithoutCalculatedVolumesFinishesItsSetup()
+        TacData.Tactic(9581, "Tac zero")
+        TacData.Result(9581, 9581, 1, 2, "PRIMAX", 0, 0) ' no Calc Vol above zero: no average
+        Dim seeded = Market.Keep("DEMO_MARKET.QUERY_FIELDS")
+        Dim f As New Frm_Query_Tactic With {._TACTIC_ID = 9581}
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Market.Restore("DEMO_MARKET.QUERY_FIELDS", seeded)
+        Assert.Empty(d.Messages)
+        Assert.Equal(Cursors.Default, f.Cursor) ' the wait cursor goes once the grid is set up
+    End Sub
+
+    <Fact>
     Public Sub ViewResultsWithoutATacticNodeSaysSo()
         Dim f As New TACTIC_MAIN
         Dialogs.Run(Sub() f.Show())
