@@ -240,6 +240,16 @@ Public Class TacticTreeTests
     End Sub
 
     <Fact>
+    Public Sub EarlierTacticTreeListsATacticInAFolderNamedWithAnApostrophe()
+        BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, UserID) values (7190, 'TT quote', 'O''Neil', 'Tests', 1)")
+        Dim f As New Ejecutar_Estrategia ' the earlier main window's tactic tree
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Dim folder = f.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "O'Neil")
+        Assert.Equal("TT quote", folder.Nodes(0).Nodes(0).Text)
+    End Sub
+
+    <Fact>
     Public Sub OutletIsCopiedIntoAnotherTacticAndItsDistancesFlushed()
         TacData.Tactic(7170, "TT paste src", 7170) : TacData.Tactic(7171, "TT paste dest", 7171)
         BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) values (7171, 7171, 1, 1.5)")
