@@ -638,7 +638,7 @@ Public Class frm_TACTIC_SYNFUSION
             " SET @ID=" & areaID & "; " &
             "Update AREAS " &
             " Set Bounds=( Select " &
-            "  ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) ) " &
+            "  ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY SeqNum) ,'))' ) ) " &
             " From(AREAS_COORDINATES) " &
             " Where(AREA_ID = @ID) " &
             " Group by  AREAS_COORDINATES.AREA_ID) " &
@@ -1154,7 +1154,7 @@ Public Class frm_TACTIC_SYNFUSION
                 excelWorSheet.Name = "Sheet 1"
 
                 Dim converter As Syncfusion.GridExcelConverter.GridExcelConverterControl = New Syncfusion.GridExcelConverter.GridExcelConverterControl()
-                converter.GridToExcel(wlgmModel, "Sample.xlsx")
+                converter.GridToExcel(wlgmModel, excelWorBook.Worksheets(0))
 
                 excelWorBook.SaveAs(saveDailog.FileName, Syncfusion.XlsIO.ExcelSaveType.SaveAsXLS)
 
