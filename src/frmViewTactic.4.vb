@@ -47,8 +47,8 @@ Partial Public Class frmViewTactic
                 sql = "select Brand, LK." & Utilities.Language & " as 'T Oper',  `EDS Bef`,  `EDS Aft`, `EDS Diff`, `Tot Vol Aft`,  `Tot Vol Bef`, `Tot Vol Diff`, `Avg Vol Aft`, `Avg Vol Bef`, `Avg Vol Diff` ,`MS Bef`, `MS Aft`, `MS Diff`, `OS Bef`,`OS Aft`, `OS Diff` " &
                               "from (select tab1.BR_Name as Brand, tab1.TYPE_OF_Operation, tab1.Ref_Prod,	 " &
                               "	tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',	 " &
-                              "	tab1.TotVol as 'Tot Vol Aft', tab2.TotVol as 'Tot Vol Bef', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 " &
-                              "	tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 " &
+                              "	tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 " &
+                              "	tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 " &
                               "	tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,	 " &
                               "	tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff'	 " &
                               "	from	 " &
@@ -114,7 +114,7 @@ Partial Public Class frmViewTactic
                                 "from (select tab1.BR_Name as Brand, tab1.TYPE_OF_Operation, tab1.Ref_Prod,	 " &
                                 "	tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',	 " &
                                 "	tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 " &
-                                "	tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 " &
+                                "	tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 " &
                                 "	tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,	 " &
                                 "	tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff'	 " &
                                 "	from	 " &
@@ -161,7 +161,7 @@ Partial Public Class frmViewTactic
                                 "round((tab3.`MS Bef`/ tab3.`OS Bef`),2) as `ME Bef`,round((tab3.`MS Aft`/ tab3.`OS Aft`),2) as `ME Aft`, round((tab3.`MS Diff`/ tab3.`OS Diff`),2) as `ME Diff` " &
                                 "from (select tab1.BR_Name as Brand, 'tipo oper', tab1.Ref_Prod, tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', " &
                                 "if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',  tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', " &
-                                "if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',   tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', " &
+                                "if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',   tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', " &
                                 "if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,    tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', " &
                                 "if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,  tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', " &
                                 "if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff' " &
@@ -219,7 +219,7 @@ Partial Public Class frmViewTactic
                               "from (select tab1.BR_Name as Brand, tab1.TYPE_OF_Operation, tab1.Ref_Prod,	 " &
                               "	tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', if(tab2.NEDS is null,0, tab2.NEDS ) - tab1.NEDS as 'EDS Diff',	 " &
                               "	tab1.TotVol as 'Tot Vol Bef', tab2.TotVol as 'Tot Vol Aft', if(tab2.TotVol is null,0, tab2.TotVol ) - tab1.TotVol as 'Tot Vol Diff',	 " &
-                              "	tab1.Avg_Vol as 'Avg Vol Aft', tab2.Avg_Vol as 'Avg Vol Bef', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 " &
+                              "	tab1.Avg_Vol as 'Avg Vol Bef', tab2.Avg_Vol as 'Avg Vol Aft', if(tab2.Avg_Vol is null,0, tab2.Avg_Vol ) - tab1.Avg_Vol as 'Avg Vol Diff' ,	 " &
                               "	tab1.MS as 'MS Bef', tab2.MS as 'MS Aft', if(tab2.MS is null,0, tab2.MS ) - tab1.MS as 'MS Diff'  ,	 " &
                               "	tab1.OS as 'OS Bef', tab2.OS as 'OS Aft', if(tab2.OS is null,0, tab2.OS ) - tab1.OS as 'OS Diff'	 " &
                               "	from	 " &
@@ -298,9 +298,11 @@ Partial Public Class frmViewTactic
             newRow("OS Bef") = 100
             newRow("OS Aft") = 100
             newRow("OS Diff") = 0.0
-            newRow("ME Bef") = 1.0
-            newRow("ME Aft") = 1.0
-            newRow("ME Diff") = 0
+            If mydata.Columns.Contains("ME Bef") Then
+                newRow("ME Bef") = 1.0
+                newRow("ME Aft") = 1.0
+                newRow("ME Diff") = 0
+            End If
 
 
             mydata.Rows.Add(newRow)
