@@ -86,7 +86,7 @@ Partial Public Class OUTLET_REVIEW
         Else
             myOutlID = ""
         End If
-        If Utilities.Language = "SPANISH" Then
+        If UCase(Utilities.Language) = "SPANISH" Then
             ' The code suffix is shown only when the client id is neither empty nor "0".
             myPane.Title.Text = "Análisis de Desempeño " & IIf(myOutlID <> "" And myOutlID <> "0", " - Cod. - " & myOutlID, "")
             myPane.Title.FontSpec.Size = 20
@@ -122,7 +122,7 @@ Partial Public Class OUTLET_REVIEW
         Dim nomes_prod() As String
 
 
-        If Utilities.Language = "SPANISH" Then
+        If UCase(Utilities.Language) = "SPANISH" Then
             ' Slot 0 is empty so Ref_Prod 1 to 4 index the names directly. Ref_Prod must lie in
             ' 0..4 and myUnit needs indexes 1 to 4. A null Ref_Prod gives an empty label.
             nomes_prod = {"", "GAS - " & myUnit(1), "DSL - " & myUnit(2), "T-C - " & myUnit(3), Class1.NZ(BD.QueryView("SELECT max(Abreviacion) FROM PRODS WHERE Ref_Prod=4 ").Rows(0)(0), "") & myUnit(4)}
@@ -144,21 +144,21 @@ Partial Public Class OUTLET_REVIEW
 
         ' The order of AddBar sets the left-to-right order inside each product cluster and the
         ' legend order. A Nothing X array places the points by position.
-        myBar = myPane.AddBar(If(Utilities.Language = "SPANISH", "Ubic", "Loc"), Nothing, Loc, Color.Green)
+        myBar = myPane.AddBar(If(UCase(Utilities.Language) = "SPANISH", "Ubic", "Loc"), Nothing, Loc, Color.Green)
         myBar.Bar.Fill = New Fill(Color.MediumSeaGreen, Color.White, -45.0F)
 
-        myBar = myPane.AddBar(If(Utilities.Language = "SPANISH", "Inver", "Fac"), Nothing, inf_Loc, Color.YellowGreen)
+        myBar = myPane.AddBar(If(UCase(Utilities.Language) = "SPANISH", "Inver", "Fac"), Nothing, inf_Loc, Color.YellowGreen)
         myBar.Bar.Fill = New Fill(Color.Yellow, Color.White, -45.0F)
 
 
-        myBar = myPane.AddBar(If(Utilities.Language = "SPANISH", "Marca", "Brand"), Nothing, Brd, Color.Red)
+        myBar = myPane.AddBar(If(UCase(Utilities.Language) = "SPANISH", "Marca", "Brand"), Nothing, Brd, Color.Red)
         myBar.Bar.Fill = New Fill(Color.Tomato, Color.White, -45.0F)
 
-        myBar = myPane.AddBar(If(Utilities.Language = "SPANISH", "Precio", "Price"), Nothing, Prc, Color.Red)
+        myBar = myPane.AddBar(If(UCase(Utilities.Language) = "SPANISH", "Precio", "Price"), Nothing, Prc, Color.Red)
         myBar.Bar.Fill = New Fill(Color.Orange, Color.White, -45.0F)
         myBar = myPane.AddBar(If(Utilities.Language = "SPANISH", "Oper", "Oper"), Nothing, Oper, Color.Blue)
         myBar.Bar.Fill = New Fill(Color.LightSkyBlue, Color.White, -45.0F)
-        myBar = myPane.AddBar(If(Utilities.Language = "SPANISH", "Real", "Calc"), Nothing, Calc, Color.Black)
+        myBar = myPane.AddBar(If(UCase(Utilities.Language) = "SPANISH", "Real", "Calc"), Nothing, Calc, Color.Black)
         myBar.Bar.Fill = New Fill(Color.White, Color.Black, -45.0F)
 
 
