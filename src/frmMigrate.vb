@@ -24,7 +24,7 @@ Public Class frmMigrate
     ''' <summary>
     ''' The language is chosen once, when the form is created.
     ''' </summary>
-    Private Tac_Des() As String = If(Language = "SPANISH", {"Base", "Cambio", "Nueva Estación", "Cierre"}, {"Base", "Alter", "NB", "Closure"})
+    Private Tac_Des() As String = If(UCase(Language) = "SPANISH", {"Base", "Cambio", "Nueva Estación", "Cierre"}, {"Base", "Alter", "NB", "Closure"})
     Dim _from_BD As String
     Private Local_Active_TACTIC_ID As Integer = 0
     Private Local_Estacion As Integer = 0
