@@ -33,7 +33,7 @@ Partial Public Class TACTIC_MAIN
     ''' relabel it. The entries stay in the order base, change, new station, closure in both
     ''' languages, so one index means the same kind either way.
     ''' </summary>
-    Dim Tac_Des As String() = If(Language = "SPANISH", {"Base", "Cambio", "Nueva Estación", "Cierre"}, {"Base", "Alter", "NB", "Closure"})
+    Dim Tac_Des As String() = If(UCase(Language) = "SPANISH", {"Base", "Cambio", "Nueva Estación", "Cierre"}, {"Base", "Alter", "NB", "Closure"})
     Private Local_Active_TACTIC_ID As Integer = 0
     Dim Local_Estacion As Integer = 0
     Private root As TreeNodeAdv = New TreeNodeAdv()
