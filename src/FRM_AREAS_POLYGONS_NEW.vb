@@ -977,7 +977,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
         ' are rebuilt.
         If dt.Rows.Count > 0 Then
             If (dt.Rows(0)("LAT") <> dt.Rows(dt.Rows.Count - 1)("LAT")) Or (dt.Rows(0)("LON") <> dt.Rows(dt.Rows.Count - 1)("LON")) Then
-                BD.QueryInsert("Insert into AREAS_COORDINATES (Seqnum, LAT, LON, Area_ID) Values (" & dt.Rows(dt.Rows.Count - 1)("Seqnum") + 1 & ", " & dt.Rows(0)("LAT") & ", " & dt.Rows(0)("LON") & ", " & Clicked_Polygon_Node & " )")
+                BD.QueryInsert("Insert into AREAS_COORDINATES (Seqnum, LAT, LON, Area_ID) Values (" & dt.Rows(dt.Rows.Count - 1)("Seqnum") + 1 & ", " & Convert.ToString(dt.Rows(0)("LAT"), System.Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(dt.Rows(0)("LON"), System.Globalization.CultureInfo.InvariantCulture) & ", " & Clicked_Polygon_Node & " )")
             End If
         End If
         Dim sql As String
@@ -986,7 +986,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
         ' point(LATY_NUM, LONX_NUM) tests run against BOUNDS elsewhere in this form.
         ' group_concat_max_len is raised so long vertex lists are not cut at the MySQL default
         ' length.
-        sql = "SET group_concat_max_len=4294967295; " & " SET @ID=" & Clicked_Polygon_Node & "; " & "Update AREAS " & " Set Bounds=(" & " Select  " & " ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) " & ") " & " From(AREAS_COORDINATES) " & " Where(AREA_ID = @ID) " & " Group by  AREAS_COORDINATES.AREA_ID) " & " where AREA_ID=@ID;"
+        sql = "SET group_concat_max_len=4294967295; " & " SET @ID=" & Clicked_Polygon_Node & "; " & "Update AREAS " & " Set Bounds=(" & " Select  " & " ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY SeqNum) ,'))' ) " & ") " & " From(AREAS_COORDINATES) " & " Where(AREA_ID = @ID) " & " Group by  AREAS_COORDINATES.AREA_ID) " & " where AREA_ID=@ID;"
         BD.ExecuteQuerytAlter(sql)
 
     End Sub
@@ -1010,18 +1010,20 @@ Public Class FRM_AREAS_POLYGONS_NEW
                 Dim OULT_ID_ As Integer = BD.QueryView("Select OUTL_ID FROM AREAS Where AREA_ID=" & nodo.Tag).Rows(0)(0)
 
 
-                Dim strsql As String = "Select  AVG(CALC_VOL) As AVG_Vol , AVG(Loc_Vol) As AVG_LVol  From VVSR_TAC " & " Where Tactic_ID = 0 And (VVSR_TAC.CALC_VOL > 0) And (VVSR_TAC.`Ref_Prod`=" & Active_Product & ") " & " And VVSR_TAC.OUTL_ID In (Select OUTL_ID  From OUTL Where ST_CONTAINS((Select AREAS.BOUNDS From AREAS where OUTL_ID=" & OULT_ID_ & "), point(OUTL.LATY_NUM, OUTL.LONX_NUM))); "
+                Dim strsql As String = "Select  AVG(CALC_VOL) As AVG_Vol , AVG(Loc_Vol) As AVG_LVol  From VVSR_TAC " & " Where Tactic_ID = 0 And (VVSR_TAC.CALC_VOL > 0) And (VVSR_TAC.`Ref_Prod`=" & Active_Product & ") " & " And VVSR_TAC.OUTL_ID In (Select OUTL_ID  From OUTL Where ST_CONTAINS((Select AREAS.BOUNDS From AREAS where AREA_ID=" & nodo.Tag & "), point(OUTL.LATY_NUM, OUTL.LONX_NUM))); "
 
                 Dim DT = BD.queryDataTable(strsql)
 
+                ' With no qualifying outlets, the averages come back null and the area keeps its colour.
+                If Not IsDBNull(DT.Rows(0)(0)) AndAlso Not IsDBNull(DT.Rows(0)(1)) Then
                 Dim SECTOR_CALC_VOL_AVG As Double = DT.Rows(0)(0)
                 Dim SECTOR_LOC_VOL_AVG As Double = DT.Rows(0)(1)
 
                 Dim dt2 As DataTable = BD.queryDataTable("Select CALC_VOL, LOC_VOL FROM VVSR Where OUTL_ID=" & OULT_ID_ & " And VVSR.`Ref_Prod`=" & Active_Product)
 
 
-                Dim calc_vol As Integer = dt2.Rows(0)(0)
-                Dim loc_vol As Integer = dt2.Rows(0)(1)
+                Dim calc_vol As Double = dt2.Rows(0)(0)
+                Dim loc_vol As Double = dt2.Rows(0)(1)
 
                 ' Each area is compared with the sector averages. Both values above the averages
                 ' give red, only loc_vol above gives orange, only calc_vol above gives green, and
@@ -1037,6 +1039,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
                 ElseIf calc_vol < SECTOR_CALC_VOL_AVG And loc_vol < SECTOR_LOC_VOL_AVG Then
                     BD.QueryUpdate("update AREAS set Color='" & ColorTranslator.ToHtml(Color.Blue) & "' where OUTL_ID=" & OULT_ID_)
 
+                End If
                 End If
             End If
 
