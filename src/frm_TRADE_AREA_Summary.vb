@@ -302,7 +302,7 @@ Public Class frm_TRADE_AREA_Summary
             '--- make the BOUNDS column
             Dim SqlCadena5 As String = "SET group_concat_max_len=4294967295; " & " SET @ID=" & AREA_ID & "; " & _
                         "Update AREAS " & _
-                 " Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) )" & _
+                 " Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY SeqNum) ,'))' ) )" & _
                     "  From(AREAS_COORDINATES)" & _
                         "  Where(AREA_ID = @ID)" & _
                         "  Group by  AREAS_COORDINATES.AREA_ID)  where AREA_ID=@ID;"
