@@ -465,7 +465,7 @@ Partial Public Class TACTIC_MAIN
         Dim Query As String
         ' group_concat_max_len is raised so that long coordinate lists are not cut short before
         ' the polygon text is built.
-        Query = "SET group_concat_max_len=4294967295;  " & "SET @ID=" & nextku & "; Update AREAS  Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) )  From(AREAS_COORDINATES)  Where(AREA_ID = @ID)  Group by  AREAS_COORDINATES.AREA_ID)  where AREA_ID=@ID;"
+        Query = "SET group_concat_max_len=4294967295;  " & "SET @ID=" & nextku & "; Update AREAS  Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY SeqNum) ,'))' ) )  From(AREAS_COORDINATES)  Where(AREA_ID = @ID)  Group by  AREAS_COORDINATES.AREA_ID)  where AREA_ID=@ID;"
         BD.ExecuteQuerytAlter(Query)
 
         If Not isMultiple Then
