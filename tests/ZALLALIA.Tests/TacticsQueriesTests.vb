@@ -106,6 +106,25 @@ Public Class TacticsTests
     End Sub
 
     <Fact>
+    Public Sub ViewResultsNebOfGasAndDieselPutsTheBaseCaseBeforeTheTactic()
+        TacData.Tactic(9515, "Tac view NEB", 9515)
+        TacData.Result(9515, 9515, 1, 2, "MOBIL", 0, 60000)
+        Dim f As New frmViewTactic
+        f._INI(Nothing, 9515, 255)
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.cboProduct.SelectedValue = "5" ' GASOLINE & DIESEL
+                                Ctl(f, "rbNEB").Checked = True
+                                f.Button1.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Dim g As DataTable = Ctl(f, "DataGridView1").DataSource
+        ' MOBIL's base outlets (gas 100000, diesel 50000) before, the tactic's MOBIL outlet after.
+        Assert.Equal({"100000 60000", "50000 60000"}, g.Select("Brand = 'MOBIL'", "[Tot Vol Bef] desc").Select(Function(r) r("Tot Vol Bef") & " " & r("Tot Vol Aft")).ToArray())
+        Assert.Equal("MARKET", g.Rows(g.Rows.Count - 1)(0))
+    End Sub
+
+    <Fact>
     Public Sub CompareTwoTacticsShowsTheSecondMinusTheFirst()
         TacData.Tactic(9520, "Tac compare A") : TacData.Tactic(9521, "Tac compare B", 9521)
         TacData.Result(9520, 1, 1, 0, "TERPEL", 120000, 110000)
