@@ -188,6 +188,29 @@ Public Class AreasTests
         f.Close()
     End Sub
 
+    ' Network classification of a ticked trade area (of outlet 9101) that holds no outlet: it keeps its colour.
+    <Fact>
+    Public Sub ClassificationOfAnAreaWithNoOutletInsideKeepsItsColour()
+        AreasData.Outlets()
+        AreasData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (9102, 9101, 1, 'Empty Area', 'Polygons', 'Tests', 0)")
+        AreasData.Sql("INSERT INTO AREAS_COORDINATES (SeqNum, Lat, Lon, Area_ID) VALUES (1,9.0,-70.0,9102),(2,9.1,-70.0,9102),(3,9.1,-69.9,9102)")
+        Dim f = AreasScreen()
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                GetType(FRM_AREAS_POLYGONS_NEW).GetField("Clicked_Polygon_Node", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 9102)
+                                f.SaveBounds()
+                                Dim n = f.MultiColumnTreeView1.Nodes(0)
+                                For Each t In {"Polygons", "Tests", "Empty Area"}
+                                    n = n.Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).Single(Function(c) c.Text = t)
+                                Next
+                                n.Checked = True
+                                TacData.Invoke(f, "NetworkClassificationToolStripMenuItem_Click_1", Nothing, EventArgs.Empty)
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Assert.Equal("", CStr(AreasData.Scalar("SELECT Color FROM AREAS WHERE AREA_ID = 9102")))
+        f.Close()
+    End Sub
+
     ' M20 TS_TRADEAREA_SETTINGS_Click: Show, change the distance and unit, Save; the other choices keep their saved values.
     <Fact>
     Public Sub TradeAreaSettingsAreSaved()
