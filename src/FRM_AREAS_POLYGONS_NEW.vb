@@ -163,6 +163,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
 
         Dim dt_col As DataTable = BD.QueryView("select distinct color from AREAS where color <>''")
 
+        photoList1.Images.Clear()
         photoList1.Images.Add("white", PintarWhite)
 
         For t = 0 To dt_col.Rows.Count - 1
@@ -454,6 +455,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
 
         End Try
 
+        g.Dispose()
         Return bmp
 
     End Function
@@ -463,6 +465,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
 
         g.FillRectangle(New SolidBrush(Color.White), New Rectangle(1, 1, 16, 16))
 
+        g.Dispose()
         Return bmp
 
     End Function
