@@ -457,7 +457,7 @@ Partial Public Class TACTIC_MAIN
         ' Points are numbered from 1 in the order the hull returns them.
         Dim seq As Integer = 1
         For Each p In poly
-            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & seq & "," & p.Lat & "," & p.Lng & "," & nextku & ")")
+            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & seq & "," & p.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & p.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & nextku & ")")
             seq += 1
         Next
 
