@@ -628,7 +628,7 @@ Public Class frm_TACTIC_SYNFUSION
             ' seqNum starts at 1 and follows the point order of the hull.
             Dim contador As Integer = 1
             For Each p In poly
-                BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & contador & "," & p.Lat & "," & p.Lng & "," & areaID & ")")
+                BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & contador & "," & p.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & p.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & areaID & ")")
                 contador += 1
             Next
             ' group_concat_max_len is raised because GROUP_CONCAT truncates at MySQL's default of
