@@ -295,7 +295,7 @@ Public Class frm_TRADE_AREA_Summary
             Dim dtPoint As DataTable = BD.queryDataTable("Select * From AREAS_COORDINATES Where(AREA_ID = " & AREA_ID & ")")
             If dtPoint.Rows.Count > 0 Then
                 If dtPoint.Rows(0).Item("LAT") <> dtPoint.Rows(dtPoint.Rows.Count - 1).Item("LAT") And dtPoint.Rows(0).Item("LON") <> dtPoint.Rows(dtPoint.Rows.Count - 1).Item("LON") Then
-                    BD.QueryInsert("Insert into AREAS_COORDINATES (Seqnum, LAT, LON, Area_ID) Values (" & dtPoint.Rows(dtPoint.Rows.Count - 1).Item("Seqnum") + 1 & ", " & dtPoint.Rows(0).Item("LAT") & ", " & dtPoint.Rows(0).Item("LON") & ", " & AREA_ID & " )")
+                    BD.QueryInsert("Insert into AREAS_COORDINATES (Seqnum, LAT, LON, Area_ID) Values (" & dtPoint.Rows(dtPoint.Rows.Count - 1).Item("Seqnum") + 1 & ", " & Convert.ToString(dtPoint.Rows(0).Item("LAT"), System.Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(dtPoint.Rows(0).Item("LON"), System.Globalization.CultureInfo.InvariantCulture) & ", " & AREA_ID & " )")
                 End If
             End If
 
