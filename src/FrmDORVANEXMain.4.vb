@@ -96,12 +96,13 @@ Partial Public Class FrmDORVANEXMain
             photoList.Images.Clear()
             contImg = 0
             For Each foundFile As String In My.Computer.FileSystem.GetFiles(Logos_Dir, FileIO.SearchOption.SearchTopLevelOnly)
+                If Not (UCase(foundFile) Like "*.PNG" Or UCase(foundFile) Like "*.BMP" Or UCase(foundFile) Like "*.JPG") Then Continue For
                 Dim dvBCGreports As DataView
                 dvBCGreports = sub_dorvanex.DefaultView.Table.DefaultView
                 Dim dtFInd As String = foundFile.Substring(foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1).ToString
                 dtFInd = dtFInd.Substring(0, dtFInd.Length - 4)
                 dvBCGreports.RowFilter = "[BR_NAME] = '" & dtFInd.Replace("'", "''") & "'"
-                If dvBCGreports.Count > 0 Or dtFInd.ToUpper = "DORVANEX1" Or dtFInd.ToUpper = "Planner" Or dtFInd.ToUpper = DefaultLogoTC.Replace(".PNG", "").ToUpper Or dtFInd.ToUpper = DefaultLogo.Replace(".PNG", "").ToUpper Or dtFInd.ToUpper = "CVS" Or dtFInd.ToUpper = "SIN MARCA" Or dtFInd.ToUpper = "BLANCA" Or dtFInd.ToUpper = "WORLD" Or dtFInd.ToUpper = "INDEPENDIENTE" Or dtFInd.ToUpper = "BCGLOGO" Or dtFInd.ToUpper = "DORVANEX3" Or dtFInd.ToUpper = "PUMPICON" Or dtFInd.ToUpper = "CLOSED" Or dtFInd.ToUpper = "WHITE FLAG" Or dtFInd.ToUpper = "NOT INCLUDED" Or dtFInd.ToUpper = "UNDER CONSTRUCTION" Or dtFInd.ToUpper = "UNRAN_TATIC" Or dtFInd.ToUpper = "FOLDER" Or dtFInd.ToUpper = "FOLDER_OPEN" Or dtFInd.ToUpper = "SUBFOLDER" Or dtFInd.ToUpper = "SUBFOLDER_OPEN" Or dtFInd.ToUpper = "TAC_EDIT" Or dtFInd.ToUpper = "PUMPICON" Or dtFInd.ToUpper = "SUPER" Or dtFInd.ToUpper = "FIRSTICON" Or dtFInd.ToUpper = "DIPPSA" Or dtFInd.ToUpper = "MARKET" Then
+                If dvBCGreports.Count > 0 Or dtFInd.ToUpper = "DORVANEX1" Or dtFInd.ToUpper = "Planner" Or dtFInd.ToUpper = DefaultLogoTC.Replace(".PNG", "").ToUpper Or dtFInd.ToUpper = DefaultLogo.Replace(".PNG", "").ToUpper Or dtFInd.ToUpper = "CVS" Or dtFInd.ToUpper = "SIN MARCA" Or dtFInd.ToUpper = "BLANCA" Or dtFInd.ToUpper = "WORLD" Or dtFInd.ToUpper = "INDEPENDIENTE" Or dtFInd.ToUpper = "BCGLOGO" Or dtFInd.ToUpper = "DORVANEX3" Or dtFInd.ToUpper = "PUMPICON" Or dtFInd.ToUpper = "CLOSED" Or dtFInd.ToUpper = "WHITE FLAG" Or dtFInd.ToUpper = "NOT INCLUDED" Or dtFInd.ToUpper = "UNDER CONSTRUCTION" Or dtFInd.ToUpper = "UNRAN_TATIC" Or dtFInd.ToUpper = "FOLDER" Or dtFInd.ToUpper = "FOLDER_OPEN" Or dtFInd.ToUpper = "SUBFOLDER" Or dtFInd.ToUpper = "SUBFOLDER_OPEN" Or dtFInd.ToUpper = "TAC_EDIT" Or dtFInd.ToUpper = "PUMP" Or dtFInd.ToUpper = "SUPER" Or dtFInd.ToUpper = "FIRSTICON" Or dtFInd.ToUpper = "DIPPSA" Or dtFInd.ToUpper = "MARKET" Then
                     photoList.Images.Add(foundFile.Substring(foundFile.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1).ToString(), Image.FromFile(foundFile))
                     ' PhotoListName holds the upper-case file name with its extension, at the
                     ' same index as the image in photoList. The image key itself keeps the
@@ -485,7 +486,7 @@ Partial Public Class FrmDORVANEXMain
             DORVANEXMap.ShowTileGridLines = False
 
             If is_Offline_mode Then
-                DORVANEXMap.Manager.Mode = GMap.NET.AccessMode.ServerAndCache
+                DORVANEXMap.Manager.Mode = AccessMode.CacheOnly
             Else
                 ' Resolving a host name is the only connectivity probe. Any exception switches
                 ' tiles to CacheOnly, and a successful lookup does not prove the tile servers
