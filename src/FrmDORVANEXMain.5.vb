@@ -32,7 +32,12 @@ Partial Public Class FrmDORVANEXMain
                 ' A tactic id above 0 means a planning case is active. Any other value falls back
                 ' to the base case.
                 If Active_TACTIC_ID > 0 Then
-                    TS_TXT_ACTIVE_CASE.Text = BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Active_TACTIC_ID).Rows.Item(0).Item(0)
+                    Dim rstact As DataTable = BD.queryDataTable("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Active_TACTIC_ID)
+                    If rstact.Rows.Count > 0 Then
+                        TS_TXT_ACTIVE_CASE.Text = rstact.Rows(0).Item(0)
+                    Else
+                        TS_TXT_ACTIVE_CASE.Text = "BASE CASE"
+                    End If
                     Visualize_Markers(Active_Product, tbAutoComplete, _cboOutlets, ImageList1, "", Active_TACTIC_ID)
                 Else
                     TS_TXT_ACTIVE_CASE.Text = "BASE CASE"
