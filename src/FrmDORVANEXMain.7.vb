@@ -297,7 +297,7 @@ Partial Public Class FrmDORVANEXMain
                             MsgBox(ex.Message)
                         End Try
 
-                        For Each tsi_subitem As ToolStripMenuItem In tsi.DropDownItems
+                        For Each tsi_subitem As ToolStripItem In tsi.DropDownItems
                             Try
                                 tsi_subitem.Text = Translated_Str(tsi_subitem.Text)
                             Catch ex As Exception
@@ -519,12 +519,11 @@ Partial Public Class FrmDORVANEXMain
 
             If TypeOf item Is BGGmapMarkerRect Then
                 Dim mark = TryCast(item, BGGmapMarkerRect)
-                mark.Pen.Color = Color.Red
                 With mark
                     If .Pen.Color = Color.Red Then
-                        .Pen.Color = Color.Red
-                    Else
                         .Pen.Color = Color.Blue
+                    Else
+                        .Pen.Color = Color.Red
                     End If
                 End With
             End If
@@ -548,6 +547,7 @@ Partial Public Class FrmDORVANEXMain
                         g.CopyFromScreen(PointToScreen(New Point()).X, PointToScreen(New Point()).Y, 0, 0, New Size(Width, Height))
                     End Using
                 End Using
+                bmp = New Bitmap(bitmap)
             End Using
         Catch ex As Exception
             bmp = Nothing
