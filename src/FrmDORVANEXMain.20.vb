@@ -43,6 +43,7 @@ Partial Public Class FrmDORVANEXMain
         With New frmLayerSettings
             .INI(DORVANEXMap)
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub ToolStripButton9_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton9.Click
@@ -56,12 +57,12 @@ Partial Public Class FrmDORVANEXMain
             Dim LNG_For_Isochrone As Double = newloo.Lng
 
             ' The third argument is TA_Distance scaled by 1000. With TA_UNIT "KM", 5 gives 5000;
-            ' otherwise 5 gives 5/1.609344*1000 ≈ 3106.9.
+            ' otherwise 5 gives 5*1.609344*1000 ≈ 8046.7.
             Dim poly As List(Of GMap.NET.PointLatLng) = Generate_Isocrone(outlet_location_latitude,
                                                                      LNG_For_Isochrone,
                                                                        If(My.Settings.TA_UNIT = "KM",
                                                                        My.Settings.TA_Distance * 1000,
-                                                                       My.Settings.TA_Distance / 1.609344 * 1000))
+                                                                       My.Settings.TA_Distance * 1.609344 * 1000))
 
             newloo.Lng = LNG_For_Isochrone
 
@@ -208,7 +209,7 @@ Partial Public Class FrmDORVANEXMain
             Dim srcds = New GMap.NET.WindowsForms.GMapPolygon(Generate_Isocrone(outlet_location_latitude, Outlet_location_Longitude,
                                                                If(My.Settings.TA_UNIT = "KM",
                                                                   My.Settings.TA_Distance * 1000,
-                                                                  My.Settings.TA_Distance / 1.609344 * 1000)),
+                                                                  My.Settings.TA_Distance * 1.609344 * 1000)),
                                                                  "polygons") With {
                 .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50,
                                                          My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
@@ -235,7 +236,7 @@ Partial Public Class FrmDORVANEXMain
         poly = Generate_Isocrone(outlet_location_latitude, Outlet_location_Longitude,
                                 If(My.Settings.TA_UNIT = "KM",
                                     My.Settings.TA_Distance * 1000,
-                                    My.Settings.TA_Distance / 1.609344 * 1000))
+                                    My.Settings.TA_Distance * 1.609344 * 1000))
 
         out_gmap_poly = New GMap.NET.WindowsForms.GMapPolygon(poly, "polygons") With {
             .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50,
@@ -249,7 +250,7 @@ Partial Public Class FrmDORVANEXMain
         ' -74.1,4.8 -74.0))')" once the trailing comma is cut.
         Dim q20 As String = " ST_GEOMFROMTEXT('POLYGON(("
         For i = 0 To poly.Count - 1
-            q20 += poly(i).Lat & " " & poly(i).Lng & ","
+            q20 += poly(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & poly(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
         Next i
         q20 = Strings.Left(q20, Len(q20) - 1)
         q20 += "))')"
