@@ -312,7 +312,7 @@ Partial Public Class FrmDORVANEXMain
                                                               " from OUTL Inner Join CR On OUTL.OUTL_ID=CR.TO_OUTL_ID " &
                                                               " Where CR.FR_OUTL_ID=" & Outlet_Clicked &
                                                               " And CR.CONV_RATE <= " & TA_Max_Distance &
-                                                              " ORDER BY CONV_RATE")
+                                                              " And CR.TACTIC_ID=0 ORDER BY CONV_RATE")
                                 End If
                                 Call Draw_Center_Polygon_Hull(DORVANEXMap, True, TradeRow, Utilities.Circle_Overlay,
                                                               "T.A." & "|" & Outlet_Clicked, "")
@@ -359,7 +359,7 @@ Partial Public Class FrmDORVANEXMain
                                                                   " from OUTL Inner Join CR On OUTL.OUTL_ID=CR.TO_OUTL_ID " &
                                                                   " Where CR.FR_OUTL_ID=" & Outlet_Clicked &
                                                                   " And CR.CONV_RATE <= " & TA_Max_Distance &
-                                                                  "  order by CONV_RATE")
+                                                                  " And CR.TACTIC_ID=0 order by CONV_RATE")
                                     End If
                                 End If
 
@@ -405,9 +405,12 @@ Partial Public Class FrmDORVANEXMain
                                     ' Every summary query starts with "1 As Row" and the label
                                     ' fields, so NameID values must be valid column expressions
                                     ' against OUTL and the joined VVSR_TAC. Distances here are
-                                    ' measured from the first row of TradeRow.
+                                    ' measured from the clicked outlet, using the active
+                                    ' tactic's copy of it when there is one.
+                                    Dim DTCentre As DataTable = BD.queryDataTable("Select laty_num, lonx_num From (Select outl_id, laty_num, lonx_num From OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Utilities.Active_TACTIC_ID & ") " &
+                                        " UNION Select outl_id, laty_num, lonx_num From OUTL_TAC Where TACTIC_ID = " & Utilities.Active_TACTIC_ID & ") As TB1 Where OUTL_ID=" & Outlet_Clicked)
                                     StrQuery = "Select 1 As Row, " & TRADEAREA_FIELDS & ", GetDistance(" _
-                                                         & TradeRow.Rows(0).Item("laty_num") & ", " & TradeRow.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) " & _
+                                                         & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) " & _
                                                          " As Dist " & _
                                                          " from OUTL where " & _
                                                               " ST_CONTAINS((Select AREAS.BOUNDS From AREAS where OUTL_ID=" &
@@ -419,17 +422,17 @@ Partial Public Class FrmDORVANEXMain
                                         ' outlets ordered by distance. They are joined to base
                                         ' VVSR_TAC figures (tactic 0) for the active product.
                                         StrQuery = "Select 1 as Row, " & TRADEAREA_FIELDS & ", GetDistance(" _
-                                                         & TradeRow.Rows(0).Item("laty_num") & ", " & TradeRow.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " & _
+                                                         & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " & _
                                                           " As Dist " & _
                                                           " FROM OUTL LEFT join VVSR_TAC on (OUTL.OUTL_ID=VVSR_TAC.OUTL_ID " & _
                                                           " And VVSR_TAC.Ref_Prod=" & Utilities.Active_Product & " And VVSR_TAC.Tactic_ID=0) " & _
-                                                          " where(GetDistance(" & TradeRow.Rows(0).Item("laty_num") & ", " & TradeRow.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < "
+                                                          " where(GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < "
                                         If mTAUnit <> "KM" Then
                                             StrQuery = StrQuery & My.Settings.TA_Distance & ") " &
-                                                " Order by GetDistance(" & TradeRow.Rows(0).Item("laty_num") & ", " & TradeRow.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
+                                                " Order by GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
                                         Else
                                             StrQuery = StrQuery & (My.Settings.TA_Distance / 1.609344) & ") " &
-                                                " Order by GetDistance(" & TradeRow.Rows(0).Item("laty_num") & ", " & TradeRow.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
+                                                " Order by GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
                                         End If
 
                                         tbOUTLET = queryDataTable(StrQuery)
@@ -449,15 +452,11 @@ Partial Public Class FrmDORVANEXMain
                                                                  " And (CR.TACTIC_ID=0 Or CR.TACTIC_ID=" & Utilities.Active_TACTIC_ID &
                                                                  ") ORDER BY CONV_RATE")
                                     ElseIf Utilities.Active_TACTIC_ID = 0 Then
-                                        ' With no active tactic, the summary gets the fixed
-                                        ' columns of the routing query instead of the OUTL_LABEL
-                                        ' fields.
-                                        tbOUTLET = queryDataTable("Select CR.FR_OUTL_ID, CR.TO_OUTL_ID,OUTL_NAME, " &
-                                                                  "CR.CONV_RATE, OUTL.LATY_NUM, OUTL.LONX_NUM " &
+                                        tbOUTLET = queryDataTable("Select 1 as Row, " & TRADEAREA_FIELDS & ", CR.CONV_RATE " &
                                                                   " from OUTL Inner Join CR On OUTL.OUTL_ID=CR.TO_OUTL_ID " &
                                                                   " Where CR.FR_OUTL_ID=" & Outlet_Clicked &
                                                                   " And CR.CONV_RATE <= " & TA_Max_Distance &
-                                                                  " ORDER BY CONV_RATE")
+                                                                  " And CR.TACTIC_ID=0 ORDER BY CONV_RATE")
                                     End If
                                 Else
                                     If Utilities.Active_TACTIC_ID > 0 Then
@@ -649,21 +648,18 @@ Partial Public Class FrmDORVANEXMain
                         Dim House_Hold_inc As String = ""
                         Dim DemographicColor As Color
                         For x As Integer = 0 To tbDemographics.Rows.Count - 1
-                            ' Income bands are: below 2 grey, 3 to 5 blue, 6 to 8 yellow, 9 to 11
-                            ' orange, above 11 red. A value of exactly 2, or one between bands
-                            ' such as 5.5, matches no branch. It keeps the previous row's label
-                            ' and colour, which on the first row are "" and Color.Empty.
-                            If tbDemographics.Rows(x)("MED_HH_INC_AMT") < 2 Then
+                            ' Income bands are: below 3 grey, 3 to below 6 blue, 6 to below 9
+                            ' yellow, 9 to 11 orange, above 11 red.
+                            If tbDemographics.Rows(x)("MED_HH_INC_AMT") < 3 Then
                                 House_Hold_inc = "Bajo Ext."
                                 DemographicColor = Color.Gray
-                            ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") >= 3 And tbDemographics.Rows(x)("MED_HH_INC_AMT") <= 5 Then
+                            ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") < 6 Then
                                 House_Hold_inc = "Bajo"
                                 DemographicColor = Color.Blue
-                            ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") >= 6 And
-                                tbDemographics.Rows(x)("MED_HH_INC_AMT") <= 8 Then
+                            ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") < 9 Then
                                 DemographicColor = Color.Yellow
                                 House_Hold_inc = "Medio"
-                            ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") >= 9 And tbDemographics.Rows(x)("MED_HH_INC_AMT") <= 11 Then
+                            ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") <= 11 Then
                                 DemographicColor = Color.Orange
                                 House_Hold_inc = "Medio Alto"
                             ElseIf tbDemographics.Rows(x)("MED_HH_INC_AMT") > 11 Then
@@ -919,7 +915,7 @@ Partial Public Class FrmDORVANEXMain
                     Call Utilities.Recalc_Dist1(TS_LBL_STATUS, DORVANEXMap)
                     DORVANEXMap.Refresh()
                 End If
-            ElseIf Str(0).ToString.ToUpper = "POLYGON_VERTICE" Or Str(0) Like "%POLYGON%" Then
+            ElseIf Str(0).ToString.ToUpper = "POLYGON_VERTICE" Or Str(0) Like "*POLYGON*" Then
                 ' Vertices are removed only while a polygon is being drawn. The polygon is
                 ' regenerated from the remaining markers, and currentMarker is cleared so the
                 ' removed vertex is not reused.
