@@ -73,7 +73,7 @@ Partial Public Class FrmDORVANEXMain
             ' compares like axes.
             Dim SQLCadena As String = "Select DMD_ID From  " &
                                              "(Select DMD_ID " &
-                                             " From D  where  ST_CONTAINS( ST_GEOMFROMTEXT('POLYGON(  (" & latlng_(0).Lat & " " & latlng_(0).Lng & " , " & latlng_(1).Lat & " " & latlng_(1).Lng & " , " & latlng_(2).Lat & " " & latlng_(2).Lng & " , " & latlng_(3).Lat & " " & latlng_(3).Lng & " , " & latlng_(0).Lat & " " & latlng_(0).Lng & ")   )'), point( LATY_NUM, LONX_NUM))  ) As C"
+                                             " From D  where  ST_CONTAINS( ST_GEOMFROMTEXT('POLYGON(  (" & latlng_(0).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & latlng_(0).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & latlng_(1).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & latlng_(1).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & latlng_(2).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & latlng_(2).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & latlng_(3).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & latlng_(3).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & latlng_(0).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & latlng_(0).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")   )'), point( LATY_NUM, LONX_NUM))  ) As C"
 
 
             Dim Dtt As DataTable = BD.queryDataTable(SQLCadena)
