@@ -180,7 +180,7 @@ Partial Public Module Utilities
         Dim transparencia As Integer
         str = ""
         For pntInd As Integer = 0 To poly_pnts.Count - 1
-            str &= poly_pnts(pntInd).Lat & " " & poly_pnts(pntInd).Lng & " , "
+            str &= poly_pnts(pntInd).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & poly_pnts(pntInd).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , "
         Next
         ' Drops the last ", " of the trailing " , ", so the ring ends with "lng ".
         str = Left(str, Len(str) - 2)
@@ -299,11 +299,11 @@ Partial Public Module Utilities
 
         strSQL = "Select DMD_ID, DMD_TXT, AUTO_CNT, MED_HH_INC_AMT, POPULATION_CNT, HSEHLD_CNT, COORDS " &
                 " From D_POLYGONS   where  " &
-                " ST_CONTAINS( ST_GEOMFROMTEXT('POLYGON(  (" & MyPoints.Item(0).Lat & " " & MyPoints.Item(0).Lng & " , " &
-                MyPoints.Item(1).Lat & " " & MyPoints.Item(1).Lng & " , " &
-                 MyPoints.Item(2).Lat & " " & MyPoints.Item(2).Lng & " , " &
-                  MyPoints.Item(3).Lat & " " & MyPoints.Item(3).Lng & " , " &
-                  MyPoints.Item(0).Lat & " " & MyPoints.Item(0).Lng & ")   )'), point( LATY_NUM, LONX_NUM)); "
+                " ST_CONTAINS( ST_GEOMFROMTEXT('POLYGON(  (" & MyPoints.Item(0).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & MyPoints.Item(0).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " &
+                MyPoints.Item(1).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & MyPoints.Item(1).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " &
+                 MyPoints.Item(2).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & MyPoints.Item(2).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " &
+                  MyPoints.Item(3).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & MyPoints.Item(3).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " &
+                  MyPoints.Item(0).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & MyPoints.Item(0).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")   )'), point( LATY_NUM, LONX_NUM)); "
 
         tb = queryDataTable(strSQL)
         If tb Is Nothing Then
