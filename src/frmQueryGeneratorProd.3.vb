@@ -155,7 +155,7 @@ Partial Public Class frmQueryGeneratorProd
     End Sub
     Private Sub DataGridView1_CurrentCellDirtyStateChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.CurrentCellDirtyStateChanged
         Try
-            If DataGridView1.Columns(DataGridView1.CurrentCellAddress.X).Name = "Select" Then
+            If DataGridView1.Columns(DataGridView1.CurrentCellAddress.X).Name = "Selected_Item" Then
                 Dim chkcell As DataGridViewCheckBoxCell = CType(Me.DataGridView1.CurrentRow.Cells(Me.DataGridView1.CurrentCellAddress.X), DataGridViewCheckBoxCell)
                 If DataGridView1.IsCurrentCellDirty Then
                     ' Committing right away makes the checkbox Value show the new state at once
