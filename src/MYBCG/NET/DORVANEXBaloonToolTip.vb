@@ -58,6 +58,7 @@ Namespace MYBCG.NET
             End Using
 
             g.DrawString(Marker.ToolTipText, font, Foreground, rect, Format)
+            font.Dispose()
 
             Dim gp = New GraphicsPath()
 
