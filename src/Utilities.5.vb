@@ -126,19 +126,19 @@ Partial Public Module Utilities
             End If
 
             ' Zero or missing volume gives black_small whatever the metric. Otherwise bands are
-            ' half-open: below Range4 is blue, and Range1 or above is red.
+            ' half-open, upper limit inclusive as in the legend: Range4 or below is blue, above Range1 red.
             For j = 0 To MDF.Rows.Count - 1
                 If NZ(MDF.Rows(j).Item(FieldVol), 0) = 0 Then
                     mnColor = "black_small"
-                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) < Range4 Then
+                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) <= Range4 Then
                     mnColor = "blue"
-                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) >= Range4 And NZ(MDF.Rows(j).Item(VarField), 0) < Range3 Then
+                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) > Range4 And NZ(MDF.Rows(j).Item(VarField), 0) <= Range3 Then
                     mnColor = "green"
 
-                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) >= Range3 And NZ(MDF.Rows(j).Item(VarField), 0) < Range2 Then
+                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) > Range3 And NZ(MDF.Rows(j).Item(VarField), 0) <= Range2 Then
                     mnColor = "yellow"
 
-                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) >= Range2 And NZ(MDF.Rows(j).Item(VarField), 0) < Range1 Then
+                ElseIf NZ(MDF.Rows(j).Item(VarField), 0) > Range2 And NZ(MDF.Rows(j).Item(VarField), 0) <= Range1 Then
                     mnColor = "orange"
                 Else
 
