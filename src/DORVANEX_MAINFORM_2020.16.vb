@@ -162,7 +162,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Else
                     ' This overwrites Photos_Dir itself, so later rows and any later code use the
                     ' local folder.
-                    Photos_Dir = My.Settings.LOCAL_PHOTOS_DIR
+                    If My.Settings.LOCAL_PHOTOS_DIR <> "" Then Photos_Dir = My.Settings.LOCAL_PHOTOS_DIR
                     ' The front photo counts as present if any of A, B or C exists. The web path
                     ' checks only A.
                     If Not System.IO.File.Exists(Photos_Dir + drow.Item("OUTL_ID").ToString + "A.JPG") Then
@@ -1267,7 +1267,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Else
                     ' This overwrites the shared Utilities.Photos_Dir with the local folder, so
                     ' later rows and any other code reading it see the local path from here on.
-                    Utilities.Photos_Dir = My.Settings.LOCAL_PHOTOS_DIR
+                    If My.Settings.LOCAL_PHOTOS_DIR <> "" Then Utilities.Photos_Dir = My.Settings.LOCAL_PHOTOS_DIR
                     ' "sin Foto" is written only when none of the A, B and C pictures exist. Any
                     ' one of them counts as a front photo. The web branch checks only A.
                     If File.Exists(Utilities.Photos_Dir + r1("OUTL_ID").ToString + "A.JPG") = False Then
