@@ -189,7 +189,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' While a DataTable is being bound, Text and SelectedValue can briefly hold the row object
         ' instead of the value. Those events are ignored.
         If cbo_ACTIVEPROD.ComboBox.Text = "System.Data.DataRowView" Then Exit Sub
-        If cbo_ACTIVEPROD.ComboBox.SelectedValue.ToString = "System.Data.DataRowView" Then Exit Sub
+        If cbo_ACTIVEPROD.ComboBox.SelectedValue Is Nothing OrElse cbo_ACTIVEPROD.ComboBox.SelectedValue.ToString = "System.Data.DataRowView" Then Exit Sub
 
         ' Only a positive product ID switches the active product.
         If CType(cbo_ACTIVEPROD.ComboBox.SelectedValue, Integer) > 0 Then
@@ -199,7 +199,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
             If Active_TACTIC_ID > 0 Then
-                TS_TXT_ACTIVE_CASE.Text = CStr(BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Active_TACTIC_ID).Rows(0)(0))
+                Dim rstact As DataTable = BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Active_TACTIC_ID)
+                If rstact.Rows.Count > 0 Then
+                    TS_TXT_ACTIVE_CASE.Text = CStr(rstact.Rows(0)(0))
+                Else
+                    TS_TXT_ACTIVE_CASE.Text = "BASE CASE"
+                End If
             Else
                 TS_TXT_ACTIVE_CASE.Text = "BASE Case"
             End If
