@@ -80,7 +80,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                    & "and MED_HH_INC_AMT>0 and DMD_ID<>'" & MySqlHelper.EscapeString(Demographic_ToEstimate) & "';")
 
 
-        BD.QueryUpdate("Update D Set MED_HH_INC_AMT=" & suma.Rows(0)(0) & ", HSEHLD_CNT=" & suma.Rows(0)(1) & ", POpulation_CNT=" & suma.Rows(0)(2) & ", AUTO_CNT=" & suma.Rows(0)(3) & " Where DMD_ID='" & MySqlHelper.EscapeString(Demographic_ToEstimate) & "';")
+        If Not IsDBNull(suma.Rows(0)(0)) Then
+            BD.QueryUpdate("Update D Set MED_HH_INC_AMT=" & suma.Rows(0)(0) & ", HSEHLD_CNT=" & suma.Rows(0)(1) & ", POpulation_CNT=" & suma.Rows(0)(2) & ", AUTO_CNT=" & suma.Rows(0)(3) & " Where DMD_ID='" & MySqlHelper.EscapeString(Demographic_ToEstimate) & "';")
+        End If
     End Sub
 
     Private Sub ChangesToRectangleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangesToRectangleToolStripMenuItem.Click
@@ -148,7 +150,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     ' AUTO_CNT expression sees the new HSEHLD_CNT. Example: HSEHLD_CNT set to 200
                     ' with factor 6 gives auto 4 and median 0.93, so 186 + 4*RAND() rounds to
                     ' 186–190. RAND() is drawn per statement, so areas differ.
-                    QUERY = "Update D Set MED_HH_INC_AMT=" & data_medians.Rows(0)("MED_HH_INC_AMT") & ", HSEHLD_CNT=" & data_medians.Rows(0)("HSEHLD_CNT") & ", POpulation_CNT=" & data_medians.Rows(0)("Population_CNT") & ", AUTO_CNT=ROUND(" & auto & "* RAND() + HSEHLD_CNT*" & median(data_medians.Rows(0)("MED_HH_INC_AMT")) & ")" & " Where DMD_ID='" & MySqlHelper.EscapeString(sp(1)) & "';"
+                    QUERY = "Update D Set MED_HH_INC_AMT=" & data_medians.Rows(0)("MED_HH_INC_AMT") & ", HSEHLD_CNT=" & data_medians.Rows(0)("HSEHLD_CNT") & ", POpulation_CNT=" & data_medians.Rows(0)("Population_CNT") & ", AUTO_CNT=ROUND(" & auto & "* RAND() + HSEHLD_CNT*" & median(data_medians.Rows(0)("MED_HH_INC_AMT")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")" & " Where DMD_ID='" & MySqlHelper.EscapeString(sp(1)) & "';"
 
                     BD.QueryUpdate(QUERY)
 
