@@ -84,6 +84,7 @@ Public Class NewStreet_View
         ' The previous outlet is the largest ID below the current one. When there is none, NZ
         ' turns the null Max into 0.
         Dim idP As Integer = NZ(BD.QueryView("select Max(OUTL_ID) from OUTL Where OUTL_ID<" & _OUTLID & "  Order by OUTL_ID;").Rows(0)(0), 0)
+        If idP = 0 Then Return
         _OUTLID = idP
         Dim dtO As DataTable = BD.queryDataTable("select LATY_NUM, LONX_NUM from OUTL Where OUTL_ID=" & _OUTLID & " ;")
 
@@ -104,6 +105,7 @@ Public Class NewStreet_View
     Private Sub NextToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NextToolStripMenuItem.Click
         ' The next outlet is the smallest ID above the current one, or 0 when there is none.
         Dim idO As Integer = NZ(BD.QueryView("select Min(OUTL_ID) from OUTL Where OUTL_ID>" & _OUTLID & " Order by OUTL_ID;").Rows(0)(0), 0)
+        If idO = 0 Then Return
         _OUTLID = idO
         Dim dtO As DataTable = BD.queryDataTable("select LATY_NUM, LONX_NUM from OUTL Where OUTL_ID=" & _OUTLID & " ;")
 
