@@ -13,9 +13,8 @@ Public Class frmViewPicturesByQuery
         Try
             Dim asset As String
 
-            ' Photos_Dir, not ImageURL, decides between web and disk; a Photos_Dir shorter than
-            ' four characters throws here and the call returns False.
-            If Utilities.Photos_Dir.Substring(0, 4).ToUpper = "HTTP" Then
+            ' Photos_Dir, not ImageURL, decides between web and disk.
+            If Utilities.Photos_Dir.ToUpper.StartsWith("HTTP") Then
                 asset = Trim(ImageURL)
                 Dim wc As WebClient = New WebClient()
                 Dim bts() As Byte = wc.DownloadData(asset)
