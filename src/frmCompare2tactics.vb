@@ -804,7 +804,7 @@ Public Class frmCompare2tactics
             ' Vertices are stored in polygon order, numbered from 1.
             Dim seqnum As Integer = 1
             For Each latlng As GMap.NET.PointLatLng In poly
-                BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & seqnum & "," & latlng.Lat & "," & latlng.Lng & "," & maxNum & ")")
+                BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & seqnum & "," & latlng.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & latlng.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & maxNum & ")")
                 seqnum += 1
             Next
 
