@@ -48,12 +48,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         Dim i As Integer = 1
         For Each pntll In poly
-            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & i & "," & pntll.Lat & "," & pntll.Lng & "," & NEWID & ")")
+            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & i & "," & pntll.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & pntll.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & NEWID & ")")
             i = i + 1
         Next
 
         Dim query As String = "SET group_concat_max_len=4294967295;  " & _
-                            "SET @ID=" & NEWID & "; Update AREAS  Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) ) " & _
+                            "SET @ID=" & NEWID & "; Update AREAS  Set Bounds=( Select   ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY seqNum) ,'))' ) ) " & _
                             " From(AREAS_COORDINATES)  Where(AREA_ID = @ID)  Group by  AREAS_COORDINATES.AREA_ID) " & _
                             " where AREA_ID=@ID;"
         BD.ExecuteQuerytAlter(query)
