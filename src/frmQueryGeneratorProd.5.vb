@@ -384,7 +384,7 @@ Partial Public Class frmQueryGeneratorProd
 
             ' Searching resumes just after the current match. Recursion goes one level deeper per
             ' match found.
-            FindAll(Start + Rich_txtbox.SelectionLength, SearchText, Rich_txtbox)
+            FindAll(Start + SearchText.Length, SearchText, Rich_txtbox)
         End If
 
     End Sub
