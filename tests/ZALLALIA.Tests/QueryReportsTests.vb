@@ -461,6 +461,14 @@ Public Class NewQueryMoreTests
     End Sub
 
     <Fact>
+    Public Sub AreaQueryTypingInTheFromBoxRestylesTheSelectBoxAndGoesOn()
+        Dim f = AreaQuery()
+        f.Select_str_RT.Text = "'NQ' as Tag, OUTL_NAME"
+        f.FROM_STR_RT.Text = "OUTL " ' re-colours the SELECT box's quotes last
+        Assert.Equal(2, CInt(GetType(frmQueryGeneratorProd).GetField("_Occurences", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+    End Sub
+
+    <Fact>
     Public Sub NewSiteSearchWritesTheTacticAndOutletScriptsForTheTickedRows()
         Utilities.ApplicationEmpresaUser = "DORVANEX"
         Dim keep = ZALLALIA.My.MySettings.Default.SettingPermissFolder
