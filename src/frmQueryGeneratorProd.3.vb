@@ -259,13 +259,13 @@ Partial Public Class frmQueryGeneratorProd
             ' This insert is positional, so QUERIES must keep its columns in this order: ID, name,
             ' select, from, where, order_by, group_by, SET_VARS, having.
             Dim newQueryStr As String = "insert into QUERIES values(" & newID & ",""" & MySqlHelper.EscapeString(NewName) & """," &
-                    Chr(34) & MySqlHelper.EscapeString(Select_str_RT.Text.Replace(Chr(34), "'")) & Chr(34) & "," &
-                    Chr(34) & MySqlHelper.EscapeString(FROM_STR_RT.Text.Replace(Chr(34), "'")) & Chr(34) & "," &
-                    Chr(34) & MySqlHelper.EscapeString(Where_str.Text.Replace(Chr(34), "'")) & Chr(34) & "," &
-                    Chr(34) & MySqlHelper.EscapeString(Orderby_str.Text.Replace(Chr(34), "'")) & Chr(34) & "," &
-                    Chr(34) & MySqlHelper.EscapeString(Groupby_str.Text.Replace(Chr(34), "'")) & Chr(34) & "," &
-                    Chr(34) & MySqlHelper.EscapeString(SET_VAR_TXT.Text.Replace(Chr(34), "'")) & Chr(34) & "," &
-                    Chr(34) & MySqlHelper.EscapeString(having_Str.Text.Replace(Chr(34), "'")) & Chr(34) &
+                    Chr(34) & MySqlHelper.EscapeString(Select_str_RT.Text) & Chr(34) & "," &
+                    Chr(34) & MySqlHelper.EscapeString(FROM_STR_RT.Text) & Chr(34) & "," &
+                    Chr(34) & MySqlHelper.EscapeString(Where_str.Text) & Chr(34) & "," &
+                    Chr(34) & MySqlHelper.EscapeString(Orderby_str.Text) & Chr(34) & "," &
+                    Chr(34) & MySqlHelper.EscapeString(Groupby_str.Text) & Chr(34) & "," &
+                    Chr(34) & MySqlHelper.EscapeString(SET_VAR_TXT.Text) & Chr(34) & "," &
+                    Chr(34) & MySqlHelper.EscapeString(having_Str.Text) & Chr(34) &
                      ")"
 
             BD.QueryInsert(newQueryStr)
