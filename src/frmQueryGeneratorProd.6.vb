@@ -174,7 +174,7 @@ Partial Public Class frmQueryGeneratorProd
                     ' Only the first selected row with a non-empty address is geocoded. Exit Sub
                     ' then returns before "Search concluded", so that text shows only when no such
                     ' row exists.
-                    If dataGridRow.Cells("Address").Value.Length <> 0 Then
+                    If Convert.ToString(dataGridRow.Cells("Address").Value).Length <> 0 Then
                         Dim pResult As String = Geocode.GetLatLon(dataGridRow.Cells("Address").Value)
                         ' The result is parsed as "lat,lon" with a dot decimal point. Any other
                         ' shape throws and goes to the message box.
@@ -263,9 +263,9 @@ Partial Public Class frmQueryGeneratorProd
                     ' is divided by 1609.344 and rounded to 3 places, so 5000 gives 3.107. IIf
                     ' evaluates both branches, so the division always runs.
                     BD.QueryUpdate("Update HIGHWAY_OUTL " & "SET HIGHWAY_OUTL.DISTANCE_PREV =" &
-                    IIf(My.Settings.TA_UNIT = "KM",
+                    Convert.ToString(IIf(My.Settings.TA_UNIT = "KM",
                     direction.DistanceValue,
-                    DORVANEXRound(direction.DistanceValue / 1609.344, 3)).ToString & " Where OUTL_ID=" & dt.Rows(I).Item("OUTL_ID") & "; ")
+                    DORVANEXRound(direction.DistanceValue / 1609.344, 3)), CultureInfo.InvariantCulture) & " Where OUTL_ID=" & dt.Rows(I).Item("OUTL_ID") & "; ")
                 End If
 
 
