@@ -55,6 +55,8 @@ Partial Public Class frmQueryGeneratorProd
 
         Catch ex As Exception
             MsgBox("Something Is Not Right: " & ex.Message)
+        Finally
+            conn.Close()
         End Try
     End Sub
 
