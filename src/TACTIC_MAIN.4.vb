@@ -255,7 +255,7 @@ Partial Public Class TACTIC_MAIN
 
 
                         ' LEVEL 2
-                        For Each _level2 As DataRow In dtLevel2.Select("level1='" & _level1.Item("Level1") & "'", "Level2")
+                        For Each _level2 As DataRow In dtLevel2.Select("level1='" & _level1.Item("Level1").ToString().Replace("'", "''") & "'", "Level2")
 
                             Dim treeNodeAdv2 As New TreeNodeAdv(_level2.Item("Level2").ToString)
                             With treeNodeAdv2
@@ -270,7 +270,7 @@ Partial Public Class TACTIC_MAIN
                             treeNodeAdv1.Nodes.Add(treeNodeAdv2)
 
                             'LEVEL 3
-                            For Each _leve3 As DataRow In dt_TacList.Select("level1='" & _level2.Item("Level1") & "' and level2='" & _level2.Item("Level2") & "'")
+                            For Each _leve3 As DataRow In dt_TacList.Select("level1='" & _level2.Item("Level1").ToString().Replace("'", "''") & "' and level2='" & _level2.Item("Level2").ToString().Replace("'", "''") & "'")
                                 Dim treeNodeAdv3 As New TreeNodeAdv(_leve3.Item("TACTIC_DESC").ToString)
                                 With treeNodeAdv3
                                     .Tag = _leve3.Item("TACTIC_ID")
