@@ -277,7 +277,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
             End With
             root.Nodes.Add(My_Node)
 
-            Dim DR_LEVEL2() = dt_polygons_level2.Select("level1='" & RW.Item("Level1") & "'")
+            Dim DR_LEVEL2() = dt_polygons_level2.Select("level1='" & RW.Item("Level1").ToString.Replace("'", "''") & "'")
             For k = 0 To DR_LEVEL2.Length - 1
                 Dim FOLDER_rw As DataRow = DR_LEVEL2(k)
                 Dim Mnode As New Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv(FOLDER_rw("Level2").ToString)
@@ -288,7 +288,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
                     .Height = 30
                 End With
                 My_Node.Nodes.Add(Mnode)
-                Dim DR_LEVEL3() = dt_Areas.Select("level1='" & FOLDER_rw.Item("Level1") & "' and level2='" & FOLDER_rw("Level2") & "'")
+                Dim DR_LEVEL3() = dt_Areas.Select("level1='" & FOLDER_rw.Item("Level1").ToString.Replace("'", "''") & "' and level2='" & FOLDER_rw("Level2").ToString.Replace("'", "''") & "'")
 
 
                 For i = 0 To DR_LEVEL3.Length - 1
@@ -406,7 +406,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
 
                         End With
 
-                        Dim DR_LEVEL2() = dt_polygons_level2.Select("level1='" & RW.Item("Level1") & "'")
+                        Dim DR_LEVEL2() = dt_polygons_level2.Select("level1='" & RW.Item("Level1").ToString.Replace("'", "''") & "'")
                         For k = 0 To DR_LEVEL2.Length - 1
                             Dim FOLDER_rw As DataRow = DR_LEVEL2(k)
                             Dim Mnode2 As New Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv(FOLDER_rw("Level2").ToString)
@@ -417,7 +417,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
                                 .Height = 30
                             End With
 
-                            Dim DR_LEVEL3() = dt_Areas.Select("level1='" & FOLDER_rw.Item("Level1") & "' and level2='" & FOLDER_rw("Level2") & "'")
+                            Dim DR_LEVEL3() = dt_Areas.Select("level1='" & FOLDER_rw.Item("Level1").ToString.Replace("'", "''") & "' and level2='" & FOLDER_rw("Level2").ToString.Replace("'", "''") & "'")
 
                             For i = 0 To DR_LEVEL3.Length - 1
                                 Dim dr As DataRow = DR_LEVEL3(i)
