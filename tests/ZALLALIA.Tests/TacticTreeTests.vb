@@ -250,6 +250,16 @@ Public Class TacticTreeTests
     End Sub
 
     <Fact>
+    Public Sub TacticTreeListsATacticInAFolderNamedWithAnApostrophe()
+        BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, UserID) values (7191, 'TT quote main', 'O''Neil', 'Tests', 1)")
+        Dim f As New TACTIC_MAIN
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Application.DoEvents()
+        Assert.Empty(d.Messages)
+        Assert.Equal("TT quote main", TacNode(f, "7191").Text)
+    End Sub
+
+    <Fact>
     Public Sub OutletIsCopiedIntoAnotherTacticAndItsDistancesFlushed()
         TacData.Tactic(7170, "TT paste src", 7170) : TacData.Tactic(7171, "TT paste dest", 7171)
         BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) values (7171, 7171, 1, 1.5)")
