@@ -392,7 +392,7 @@ Partial Public Class Frm_NewQuery
                 Dim isSelected As Boolean = row.Cells("Selected_Item").Value
 
                 If isSelected Then
-                    If row.Cells("Address").Value.Length <> 0 Then
+                    If Convert.ToString(row.Cells("Address").Value).Length <> 0 Then
                         Dim status As GMap.NET.GeoCoderStatusCode = GMap.NET.GeoCoderStatusCode.UNKNOWN_ERROR
                         Dim pointList As List(Of GMap.NET.PointLatLng) = Nothing
                         Dim esd As String
