@@ -422,7 +422,7 @@ Partial Public Class Frm_NewQuery
             For Each row As DataGridViewRow In DataGridView1.Rows
                 Dim tempBool As Boolean = CType(row.Cells("Selected_Item").Value, Boolean)
                 If tempBool = True Then
-                    If (row.Cells("Address").Value.Length <> 0) Then
+                    If (Convert.ToString(row.Cells("Address").Value).Length <> 0) Then
                         myCoords = Geocode.GetLatLon(row.Cells("Address").Value)
                         myCoordsArray = myCoords.Split(",")
                         CenterMap(Double.Parse(myCoordsArray(0), CultureInfo.InvariantCulture), Double.Parse(myCoordsArray(1), CultureInfo.InvariantCulture))
