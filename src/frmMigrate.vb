@@ -272,7 +272,7 @@ Public Class frmMigrate
                         root.Nodes.Add(treeNodeA1)
 
                         Dim drR As DataRow()
-                        drR = dt_level12.Select("level1='" & row_each_1.Item("Level1") & "'", "Level2")
+                        drR = dt_level12.Select("level1='" & row_each_1.Item("Level1").ToString().Replace("'", "''") & "'", "Level2")
                         Dim DC_level2 As DataRow
                         For Each DC_level2 In drR
                             Dim treeNodeA2 = New TreeNodeAdv(DC_level2.Item("Level2").ToString)
@@ -286,7 +286,7 @@ Public Class frmMigrate
                             treeNodeA1.Nodes.Add(treeNodeA2)
                             ' Tactics under a subfolder keep the order of dt_TacList, which is the
                             ' orderby passed to Load_TREE.
-                            Dim DRT() As DataRow = dt_TacList.Select("level1='" & DC_level2.Item("Level1") & "' and level2='" & DC_level2.Item("Level2") & "'")
+                            Dim DRT() As DataRow = dt_TacList.Select("level1='" & DC_level2.Item("Level1").ToString().Replace("'", "''") & "' and level2='" & DC_level2.Item("Level2").ToString().Replace("'", "''") & "'")
 
                             For Each rowTact In DRT
                                 Dim treeNodeA3 As New TreeNodeAdv(rowTact.Item("TACTIC_DESC").ToString)
