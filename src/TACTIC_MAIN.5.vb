@@ -312,7 +312,7 @@ Partial Public Class TACTIC_MAIN
             rs = BD.QueryView("select * from OUTL_TAC limit 0")
             Dim fields As String = ""
             For Each c As DataColumn In rs.Columns
-                fields += " " + c.ColumnName + ","
+                If c.ColumnName <> "ID" Then fields += " " + c.ColumnName + ","
             Next
             fields = fields.Substring(0, fields.Length - 1).ToUpper
             BD.QueryInsert("Insert Into OUTL_TAC  (" + fields + ") " + " Select " + fields.Replace(" TACTIC_ID,", Local_Active_TACTIC_ID & ",").Replace(" OUTL_ID,", OUTL_Id_Translated & ",") + "  From OUTL_TAC where TACTIC_ID=" & TAC_ID_SOURCE & " And OUTL_ID=" & OUTL_source & ";")
