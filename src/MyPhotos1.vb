@@ -834,9 +834,7 @@ Public Class MyPhotos1
         Try
             Dim answer = MsgBox("Are you sure you want to delete the pic '" & PosLetter & "'? ", MsgBoxStyle.YesNo Or MsgBoxStyle.DefaultButton2, " DELETE ")
             If answer = MsgBoxResult.Yes Then
-                ' Substring(0, 4) throws when Photos_Loc_Dir is shorter than four characters, and
-                ' the catch reports that as a message.
-                If Photos_Loc_Dir.Substring(0, 4).ToUpper = "HTTP" Then
+                If Photos_Loc_Dir.ToUpper.StartsWith("HTTP") Then
                     Dim myFTPserver As String = "ftp://photos.example"
 
                     Dim FTPSITE As New Utility.FTP.FTPclient(myFTPserver, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
