@@ -70,9 +70,8 @@ Public Class frmPhotoLayoutEdit
     Public Function LoadWebImageToPictureBox(ByRef pb As PictureBox, ByVal ImageURL As String) As Boolean
         Try
 
-            ' A prefix of "HTTP" means download; anything else is read as a file path. A directory
-            ' shorter than four characters throws, which is caught and returns False.
-            If Photos_Loc_Dir.Substring(0, 4).ToUpper = "HTTP" Then
+            ' A prefix of "HTTP" means download; anything else is read as a file path.
+            If Photos_Loc_Dir.ToUpper.StartsWith("HTTP") Then
                 Dim url As String = Trim(ImageURL)
                 Dim wc As New System.Net.WebClient
                 Dim MyStrem As New MemoryStream(wc.DownloadData(url))
