@@ -116,7 +116,7 @@ Public Class frmPhotoLayoutShow
         Dim result As Boolean
         Try
             ' The protocol is chosen from the folder setting, not from ImageURL.
-            If Photos_Loc_Dir.Substring(0, 4).ToUpper = "HTTP" Then 'protocolo http
+            If Photos_Loc_Dir.ToUpper.StartsWith("HTTP") Then 'protocolo http
                 Dim stream As IO.MemoryStream
                 Dim Webclient As Net.WebClient
 
