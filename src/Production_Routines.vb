@@ -85,8 +85,7 @@ Module Production_Routines
 
                 L = L & ",	 " & NZ(requestDR("Municipio").ToString, 0)
                 L = L & ",	 " & NZ(requestDR("TipoOper"), 0)
-                ' Substring(0, 4) throws if PHOTO_DIR is shorter than four characters.
-                If PHOTO_DIR.Substring(0, 4).ToUpper = "HTTP" Then
+                If PHOTO_DIR.ToUpper.StartsWith("HTTP") Then
                     ' The photo is <OUTL_ID>A.JPG and the form is <OUTL_ID>L.JPG, so outlet 125 is
                     ' checked as 125A.JPG and 125L.JPG.
                     If ExistWebPic(PHOTO_DIR & "\" & requestDR("OUTL_ID").ToString & "A.JPG") = False Then
