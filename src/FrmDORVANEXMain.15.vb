@@ -102,7 +102,12 @@ Partial Public Class FrmDORVANEXMain
             ' base-case markers are loaded.
             If Utilities.Active_TACTIC_ID > 0 Then
 
-                TS_TXT_ACTIVE_CASE.Text = BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Utilities.Active_TACTIC_ID).Rows(0)(0)
+                Dim rstact As DataTable = BD.QueryView("Select TACTIC_DESC from TACTIC Where Tactic_ID= " & Utilities.Active_TACTIC_ID)
+                If rstact.Rows.Count > 0 Then
+                    TS_TXT_ACTIVE_CASE.Text = rstact.Rows(0)(0)
+                Else
+                    TS_TXT_ACTIVE_CASE.Text = "BASE CASE"
+                End If
                 Utilities.Visualize_Markers(Utilities.Active_Product, tbAutoComplete, _cboOutlets, ImageList1, , Utilities.Active_TACTIC_ID)
 
             Else
