@@ -61,7 +61,7 @@ Public Class ThemesMigrateTests
         f.Close()
     End Sub
 
-    ' Delete answered No keeps the template (and says "Select a cell").
+    ' Delete answered No keeps the template and says nothing more (issue 38: "Select a cell" is for no selected row).
     <Fact>
     Public Sub TemplateDeleteAnsweredNoKeepsIt()
         Templates()
@@ -69,7 +69,7 @@ Public Class ThemesMigrateTests
         Dialogs.Run(AddressOf f.Show)
         f.GeneralBindingSource.Position = Rows(f.dgvTemplates, "Template_Name").IndexOf("h6 tpl A")
         Dim d = Dialogs.Run(AddressOf f.Delete, answer:=DialogResult.No)
-        Assert.Equal({" youu want to delete it? ", "Select a cell"}, d.Messages)
+        Assert.Equal({" youu want to delete it? "}, d.Messages)
         Assert.Equal(1L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATES WHERE template_id = 7600")))
         f.Close()
     End Sub
