@@ -97,6 +97,22 @@ Public Class ThemesMigrateTests
         t.Close()
     End Sub
 
+    ' Issue 38: a Modify save with a rule row whose field is empty stops before the stored rules are deleted.
+    <Fact>
+    Public Sub TemplateSaveWithAnEmptyFieldKeepsItsRules()
+        Templates()
+        Dim f As New FrmEntTemplates With {.Text = "Modify Template"}
+        f.CargarDatos(0, New DataGridView, 7600, "h6 tpl A", False, True, "")
+        f.Show()
+        Dim t = CType(f.dgvAccess.DataSource, DataTable), r = t.NewRow()
+        r("field") = ""
+        t.Rows.InsertAt(r, 0)
+        Dim d = Dialogs.Run(Sub() f.Save())
+        f.Close()
+        Assert.Equal({"you can't leave the field empty"}, d.Messages)
+        Assert.Equal("P1_VOL", Convert.ToString(AreasData.Scalar("SELECT GROUP_CONCAT(field) FROM TEMPLATE_ALTER WHERE Template_ID = 7600")))
+    End Sub
+
     ' FrmTemplates.Copy: "Copy Template" saves a new template holding the source's rules; the source is untouched.
     <Fact>
     Public Sub TemplateIsCopiedWithItsRules()
