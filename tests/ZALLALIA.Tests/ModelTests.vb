@@ -116,6 +116,31 @@ Public Class ModelTests
         Assert.All(rows, Sub(r) Assert.InRange(CDbl(r(1)), 0.85 * CDbl(r(0)), 1.15 * CDbl(r(0))))
     End Sub
 
+    ' Closure impact, one source after another (MKT version 8): source 9001 (curve 1, limit 4) gives 1000 to neighbour 9002,
+    ' capped at 40; 9003 has no neighbour and keeps its own 500; 9004 (curve 5: limit 12) reaches 9005 at 4.5.
+    <Fact>
+    Public Sub ClosureImpactStartsEachSourceAfresh()
+        Dim keepVersion = Utilities.Version1
+        Utilities.Version1 = 8
+        Try
+            For Each v In {"9001, 1, 1000, 0", "9002, 0, 100, 100", "9003, 5, 500, 0", "9004, 5, 300, 0", "9005, 0, 10000, 10000"}
+                Dim f = v.Split(","c)
+                BD.QueryInsert("INSERT INTO VVSR_PROCESSING (OUTL_ID, Ref_Prod, TACTIC_ID, Tac_Type, CALC_VOL, Survey_VOL) VALUES (" & f(0) & ", 1, 605, " & If(CInt(f(1)) > 0, 1, 0) & ", " & f(2) & ", " & f(3) & ")")
+                If CInt(f(1)) > 0 Then BD.QueryInsert("INSERT INTO OUTL_TAC (OUTL_ID, TACTIC_ID, P1_CI_CURVE) VALUES (" & f(0) & ", 605, " & f(1) & ")")
+            Next
+            BD.QueryInsert("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE) VALUES (9001, 9002, 605, 1), (9004, 9005, 605, 4.5)")
+            Dim d = Dialogs.Run(Sub() Cierre.Competitive_Impact_V5_Fuels(605, New ToolStripProgressBar, New ToolStripLabel))
+            Assert.Empty(d.Messages)
+            Assert.Equal(-40.0, Value("SELECT CI_9001 FROM VVSR_PROCESSING WHERE OUTL_ID=9002"))
+            Assert.Equal(500.0, Value("SELECT CI_9003 FROM VVSR_PROCESSING WHERE OUTL_ID=9003"))
+            Assert.Equal(-300.0, Value("SELECT CI_9004 FROM VVSR_PROCESSING WHERE OUTL_ID=9005"))
+        Finally
+            Utilities.Version1 = keepVersion
+            BD.QueryUpdate("DELETE FROM VVSR_PROCESSING WHERE TACTIC_ID=605")
+            BD.ConsultWithOutAlerts("ALTER TABLE VVSR_PROCESSING DROP COLUMN IF EXISTS CI_9001, DROP COLUMN IF EXISTS CI_9003, DROP COLUMN IF EXISTS CI_9004, ADD COLUMN IF NOT EXISTS `CI_` DOUBLE NULL DEFAULT 0 AFTER Ref_Prod")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TacticZeroIsRefused()
         Dim d = Dialogs.Run(Sub() Assert.False(Modelo.Run_INI_Convenience_ratings(New Form, New ToolStripProgressBar, New ToolStripStatusLabel, 0, False, 0, "English")))
