@@ -372,6 +372,16 @@ Public Class CoreTests
         Assert.Empty(d.Messages)
     End Sub
 
+    ' Local server setup (root, empty password): a select with a user variable, as the JP thematic map runs.
+    <Fact>
+    Public Sub UserVariablesWorkWithAnEmptyPassword()
+        Market.UseUsers()
+        Dim dt As DataTable = Nothing
+        Dim d = Dialogs.Run(Sub() dt = BD.queryDataTable("SELECT @n := 1 AS n"))
+        Assert.Empty(d.Messages)
+        Assert.Equal(1, dt.Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub SyncLocalToOnlineOnTheSameServer()
         Market.UseDemo()
