@@ -715,14 +715,24 @@ Public Class FRM_Trade_AREA_VV
 
     End Sub
 
+    Private Function FilaPromedios() As Integer
+        ' Sorting can move the averages row, so it is located by the label set in Populate_Grid.
+        For Each Fila As DataGridViewRow In DataGridView1.Rows
+            If "Averages".Equals(Fila.Cells("Brand").Value) Then Return Fila.Index
+        Next
+        Return DataGridView1.Rows.Count - 1
+    End Function
+
     ''' <summary>
     ''' This reapplies row numbers and colours after a header click, whose automatic column sort
-    ''' reorders the rows. Errors here are dropped without a message.
+    ''' reorders the rows; the averages row is found by its Brand label, wherever the sort put it.
+    ''' Errors here are dropped without a message.
     ''' </summary>
     Private Sub DataGridView1_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
 
         Try
 
+            Dim AvIdx As Integer = FilaPromedios()
 
             If Entornos.SelectedIndex = 0 Then
 
@@ -769,13 +779,14 @@ Public Class FRM_Trade_AREA_VV
                 MyDataGridView.Columns(18).HeaderCell.Style.ForeColor = System.Drawing.Color.White
                 MyDataGridView.Columns(18).ToolTipText = "operation"
 
-                For j As Integer = 0 To MyDataGridView.Rows.Count() - 2
+                For j As Integer = 0 To MyDataGridView.Rows.Count() - 1
 
-                    MyDataGridView.Rows(j).Cells(0).Value = j + 1
+                    If j <> AvIdx Then MyDataGridView.Rows(j).Cells(0).Value = If(j < AvIdx, j + 1, j)
                 Next
 
                 For i As Integer = 6 To 10
-                    For j As Integer = 0 To MyDataGridView.RowCount() - 2
+                    For j As Integer = 0 To MyDataGridView.RowCount() - 1
+                        If j = AvIdx Then Continue For
 
                         If IsNumeric(MyDataGridView.Item(i, j).Value) Then
 
@@ -794,9 +805,9 @@ Public Class FRM_Trade_AREA_VV
 
                         If IsNumeric(MyDataGridView.Item(i, j).Value) AndAlso i <> MyDataGridView.ColumnCount() - 1 Then
 
-                            If NZ(MyDataGridView.Item(i, j).Value, 0) < NZ(MyDataGridView.Item(i, MyDataGridView.Rows.Count() - 1).Value, 0) Then
+                            If NZ(MyDataGridView.Item(i, j).Value, 0) < NZ(MyDataGridView.Item(i, AvIdx).Value, 0) Then
                                 MyDataGridView.Item(i, j).Style.ForeColor = System.Drawing.Color.Red
-                            ElseIf NZ(MyDataGridView.Item(i, j).Value, 0) > NZ(MyDataGridView.Item(i, MyDataGridView.Rows.Count() - 1).Value, 0) Then
+                            ElseIf NZ(MyDataGridView.Item(i, j).Value, 0) > NZ(MyDataGridView.Item(i, AvIdx).Value, 0) Then
                                 MyDataGridView.Item(i, j).Style.ForeColor = System.Drawing.Color.Blue
                             Else
                                 MyDataGridView.Item(i, j).Style.ForeColor = System.Drawing.Color.Black
@@ -808,23 +819,23 @@ Public Class FRM_Trade_AREA_VV
             Else
                 Dim MyDataGridView As DataGridView = DataGridView1
 
-                For j As Integer = 0 To MyDataGridView.Rows.Count() - 2
+                For j As Integer = 0 To MyDataGridView.Rows.Count() - 1
 
-                    MyDataGridView.Rows(j).Cells(0).Value = j + 1
+                    If j <> AvIdx Then MyDataGridView.Rows(j).Cells(0).Value = If(j < AvIdx, j + 1, j)
                 Next
                 For i As Integer = 6 To MyDataGridView.ColumnCount() - 1
                     For j As Integer = 0 To MyDataGridView.RowCount() - 1
 
                         If IsNumeric(MyDataGridView.Item(i, j).Value) AndAlso i <> MyDataGridView.ColumnCount() - 1 Then
 
-                            If NZ(MyDataGridView.Item(i, j).Value, 0) < NZ(MyDataGridView.Item(i, MyDataGridView.Rows.Count() - 1).Value, 0) Then
+                            If NZ(MyDataGridView.Item(i, j).Value, 0) < NZ(MyDataGridView.Item(i, AvIdx).Value, 0) Then
                                 If IndiceI = 3 And i > 6 Then
                                     MyDataGridView.Item(i, j).Style.ForeColor = System.Drawing.Color.Blue
                                 Else
                                     MyDataGridView.Item(i, j).Style.ForeColor = System.Drawing.Color.Red
                                 End If
 
-                            ElseIf NZ(MyDataGridView.Item(i, j).Value, 0) > NZ(MyDataGridView.Item(i, MyDataGridView.Rows.Count() - 1).Value, 0) Then
+                            ElseIf NZ(MyDataGridView.Item(i, j).Value, 0) > NZ(MyDataGridView.Item(i, AvIdx).Value, 0) Then
                                 If IndiceI = 3 And i > 6 Then
                                     MyDataGridView.Item(i, j).Style.ForeColor = System.Drawing.Color.Red
                                 Else
