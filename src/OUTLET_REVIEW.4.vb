@@ -85,7 +85,7 @@ Partial Public Class OUTLET_REVIEW
                        " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID.ToString & " ) " &
                        " WHERE(VVSR_TAC.Calc_Vol > 0)   " &
                        " And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID.ToString & " " &
-                       " AND CR." & myZone_Txt & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) &
+                       " AND CR." & myZone_Txt & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) &
                        "    And CR.FR_OUTL_ID=" & myOutlID.ToString & " " &
                        " AND REF_PROD =" & cbo_Product.SelectedValue.ToString &
                        " Union " & " SELECT '" & TA_NAME_Sql & "' As ID,  Round(Avg(VVSR_TAC.LOC_VOL),0) AS `Vol Ubic`, " &
@@ -106,7 +106,7 @@ Partial Public Class OUTLET_REVIEW
                        " 0 as Dist , -1 as Rank, ref_prod, OUTL_NAME, 'NADA1',GET_LK(TYPE_OF_OPERATION, 1,'TYPE_OF_OPERATION') as Type_of_operation   " &
                        " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID " &
                        "AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID & " ) " &
-                       " WHERE(VVSR_TAC.Calc_Vol > 0)   AND CR." & myZone_Txt & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) &
+                       " WHERE(VVSR_TAC.Calc_Vol > 0)   AND CR." & myZone_Txt & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) &
                        " And CR.FR_OUTL_ID=" & myOutlID.ToString & " AND REF_PROD =" & cbo_Product.SelectedValue.ToString & " And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID.ToString & ") tab1 " &
                        " inner join  PRODS ON PRODS.ref_prod=tab1.ref_prod  order by tab1.rank "
 
