@@ -29,9 +29,9 @@ Module Geocode
                 ' A row is updated only when a point came back with status OK. Other rows keep a
                 ' null laty_num, so the next run selects them again.
                 If status = GMap.NET.GeoCoderStatusCode.OK Then
-                    Dim Lat As Double = Double.Parse(CStr(pos.Value.Lat), Globalization.CultureInfo.InvariantCulture)
-                    Dim Lon As Double = Double.Parse(CStr(pos.Value.Lng), Globalization.CultureInfo.InvariantCulture)
-                    BD.QueryUpdate("update OUTL set  laty_num =" & Lat & ", lonx_num=" & Lon & " where outl_id=" & dtOut.Rows(r)("outl_id"))
+                    Dim Lat As Double = pos.Value.Lat
+                    Dim Lon As Double = pos.Value.Lng
+                    BD.QueryUpdate("update OUTL set  laty_num =" & Lat.ToString(Globalization.CultureInfo.InvariantCulture) & ", lonx_num=" & Lon.ToString(Globalization.CultureInfo.InvariantCulture) & " where outl_id=" & dtOut.Rows(r)("outl_id"))
                 End If
             End If
         Next
@@ -123,7 +123,7 @@ Module Geocode
     ''' result.
     ''' </summary>
     Public Function GetLatLon(addr As String) As String
-        Dim req As String = "https://maps.googleapis.com/maps/api/geocode/xml?address=" + addr + "" + "&key=YOUR_GOOGLE_API_KEY"
+        Dim req As String = "https://maps.googleapis.com/maps/api/geocode/xml?address=" + Uri.EscapeDataString(addr) + "" + "&key=YOUR_GOOGLE_API_KEY"
         Dim urlRequest As System.Net.WebRequest = System.Net.WebRequest.Create(req)
 
         ' HttpWebRequest throws WebException for 4xx and 5xx replies, so those reach the caller as
@@ -159,8 +159,10 @@ Module Geocode
         ' Holds up to 15 points per address; the i < 15 check below keeps the index inside these
         ' arrays.
         Dim latitude(14), longitude(14) As Double
-        For e As Integer = 0 To 20
+        For e As Integer = 0 To Math.Min(20, dt_zero_geo.Rows.Count - 1)
             Dim address As String = dt_zero_geo.Rows(e)("Address").ToString
+            Array.Clear(latitude, 0, latitude.Length)
+            Array.Clear(longitude, 0, longitude.Length)
             Try
                 If address.ToString.Length <> 0 Then
                     Dim status As GMap.NET.GeoCoderStatusCode = GMap.NET.GeoCoderStatusCode.Unknow
@@ -198,25 +200,30 @@ Module Geocode
                                 objectsMark.Markers.Add(markern)
                             Else
                                 Dim markern As GMap.NET.WindowsForms.Markers.GMarkerGoogle
-                                markern = New GMap.NET.WindowsForms.Markers.GMarkerGoogle(New GMap.NET.PointLatLng(latitude(0), longitude(0)), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green)
+                                markern = New GMap.NET.WindowsForms.Markers.GMarkerGoogle(New GMap.NET.PointLatLng(p.Lat, p.Lng), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green)
                                 markern.ToolTipText = label
                                 objectsMark.Markers.Add(markern)
                             End If
                             i += 1
                         Next
+                        BD.QueryUpdate("Update sicom_dorvanex set LATY_NUM=" & latitude(0) & ", LONX_NUM=" & longitude(0) & " Where sicom_dorvanex.sicom_dorvanex_id=" & dt_zero_geo.Rows(e)("sicom_dorvanex_id").ToString)
                     Else
                         ' Falls back to the Google XML geocoder when neither provider gave usable
                         ' points.
                         Dim latlon As String = GetLatLon(address)
-                        Dim latlist() As String = latlon.Split(",")
-                        myMap.Position = New GMap.NET.PointLatLng(latlist(0), latlist(1))
-                        Dim markern As GMap.NET.WindowsForms.Markers.GMarkerGoogle
-                        markern = New GMap.NET.WindowsForms.Markers.GMarkerGoogle(New GMap.NET.PointLatLng(latlist(0), latlist(1)), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green)
-                        markern.ToolTipText = address
-                        objectsMark.Markers.Add(markern)
+                        If latlon IsNot Nothing Then
+                            Dim latlist() As String = latlon.Split(",")
+                            myMap.Position = New GMap.NET.PointLatLng(latlist(0), latlist(1))
+                            Dim markern As GMap.NET.WindowsForms.Markers.GMarkerGoogle
+                            markern = New GMap.NET.WindowsForms.Markers.GMarkerGoogle(New GMap.NET.PointLatLng(latlist(0), latlist(1)), GMap.NET.WindowsForms.Markers.GMarkerGoogleType.green)
+                            markern.ToolTipText = address
+                            objectsMark.Markers.Add(markern)
+                            latitude(0) = Double.Parse(latlist(0), Globalization.CultureInfo.InvariantCulture)
+                            longitude(0) = Double.Parse(latlist(1), Globalization.CultureInfo.InvariantCulture)
+                            BD.QueryUpdate("Update sicom_dorvanex set LATY_NUM=" & latitude(0) & ", LONX_NUM=" & longitude(0) & " Where sicom_dorvanex.sicom_dorvanex_id=" & dt_zero_geo.Rows(e)("sicom_dorvanex_id").ToString)
+                        End If
                     End If
                 End If
-                BD.QueryUpdate("Update sicom_dorvanex set LATY_NUM=" & latitude(0) & ", LONX_NUM=" & longitude(0) & "Where sicom_dorvanex.sicom_dorvanex_id=" & dt_zero_geo.Rows(e)("sicom_dorvanex_id").ToString)
             Catch ex As Exception
                 ' An error is shown for the current station and the loop goes on with the next
                 ' one.
@@ -229,7 +236,7 @@ Module Geocode
     ''' Returns (0, 0) when the HERE response has no DisplayPosition.
     ''' </summary>
     Public Function Geocode_with_Here(search_Add As String) As GMap.NET.PointLatLng
-        Dim jdat As String = "https://geocoder.api.here.com/6.2/geocode.json?searchtext=" & search_Add & "&app_id=YOUR_HERE_APP_ID&app_code=YOUR_HERE_APP_CODE&gen=9"
+        Dim jdat As String = "https://geocoder.api.here.com/6.2/geocode.json?searchtext=" & Uri.EscapeDataString(search_Add) & "&app_id=YOUR_HERE_APP_ID&app_code=YOUR_HERE_APP_CODE&gen=9"
         Dim myReader As StreamReader
         Dim Status1 As String = vbNullString
         Dim myHttpWebRequest As System.Net.HttpWebRequest = System.Net.WebRequest.Create(jdat)
