@@ -22,15 +22,19 @@ Public Class GmapMarkerWithLabel
     Public Overrides Sub OnRender(g As Graphics)
         If innerMarker IsNot Nothing Then
             innerMarker.OnRender(g)
+            g.DrawString(myCaption, font, Brushes.Black, New PointF(0, innerMarker.Size.Height))
         End If
-
-        g.DrawString(myCaption, font, Brushes.Black, New PointF(0, innerMarker.Size.Height))
     End Sub
 
     Public Overrides Sub Dispose()
         If innerMarker IsNot Nothing Then
             innerMarker.Dispose()
             innerMarker = Nothing
+        End If
+
+        If font IsNot Nothing Then
+            font.Dispose()
+            font = Nothing
         End If
 
         MyBase.Dispose()
