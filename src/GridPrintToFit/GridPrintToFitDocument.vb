@@ -22,11 +22,10 @@ Namespace GridPrintToFit
         End Sub
 
         Protected Overrides Sub OnPrintPage(ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
-            ' Tells the print controller to ask for another page after this one.
-            ev.HasMorePages = True
             ' Pages of 35 rows each, plus one, truncated by Int; 70 rows gives 70 / 35 + 1 = 3.
             Total_Pages = Int(_grid.Model.RowCount / 35 + 1)
-            For i As Integer = 0 To 2
+            ' Each page draws only the 35-row block for the current page number.
+            For i As Integer = PageNo To PageNo
                 ' Pass i measures the heights of the 35-row block that starts at row i * 35.
                 Dim h As Integer = _grid.Model.RowHeights.GetTotal(i * 35, 35 * (i + 1))
                 Dim w As Integer = _grid.Model.ColWidths.GetTotal(0, _grid.Model.ColCount)
@@ -56,11 +55,13 @@ Namespace GridPrintToFit
                     r.Width = r.Height * mf
                 End If
                 g.DrawImage(bmp, r, rf, GraphicsUnit.Point)
+                bmp.Dispose()
 
                 Dim XACTLOGO As Image = TryCast(Image.FromFile(Utilities.Logos_Dir & "DORVANEX1.BMP"), Bitmap)
                 Dim sizeXact As SizeF = XACTLOGO.Size
                 Dim pointXact As New PointF(ev.PageBounds.Width - sizeXact.Width - 50, 5)
                 ev.Graphics.DrawImage(XACTLOGO, pointXact)
+                XACTLOGO.Dispose()
 
                 'We will define StringAlignment to center 
                 Dim sf As New StringFormat()
@@ -68,7 +69,10 @@ Namespace GridPrintToFit
 
                 sf.LineAlignment = StringAlignment.Center
                 'Print the string first part
-                ev.Graphics.DrawString(_Title, New Font(34, 1), Brushes.Black, New RectangleF(0, 0, 1000, 50), sf)
+                Dim titleFont As New Font(34, 1)
+                ev.Graphics.DrawString(_Title, titleFont, Brushes.Black, New RectangleF(0, 0, 1000, 50), sf)
+                titleFont.Dispose()
+                sf.Dispose()
 
 
                 Dim brush As Brush = Brushes.Gray
@@ -77,9 +81,15 @@ Namespace GridPrintToFit
                 sf2.Alignment = StringAlignment.Near
                 sf2.LineAlignment = StringAlignment.Near
                 'Print the string first part
-                ev.Graphics.DrawString("Contoso Planning Ltd.", companyFont, brush, New RectangleF(0, 0, 500, 47), sf)
+                ev.Graphics.DrawString("Contoso Planning Ltd.", companyFont, brush, New RectangleF(0, 0, 500, 47), sf2)
+                companyFont.Dispose()
+                sf2.Dispose()
 
             Next
+            PageNo += 1
+            ' Tells the print controller whether to ask for another page after this one.
+            ev.HasMorePages = PageNo < Total_Pages
+            If Not ev.HasMorePages Then PageNo = 0
         End Sub
 
     End Class
