@@ -271,7 +271,7 @@ Public Module Honduras_Var
                     BD.QueryUpdate("Update VVSR set Fac_Scr =" & FacilityScore & ", Merch_SCR=" & MerchScore _
                                & ", Price_SCR=" & PriceScore & ", Traffic_SCR=" & TrafficScore & ", " _
                                & "Survey_Vol=" & drVarScr("P1_VOL") _
-                               & ", Br_Name=" & """" & Replace(drVarScr("P1_BR_NAME").ToString(), """", """""") & """" & " where ((OUTL_ID=" _
+                               & ", Br_Name=" & """" & Replace(Replace(drVarScr("P1_BR_NAME").ToString(), "\", "\\"), """", """""") & """" & " where ((OUTL_ID=" _
                                & drVarScr("OUTL_ID") & ") And (Ref_Prod=1));")
                 Catch ex As Exception
                     ' An error on one outlet shows a dialog and the loop goes on with the next
@@ -317,7 +317,7 @@ Public Module Honduras_Var
                     'Actualizamos en la Tabla Visitas Entrevistador los Scores calculados
                     BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & FacilityScore & ", Merch_SCR=" & MerchScore _
                                & ", Price_SCR=" & PriceScore & ", Traffic_SCR=" & TrafficScore & ", " _
-                               & "Survey_Vol=" & drVarScr("P1_VOL") _
+                               & "Survey_Vol=" & IIf(IsDBNull(drVarScr("P1_VOL")), "NULL", drVarScr("P1_VOL")) _
                                & ", Br_Name=" & """" & Replace(drVarScr("P1_BR_NAME").ToString(), """", """""") & """" & " where ((OUTL_ID=" _
                                & drVarScr("OUTL_ID") & ") And (Ref_Prod=1) And (TACTIC_ID=" & MyTacticID & "));")
                 Catch ex As Exception
