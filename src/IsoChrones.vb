@@ -25,13 +25,14 @@ Public Class IsoChrones
             Dim receiveStream As Stream = response.GetResponseStream()
             Dim encode As Encoding = System.Text.Encoding.GetEncoding("utf-8")
             Dim sr As New StreamReader(receiveStream, encode)
+            Dim str As String = ""
+            Try
             Console.WriteLine(vbLf & vbCr & "Response stream received")
             ' The array holds 257 chars; each read fills at most 256.
             Dim read(256) As [Char]
             ' Read 256 charcters at a time.
             Dim count As Integer = sr.Read(read, 0, 256)
             Console.WriteLine("HTML..." & vbLf & vbCr)
-            Dim str As String = ""
             While count > 0
                 Dim tempString As New [String](read, 0, count)
                 str = str + tempString
@@ -40,10 +41,12 @@ Public Class IsoChrones
             End While
 
             Console.WriteLine("")
+            Finally
             ' Release the resources of stream object.
             sr.Close()
             ' Release the resources of response object.
             response.Close()
+            End Try
             Dim str2 As String()
             str2 = str.Trim().Split(New [Char]() {"["c})
             Dim str3 As String()
