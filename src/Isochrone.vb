@@ -17,10 +17,10 @@ Module Isochrone
         Dim Isodist As String
         Lat = Laty
         lon = Lonx
-        Isodist = CStr(dist)
+        Isodist = dist.ToString(Globalization.CultureInfo.InvariantCulture)
         ' %3B and %2C are URL-encoded ";" and ",", as HERE expects in the mode and start values.
         start = "https://isoline.route.api.here.com/routing/7.2/calculateisoline.json?mode=" &
-                    "shortest%3Bcar&traffic:disabled&start=geo!" & Lat & "%2C" & lon & "&rangetype=distance&range=" & Isodist.ToString &
+                    "shortest%3Bcar%3Btraffic:disabled&start=geo!" & Lat.ToString(Globalization.CultureInfo.InvariantCulture) & "%2C" & lon.ToString(Globalization.CultureInfo.InvariantCulture) & "&rangetype=distance&range=" & Isodist.ToString &
                             "&app_id=YOUR_HERE_APP_ID&app_code=YOUR_HERE_APP_CODE"
         ' The centre marker is added before the request, so it stays on the map even if the
         ' request throws.
@@ -31,7 +31,9 @@ Module Isochrone
         Dim myHttpWebResponse As System.Net.HttpWebResponse = myHttpWebRequest.GetResponse
         myReader = New StreamReader(myHttpWebResponse.GetResponseStream)
         Dim jsonResultNoRoot = myReader.ReadToEnd
-        jsonResultNoRoot = "{ 'root': " & jsonResultNoRoot
+        myReader.Close()
+        myHttpWebResponse.Close()
+        jsonResultNoRoot = "{ 'root': " & jsonResultNoRoot & "}"
         Dim doc As XmlDocument = JsonConvert.DeserializeXmlNode(jsonResultNoRoot)
         Dim root As XmlElement = doc.DocumentElement
         Dim nodes As XmlNodeList = root.GetElementsByTagName("shape")
