@@ -134,6 +134,6 @@ Public Module Jenks_ClassificationMethod
         Next
 
         'Display the results
-        MsgBox(classStart(0) & " -- " & classStart(1) & " -- " & classStart(2) & " -- " & classStart(3))
+        MsgBox(classStart(0) & " -- " & classStart(1) & " -- " & classStart(2) & " -- " & classStart(3) & " -- " & classStart(4))
     End Sub
 End Module

@@ -296,7 +296,7 @@ Public Class CoreTests
         BD.QueryInsert("insert into VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, CALC_VOL) values (9451, 0, 1, 1000000), (9452, 0, 1, 3000000), (9453, 0, 1, 6000000), (9454, 0, 1, 10000000), (9455, 0, 1, 15000000)")
         Try
             Dim d = Dialogs.Run(Sub() Jenks_ClassificationMethod.CreateNatBreaks(Jenks_ClassificationMethod.moRawGaps, "CALC_VOL"))
-            Assert.Equal({"1000000 -- 3000000 -- 6000000 -- 10000000"}, d.Messages)
+            Assert.Equal({"1000000 -- 3000000 -- 6000000 -- 10000000 -- 15000000"}, d.Messages)
             d = Dialogs.Run(Sub() Jenks_ClassificationMethod.CreateNatBreaks(Jenks_ClassificationMethod.moJenks, "CALC_VOL"))
             Assert.Equal({"Jenks not yet supported."}, d.Messages)
         Finally
