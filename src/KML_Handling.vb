@@ -16,6 +16,7 @@ Module KML_Handling
         ' one. FileMode.Create replaces the file from any earlier run.
         Dim fs As New FileStream(My.Settings.SettingPermissFolder & "DORVANEX_Custom_kml.kml", FileMode.Create, FileAccess.Write)
         Dim sw As New StreamWriter(fs, System.Text.Encoding.UTF8)
+        Try
 
 
         ' The header, with every Style, must be written before any Placemark, and the closing tags
@@ -134,10 +135,10 @@ Module KML_Handling
             End Select
 
             str = "     <Placemark>" & vbCrLf & _
-"     <name>" & dr(0).ToString.Replace("&", "And") & "/" & dr(1) & "        </name>" & vbCrLf &
+"     <name>" & dr(0).ToString.Replace("&", "And") & "/" & System.Security.SecurityElement.Escape(dr(1).ToString) & "        </name>" & vbCrLf &
             "   <styleUrl> #" & Whichstyle & "</styleUrl>" & vbCrLf & _
 "     <Point>" & vbCrLf & _
-"       <coordinates>" & dr("lonx_num") & "," & dr("laty_num") & ",0</coordinates>" & vbCrLf & _
+"       <coordinates>" & Convert.ToString(dr("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(dr("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates>" & vbCrLf & _
 "     </Point>" & vbCrLf & _
 "   </Placemark>"
             sw.WriteLine(str)
@@ -150,9 +151,11 @@ Module KML_Handling
 
 
 
-        ' Closing the writer flushes its buffer and closes the file stream under it. Without this,
-        ' the end of the file can be missing.
-        sw.Close()
+        Finally
+            ' Closing the writer flushes its buffer and closes the file stream under it. Without this,
+            ' the end of the file can be missing.
+            sw.Close()
+        End Try
         MsgBox("Finished: KML has been successfully created.")
     End Sub
 
@@ -363,7 +366,7 @@ Module KML_Handling
             ' As above, longitude comes before latitude, and the 0 altitude keeps the point on the
             ' ground.
             str = "       <Point>   " & vbCr &
-                "       <coordinates>" & dr("lonx_num") & "," & dr("laty_num") & ",0</coordinates> " & vbCr & _
+                "       <coordinates>" & Convert.ToString(dr("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(dr("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & vbCr & _
                 "     </Point>  " & vbCr & _
                 "   </Placemark>      "
             sw.WriteLine(str)
