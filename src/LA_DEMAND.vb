@@ -60,7 +60,7 @@ Module LA_DEMAND
         End With
 
         Dim vVer As Integer = BD.QueryView("Select VERSION From MKT").Rows(0)(0)
-        Dim vCntryFit As Integer = NZ(BD.QueryView("Select COUNTRY_FIT From MKT").Rows(0)(0), "")
+        Dim vCntryFit As Integer = NZ(BD.QueryView("Select COUNTRY_FIT From MKT").Rows(0)(0), 0)
 
 
         If vVer >= 6 Then
