@@ -135,7 +135,7 @@ Partial Public Module LatinAmerica
                 SFP_CANOPY_SRV = 10
         End Select
         X25 = DSL_SELF_NO_CANOPY_SFP
-        X23 = 10 - SFP_CANOPY_ATTD
+        X23 = 10 - SFP_CANOPY_SRV
         If X23 = 0 Then
             X25 = 0
         Else
