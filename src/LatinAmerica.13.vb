@@ -30,7 +30,7 @@ Partial Module LatinAmerica
     ''' a positive market average, adds one weighted part.
     ''' </summary>
     Private Function Dsl_PriceScore()
-        Dim PrceDspt, DCount As Integer
+        Dim PrceDspt As Integer, DCount As Double
 
         Dim Dsl_AtmDWRS, Dsl_AtmDWRS_TMP, Dsl_Pow
 
