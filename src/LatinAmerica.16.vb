@@ -99,8 +99,8 @@ Partial Module LatinAmerica
         ' cnt sums the weights of every grade the station prices, even one with no market average,
         ' so such a grade shrinks the other grades' share of the 200 scale. If no grade is priced,
         ' cnt stays 0, no block below runs, and the score is 0 without any division.
-        Dim cnt = 0
-        Dim z = 0
+        Dim cnt As Double = 0
+        Dim z As Double = 0
 
         If Attd_Grd1 > 0 Then
             cnt += aP1
@@ -125,8 +125,8 @@ Partial Module LatinAmerica
         ' The same steps repeat for the other five grade and service pairs, each with its own
         ' thresholds and weight.
         If Attd_Grd1 > 0 And A_Grd1_AVG > 0 Then
-            Dim r = 0
-            Dim rp = 0
+            Dim r As Double = 0
+            Dim rp As Double = 0
             ' t is how far the station sits below the market average; a positive t means cheaper
             ' than average.
             Dim t = A_Grd1_AVG - Attd_Grd1
@@ -178,8 +178,8 @@ Partial Module LatinAmerica
             z += rp
         End If
         If Attd_Grd2 > 0 And A_Grd2_AVG > 0 Then
-            Dim r = 0
-            Dim rp = 0
+            Dim r As Double = 0
+            Dim rp As Double = 0
             Dim t = A_Grd2_AVG - Attd_Grd2
             If t < b_r_Hi Then
                 r = 0
@@ -215,8 +215,8 @@ Partial Module LatinAmerica
             z += rp
         End If
         If Attd_Grd3 > 0 And A_Grd3_AVG > 0 Then
-            Dim r = 0
-            Dim rp = 0
+            Dim r As Double = 0
+            Dim rp As Double = 0
             Dim t = A_Grd3_AVG - Attd_Grd3
             If t < c_r_Hi Then
                 r = 0
@@ -253,8 +253,8 @@ Partial Module LatinAmerica
         End If
 
         If SELF_Grd1 > 0 And S_Grd1_AVG > 0 Then
-            Dim r = 0
-            Dim rp = 0
+            Dim r As Double = 0
+            Dim rp As Double = 0
             Dim t = S_Grd1_AVG - SELF_Grd1
             If t < d_r_Hi Then
                 r = 0
@@ -290,8 +290,8 @@ Partial Module LatinAmerica
             z += rp
         End If
         If SELF_Grd2 > 0 And S_Grd2_AVG > 0 Then
-            Dim r = 0
-            Dim rp = 0
+            Dim r As Double = 0
+            Dim rp As Double = 0
             Dim t = S_Grd2_AVG - SELF_Grd2
             If t < e_r_Hi Then
                 r = 0
@@ -327,8 +327,8 @@ Partial Module LatinAmerica
             z += rp
         End If
         If SELF_Grd3 > 0 And S_Grd3_AVG > 0 Then
-            Dim r = 0
-            Dim rp = 0
+            Dim r As Double = 0
+            Dim rp As Double = 0
             Dim t = S_Grd3_AVG - SELF_Grd3
             If t < f_r_Hi Then
                 r = 0
