@@ -40,7 +40,7 @@ Partial Public Module LatinAmerica
                     ' Backslashes and double quotes in the brand name are doubled so it stays
                     ' inside the double-quoted literal. If no row matches outlet, product and
                     ' tactic, nothing is written.
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES & ", Merch_SCR=" & Pr_VAR_SCR_RES & ", Price_SCR=" & PI_VAR_SCR_RES & ", Traffic_SCR=" & P_VAR_SCR_RES & ", Survey_Vol=" & drVarScr("P1_VOL") & ", Br_Name=""" & drVarScr("P1_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=1) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Merch_SCR=" & Pr_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Price_SCR=" & PI_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Traffic_SCR=" & P_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr("P1_VOL") & ", Br_Name=""" & drVarScr("P1_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=1) AND (TACTIC_ID=" & MyTacticID & "));")
                     P_VAR_SCR_RES = P2VS4_VAR_SCR_Result()
                     Fa_VAR_SCR_RES = limit_Var_Range(P_VAR_SCR_RES)
                     PR_VAR_SCR_RES = P2VS5_VAR_SCR_Result()
@@ -49,7 +49,7 @@ Partial Public Module LatinAmerica
                     PI_VAR_SCR_RES = limit_Var_Range(PI_VAR_SCR_RES)
                     P_VAR_SCR_RES = P2VS7_VAR_SCR_Result()
                     P_VAR_SCR_RES = limit_Var_Range(P_VAR_SCR_RES)
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES & ", Merch_SCR=" & Pr_VAR_SCR_RES & ", Price_SCR=" & PI_VAR_SCR_RES & ", Traffic_SCR=" & P_VAR_SCR_RES & ", Survey_Vol=" & drVarScr("P2_VOL") & ", Br_Name=""" & drVarScr("P2_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=2) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Merch_SCR=" & Pr_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Price_SCR=" & PI_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Traffic_SCR=" & P_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr("P2_VOL") & ", Br_Name=""" & drVarScr("P2_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=2) AND (TACTIC_ID=" & MyTacticID & "));")
                     P_VAR_SCR_RES = P3VS4_VAR_SCR_Result()
                     Fa_VAR_SCR_RES = limit_Var_Range(P_VAR_SCR_RES)
                     PR_VAR_SCR_RES = P3VS5_VAR_SCR_Result()
@@ -58,7 +58,7 @@ Partial Public Module LatinAmerica
                     PI_VAR_SCR_RES = limit_Var_Range(PI_VAR_SCR_RES)
                     P_VAR_SCR_RES = P3VS7_VAR_SCR_Result()
                     P_VAR_SCR_RES = limit_Var_Range(P_VAR_SCR_RES)
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES & ", Merch_SCR=" & Pr_VAR_SCR_RES & ", Price_SCR=" & PI_VAR_SCR_RES & ", Traffic_SCR=" & P_VAR_SCR_RES & ", Survey_Vol=" & drVarScr("P3_VOL") & ", Br_Name=""" & drVarScr("P3_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=3) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Merch_SCR=" & Pr_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Price_SCR=" & PI_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Traffic_SCR=" & P_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr("P3_VOL") & ", Br_Name=""" & drVarScr("P3_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=3) AND (TACTIC_ID=" & MyTacticID & "));")
 
                     P_VAR_SCR_RES = P4VS4_VAR_SCR_Result()
                     Fa_VAR_SCR_RES = limit_Var_Range(P_VAR_SCR_RES)
@@ -68,7 +68,7 @@ Partial Public Module LatinAmerica
                     PI_VAR_SCR_RES = limit_Var_Range(PI_VAR_SCR_RES)
                     P_VAR_SCR_RES = P4VS7_VAR_SCR_Result()
                     P_VAR_SCR_RES = limit_Var_Range(P_VAR_SCR_RES)
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES & ", Merch_SCR=" & Pr_VAR_SCR_RES & ", Price_SCR=" & PI_VAR_SCR_RES & ", Traffic_SCR=" & P_VAR_SCR_RES & ", Survey_Vol=" & drVarScr("P4_VOL") & ", Br_Name=""" & drVarScr("P4_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=4) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & Fa_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Merch_SCR=" & Pr_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Price_SCR=" & PI_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Traffic_SCR=" & P_VAR_SCR_RES.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr("P4_VOL") & ", Br_Name=""" & drVarScr("P4_BR_NAME").ToString().Replace("\", "\\").Replace("""", """""") & """" & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=4) AND (TACTIC_ID=" & MyTacticID & "));")
 
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString, "Calculando variables...")
