@@ -151,6 +151,7 @@ Partial Public Module LatinAmerica
             CST_CIGARRETES = NZ(drVarScr("CST_CIGARRETES"), 0)
             CST_COFFEE = NZ(drVarScr("CST_COFFEE"), 0)
             CST_PROMOTION_RATE = NZ(drVarScr("CST_PROMOTION_RATE"), 0)
+            CST_SANDWICH = 0
             CST_BURGERS = 0
             CST_PIZZA = 0
             CST_HOT_DOGS = 0
@@ -161,8 +162,8 @@ Partial Public Module LatinAmerica
             CST_FF_PREPARED_ONSITE = 0
 
         End If
-        ' Store items are read only from version 17 on. Older records end with these values at
-        ' zero, so the forecast sees no such offering.
+        ' Store items are read only from version 16 on. Records older than version 16 end with
+        ' these values at zero, so the forecast sees no such offering.
         If Version1 >= 17 Then
             CST_HEALTHY_FOODS = NZ(drVarScr("CST_HEALTHY_FOODS"), 0)
             CST_BAKERY = NZ(drVarScr("CST_BAKERY"), 0)
@@ -185,7 +186,7 @@ Partial Public Module LatinAmerica
             CST_UTILITY_PAYMENT = NZ(drVarScr("CST_UTILITY_PAYMENT"), 0)
             CST_FF_PREPARED_ONSITE = NZ(drVarScr("CST_FF_PREPARED_ONSITE"), 0)
 
-        Else
+        ElseIf Version1 <> 16 Then
             ' The variables are shared and outlive one load. Zeroing them here keeps a store item
             ' from a previously loaded newer record from carrying over into an older one.
             CST_HEALTHY_FOODS = 0
