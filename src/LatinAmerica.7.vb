@@ -108,7 +108,11 @@ Partial Public Module LatinAmerica
             ' CNG_Points equals CNG_MKT_Comp inside this block, so both cancel and the result is
             ' 200*(0.05 + (HIDIF-0.5)/6). HIDIF 0 gives about -6.67, 0.5 gives 10, 6.2 gives 200,
             ' and 9.21 gives about 300.
-            HIPRICEPOINTS = ((0.05 * CNG_MKT_Comp) + ((HIDIF - 0.5) * (CNG_MKT_Comp / 6))) * (200 / CNG_Points)
+            If CNG_Points <> 0 Then
+                HIPRICEPOINTS = ((0.05 * CNG_MKT_Comp) + ((HIDIF - 0.5) * (CNG_MKT_Comp / 6))) * (200 / CNG_Points)
+            Else
+                HIPRICEPOINTS = (0.05 + ((HIDIF - 0.5) / 6)) * 200
+            End If
             Comp_Points += HIPRICEPOINTS
         End If
 
