@@ -251,7 +251,7 @@ Partial Public Module LatinAmerica
         ' In version 17 for Honduras the procedure result replaces everything scored so far. The
         ' gondola, quick-service, payment-location and card steps below still apply to it. Other
         ' version 17 countries leave the result unused, and version 18 onward adds it.
-        If Version1 = 17.0 And Country_name.ToUpper = "HONDURAS" Then
+        If Version1 = 17.0 AndAlso If(Country_name, "").ToUpper = "HONDURAS" Then
             Val = ValCstHealth
         ElseIf Version1 >= 18 Then
             Val += ValCstHealth
