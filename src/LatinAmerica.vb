@@ -298,14 +298,13 @@ Partial Public Module LatinAmerica
 
         Catch ex As Exception
             ' The message reads the "outl_id" column, so the row must contain it. If it is
-            ' missing, this line throws from inside the Catch. Scores written before the failure
-            ' are kept. For example, if P1VS6 throws, s(1, 1) and s(1, 2) hold values and s(1, 3)
-            ' and s(1, 4) stay 0.
+            ' missing, this line throws from inside the Catch. After the message the error is
+            ' passed on to the caller, so a partly filled grid is never returned.
             MessageBox.Show(ex.ToString, "Error Calculating Variable Scores :-(...   outl id:" & My_DR_OUTL_TAC("outl_id") & " Product:" & ProdName)
+            Throw
         End Try
 
-        ' The grid is returned even after an error. The caller cannot tell a failed score from a
-        ' real 0.
+        ' The grid is returned only when every score for the product was calculated.
         Return s
 
     End Function
