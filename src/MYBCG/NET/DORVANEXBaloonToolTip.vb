@@ -60,8 +60,6 @@ Namespace MYBCG.NET
             g.DrawString(Marker.ToolTipText, font, Foreground, rect, Format)
             font.Dispose()
 
-            Dim gp = New GraphicsPath()
-
             Dim p As Image = myDORVANEX_Image
 
             If p IsNot Nothing Then
