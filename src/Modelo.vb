@@ -1,4 +1,5 @@
 Imports MySql.Data.MySqlClient
+Imports System.Globalization
 Imports ZALLALIA.Utilities
 Imports ZALLALIA.Class1
 Public Module Modelo
@@ -102,6 +103,7 @@ Public Module Modelo
                 ElseIf Utilities.Model = "JPCST" Or Utilities.Model = "CLSUPER" Then
                     LAWeight = {0, 2.8, 2.8, 1, 2.8, 2.8, 2.8, 2.8}
                 End If
+                Dim BaseLAWeight() As Double = CType(LAWeight.Clone(), Double())
 
                 ' WeightsModified is the exponent on the outlet's own score and Scalings is the
                 ' exponent on the competition sum. For example, FLog = log(fac^1.5 / F_comp^0.5):
@@ -157,7 +159,7 @@ Public Module Modelo
                 ' product keeps the volumes copied from VVSR.
                 Dim IsProd_Modeled(4) As Boolean
                 ErrorStep = "Start processing"
-                If OUTL_TAC.Rows.Count > 0 Then
+                If t_product.Rows.Count > 0 Then
                     For I_prod = 0 To t_product.Rows.Count - 1
                         RC_Product = t_product.Rows(I_prod)("Ref_Prod")
                         'CST_2014_Guidance_Weights
@@ -210,8 +212,8 @@ Public Module Modelo
                                     Sel_VVSR_PROC(0)("BRD_Vol") = 0
                                     Sel_VVSR_PROC(0)("Price_Vol") = 0
                                     Sel_VVSR_PROC(0)("OPer_Vol") = 0
-                                    Sel_VVSR_PROC(0)("Calc_Vol") = 0
                                     Sel_VVSR_PROC(0)("Diff") = -Sel_VVSR_PROC(0)("Calc_Vol")
+                                    Sel_VVSR_PROC(0)("Calc_Vol") = 0
                                 Else
                                     MsgBox("Not able to close OUTLET " & OUTL_TAC.Rows(j)("OUTL_ID") & " Error")
                                 End If
@@ -239,8 +241,8 @@ Public Module Modelo
                                             Sel_VVSR_PROC(0)("BRD_Vol") = 0
                                             Sel_VVSR_PROC(0)("Price_Vol") = 0
                                             Sel_VVSR_PROC(0)("OPer_Vol") = 0
-                                            Sel_VVSR_PROC(0)("Calc_Vol") = 0
                                             Sel_VVSR_PROC(0)("Diff") = -Sel_VVSR_PROC(0)("Calc_Vol")
+                                            Sel_VVSR_PROC(0)("Calc_Vol") = 0
                                         Else
                                             MsgBox("Not able to close OUTLET " & OUTL_TAC.Rows(j)("OUTL_ID") & " Error")
                                         End If
@@ -276,6 +278,7 @@ Public Module Modelo
                                             Sel_VVSR_PROC(0)("PRICE_SCR") = drValueScore(RC_Product, 3)
                                             Sel_VVSR_PROC(0)("Traffic_SCR") = drValueScore(RC_Product, 4)
                                         End If
+                                        If Sel_VVSR_PROC.Length > 0 Then
                                         ' A positive override wins. Otherwise the score keeps its
                                         ' current value, because the fallback selects the same
                                         ' outlet and product row.
@@ -319,6 +322,7 @@ Public Module Modelo
                                                 ' for new units.
                                                 Sel_VVSR_PROC(0)("BC_SCR") = 0.85
                                             End If
+                                        End If
                                         End If
                                         ' Brand, name and operation type change only after the
                                         ' brand lookups above, so those lookups read rows that
@@ -596,7 +600,7 @@ Public Module Modelo
                         Next
 
                     Next 'next product
-                End If 'There are store in the tactic
+                End If 'There are modeled products
 
                 'LAGAS
                 If Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
@@ -619,6 +623,7 @@ Public Module Modelo
                                     Sel_VVSR_PROC = dsVVSR_PROC.Tables(0).Select("OUTL_ID=" & OUTLET.Item("OUTL_ID") & " And Ref_Prod=1")
                                     If Sel_VVSR_PROC.Length > 0 Then
                                         Sel_VVSR_PROC(0)("DMD_SCR") += (TCR.Rows(k)("GAS_DEMAND") / Math.Exp(dist) * Survey_Vol_Prod(1) / MY_Poblation(1)) * 100
+                                        IsProd_Modeled(1) = True
                                     End If
                                 End If
                             Next
@@ -642,6 +647,10 @@ Public Module Modelo
                     For I_prod = 0 To t_product.Rows.Count - 1
                         RC_Product = t_product.Rows(I_prod)("Ref_Prod")
                         If IsProd_Modeled(RC_Product) Then
+                            LAWeight = CType(BaseLAWeight.Clone(), Double())
+                            If RC_Product = 3 And Utilities.Country_name.ToUpper = "MEXICO" Then
+                                LAWeight = {0, 2.8, 2.8, 1, 2.8, 2.8, 2.8, 2.8}
+                            End If
                             mystatusStrip.Text = " Executing: -- " & t_product.Rows(I_prod)("PROD_NAME") & " / " & NAME_TAC
                             Application.DoEvents()
                             If Global_Debug Then Debug.Print(" Ejecutando: " & t_product.Rows(I_prod)("PROD_NAME") & " / " & NAME_TAC)
@@ -701,14 +710,14 @@ Public Module Modelo
                             ' (Tac_Type 3) are never destinations.
                             Sql_Str = " Insert into To_Table (FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, Survey_Vol, f_comp, f_comp2, m_comp, b_comp, d_comp, p_comp, t_comp, P_WT)" &
                             "SELECT CR.fr_outl_id, CR.to_outl_id,if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) as CONV_RATE , VVSR_PROCESSING.Survey_Vol,  " &
-                              " (VVSR_PROCESSING.fac_scr/exp(" & LAWeight(4) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS f_comp, " &
-                              " (100/exp(" & LAWeight(4) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS f_comp2, " &
-                              " (VVSR_PROCESSING.Merch_scr/exp(" & LAWeight(5) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS m_comp, " &
-                              " (VVSR_PROCESSING.BA_scr/exp(" & LAWeight(2) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS b_comp, " &
-                              " (VVSR_PROCESSING.dmd_scr/exp(" & LAWeight(1) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS d_comp, " &
-                              " (VVSR_PROCESSING.PRICE_scr/exp(" & LAWeight(6) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS p_comp, " &
-                              " (VVSR_PROCESSING.Traffic_scr/exp(" & LAWeight(7) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS t_comp, " &
-                              " 1/exp(" & LAWeight(6) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))AS P_WT " &
+                              " (VVSR_PROCESSING.fac_scr/exp(" & SqlNum(LAWeight(4)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS f_comp, " &
+                              " (100/exp(" & SqlNum(LAWeight(4)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS f_comp2, " &
+                              " (VVSR_PROCESSING.Merch_scr/exp(" & SqlNum(LAWeight(5)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS m_comp, " &
+                              " (VVSR_PROCESSING.BA_scr/exp(" & SqlNum(LAWeight(2)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS b_comp, " &
+                              " (VVSR_PROCESSING.dmd_scr/exp(" & SqlNum(LAWeight(1)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS d_comp, " &
+                              " (VVSR_PROCESSING.PRICE_scr/exp(" & SqlNum(LAWeight(6)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS p_comp, " &
+                              " (VVSR_PROCESSING.Traffic_scr/exp(" & SqlNum(LAWeight(7)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))) AS t_comp, " &
+                              " 1/exp(" & SqlNum(LAWeight(6)) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))AS P_WT " &
                               " FROM CR" &
                               " INNER JOIN VVSR_PROCESSING ON VVSR_PROCESSING.OUTL_ID = CR.to_outl_id" &
                               " WHERE ((if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<=" & MaxCRvalue_Y & ") and (if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)>=0) And (Tac_Type<>3)" &
@@ -765,10 +774,10 @@ Public Module Modelo
                 " if(VVSR_PROCESSING.Survey_Vol=0,Log(73),Log(VVSR_PROCESSING.Survey_Vol)) AS VLog, " &
                 " Log(POW(DMD_SCR," & WeightsModified(1) & ")/POW(D_Comp," & Scalings(1) & ")) AS DLog," &
                 " Log(POW(Traffic_scr," & WeightsModified(7) & ")/POW(T_Comp," & Scalings(7) & ")) AS TLog, " &
-                " Log(POW(fac_scr," & WeightsModified(4) & ")/POW(F_Comp," & Scalings(4) & ")) AS FLog, " &
-                " Log(POW(Merch_scr," & WeightsModified(5) & ")/POW((M_Comp)," & Scalings(5) & ")) AS MLog, " &
-                " Log(POW(PRICE_scr," & WeightsModified(6) & ")/POW((p_Comp)," & Scalings(6) & ")) AS PLog, " &
-                " Log(POW(BA_scr," & WeightsModified(2) & ")/POW((B_Comp)," & Scalings(2) & ")) AS BLog, Dmd_scr, Traffic_scr,BA_scr,fac_scr,Merch_scr,PRICE_scr, Oper_scr, Area_SCR, BC_SCR, " &
+                " Log(POW(fac_scr," & SqlNum(WeightsModified(4)) & ")/POW(F_Comp," & SqlNum(Scalings(4)) & ")) AS FLog, " &
+                " Log(POW(Merch_scr," & SqlNum(WeightsModified(5)) & ")/POW((M_Comp)," & SqlNum(Scalings(5)) & ")) AS MLog, " &
+                " Log(POW(PRICE_scr," & SqlNum(WeightsModified(6)) & ")/POW((p_Comp)," & SqlNum(Scalings(6)) & ")) AS PLog, " &
+                " Log(POW(BA_scr," & SqlNum(WeightsModified(2)) & ")/POW((B_Comp)," & SqlNum(Scalings(2)) & ")) AS BLog, Dmd_scr, Traffic_scr,BA_scr,fac_scr,Merch_scr,PRICE_scr, Oper_scr, Area_SCR, BC_SCR, " &
                 " Log(POW(dmd_scr,2)/POW(D_Comp,1)) AS DLogA, Log(POW(Traffic_scr,2)/POW(t_Comp,1)) AS TLogA, f_comp2, VVSR_PROCESSING.LATY_NUM, VVSR_PROCESSING.LONX_NUM FROM VVSR_PROCESSING INNER JOIN X_Comp ON VVSR_PROCESSING.OUTL_ID = X_Comp.OUTL_ID " _
                 & " Where  (VVSR_PROCESSING.Ref_Prod=" & RC_Product & ") and (Tac_Type<>3)  AND (VVSR_PROCESSING.TACTIC_ID=" & MY_TACTIC_ID & ");"
                             If Global_Debug Then Debug.Print(Sql_Str)
@@ -776,10 +785,10 @@ Public Module Modelo
 
                             '******* Modify Them f_comp2, m_comp, b_comp using 100 f_comp_2 values ******* NOVEMBER 2010
                             BD.QueryUpdate("Update Logs set" &
-                            " Tmp_FLog = log(POW(100," & WeightsModified(4) & ")/POW(F_comp2," & Scalings(4) & ")), " &
-                            " Tmp_MLog = log(POW(100," & WeightsModified(5) & ")/POW(100," & Scalings(5) & ")), " &
-                            " Tmp_PLog = log(POW(100," & WeightsModified(6) & ")/POW(100," & Scalings(6) & ")), " &
-                            " Tmp_BLog = log(POW(100," & WeightsModified(2) & ")/POW(100," & Scalings(2) & "));")
+                            " Tmp_FLog = log(POW(100," & SqlNum(WeightsModified(4)) & ")/POW(F_comp2," & SqlNum(Scalings(4)) & ")), " &
+                            " Tmp_MLog = log(POW(100," & SqlNum(WeightsModified(5)) & ")/POW(100," & SqlNum(Scalings(5)) & ")), " &
+                            " Tmp_PLog = log(POW(100," & SqlNum(WeightsModified(6)) & ")/POW(100," & SqlNum(Scalings(6)) & ")), " &
+                            " Tmp_BLog = log(POW(100," & SqlNum(WeightsModified(2)) & ")/POW(100," & SqlNum(Scalings(2)) & "));")
 
                             If Global_Debug Then Debug.Print("Competitive Interaction Ends...: " & DateAndTime.Timer - start)
                             If Not frm.InvokeRequired Then MyProgessBar.Value = 70
@@ -788,7 +797,7 @@ Public Module Modelo
 
                             ' yhat_a = exp(b0 + b1·dlog + b2·tlog + b3·flog + b4·mlog + b5·plog +
                             ' b6·blog), using the column layout of Ajuste_prod.
-                            BD.QueryUpdate("update Logs set yhat_a = Exp(" & Ajuste_prod(RC_Product, 0) & " + (" & Ajuste_prod(RC_Product, 1) & "* dlog) + (" & Ajuste_prod(RC_Product, 7) & "* tlog) + (" & Ajuste_prod(RC_Product, 4) & "* flog) + (" & Ajuste_prod(RC_Product, 5) & " * mlog) + (" & Ajuste_prod(RC_Product, 6) & "* plog) + (" & Ajuste_prod(RC_Product, 2) & " * blog)) where Tac_Type<>3;")
+                            BD.QueryUpdate("update Logs set yhat_a = Exp(" & SqlNum(Ajuste_prod(RC_Product, 0)) & " + (" & SqlNum(Ajuste_prod(RC_Product, 1)) & "* dlog) + (" & SqlNum(Ajuste_prod(RC_Product, 7)) & "* tlog) + (" & SqlNum(Ajuste_prod(RC_Product, 4)) & "* flog) + (" & SqlNum(Ajuste_prod(RC_Product, 5)) & " * mlog) + (" & SqlNum(Ajuste_prod(RC_Product, 6)) & "* plog) + (" & SqlNum(Ajuste_prod(RC_Product, 2)) & " * blog)) where Tac_Type<>3;")
                             Dim DataTable_VVSR_PROC_Aread As New DataTable
                             Sql_Str = "Select * from VVSR_PROCESSING Where (Tac_Type=2) and (Ref_Prod=" & RC_Product & ") AND (TACTIC_ID=" & MY_TACTIC_ID & ");"
                             DataTable_VVSR_PROC_Aread = BD.queryDataTable(Sql_Str)
@@ -801,7 +810,7 @@ Public Module Modelo
                                     DataTable_VVSR_PROC_Area = DataTable_VVSR_PROC_Aread.Rows(z)
                                     Dim Area_Sc As Double = DataTable_VVSR_PROC_Area("AREA_SCR")
                                     If NZ(DataTable_VVSR_PROC_Area("AREA_SCR"), 0) > 0 Then
-                                        BD.QueryUpdate("UPDATE Logs SET area_scr = " & Area_Sc & " where Logs.Site_id=" & DataTable_VVSR_PROC_Area("OUTL_ID") & ";")
+                                        BD.QueryUpdate("UPDATE Logs SET area_scr = " & SqlNum(Area_Sc) & " where Logs.Site_id=" & DataTable_VVSR_PROC_Area("OUTL_ID") & ";")
                                     Else
                                         Entorno.Entorno_SCR(DataTable_VVSR_PROC_Area("OUTL_ID"), RC_Product, DataTable_VVSR_PROC_Area("LATY_NUM"), DataTable_VVSR_PROC_Area("LONX_NUM"))
                                     End If
@@ -816,7 +825,7 @@ Public Module Modelo
 
                             ' yhat_b = (yhat_a × BC)^b8 × (area / 100)^b9. For example, with
                             ' yhat_a 2000, BC 0.85, b8 1, area 81 and b9 0.5: 1700 × 0.9 = 1530.
-                            BD.QueryUpdate("update Logs set yhat_b = Exp((" & OtherEst(RC_Product, 1) & "* elog) + (" & OtherEst(RC_Product, 2) & " * alog)) where yhat_a>0")
+                            BD.QueryUpdate("update Logs set yhat_b = Exp((" & SqlNum(OtherEst(RC_Product, 1)) & "* elog) + (" & SqlNum(OtherEst(RC_Product, 2)) & " * alog)) where yhat_a>0")
                             ' Operation scales the result linearly. With 1530 and an operation
                             ' score of 90 this gives 1377, and an operation score of 100 leaves it
                             ' unchanged.
@@ -832,10 +841,10 @@ Public Module Modelo
                             ' also swaps in the actual price term. Each step therefore adds one
                             ' attribute's effect. Merchandise stays at its reference value in all
                             ' four.
-                            BD.QueryUpdate("update Logs set Loc_vol = Exp(" & Ajuste_prod(RC_Product, 0) & " + (" & Ajuste_prod(RC_Product, 1) & "* dlog) + (" & Ajuste_prod(RC_Product, 7) & "* tlog) + (" & Ajuste_prod(RC_Product, 4) & "* Tmp_FLog) + (" & Ajuste_prod(RC_Product, 5) & " * Tmp_MLog) + (" & Ajuste_prod(RC_Product, 6) & "* Tmp_PLog) + (" & Ajuste_prod(RC_Product, 2) & " * Tmp_BLog)), " &
-                                " FL_vol = Exp(" & Ajuste_prod(RC_Product, 0) & " + (" & Ajuste_prod(RC_Product, 1) & "* dlog) + (" & Ajuste_prod(RC_Product, 7) & "* tlog) + (" & Ajuste_prod(RC_Product, 4) & "* FLog) + (" & Ajuste_prod(RC_Product, 5) & " * Tmp_MLog) + (" & Ajuste_prod(RC_Product, 6) & "* Tmp_PLog) + (" & Ajuste_prod(RC_Product, 2) & " * Tmp_BLog)), " &
-                                " Brd_vol = Exp(" & Ajuste_prod(RC_Product, 0) & " + (" & Ajuste_prod(RC_Product, 1) & "* dlog) + (" & Ajuste_prod(RC_Product, 7) & "* tlog) + (" & Ajuste_prod(RC_Product, 4) & "* FLog) + (" & Ajuste_prod(RC_Product, 5) & " * Tmp_MLog) + (" & Ajuste_prod(RC_Product, 6) & "* Tmp_PLog) + (" & Ajuste_prod(RC_Product, 2) & " * BLog))*BC_SCR, " &
-                                " Price_vol = Exp(" & Ajuste_prod(RC_Product, 0) & " + (" & Ajuste_prod(RC_Product, 1) & "* dlog) + (" & Ajuste_prod(RC_Product, 7) & "* tlog) + (" & Ajuste_prod(RC_Product, 4) & "* FLog) + (" & Ajuste_prod(RC_Product, 5) & " * Tmp_MLog) + (" & Ajuste_prod(RC_Product, 6) & "* PLog) + (" & Ajuste_prod(RC_Product, 2) & " * BLog))*BC_SCR, " &
+                            BD.QueryUpdate("update Logs set Loc_vol = Exp(" & SqlNum(Ajuste_prod(RC_Product, 0)) & " + (" & SqlNum(Ajuste_prod(RC_Product, 1)) & "* dlog) + (" & SqlNum(Ajuste_prod(RC_Product, 7)) & "* tlog) + (" & SqlNum(Ajuste_prod(RC_Product, 4)) & "* Tmp_FLog) + (" & SqlNum(Ajuste_prod(RC_Product, 5)) & " * Tmp_MLog) + (" & SqlNum(Ajuste_prod(RC_Product, 6)) & "* Tmp_PLog) + (" & SqlNum(Ajuste_prod(RC_Product, 2)) & " * Tmp_BLog)), " &
+                                " FL_vol = Exp(" & SqlNum(Ajuste_prod(RC_Product, 0)) & " + (" & SqlNum(Ajuste_prod(RC_Product, 1)) & "* dlog) + (" & SqlNum(Ajuste_prod(RC_Product, 7)) & "* tlog) + (" & SqlNum(Ajuste_prod(RC_Product, 4)) & "* FLog) + (" & SqlNum(Ajuste_prod(RC_Product, 5)) & " * Tmp_MLog) + (" & SqlNum(Ajuste_prod(RC_Product, 6)) & "* Tmp_PLog) + (" & SqlNum(Ajuste_prod(RC_Product, 2)) & " * Tmp_BLog)), " &
+                                " Brd_vol = Exp(" & SqlNum(Ajuste_prod(RC_Product, 0)) & " + (" & SqlNum(Ajuste_prod(RC_Product, 1)) & "* dlog) + (" & SqlNum(Ajuste_prod(RC_Product, 7)) & "* tlog) + (" & SqlNum(Ajuste_prod(RC_Product, 4)) & "* FLog) + (" & SqlNum(Ajuste_prod(RC_Product, 5)) & " * Tmp_MLog) + (" & SqlNum(Ajuste_prod(RC_Product, 6)) & "* Tmp_PLog) + (" & SqlNum(Ajuste_prod(RC_Product, 2)) & " * BLog))*BC_SCR, " &
+                                " Price_vol = Exp(" & SqlNum(Ajuste_prod(RC_Product, 0)) & " + (" & SqlNum(Ajuste_prod(RC_Product, 1)) & "* dlog) + (" & SqlNum(Ajuste_prod(RC_Product, 7)) & "* tlog) + (" & SqlNum(Ajuste_prod(RC_Product, 4)) & "* FLog) + (" & SqlNum(Ajuste_prod(RC_Product, 5)) & " * Tmp_MLog) + (" & SqlNum(Ajuste_prod(RC_Product, 6)) & "* PLog) + (" & SqlNum(Ajuste_prod(RC_Product, 2)) & " * BLog))*BC_SCR, " &
                                 " Oper_vol =yhat_b")
                             If erroresCount > 0 Then
                                 GoTo ExitProcess
@@ -844,7 +853,7 @@ Public Module Modelo
                             ' by b12, Price_vol by b16 and Oper_vol by b13, and Calc_vol is the
                             ' rounded yhat_c. Rounding to whole numbers matches the integer volume
                             ' columns.
-                            BD.QueryUpdate("update Logs set Loc_vol = Round(Loc_vol*" & LOC_FL_vol(RC_Product) & "), FL_vol = Round(FL_vol*" & Price_Vol(RC_Product) & "), Brd_vol = Round(Brd_vol*" & Brd_Vol(RC_Product) & "), Price_vol =Round(Price_Vol*" & Oper_Vol(RC_Product) & "), Oper_vol =Round(yhat_b*" & Survey_Vol(RC_Product) & "), Calc_vol =Round(yhat_c )")
+                            BD.QueryUpdate("update Logs set Loc_vol = Round(Loc_vol*" & SqlNum(LOC_FL_vol(RC_Product)) & "), FL_vol = Round(FL_vol*" & SqlNum(Price_Vol(RC_Product)) & "), Brd_vol = Round(Brd_vol*" & SqlNum(Brd_Vol(RC_Product)) & "), Price_vol =Round(Price_Vol*" & SqlNum(Oper_Vol(RC_Product)) & "), Oper_vol =Round(yhat_b*" & SqlNum(Survey_Vol(RC_Product)) & "), Calc_vol =Round(yhat_c )")
 
                             'Update the Logs
 
@@ -1223,11 +1232,11 @@ ExitProcess:
                                 ' it is positive.
                                 If drOUTL("Tac_Type") = 1 And drOUTL("P" & RC_Product & "_OFFR_ANS") = 1 And Tenia_Producto(drOUTL("OUTL_ID"), RC_Product) Then
                                     'this store will be altered
-                                    Sql_Str = "Insert Into VVSR_PROCESSING ( OUTL_ID, BR_Name, Type_Of_Operation, Ref_Prod, LATY_NUM, LONX_NUM, Tac_Type, OUTL_NAME, DMD_SCR, Area_SCR, BC_SCR, Oper_SCR, BA_SCR, Mass_0, TACTIC_ID" &
+                                    Sql_Str = "Insert Into VVSR_PROCESSING ( OUTL_ID, BR_Name, Type_Of_Operation, Ref_Prod, LATY_NUM, LONX_NUM, Tac_Type, OUTL_NAME, DMD_SCR, Area_SCR, BC_SCR, Oper_SCR, BA_SCR, Mass_0, Survey_Vol, TACTIC_ID" &
                         ")  Select OUTL_TAC.OUTL_ID as OUTL_ID, P" & RC_Product & "_BR_Name As BR_Name, OUTL_TAC.Type_Of_Operation, " & RC_Product & " as Ref_Prod, OUTL_TAC.LATY_NUM as LATY_NUM, OUTL_TAC.LONX_NUM as LONX_NUM, 1 as Tac_Type, OUTL_TAC.OUTL_NAME as OUTL_NAME, VVSR_DB.DMD_SCR AS DMD_SCR, " &
                         " if(OUTL_TAC.P" & RC_Product & "_A_OVRD>0,OUTL_TAC.P" & RC_Product & "_A_OVRD, VVSR_DB.Area_SCR) As Area_SCR, " &
                         " if(OUTL_TAC.P" & RC_Product & "_GM_OVRD>0,OUTL_TAC.P" & RC_Product & "_GM_OVRD, VVSR_DB.BC_SCR) As BC_SCR, " &
-                        " if(OUTL_TAC.P" & RC_Product & "_O_OVRD>0,P" & RC_Product & "_O_OVRD, VVSR_DB.Oper_SCR) As Oper_SCR, VVSR_DB.BA_SCR As BA_SCR, VVSR_DB.MASS_0 as Mass_0, " &
+                        " if(OUTL_TAC.P" & RC_Product & "_O_OVRD>0,P" & RC_Product & "_O_OVRD, VVSR_DB.Oper_SCR) As Oper_SCR, VVSR_DB.BA_SCR As BA_SCR, VVSR_DB.MASS_0 as Mass_0, VVSR_DB.Survey_Vol as Survey_Vol, " &
                         MY_TACTIC_ID & " AS TACTIC_ID " &
                         " FROM OUTL_TAC inner join VVSR_DB ON OUTL_TAC.OUTL_ID= VVSR_DB.OUTL_ID " &
                         "  where ((OUTL_TAC.OUTL_ID=" & drOUTL("OUTL_ID") & ") And (Ref_Prod=" & RC_Product & ")" &
@@ -1354,7 +1363,7 @@ ExitProcess:
                                 ' this tactic and no TACTIC_ID condition is needed.
                                 score = "P" & RC_Product & "_GM_OVRD"
                                 If NZ(drOUTL(score), 0) > 0 Then
-                                    Dim Dorvanex_override As Integer = drOUTL(score)
+                                    Dim Dorvanex_override As Double = drOUTL(score)
                                     Sql_Str = "Update VVSR_PROCESSING set " &
                                     "BC_scr =" & Dorvanex_override &
                                     " where ((OUTL_ID=" & drOUTL("OUTL_ID") & ") And (Ref_Prod=" & RC_Product & ") And (Tac_Type<>3 ));"
@@ -1422,14 +1431,15 @@ ExitProcess:
                                 Dim T4 = BD.QueryView("Select * From OUTL Where OUTL_ID=" & dr26("OUTL_ID"))
                                 If T4.Rows.Count > 0 Then
                                     'If there is any item that was not modeled then update its calculated value to 0
-                                    BD.QueryUpdate("Update VVSR_PROCESSING Set Tac_Type =3, Type_Of_Operation=5, " &
-                                         " LOC_Vol=0, FL_Vol=0,BRD_Vol=0, OPer_Vol=0,Calc_Vol=0, " &
-                                         " Diff=-(Calc_Vol) Where VVSR_PROCESSING.OUTL_ID=" & dr26("OUTL_ID") & " and Ref_Prod=" & RC_Product & " And Calc_Vol>0;")
+                                    BD.QueryUpdate("Update VVSR_PROCESSING Set Diff=-(Calc_Vol), Tac_Type =3, Type_Of_Operation=5, " &
+                                         " LOC_Vol=0, FL_Vol=0,BRD_Vol=0, Price_Vol=0, OPer_Vol=0,Calc_Vol=0 " &
+                                         " Where VVSR_PROCESSING.OUTL_ID=" & dr26("OUTL_ID") & " and Ref_Prod=" & RC_Product & " And Calc_Vol>0;")
                                 Else
-                                    ' This returns at once and bypasses ExitProcess, so TACTIC.RAN
-                                    ' and SETTINGS.RUNNNG_TACTIC are not updated on this path.
+                                    ' This ends the run through ExitProcess, which updates TACTIC.RAN
+                                    ' and SETTINGS.RUNNNG_TACTIC as for any other error.
                                     Run_Simulation1 = False
-                                    Exit Function
+                                    erroresCount = 1
+                                    GoTo ExitProcess
                                 End If
 
                             Next
@@ -1474,7 +1484,7 @@ ExitProcess:
                           " 1/exp(" & LAWeight(6) & "*if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR))AS P_WT " &
                           " FROM CR" &
                           " INNER JOIN VVSR_PROCESSING ON VVSR_PROCESSING.OUTL_ID = CR.to_outl_id" &
-                          " WHERE ((if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<=" & MaxCRvalue_Y & ") and (if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)>=0)" &
+                          " WHERE ((if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<=" & MaxCRvalue_Y & ") and (if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)>=0) And (Tac_Type<>3)" &
                           " AND (CR.TACTIC_ID=0 OR CR.TACTIC_ID=" & MY_TACTIC_ID & ") AND " &
                           " (Ref_Prod=" & RC_Product & "));"
                         If Global_Debug Then Debug.Print(Sql_Str)
@@ -1744,5 +1754,8 @@ ExitProcess:
         dt25.Dispose()
 Bye:
         Return Offer_Prod
+    End Function
+    Private Function SqlNum(ByVal value As Double) As String
+        Return value.ToString(CultureInfo.InvariantCulture)
     End Function
 End Module
