@@ -103,7 +103,7 @@ Public Class MyPhotos1
             If My.Settings.LOCAL_PHOTOS_DIR <> "" Then
 
                 Simplify_PIC_SETTINGS("A")
-                Simplify_PIC_SETTINGS("L")
+                tsbL.Visible = IO.File.Exists(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & "L.JPG")
             Else
                 Simplify_PIC_SETTINGS("A")
                 If Web_Exist(Photos_Loc_Dir & myOutlID & "L.JPG") Then
@@ -249,12 +249,13 @@ Public Class MyPhotos1
     Private Sub Simplify_PIC_SETTINGS(ByVal PIC_LETTER As String)
         If My.Settings.LOCAL_PHOTOS_DIR <> "" Then
             If IO.File.Exists(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & PIC_LETTER & ".JPG") Then
-                ' FromFile keeps the file locked for as long as the image lives.
-                tsbX.Image = System.Drawing.Image.FromFile(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & PIC_LETTER & ".JPG")
+                ' The bytes are read into memory, so the file is not kept locked.
+                tsbX.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & PIC_LETTER & ".JPG")))
                 Get_EXIF(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & PIC_LETTER & ".JPG")
-                lImage = System.Drawing.Image.FromFile(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & PIC_LETTER & ".JPG")
+                lImage = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(My.Settings.LOCAL_PHOTOS_DIR & myOutlID & PIC_LETTER & ".JPG")))
             Else
                 tsbX.Image = Nothing
+                lImage = Nothing
             End If
         Else
 
@@ -264,6 +265,7 @@ Public Class MyPhotos1
                 lImage = Get_Pic_From_HTTP(Photos_Loc_Dir & myOutlID & PIC_LETTER & ".JPG")
             Else
                 tsbX.Image = Nothing
+                lImage = Nothing
             End If
         End If
         ResizePicture(tsbX, lImage)
@@ -874,6 +876,7 @@ Public Class MyPhotos1
 
     Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonClipboard.Click
 
+        If tsbX.Image Is Nothing Then Exit Sub
         Clipboard.Clear()
         Clipboard.SetImage(tsbX.Image)
     End Sub
@@ -928,12 +931,22 @@ Public Class MyPhotos1
             ' RotateNoneFlipNone, Rotate90FlipNone and Rotate270FlipNone. Its indexes must stay
             ' aligned with the combo items.
             tsbX.RotateFlip(ArrayRotate(cboRotate.SelectedIndex))
-            tsbX.Image.Save(My.Settings.SettingPermissFolder & myOutlID & PosLetter & ".JPG", ImageFormat.Jpeg)
+            ' The full-size photo held in lImage is rotated and saved, not the fitted display copy.
+            If lImage IsNot Nothing AndAlso PosLetter <> "X" Then
+                ' A copy is rotated: libgdiplus frees an image twice when it is rotated after being drawn.
+                Dim fullImage As New Bitmap(lImage)
+                lImage.Dispose()
+                lImage = fullImage
+                lImage.RotateFlip(CType(CInt(ArrayRotate(cboRotate.SelectedIndex)), RotateFlipType))
+                lImage.Save(My.Settings.SettingPermissFolder & myOutlID & PosLetter & ".JPG", ImageFormat.Jpeg)
+            Else
+                tsbX.Image.Save(My.Settings.SettingPermissFolder & myOutlID & PosLetter & ".JPG", ImageFormat.Jpeg)
+            End If
             Dim myFTPserver As String = "ftp://photos.example"
             Dim FTPSITE As New Utility.FTP.FTPclient(myFTPserver, "FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
             ' If no Z copy exists on the server, the current photo is renamed to Z before the
             ' rotated copy is uploaded. If a Z copy already exists, that Z file is deleted
-            ' instead. Any failure in this sequence is caught and ignored with no message.
+            ' instead. Any failure in this sequence is caught and shown in a message.
             If Not (Web_Exist(Photos_Loc_Dir & myOutlID & "Z.JPG")) Then
                 FTPSITE.FtpRename(Path & myOutlID & PosLetter & ".JPG", Path & myOutlID & "Z.JPG")
             Else
@@ -947,6 +960,7 @@ Public Class MyPhotos1
 
             WebBrowserHelper.ClearCache()
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -995,14 +1009,21 @@ Public Class MyPhotos1
         ofd.RestoreDirectory = True
 
         Dim img As Image
+        Dim propItems() As PropertyItem
 
         If ofd.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            img = New Bitmap(ofd.OpenFile())
+            Using fs As IO.Stream = ofd.OpenFile()
+                img = New Bitmap(fs)
+                Try
+                    propItems = img.PropertyItems
+                Finally
+                    img.Dispose()
+                End Try
+            End Using
         Else
             Exit Sub
         End If
 
-        Dim propItems() As PropertyItem = img.PropertyItems
         Dim count As Integer = 0
         Dim LatitudeDecimal, LongitudeDecimal As Double
 
@@ -1087,8 +1108,8 @@ Public Class MyPhotos1
         Dim doc As mshtml.IHTMLDocument = DirectCast(Me.WebBrowser1.Document.DomDocument, mshtml.IHTMLDocument2)
 
 
-        ' Any page body containing "404" is treated as a missing photo and clears the display.
-        If CBool(CObj(doc).body.innerHTML.Contains("404")) Then
+        ' Any page body whose text contains "404" is treated as a missing photo and clears the display.
+        If CBool(("" & CObj(doc).body.innerText).Contains("404")) Then
             Me.tsbX.Image = Nothing
         Else
             If doc IsNot Nothing Then
@@ -1196,19 +1217,23 @@ Public Class MyPhotos1
 
         Dim Latitude As Double = 0
         Dim Longitude As Double = 0
-        Dim LatitudeRef As String
+        Dim LatitudeRef As String = ""
+        Dim LongitudeRef As String = ""
         For Each itm As PropertyItem In lImage.PropertyItems
-            ' Only rational-type items (type 5) are read. Ids 2 and 4 are GPS latitude and
-            ' longitude. The label is rewritten on every rational item, so it shows the values as
-            ' they stand after the last one.
+            ' Ids 1 and 3 are the ASCII latitude and longitude references. Only rational-type
+            ' items (type 5) are read for the values. Ids 2 and 4 are GPS latitude and
+            ' longitude. The label is set once all items have been read.
+            If itm.Id = 1 Then LatitudeRef = Encoding.ASCII.GetString(New Byte() {itm.Value(0)})
+            If itm.Id = 3 Then LongitudeRef = Encoding.ASCII.GetString(New Byte() {itm.Value(0)})
             If itm.Type = 5 Then
                 If itm.Id = 2 Then Latitude = GetLatitudeAndLongitude(itm).Value
-                If itm.Id = 3 Then LatitudeRef = Encoding.ASCII.GetString(New Byte() {itm.Value(0)})
                 If itm.Id = 4 Then Longitude = GetLatitudeAndLongitude(itm).Value
-                If Not Latitude = 0 Then SST_LBL_COORDS.Text = Latitude & " , " & Longitude Else SST_LBL_COORDS.Text = ""
             End If
 
         Next
+        If LatitudeRef = "S" Then Latitude = -Latitude
+        If LongitudeRef = "W" Then Longitude = -Longitude
+        If Not Latitude = 0 Then SST_LBL_COORDS.Text = Latitude & " , " & Longitude Else SST_LBL_COORDS.Text = ""
         lImage.Dispose()
         ms.Dispose()
         wc.Dispose()
