@@ -22,8 +22,9 @@ Public Class NP_Classification
            "FROM   " &
            "(Select  OUTL_ID, sum(CALC_VOL) as sum1 " &
            " From VVSR_TAC Where CALC_VOL>0 And (Ref_prod=1 Or Ref_Prod=2)And TACTIC_ID= " & TS_TXT_TAC_ID.Text & " GROUP BY OUTL_ID) As tab1 ;"
-        ' This text is pasted into the next query as a number literal and divisor.
-        TS_TX_MKT_AVG.Text = BD.QueryView(sql).Rows(0).Item(0)
+        ' This text is pasted into the next query as a number literal (or NULL when no average) and divisor.
+        Dim mktAvg As Object = BD.QueryView(sql).Rows(0).Item(0)
+        TS_TX_MKT_AVG.Text = If(IsDBNull(mktAvg), "NULL", Convert.ToString(mktAvg))
 
 
         ' The CASE takes the first match, so FS (actual over 1.19 times local) wins over POT FS
