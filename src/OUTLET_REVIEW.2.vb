@@ -110,6 +110,10 @@ Partial Public Class OUTLET_REVIEW
         strSQL = "Select Loc_Vol,FL_Vol, BRD_Vol, Price_Vol, OPer_Vol, CALC_AFT_CIERRE, Ref_Prod " & " from VVSR_TAC where OUTL_ID=" & Cbo_OUTL_ID.SelectedValue & " And TACTIC_ID=" & Utilities.Active_TACTIC_ID & "  And CALC_VOL>0 Order by Ref_Prod;"
         Dt = BD.queryDataTable(strSQL)
 
+        If Dt.Rows.Count = 0 Then
+            zg1.Invalidate()
+            Exit Sub
+        End If
         Dim Moy As DataRow = Dt.Rows(0)
 
         Dim Loc(Dt.Rows.Count - 1) As Double
@@ -198,6 +202,7 @@ Partial Public Class OUTLET_REVIEW
         Dim img As New DataGridViewImageColumn()
 
         Dim imag As New Bitmap(Utilities.Logos_Dir & "Quadator.bmp")
+        imag.Dispose()
 
         With img
 
@@ -227,7 +232,9 @@ Partial Public Class OUTLET_REVIEW
 
         ' Only an image already shown is replaced, but the message appears in every case.
         If PictureBox1.Image Is Nothing = False Then
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = Image.FromFile(Utilities.Logos_Dir & "DORVANEX1.JPG")
+            oldImage.Dispose()
         End If
         MsgBox("No Picture available for outlet " & myOutlID)
 
