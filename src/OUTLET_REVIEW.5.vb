@@ -14,6 +14,7 @@ Partial Public Class OUTLET_REVIEW
     Inherits Syncfusion.Windows.Forms.MetroForm
 
     Private WithEvents pd As System.Drawing.Printing.PrintDocument
+    Private myGasLat As frmGasLat
 
     ''' <summary>
     ''' Colours the grid cell by cell. The grid needs at least 17 columns and Grid_Averages at least
@@ -69,7 +70,7 @@ Partial Public Class OUTLET_REVIEW
                         ' column 4 = 120 and column 3 = 150 gives "Brand below Avg-> -: -30".
                         If NZ(.Item(myvol1sum, myvol2).Value, 0) < NZ(.Item(myvol1sum - 1, myvol2).Value, 0) Then
                             .Item(myvol1sum, myvol2).Style.ForeColor = Color.Red
-                            .Rows(myvol2).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Regular)
+                            If NZ(.Item("ID", myvol2).Value, 0) <> myOutlID Then .Rows(myvol2).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Regular)
                             Select Case myvol1sum
                                 Case 3
                                     DataGridView1.Item(myvol1sum, myvol2).ToolTipText = "Fac below Avg-> -: " & (NZ(.Item(myvol1sum, myvol2).Value, 0) - NZ(.Item(myvol1sum - 1, myvol2).Value, 0))
@@ -87,7 +88,7 @@ Partial Public Class OUTLET_REVIEW
 
                         ElseIf NZ(.Item(myvol1sum, myvol2).Value, 0) > NZ(.Item(myvol1sum - 1, myvol2).Value, 0) Then
                             .Item(myvol1sum, myvol2).Style.ForeColor = Color.Blue
-                            .Rows(myvol2).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Regular)
+                            If NZ(.Item("ID", myvol2).Value, 0) <> myOutlID Then .Rows(myvol2).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Regular)
                             Select Case myvol1sum
                                 Case 3
                                     DataGridView1.Item(myvol1sum, myvol2).ToolTipText = "Fac Above Avg-> -: " & (NZ(.Item(myvol1sum, myvol2).Value, 0) - NZ(.Item(myvol1sum - 1, myvol2).Value, 0))
@@ -105,7 +106,7 @@ Partial Public Class OUTLET_REVIEW
 
                         Else
                             .Item(myvol1sum, myvol2).Style.ForeColor = Color.Black
-                            .Rows(myvol2).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Regular)
+                            If NZ(.Item("ID", myvol2).Value, 0) <> myOutlID Then .Rows(myvol2).DefaultCellStyle.Font = New Font(DataGridView1.Font, FontStyle.Regular)
                         End If
                     Else
                         ' TA_NAME rows keep their default text colour and are marked only by this
@@ -195,6 +196,7 @@ Partial Public Class OUTLET_REVIEW
         Dim frmGraphics As Graphics = Me.CreateGraphics()
         Dim frmWidth As Integer = Me.Size.Width
         Dim frmHeight As Integer = Me.Size.Height
+        If Me.formImage IsNot Nothing Then Me.formImage.Dispose()
         Me.formImage = New Bitmap(frmWidth, frmHeight, frmGraphics)
         Dim Image_Graphics As Graphics = Graphics.FromImage(formImage)
         Dim GraphicsHDC As IntPtr = frmGraphics.GetHdc()
@@ -215,6 +217,8 @@ Partial Public Class OUTLET_REVIEW
         ' formImage is used.
         frmGraphics.ReleaseHdc(GraphicsHDC)
         Image_Graphics.ReleaseHdc(BitmapHDC)
+        Image_Graphics.Dispose()
+        frmGraphics.Dispose()
 
     End Sub
     Private Sub GetFormImageNoTitle()
@@ -223,6 +227,7 @@ Partial Public Class OUTLET_REVIEW
         Dim frmHeight As Integer = Me.Size.Height
         ' The bitmap is 18 pixels narrower and 100 pixels shorter than the form. Anything copied
         ' outside it is cut off.
+        If Me.formImage IsNot Nothing Then Me.formImage.Dispose()
         Me.formImage = New Bitmap(frmWidth - 18, frmHeight - (100), frmGraphics)
         Dim Image_Graphics As Graphics = Graphics.FromImage(formImage)
         Dim GraphicsHDC As IntPtr = frmGraphics.GetHdc()
@@ -238,6 +243,8 @@ Partial Public Class OUTLET_REVIEW
             55, SRCCOPY)
         frmGraphics.ReleaseHdc(GraphicsHDC)
         Image_Graphics.ReleaseHdc(BitmapHDC)
+        Image_Graphics.Dispose()
+        frmGraphics.Dispose()
 
     End Sub
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
@@ -268,12 +275,12 @@ Partial Public Class OUTLET_REVIEW
             End With
 
         End If
-        setupdialog.ShowDialog()
+        If setupdialog.ShowDialog() <> DialogResult.OK Then Exit Sub
         pd.Print()
     End Sub
     Private Sub CopiarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
         GetFormImageNoTitle()
-        Clipboard.SetDataObject(formImage)
+        Clipboard.SetDataObject(formImage, True)
     End Sub
 
     Private Sub PictureBoxRefresh_Click(sender As Object, e As EventArgs) Handles RefreshToolStripMenuItem.Click
@@ -315,7 +322,9 @@ Partial Public Class OUTLET_REVIEW
 
             ' An open frmGasLat is closed first, so only one stays open.
             If Utilities.IsLoaded(frmGasLat) Then frmGasLat.Close()
+            If myGasLat IsNot Nothing AndAlso Not myGasLat.IsDisposed Then myGasLat.Close()
             Dim myret As New frmGasLat
+            myGasLat = myret
             myret.iniID(myOutlID, _MyDORVANEXMap)
             myret.Show()
         End If
@@ -389,7 +398,9 @@ Partial Public Class OUTLET_REVIEW
             ' The logo file name is the Brand cell text plus ".png". When no file exists, the cell
             ' value is left unchanged.
             If System.IO.File.Exists(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value.ToString + ".png") Then
-                e.Value = Image.FromFile(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value.ToString + ".png").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                Using logoImage As Image = Image.FromFile(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value.ToString + ".png")
+                    e.Value = logoImage.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                End Using
             End If
         End If
 
