@@ -29,7 +29,7 @@ Partial Public Class OUTLET_REVIEW
 
 
             POWERPOINT_APP.Visible = True ' make it visible
-            Cbo_OUTL_ID.Visible = False
+            Cbo_OUTL_ID.Visible = True
             Dim mytext As String
             Dim mVol As Integer
             mVol = cbo_Product.SelectedValue
@@ -134,6 +134,7 @@ Partial Public Class OUTLET_REVIEW
 
                     ' PasteSpecial data type 1 is ppPasteBitmap.
                     myPasteSpecial = My_SLIDE.Shapes.PasteSpecial(DataType:=myDataType, Link:=Office.MsoTriState.msoFalse)
+                    BM.Dispose()
                     ' The title placeholder is Shapes(1), so the pasted picture is Shapes(2). With
                     ' the aspect ratio locked, setting the height to 412 points scales the width
                     ' to match. The picture is then centred and moved 17 points down to clear the
@@ -147,7 +148,7 @@ Partial Public Class OUTLET_REVIEW
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message)
-                Cbo_OUTL_ID.Visible = False
+                Cbo_OUTL_ID.Visible = True
                 Exit Sub
             End Try
 
