@@ -23,23 +23,22 @@ Partial Public Class OUTLET_REVIEW
             If e.ColumnIndex = DataGridView1.Columns("Marca").Index Then
                 e.FormattingApplied = True
 
-                Dim pic As New Bitmap(16, 16)
+                Dim pic As Image = Nothing
 
                 If DataGridView1.Rows(e.RowIndex).Cells("Marca1").Value = "WHITE FLAG" And cbo_Product.SelectedValue = 3 Then
-                    pic = Image.FromFile(Logos_Dir & "CVS_GAS" & ".png").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                    pic = LoadLogoThumbnail(Logos_Dir & "CVS_GAS" & ".png")
                     e.Value = pic
                 Else
 
                     If File.Exists(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Marca1").Value & ".png") Then
-                        pic = Image.FromFile(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Marca1").Value & ".png").
-                           GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                        pic = LoadLogoThumbnail(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Marca1").Value & ".png")
                         e.Value = pic
                     Else
 
                         If Model = "JPCST" Or Model = "HOCST" Or Model = "CLSUPER" Then
-                            pic = Image.FromFile(Logos_Dir & "CVS" & ".png").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            pic = LoadLogoThumbnail(Logos_Dir & "CVS" & ".png")
                         Else
-                            pic = Image.FromFile(Logos_Dir & "GAS1" & ".png").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            pic = LoadLogoThumbnail(Logos_Dir & "GAS1" & ".png")
                         End If
                         e.Value = pic
                     End If
@@ -58,6 +57,12 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
+
+    Private Function LoadLogoThumbnail(ByVal path As String) As Image
+        Using img As Image = Image.FromFile(path)
+            Return img.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+        End Using
+    End Function
 
     Private Sub PowerPointToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PowerPointToolStripMenuItem.Click
 
@@ -136,7 +141,11 @@ Partial Public Class OUTLET_REVIEW
                     Web_Client = New WebClient()
                     ' The MemoryStream is left open because an image made by FromStream needs its
                     ' stream for as long as it lives.
-                    stream = New MemoryStream(Web_Client.DownloadData(Remote_Img))
+                    Try
+                        stream = New MemoryStream(Web_Client.DownloadData(Remote_Img))
+                    Finally
+                        Web_Client.Dispose()
+                    End Try
                     pb.Image = Bitmap.FromStream(stream)
 
                     Return True
@@ -144,7 +153,9 @@ Partial Public Class OUTLET_REVIEW
                 Else
 
                     Using fs As New FileStream(ImageURL, FileMode.Open, FileAccess.Read)
-                        pb.Image = Bitmap.FromStream(fs)
+                        Using img As Image = Bitmap.FromStream(fs)
+                            pb.Image = New Bitmap(img)
+                        End Using
                     End Using
 
                     Return True
