@@ -52,7 +52,7 @@ Module Ole_Operations
         'Create the range based on the current dt Size
         strCellAddress = String.Format("A2:{0}{1}",
                                        column_letter,
-                                       dt.Rows.Count + 1)
+                                       dt.Rows.Count + 2)
 
 
         ' Writes the whole block in one late-bound call instead of cell by cell.
@@ -83,10 +83,9 @@ Module Ole_Operations
         to_lon *= pi
         'Application de la formule :
         diss = Math.Sin(fr_lat) * Math.Sin(to_lat) + Math.Cos(fr_lat) * Math.Cos(to_lat) * Math.Cos(to_lon - fr_lon)
-        ' diss is the cosine of the central angle. Atan alone gives an angle between -pi/2 and
-        ' pi/2. When diss is negative, the second term adds 3.14 to move the angle into the second
-        ' quadrant; when diss is positive it adds 0.
-        dis = Math.Atan(Math.Sqrt(1 - diss * diss) / diss) + 3.14 * (diss - Math.Abs(diss)) / (2.0 * diss)
+        ' diss is the cosine of the central angle. Atan2 gives the angle between 0 and pi for
+        ' either sign of diss, including zero.
+        dis = Math.Atan2(Math.Sqrt(1 - diss * diss), diss)
         ' 3963 is the Earth's radius in miles. Example: one degree of latitude is 0.017453 * 3963,
         ' about 69.2 miles.
         dis *= 3963.0
@@ -110,7 +109,7 @@ Module Ole_Operations
         Dim IX As Integer
 
         Dim Count_Buyers As Integer
-        Dim Market_Volume As Long
+        Dim Market_Volume As Double
         Dim TOTAL_Market_Volume As Long
         Dim Xsegment As Integer
         Dim Field_Name As String = "Type_Of_Operation"
@@ -289,11 +288,11 @@ Module Ole_Operations
                     DT.Columns.Clear()
 
 
-                    ' Each Summary_Variable expression is inserted into the SQL as-is. Round with
-                    ' no digits gives whole numbers, so the ratio rows (6 and 11) round an average
-                    ' of 0.63 to 1.
+                    ' Each Summary_Variable expression is inserted into the SQL as-is. The
+                    ' averages are not rounded, so the ratio rows (6 and 11) keep values such as
+                    ' 0.63.
                     Sql_Sstring = "Select  BR_NAME, Ref_Prod , " _
-                                & " Round(AVG(a1)) as '1', Round(AVG(a2)) as '2', Round(AVG(a3)) as '3', Round(AVG(a4)) as '4', Round(AVG(Brand_Total)) As 'Brand Total' " _
+                                & " AVG(a1) as '1', AVG(a2) as '2', AVG(a3) as '3', AVG(a4) as '4', AVG(Brand_Total) As 'Brand Total' " _
                                 & "from ( " _
                                  & " SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, " & Summary_Variable(XXX) & " AS `The Value`,     " _
                                   & " IF(OUTL.Type_Of_Operation IN (1)," & Summary_Variable(XXX) & ",Null) AS 'a1',     " _
