@@ -38,18 +38,19 @@ Module POI_FINDER
                 If Utilities.Model = "JPCST" Then
                 Else
                 End If
-                ' Spaces become + so that a multi-word keyword forms one query value. No other
-                ' characters are escaped.
-                Dim murl = "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & lat & "," & lng & "&radius=" & radio & "&keyword=" & Replace(searchvtypes, " ", "+") & "&sensor=false&key=" & vKey
+                ' The keyword is escaped so that it forms one query value.
+                Dim murl = "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & lat & "," & lng & "&radius=" & radio & "&keyword=" & Uri.EscapeDataString(searchvtypes) & "&sensor=false&key=" & vKey
                 reader = XmlReader.Create(murl)
             Else
                 reader = XmlReader.Create(
-                  "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & lat & "," & lng & "&radius=" & radio & "&type=" & type & "&keyword=" & Replace(searchvtypes, " ", "+") & "&sensor=false&key=" & vKey)
+                  "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & lat & "," & lng & "&radius=" & radio & "&type=" & type & "&keyword=" & Uri.EscapeDataString(searchvtypes) & "&sensor=false&key=" & vKey)
             End If
         End If
 
         Dim doc = New XmlDocument
-        doc.Load(reader)
+        Using reader
+            doc.Load(reader)
+        End Using
 
 
         ' The Photo and comments columns are never filled here and stay DBNull.
@@ -159,7 +160,9 @@ Module POI_FINDER
 
 
         Dim doc = New XmlDocument
-        doc.Load(mdetalles)
+        Using reader
+            doc.Load(reader)
+        End Using
 
 
         dtPoi = New Data.DataTable
@@ -223,10 +226,15 @@ Module POI_FINDER
     ''' </summary>
     Private Sub RequestCompleted(ByVal result As IAsyncResult)
         Dim request = DirectCast(result.AsyncState, HttpWebRequest)
-        Dim response As HttpWebResponse = DirectCast(request.EndGetResponse(result), HttpWebResponse)
-
         Dim xmlDoc As XmlDocument = New XmlDocument()
-        xmlDoc.Load(response.GetResponseStream())
+        Try
+            Using response As HttpWebResponse = DirectCast(request.EndGetResponse(result), HttpWebResponse)
+                xmlDoc.Load(response.GetResponseStream())
+            End Using
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return
+        End Try
 
         Dim parentNode As XmlNodeList
         parentNode = xmlDoc.SelectNodes("/PlaceSearchResponse/result")
@@ -241,60 +249,62 @@ Module POI_FINDER
             Try
                 ' The geometry element is searched for at child positions 3 to 9, because its
                 ' position varies with the optional elements before it. The first match wins. If
-                ' none matches, lat and lng stay 0 and the marker lands near 0, 0.001. An index
+                ' none matches, the result is skipped and no marker is added. An index
                 ' past the last child returns Nothing, so reading .Name throws and ends up in the
                 ' Catch below.
                 If n.ChildNodes.Item(3).Name = "geometry" Then
-                    ' Each child of geometry overwrites lat and lng, so the last child that
-                    ' converts wins. The implicit String-to-Single conversion follows the current
+                    ' Only the location child of geometry is read. The implicit String-to-Single
+                    ' conversion follows the current
                     ' culture's decimal separator.
-                    For Each l In n.ChildNodes.Item(3)
+                    For Each l In n.ChildNodes.Item(3).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
                 ElseIf n.ChildNodes.Item(4).Name = "geometry" Then
-                    For Each l In n.ChildNodes.Item(4)
+                    For Each l In n.ChildNodes.Item(4).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
                 ElseIf n.ChildNodes.Item(5).Name = "geometry" Then
-                    For Each l In n.ChildNodes.Item(5)
+                    For Each l In n.ChildNodes.Item(5).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
                 ElseIf n.ChildNodes.Item(6).Name = "geometry" Then
-                    For Each l In n.ChildNodes.Item(6)
+                    For Each l In n.ChildNodes.Item(6).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
                 ElseIf n.ChildNodes.Item(7).Name = "geometry" Then
-                    For Each l In n.ChildNodes.Item(7)
+                    For Each l In n.ChildNodes.Item(7).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
                 ElseIf n.ChildNodes.Item(8).Name = "geometry" Then
-                    For Each l In n.ChildNodes.Item(8)
+                    For Each l In n.ChildNodes.Item(8).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
                 ElseIf n.ChildNodes.Item(9).Name = "geometry" Then
-                    For Each l In n.ChildNodes.Item(9)
+                    For Each l In n.ChildNodes.Item(9).SelectNodes("location")
                         i = l
                         lat = i.ChildNodes.Item(0).InnerText
                         lng = i.ChildNodes.Item(1).InnerText
                     Next
+                Else
+                    Continue For
                 End If
 
             Catch ex As Exception
-                ' After the message the loop goes on, and a marker is still added with whatever
-                ' lat and lng were set before the failure.
+                ' After the message the loop goes on to the next result without adding a marker.
                 MsgBox(ex.Message)
+                Continue For
             End Try
 
             ' The name is appended directly, so Logos_Dir must end with a path separator.
