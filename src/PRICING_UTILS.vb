@@ -11,14 +11,16 @@ Module PRICING_UTILS
         Dim DT_GETSO As DataTable
         Dim LastRec, NewRec As Integer
 
-        ' Answering No keeps the existing rows, and the loop below still appends new rows on top
-        ' of them.
+        ' Answering No keeps the existing rows and leaves the routine without inserting new
+        ' rows on top of them.
         If BD.QueryView("Select Count(SO_ID) From PRICE_TACTICS").Rows(0).Item(0) > 0 Then
             Dim myresp As MsgBoxResult
             myresp = MsgBox("You want to re-repopulate the PZ Price Tactic file? Looks like this has already been done.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, " DELETE ")
 
             If myresp = MsgBoxResult.Yes Then
                 Dim DT_delete = BD.QueryDelete("Delete From PRICE_TACTICS")
+            Else
+                Exit Sub
             End If
         Else
 
