@@ -154,8 +154,7 @@ Class Program
                 Process.Start(fname & ".png")
 
             Catch ex As Exception
-                Console.WriteLine("Error: " & ex.ToString())
-                Console.ReadLine()
+                MessageBox.Show("Error: " & ex.Message, "DORVANEX.NET", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         Else
             MessageBox.Show("Select map area holding ALT key", "DORVANEX.NET", MessageBoxButtons.OK, MessageBoxIcon.Warning)
