@@ -233,6 +233,7 @@ Module QCONTROL_JP
         SUBURB = rsO.Item("SUBURB")
         OUTL_NAME = rsO.Item("OUTL_NAME")
         P1_A_OVRD = rsO.Item("P1_A_OVRD")
+        P1_O_OVRD = rsO.Item("P1_O_OVRD")
 
         SHUKEI_CODE = rsO.Item("SHUKEI_CODE")
         NEATNESS_OF_ITEM_DISPLAY_RATE = rsO.Item("NEATNESS_OF_ITEM_DISPLAY_RATE")
@@ -335,9 +336,9 @@ Module QCONTROL_JP
                 Dim Expression As String = errorTable.Rows(iRow)("Formula").ToString().Replace("""", "'")
                 Expression = Expression
 
-                ' Select raises an exception on a formula it cannot parse or evaluate. The empty
-                ' Catch then ends the whole pass at that rule, and entries already added stay
-                ' listed.
+                ' Select raises an exception on a formula it cannot parse or evaluate. The Catch
+                ' then ends the whole pass at that rule and shows the message with the outlet id;
+                ' entries already added stay listed.
                 For Each dN As DataRow In dtOUTL.Select("(outl_id=" & id & ") " & " and " & Expression)
                     ' The flag only records that some row matched, so each rule adds at most one
                     ' entry however many rows match.
@@ -355,7 +356,8 @@ Module QCONTROL_JP
 
             Next
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message & " - " & id)
         End Try
 
     End Sub
@@ -440,7 +442,8 @@ Module QCONTROL_JP
 
             Next
 
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -471,7 +474,7 @@ Module QCONTROL_JP
 
         End If
 
-        If (NVL(dr_erroecheck("LOCATION_INSIDE_OTHER") = 1) And (NVL(dr_erroecheck("SEC_TRAF_LK")) > 0)) Then
+        If ((NVL(dr_erroecheck("LOCATION_INSIDE_OTHER")) = 1) And (NVL(dr_erroecheck("SEC_TRAF_LK")) > 0)) Then
             Error_Message_JP = " Outlet has 1 Directional Location with Secondary Traffic count (LOCATION_INSIDE_OTHER,SEC_TRAF_LK)"
             Fill_In_List(Error_Message_JP, "SEC_TRAF_LK")
         End If
@@ -480,7 +483,7 @@ Module QCONTROL_JP
             Fill_In_List(Error_Message_JP, "TYPE_OF_OPERATION")
         End If
 
-        If (NVL(dr_erroecheck("LOT_DEPTH_RANGE_LK") = 0)) Then
+        If (NVL(dr_erroecheck("LOT_DEPTH_RANGE_LK")) = 0) Then
             Error_Message_JP = "Outlet does not have Lot Size - Depth"
             Fill_In_List(Error_Message_JP, "LOT_DEPTH_RANGE_LK")
 
@@ -488,7 +491,7 @@ Module QCONTROL_JP
 
         If (NVL(LONX_NUM) = 0) Or (NVL(LATY_NUM) = 0) Then
             Error_Message_JP = "Outlet has no Latitude or Longitude"
-            Fill_In_List(Error_Message_JP, "LOT_DEPTH_RANGE_LK")
+            Fill_In_List(Error_Message_JP, "LATY_NUM")
 
         End If
 
