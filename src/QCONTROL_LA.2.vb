@@ -335,8 +335,8 @@ Partial Module QCONTROL_LA
                         Fill_In_List(error_txt, "MECHANICAL_PUMPS")
                     End If
                 Else
-                    If NZ(dr_erroecheck("GAS_ATTD_NOZZLES"), 0) > 2 * NZ(dr_erroecheck("GAS_ATTD_PUMPS"), 0) And NZ(dr_erroecheck("TYPE_OF_PUMP"), 0) = 1 Then
-                        error_txt = "Outlet has mechanical pumps and the number of Gasoline attendant nozzles is too large"
+                    If NZ(dr_erroecheck("GAS_SELF_NOZZLES"), 0) > 2 * NZ(dr_erroecheck("GAS_SELF_PUMPS"), 0) And NZ(dr_erroecheck("TYPE_OF_PUMP"), 0) = 1 Then
+                        error_txt = "Outlet has mechanical pumps and the number of Gasoline self nozzles is too large"
                         Fill_In_List(error_txt, "MECHANICAL_PUMPS")
                     End If
                     If NZ(dr_erroecheck("GAS_SELF_NOZZLES"), 0) > 4 * NZ(dr_erroecheck("GAS_SELF_PUMPS"), 0) And NZ(dr_erroecheck("TYPE_OF_PUMP"), 0) <> 3 Then
