@@ -64,7 +64,7 @@ Partial Module QCONTROL_LA
             End If
             If Class1.NZ(dr_erroecheck("DSL_GRD2_SFP"), 0) > 0 And (Class1.NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE"), 0) = 0 And Class1.NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE"), 0) = 0) Then
                 Error_Message_Lat = "Outlet has Diesel Grade 2 fueling positions but no prices indicated"
-                Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD1_PRICE")
+                Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD2_PRICE")
             End If
 
 
@@ -144,7 +144,7 @@ Partial Module QCONTROL_LA
                     ' Without multi-hose, up to 4 nozzles per pump are accepted. With 3 pumps, 12
                     ' nozzles pass and 13 are flagged.
                     If Class1.NZ(dr_erroecheck("DSL_ATTD_NOZ"), 0) > 4 * Class1.NZ(dr_erroecheck("DSL_ATTD_PUMPS"), 0) _
-                       And dr_erroecheck("MULTI_HOSE_MPD") = 0 Then
+                       And Class1.NZ(dr_erroecheck("MULTI_HOSE_MPD"), 0) = 0 Then
                         Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of Diesel nozzles is too large"
                         Fill_In_List(Error_Message_Lat, "DSL_ATTD_PUMPS")
                     End If
@@ -185,11 +185,11 @@ Partial Module QCONTROL_LA
 
                 ' A posted flag of 1 with a zero price is flagged. A price without the posted flag
                 ' is not.
-                If Class1.NZ(dr_erroecheck("DSL_ATTD_GRD1_PRICE"), 0) = 0 And dr_erroecheck("DSL_ATTD_GRD1_PRICE_POST") = 1 Then
+                If Class1.NZ(dr_erroecheck("DSL_ATTD_GRD1_PRICE"), 0) = 0 And Class1.NZ(dr_erroecheck("DSL_ATTD_GRD1_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel attendant Grade 1 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD1_PRICE")
                 End If
-                If Class1.NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE"), 0) = 0 And dr_erroecheck("DSL_ATTD_GRD2_PRICE_POST") = 1 Then
+                If Class1.NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE"), 0) = 0 And Class1.NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel attendant Grade 2 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD2_PRICE")
                 End If
@@ -235,8 +235,8 @@ Partial Module QCONTROL_LA
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_CANOPY_SFP")
                 End If
                 If Utilities.Version1 <= 5 Then
-                    If Class1.NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * dr_erroecheck("DSL_SELF_PUMPS") _
-                   And dr_erroecheck("MULTI_HOSE_MPD") = 0 Then
+                    If Class1.NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * Class1.NZ(dr_erroecheck("DSL_SELF_PUMPS"), 0) _
+                   And Class1.NZ(dr_erroecheck("MULTI_HOSE_MPD"), 0) = 0 Then
                         Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of nozzles is too large"
                         Fill_In_List(Error_Message_Lat, "DSL_SELF_PUMPS")
                     End If
@@ -248,8 +248,8 @@ Partial Module QCONTROL_LA
                         Fill_In_List(Error_Message_Lat, "MECHANICAL_PUMPS")
                     End If
                 Else
-                    If Class1.NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * dr_erroecheck("DSL_SELF_PUMPS") _
-                    And dr_erroecheck("TYPE_OF_PUMP") <> 3 Then
+                    If Class1.NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * Class1.NZ(dr_erroecheck("DSL_SELF_PUMPS"), 0) _
+                    And Class1.NZ(dr_erroecheck("TYPE_OF_PUMP"), 0) <> 3 Then
                         Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of nozzles is too large"
                         Fill_In_List(Error_Message_Lat, "TYPE_OF_PUMP")
                     End If
@@ -261,7 +261,7 @@ Partial Module QCONTROL_LA
                     End If
                 End If
 
-                If dr_erroecheck("DSL_SELF_CANOPY_SFP") + dr_erroecheck("DSL_SELF_NO_CANOPY_SFP") > dr_erroecheck("DSL_SELF_NOZ") Then
+                If Class1.NZ(dr_erroecheck("DSL_SELF_CANOPY_SFP"), 0) + Class1.NZ(dr_erroecheck("DSL_SELF_NO_CANOPY_SFP"), 0) > Class1.NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) Then
                     Error_Message_Lat = "The Sum of self Diesel fueling positions is > than the self number of nozzles"
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_CANOPY_SFP ")
                 End If
@@ -271,11 +271,11 @@ Partial Module QCONTROL_LA
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_CANOPY_SFP")
                 End If
 
-                If Class1.NZ(dr_erroecheck("DSL_SELF_GRD1_PRICE"), 0) = 0 And dr_erroecheck("DSL_SELF_GRD1_PRICE_POST") = 1 Then
+                If Class1.NZ(dr_erroecheck("DSL_SELF_GRD1_PRICE"), 0) = 0 And Class1.NZ(dr_erroecheck("DSL_SELF_GRD1_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel Self Grade 1 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_GRD1_PRICE")
                 End If
-                If Class1.NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE"), 0) = 0 And dr_erroecheck("DSL_SELF_GRD2_PRICE_POST") = 1 Then
+                If Class1.NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE"), 0) = 0 And Class1.NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel Self Grade 2 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_GRD2_PRICE")
                 End If
