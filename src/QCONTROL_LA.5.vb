@@ -98,7 +98,7 @@ Partial Module QCONTROL_LA
                 End If
                 If NZ(dr_erroecheck("CNG_CANOPY_SFP"), 0) + NZ(dr_erroecheck("CNG_NO_CANOPY_SFP"), 0) > NZ(dr_erroecheck("CNG_NOZ"), 0) Then
                     Error_Message_Lat = "The Sum of attendant GNV fueling positions is > than the number of attendant nozzles"
-                    Fill_In_List(Error_Message_Lat, "CNG_CANOPY_SFP ")
+                    Fill_In_List(Error_Message_Lat, "CNG_CANOPY_SFP")
                 End If
                 ' Caps fueling positions at two per pump, e.g. 2 pumps with 3 canopy and 2 open
                 ' positions (5 > 4) is flagged.
