@@ -187,7 +187,7 @@ Partial Module QCONTROL_LA
             If NZ(dr_erroecheck.Item("PMT_CRED_CARD_ACCEPTOR"), 0) = 1 And NZ(dr_erroecheck.Item("CREDIT_CARD_BANK"), 0) = 0 Then
 
                 Error_Message_Lat = "Pay at the pump location is selected but Credit card option is not"
-                Fill_In_List(Error_Message_Lat, "ACCESS_2_PRIMARY_ST")
+                Fill_In_List(Error_Message_Lat, "CREDIT_CARD_BANK")
             End If
 
             ' Codes 5 and up count as closed or under construction; one entry on P1_VOL covers
@@ -314,9 +314,9 @@ Partial Module QCONTROL_LA
 
                 End If
 
-                ' All pump counts are summed, so any single pump triggers the check; 24 hours of
-                ' attendant not offered means none at all.
-                If (NZ(dr_erroecheck.Item("GAS_ATTD_PUMPS"), 0) + NZ(dr_erroecheck.Item("GAS_SELF_PUMPS"), 0) + NZ(dr_erroecheck.Item("DSL_ATTD_PUMPS"), 0) + NZ(dr_erroecheck.Item("DSL_SELF_PUMPS"), 0) + NZ(dr_erroecheck.Item("CNG_PUMPS"), 0) > 0) And NZ(dr_erroecheck.Item("HOURS_ATTD_NOT_OFRD"), 0) = 24 Then
+                ' Attendant pump counts are summed, so any single attendant pump triggers the check;
+                ' 24 hours of attendant not offered means none at all.
+                If (NZ(dr_erroecheck.Item("GAS_ATTD_PUMPS"), 0) + NZ(dr_erroecheck.Item("DSL_ATTD_PUMPS"), 0) > 0) And NZ(dr_erroecheck.Item("HOURS_ATTD_NOT_OFRD"), 0) = 24 Then
                     Error_Message_Lat = "Outlet offers attendant fuel but has no attendant hours open"
                     Fill_In_List(Error_Message_Lat, "HOURS_ATTD_NOT_OFRD")
                 End If
