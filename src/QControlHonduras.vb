@@ -208,9 +208,9 @@ Public Module QControlHonduras
                 Fill_In_List(Error_MessageHonduras, "OUTL_ID")
             End If
 
-            If (NVL(dr_erroecheck("TYPE_OF_OPERATION") = 0)) Then
+            If NVL(OPERATION_TYPE) = 0 Then
                 Error_MessageHonduras = "Store has no Type Operation"
-                Fill_In_List(Error_MessageHonduras, "TYPE_OF_OPERATION")
+                Fill_In_List(Error_MessageHonduras, "OPERATION_TYPE")
             End If
             ' Either coordinate blank or zero raises this, but only LONX_NUM is named as the
             ' field.
@@ -251,7 +251,7 @@ Public Module QControlHonduras
                 Fill_In_List(Error_MessageHonduras, "ADDRESS2_BARRIER")
             End If
 
-            If (NVL(ACCESS_TYPE) = 1 And NVL(ADDRESS1_THRU_LANES) = 0) Or NVL(ADDRESS1_TRAFFIC) = 0 Then
+            If NVL(ACCESS_TYPE) = 1 And (NVL(ADDRESS1_THRU_LANES) = 0 Or NVL(ADDRESS1_TRAFFIC) = 0) Then
                 Error_MessageHonduras = "Store is mid block location, but some of the following info is missing on the primary street: Thru lanes or Traffic"
                 Fill_In_List(Error_MessageHonduras, "ADDRESS1_TRAFFIC")
             End If
@@ -286,7 +286,7 @@ Public Module QControlHonduras
 
             If wD_R79 <> 0 Then
                 Error_MessageHonduras = "Store has Area Score Override greater than 200"
-                Fill_In_List(Error_MessageHonduras, "P1_OVRD_A_SCR")
+                Fill_In_List(Error_MessageHonduras, "P1_A_OVRD")
             End If
 
             ' wD_R80 returns a concatenated string, so this is true only when every hours field is
@@ -424,11 +424,11 @@ Public Module QControlHonduras
     End Function
 
     Function eD_R48()
-        eD_R48 = NVL(PARK_SPACES_INTERNAL) > 999 Or NVL(PARK_SPACES_INTERNAL) < 0
+        eD_R48 = NVL(PARK_SPACES_INTERNAL) > 200 Or NVL(PARK_SPACES_INTERNAL) < 0
     End Function
 
     Function eD_R49()
-        eD_R49 = NVL(OPEN_CASE) > 99 Or NVL(OPEN_CASE) < 0
+        eD_R49 = NVL(OPEN_CASE) > 30 Or NVL(OPEN_CASE) < 0
     End Function
 
     Function eD_R51()
