@@ -94,6 +94,8 @@ Public Class Save_Merged_Tacs_Frm
                     New_Tactic_id = NZ(t_id.Rows(0)(0), 0)
                 Else
                     MsgBox("Tactic does not exist")
+                    NB_Cancel_Early = True
+                    Exit Sub
                 End If
                 New_Tactic_File = False
                 NB_Cancel_Early = False
