@@ -180,7 +180,7 @@ Partial Class Save_Tac_Frm
         '
         'TS_CKBX_NEW_TAC
         '
-        Me.TS_CKBX_NEW_TAC.AccessibleRole = System.Windows.Forms.AccessibleRole.IpAddress
+        Me.TS_CKBX_NEW_TAC.AccessibleRole = System.Windows.Forms.AccessibleRole.CheckButton
         Me.TS_CKBX_NEW_TAC.Checked = True
         Me.TS_CKBX_NEW_TAC.CheckState = System.Windows.Forms.CheckState.Checked
         Me.TS_CKBX_NEW_TAC.Name = "TS_CKBX_NEW_TAC"
