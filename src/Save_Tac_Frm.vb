@@ -196,7 +196,7 @@ Public Class Save_Tac_Frm
                         MsgBox("Error: ---- Cannot Add this Outlet(Store) as it already exists in the current tactic...")
                     End If
                 Else
-                    Dim dups_tactic As DataTable = BD.QueryView("select count(*) from OUTL_TAC where tactic_id=" & New_Tactic_id & " and laty_num=" & laty & " and lonx_num=" & lonx)
+                    Dim dups_tactic As DataTable = BD.QueryView("select count(*) from OUTL_TAC where tactic_id=" & New_Tactic_id & " and laty_num=" & Convert.ToString(laty, System.Globalization.CultureInfo.InvariantCulture) & " and lonx_num=" & lonx.ToString(System.Globalization.CultureInfo.InvariantCulture))
                     If dups_tactic.Rows(0)(0) > 0 Then
                         NB_Cancel_Early = True
                         MsgBox("This Outlet(Store) has duplicate coordinates...")
