@@ -29,8 +29,8 @@ Public Class Streetview_Image
         DORVANEX_SKIN.DORVANEX_background(Me, "")
         Try
             ' Reads the first row of SETTINGS. If it is empty, the form stops here, so no image is
-            ' fetched and no photo ID is chosen. An exception only shows the message, and loading
-            ' then continues.
+            ' fetched and no photo ID is chosen. An exception shows the message and stops the form
+            ' the same way.
             Path = Class1.NZ(BD.QueryView("Select PHOTOS_UPLOAD_PATH FROM SETTINGS").Rows(0)(0), "")
             If Path = "" Then
                 MsgBox("Please set the default path")
@@ -38,6 +38,7 @@ Public Class Streetview_Image
             End If
         Catch ex As Exception
             MsgBox("Please set the default path")
+            Exit Sub
         End Try
         Photos_Loc_Dir = Utilities.Photos_Dir
         TS_TXT_LAT.Text = _mylat
@@ -162,6 +163,7 @@ Public Class Streetview_Image
 
         If Me.TS_LBL_PICID.Text.ToString.Contains("'") Or Me.TS_LBL_PICID.Text.ToString.Contains(Chr(34)) Or Me.TS_LBL_PICID.Text.ToString.Contains("/") Then
             MsgBox("Please change the file name to one without this characters ' " & Chr(34) & " /")
+            Exit Sub
 
         End If
 
@@ -278,7 +280,7 @@ Public Class Streetview_Image
     End Sub
 
     Private Sub butMoveUp_Click(sender As Object, e As EventArgs) Handles TS_btn_up.Click
-        Dim m = "https://maps.googleapis.com/maps/api/streetview?size=640x420&location=" & TS_TXT_LAT.Text & "," & TS_TXT_LON.Text & "&fov=" & TS_TXT_zoom.Text & "&heading=" & TS_TXT__head.Text & "&pitch=" & TS_TXT_pitch.Text
+        Dim m = "https://maps.googleapis.com/maps/api/streetview?size=640x420&location=" & TS_TXT_LAT.Text & "," & TS_TXT_LON.Text & "&fov=" & TS_TXT_zoom.Text & "&heading=" & TS_TXT__head.Text & "&pitch=" & TS_TXT_pitch.Text & GM_API_KEY
         LoadWebImageToPictureBox(tsbX, m)
         ResizePicture(tsbX, lImage)
     End Sub
@@ -288,7 +290,7 @@ Public Class Streetview_Image
         ' The + with a number converts the text to a number, so "90" becomes 91. This widens the
         ' field of view by one degree.
         TS_TXT_zoom.Text = TS_TXT_zoom.Text + 1
-        Dim m = "https://maps.googleapis.com/maps/api/streetview?size=640x420&location=" & TS_TXT_LAT.Text & "," & TS_TXT_LON.Text & "&fov=" & TS_TXT_zoom.Text & "&heading=" & TS_TXT__head.Text & "&pitch=" & TS_TXT_pitch.Text
+        Dim m = "https://maps.googleapis.com/maps/api/streetview?size=640x420&location=" & TS_TXT_LAT.Text & "," & TS_TXT_LON.Text & "&fov=" & TS_TXT_zoom.Text & "&heading=" & TS_TXT__head.Text & "&pitch=" & TS_TXT_pitch.Text & GM_API_KEY
         LoadWebImageToPictureBox(tsbX, m)
         ResizePicture(tsbX, lImage)
     End Sub
@@ -311,10 +313,10 @@ Public Class Streetview_Image
                     Dim webClient As New WebClient
                     Dim stream As New MemoryStream(webClient.DownloadData(url))
                     pb.Image = Image.FromStream(stream)
-                    ' The stream is decoded a second time so lImage is its own Image.
+                    ' The downloaded data is decoded a second time so lImage is its own Image.
                     ' ResizePicture replaces pb.Image and then scales again from lImage later on.
                     ' The file branch below never sets lImage.
-                    lImage = Image.FromStream(stream)
+                    lImage = Image.FromStream(New MemoryStream(stream.ToArray()))
                     Return True
                 Else
                     Using pbstream As New FileStream(ImageURL, FileMode.Open, IO.FileAccess.Read)
@@ -352,7 +354,9 @@ Public Class Streetview_Image
         g.DrawImage(pImage, 0, 0, w, h)
         ' Only the displayed copy changes. lImage stays full size, so repeated resizes always
         ' scale from the original and the loss does not build up.
+        Dim oldImage As Image = pBox.Image
         pBox.Image = myb
+        If oldImage IsNot Nothing AndAlso oldImage IsNot pImage AndAlso oldImage IsNot myb Then oldImage.Dispose()
         g.Dispose() : g = Nothing
     End Sub
 
