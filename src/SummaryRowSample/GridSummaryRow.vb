@@ -26,7 +26,7 @@ Namespace SummaryRowSample
             ' look like the first data row without copying its data.
             Dim stls As GridStyleInfo() = New GridStyleInfo(Me.grid.Model.ColCount - 1) {}
             For idx As Integer = 0 To Me.grid.Model.ColCount - 1
-                stls(idx) = New GridStyleInfo(CType(Me.grid.Model(1, idx).Store.Clone(), GridStyleInfoStore))
+                stls(idx) = New GridStyleInfo(CType(Me.grid.Model(1, idx + 1).Store.Clone(), GridStyleInfoStore))
                 stls(idx).ResetCellValue()
             Next
             WireSummaryRow(grid, summaryTypes, stls)
@@ -114,9 +114,8 @@ Namespace SummaryRowSample
                             Catch
                                 d = 0
                             End Try
-                            ' The total is divided by RowCount. For 10, 20 and a blank over 3 rows
-                            ' this gives 30 / 3 = 10.
-                            summaryGrid(1, i + 1).CellValue = (d / grid.Model.RowCount)
+                            ' Stores the plain total. For 10, 20 and a blank this gives 30.
+                            summaryGrid(1, i + 1).CellValue = d
                             ' Format and value type are taken from row 1 of the same column.
                             summaryGrid(1, i + 1).Format = grid.Model(1, i + 1).Format
                             summaryGrid(1, i + 1).CellValueType = grid.Model(1, i + 1).CellValueType
@@ -142,6 +141,9 @@ Namespace SummaryRowSample
 
 
         Private Sub grid_SaveCellInfo(ByVal sender As Object, ByVal e As GridSaveCellInfoEventArgs)
+            If e.ColIndex <= 0 Then
+                Return
+            End If
             Dim col As Integer = Int32.Parse(summaryGrid(1, e.ColIndex).Description)
             Dim iTag As Object = cellTags(col)
             If iTag IsNot Nothing Then
