@@ -241,7 +241,7 @@ Partial Public Class TACTIC_MAIN
     End Sub
     Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles Ejecutar_Tactic_TSB.Click
         ' The tag is checked first, then the level. Only level 4 nodes are tactics.
-        If MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then : MsgBox("Must select a tactic node") : Exit Sub
+        If MultiColumnTreeView1.SelectedNode Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then : MsgBox("Must select a tactic node") : Exit Sub
         ElseIf MultiColumnTreeView1.SelectedNode.Level <> 4 Then : MsgBox("Must select a tactic node") : Exit Sub
         Else
             Start_run()
@@ -276,7 +276,7 @@ Partial Public Class TACTIC_MAIN
             Else : MsgBox("You must select a tactic folder to execute a simulation...")
             End If
             MyProgessBarTactic = Nothing : mystatusStripTactic = Nothing : Ejecutar_Tactic_TSB.Visible = True : TS_BTN_Running.Visible = False
-        Catch ex As Exception : MsgBox(ex.Message)
+        Catch ex As Exception : MyProgessBarTactic = Nothing : mystatusStripTactic = Nothing : Ejecutar_Tactic_TSB.Visible = True : TS_BTN_Running.Visible = False : MsgBox(ex.Message)
         End Try
         Cursor = Cursors.Default
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class TACTIC_MAIN
     End Sub
 
     Private Sub EjecutarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EjecutarToolStripMenuItem.Click
-        If MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then : MsgBox("Must select a tactic node") : Exit Sub
+        If MultiColumnTreeView1.SelectedNode Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then : MsgBox("Must select a tactic node") : Exit Sub
         ElseIf MultiColumnTreeView1.SelectedNode.Level <> 4 Then : MsgBox("Must select a tactic node") : Exit Sub
         Else
             Start_run()
