@@ -69,7 +69,7 @@ Partial Public Class TACTIC_MAIN
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles TS_NEW_TAC_SYNC_REPORT.Click ' TACTIC SYNC REPORT BINDED ON DATAGRID
         ' Only nodes at level 1 or 4 carry a tactic id in Tag, and that Tag is passed on as the
         ' tactic id.
-        If MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
+        If MultiColumnTreeView1.SelectedNode Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
             MsgBox("Must select a tactic node")
             Exit Sub
         ElseIf MultiColumnTreeView1.SelectedNode.Level <> 1 And MultiColumnTreeView1.SelectedNode.Level <> 4 Then
@@ -194,7 +194,7 @@ Partial Public Class TACTIC_MAIN
                     Try
                         For i = 0 To CheckedNodest_dt.Rows.Count - 1
                             Dim SelectedRow As DataRow() = dt.Select("OUTL_ID = " & CheckedNodest_dt.Rows(i).Item("Outl_ID").ToString)
-                            Dim SelectedLatlon As DataRow() = dt.Select("LATY_NUM = " & CheckedNodest_dt.Rows(i).Item("LATY_NUM").ToString & "And LONX_NUM = " & CheckedNodest_dt.Rows(i).Item("LONX_NUM").ToString)
+                            Dim SelectedLatlon As DataRow() = dt.Select("LATY_NUM = " & Convert.ToString(CheckedNodest_dt.Rows(i).Item("LATY_NUM"), Globalization.CultureInfo.InvariantCulture) & " And LONX_NUM = " & Convert.ToString(CheckedNodest_dt.Rows(i).Item("LONX_NUM"), Globalization.CultureInfo.InvariantCulture))
                             New_Tactic_Data = queryDataTable("Select * From OUTL_TAC Where OUTL_ID = " & CheckedNodest_dt.Rows(i).Item("Outl_ID").ToString & " And Tactic_ID=" & CheckedNodest_dt.Rows(i).Item("TACTIC_ID").ToString)
 
                             ' An outlet already in the destination is reported and skipped, not
@@ -239,6 +239,7 @@ Partial Public Class TACTIC_MAIN
                                 sql_insert_tac &= " From OUTL_TAC Where  Tactic_ID=" & CheckedNodest_dt.Rows(i).Item("TACTIC_ID").ToString & " And  OUTL_ID=" & CheckedNodest_dt.Rows(i).Item("Outl_ID").ToString & ";"
 
                                 QueryInsert(sql_insert_tac)
+                                dt = queryDataTable("Select * From OUTL_TAC Where TACTIC_ID=" & New_Tactic_id)
                                 New_Tactic_Data = Nothing
                             End If
                         Next
@@ -265,7 +266,7 @@ Partial Public Class TACTIC_MAIN
         LocationSelected(0)
     End Sub
     Private Sub ToolStripButton5_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
-        If MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
+        If MultiColumnTreeView1.SelectedNode Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
             MsgBox("Must select a tactic node")
             Exit Sub
         ElseIf MultiColumnTreeView1.SelectedNode.Level <> 1 And MultiColumnTreeView1.SelectedNode.Level <> 4 Then
@@ -289,8 +290,8 @@ Partial Public Class TACTIC_MAIN
                 ._ImageList = imageList1
                 .Show()
             End With
-        Catch
-
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub multiColumnTreeView1_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles MultiColumnTreeView1.PreviewKeyDown
@@ -308,8 +309,8 @@ Partial Public Class TACTIC_MAIN
     ''' </summary>
     Private Sub MultiColumnTreeView1_OnNodeAfterFound(ByVal sender As Object, ByVal e As TreeNodeAdvAfterFindArgs) Handles MultiColumnTreeView1.OnNodeAfterFound
         MultiColumnTreeView1.SelectedNode.NodeStyle.Background = New Syncfusion.Drawing.BrushInfo(System.Drawing.Color.Orange)
-        MultiColumnTreeView1.SelectedNode.Parent.Expand()
-        MultiColumnTreeView1.SelectedNode.Parent.Parent.Expand()
+        If MultiColumnTreeView1.SelectedNode.Parent IsNot Nothing Then MultiColumnTreeView1.SelectedNode.Parent.Expand()
+        If MultiColumnTreeView1.SelectedNode.Parent IsNot Nothing AndAlso MultiColumnTreeView1.SelectedNode.Parent.Parent IsNot Nothing Then MultiColumnTreeView1.SelectedNode.Parent.Parent.Expand()
     End Sub
     ''' <summary>
     ''' This is a depth-first search that stops at the first node whose text contains the keyword,
@@ -373,6 +374,7 @@ Partial Public Class TACTIC_MAIN
                 Me.Cursor = Cursors.Default
                 MsgBox("Tactic: " & tacticDesc & " was loaded, and is now i nuse. " & vbNewLine & "Make sure to center where the growth is to be added...")
             Catch ex As Exception
+                Me.Cursor = Cursors.Default
                 MsgBox(ex.Message)
             End Try
         End If
