@@ -220,8 +220,8 @@ Partial Public Class frmViewTactic
                     .Columns(23).HeaderCell.Style.BackColor = Color.Black
                     .Columns(23).HeaderCell.Style.ForeColor = Color.White
                     .Columns(23).ToolTipText = "OPERATIONS or INTANGIBLES"
-                    ' If no column is named "ABS_Delta", this throws. The Catch then ends the
-                    ' handler silently, so the header translation below is skipped.
+                    ' If no column is named "ABS_Delta", this throws. The Catch then reports the
+                    ' error and ends the handler, so the header translation below is skipped.
                     .Columns("ABS_Delta").Visible = False
                     For i = 0 To .ColumnCount - 1
                         ' The header text is always rebuilt from the column Name, so repeated
@@ -359,7 +359,8 @@ Partial Public Class frmViewTactic
                 End With
             End If
         Catch ex As Exception
-
+            If DataGridView1.Columns(e.ColumnIndex).Name = "Select" Then flagAnimation = True
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
