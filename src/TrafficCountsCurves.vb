@@ -52,9 +52,9 @@ Friend Class TrafficCountsCurves
         ' Every non-GNV campero goes to gasoline or diesel, so the two campero terms add up to
         ' CAMPEROS_COUNT*(1-CTAS_Camperos_Per_GNV). Motorcycles are divided by Motos_per_Vehicle
         ' and only enter gasoline.
-        BD.QueryUpdate("Update `FLUJOS_INPUT_DATA` Set GAS_Vehicles_Adjusted=GAS_COUNT*(1-" & Automobiles_Per_GNV & ") + (MOTOS_COUNT / " & Motos_per_Vehicle & ") + TAXIS_COUNT*(1-" & TAXIS_Per_GNV & ") + CAMPEROS_COUNT*(1-" & CTAS_Camperos_Per_GNV & ")*" & CTAS_Camperos_Per_Gasoline & ", " _
-        & " DSL_Vehicles_Adjusted=DSL_COUNT*(1-" & Camiones_Per_GNV & ") + CAMPEROS_COUNT*(1-" & CTAS_Camperos_Per_GNV & ")*" & (1 - CTAS_Camperos_Per_Gasoline) & ", " _
-        & " GNV_Vehicles_Adjusted=GAS_COUNT*" & Automobiles_Per_GNV & " + TAXIS_COUNT*" & TAXIS_Per_GNV & "+ DSL_COUNT*" & Camiones_Per_GNV & "  +CAMPEROS_COUNT*" & CTAS_Camperos_Per_GNV & " ;")
+        BD.QueryUpdate("Update `FLUJOS_INPUT_DATA` Set GAS_Vehicles_Adjusted=GAS_COUNT*(1-" & Automobiles_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") + (MOTOS_COUNT / " & Motos_per_Vehicle.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") + TAXIS_COUNT*(1-" & TAXIS_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") + CAMPEROS_COUNT*(1-" & CTAS_Camperos_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")*" & CTAS_Camperos_Per_Gasoline.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " _
+        & " DSL_Vehicles_Adjusted=DSL_COUNT*(1-" & Camiones_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") + CAMPEROS_COUNT*(1-" & CTAS_Camperos_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")*" & (1 - CTAS_Camperos_Per_Gasoline).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " _
+        & " GNV_Vehicles_Adjusted=GAS_COUNT*" & Automobiles_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & " + TAXIS_COUNT*" & TAXIS_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & "+ DSL_COUNT*" & Camiones_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & "  +CAMPEROS_COUNT*" & CTAS_Camperos_Per_GNV.ToString(System.Globalization.CultureInfo.InvariantCulture) & " ;")
 
         ' The empty label columns are filled in the loop but never written back.
         Dim TrafficCountsGridView = BD.queryDataTable("Select *,'' as DAY_STR,'' as Month_STR,'' as ST_TYPE_STR,'' as TYPE_COUNT_STR From `FLUJOS_INPUT_DATA` Where Ready_To_Use=1")
@@ -167,10 +167,10 @@ Friend Class TrafficCountsCurves
                         dx = (hour_factor(Int(n + 2)) - hour_factor(Int(n + 1)))
                         factor = (n - Int(n)) * dx
                         factor += hour_factor(Int(n + 1))
-                        factor *= correction_factor(start_time_hr * (60 - start_time_min) / 60)
+                        factor *= correction_factor(start_time_hr + 1) * (60 - start_time_min) / 60
                     Else
                         If end_time_hr = (t) Then
-                            n = end_time_min / 60 + t
+                            n = end_time_min / 120 + t
                             n -= 1 / 2
                             dx = (hour_factor(Int(n) + 2) - hour_factor(Int(n + 1))) * (n - Int(n))
                             factor = (dx + hour_factor(Int(n) + 1)) * correction_factor(t + 1) * end_time_min / 60 + factor
@@ -214,6 +214,7 @@ Friend Class TrafficCountsCurves
             calculated_traffic = calculated_traffic * vehicle_count
         Catch ex As Exception
             MsgBox(ex.Message + vbCr + " Check the Hours")
+            calculated_traffic = DBNull.Value
         End Try
     End Sub
     Public Sub GAS_Factors()
