@@ -176,7 +176,7 @@ Public Class TreeViewCST1
                         nodeProd.ImageKey = clave
                         nodeProd.SelectedImageKey = clave
                         'add outlets to node->brand
-                        Dim dr_arr2() As DataRow = dt_grid.Select("(Ref_Prod= " & dt_brand.Rows(i)("Ref_Prod") & ")  And Br_name = '" & dt_prod_brands.Rows(p)("Br_name") & "'")
+                        Dim dr_arr2() As DataRow = dt_grid.Select("(Ref_Prod= " & dt_brand.Rows(i)("Ref_Prod") & ")  And Br_name = '" & dt_prod_brands.Rows(p)("Br_name").ToString().Replace("'", "''") & "'")
                         For Each DeltaRw In dr_arr2
                             nodeOutl = nodeProd.Nodes.Add(DeltaRw("OUTL_ID"), DeltaRw("OUTL_ID") & "/" & DeltaRw("OUTL_NAME"), 2, 2)
                             If IO.File.Exists(Utilities.Logos_Dir & DeltaRw("Br_name") & ".BMP") Then
@@ -239,7 +239,7 @@ Public Class TreeViewCST1
                         End If
                         nodeProd.ImageKey = clave
                         nodeProd.SelectedImageKey = clave
-                        Dim ArrBrand() As DataRow = dt_grid.Select("Br_name = '" & DeltaRw("Br_name") & "'")
+                        Dim ArrBrand() As DataRow = dt_grid.Select("Br_name = '" & DeltaRw("Br_name").ToString().Replace("'", "''") & "'")
 
                         For Each myrow In ArrBrand
                             nodeOutl = nodeProd.Nodes.Add(myrow("OUTL_ID"), myrow("OUTL_ID") & "/" & myrow("OUTL_NAME"), 2, 2)
@@ -742,7 +742,7 @@ Public Class TreeViewCST1
                            " FROM (SELECT  VVSR.OUTL_ID as IDN,  (VVSR.OUTL_NAME) as Nombre, VVSR.BR_Name As Brd, Sum(VVSR.Calc_VOL) AS V1, " &
                            " Sum(VVSR.LOC_Vol) AS V2" &
                            " FROM(VVSR inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR.OUTL_ID and AREAS_OUTL.AREA_ID=" & myArea_ID & ")" &
-                           " WHERE((VVSR.Ref_Prod = 1) Or (VVSR.Ref_Prod = 2) and VVSR.CALC_VOL>0)" & MyEntidad &
+                           " WHERE((VVSR.Ref_Prod = 1 Or VVSR.Ref_Prod = 2) and VVSR.CALC_VOL>0)" & MyEntidad &
                            " GROUP BY BR_NAME, VVSR.OUTL_ID)  As tab1 inner join OUTL on (OUTL.OUTL_ID= tab1.IDN) left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=OUTL.TYPE_OF_OPERATION)" &
                            " Group By tab1.Brd, tab1.IDN, tab1.Nombre" &
                            " Order By tab1.IDN;"
@@ -751,7 +751,7 @@ Public Class TreeViewCST1
                            " FROM (SELECT  VVSR.OUTL_ID as IDN,  (VVSR.OUTL_NAME) as Nombre, VVSR.BR_Name As Brd, Sum(VVSR.Calc_VOL) AS V1, " &
                            " Sum(VVSR.LOC_Vol) AS V2" &
                            " FROM(VVSR)" &
-                           " WHERE((VVSR.Ref_Prod = 1) Or (VVSR.Ref_Prod = 2) and VVSR.CALC_VOL>0)" & MyEntidad &
+                           " WHERE((VVSR.Ref_Prod = 1 Or VVSR.Ref_Prod = 2) and VVSR.CALC_VOL>0)" & MyEntidad &
                            " GROUP BY BR_NAME, VVSR.OUTL_ID)  As tab1 inner join OUTL on (OUTL.OUTL_ID= tab1.IDN) left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=OUTL.TYPE_OF_OPERATION)" &
                            " Group By tab1.Brd, tab1.IDN, tab1.Nombre" &
                            " Order By tab1.IDN;"
@@ -911,7 +911,11 @@ Public Class TreeViewCST1
                     For row As Integer = 0 To DeltaDs.Tables(0).Rows.Count - 1
                         Delta_Rw(i) = Delta_Rw(i) + (DeltaDs.Tables(0).Rows(row)(i) * DeltaDs.Tables(0).Rows(row)(1)) 'tot_vol *Number of Outles= total sales
                     Next
-                    Delta_Rw(i) = Math.Round(Delta_Rw(i) / Delta_Rw(1), 0)
+                    If Delta_Rw(1) = 0 Then
+                        Delta_Rw(i) = 0
+                    Else
+                        Delta_Rw(i) = Math.Round(Delta_Rw(i) / Delta_Rw(1), 0)
+                    End If
                     Grid_Averages(i - 1) = Delta_Rw(i)
                 Next
             End If
@@ -922,19 +926,22 @@ Public Class TreeViewCST1
             Dim dt_temp As New DataTable
             Dim Delta_Rw = DeltaDs.Tables(0).NewRow
             Delta_Rw(dgv_Labels(0)) = dgv_Labels(2) '"MERCADO"
-            For i As Integer = 4 To DeltaDs.Tables(0).Columns.Count - 3
-                ' Averages take only outlets with Calc Vol above zero, so closed outlets shown
-                ' through ShowClosedOUTL do not pull the market row down.
-                Delta_Rw(i) = Math.Round(NZ(DeltaDs.Tables(0).Compute("AVG([" + DeltaDs.Tables(0).Columns(i).ColumnName.ToString() + "])", "[Calc Vol]>0"), 0), 0)
-                Grid_Averages(i - 4) = Math.Round(NZ(DeltaDs.Tables(0).Compute("AVG([" + DeltaDs.Tables(0).Columns(i).ColumnName.ToString() + "])", "[Calc Vol]>0"), 0), 0)
+            Dim avgFilter As String = If(DeltaDs.Tables(0).Columns.Contains("Calc Vol"), "[Calc Vol]>0", "")
+            For i As Integer = 4 To DeltaDs.Tables(0).Columns.Count - If(Prod = 5, 1, 3)
+                ' Where Calc Vol is present, averages take only outlets with it above zero, so
+                ' closed outlets shown through ShowClosedOUTL do not pull the market row down.
+                Delta_Rw(i) = Math.Round(NZ(DeltaDs.Tables(0).Compute("AVG([" + DeltaDs.Tables(0).Columns(i).ColumnName.ToString() + "])", avgFilter), 0), 0)
+                Grid_Averages(i - 4) = Math.Round(NZ(DeltaDs.Tables(0).Compute("AVG([" + DeltaDs.Tables(0).Columns(i).ColumnName.ToString() + "])", avgFilter), 0), 0)
 
             Next
-            ' The last two columns take fixed market values instead of averages. Oper Eff, when
+            ' Outside G&D, the last two columns take fixed market values instead of averages. Oper Eff, when
             ' present, is then set to 1 below because it is a ratio.
-            Delta_Rw(DeltaDs.Tables(0).Columns.Count - 2) = 100
-            Grid_Averages(DeltaDs.Tables(0).Columns.Count - 2 - 1) = 100
-            Delta_Rw(DeltaDs.Tables(0).Columns.Count - 1) = 100
-            Grid_Averages(DeltaDs.Tables(0).Columns.Count - 1 - 1) = 100
+            If Prod <> 5 Then
+                Delta_Rw(DeltaDs.Tables(0).Columns.Count - 2) = 100
+                Grid_Averages(DeltaDs.Tables(0).Columns.Count - 2 - 1) = 100
+                Delta_Rw(DeltaDs.Tables(0).Columns.Count - 1) = 100
+                Grid_Averages(DeltaDs.Tables(0).Columns.Count - 1 - 1) = 100
+            End If
             For i As Integer = 4 To DeltaDs.Tables(0).Columns.Count - 1
                 If DeltaDs.Tables(0).Columns(i).ColumnName = "Oper Eff" Then
                     Delta_Rw(i) = 1
@@ -1366,6 +1373,9 @@ Public Class TreeViewCST1
         ' Each device context must be released before its Graphics is used or disposed again.
         g.ReleaseHdc(hdc)
         gr.ReleaseHdc(hdc_2)
+        gr.Dispose()
+        g.Dispose()
+        If Me.formImage IsNot Nothing Then Me.formImage.Dispose()
         Me.formImage = bmp
     End Sub
     Private Sub GetFormImageNoTitle()
