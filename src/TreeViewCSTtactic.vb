@@ -102,10 +102,10 @@ Public Class TreeViewCSTtactic
             primer_nivel.TreeView.ShowPlusMinus = True
 
             'Determina los productos que se van a tener en cuenta en la tactica
-            sql = "SELECT  OUTL_ID,concat(OUTL_NAME,' ',LK." & Language & ") as OUTL_NAME, Br_name,Ref_Prod,type_of_Operation as type_of_Operation From VVSR_TAC left join LK on (LK.LK_GRP_NAME ='" + TYPE_OF_OPERATION + "' and LK.BASE_CODE=type_of_Operation) Where TACTIC_ID=" + CStr(tactic_id) + sql_FilterVolume
+            sql = "SELECT  OUTL_ID,concat(OUTL_NAME,' ',IFNULL(LK." & Language & ",'')) as OUTL_NAME, Br_name,Ref_Prod,type_of_Operation as type_of_Operation From VVSR_TAC left join LK on (LK.LK_GRP_NAME ='" + TYPE_OF_OPERATION + "' and LK.BASE_CODE=type_of_Operation) Where TACTIC_ID=" + CStr(tactic_id) + sql_FilterVolume
 
-            ' MySQL CONCAT returns NULL when any argument is NULL, so an outlet whose LK join
-            ' finds no row comes back with a NULL OUTL_NAME.
+            ' MySQL CONCAT returns NULL when any argument is NULL, so a missing LK description is
+            ' replaced by an empty string to keep OUTL_NAME.
             rsTree.Rows.Clear()
             ' All outlets of the tactic are loaded once. The per-product and per-brand lists below
             ' are filtered from this table in memory with Select.
@@ -262,9 +262,9 @@ Public Class TreeViewCSTtactic
             MsgBox(ex.Message)
         End Try
         tbPotDod.Dispose()
-        ' This needs at least one child under the root. With no modeled product and no G&D branch
-        ' it throws, and it sits outside the Try.
-        TreeView1.Nodes(0).Nodes(0).EnsureVisible()
+        ' This needs at least one child under the root, so it is skipped when no product or G&D
+        ' node was added.
+        If TreeView1.Nodes.Count > 0 AndAlso TreeView1.Nodes(0).Nodes.Count > 0 Then TreeView1.Nodes(0).Nodes(0).EnsureVisible()
         VerticalSplitContainer.BorderStyle = BorderStyle.Fixed3D
         VerticalSplitContainer.Panel2.Enabled = True
         VerticalSplitContainer.Panel2.VerticalScroll.Enabled = True
@@ -653,7 +653,7 @@ Public Class TreeViewCSTtactic
         ElseIf Producto = 5 Then
 
             ' G&D columns 5 to 7 are compared with the averages in slot index - 1.
-            For index As Integer = 5 To 7
+            For index As Integer = 5 To Math.Min(7, myDgv.ColumnCount - 1)
                 For index2 As Integer = 0 To DataGridView1.Rows.Count - 1
                     If NZ(myDgv.Item(0, index2).Value, 0) <> "Mercado" Or
                         NZ(myDgv.Item(0, index2).Value, 0) <> "Market" Then
@@ -758,7 +758,7 @@ Public Class TreeViewCSTtactic
                 "  FROM (SELECT  VVSR_TAC.OUTL_ID as IDN,  (VVSR_TAC.OUTL_NAME) as Nombre, VVSR_TAC.BR_Name As Brd," &
                 " Sum(VVSR_TAC.CALC_AFT_CIERRE) AS V1, Sum(VVSR_TAC.LOC_Vol) AS V2 " &
                 " FROM(VVSR_TAC) " &
-                " WHERE((VVSR_TAC.Ref_Prod = 1) Or (VVSR_TAC.Ref_Prod = 2) and VVSR_TAC.CALC_AFT_CIERRE>0 and VVSR_TAC.TACTIC_ID=" + CStr(tactic_id) + " )" + MyEntidad &
+                " WHERE(((VVSR_TAC.Ref_Prod = 1) Or (VVSR_TAC.Ref_Prod = 2)) and VVSR_TAC.CALC_AFT_CIERRE>0 and VVSR_TAC.TACTIC_ID=" + CStr(tactic_id) + " )" + MyEntidad &
                     " GROUP BY BR_NAME, OUTL_ID) " &
                     " As tab1 " &
                     " left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=TYPE_OF_OPERATION)" &
@@ -903,21 +903,24 @@ sql_FilterVolume +
             fila = MyDash_DS.Tables(0).NewRow()
             fila(dgv_Labels(0)) = dgv_Labels(2) 'dgv_Labels(0) is the brand Label
 
-            For index As Integer = 4 To MyDash_DS.Tables(0).Columns.Count - 3
+            Dim avg_Filter As String = If(MyDash_DS.Tables(0).Columns.Contains("Calc Vol"), "[Calc Vol]>0", "")
+            For index As Integer = 4 To MyDash_DS.Tables(0).Columns.Count - If(Prod = 5, 1, 3)
                 ' NZ turns the DBNull that AVG returns, when no row has Calc Vol above zero, into
                 ' 0.
-                fila(index) = DORVANEXRound(NZ(MyDash_DS.Tables(0).Compute("AVG([" & MyDash_DS.Tables(0).Columns(index).ColumnName.ToString & "])", "[Calc Vol]>0"), 0), 0)
+                fila(index) = DORVANEXRound(NZ(MyDash_DS.Tables(0).Compute("AVG([" & MyDash_DS.Tables(0).Columns(index).ColumnName.ToString & "])", avg_Filter), 0), 0)
                 ' The average of column index is stored in slot index - 4. The header-click
                 ' colouring reads the same slots for columns 10 to 18. Example: the average of
                 ' column 10 lands in slot 6.
-                Grid_Averages(index - 4) = DORVANEXRound(NZ(MyDash_DS.Tables(0).Compute("AVG([" & MyDash_DS.Tables(0).Columns(index).ColumnName.ToString & "])", "[Calc Vol]>0"), 0), 0)
+                Grid_Averages(index - 4) = DORVANEXRound(NZ(MyDash_DS.Tables(0).Compute("AVG([" & MyDash_DS.Tables(0).Columns(index).ColumnName.ToString & "])", avg_Filter), 0), 0)
             Next
-            ' The last two columns get 100 instead of an average. The loop below then resets a
-            ' column named "Oper Eff" to 1, wherever it sits.
-            fila(MyDash_DS.Tables(0).Columns.Count - 2) = 100
-            Grid_Averages(MyDash_DS.Tables(0).Columns.Count - 2 - 1) = 100
-            fila(MyDash_DS.Tables(0).Columns.Count - 1) = 100
-            Grid_Averages(MyDash_DS.Tables(0).Columns.Count - 1 - 1) = 100
+            ' For a single product the last two columns get 100 instead of an average. The loop
+            ' below then resets a column named "Oper Eff" to 1, wherever it sits.
+            If Prod <> 5 Then
+                fila(MyDash_DS.Tables(0).Columns.Count - 2) = 100
+                Grid_Averages(MyDash_DS.Tables(0).Columns.Count - 2 - 4) = 100
+                fila(MyDash_DS.Tables(0).Columns.Count - 1) = 100
+                Grid_Averages(MyDash_DS.Tables(0).Columns.Count - 1 - 4) = 100
+            End If
             For index As Integer = 4 To MyDash_DS.Tables(0).Columns.Count - 1
 
                 If MyDash_DS.Tables(0).Columns(index).ColumnName = "Oper Eff" Then
@@ -1152,7 +1155,7 @@ sql_FilterVolume +
                         .Columns(index).Width = (.Columns(index).Width + .Columns(index).Width * 0.4)
                     Next
                 End If
-                If Model = "JPCST" Then
+                If Model = "JPCST" AndAlso .Columns.Contains("T Oper") Then
                     .Columns("T Oper").Visible = False
                 End If
 
@@ -1265,7 +1268,7 @@ sql_FilterVolume +
         ' their outlets are reached.
         If n.Level = 3 Then
             For x As Integer = 0 To tbTypeOper.Rows.Count - 1
-                If GetTypeOperationfromTAg(n.Tag) = tbTypeOper.Rows(x)(0) Then
+                If CStr(n.Tag).Split("/"c)(1) = tbTypeOper.Rows(x)(0).ToString Then
                     n.Checked = check
                 End If
             Next
@@ -1433,6 +1436,7 @@ sql_FilterVolume +
         ' Make a Bitmap the size of the form.
         Dim gr_src As Graphics = Me.CreateGraphics
         ' The bitmap takes the form's outer size and the resolution of the form's Graphics.
+        If formImage IsNot Nothing Then formImage.Dispose()
         formImage = New Bitmap(Me.Size.Width, Me.Size.Height, gr_src)
 
         ' Draw the form onto the Bitmap.
@@ -1457,6 +1461,8 @@ sql_FilterVolume +
         ' Each GetHdc must be paired with ReleaseHdc before the Graphics objects are used again.
         gr_src.ReleaseHdc(hSrcDC)
         gr_dest.ReleaseHdc(hDestDC)
+        gr_src.Dispose()
+        gr_dest.Dispose()
     End Sub
 
     Private Sub GetFormImageNoTitle()
