@@ -485,7 +485,7 @@ Partial Public Module Utilities
         ' MAX over an empty table still yields one row, holding NULL. The row count alone
         ' therefore does not show whether any OUTL row exists.
         df = BD.queryDataTable("SELECT Max(OUTL.OUTL_ID) AS MaxOfOUTL_ID FROM OUTL;")
-        If df.Rows.Count > 0 Then
+        If df.Rows.Count > 0 AndAlso Not IsDBNull(df.Rows(0)(0)) Then
             EDS_id = df.Rows(0)(0)
             Return EDS_id
         Else
@@ -677,9 +677,11 @@ Partial Public Module Utilities
 
 
             Dim polygon As New GMapPolygon(_pointsList, "polygon")
-            ' The polygon name comes from the row's _Label column, so that column must exist in
-            ' TableName.
-            polygon.Name = my_DMD.Rows(i)(_Label)
+            ' When _Label is given, the polygon name comes from the row's _Label column, so that
+            ' column must exist in TableName.
+            If _Label <> "" Then
+                polygon.Name = my_DMD.Rows(i)(_Label)
+            End If
 
             polygon.Stroke = New Pen(Color.Black, 5)
             ' Alpha 30 of 255 leaves the fill mostly transparent, so the map stays readable under
