@@ -84,11 +84,15 @@ Partial Public Module Utilities
             request.UserAgent = ".NET Framework Test Client"
 
             response = request.GetResponse()
-            reader = New IO.StreamReader(response.GetResponseStream())
-            resp = reader.ReadToEnd()
+            Using response
+                reader = New IO.StreamReader(response.GetResponseStream())
+                Using reader
+                    resp = reader.ReadToEnd()
+                End Using
+            End Using
             ' The reply is nested under a single 'root' property so that DeserializeXmlNode has
             ' one property to turn into the XML document element.
-            resp = "{ 'root': " & resp
+            resp = "{ 'root': " & resp & " }"
             Dim xml As XmlDocument = JsonConvert.DeserializeXmlNode(resp)
             Dim root As XmlElement = xml.DocumentElement
 
@@ -103,7 +107,7 @@ Partial Public Module Utilities
             DORVANEXInputBox.DORVANEXCollectDataInput1("Map Info: ", tag_display_name(0).InnerText & vbCrLf &
                                              "Road:" & Convert.ToString(tag_VGas_Address(1).InnerText) & vbCrLf &
                                              "Town:" & Convert.ToString(tag_VGas_Address(2).InnerText) & vbCrLf &
-                                             "City:" & Convert.ToString(tag_VGas_Address(4).InnerText) & vbCrLf &
+                                             "City:" & Convert.ToString(tag_VGas_Address(3).InnerText) & vbCrLf &
                                              "State:" & Convert.ToString(tag_VGas_Address(4).InnerText))
             Return True
         Catch ex As Exception
@@ -128,10 +132,14 @@ Partial Public Module Utilities
                 request.UserAgent = ".NET Framework Test Client"
 
                 response = request.GetResponse()
-                reader = New IO.StreamReader(response.GetResponseStream())
-                resp = reader.ReadToEnd()
+                Using response
+                    reader = New IO.StreamReader(response.GetResponseStream())
+                    Using reader
+                        resp = reader.ReadToEnd()
+                    End Using
+                End Using
 
-                resp = "{ 'root': " & resp
+                resp = "{ 'root': " & resp & " }"
                 Dim xml As XmlDocument = JsonConvert.DeserializeXmlNode(resp)
                 Dim root As XmlElement = xml.DocumentElement
                 Dim tag_display_name As XmlNodeList = root.GetElementsByTagName("display_name")
@@ -151,9 +159,9 @@ Partial Public Module Utilities
                     Muni = tag_VGas_Address.Item(2).InnerText
                 ElseIf tag_VGas_Address(3).Name = "municipality" Or tag_VGas_Address(3).InnerText Like "*(Municipio)*" Then
                     Muni = tag_VGas_Address.Item(3).InnerText
-                ElseIf tag_VGas_Address(4).Name = "municipality" Or tag_VGas_Address(4).InnerText Like "*(Municipio)*" Then
+                ElseIf tag_VGas_Address.Count > 4 AndAlso (tag_VGas_Address(4).Name = "municipality" Or tag_VGas_Address(4).InnerText Like "*(Municipio)*") Then
                     Muni = tag_VGas_Address.Item(4).InnerText
-                ElseIf tag_VGas_Address(5).Name = "municipality" Or tag_VGas_Address(5).InnerText Like "*(Municipio)*" Then
+                ElseIf tag_VGas_Address.Count > 5 AndAlso (tag_VGas_Address(5).Name = "municipality" Or tag_VGas_Address(5).InnerText Like "*(Municipio)*") Then
                     Muni = tag_VGas_Address.Item(5).InnerText
                 Else
                     Muni = ""
@@ -169,9 +177,9 @@ Partial Public Module Utilities
                     Vereda = tag_VGas_Address.Item(2).InnerText
                 ElseIf tag_VGas_Address(3).Name = "neighborhood" Or tag_VGas_Address(3).Name = "hamlet" Or tag_VGas_Address(3).Name = "town" Or tag_VGas_Address(3).Name = "suburb" Then
                     Vereda = tag_VGas_Address.Item(3).InnerText
-                ElseIf tag_VGas_Address(4).Name = "neighborhood" Or tag_VGas_Address(4).Name = "hamlet" Or tag_VGas_Address(4).Name = "town" Or tag_VGas_Address(4).Name = "suburb" Then
+                ElseIf tag_VGas_Address.Count > 4 AndAlso (tag_VGas_Address(4).Name = "neighborhood" Or tag_VGas_Address(4).Name = "hamlet" Or tag_VGas_Address(4).Name = "town" Or tag_VGas_Address(4).Name = "suburb") Then
                     Vereda = tag_VGas_Address.Item(4).InnerText
-                ElseIf tag_VGas_Address(5).Name = "neighborhood" Or tag_VGas_Address(5).Name = "hamlet" Or tag_VGas_Address(5).Name = "town" Or tag_VGas_Address(5).Name = "suburb" Then
+                ElseIf tag_VGas_Address.Count > 5 AndAlso (tag_VGas_Address(5).Name = "neighborhood" Or tag_VGas_Address(5).Name = "hamlet" Or tag_VGas_Address(5).Name = "town" Or tag_VGas_Address(5).Name = "suburb") Then
                     Vereda = tag_VGas_Address.Item(5).InnerText
                 Else
                     Vereda = ""
