@@ -35,9 +35,9 @@ Partial Public Module Utilities
         Dim datarow As System.Data.DataRow
         If FirstEmpty = True Then
             datarow = datatable.NewRow()
-            datarow(0) = 0
+            datarow(0) = DBNull.Value
             If Text = "" Then
-                datarow(1) = ""
+                datarow(1) = DBNull.Value
             Else
                 datarow(1) = Text
             End If
@@ -233,6 +233,7 @@ Partial Public Module Utilities
 
                 End Select
                 mHatchBrush = New System.Drawing.Drawing2D.HatchBrush(System.Drawing.Drawing2D.HatchStyle.Percent10, System.Drawing.Color.Black, System.Drawing.Color.FromArgb(10, Color))
+                mHatchBrush.Dispose()
 
                 Dim MyPoints As New List(Of PointLatLng)
                 Dim szSplit() As String
@@ -346,6 +347,7 @@ Partial Public Module Utilities
 
                 End Select
                 mHatchBrush = New System.Drawing.Drawing2D.HatchBrush(System.Drawing.Drawing2D.HatchStyle.Percent10, System.Drawing.Color.Black, System.Drawing.Color.FromArgb(10, Color))
+                mHatchBrush.Dispose()
                 Dim polyPoints As New List(Of PointLatLng)
                 Dim szSplit() As String
                 Dim Pts() As Object = tb.Rows(Ind).Item("COORDS").Trim.split(", ")
