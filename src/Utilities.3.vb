@@ -167,13 +167,13 @@ Partial Public Module Utilities
     Public Function CalculatePolygonArea(poly_coordinates As List(Of PointLatLng)) As [Double]
         Dim d As Double = 0
         If poly_coordinates.Count > 2 Then
-            For i As Integer = 0 To poly_coordinates.Count - 2
+            For i As Integer = 0 To poly_coordinates.Count - 1
                 Dim start = poly_coordinates(i)
-                Dim [end] = poly_coordinates(i + 1)
+                Dim [end] = poly_coordinates((i + 1) Mod poly_coordinates.Count)
                 ' Each edge adds its longitude step times (2 + sin lat1 + sin lat2), a spherical
-                ' approximation in degrees. Only consecutive pairs are summed, so the edge back to
-                ' the first point counts only when the list repeats that point at its end.
-                d += ([end].Lng - start.Lng) * (2 + Sin(ConvertToRadian(start.Lat)) + Sin(ConvertToRadian([end].Lat)))
+                ' approximation in radians. The last pair wraps to the first point, so the closing
+                ' edge is always counted; a repeated first point adds a zero-length edge.
+                d += ConvertToRadian([end].Lng - start.Lng) * (2 + Sin(ConvertToRadian(start.Lat)) + Sin(ConvertToRadian([end].Lat)))
             Next
             ' 6378137 is the WGS84 equatorial radius in metres, so the result is in square metres.
             ' With two points or fewer, d stays 0 and the area is 0.
@@ -362,7 +362,7 @@ Partial Public Module Utilities
         If strFrmName Is Nothing Then
             blnLoaded = False
         Else
-            blnLoaded = True
+            blnLoaded = Not strFrmName.IsDisposed AndAlso strFrmName.Visible
         End If
 
         'Return our result
