@@ -61,6 +61,8 @@ Partial Public Module Utilities
         If Not tbAutoComplete Is Nothing Then
             tbAutoComplete.Clear()
             tbAutoComplete.Columns.Clear()
+        Else
+            tbAutoComplete = New DataTable
         End If
         ' The columns are rebuilt in this order so rowAuto(0) is "word" and rowAuto(1) is "brand".
         Dim tablas_dear As DataColumn
@@ -97,7 +99,7 @@ Partial Public Module Utilities
                         ' For regular gasoline, a third brand of "WHITE FLAG" selects the CVS_GAS
                         ' icon.
                         If act_prod = Product.GASOLINE_REGU Then  ''Gasolina corriente
-                            If NZ(rwLine("P3_BR_Name").ToString.ToUpper, "") = "WHITE FLAG" Then pn_ID = "CVS_GAS"
+                            If rwLine.Table.Columns.Contains("P3_BR_Name") AndAlso NZ(rwLine("P3_BR_Name").ToString.ToUpper, "") = "WHITE FLAG" Then pn_ID = "CVS_GAS"
                         End If
                 End Select
                 Dim OUT_CIRCLE As GMapMarker = New GMapMarkerImage(New PointLatLng(rwLine.Item("laty_num"), rwLine.Item("lonx_num")), ImageList1.Images(Key_Num(pn_ID, Active_Product)), True)
@@ -128,7 +130,7 @@ Partial Public Module Utilities
                 Dim pos_vol As Integer = NZ(rwLine("P" & Active_Product & "_VOL"), 0)
                 Dim txtTACPRE As String = ""
                 ' A null TAC_TYPE, meaning no score row, falls to "B: " in gray.
-                Select Case NZ(rwLine("TAC_TYPE"), 0)
+                Select Case If(rwLine.Table.Columns.Contains("TAC_TYPE"), NZ(rwLine("TAC_TYPE"), 0), 0)
                     Case 1
                         txtTACPRE = "A: "
                         respCol = Color.Blue
