@@ -26,7 +26,7 @@ Partial Public Module Utilities
 
         End If
 
-        Dim MDF As DataTable = queryDataTable("Select * " & str & " where VVSR_TAC.TACTIC_ID=0 And " & lblVar & " is not null and " & lblVar & ">0")
+        Dim MDF As DataTable = queryDataTable("Select * " & str & " where VVSR_TAC.TACTIC_ID=" & If(Active_TACTIC_ID = 0, 0, New_Tactic_id) & If(lblVar.Length > 0, " And " & lblVar & " is not null and " & lblVar & ">0", ""))
         ' An empty lblVar selects logo mode instead of colour bands.
         If lblVar.Length > 0 Then
             Dim Max As Single
@@ -34,7 +34,7 @@ Partial Public Module Utilities
             Outlet_Overlay.Markers.Clear()
 
             Dim VarField = lblVar
-            Dim MDF1 As DataTable = QueryView("Select MAX(" & VarField & "), MIN(" & VarField & ")" & str & " where VVSR_TAC.TACTIC_ID=0 And " & VarField & " is not null and " & VarField & ">0")
+            Dim MDF1 As DataTable = QueryView("Select MAX(" & VarField & "), MIN(" & VarField & ")" & str & " where VVSR_TAC.TACTIC_ID=" & If(Active_TACTIC_ID = 0, 0, New_Tactic_id) & " And " & VarField & " is not null and " & VarField & ">0")
             Max = NZ(MDF1.Rows(0).Item(0), 0)
             Min = NZ(MDF1.Rows(0).Item(1), 0)
 
@@ -196,7 +196,10 @@ Partial Public Module Utilities
                     Logo_File = Logos_Dir & "gazstation.png"
                 End If
 
-                Dim myimage As Bitmap = TryCast(Image.FromFile(Logo_File), Bitmap)
+                Dim myimage As Bitmap
+                Using srcImage As Image = Image.FromFile(Logo_File)
+                    myimage = New Bitmap(srcImage)
+                End Using
 
                 Dim mr = New MYBCG.NET.GMapMarkerImage(New PointLatLng(MDF.Rows(j).Item("LATY_NUM"), MDF.Rows(j).Item("LONX_NUM")), myimage, True)
                 Outlet_Overlay.Markers.Add(mr)
@@ -390,6 +393,7 @@ Partial Public Module Utilities
         Dim propItems() As System.Drawing.Imaging.PropertyItem
         propItems = myimage.PropertyItems
         Dim i As Integer = 0
+        Dim LontitudeRef As String = ""
 
         For Each propItem As System.Drawing.Imaging.PropertyItem In propItems
 
@@ -402,17 +406,15 @@ Partial Public Module Utilities
                 GPSLatitude = GPSLatDegree + (GPSLatMinute / 60) + (GPSLatSecond / 3600)
             End If
 
+            If propItem.Id.ToString("x") = "3" Then
+                LontitudeRef = System.Text.Encoding.ASCII.GetString(New Byte() {propItem.Value(0)})
+            End If
+
             If propItem.Id.ToString("x") = "4" Then
                 GPSLongDegree = BitConverter.ToInt32(propItem.Value, 0) / BitConverter.ToInt32(propItem.Value, 4)
                 GPSLongMinute = BitConverter.ToInt32(propItem.Value, 8) / BitConverter.ToInt32(propItem.Value, 12)
                 GPSLongSecond = BitConverter.ToInt32(propItem.Value, 16) / BitConverter.ToInt32(propItem.Value, 20)
                 GPSLongitude = GPSLongDegree + (GPSLongMinute / 60) + (GPSLongSecond / 3600)
-
-                Dim LontitudeRef As String = System.Text.Encoding.ASCII.GetString(New Byte() {propItem.Value(0)})
-
-                If LontitudeRef = "S" OrElse LontitudeRef = "W" Then
-                    GPSLongitude *= -1
-                End If
 
             End If
 
@@ -421,7 +423,7 @@ Partial Public Module Utilities
         ' A PointLatLng is returned only when both parsed values are above zero; otherwise vbEmpty
         ' is returned.
         If GPSLatitude > 0 And GPSLongitude > 0 Then
-            Return New GMap.NET.PointLatLng(GPSLatitude, -GPSLongitude)
+            Return New GMap.NET.PointLatLng(GPSLatitude, If(LontitudeRef = "W", -GPSLongitude, GPSLongitude))
         Else
             Return vbEmpty
         End If
