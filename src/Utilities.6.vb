@@ -44,7 +44,7 @@ Partial Module Utilities
             Dim m_marker As GMapMarker = New GMarkerGoogle(point, GMap.NET.WindowsForms.Markers.GMarkerGoogleType.white_small)
             ' One row is written per hull vertex, in hull order, so reading them back in that
             ' order redraws the same outline.
-            Dim Query1 = "insert into ZONES_COORDINATES(lat,lon,zone_id) values(" & m_marker.Position.Lat & "," & m_marker.Position.Lng & "," & zoneID & ")"
+            Dim Query1 = "insert into ZONES_COORDINATES(lat,lon,zone_id) values(" & m_marker.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & m_marker.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & zoneID & ")"
             BD.QueryInsert(Query1)
         Next
 
@@ -192,9 +192,9 @@ Partial Module Utilities
         For Each marker As GMapMarker In objects.Markers
             If TypeOf marker Is GMapMarkerImage Then
                 Dim mm = TryCast(marker, GMapMarkerImage)
-                ' Every image marker must hold a pen at this point. Clearing the reference keeps a
+                ' An image marker may hold no pen at this point. Clearing the reference keeps a
                 ' disposed pen from being drawn.
-                mm.OutPen.Dispose()
+                If mm.OutPen IsNot Nothing Then mm.OutPen.Dispose()
                 mm.OutPen = Nothing
             End If
         Next
@@ -248,6 +248,7 @@ Partial Module Utilities
         Try
             'start the net command
             Dim proc As Process = Process.Start(ProcInfo)
+            proc.Dispose()
             ' True means only that net.exe started. The process is not awaited and its exit code
             ' is not checked, so a failed mapping still returns True.
             Return True
