@@ -22,6 +22,7 @@ Partial Public Module Utilities
         Dim ofile As New System.IO.FileStream(My.Settings.SettingPermissFolder & "Colombia_HP" & AssembleDate(Now) & " .CSV", FileMode.Create, FileAccess.Write)
         Dim osw As System.IO.StreamWriter
         osw = New StreamWriter(ofile, Encoding.UTF8)
+        Try
 
         Dim dt_hp As DataTable
         dt_hp = BD.queryDataTable("Select * from OUTL Where outl_id in (2027," &
@@ -101,7 +102,7 @@ Partial Public Module Utilities
         ' distance.
         For i = 0 To dt_hp.Rows.Count - 1
             var_dt_hp = "Select  OUTL_ID, OUTL_NAME, P1_BR_NAME , Address, ADDRESS_SECONDARY , ADDRESS_PRIMARY,  P1_VOL, P2_VOL,  P4_BR_NAME, P4_VOL, CLIENT_ID,Suburb " _
-                             & " From CR inner join OUTL on OUTL.outl_id= CR.TO_OUTL_ID  Where CR.FR_OUTL_ID=  " & dt_hp.Rows(i)!OUTL_ID & " and CR.ATCF <= (" & var_kms_miles & " );"
+                             & " From CR inner join OUTL on OUTL.outl_id= CR.TO_OUTL_ID  Where CR.FR_OUTL_ID=  " & dt_hp.Rows(i)!OUTL_ID & " and CR.ATCF <= (" & var_kms_miles.ToString(System.Globalization.CultureInfo.InvariantCulture) & " );"
             dt_to = BD.queryDataTable(var_dt_hp)
             For n = 0 To dt_to.Rows.Count - 1
                 ' ROW is n + 1, the 1-based position of the competitor within its station's list.
@@ -109,7 +110,9 @@ Partial Public Module Utilities
             Next
         Next
 
-        osw.Close()
+        Finally
+            osw.Close()
+        End Try
 
         MsgBox("Finished.....")
     End Sub
@@ -119,6 +122,7 @@ Partial Public Module Utilities
         Dim ofile As New System.IO.FileStream(My.Settings.SettingPermissFolder & "points.js", FileMode.Create, FileAccess.Write)
         Dim osw As System.IO.StreamWriter
         osw = New StreamWriter(ofile, Encoding.UTF8)
+        Try
         Dim dt_kam As DataTable = BD.queryDataTable("Select * from VVSR_TAC Where Tactic_ID=2776")
 
         osw.WriteLine("var addressPoints = [")
@@ -143,7 +147,9 @@ Partial Public Module Utilities
         Next
 
         osw.WriteLine("]; ")
-        osw.Close()
+        Finally
+            osw.Close()
+        End Try
         MsgBox("Heatmap points were generated.....")
 
     End Sub
