@@ -92,7 +92,7 @@ Partial Public Module Utilities
                     ' Slides are inserted at i + 1, so slide order follows the query's row order.
                     myPieChartSlide = objPres.Slides.Add(i + 1, 11) 'index, ppLayout.ppLayoutBlank = 12, 11 = titleonly
                     If myTable.Rows(i)("Client_ID").ToString.Length = 0 Then
-                        myText = myTable.Rows(i)("OUTL_ID_ID") & " / " & IIf(NZ(myTable.Rows(i)("outl_name"), "") = "", myTable.Rows(i)("SUBURB"), myTable.Rows(i)("outl_name")) & " - " & myTable.Rows(i)("SUBURB")
+                        myText = myTable.Rows(i)("OUTL_ID") & " / " & IIf(NZ(myTable.Rows(i)("outl_name"), "") = "", myTable.Rows(i)("SUBURB"), myTable.Rows(i)("outl_name")) & " - " & myTable.Rows(i)("SUBURB")
                     Else
                         myText = myTable.Rows(i)("OUTL_ID") & " / " & IIf(NZ(myTable.Rows(i)("outl_name"), "") = "", myTable.Rows(i)("SUBURB"), myTable.Rows(i)("outl_name")) & " - " & myTable.Rows(i)("SUBURB")
                     End If
@@ -329,6 +329,7 @@ Partial Public Module Utilities
 
     Public Function GetFormScreenshot(_form As Form) As Bitmap
         Dim formGraphics As Graphics = _form.CreateGraphics()
+        formGraphics.Dispose()
         Dim formImage As New Bitmap(_form.Width, _form.Height)
         ' DrawToBitmap captures the whole form, borders included, at its outer size.
         _form.DrawToBitmap(formImage, New Rectangle(0, 0, _form.Width, _form.Height))
@@ -338,10 +339,11 @@ Partial Public Module Utilities
     Public Function ResizeBitmap(bitmapToResize As Bitmap, width As Integer, height As Integer) As Object
         Dim resizedImage As New Bitmap(width, height)
         Dim gr As Graphics = Graphics.FromImage(resizedImage)
-        Dim scaleX As Integer = CInt(bitmapToResize.Width / width)
-        Dim scaleY As Integer = CInt(bitmapToResize.Height / width)
+        Dim scaleX As Single = CSng(width / bitmapToResize.Width)
+        Dim scaleY As Single = CSng(height / bitmapToResize.Height)
         gr.ScaleTransform(scaleX, scaleY)
         gr.DrawImage(bitmapToResize, 0, 0)
+        gr.Dispose()
         Return resizedImage
     End Function
 
