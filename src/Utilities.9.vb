@@ -75,7 +75,7 @@ Partial Public Module Utilities
             ' types, so SUM counts only matching outlets. Columns 2 to 5 hold types 1 to 4, and
             ' the inserts read them by position.
             sql = "select " & " " &
-            "BR_NAME, Ref_Prod ,  Sum(a1) as '1', SUM(a2) as '2', SUM(a3) as '3', SUM(a4) as '4'" &
+            "BR_NAME, Ref_Prod ,  Sum(a1) as '1', SUM(a2) as '2', SUM(a3) as '3', SUM(a4) as '4', SUM(`The Value`) as 'Total' " &
             "from " &
             "(" &
             "SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, if(CALC_VOL>0,1,0) AS `The Value`, " &
@@ -108,7 +108,7 @@ Partial Public Module Utilities
                         ' type-1 outlets out of 40 selling outlets gives 0.3.
                         sql = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
                         " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', 'Outlet Share', " & j & " , " &
-                        NZ(row.Item(2), 0) / LpBase & ", " & NZ(row.Item(3), 0) / LpBase & ", " & NZ(row.Item(4), 0) / LpBase & ", " & NZ(row.Item(5), 0) / LpBase & ", " & NZ(row.Item(1), 0) & ") ;"
+                        Str(NZ(row.Item(2), 0) / LpBase) & ", " & Str(NZ(row.Item(3), 0) / LpBase) & ", " & Str(NZ(row.Item(4), 0) / LpBase) & ", " & Str(NZ(row.Item(5), 0) / LpBase) & ", " & Str(NZ(row.Item(6), 0) / LpBase) & ") ;"
                         BD.QueryUpdate(sql)
                     End If
 
@@ -122,7 +122,7 @@ Partial Public Module Utilities
                 ' sqlValue(L) is pasted into the SQL text, so each entry must be a valid
                 ' expression over VVSR_TAC and OUTL.
                 sql = "Select " &
-                " BR_NAME, Ref_Prod ,  Round(AVG(a1)) as '1', Round(AVG(a2)) as '2', Round(AVG(a3)) as '3', Round(AVG(a4)) as '4' " &
+                " BR_NAME, Ref_Prod ,  Round(AVG(a1)) as '1', Round(AVG(a2)) as '2', Round(AVG(a3)) as '3', Round(AVG(a4)) as '4', Round(AVG(`The Value`)) as 'Total' " &
                 " from ( " &
                 " SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, " & sqlValue(L) & " AS `The Value`, " &
                 "     IF(OUTL.Type_Of_Operation IN (1)," & sqlValue(L) & ",Null) AS 'a1', " &
@@ -138,7 +138,7 @@ Partial Public Module Utilities
                     For N = 0 To dta.Rows.Count - 1
                         row = dta.Rows(N)
                         sql = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
-                       " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', '" & value(L) & "', " & j & " , " & NZ(row.Item(2), 0) & ", " & NZ(row.Item(3), 0) & ", " & NZ(row.Item(4), 0) & ", " & NZ(row.Item(5), 0) & ", " & NZ(row.Item(1), 0) & ") ;"
+                       " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', '" & value(L) & "', " & j & " , " & NZ(row.Item(2), 0) & ", " & NZ(row.Item(3), 0) & ", " & NZ(row.Item(4), 0) & ", " & NZ(row.Item(5), 0) & ", " & NZ(row.Item(6), 0) & ") ;"
                         BD.QueryUpdate(sql)
 
                         ' The averaged volumes from the first pass also feed Market Share and
@@ -151,7 +151,7 @@ Partial Public Module Utilities
                             LpBase = CInt(BD.QueryView("Select Count(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & j & " And TACTIC_ID=0").Rows(0).Item(0))
                             sql = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
                         " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', 'Market Share', " & j & " , " &
-                        NZ(row.Item(2), 0) / LpBase & ", " & NZ(row.Item(3), 0) / LpBase & ", " & NZ(row.Item(4), 0) / LpBase & ", " & NZ(row.Item(5), 0) / LpBase & ", " & NZ(row.Item(1), 0) & ") ;"
+                        Str(NZ(row.Item(2), 0) / LpBase) & ", " & Str(NZ(row.Item(3), 0) / LpBase) & ", " & Str(NZ(row.Item(4), 0) / LpBase) & ", " & Str(NZ(row.Item(5), 0) / LpBase) & ", " & Str(NZ(row.Item(6), 0) / LpBase) & ") ;"
                             BD.QueryUpdate(sql)
                             ' Begin the add SOM EFF
                             Dim LpBase2 As Integer
@@ -161,7 +161,7 @@ Partial Public Module Utilities
                             LpBase2 = CInt(BD.QueryView("Select Avg(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & j & " And TACTIC_ID=0").Rows(0).Item(0))
                             sql = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
                         " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', 'Market Effectiveness', " & j & " , " &
-                        NZ(row.Item(2), 0) / LpBase2 & ", " & NZ(row.Item(3), 0) / LpBase2 & ", " & NZ(row.Item(4), 0) / LpBase2 & ", " & NZ(row.Item(5), 0) / LpBase2 & ", " & NZ(row.Item(1), 0) & ") ;"
+                        Str(NZ(row.Item(2), 0) / LpBase2) & ", " & Str(NZ(row.Item(3), 0) / LpBase2) & ", " & Str(NZ(row.Item(4), 0) / LpBase2) & ", " & Str(NZ(row.Item(5), 0) / LpBase2) & ", " & Str(NZ(row.Item(6), 0) / LpBase2) & ") ;"
                             BD.QueryUpdate(sql)
                         End If
 
