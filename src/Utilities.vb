@@ -281,6 +281,7 @@ Partial Public Module Utilities
             newPoly.Name = title
             newPoly.Stroke = New Pen(System.Drawing.Color.FromArgb(80, System.Drawing.Color.Black), 3.0F)
             newPoly.Tag = title
+            polyHull_Overlay.Polygons.Add(newPoly)
         ElseIf level = 1 Then
             ' Alpha 0 makes the level-1 fill fully transparent, so only the outline shows. The
             ' other levels fill at alpha 25 of 255, about 10 percent red.
@@ -419,9 +420,10 @@ Partial Public Module Utilities
         For intIdx As Int32 = 0 To sender.Items.Count - 1
             Dim tssize As SizeF
             Dim ft As New Font("Arial", 9)
-            ' The width comes from the combo's current Text in Arial 9, repeated once per item.
+            ' The width comes from each item's displayed text in Arial 9.
             ' With no items DropDownWidth becomes 0.
-            tssize = TextRenderer.MeasureText(sender.Text, ft)
+            tssize = TextRenderer.MeasureText(sender.ComboBox.GetItemText(sender.Items(intIdx)), ft)
+            ft.Dispose()
             intLength = Math.Max(CInt(tssize.Width), intLength)
         Next
         sender.DropDownWidth = intLength
