@@ -90,6 +90,7 @@ Partial Public Class Volume_Chart
         ' keeps the image on the clipboard after the application exits.
         cht.DrawToBitmap(portraitImage, cht.ClientRectangle)
         Clipboard.SetDataObject(portraitImage, True)
+        portraitImage.Dispose()
 
     End Sub
 
@@ -108,6 +109,7 @@ Partial Public Class Volume_Chart
         Dim cht As Chart = Chart1
         cht.DrawToBitmap(portraitImage, cht.ClientRectangle)
         Clipboard.SetDataObject(portraitImage, True)
+        portraitImage.Dispose()
     End Sub
 
 End Class
