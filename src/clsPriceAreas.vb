@@ -32,7 +32,7 @@ Friend Class clsPriceAreas
             Dim _massT As String = SqlText(BD.QueryView("Select * From PRICE_ZONES_SETTINGS;").Rows(0)("MASS_TACTIC_NAME"))
 
             ' Both tables are emptied right after, so every run rebuilds all sites from scratch.
-            BD.QueryInsert("CREATE TABLE IF NOT EXISTS `PRICE_PZ` ( `ID` INT(10) NOT NULL AUTO_INCREMENT, `SO` INT(10) NOT NULL, `Competitor_ID` INT(10) NOT NULL, `Type_Comp` VARCHAR(5) NOT NULL, `CIA_ID` INT(10) NOT NULL, `Ref_Prod` SMALLINT(6) NOT NULL,  `Vol_Change` INT(10) NOT NULL, `Vol_SO_EFFECT` INT(10) NOT NULL, `ZONE_ID` INT(10) NOT NULL, `KC` TINYINT(4) NOT NULL, `ACTIVE` SMALLINT(6) NOT NULL DEFAULT '1', `COMMENTS` VARCHAR(200) NOT NULL DEFAULT '', 	PRIMARY KEY (`ID`) ) COLLATE='utf8_general_ci' ENGINE = InnoDB ROW_FORMAT=DEFAULT")
+            BD.QueryInsert("CREATE TABLE IF NOT EXISTS `PRICE_PZ` ( `ID` INT(10) NOT NULL AUTO_INCREMENT, `SORT_ORDER` INT(10) NOT NULL DEFAULT '0', `SO` INT(10) NOT NULL, `Competitor_ID` INT(10) NOT NULL, `Type_Comp` VARCHAR(5) NOT NULL, `CIA_ID` INT(10) NOT NULL, `Ref_Prod` SMALLINT(6) NOT NULL,  `Vol_Change` INT(10) NOT NULL, `Vol_SO_EFFECT` INT(10) NOT NULL, `ZONE_ID` INT(10) NOT NULL, `KC` TINYINT(4) NOT NULL, `ACTIVE` SMALLINT(6) NOT NULL DEFAULT '1', `COMMENTS` VARCHAR(200) NOT NULL DEFAULT '', 	PRIMARY KEY (`ID`) ) COLLATE='utf8_general_ci' ENGINE = InnoDB ROW_FORMAT=DEFAULT")
             BD.QueryDelete("Delete  From PRICE_PZ;")
             BD.QueryDelete("Delete  From PRICE_ZONES;")
             'Loop each transactional CO  
@@ -94,7 +94,7 @@ Friend Class clsPriceAreas
             _TSPROGRESS.Visible = False
             Application.DoEvents()
             'zones
-            If Overlaps <> 0 Then
+            If Over_laps Then
                 ' The self-join pairs every two CIAs that share a competitor, including each CIA
                 ' with itself. zoneID starts null and is filled in memory.
                 Dim dt As DataTable = BD.QueryView("select distinct a.CIA_ID as CIAfrom, b.CIA_ID as CIAto, null as zoneID from PRICE_PZ as a inner join PRICE_PZ as b on (a.Competitor_ID=b.Competitor_ID) order by  a.CIA_ID, b.CIA_ID")

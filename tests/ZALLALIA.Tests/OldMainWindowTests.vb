@@ -149,8 +149,9 @@ Public Class OldMainWindowTests
             Assert.Equal({"Finished creating the Price Areas"}, d.Messages)
             Dim rows = BD.QueryView("SELECT SO, Competitor_ID, Type_Comp, Vol_Change, ZONE_ID FROM PRICE_PZ ORDER BY SO, SORT_ORDER").Rows.Cast(Of DataRow).
                 Select(Function(x) String.Join(",", x.ItemArray)).ToArray()
-            ' both stores are the client's (CVS): each one's zone holds itself and the store that hurts it most
-            Assert.Equal({"1,1,SO,999999,1", "1,2,PRIM,-300,1", "1,1,SO,500,1", "2,2,SO,999999,2", "2,1,PRIM,-300,2", "2,2,SO,400,2"}, rows)
+            ' both stores are the client's (CVS): each one's list holds itself and the store that hurts it most;
+            ' with "Consider Overlaps" (ticked by default) the two lists share their stores, so both fall in one zone
+            Assert.Equal({"1,1,SO,999999,1", "1,2,PRIM,-300,1", "1,1,SO,500,1", "2,2,SO,999999,1", "2,1,PRIM,-300,1", "2,2,SO,400,1"}, rows)
         Finally
             NoMassPriceTactics()
             CloseAll(f)
