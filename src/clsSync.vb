@@ -1,4 +1,5 @@
 Imports MySql.Data.MySqlClient
+Imports System.Globalization
 
 Public Class clsSync
     Dim bdaux As BDindependent
@@ -85,9 +86,9 @@ Public Class clsSync
                         Case (a.DataType.ToString.Contains("Int") Or a.DataType.ToString.Contains("Byte"))
                             sqlv += NZ(r(a.ColumnName), 0) & ","
                         Case (a.DataType.ToString.Contains("Double") Or a.DataType.ToString.Contains("Decimal"))
-                            sqlv += NZ(r(a.ColumnName), 0) & ","
+                            sqlv += Convert.ToString(NZ(r(a.ColumnName), 0), CultureInfo.InvariantCulture) & ","
                         Case a.DataType.ToString.Contains("Single")
-                            sqlv += NZ(r(a.ColumnName), 0) & ","
+                            sqlv += Convert.ToString(NZ(r(a.ColumnName), 0), CultureInfo.InvariantCulture) & ","
                         Case a.DataType.ToString.Contains("String")
                             sqlv += "'" & MySqlHelper.EscapeString(CStr(NZ(r(a.ColumnName), ""))) & "',"
                         Case a.DataType.ToString.Contains("DateTime")
@@ -96,6 +97,7 @@ Public Class clsSync
                             sqlv += "'" & AssembleDateTime(NZ(r(a.ColumnName), Now)) & "',"
                         Case Else
                             MsgBox("no esta seteado este tipo de columna")
+                            sqlF = sqlF.Substring(0, sqlF.Length - a.ColumnName.Length - 3)
                     End Select
                 Next
                 ' Both lists end in a comma, so each is trimmed before it is closed.
@@ -133,12 +135,16 @@ Public Class clsSync
                         Select Case True
                             Case (a.DataType.ToString.Contains("Int") Or a.DataType.ToString.Contains("Byte"))
                                 sql += a.ColumnName & "=" & NZ(r(a.ColumnName), 0) & ","
-                            Case (a.DataType.ToString.Contains("Double") Or a.DataType.ToString.Contains("Decimal"))
+                            Case (a.DataType.ToString.Contains("Double") Or a.DataType.ToString.Contains("Decimal") Or a.DataType.ToString.Contains("Single"))
                                 sql += a.ColumnName & "='" & NZ(r(a.ColumnName), 0) & "',"
                             Case a.DataType.ToString.Contains("String")
                                 sql += a.ColumnName & "='" & MySqlHelper.EscapeString(CStr(NZ(r(a.ColumnName), ""))) & "',"
                             Case a.DataType.ToString.Contains("DateTime")
-                                sql += a.ColumnName & "='" & AssembleDateTime(r(a.ColumnName)) & "',"
+                                If IsDBNull(r(a.ColumnName)) Then
+                                    sql += a.ColumnName & "=NULL,"
+                                Else
+                                    sql += a.ColumnName & "='" & AssembleDateTime(r(a.ColumnName)) & "',"
+                                End If
                             Case Else
                                 MsgBox("no esta seteado este tipo de columna")
                         End Select
@@ -157,7 +163,7 @@ Public Class clsSync
                     Select Case True
                         Case (a.DataType.ToString.Contains("Int") Or a.DataType.ToString.Contains("Byte"))
                             sqlv += NZ(r(a.ColumnName), 0) & ","
-                        Case (a.DataType.ToString.Contains("Double") Or a.DataType.ToString.Contains("Decimal"))
+                        Case (a.DataType.ToString.Contains("Double") Or a.DataType.ToString.Contains("Decimal") Or a.DataType.ToString.Contains("Single"))
                             sqlv += NZ(r(a.ColumnName), 0) & ","
                         Case a.DataType.ToString.Contains("String")
                             sqlv += "'" & MySqlHelper.EscapeString(CStr(NZ(r(a.ColumnName), ""))) & "',"
@@ -165,6 +171,7 @@ Public Class clsSync
                             sqlv += "'" & AssembleDateTime(NZ(r(a.ColumnName), Now)) & "',"
                         Case Else
                             MsgBox("no esta seteado este tipo de columna")
+                            sqlF = sqlF.Substring(0, sqlF.Length - a.ColumnName.Length - 1)
                     End Select
                 Next
                 sqlF = sqlF.Substring(0, sqlF.Length - 1) & ") values ( "
