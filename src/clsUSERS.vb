@@ -91,7 +91,7 @@ Public Class clsUSERS
     Public Function GetIpAddress() As String
 
 
-        Dim cli As New System.Net.WebClient
+        Using cli As New System.Net.WebClient
 
         'Utilizo IE para simular mejor la petición hecha al servidor y así que no
         'me envíe páginas en cache
@@ -123,10 +123,10 @@ Public Class clsUSERS
 
         ' Reached only when OpenRead succeeded, because the Catch returns, so stream is assigned
         ' here.
-        Dim sr As New StreamReader(stream)
-        Dim html As String = sr.ReadToEnd
-        stream.Close()
-        sr.Close()
+        Dim html As String
+        Using sr As New StreamReader(stream)
+            html = sr.ReadToEnd
+        End Using
 
         'La cadena buscada es la siguiente:
         '<html><body>Dirección IP actual: xxx.xxx.xxx.xxx</body></html> 
@@ -136,6 +136,7 @@ Public Class clsUSERS
         ' Only CR+LF pairs are removed; a bare LF would stay in the returned text.
         html = html.Replace(vbCrLf, "")
         Return html
+        End Using
     End Function
     ''' <summary>
     ''' Returns UserID when exactly one row matches. Returns 0 when several rows match, -1 when none
@@ -167,8 +168,8 @@ Public Class clsUSERS
                 ' Each successful sign-in writes one LOGGED row with time, version, address and
                 ' computer name.
                 BD.ConsultWithOutAlerts("insert into LOGGED(UserID,appID,ModelID,Fecha,Version,IP,Computer) values (" & UserID & "," & appID & "," & dt.Rows(0)("modelID") & ",'" & Utilities.AssembleDateTime(Now) & "','" & My.Application.Info.Version.ToString & "','" & SqlText(GetIpAddress()) & "','" & SqlText(My.Computer.Name) & "')")
-                ' Must run after the insert: the newest row is taken to be this user's highest id.
-                Utilities.LoggedId = BD.QueryView("select max(id) from LOGGED where UserID=" & UserID).Rows(0)(0)
+                ' Must run after the insert: the newest row is taken to be this user's highest id from this computer.
+                Utilities.LoggedId = BD.QueryView("select max(id) from LOGGED where UserID=" & UserID & " and Computer='" & SqlText(My.Computer.Name) & "'").Rows(0)(0)
 
                 Return Me.UserID
             ElseIf dt.Rows.Count > 1 Then
