@@ -3362,7 +3362,7 @@ Partial Class frm1P_Paraguay
         RadioButtonDORVANEX42.Size = New System.Drawing.Size(20, 17)
         RadioButtonDORVANEX42.TabIndex = 484
         RadioButtonDORVANEX42.TabStop = True
-        RadioButtonDORVANEX42.Tag = "7"
+        RadioButtonDORVANEX42.Tag = "6"
         RadioButtonDORVANEX42.Text = "  "
         RadioButtonDORVANEX42.UseVisualStyleBackColor = True
         '
@@ -4680,7 +4680,7 @@ Partial Class frm1P_Paraguay
         ShapeContainer3.Location = New System.Drawing.Point(0, 0)
         ShapeContainer3.Margin = New System.Windows.Forms.Padding(0)
         ShapeContainer3.Name = "ShapeContainer3"
-        ShapeContainer3.Shapes.AddRange(New Shape() {RectangleShape5, RectangleShape6, RectangleShape7, RectangleShape4, RectangleShape3, RectangleShape2})
+        ShapeContainer1.Shapes.AddRange(New Shape() {RectangleShape5, RectangleShape6, RectangleShape7, RectangleShape4, RectangleShape3, RectangleShape2})
         ShapeContainer3.Size = New System.Drawing.Size(774, 1140)
         ShapeContainer3.TabIndex = 531
         ShapeContainer3.TabStop = False
@@ -4785,7 +4785,7 @@ Partial Class frm1P_Paraguay
         ShapeContainer4.Location = New System.Drawing.Point(0, 0)
         ShapeContainer4.Margin = New System.Windows.Forms.Padding(0)
         ShapeContainer4.Name = "ShapeContainer1"
-        ShapeContainer4.Shapes.AddRange(New Shape() {RectangleShape9, RectangleShape1})
+        ShapeContainer1.Shapes.AddRange(New Shape() {RectangleShape9, RectangleShape1})
         ShapeContainer4.Size = New System.Drawing.Size(780, 661)
         ShapeContainer4.TabIndex = 531
         ShapeContainer4.TabStop = False
