@@ -41,7 +41,9 @@ Partial Public Class frm1P_PRReduced
 
         'LOADING OUTLET SIGNBOARD: FACADE
         If Web_Exist(Photos_Dir & myOutlID & "A.JPG") Then
-            Bmtemp = New Bitmap(New MemoryStream(New WebClient().DownloadData(Photos_Dir & myOutlID & "A.JPG")))
+            Using wc As New WebClient()
+                Bmtemp = New Bitmap(New MemoryStream(wc.DownloadData(Photos_Dir & myOutlID & "A.JPG")))
+            End Using
             PictureBox3.Image = Bmtemp
         Else
             PictureBox3.Image = Nothing
@@ -63,7 +65,9 @@ Partial Public Class frm1P_PRReduced
             ' The L photo's byte size picks the crop window: above 307200 bytes gives 900x425 from
             ' y 320, and each lower threshold gives a smaller window. A 250000-byte file passes
             ' 204800 but not 307200, so it is cropped to 800x325 from y 290.
-            If New FileInfo(filepath & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 307200 Then
+            If Not File.Exists(filepath & "\Guatemala\L\" & myOutlID & "L.JPG") Then
+                y1 = 200 : w1 = 490 : h1 = 240
+            ElseIf New FileInfo(filepath & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 307200 Then
                 y1 = 320
                 w1 = 900
                 h1 = 425
@@ -84,6 +88,7 @@ Partial Public Class frm1P_PRReduced
             End If
 
             ' Crops whatever image PictureBox3 holds, so it must stay after the facade load above.
+            If PictureBox3.Image IsNot Nothing Then
             Dim cropBmp As New Bitmap(w1, h1)
             Using g As Graphics = Graphics.FromImage(cropBmp)
                 Dim cropArea As New Rectangle(x1, y1, w1, h1)
@@ -92,6 +97,7 @@ Partial Public Class frm1P_PRReduced
             End Using
 
             PictureBox3.Image = cropBmp
+            End If
 
         End If
 
