@@ -51,7 +51,7 @@ Partial Public Class frm1P_PRReduced
                     ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                 End If
 
-                ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
+                If Not IsDBNull(dr2(comboBCGa.Tag)) Then ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                 comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                 comboBCGa.ForeColor = Color.Chocolate
             End If
