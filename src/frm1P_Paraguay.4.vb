@@ -114,6 +114,7 @@ Partial Public Class frm1P_Paraguay
 
         'PHOTO==============================================================================================================================
 
+        If Not myOutlID > 0 AndAlso Estacion > 0 Then myOutlID = Estacion
         If Utilities.Web_Exist(Utilities.PHOTOS_DIR & myOutlID & "A.JPG") Then
             Dim wc As New WebClient()
             Dim bytes As Byte() = wc.DownloadData(Utilities.PHOTOS_DIR & myOutlID & "A.JPG")
@@ -136,19 +137,22 @@ Partial Public Class frm1P_Paraguay
             ' photo. The checks run from largest to smallest, so the first match wins. For
             ' example, a 250 KB file (256000 bytes) is over 204800 (200 * 1024), so y=290, w=800
             ' and h=325. x stays 0, so every crop starts at the left edge.
-            If (New FileInfo("X:\DORVANEX_AREA\Market 2017\Guatemala\L\" & myOutlID & "L.JPG")).Length > 300 * 1024 Then
+            Dim fiL As New FileInfo("X:\DORVANEX_AREA\Market 2017\Guatemala\L\" & myOutlID & "L.JPG")
+            Dim lenL As Long = 0
+            If fiL.Exists Then lenL = fiL.Length
+            If lenL > 300 * 1024 Then
                 y = 320
                 w = 900
                 h = 425
-            ElseIf (New FileInfo("X:\DORVANEX_AREA\Market 2017\Guatemala\L\" & myOutlID & "L.JPG")).Length > 200 * 1024 Then
+            ElseIf lenL > 200 * 1024 Then
                 y = 290
                 w = 800
                 h = 325
-            ElseIf (New FileInfo("X:\DORVANEX_AREA\Market 2017\Guatemala\L\" & myOutlID & "L.JPG")).Length > 150 * 1024 Then
+            ElseIf lenL > 150 * 1024 Then
                 y = 250
                 w = 800
                 h = 300
-            ElseIf (New FileInfo("X:\DORVANEX_AREA\Market 2017\Guatemala\L\" & myOutlID & "L.JPG")).Length > 100 * 1024 Then
+            ElseIf lenL > 100 * 1024 Then
                 y = 210
                 w = 680
                 h = 260
@@ -158,6 +162,7 @@ Partial Public Class frm1P_Paraguay
                 h = 240
             End If
 
+            If PictureBox3.Image IsNot Nothing Then
             bitmap1 = New Bitmap(w, h)
 
             Using g As Graphics = Graphics.FromImage(bitmap1)
@@ -170,6 +175,7 @@ Partial Public Class frm1P_Paraguay
 
             End Using
             PictureBox3.Image = bitmap1
+            End If
 
         End If
         'End Upload Photo ===================================================================================================================================
@@ -181,8 +187,8 @@ Partial Public Class frm1P_Paraguay
         PrintDocument1.DefaultPageSettings.Margins = margins
         PrintDocument1.DefaultPageSettings.Landscape = False
 
-        ' The photo section above runs before this fallback, so it uses myOutlID as it stood on
-        ' entry. When neither ID is positive, a message is shown and loading continues with 0.
+        ' The photo section above applies the same Estacion fallback first, so it uses the
+        ' station's ID. When neither ID is positive, a message is shown and loading continues with 0.
         If Not myOutlID > 0 Then
             If Estacion > 0 Then
                 myOutlID = Estacion
