@@ -30,7 +30,7 @@ Partial Public Class frm1P_Paraguay
                             comboBCGa.SelectedValue = Honduras_Var.IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                         End If
                     End If
-                    If Class1.NZ(dr(comboBCGa.Tag), 0) <> Class1.NZ(dr2(comboBCGa.Tag), 0) Then
+                    If comboBCGa.Tag <> "" AndAlso Class1.NZ(dr(comboBCGa.Tag), 0) <> Class1.NZ(dr2(comboBCGa.Tag), 0) Then
                         If IsDBNull(dr2(comboBCGa.Tag)) Then
                             ToolTip1.SetToolTip(comboBCGa, "NULL")
                         Else
@@ -40,13 +40,12 @@ Partial Public Class frm1P_Paraguay
                             comboBCGa.SelectedValue = dr2(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
+                        If Not IsDBNull(dr2(comboBCGa.Tag)) Then ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = Honduras_Var.IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                         comboBCGa.ForeColor = Color.Chocolate
                     End If
                 ElseIf TypeOf c Is ComboBox Then
                     combo = DirectCast(c, ComboBox) 'This handy cast will access all the properties of the combo
-                    combo.Items.Clear()
                     combo.SelectedIndex = Class1.NZ(dr2(combo.Tag), 0)
                     If Class1.NZ(dr(combo.Tag), 0) <> Class1.NZ(dr2(combo.Tag), 0) Then
 
@@ -110,7 +109,7 @@ Partial Public Class frm1P_Paraguay
                                     radioDORVANEX.Checked = True
                                 End If
                                 If Class1.NZ(dr(radioDORVANEX.BCGfield), 0) <> Class1.NZ(dr2(radioDORVANEX.BCGfield), 0) Then
-                                    ToolTip1.SetToolTip(radioDORVANEX, Class1.NZ(dr2(radioDORVANEX.Tag), "0"))
+                                    ToolTip1.SetToolTip(radioDORVANEX, Class1.NZ(dr2(radioDORVANEX.BCGfield), "0"))
                                     radioDORVANEX.ForeColor = Color.Chocolate
                                 End If
                             End If
@@ -185,6 +184,7 @@ Partial Public Class frm1P_Paraguay
                     g.DrawImage(PictureBox3.Image, destRect, cropRect, GraphicsUnit.Pixel)
                 End Using
                 PictureBox3.Image = target
+                orgPic.Dispose()
             ElseIf (Utilities.Web_Exist(Utilities.Photos_Dir & TextBox10.Text & "A.JPG")) Then
 
                 ' The web photo is found by TextBox10 and the "A" suffix rather than OUTL_ID and
