@@ -124,6 +124,7 @@ Partial Public Class frm1P_Paraguay
                 .DrawToBitmap(myBitmap, .ClientRectangle)
             End With
             Clipboard.SetDataObject(myBitmap, True)
+            myBitmap.Dispose()
         End With
     End Sub
 
@@ -265,6 +266,7 @@ Partial Public Class frm1P_Paraguay
             Panel1.DrawToBitmap(myBitmap, Panel1.ClientRectangle)
 
             e.Graphics.DrawImage(myBitmap, 20, 20)
+            myBitmap.Dispose()
 
         End With
         Me.BackColor = Color.WhiteSmoke
@@ -292,6 +294,7 @@ Partial Public Class frm1P_Paraguay
             Panel1.DrawToBitmap(myBitmap, Panel1.ClientRectangle)
 
             e.Graphics.DrawImage(myBitmap, 20, 20)
+            myBitmap.Dispose()
 
         End With
         Me.BackColor = Color.WhiteSmoke
