@@ -141,6 +141,16 @@ Partial Public Class frm1P_SinGNV_1
         End If
 
 
+        ' When Estacion is not positive either, only a message is shown and loading continues with
+        ' this id.
+        If myOutlID <= 0 Then
+            If Estacion > 0 Then
+                myOutlID = Estacion
+            Else
+                MsgBox("Store Id missing...")
+            End If
+        End If
+
         If Web_Exist(Photos_Dir & myOutlID & "L.JPG") Then
             Dim binPhoto As Byte()
             Dim bmp3 As Bitmap
@@ -167,24 +177,25 @@ Partial Public Class frm1P_SinGNV_1
         Dim Height As Integer
         Dim Width As Integer
         Dim My_FileInfo As New System.IO.FileInfo(myImagepath & "\Guatemala\" & "L\" & myOutlID & "L.JPG")
+        Dim My_FileLength As Long = If(My_FileInfo.Exists, My_FileInfo.Length, 0)
 
         ' Crop size comes from the local file's byte length, not from the downloaded image's pixel
         ' size. A 250,000-byte file passes 204800 (200 KiB) but not 307200 (300 KiB), so an
-        ' 800x325 area starting 290 pixels down is kept. FileInfo.Length throws if the file does
-        ' not exist.
-        If My_FileInfo.Length > 307200 Then
+        ' 800x325 area starting 290 pixels down is kept. A file that does not exist counts as
+        ' zero bytes.
+        If My_FileLength > 307200 Then
             Y = 320
             Width = 900
             Height = 425
-        ElseIf My_FileInfo.Length > 204800 Then
+        ElseIf My_FileLength > 204800 Then
             Y = 290
             Width = 800
             Height = 325
-        ElseIf My_FileInfo.Length > 153600 Then
+        ElseIf My_FileLength > 153600 Then
             Y = 250
             Width = 800
             Height = 300
-        ElseIf My_FileInfo.Length > 102400 Then
+        ElseIf My_FileLength > 102400 Then
             Y = 210
             Width = 680
             Height = 260
@@ -206,7 +217,9 @@ Partial Public Class frm1P_SinGNV_1
             Dim Source As New Rectangle(X, Y, Width, Height)
             ' Here the the source portion of the original image is drawn to the
             ' destination image.
-            g.DrawImage(PictureBox3.Image, Destination, Source, GraphicsUnit.Pixel)
+            If PictureBox3.Image IsNot Nothing Then
+                g.DrawImage(PictureBox3.Image, Destination, Source, GraphicsUnit.Pixel)
+            End If
         End Using
 
         Me.PictureBox3.Image = bmp2
@@ -220,15 +233,6 @@ Partial Public Class frm1P_SinGNV_1
             .PrinterSettings.ToPage = 170
             .PrinterSettings.PrintRange = Printing.PrintRange.Selection
         End With
-        ' When Estacion is not positive either, only a message is shown and loading continues with
-        ' this id.
-        If myOutlID <= 0 Then
-            If Estacion > 0 Then
-                myOutlID = Estacion
-            Else
-                MsgBox("Store Id missing...")
-            End If
-        End If
         ' This title is translated at the end of Load, after the record is loaded.
         Me.Text = "Atributos de la Estación - " & myOutlID
         If IS_THIS_A_TACTIC Then
@@ -239,6 +243,13 @@ Partial Public Class frm1P_SinGNV_1
                 dt2 = dt
             Else
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
+            End If
+            dr = dt.Rows(0)
+            dr2 = dt2.Rows(0)
+            If formEmpty Then
+                Call Fill_Form_Empty()
+            Else
+                Call Fill_Form()
             End If
 
         Else
