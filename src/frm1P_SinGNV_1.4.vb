@@ -53,13 +53,11 @@ Partial Public Class frm1P_SinGNV_1
                             comboBCGa.SelectedValue = dr2.Item(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
                         comboBCGa.ForeColor = System.Drawing.Color.Chocolate
                     End If
                 ElseIf TypeOf obj2 Is System.Windows.Forms.ComboBox Then
                     combo = obj2
-                    combo.Items.Clear()
                     ' The same trick by index: select dr2's index, read its text for the tooltip,
                     ' then restore dr's index.
                     combo.SelectedIndex = NZ(dr2.Item(combo.Tag), 0)
@@ -112,7 +110,7 @@ Partial Public Class frm1P_SinGNV_1
                                     radioDORVANEX.Checked = True
                                 End If
                                 If NZ(dr.Item(radioDORVANEX.BCGfield), 0) <> NZ(dr2.Item(radioDORVANEX.BCGfield), 0) Then
-                                    ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2.Item(radioDORVANEX.Tag), "0"))
+                                    ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2.Item(radioDORVANEX.BCGfield), "0"))
                                     radioDORVANEX.ForeColor = System.Drawing.Color.Chocolate
                                 End If
                             End If
@@ -135,6 +133,7 @@ Partial Public Class frm1P_SinGNV_1
             Next
 
             ' Cleared first so a previous store's photo never stays visible if no photo loads.
+            If PictureBox3.Image IsNot Nothing Then PictureBox3.Image.Dispose()
             PictureBox3.Image = Nothing
             Dim rutaCarpetaImagen = ""
             If My.Computer.Name = "DEV-WORKSTATION" Then
@@ -154,19 +153,19 @@ Partial Public Class frm1P_SinGNV_1
                 Dim cropwidth As Integer
                 ' Larger files get a larger crop region. The thresholds are 300, 200, 150 and 100
                 ' KB in 1024-byte units, e.g. 307200 = 300 × 1024.
-                If New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 307200 Then ' > 0.3 MB
+                If New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & dr2.Item("OUTL_ID") & "L.JPG").Length > 307200 Then ' > 0.3 MB
                     cropY = 320
                     cropheight = 900
                     cropwidth = 425
-                ElseIf New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 204800 Then   ' > 200 Kb
+                ElseIf New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & dr2.Item("OUTL_ID") & "L.JPG").Length > 204800 Then   ' > 200 Kb
                     cropY = 290
                     cropheight = 800
                     cropwidth = 325
-                ElseIf New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 153600 Then ' > 150 Kb
+                ElseIf New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & dr2.Item("OUTL_ID") & "L.JPG").Length > 153600 Then ' > 150 Kb
                     cropY = 250
                     cropheight = 800
                     cropwidth = 300
-                ElseIf New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 102400 Then ' > 100 Kb
+                ElseIf New System.IO.FileInfo(rutaCarpetaImagen & "\Guatemala\L\" & dr2.Item("OUTL_ID") & "L.JPG").Length > 102400 Then ' > 100 Kb
                     cropY = 210
                     cropheight = 680
                     cropwidth = 260
