@@ -243,9 +243,11 @@ Module Geocode
         Dim myHttpWebResponse As System.Net.HttpWebResponse = myHttpWebRequest.GetResponse
         myReader = New StreamReader(myHttpWebResponse.GetResponseStream)
         Dim jsonResultNoRoot = myReader.ReadToEnd
+        myReader.Close()
+        myHttpWebResponse.Close()
         ' DeserializeXmlNode needs a single root property, so the whole response is placed under
         ' 'root'.
-        jsonResultNoRoot = "{ 'root': " & jsonResultNoRoot
+        jsonResultNoRoot = "{ 'root': " & jsonResultNoRoot & "}"
         Dim doc As XmlDocument = JsonConvert.DeserializeXmlNode(jsonResultNoRoot)
         Dim root As XmlElement = doc.DocumentElement
         Dim nodes As XmlNodeList = root.GetElementsByTagName("DisplayPosition")
