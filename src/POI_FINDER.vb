@@ -109,8 +109,8 @@ Module POI_FINDER
                 End If
 
             Else
-                ' Unlike the Google lookup, spaces in searchvtypes are sent as they are.
-                Dim murl = "https://places.cit.api.here.com/places/v1/discover/explore?in=" & lat & "," & lng & ";r=" & radio & "&Accept=application/json&size=50&q=" & searchvtypes & "&app_id=" & app_id & "&app_code=" & app_code
+                ' As in the Google lookup, searchvtypes is escaped so that it forms one query value.
+                Dim murl = "https://places.cit.api.here.com/places/v1/discover/explore?in=" & lat & "," & lng & ";r=" & radio & "&Accept=application/json&size=50&q=" & Uri.EscapeDataString(searchvtypes) & "&app_id=" & app_id & "&app_code=" & app_code
                 mresult = New WebClient().DownloadString(murl)
             End If
 
@@ -215,7 +215,7 @@ Module POI_FINDER
     Public Sub GetPOI2(ByVal searchvtypes As String, type As String, lat As String, lng As String)
 
         Dim vKey As String = "YOUR_GOOGLE_API_KEY"
-        Dim detalles = "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & lat & "," & lng & "&radius=5000&type=" & type & "&keyword=" & Replace(searchvtypes, " ", "+") & "&sensor=false&key=" & vKey
+        Dim detalles = "https://maps.googleapis.com/maps/api/place/nearbysearch/xml?location=" & lat & "," & lng & "&radius=5000&type=" & type & "&keyword=" & Uri.EscapeDataString(searchvtypes) & "&sensor=false&key=" & vKey
         Dim request = TryCast(WebRequest.Create(detalles), HttpWebRequest)
         request.Timeout = 20000
         request.Method = "GET"
