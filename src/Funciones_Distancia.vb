@@ -696,10 +696,12 @@ Public Module Funciones_Distancia
             Matches = New System.IO.StreamReader(myWebResponse.GetResponseStream())
 
             Dim json = Matches.ReadToEnd() 'This holds all the page text 
+            Matches.Close()
+            myWebResponse.Close()
 
             ' DeserializeXmlNode needs a single root property, and the response has several, so
             ' they are placed under 'root'.
-            json = "{ 'root': " & json
+            json = "{ 'root': " & json & " }"
 
 
             Dim xml1 = Newtonsoft.Json.JsonConvert.DeserializeXmlNode(json)
