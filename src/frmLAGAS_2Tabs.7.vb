@@ -219,10 +219,12 @@ Partial Public Class frmLAGAS_2Tabs
             Dim response As HttpWebResponse = request.GetResponse
             Dim reader As StreamReader = New StreamReader(response.GetResponseStream)
             strJSON = reader.ReadToEnd()
+            reader.Close()
+            response.Close()
 
             ' The reply is placed under a single "root" property because DeserializeXmlNode needs
             ' one top-level property to become the document element.
-            strJSON = "{ 'root': " & strJSON.ToString()
+            strJSON = "{ 'root': " & strJSON.ToString() & " }"
 
 
             Dim buildXMLDoc As XmlDocument = JsonConvert.DeserializeXmlNode(strJSON)
@@ -252,7 +254,7 @@ Partial Public Class frmLAGAS_2Tabs
                 cboMUNICIPIO.Text = node(3).InnerText
             ElseIf node(4).Name = "municipality" Or node(4).InnerText Like "*(Municipio)*" Then
                 cboMUNICIPIO.Text = node(4).InnerText
-            ElseIf node(5).Name = "municipality" Or node(5).InnerText Like "*(Municipio)*" Then
+            ElseIf node.Count > 5 AndAlso (node(5).Name = "municipality" Or node(5).InnerText Like "*(Municipio)*") Then
                 cboMUNICIPIO.Text = node(5).InnerText
             Else
                 cboMUNICIPIO.Text = ""
@@ -271,7 +273,7 @@ Partial Public Class frmLAGAS_2Tabs
             ElseIf node(4).Name = "neighborhood" Or node(4).Name = "hamlet" Or node(4).Name = "town" Or node(4).Name = "suburb" Then
                 TextBox4.Text = node(4).InnerText
 
-            ElseIf node(5).Name = "neighborhood" Or node(5).Name = "hamlet" Or node(5).Name = "town" Or node(5).Name = "suburb" Then
+            ElseIf node.Count > 5 AndAlso (node(5).Name = "neighborhood" Or node(5).Name = "hamlet" Or node(5).Name = "town" Or node(5).Name = "suburb") Then
                 TextBox4.Text = node(5).InnerText
             Else
                 TextBox4.Text = ""
