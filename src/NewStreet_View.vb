@@ -50,9 +50,7 @@ Public Class NewStreet_View
                 End If
             End If
         End If
-        ' Navigation happens only if CoreWebView2InitializationCompleted has already set ensure
-        ' and path1 by this point; otherwise Load does not navigate.
-        If ensure Then WebView21.CoreWebView2.Navigate(New Uri(System.IO.Path.Combine(path1, "DORVANEX_NEW_ST_VIEW_2.html")).ToString())
+        ' The page is loaded by CoreWebView2InitializationCompleted, whenever initialization ends.
     End Sub
 
     Private Sub WebView21_CoreWebView2InitializationCompleted(sender As Object, e As Microsoft.Web.WebView2.Core.CoreWebView2InitializationCompletedEventArgs) Handles WebView21.CoreWebView2InitializationCompleted
@@ -61,12 +59,13 @@ Public Class NewStreet_View
         ' application base directory.
         path1 = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, "Webpage")
         Application.DoEvents()
+        If e.IsSuccess Then WebView21.CoreWebView2.Navigate(New Uri(System.IO.Path.Combine(path1, "DORVANEX_NEW_ST_VIEW_2.html")).ToString())
     End Sub
 
     Private Sub WebView21_NavigationCompleted(sender As Object, e As Microsoft.Web.WebView2.Core.CoreWebView2NavigationCompletedEventArgs) Handles WebView21.NavigationCompleted
         ' Notes:
         'Here we can send parameters to the html Body!! with latitude and longitude
-        WebView21.CoreWebView2.ExecuteScriptAsync("initialize_DORVANEX_PANO(" & _Latitude & ", " & _Longitude & ")")
+        WebView21.CoreWebView2.ExecuteScriptAsync("initialize_DORVANEX_PANO(" & _Latitude.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _Longitude.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
     End Sub
 
     Public Function setParameter(ByVal args() As Object) As String
@@ -99,7 +98,7 @@ Public Class NewStreet_View
             Me.Text = "View for Outlet: " & _OUTLID & " - " & BD.QueryView("Select OUTL_NAME FROM OUTL Where OUTL_ID=" & _OUTLID).Rows(0)(0)
         End If
         ' The panorama is re-initialized in the loaded page rather than navigated again.
-        WebView21.CoreWebView2.ExecuteScriptAsync("initialize_DORVANEX_PANO(" & _Latitude & ", " & _Longitude & ")")
+        WebView21.CoreWebView2.ExecuteScriptAsync("initialize_DORVANEX_PANO(" & _Latitude.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _Longitude.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
     End Sub
 
     Private Sub NextToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles NextToolStripMenuItem.Click
@@ -116,7 +115,7 @@ Public Class NewStreet_View
         If Not _OUTLID = 0 Then
             Me.Text = "View for Outlet: " & _OUTLID & " - " & BD.QueryView("Select OUTL_NAME FROM OUTL Where OUTL_ID=" & _OUTLID).Rows(0)(0)
         End If
-        WebView21.CoreWebView2.ExecuteScriptAsync("initialize_DORVANEX_PANO(" & _Latitude & ", " & _Longitude & ")")
+        WebView21.CoreWebView2.ExecuteScriptAsync("initialize_DORVANEX_PANO(" & _Latitude.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _Longitude.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
     End Sub
 
     Private Sub ShowMapToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowMapToolStripMenuItem.Click
