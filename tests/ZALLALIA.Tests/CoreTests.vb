@@ -325,6 +325,24 @@ Public Class CoreTests
         End Try
     End Sub
 
+    ' A station named with "&" is written escaped, so the KML still loads.
+    <Fact>
+    Public Sub KmlOfAStationNamedWithAnAmpersandLoads()
+        Dim keep = ZALLALIA.My.MySettings.Default.SettingPermissFolder
+        Try
+            ZALLALIA.My.MySettings.Default.SettingPermissFolder = TempDir()
+            Dim sites As New DataTable
+            For Each c In {"Label1", "Label2", "Brand", "LONX_NUM", "LATY_NUM"} : sites.Columns.Add(c) : Next
+            sites.Rows.Add("7", "Gas & Go", "", "-74.1", "4.6")
+            Dialogs.Run(Sub() KML_Handling.Create_Custom_KML(sites, True))
+            Utilities.KML_Overlay.Markers.Clear()
+            Assert.Equal(1, KML_Handling.Load_KML(New GMapControl, ZALLALIA.My.MySettings.Default.SettingPermissFolder & "DORVANEX_Custom_kml.kml"))
+            Assert.Equal("7/Gas & Go", Utilities.KML_Overlay.Markers(0).ToolTipText.Trim())
+        Finally
+            ZALLALIA.My.MySettings.Default.SettingPermissFolder = keep
+        End Try
+    End Sub
+
     <Fact>
     Public Sub FindAddressWithoutAServerSaysNotFound()
         Dim map As New GMapControl
