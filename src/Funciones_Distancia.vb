@@ -994,9 +994,8 @@ Public Module Funciones_Distancia
         to_lon *= Val
 
         temp = Math.Sin(fr_lat) * Math.Sin(to_lat) + Math.Cos(fr_lat) * Math.Cos(to_lat) * Math.Cos(to_lon - fr_lon)
-        ' atan(sqrt(1-t²)/t) equals acos(t) for t > 0. When t < 0, (t-|t|)/(2t) is 1, which adds
-        ' 3.14 to move the angle into the second quadrant.
-        dist_value = Math.Atan(Math.Sqrt(1 - temp * temp) / temp) + 3.14 * (temp - Math.Abs(temp)) / (2 * temp)
+        ' Atan2 gives acos(t), between 0 and pi, for either sign of t, including zero.
+        dist_value = Math.Atan2(Math.Sqrt(1 - temp * temp), temp)
 
         dist_value *= 3963
         dist_value = DORVANEXRound(dist_value, 5)
