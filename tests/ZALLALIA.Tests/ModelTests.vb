@@ -116,6 +116,20 @@ Public Class ModelTests
         Assert.All(rows, Sub(r) Assert.InRange(CDbl(r(1)), 0.85 * CDbl(r(0)), 1.15 * CDbl(r(0))))
     End Sub
 
+    ' An open outlet without survey volume (outlet 2's gasoline here) has no working row; altering it still runs.
+    <Fact>
+    Public Sub AlteredOutletWithoutSurveyVolumeRuns()
+        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (607, 'Models test 607', NOW(), 'Models', 'Tests', 1, 0)")
+        BD.QueryInsert("INSERT INTO OUTL_TAC SELECT 607, OUTL.* FROM OUTL WHERE OUTL_ID=2")
+        BD.QueryUpdate("UPDATE OUTL_TAC SET Tac_Type=1 WHERE TACTIC_ID=607")
+        BD.QueryUpdate("UPDATE VVSR SET Survey_Vol=0 WHERE OUTL_ID=2 AND Ref_Prod=1")
+        Try
+            Assert.Equal("Tactic ran successfully.", RunFromTree(607).Messages.Last)
+        Finally
+            BD.QueryUpdate("UPDATE VVSR SET Survey_Vol=150000 WHERE OUTL_ID=2 AND Ref_Prod=1")
+        End Try
+    End Sub
+
     ' Closure impact, one source after another (MKT version 8): source 9001 (curve 1, limit 4) gives 1000 to neighbour 9002,
     ' capped at 40; 9003 has no neighbour and keeps its own 500; 9004 (curve 5: limit 12) reaches 9005 at 4.5.
     <Fact>
