@@ -373,6 +373,8 @@ Public Class CoreTests
         Assert.Equal(2, dt.Rows.Count)
         Assert.Equal({200.0, 2.0, 200.0}, {CDbl(dt.Rows(0)("TAC_RES")), CDbl(dt.Rows(0)("CO_ID")), CDbl(dt.Rows(0)("VOL_CHANGE"))}) ' loses 200 to outlet 2
         Assert.Equal({500.0, 1.0, 999999.0}, {CDbl(dt.Rows(1)("TAC_RES")), CDbl(dt.Rows(1)("CO_ID")), CDbl(dt.Rows(1)("VOL_CHANGE"))}) ' its own cut
+        Dialogs.Run(Sub() PRICING_UTILS.Populate_Price_Tactics(New ToolStripProgressBar), answer:=DialogResult.No)
+        Assert.Equal(2, BD.QueryView("select SO from PRICE_TACTICS where SO_ID=1").Rows.Count) ' No keeps the rows, adds none
         BD.QueryDelete("delete from TACTIC where TACTIC_ID in (9401, 9402)")
         BD.QueryDelete("delete from VVSR_TAC where TACTIC_ID in (9401, 9402)")
         BD.QueryDelete("delete from PRICE_TACTICS where SO_ID in (1, 2)")
