@@ -100,7 +100,7 @@ Public Class SchemaSeedTests
     <Fact>
     Public Sub TrafficFromCountsGivesGasolineAndDiesel()
         BD.QueryInsert("insert into FLUJOS_INPUT_DATA (ID, MONTH, DAY, TCT_NUM, TrafficID, SiteID_1, ST_TYPE, TYPE_COUNT, START_TIME, END_TIME, GAS_COUNT, CAMPEROS_COUNT, DSL_COUNT, TAXIS_COUNT, MOTOS_COUNT, READY_TO_USE, USE_IN_AVG) " &
-                       "values (2401, 3, 2, 24, 2401, 1, 1, 1, 800, 900, 600, 100, 80, 150, 200, 1, 1)")
+                       "values (2401, 3, 2, 24, 2401, 1, 1, 1, 800, 900, 600, 100, 80, 150, 200, 1, 1), (2402, 3, 2, 24, 2402, 1, 1, 1, 1430, 1630, 600, 100, 80, 150, 200, 1, 1)")
         Try
             Dim d = Dialogs.Run(Sub() Call New TrafficCountsCurves().Calculate_Traffic())
             Assert.Equal({"Finished satisfactorily"}, d.Messages)
@@ -108,8 +108,10 @@ Public Class SchemaSeedTests
             ' Gasoline: 600 cars + 200 motorcycles / 5 + 150 taxis + 100 pick-ups x 0.7; diesel: 80 trucks + 30 pick-ups.
             Assert.Equal({860.0, 110}, {CDbl(r(0)), CDbl(r(1))})
             Assert.True(CInt(r(2)) > CInt(r(3)) AndAlso CInt(r(3)) > 0)
+            ' 14:30 to 16:30: half of hour 14 read at 14:45, hour 15, half of hour 16 read at 16:15 give a factor of 1155.7.
+            Assert.Equal(6980, CInt(BD.QueryView("select GASOLINE_TRAFFIC from FLUJOS_INPUT_DATA where ID=2402").Rows(0)(0)))
         Finally
-            BD.QueryDelete("delete from FLUJOS_INPUT_DATA where ID=2401")
+            BD.QueryDelete("delete from FLUJOS_INPUT_DATA where ID in (2401, 2402)")
         End Try
     End Sub
 
