@@ -276,7 +276,7 @@ Partial Module QCONTROL_LA
                 If NZ(dr_erroecheck.Item("PMT_CRED_CARD_ACCEPTOR"), 0) = 1 And NZ(dr_erroecheck.Item("CREDIT_CARD_BANK"), 0) = 0 Then
 
                     Error_Message_Lat = "Outlet has pay at the pump option but no credit cards accepted "
-                    Fill_In_List(Error_Message_Lat, "ACPT_BANK_CARDS")
+                    Fill_In_List(Error_Message_Lat, "CREDIT_CARD_BANK")
                 End If
                 ' Per the message, FORECOURT_LAYOUT 3 and 4 are starting gate layouts, which take
                 ' no bypass lanes.
