@@ -237,7 +237,7 @@ Partial Module QCONTROL_LA
                 ' combined count is checked separately above.
                 If NZ(dr_erroecheck("GAS_ATTD_CANOPY_FP"), 0) + NZ(dr_erroecheck("GAS_ATTD_NO_CANOPY_FP"), 0) > NZ(dr_erroecheck("GAS_ATTD_NOZZLES"), 0) Then
                     error_txt = "The Sum of attendant Gasoline fueling positions is > than the attendant number of nozzles"
-                    Fill_In_List(error_txt, "GAS_ATTD_CANOPY_FP ")
+                    Fill_In_List(error_txt, "GAS_ATTD_CANOPY_FP")
                 End If
 
                 ' A posted flag of 1 needs a price above 0 for that grade. A price with the flag
@@ -347,7 +347,7 @@ Partial Module QCONTROL_LA
 
                 If NZ(dr_erroecheck("GAS_SELF_CANOPY_FP"), 0) + NZ(dr_erroecheck("GAS_SELF_NO_CANOPY_FP"), 0) > NZ(dr_erroecheck("GAS_SELF_NOZZLES"), 0) Then
                     error_txt = "The Sum of self Gasoline fueling positions is > than the self number of nozzles"
-                    Fill_In_List(error_txt, "GAS_SELF_CANOPY_FP ")
+                    Fill_In_List(error_txt, "GAS_SELF_CANOPY_FP")
                 End If
 
                 ' Example: 2 self pumps allow up to 4 positions, so 5 is flagged.
