@@ -174,7 +174,7 @@ Partial Module QCONTROL_LA
                 ' Positions need at least one nozzle each. 3 positions on 2 nozzles are flagged.
                 If Class1.NZ(dr_erroecheck("DSL_ATTD_CANOPY_SFP"), 0) + Class1.NZ(dr_erroecheck("DSL_ATTD_NO_CANOPY_SFP"), 0) > Class1.NZ(dr_erroecheck("DSL_ATTD_NOZ"), 0) Then
                     Error_Message_Lat = "The Sum of attendant Diesel fueling positions is > than the attendant number of nozzles"
-                    Fill_In_List(Error_Message_Lat, "DSL_ATTD_CANOPY_SFP ")
+                    Fill_In_List(Error_Message_Lat, "DSL_ATTD_CANOPY_SFP")
                 End If
                 ' At most 2 positions per pump. 2 pumps allow 4 positions, and 5 are flagged.
                 If Class1.NZ(dr_erroecheck("DSL_ATTD_CANOPY_SFP"), 0) + Class1.NZ(dr_erroecheck("DSL_ATTD_NO_CANOPY_SFP"), 0) > 2 * Class1.NZ(dr_erroecheck("DSL_ATTD_PUMPS"), 0) Then
@@ -263,7 +263,7 @@ Partial Module QCONTROL_LA
 
                 If Class1.NZ(dr_erroecheck("DSL_SELF_CANOPY_SFP"), 0) + Class1.NZ(dr_erroecheck("DSL_SELF_NO_CANOPY_SFP"), 0) > Class1.NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) Then
                     Error_Message_Lat = "The Sum of self Diesel fueling positions is > than the self number of nozzles"
-                    Fill_In_List(Error_Message_Lat, "DSL_SELF_CANOPY_SFP ")
+                    Fill_In_List(Error_Message_Lat, "DSL_SELF_CANOPY_SFP")
                 End If
 
                 If Class1.NZ(dr_erroecheck("DSL_SELF_CANOPY_SFP"), 0) + Class1.NZ(dr_erroecheck("DSL_SELF_NO_CANOPY_SFP"), 0) > 2 * Class1.NZ(dr_erroecheck("DSL_SELF_PUMPS"), 0) Then
