@@ -67,7 +67,7 @@ Public Class ctlUsers
             BD.ConsultWithOutAlerts("insert into LOGGED(UserID,appID,ModelID,Fecha,Version,IP, Computer) values (" & clsUsu._UserID & "," & Utilities._AppID & "," & ModelID & ",'" & Utilities.AssembleDateTime(Now) & "','" & My.Application.Info.Version.ToString & "','" & clsUsu.GetIpAddress & "','" & My.Computer.Name & "')")
 
             'capturo el id,
-            Utilities.LoggedId = BD.QueryView("select max(id) from LOGGED where UserID=" & clsUsu._UserID).Rows(0)(0)
+            Utilities.LoggedId = BD.QueryView("select max(id) from LOGGED where UserID=" & clsUsu._UserID & " and Computer='" & SqlText(My.Computer.Name) & "'").Rows(0)(0)
 
             ' Same order as in autentificar1: unqualified preferences are read before ChangeBD
             ' switches the database.
