@@ -427,7 +427,8 @@ Public Class JapanModelTests
         End Try
     End Sub
 
-    ' A missing rule table gives no entries; a rule that does not parse ends the pass quietly, keeping what was found.
+    ' A missing rule table gives no entries; a rule that does not parse ends the pass with its message and the store id,
+    ' keeping what was found.
     <Fact>
     Public Sub JapanRuleChecksOnOneStore()
         Dim stores = BD.queryDataTable("SELECT * FROM OUTL ORDER BY OUTL_ID")
@@ -436,7 +437,8 @@ Public Class JapanModelTests
         Dim rules = BD.queryDataTable("SELECT formula, focusField, ErrorMessage FROM DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP WHERE ID=1")
         rules.Rows.Add("P1_VOL >", "P1_VOL", "Bad rule")
         rules.Rows.Add("P1_VOL > 0", "P1_VOL", "After the bad rule")
-        QCONTROL_JP.LogicChecks_Japan(4, rules, stores)
+        Dim d = Dialogs.Run(Sub() QCONTROL_JP.LogicChecks_Japan(4, rules, stores))
+        Assert.EndsWith(" - 4", d.Messages.Single())
         Assert.Equal(1, QCONTROL_JP.Error_Index_JP)
         Assert.Equal({"Warning: store sales below 4500", "P1_VOL"}, {QCONTROL_JP.Errorlist_JP(0, 1), QCONTROL_JP.Errorlist_JP(0, 2)})
     End Sub
