@@ -314,7 +314,7 @@ Partial Public Class TACTIC_MAIN
 
                                 Dim SBI4 As New TreeNodeAdvSubItem
                                 With SBI4
-                                    .Text = _leve3.Item("RUN_ERROR")
+                                    .Text = NZ(_leve3.Item("RUN_ERROR"), "")
                                     .HelpText = SBI.Text
                                     .Alignment = StringAlignment.Center
                                     .Background = New BrushInfo(GradientStyle.BackwardDiagonal, Get_Theme_Color(), Color.Snow)
