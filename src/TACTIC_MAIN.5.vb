@@ -16,8 +16,8 @@ Partial Public Class TACTIC_MAIN
                 MCTV_DORVANEX_RightClick_Handle(node)
             Else
 
-                If e.Button = MouseButtons.Right Then
-                    If node.Level = 4 Then
+                If e.Button = MouseButtons.Left Then
+                    If node IsNot Nothing AndAlso node.Level = 4 Then
                         Tactic_Folder_Node = node
                     End If
                 End If
@@ -229,6 +229,8 @@ Partial Public Class TACTIC_MAIN
             Try
                 BD.QueryDelete("Delete From OUTL_TAC Where TACTIC_ID=" & Local_Active_TACTIC_ID)
                 BD.QueryDelete("Delete From VVSR_TAC Where TACTIC_ID=" & Local_Active_TACTIC_ID)
+                BD.QueryDelete("Delete From D Where TACTIC_ID=" & Local_Active_TACTIC_ID)
+                BD.QueryDelete("Delete From CR Where TACTIC_ID=" & Local_Active_TACTIC_ID)
                 BD.QueryDelete("Delete From TACTIC Where TACTIC_ID=" & Local_Active_TACTIC_ID)
                 Me.MultiColumnTreeView1.SelectedNode.Parent.Nodes.Remove(Nodetodelete)
             Catch ex As Exception
@@ -245,6 +247,7 @@ Partial Public Class TACTIC_MAIN
         Dim OUTL_Id_Translated As Integer = CInt(Me.OUTL_source)
 
         rst = BD.queryDataTable("Select TACTIC_ID, outl_id, laty_num, lonx_num, Tac_Type From OUTL_TAC Where OUTL_ID=" & OUTL_source & " And TACTIC_ID=" & TAC_ID_SOURCE)
+        If rst.Rows.Count = 0 Then Return
         Dim rstcount As DataTable = BD.queryDataTable("Select count(*) From OUTL_TAC Where laty_num=" & rst.Rows(0)("laty_num") & " and lonx_num =" & rst.Rows(0)("lonx_num") & " And TACTIC_ID=" & Local_Active_TACTIC_ID)
 
         If rstcount.Rows(0)(0) > 0 Then
