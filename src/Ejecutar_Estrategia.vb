@@ -511,6 +511,8 @@ Public Class Ejecutar_Estrategia
         If MessageBox.Show(Me, "Are you sure you want to delete this Tactic?  This action cannot be undone... ", "Deleting Tactic...", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             BD.QueryDelete("Delete From OUTL_TAC Where TACTIC_ID=" & MY_TACTIC_ID)
             BD.QueryDelete("Delete From VVSR_TAC Where TACTIC_ID=" & MY_TACTIC_ID)
+            BD.QueryDelete("Delete From D Where TACTIC_ID=" & MY_TACTIC_ID)
+            BD.QueryDelete("Delete From CR Where TACTIC_ID=" & MY_TACTIC_ID)
             BD.QueryDelete("Delete From TACTIC Where TACTIC_ID=" & MY_TACTIC_ID)
             TreeView1.Nodes.Remove(Nodetodelete)
         End If
