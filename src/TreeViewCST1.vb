@@ -100,17 +100,17 @@ Public Class TreeViewCST1
             nodeMkt.ImageKey = "DORVANEX1.BMP"
             nodeMkt.TreeView.ShowPlusMinus = True
             If myArea_ID > 0 Then
-                ' MySQL CONCAT returns NULL when any argument is NULL, so an outlet without a
-                ' matching LK row gets a NULL name.
+                ' MySQL CONCAT returns NULL when any argument is NULL, so a missing LK
+                ' description is replaced by an empty string to keep the outlet's name.
                 sqlstatement = "SELECT  VVSR_TAC.OUTL_ID," &
-                            "concat(OUTL_NAME,' ',LK." & Utilities.Language & ") as OUTL_NAME," &
+                            "concat(OUTL_NAME,' ',IFNULL(LK." & Utilities.Language & ",'')) as OUTL_NAME," &
                             " Br_name,Ref_Prod,type_of_Operation as type_of_Operation " &
                             "From VVSR_TAC left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=type_of_Operation) " &
                             "inner join AREAS_OUTL on (AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and TACTIC_ID=0 and AREAS_OUTL.AREA_ID=" & myArea_ID & ") " &
                             " Where TACTIC_ID=0 " & ShowClosedOUTL
             Else
                 sqlstatement = "SELECT  OUTL_ID," &
-                            "concat(OUTL_NAME,' ',LK." & Utilities.Language & ") as OUTL_NAME," &
+                            "concat(OUTL_NAME,' ',IFNULL(LK." & Utilities.Language & ",'')) as OUTL_NAME," &
                             " Br_name,Ref_Prod,type_of_Operation as type_of_Operation " &
                             "From VVSR_TAC left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=type_of_Operation) " &
                             "Where TACTIC_ID=0 " & ShowClosedOUTL
@@ -204,12 +204,12 @@ Public Class TreeViewCST1
                 nodeProd.ImageKey = "WORLD.bmp"
                 'create the selectd product brand child nodes
                 If myArea_ID > 0 Then
-                    dt_grid = BD.QueryView("SELECT distinct VVSR_TAC.OUTL_ID,concat(OUTL_NAME,' ',LK." & Utilities.Language & ") as OUTL_NAME, " &
+                    dt_grid = BD.QueryView("SELECT distinct VVSR_TAC.OUTL_ID,concat(OUTL_NAME,' ',IFNULL(LK." & Utilities.Language & ",'')) as OUTL_NAME, " &
                         "Br_name,Ref_Prod,type_of_Operation as TYPE_OF_OPERATION From VVSR_TAC left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=type_of_Operation)" &
                         " inner join AREAS_OUTL on (AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and TACTIC_ID=0 and AREAS_OUTL.AREA_ID=" & myArea_ID & " )" &
                         " Where TACTIC_ID=0 and (Ref_Prod=1 or Ref_Prod=2) order by OUTL_ID")
                 Else
-                    dt_grid = BD.QueryView("SELECT distinct OUTL_ID,concat(OUTL_NAME,' ',LK." & Utilities.Language & ") as OUTL_NAME, " &
+                    dt_grid = BD.QueryView("SELECT distinct OUTL_ID,concat(OUTL_NAME,' ',IFNULL(LK." & Utilities.Language & ",'')) as OUTL_NAME, " &
                         "Br_name,Ref_Prod,type_of_Operation as TYPE_OF_OPERATION From VVSR_TAC left join LK on (LK.LK_GRP_NAME ='" & TYPE_OF_OPERATION & "' and LK.BASE_CODE=type_of_Operation)" &
                         " Where TACTIC_ID=0 and (Ref_Prod=1 or Ref_Prod=2) order by OUTL_ID")
                 End If
@@ -271,7 +271,7 @@ Public Class TreeViewCST1
         End Try
         Dt_Treeview.Dispose()
         ' Opens the root so that its first product node shows.
-        TreeView1.Nodes(0).Nodes(0).EnsureVisible()
+        If TreeView1.Nodes.Count > 0 AndAlso TreeView1.Nodes(0).Nodes.Count > 0 Then TreeView1.Nodes(0).Nodes(0).EnsureVisible()
         VerticalSplitContainer.BorderStyle = BorderStyle.Fixed3D
         VerticalSplitContainer.Panel2.Enabled = True
         VerticalSplitContainer.Panel2.VerticalScroll.Enabled = True
@@ -938,9 +938,9 @@ Public Class TreeViewCST1
             ' present, is then set to 1 below because it is a ratio.
             If Prod <> 5 Then
                 Delta_Rw(DeltaDs.Tables(0).Columns.Count - 2) = 100
-                Grid_Averages(DeltaDs.Tables(0).Columns.Count - 2 - 1) = 100
+                Grid_Averages(DeltaDs.Tables(0).Columns.Count - 2 - 4) = 100
                 Delta_Rw(DeltaDs.Tables(0).Columns.Count - 1) = 100
-                Grid_Averages(DeltaDs.Tables(0).Columns.Count - 1 - 1) = 100
+                Grid_Averages(DeltaDs.Tables(0).Columns.Count - 1 - 4) = 100
             End If
             For i As Integer = 4 To DeltaDs.Tables(0).Columns.Count - 1
                 If DeltaDs.Tables(0).Columns(i).ColumnName = "Oper Eff" Then
@@ -1237,7 +1237,7 @@ Public Class TreeViewCST1
         If n.Level = 3 Then
             For i = 0 To tbTypeOper.Rows.Count - 1
                 'outlet level for the selected operators for the outlet 
-                If GetTypeOperationfromTAg(n.Tag) = tbTypeOper.Rows(i).Item(0) Then
+                If CStr(n.Tag).Split("/"c)(1) = tbTypeOper.Rows(i).Item(0).ToString Then
                     n.Checked = check
                 End If
             Next
