@@ -260,6 +260,17 @@ Public Class TacticTreeTests
     End Sub
 
     <Fact>
+    Public Sub TacticTreeListsATacticWithoutARunError()
+        TacData.Tactic(7192, "TT no run error")
+        BD.QueryUpdate("update TACTIC set RUN_ERROR=NULL where TACTIC_ID=7192")
+        Dim f As New TACTIC_MAIN
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Application.DoEvents()
+        Assert.Empty(d.Messages)
+        Assert.Equal("TT no run error", TacNode(f, "7192").Text)
+    End Sub
+
+    <Fact>
     Public Sub OutletIsCopiedIntoAnotherTacticAndItsDistancesFlushed()
         TacData.Tactic(7170, "TT paste src", 7170) : TacData.Tactic(7171, "TT paste dest", 7171)
         BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) values (7171, 7171, 1, 1.5)")
