@@ -178,6 +178,18 @@ Public Class TacticTreeTests
     End Sub
 
     <Fact>
+    Public Sub DeletedTacticTakesItsGrowthAndDistancesWithIt()
+        TacData.Tactic(7125, "TT delete", 7125)
+        BD.QueryInsert("insert into D (TACTIC_ID, DMD_ID, GAS_DEMAND) values (7125, 1, 65000)")
+        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) values (7125, 7125, 1, 1.5)")
+        Dim f = MainOn(7125)
+        Dialogs.Run(Sub() Ctl(f, "EliminarToolStripMenuItem1").PerformClick(), answer:=DialogResult.Yes)
+        ' A later tactic that gets this id (copies and new tactics take max + 1) must not inherit them.
+        Assert.Equal(0, CInt(TacData.Scalar("select count(*) from D where TACTIC_ID=7125")))
+        Assert.Equal(0, CInt(TacData.Scalar("select count(*) from CR where TACTIC_ID=7125")))
+    End Sub
+
+    <Fact>
     Public Sub CopyToATakenNameSaysSo()
         TacData.Tactic(7130, "TT copy taken")
         Dim n = CInt(TacData.Scalar("select count(*) from TACTIC"))
