@@ -57,7 +57,7 @@ Partial Public Class TACTIC_MAIN
     End Sub
 
     Private Sub ToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem2.Click
-        If MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
+        If MultiColumnTreeView1.SelectedNode Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
             MsgBox("Must select a tactic node")
             Exit Sub
         End If
@@ -201,7 +201,7 @@ Partial Public Class TACTIC_MAIN
 
     Private Sub ToolStripButton4_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
 
-        If MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
+        If MultiColumnTreeView1.SelectedNode Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag Is Nothing OrElse MultiColumnTreeView1.SelectedNode.Tag.ToString.Length = 0 Then
             MsgBox("Must select a tactic node")
             Exit Sub
         End If
