@@ -182,6 +182,8 @@ Public Class Save_Tac_Frm
                     New_Tactic_id = Class1.NZ(tac_dt.Rows(0).Item(0), 0)
                 Else
                     MsgBox("Tactic does not exist")
+                    NB_Cancel_Early = True
+                    Exit Sub
 
                 End If
 
