@@ -147,7 +147,9 @@ Partial Public Module Utilities
                 End If
                 ' Logos_Dir is joined to the file name directly, so it must end with a path
                 ' separator.
-                myimage1 = TryCast(Image.FromFile(Logos_Dir & mnColor & ".png"), Bitmap)
+                Using srcImage As Image = Image.FromFile(Logos_Dir & mnColor & ".png")
+                    myimage1 = New Bitmap(srcImage)
+                End Using
 
                 Dim Outl_ID As Integer = MDF.Rows(j).Item("OUTL_ID")
                 Dim mr = New MYBCG.NET.GMapMarkerImage(New PointLatLng(MDF.Rows(j).Item("LATY_NUM"), MDF.Rows(j).Item("LONX_NUM")), myimage1, False)
@@ -394,6 +396,7 @@ Partial Public Module Utilities
         propItems = myimage.PropertyItems
         Dim i As Integer = 0
         Dim LontitudeRef As String = ""
+        Dim LatitudeRef As String = ""
 
         For Each propItem As System.Drawing.Imaging.PropertyItem In propItems
 
@@ -404,6 +407,10 @@ Partial Public Module Utilities
                 GPSLatMinute = BitConverter.ToInt32(propItem.Value, 8) / BitConverter.ToInt32(propItem.Value, 12)
                 GPSLatSecond = BitConverter.ToInt32(propItem.Value, 16) / BitConverter.ToInt32(propItem.Value, 20)
                 GPSLatitude = GPSLatDegree + (GPSLatMinute / 60) + (GPSLatSecond / 3600)
+            End If
+
+            If propItem.Id.ToString("x") = "1" Then
+                LatitudeRef = System.Text.Encoding.ASCII.GetString(New Byte() {propItem.Value(0)})
             End If
 
             If propItem.Id.ToString("x") = "3" Then
@@ -423,7 +430,7 @@ Partial Public Module Utilities
         ' A PointLatLng is returned only when both parsed values are above zero; otherwise vbEmpty
         ' is returned.
         If GPSLatitude > 0 And GPSLongitude > 0 Then
-            Return New GMap.NET.PointLatLng(GPSLatitude, If(LontitudeRef = "W", -GPSLongitude, GPSLongitude))
+            Return New GMap.NET.PointLatLng(If(LatitudeRef = "S", -GPSLatitude, GPSLatitude), If(LontitudeRef = "W", -GPSLongitude, GPSLongitude))
         Else
             Return vbEmpty
         End If
