@@ -176,7 +176,10 @@ Public Class frm_Theme
             '
             Dim IDOutlet As Integer = tbRangos.Rows(i)("OUTL_ID")
 
-            Dim bmp3 As System.Drawing.Bitmap = TryCast(System.Drawing.Image.FromFile(Logos_Dir & col & ".png"), System.Drawing.Bitmap)
+            Dim bmp3 As System.Drawing.Bitmap
+            Using srcImage As System.Drawing.Image = System.Drawing.Image.FromFile(Logos_Dir & col & ".png")
+                bmp3 = New System.Drawing.Bitmap(srcImage)
+            End Using
             Dim market As GMapMarker = New MYBCG.NET.GMapMarkerImage(New PointLatLng(tbRangos.Rows(i)("LATY_NUM"), tbRangos.Rows(i)("LONX_NUM")), bmp3, True)
 
             With market
