@@ -191,7 +191,7 @@ Partial Public Class FrmDORVANEXMain
             If TypeOf (m) Is GMapMarkerImage Then
                 Dim marker As GMapMarkerImage = TryCast(m, GMapMarkerImage)
 
-                marker.OutPen.Dispose()
+                If marker.OutPen IsNot Nothing Then marker.OutPen.Dispose()
                 marker.OutPen = Nothing
 
 
