@@ -513,6 +513,7 @@ Partial Public Module Utilities
             tssize = TextRenderer.MeasureText(combo.ComboBox.GetItemText(combo.ComboBox.Items(intIdx)), ft)
             intLength = Math.Max(CInt(tssize.Width), intLength)
         Next
+        ft.Dispose()
         ' With no items, or only empty texts, the existing width is kept. The extra 2 pixels are
         ' margin.
         If intLength > 0 Then
