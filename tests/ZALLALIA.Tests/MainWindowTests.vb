@@ -104,6 +104,17 @@ Public Class MainWindowTests
         Assert.Superset(New HashSet(Of String)({"1", "2", "3", "4"}), New HashSet(Of String)(stores)) ' the seed stores
     End Sub
 
+    ''' <summary>The stores drawn again on the Japanese (JPCST) market with product 1, as Reload does, and with no
+    ''' autocomplete table yet: the JPCST query has no third brand.</summary>
+    <Fact>
+    Public Sub StoresAreDrawnAgainOnTheJapaneseMarket()
+        Dim m = OpenJapan()
+        Utilities.app_for_JPsurvey = False
+        Dim n = Utilities.Outlet_Overlay.Markers.Count, tb As DataTable = Nothing
+        Utilities.Visualize_Markers(1, tb, Item(Of ToolStripComboBox)(m, "cboOutlets"), Item(Of ImageList)(m, "ImageList1"), "", 0)
+        Assert.Equal(n, Utilities.Outlet_Overlay.Markers.Count)
+    End Sub
+
     <Fact>
     Public Sub OrdinaryLoginAsksForALicenceAndClosesTheWindow()
         Utilities.Outlet_Overlay.Markers.Clear() ' no markers left by an earlier window
