@@ -282,6 +282,23 @@ Public Class ThemesMigrateTests
             AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
         End Try
     End Sub
+    ' Create_Marker_Theme (TSB_Choose_Label, a theme variable chosen) with a tactic active: each outlet of the tactic gets its band marker.
+    <Fact>
+    Public Sub ThemeOfTheActiveTacticDrawsItsOutlets()
+        AreasData.Sql("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME, Type_Of_Operation, P1_VOL) VALUES (7610, 'h6 a', 0.51, 0.5, 'TERPEL', 1, 100), (7611, 'h6 b', 0.52, 0.5, 'MOBIL', 1, 200)")
+        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, OUTL_NAME, LATY_NUM, LONX_NUM, CALC_AFT_CIERRE) VALUES (7610, 7610, 1, 'h6 a', 0.51, 0.5, 150), (7611, 7610, 1, 'h6 b', 0.52, 0.5, 250)")
+        Dim kept = {Utilities.Active_TACTIC_ID, Utilities.New_Tactic_id, Utilities.Active_Product, Utilities._AppID}
+        Try
+            Utilities.Active_TACTIC_ID = 7610 : Utilities.New_Tactic_id = 7610 : Utilities.Active_Product = 1 : Utilities._AppID = 2
+            Utilities.Create_Marker_Theme("P1_VOL", New ImageList)
+            Assert.Equal({"7610", "7611"}, Utilities.Outlet_Overlay.Markers.Select(Function(k) CStr(k.Tag).Split("|"c)(1)).OrderBy(Function(x) x))
+        Finally
+            Utilities.Active_TACTIC_ID = kept(0) : Utilities.New_Tactic_id = kept(1) : Utilities.Active_Product = kept(2) : Utilities._AppID = kept(3)
+            Utilities.Outlet_Overlay.Markers.Clear()
+            For Each f In Application.OpenForms.OfType(Of frmThematic1).ToList() : f.Close() : Next
+        End Try
+    End Sub
+
     Private Shared Function TrechoRow(f As Frm_Traaffic_Theme, id As Integer) As DataGridViewRow
         Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("Traffic_ID").Value) = id)
     End Function
