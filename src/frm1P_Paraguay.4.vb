@@ -204,12 +204,18 @@ Partial Public Class frm1P_Paraguay
         If IS_THIS_A_TACTIC Then
             dt = BD.queryDataTable("SELECT * from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
             ' With TAC_TYPE 2, dt2 shares the tactic table; otherwise dt2 is read from OUTL.
-            ' Rows(0) requires the tactic row to exist. This branch loads the tables but does not
-            ' fill the form.
+            ' Rows(0) requires the tactic row to exist.
             If BD.QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0)(0) = 2 Then
                 dt2 = dt
             Else
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
+            End If
+            dr = dt.Rows(0)
+            dr2 = dt2.Rows(0)
+            If formEmpty Then
+                Fill_Form_Empty()
+            Else
+                Fill_Form()
             End If
         Else
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
