@@ -39,6 +39,15 @@ Partial Public Class frm1P_PRReduced
             dv1 = dtx1.DefaultView.Table.DefaultView
         End If
 
+        If myOutlID <= 0 Then
+            ' Estacion is used only when myOutlID is not already positive.
+            If Estacion > 0 Then
+                myOutlID = Estacion
+            Else
+                MsgBox("Store Id missing...")
+            End If
+        End If
+
         'LOADING OUTLET SIGNBOARD: FACADE
         If Web_Exist(Photos_Dir & myOutlID & "A.JPG") Then
             Using wc As New WebClient()
@@ -115,15 +124,6 @@ Partial Public Class frm1P_PRReduced
         'END PRINTER_SETTINGS 
 
 
-        If myOutlID <= 0 Then
-            ' Estacion is used only when myOutlID is not already positive.
-            If Estacion > 0 Then
-                myOutlID = Estacion
-            Else
-                MsgBox("Store Id missing...")
-            End If
-        End If
-
         ' The title is set here with the outlet id and translated as a whole at the end of the
         ' load.
         Me.Text = "Atributos de la Estación - " & myOutlID
@@ -137,6 +137,8 @@ Partial Public Class frm1P_PRReduced
             Else
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
             End If
+            dr = dt.Rows(0) : dr2 = dt2.Rows(0)
+            If formEmpty Then Fill_Form_Empty() Else Fill_Form()
 
         Else
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
