@@ -41,7 +41,7 @@ Partial Public Class frm1P_PRReduced
                     comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                 End If
             End If
-            If NZ(dr(comboBCGa.Tag), 0) <> NZ(dr2(comboBCGa.Tag), 0) Then
+            If comboBCGa.Tag <> "" AndAlso NZ(dr(comboBCGa.Tag), 0) <> NZ(dr2(comboBCGa.Tag), 0) Then
                 If IsDBNull(dr2(comboBCGa.Tag)) Then
                     ToolTip1.SetToolTip(comboBCGa, "NULL")
                 Else
@@ -58,7 +58,6 @@ Partial Public Class frm1P_PRReduced
 
         ElseIf TypeOf (cntl1) Is ComboBox Then
             combo = CType(cntl1, ComboBox)
-            combo.Items.Clear()
             ' Same as above: the dr2 index is selected first so its text can go into the tooltip,
             ' and the dr index is set last.
             combo.SelectedIndex = NZ(dr2(combo.Tag), 0)
