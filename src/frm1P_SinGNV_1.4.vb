@@ -43,7 +43,7 @@ Partial Public Class frm1P_SinGNV_1
                         End If
                     End If
 
-                    If NZ(dr.Item(comboBCGa.Tag), 0) <> NZ(dr2.Item(comboBCGa.Tag), 0) Then
+                    If comboBCGa.Tag <> "" AndAlso NZ(dr.Item(comboBCGa.Tag), 0) <> NZ(dr2.Item(comboBCGa.Tag), 0) Then
                         If IsDBNull(dr2.Item(comboBCGa.Tag)) Then
                             ToolTip1.SetToolTip(comboBCGa, "NULL")
                         Else
