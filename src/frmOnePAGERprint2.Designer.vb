@@ -3678,7 +3678,7 @@ Partial Class frmOnePAGERprint2
         RadioButtonDORVANEX42.Size = New Size(31, 17)
         RadioButtonDORVANEX42.TabIndex = 484
         RadioButtonDORVANEX42.TabStop = True
-        RadioButtonDORVANEX42.Tag = "7"
+        RadioButtonDORVANEX42.Tag = "6"
         RadioButtonDORVANEX42.Text = "  "
         RadioButtonDORVANEX42.UseVisualStyleBackColor = True
         ' 
