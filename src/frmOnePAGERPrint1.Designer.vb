@@ -3871,7 +3871,7 @@ Partial Class frmOnePAGERPrint1
         Me.RadioButtonDORVANEX42.Size = New System.Drawing.Size(20, 17)
         Me.RadioButtonDORVANEX42.TabIndex = 484
         Me.RadioButtonDORVANEX42.TabStop = True
-        Me.RadioButtonDORVANEX42.Tag = "7"
+        Me.RadioButtonDORVANEX42.Tag = "6"
         Me.RadioButtonDORVANEX42.Text = "  "
         Me.RadioButtonDORVANEX42.UseVisualStyleBackColor = True
         '
