@@ -26,6 +26,7 @@ Partial Public Class frm1P_PRReduced
 
             Next
 
+            If PictureBox3.Image IsNot Nothing Then PictureBox3.Image.Dispose()
             PictureBox3.Image = Nothing
             If Utilities.Market_Name.ToLower.Contains("guatemala") Then
                 myOutlID = dr("OUTL_ID")
@@ -223,6 +224,7 @@ Partial Public Class frm1P_PRReduced
             .DrawToBitmap(newbitmap, .ClientRectangle)
         End With
         Clipboard.SetDataObject(newbitmap, True)
+        newbitmap.Dispose()
 
     End Sub
 
@@ -401,6 +403,7 @@ Partial Public Class frm1P_PRReduced
         Dim bm As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
 
         Me.BackColor = Color.WhiteSmoke
     End Sub
@@ -428,6 +431,7 @@ Partial Public Class frm1P_PRReduced
         Dim bm As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
 
         Me.BackColor = Color.WhiteSmoke
     End Sub
