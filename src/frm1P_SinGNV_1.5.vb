@@ -135,6 +135,7 @@ Partial Public Class frm1P_SinGNV_1
         End With
 
         Clipboard.SetDataObject(b, True)
+        b.Dispose()
 
     End Sub
 #Region "PRINT ALL"
@@ -332,6 +333,7 @@ Partial Public Class frm1P_SinGNV_1
         Panel1.DrawToBitmap(MybitMap, Panel1.ClientRectangle)
 
         e.Graphics.DrawImage(MybitMap, 20, 20)
+        MybitMap.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
@@ -357,6 +359,7 @@ Partial Public Class frm1P_SinGNV_1
         Panel1.DrawToBitmap(MybitMap, Panel1.ClientRectangle)
 
         e.Graphics.DrawImage(MybitMap, 20, 20)
+        MybitMap.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
     Private Sub PrintBlankFormToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintBlankFormToolStripMenuItem.Click
