@@ -135,6 +135,7 @@ Partial Public Class frm1P_Paraguay
             Next
             ' The image is cleared first so that an outlet without a photo never keeps the
             ' previous outlet's picture.
+            If PictureBox3.Image IsNot Nothing Then PictureBox3.Image.Dispose()
             PictureBox3.Image = Nothing
 
             If File.Exists("X:\DORVANEX_AREA\Market 2017\Guatemala\L\" & dr2("OUTL_ID") & "L.JPG") Then
