@@ -118,6 +118,7 @@ Partial Public Class frm1P_Paraguay
         If Utilities.Web_Exist(Utilities.PHOTOS_DIR & myOutlID & "A.JPG") Then
             Dim wc As New WebClient()
             Dim bytes As Byte() = wc.DownloadData(Utilities.PHOTOS_DIR & myOutlID & "A.JPG")
+            wc.Dispose()
             Dim ms As New MemoryStream(bytes)
             bitmap1 = New Bitmap(ms)
             PictureBox3.Image = bitmap1
