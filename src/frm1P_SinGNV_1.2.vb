@@ -154,7 +154,9 @@ Partial Public Class frm1P_SinGNV_1
         If Web_Exist(Photos_Dir & myOutlID & "L.JPG") Then
             Dim binPhoto As Byte()
             Dim bmp3 As Bitmap
-            binPhoto = New System.Net.WebClient().DownloadData(Photos_Dir & myOutlID & "L.JPG")
+            Using wc As New System.Net.WebClient()
+                binPhoto = wc.DownloadData(Photos_Dir & myOutlID & "L.JPG")
+            End Using
             bmp3 = New Bitmap(New System.IO.MemoryStream(binPhoto))
 
             PictureBox3.Image = bmp3
