@@ -204,6 +204,26 @@ Public Class OnePagerTests
         End Try
     End Sub
 
+    ' Issue 40: the Paraguay-type sheets opened for a tactic show the tactic's row, a radio changed from the base included.
+    <Theory> <InlineData("frm1P_SinGNV_1")> <InlineData("frm1P_Paraguay")> <InlineData("frm1P_PRReduced")>
+    Public Sub TacticSheetShowsTheTacticsValues(form As String)
+        ' Tactic 91402 rebrands seed outlet 2 from PRIMAX to BIOMAX and gives it the largest lot depth (code 6, "> 100M").
+        Const tac = 91402
+        BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
+        BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, ID, TACTIC_ID, Tac_Type, OUTL_NAME, P1_BR_NAME, LOTDEPTH) select OUTL_ID, ID, " & tac & ", 1, OUTL_NAME, 'BIOMAX', 6 from OUTL where OUTL_ID=2")
+        Try
+            Dim f As Form = Nothing
+            Dim d = Dialogs.Run(Sub() f = Open(form, 2, tactic:=tac))
+            Assert.Empty(d.Messages)
+            Assert.Equal("BIOMAX", Tagged(f, "P1_BR_NAME").Text)
+            If form = "frm1P_PRReduced" Then Return ' no lot depth group
+            Dim depth = f.Controls.Find("GroupBox7", True)(0).Controls.OfType(Of RadioButtonDORVANEX).Where(Function(r) r.BCGfield.ToUpper = "LOTDEPTH")
+            Assert.Equal({"6"}, depth.Where(Function(r) r.Checked).Select(Function(r) CStr(r.Tag)))
+        Finally
+            BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PreviousYearValueThatDiffersGetsItsTooltip()
         ' Seed OUTL_PREV_YR: outlet 1 was PRIMAX with 100,000 (now TERPEL, 120,000).
