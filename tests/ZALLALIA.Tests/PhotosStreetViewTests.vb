@@ -741,6 +741,21 @@ Public Class SeedPhotoFolderTests
         End Try
     End Sub
 
+    ' Issue 40: without the crop file (drive X: not mapped) the sheet still opens and fills outlet 1.
+    <Fact>
+    Public Sub SheetWithoutCngOpensWithoutTheCropFile()
+        IO.File.Delete("X:\DORVANEX_AREA\Market 2017\Guatemala\L\1L.JPG")
+        Dim f As New frm1P_SinGNV_1
+        Try
+            f.iniID(1)
+            Dim d = Dialogs.Run(AddressOf f.Show)
+            Assert.Empty(d.Messages)
+            Assert.Contains("1 / Calle 26", f.Text)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
     ' M20 logo action "Photo Layout" (DORVANEX): iniID + Show on outlet 1, with the users' local photo folder of the seed.
     <Fact>
     Public Sub PhotoLayoutOpensOnOutletOne()
