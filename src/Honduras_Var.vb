@@ -318,7 +318,7 @@ Public Module Honduras_Var
                     BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & FacilityScore & ", Merch_SCR=" & MerchScore _
                                & ", Price_SCR=" & PriceScore & ", Traffic_SCR=" & TrafficScore & ", " _
                                & "Survey_Vol=" & IIf(IsDBNull(drVarScr("P1_VOL")), "NULL", drVarScr("P1_VOL")) _
-                               & ", Br_Name=" & """" & Replace(drVarScr("P1_BR_NAME").ToString(), """", """""") & """" & " where ((OUTL_ID=" _
+                               & ", Br_Name=" & """" & Replace(Replace(drVarScr("P1_BR_NAME").ToString(), "\", "\\"), """", """""") & """" & " where ((OUTL_ID=" _
                                & drVarScr("OUTL_ID") & ") And (Ref_Prod=1) And (TACTIC_ID=" & MyTacticID & "));")
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString, "Calculando variables...")
