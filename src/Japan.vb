@@ -369,7 +369,7 @@ Public Module Japan
                         ' embedded quotes doubled. For example, A"B is written as "A""B".
                         sql = "Update VVSR_PROCESSING Set Fac_Scr =" & _
                               vFRM & ", Merch_SCR=" & vACC & ", Price_SCR=" & vAPP & ", Traffic_SCR=" & vOTR & _
-                              ", Survey_Vol=" & drVarScr("P1_VOL") & ", Br_Name=" & Chr(34) & Replace(drVarScr("P1_BR_NAME").ToString, Chr(34), Chr(34) & Chr(34)) & Chr(34) & _
+                              ", Survey_Vol=" & IIf(IsDBNull(drVarScr("P1_VOL")), "NULL", drVarScr("P1_VOL")) & ", Br_Name=" & Chr(34) & Replace(Replace(drVarScr("P1_BR_NAME").ToString, "\", "\\"), Chr(34), Chr(34) & Chr(34)) & Chr(34) & _
                               " where ((OUTL_ID=" & _
                               drVarScr("OUTL_ID") & ") And (Ref_Prod=" & prod & ") And (TACTIC_ID=" & mytacticid & "));"
 
