@@ -259,8 +259,7 @@ Public Module Japan
 
         Call InitGlobalVarsJP()
 
-        ' Indexes run 0..4, but only [1..2, 1..4] are filled. Index 0 and rows 3 and 4 stay 0, and
-        ' so does anything after an exception.
+        ' Indexes run 0..4, but only [1..2, 1..4] are filled. Index 0 and rows 3 and 4 stay 0.
         Dim va(4, 4) As Integer
         Try
             va(1, 1) = limit_Var_Range(P1VS4_VAR_SCR_Result)
@@ -274,8 +273,9 @@ Public Module Japan
             va(2, 4) = limit_Var_Range(P1VS7_VAR_SCR_Result)
 
         Catch ex As Exception
-            ' On an exception the partially filled array is still returned.
+            ' After the message the error is passed on, so a partly filled array is never returned.
             MessageBox.Show(ex.ToString, "Error Calculating Variable Scores :-(...")
+            Throw
         End Try
 
         Calc_JP_Scores_2012 = va
