@@ -191,8 +191,9 @@ Public Module ChileSuper
             myResp(1, 4) = limit_Var_Range(CHILE_SUPER_Traffic)
 
         Catch ex As Exception
-            ' The grid is still returned, with 0 in the failing cell and in every cell after it.
+            ' After the message the error is passed on, so a partly filled grid is never returned.
             MessageBox.Show(ex.ToString, "Error Calculating Variable Scores :-(...")
+            Throw
         End Try
         Return myResp
 
