@@ -120,6 +120,14 @@ Partial Module LatinAmerica
         If SELF_Grd3 > 0 Then
             cnt += fP1
         End If
+        ' When no priced grade carries a market weight, the priced grades weigh the same, so no
+        ' grade scores 0/0.
+        If cnt = 0 Then
+            aP1 = 1 : bP1 = 1 : cP1 = 1 : dP1 = 1 : eP1 = 1 : fP1 = 1
+            For Each p In {Attd_Grd1, Attd_Grd2, Attd_Grd3, SELF_Grd1, SELF_Grd2, SELF_Grd3}
+                If p > 0 Then cnt += 1
+            Next
+        End If
 
 
         ' The same steps repeat for the other five grade and service pairs, each with its own
