@@ -124,6 +124,14 @@ Partial Module LatinAmerica
             If DieSLTodayPrice_SGT > 0 Then
                 DCount = DCount + DSL_P4_SVC_RATIO
             End If
+            ' When no priced grade carries a market weight, the priced grades weigh the same, so
+            ' no grade scores 0/0.
+            If DCount = 0 Then
+                DSL_P1_SVC_RATIO = 1 : DSL_P2_SVC_RATIO = 1 : DSL_P3_SVC_RATIO = 1 : DSL_P4_SVC_RATIO = 1
+                For Each p In {DieSLTodayPrice_AT, DieSLTodayPrice_AG, DieSLTodayPrice_SG, DieSLTodayPrice_SGT}
+                    If p > 0 Then DCount += 1
+                Next
+            End If
 
 
             ' The difference is positive when today's price is below the market average.
