@@ -382,13 +382,11 @@ Public Class JapanModelTests
         Assert.Equal({expected, expected}, {s(1, 3), s(2, 3)})
     End Sub
 
-    ' A value the scores cannot hold (an open case 10^12 wide) shows the error and leaves the grid at 0.
+    ' A value the scores cannot hold (an open case 10^12 wide) shows the error and passes it on: no grid of zeros is returned.
     <Fact>
-    Public Sub JapanScoreOverflowShowsTheErrorAndReturnsZeros()
-        Dim s As Integer(,) = Nothing
-        Dim d = Dialogs.Run(Sub() s = Japan.Calc_JP_Scores_2012(StoreRow("OPEN_CASE_WIDTH", 1000000000000.0)))
+    Public Sub JapanScoreOverflowShowsTheErrorAndPassesItOn()
+        Dim d = Dialogs.Run(Sub() Assert.Throws(Of OverflowException)(Function() Japan.Calc_JP_Scores_2012(StoreRow("OPEN_CASE_WIDTH", 1000000000000.0))))
         Assert.StartsWith("System.OverflowException", d.Messages.Single())
-        Assert.True(s.Cast(Of Integer).All(Function(v) v = 0))
     End Sub
 
     ''' <summary>The main window's Error Checks button on a JPCST market (QCONTROL_JP.LogicChecks_Japan per store).</summary>
