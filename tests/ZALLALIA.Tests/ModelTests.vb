@@ -232,6 +232,20 @@ Public Class ModelTests
         Assert.Equal(10200.0, CDbl(r(2)))
     End Sub
 
+    ' A market row without its country fit still gets its demand (the version 1 formulas).
+    <Fact>
+    Public Sub LaDemandRunsWithoutACountryFit()
+        Dim fit = BD.QueryView("SELECT COUNTRY_FIT FROM MKT").Rows(0)(0)
+        BD.QueryUpdate("UPDATE D SET GAS_DEMAND=0 WHERE DMD_ID=1")
+        BD.QueryUpdate("UPDATE MKT SET COUNTRY_FIT=NULL")
+        Try
+            LA_DEMAND.Calc_LA_DMD(New ToolStripProgressBar)
+        Finally
+            BD.QueryUpdate("UPDATE MKT SET COUNTRY_FIT=" & fit)
+        End Try
+        Assert.Equal(2000.0, CDbl(BD.QueryView("SELECT GAS_DEMAND FROM D WHERE DMD_ID=1").Rows(0)(0)))
+    End Sub
+
     <Fact>
     Public Sub LaMarketAveragesAreWrittenToMKT()
         BD.QueryUpdate("UPDATE MKT SET GAS_PRICE_ATTD_GRD1_AVG=0, WSH_VOL_AVG=0, GAS_OBS_VOL_AVG=0")
