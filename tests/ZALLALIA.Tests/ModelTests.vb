@@ -184,6 +184,14 @@ Public Class ModelTests
         Assert.Equal(expected, s(3, 3))
     End Sub
 
+    ' Gasoline price at the market average (attended grade 1, 161): exp(1.164) = 3.2 gives 100.
+    <Fact>
+    Public Sub GasolinePriceAtTheMarketAverageScores100()
+        Dim r = OutletRow()
+        r("GAS_ATTD_GRD1_PRICE") = 161
+        Assert.Equal(100, LatinAmerica.Calc_LA_Scores_2012(r, 1)(1, 3))
+    End Sub
+
     ' The supermarket scorer (ChileSuper, the tactic run's CLSUPER branch) on a bare row of the columns it reads: the price
     ' position 1-5 maps to 50/70/100/120/150, any other value to 0, held up to the floor 10.
     <Theory>
