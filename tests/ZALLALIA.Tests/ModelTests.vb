@@ -192,6 +192,23 @@ Public Class ModelTests
         Assert.Equal(100, LatinAmerica.Calc_LA_Scores_2012(r, 1)(1, 3))
     End Sub
 
+    ' CNG priced at the market average in a market with no CNG product or service ratio (the seed's 0) scores 100, not 0/0.
+    <Fact>
+    Public Sub CngPriceScoresWithoutMarketRatios()
+        Dim old = BD.QueryView("SELECT CNG_PRICE_AVG, CNG_HI_PCT, CNG_LO_PCT FROM MKT").Rows(0)
+        BD.QueryUpdate("UPDATE MKT SET CNG_PRICE_AVG=2, CNG_HI_PCT=1.1, CNG_LO_PCT=0.9")
+        Try
+            Dim r = OutletRow()
+            r("CNG_PRICE") = 2
+            Dim s As Integer(,) = Nothing
+            Dim d = Dialogs.Run(Sub() s = LatinAmerica.Calc_LA_Scores_2012(r, 4))
+            Assert.Empty(d.Messages)
+            Assert.Equal(100, s(4, 3))
+        Finally
+            BD.QueryUpdate("UPDATE MKT SET CNG_PRICE_AVG=" & old(0) & ", CNG_HI_PCT=" & old(1) & ", CNG_LO_PCT=" & old(2))
+        End Try
+    End Sub
+
     ' The supermarket scorer (ChileSuper, the tactic run's CLSUPER branch) on a bare row of the columns it reads: the price
     ' position 1-5 maps to 50/70/100/120/150, any other value to 0, held up to the floor 10.
     <Theory>
