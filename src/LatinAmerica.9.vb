@@ -330,7 +330,7 @@ Partial Public Module LatinAmerica
         ' Version 17 keeps 47% for Nicaragua and 80% for other countries; version 18 onward keeps
         ' 58%.
         If Version1 = 17 Then
-            If Country_name.ToUpper = "NICARAGUA" Then
+            If If(Country_name, "").ToUpper = "NICARAGUA" Then
                 Cst_MerchScore = Val * 0.47
             Else
                 Cst_MerchScore = Val * 0.8
