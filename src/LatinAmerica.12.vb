@@ -140,8 +140,8 @@ Partial Module LatinAmerica
             If CST_LOTO = 1 Then CONSTRUC_SCORE += 3    'Lotto
 
             ' Any country name not listed, in any letter case, uses the Case Else weights. These
-            ' match Nicaragua's. A Nothing name throws here.
-            Select Case Utilities.Country_name.ToUpper
+            ' match Nicaragua's. A Nothing name counts as one not listed.
+            Select Case If(Utilities.Country_name, "").ToUpper
                 Case "NICARAGUA"
                     If CST_CIGARRETES = 1 Then CONSTRUC_SCORE += 24 'Cigarettes
                     If CST_WINE_LIQUOR = 1 Then CONSTRUC_SCORE += 5   'Wine and Liquor
