@@ -602,11 +602,42 @@ Public Class MediaTests
         Assert.Equal("PHOTOS OF OUTL (9101) TA Centre", f.Text)
         Assert.NotNull(f.tsbX.Image)
         d = Dialogs.Run(Sub() f.ButDelete.PerformClick(), answer:=DialogResult.Yes)
-        ' Load shows A, then L (the last letter shown is the one deleted).
-        Assert.Equal({"Are you sure you want to delete the pic 'L'? ", "Photo has been eliminated..."}, d.Messages)
-        Assert.False(IO.File.Exists(dir & "9101L.JPG"))
-        Assert.True(IO.File.Exists(dir & "9101A.JPG"))
+        ' Load shows A and only makes the L button visible (issue 40), so A is the one deleted.
+        Assert.Equal({"Are you sure you want to delete the pic 'A'? ", "Photo has been eliminated..."}, d.Messages)
+        Assert.False(IO.File.Exists(dir & "9101A.JPG"))
+        Assert.True(IO.File.Exists(dir & "9101L.JPG"))
         f.Close()
+    End Sub
+
+    ' Rotate (cboRotate): the shown photo is rotated and written to the public folder for upload at its full size, not as the fitted copy.
+    <Fact>
+    Public Sub RotatedPhotoIsSavedAtFullSize()
+        AreasData.Outlets()
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "areasmedia_rotate") & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(dir & "up")
+        Using b As New Drawing.Bitmap(2000, 1500)
+            b.Save(dir & "9101A.JPG", Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = dir
+        ZALLALIA.My.MySettings.Default.SettingPermissFolder = dir & "up" & IO.Path.DirectorySeparatorChar
+        Utilities.Photos_Dir = dir
+        Dim seeded = Market.Keep("DEMO_MARKET.SETTINGS")
+        AreasData.Sql("UPDATE SETTINGS SET PHOTOS_UPLOAD_PATH = '/photos/'")
+        Dim f As New MyPhotos1
+        Try
+            Dialogs.Run(Sub()
+                            f.iniID(9101, Nothing)
+                            f.Show()
+                        End Sub)
+        Finally
+            Market.Restore("DEMO_MARKET.SETTINGS", seeded)
+        End Try
+        Dialogs.Run(Sub() f.cboRotate.SelectedIndex = 1) ' Clockwise; the FTP upload then fails here, leaving the saved copy
+        Using b As New Drawing.Bitmap(dir & "up" & IO.Path.DirectorySeparatorChar & "9101A.JPG")
+            Assert.Equal({1500, 2000}, {b.Width, b.Height})
+        End Using
+        f.Close()
+        IO.Directory.Delete(dir, True)
     End Sub
 
     <Fact>
