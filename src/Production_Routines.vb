@@ -47,6 +47,7 @@ Module Production_Routines
         ' concatenated directly, so it must end with a path separator.
         Dim csvFile As New System.IO.FileStream(My.Settings.SettingPermissFolder & "Missing Photos " & Utilities.Market_Name & ".csv", System.IO.FileMode.Create, System.IO.FileAccess.Write)
         Dim streamwriter = New System.IO.StreamWriter(csvFile, System.Text.Encoding.UTF8)
+        Try
         Request_Ra = BD.queryDataTable("Select OUTL.*,LK1.Spanish as TipoOper, LK.Spanish as JefeZona from " & _
                                        "(OUTL left join LK on LK.BASE_CODE=OUTL.JEFE_ZONA_ID and LK.LK_GRP_NAME like 'JEFE_ZONA')  left join LK as LK1 on LK1.BASE_CODE=OUTL.TYPE_OF_OPERATION and LK1.LK_GRP_NAME like 'TYPE_OF_OPERATION' order by OUTL_ID")
         ' The header has 15 columns, and each row must add fields in this same order.
@@ -71,7 +72,7 @@ Module Production_Routines
                 L = requestDR("OUTL_ID").ToString
                 L = L & ",	 " & requestDR("P1_BR_NAME").ToString
 
-                L = L & ",	 " & requestDR("OUTL_NAME").ToString
+                L = L & ",	 " & requestDR("OUTL_NAME").ToString.Replace(",", "-")
                 L = L & ",	 " & requestDR("zona_ID").ToString
                 L = L & ",	 " & NZ(requestDR("GAS_ATTD_PUMPS"), 0).ToString
 
@@ -99,7 +100,7 @@ Module Production_Routines
                         L = L & ", con	 "
                     End If
                     ' Removing CR and LF keeps a multi-line comment in one CSV row.
-                    L = L & ",	 " & requestDR("COMMENTS").ToString.Replace(vbCr, "").Replace(vbLf, "")
+                    L = L & ",	 " & requestDR("COMMENTS").ToString.Replace(vbCr, "").Replace(vbLf, "").Replace(",", "-")
                     streamwriter.WriteLine(L)
                 Else
                     If File.Exists(Path.Combine(PHOTO_DIR, requestDR("OUTL_ID").ToString & "A.JPG")) = False Then
@@ -112,15 +113,17 @@ Module Production_Routines
                     Else
                         L = L & ",	 con"
                     End If
-                    L = L & ",	 " & requestDR("COMMENTS").ToString.Replace(vbCr, "").Replace(vbLf, "")
+                    L = L & ",	 " & requestDR("COMMENTS").ToString.Replace(vbCr, "").Replace(vbLf, "").Replace(",", "-")
                     streamwriter.WriteLine(L)
                 End If
 
             Next
         End If
+        Finally
         ' Close flushes the writer and the file, and it must run before Process.Start opens the
         ' CSV.
         streamwriter.Close()
+        End Try
         myTS_PROGRESS.Value = 0
         System.Diagnostics.Process.Start(My.Settings.SettingPermissFolder & "Missing Photos " & Utilities.Market_Name & ".csv")
         Cursor.Current = Cursors.Default
