@@ -1091,7 +1091,9 @@ Public Class MyPhotos1
                 '2- start explorer service for mime type - standard file types
                 'Solved. All Intranet users can see them everywhere (alias synced)
                 Using fs As New IO.FileStream(ImageURL, IO.FileMode.Open, System.IO.FileAccess.Read)
-                    pb.Image = Image.FromStream(fs)
+                    Using img As Image = Image.FromStream(fs)
+                        pb.Image = New Bitmap(img)
+                    End Using
                 End Using
                 Return True
             Catch ex As Exception
