@@ -242,7 +242,9 @@ Public Class frmPICTURElayers
             Else
 
                 Using fs As New FileStream(ImageURL, FileMode.Open, FileAccess.Read)
-                    pb.Image = Image.FromStream(fs)
+                    Using img As Image = Image.FromStream(fs)
+                        pb.Image = New Bitmap(img)
+                    End Using
                 End Using
 
                 Return True
