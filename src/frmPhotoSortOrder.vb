@@ -26,7 +26,9 @@ Public Class frmPhotoSortOrder
         If lstPhotos.SelectedItem Is Nothing Then Exit Sub
         If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         Using fs As New FileStream(Path.Combine(_dir, _outl & CStr(lstPhotos.SelectedItem) & ".JPG"), FileMode.Open, FileAccess.Read)
-            PictureBox1.Image = Image.FromStream(fs)
+            Using img As Image = Image.FromStream(fs)
+                PictureBox1.Image = New Bitmap(img)
+            End Using
         End Using
     End Sub
 
