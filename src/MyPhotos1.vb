@@ -1026,8 +1026,12 @@ Public Class MyPhotos1
 
         Dim count As Integer = 0
         Dim LatitudeDecimal, LongitudeDecimal As Double
+        Dim LatitudeRef As String = ""
+        Dim LongitudeRef As String = ""
 
         For Each propItem As PropertyItem In propItems
+            If propItem.Id.ToString("x") = "1" Then LatitudeRef = Encoding.ASCII.GetString(New Byte() {propItem.Value(0)})
+            If propItem.Id.ToString("x") = "3" Then LongitudeRef = Encoding.ASCII.GetString(New Byte() {propItem.Value(0)})
 
             ' These are the same rational triples as in GetLatitudeAndLongitude, but read here as
             ' signed Int32 values.
@@ -1042,18 +1046,15 @@ Public Class MyPhotos1
                 Dim Western2 As Double = CDbl(BitConverter.ToInt32(propItem.Value, 8)) * 1.0 / CDbl(BitConverter.ToInt32(propItem.Value, 12))
                 Dim Western3 As Double = CDbl(BitConverter.ToInt32(propItem.Value, 16)) * 1.0 / CDbl(BitConverter.ToInt32(propItem.Value, 20))
                 LongitudeDecimal = Western1 + (Western2 / 60) + (Western3 / 3600)
-                Dim LatOrLongRef As String = Encoding.ASCII.GetString(New Byte() {propItem.Value(0)})
-                If LatOrLongRef = "S" OrElse LatOrLongRef = "W" Then
-                    LongitudeDecimal = LongitudeDecimal * -1.0
-                End If
             End If
         Next 'end_propItem
         ' Both values start at 0, so a photo with neither GPS tag falls to the message below.
         If LatitudeDecimal > 0 And LongitudeDecimal > 0 Then
             ' _bcgmap comes from iniID, so this needs the map control to have been passed in.
-            Dim k As New MYBCG.NET.GMapMarkerImage(New PointLatLng(-LatitudeDecimal, -LongitudeDecimal), TryCast(Image.FromFile(Logos_Dir & "blue.png"), Bitmap), False)
+            Dim GpsPoint As New PointLatLng(If(LatitudeRef = "S", -LatitudeDecimal, LatitudeDecimal), If(LongitudeRef = "W", -LongitudeDecimal, LongitudeDecimal))
+            Dim k As New MYBCG.NET.GMapMarkerImage(GpsPoint, TryCast(Image.FromFile(Logos_Dir & "blue.png"), Bitmap), False)
             Outlet_Overlay.Markers.Add(k)
-            _bcgmap.Position = New PointLatLng(-LatitudeDecimal, -LongitudeDecimal)
+            _bcgmap.Position = GpsPoint
         Else
             MsgBox("Image does not have a GPS tag...")
         End If
