@@ -145,16 +145,19 @@ Partial Public Class frm1P_SinGNV_PR
         If Utilities.Web_Exist(Utilities.Photos_Dir & myOutlID & "A.JPG") Then
             ' The MemoryStream is left open, because a Bitmap built from a stream needs that
             ' stream for as long as the image is used.
-            Dim bmp As Bitmap = New Bitmap(New MemoryStream(New WebClient().DownloadData(Utilities.Photos_Dir & myOutlID & "A.JPG")))
-            PictureBox3.Image = bmp
+            Using wc As New WebClient()
+                Dim bmp As Bitmap = New Bitmap(New MemoryStream(wc.DownloadData(Utilities.Photos_Dir & myOutlID & "A.JPG")))
+                PictureBox3.Image = bmp
+            End Using
         Else
             PictureBox3.Image = Nothing
         End If
 
         PictureBox3.SizeMode = PictureBoxSizeMode.Zoom
 
-        ' The crop applies only when the market name contains "guatemala1", in any letter case.
-        If Utilities.Market_Name.ToLower.Contains("guatemala1") Then
+        ' The crop applies only when a photo is shown and the market name contains "guatemala1",
+        ' in any letter case.
+        If Utilities.Market_Name.ToLower.Contains("guatemala1") AndAlso PictureBox3.Image IsNot Nothing Then
             Dim x As Integer = 0
             Dim y As Integer = 320
             Dim width As Integer = 900
@@ -168,10 +171,14 @@ Partial Public Class frm1P_SinGNV_PR
             End If
 
             ' The crop band is chosen from the byte length of the local L.JPG file, but it is cut
-            ' from the photo shown above. The L.JPG file must exist, because FileInfo.Length
-            ' throws when it does not. For example, a 250000-byte file is over 204800 but not over
+            ' from the photo shown above. A missing L.JPG file takes the smallest band.
+            ' For example, a 250000-byte file is over 204800 but not over
             ' 307200, so an 800x325 region is taken starting at y=290.
-            If New FileInfo(url & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 307200 Then
+            If Not File.Exists(url & "\Guatemala\L\" & myOutlID & "L.JPG") Then
+                y = 200
+                width = 490
+                height = 240
+            ElseIf New FileInfo(url & "\Guatemala\L\" & myOutlID & "L.JPG").Length > 307200 Then
                 y = 320
                 width = 900
                 height = 425
@@ -204,7 +211,9 @@ Partial Public Class frm1P_SinGNV_PR
                 g.DrawImage(PictureBox3.Image, destinationRectangle, sourceRectangle, GraphicsUnit.Pixel)
             End Using
 
+            Dim bmOriginal As Image = PictureBox3.Image
             PictureBox3.Image = bmSecundario
+            bmOriginal.Dispose()
         End If
 
         ' Margins are in hundredths of an inch.
