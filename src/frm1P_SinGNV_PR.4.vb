@@ -29,7 +29,7 @@ Partial Public Class frm1P_SinGNV_PR
 
             End If
 
-            If NZ(dr(comboBCGa.Tag), 0) <> NZ(dr2(comboBCGa.Tag), 0) Then
+            If comboBCGa.Tag <> "" AndAlso NZ(dr(comboBCGa.Tag), 0) <> NZ(dr2(comboBCGa.Tag), 0) Then
                 If IsDBNull(dr2(comboBCGa.Tag)) Then
                     ToolTip1.SetToolTip(CType(comboBCGa, Control), "NULL")
                 Else
@@ -43,7 +43,6 @@ Partial Public Class frm1P_SinGNV_PR
         ElseIf TypeOf (cntl1) Is ComboBox Then
 
             combo = cntl1
-            combo.Items.Clear()
             combo.SelectedIndex = NZ(dr2(combo.Tag), 0)
             If NZ(dr(combo.Tag), 0) <> NZ(dr2(combo.Tag), 0) Then
                 ToolTip1.SetToolTip(CType(combo, Control), combo.Text)
