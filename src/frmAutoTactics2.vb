@@ -232,7 +232,7 @@ Public Class frmAutoTactics2
 
                                     Else
                                         If NZ(dr(Columna1.ColumnName).ToString, "-1") <> "-1" Then
-                                            sql = sql & dc2.ColumnName & "='" & NZ(dr(Columna1.ColumnName), 0) & "',"
+                                            sql = sql & dc2.ColumnName & "='" & SqlText(NZ(dr(Columna1.ColumnName), 0)) & "',"
                                         End If
 
                                     End If
@@ -374,7 +374,7 @@ Public Class frmAutoTactics2
                         Else
 
                             If NZ(dr(Columna.ColumnName).ToString, "-1") <> "-1" Then
-                                sql = sql & dc2.ColumnName & "='" & NZ(dr(Columna.ColumnName), 0) & "',"
+                                sql = sql & dc2.ColumnName & "='" & SqlText(NZ(dr(Columna.ColumnName), 0)) & "',"
                             End If
 
                         End If
@@ -406,14 +406,22 @@ Public Class frmAutoTactics2
                     Dim Alter As DataTable = BD.QueryView("select * from TEMPLATE_ALTER where Template_Id= " & cboTactics.SelectedValue)
 
                     sql = "update OUTL_TAC set "
+                    Dim alt_qry As Boolean = False
                     For i1 As Integer = 0 To Alter.Rows.Count - 1
+                        If Alter.Rows(i1).Item("field").ToString.ToUpper = "TAC_TYPE" Then
+                            alt_qry = True
+                        End If
                         If NZ(Alter.Rows(i1).Item("SpecificValue"), "") = "" Then
                             sql = sql & Alter.Rows(i1).Item("field") & "=" & Alter.Rows(i1).Item("Rule") & ","
                         Else
                             sql = sql & Alter.Rows(i1).Item("field") & "='" & Alter.Rows(i1).Item("SpecificValue") & "',"
                         End If
                     Next
-                    sql = sql & "Tac_Type ='1'"
+                    If alt_qry Then
+                        sql = sql.Substring(0, sql.Length - 1)
+                    Else
+                        sql = sql & "Tac_Type ='1'"
+                    End If
                     sql = sql & " where OUTL_ID= " & OUTL_ID & " and TACTIC_ID=" & tactic_ID & ""
                     BD.QueryUpdate(sql)
 
@@ -455,7 +463,7 @@ Public Class frmAutoTactics2
                                     Else
 
                                         If NZ(dr(Columna1.ColumnName).ToString, "-1") <> "-1" Then
-                                            sql = sql & dc2.ColumnName & "='" & dr(Columna1.ColumnName) & "',"
+                                            sql = sql & dc2.ColumnName & "='" & SqlText(dr(Columna1.ColumnName)) & "',"
                                         End If
 
                                     End If
