@@ -45,7 +45,7 @@ Public Class frmCompararHistoricos
         Dim iCol As Integer = 0
         ' After a removal the next column shifts into iCol, so the index only advances when a
         ' column is kept.
-        While iCol < dt_result.Columns.Count - 1
+        While iCol < dt_result.Columns.Count
             Dim bEtodosIguales As Boolean = True
             ' Comparing each row with the next one is enough. If all neighbours are equal, the
             ' whole column is equal. With zero or one row nothing is compared, so every examined
