@@ -36,9 +36,9 @@ Partial Public Class frmDORVANEXMain
 
             ' Only the ".JPG" and ".jpg" suffixes are stripped. Any other file keeps its extension
             ' inside strFileName and still goes through the renaming below.
-            If strFileName.Substring(strFileName.Length - 4, 4) = ".JPG" Then
+            If strFileName.EndsWith(".JPG", StringComparison.Ordinal) Then
                 strFileName = strFileName.Replace(".JPG", "")
-            ElseIf strFileName.Substring(strFileName.Length - 4, 4) = ".jpg" Then
+            ElseIf strFileName.EndsWith(".jpg", StringComparison.Ordinal) Then
                 strFileName = strFileName.Replace(".jpg", "")
             End If
             ' The last character is kept as the photo letter. Replace then removes every
@@ -211,6 +211,7 @@ Partial Public Class frmDORVANEXMain
         ' Price.kml to land inside it. FileMode.Create overwrites any earlier export.
         fich = New FileStream(My.Settings.SettingPermissFolder + "Price.kml", FileMode.Create, FileAccess.Write)
         escr = New StreamWriter(fich, Encoding.UTF8)
+        Try
 
         ' Lines in the KML are separated by a bare carriage return, Chr(13).
         Dim LINE As String = "<?xml version=""1.0"" encoding=""utf-8"" standalone=""yes""?>      <kml xmlns=""http://earth.google.com/kml/2.0""> " & Chr(13) &
@@ -280,7 +281,7 @@ Partial Public Class frmDORVANEXMain
                "       </LookAt> " & Chr(13) &
                "     <styleUrl> #My_Style</styleUrl>     " & Chr(13) &
                "       <Point>   " & Chr(13) &
-               "         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & Chr(13) &
+               "         <coordinates>" & Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & Chr(13) &
                "       </Point>  " & Chr(13) &
                "     </Placemark>      "
                 escr.WriteLine(LINE)
@@ -302,7 +303,7 @@ Partial Public Class frmDORVANEXMain
                         "       </LookAt> " & Chr(13) &
                         "     <styleUrl> #My_Style2</styleUrl>    " & Chr(13) &
                         "       <Point>   " & Chr(13) &
-                        "         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & Chr(13) &
+                        "         <coordinates>" & Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & Chr(13) &
                         "       </Point>  " & Chr(13) &
                         "     </Placemark>      "
 
@@ -314,8 +315,10 @@ Partial Public Class frmDORVANEXMain
          "  </Document> " & Chr(13) &
          "  </kml>      "
         escr.WriteLine(LINE)
-        ' Closing the writer flushes the buffered KML to disk.
-        escr.Close()
+        Finally
+            ' Closing the writer flushes the buffered KML to disk.
+            escr.Close()
+        End Try
         MsgBox("finished")
     End Sub
 End Class
