@@ -22,6 +22,7 @@ Partial Public Class frmDORVANEXMain
         Dim w2 As System.IO.StreamWriter
         ' UTF-8 matches the encoding declared in the XML header written below.
         w2 = New System.IO.StreamWriter(pfile2, Encoding.UTF8)
+        Try
         Dim str As String
         ' The header opens Document and Folder and leaves them open. The closing string after the
         ' loop must stay paired with it. Placemarks use the style ids defined here (My_Style,
@@ -91,15 +92,15 @@ Partial Public Class frmDORVANEXMain
                 "         <![CDATA[" & row("OUTL_ID") & info & "]]>   " & vbCr & _
                 "       </name>   " & vbCr & _
                 "       <LookAt>  " & vbCr & _
-                "         <longitude>" & vbCr & row("lonx_num") & vbCr & "</longitude>     " & vbCr & _
-                "         <latitude>" & vbCr & row("laty_num") & vbCr & "</latitude>      " & vbCr & _
+                "         <longitude>" & vbCr & KmlNum(row("lonx_num")) & vbCr & "</longitude>     " & vbCr & _
+                "         <latitude>" & vbCr & KmlNum(row("laty_num")) & vbCr & "</latitude>      " & vbCr & _
                 "         <range>1000</range> " & vbCr & _
                 "         <tilt>0</tilt>      " & vbCr & _
                 "         <heading>0</heading>      " & vbCr & _
                 "       </LookAt> " & vbCr & _
                 "     <styleUrl> #My_Style</styleUrl>     " & vbCr & _
                 "       <Point>   " & vbCr & _
-                "         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & vbCr & _
+                "         <coordinates>" & KmlNum(row("lonx_num")) & "," & KmlNum(row("laty_num")) & ",0</coordinates> " & vbCr & _
                 "       </Point>  " & vbCr & _
                 "     </Placemark>      "
                 w2.WriteLine(str)
@@ -119,15 +120,15 @@ Partial Public Class frmDORVANEXMain
                 "       <![CDATA[" & row("OUTL_ID") & vbCr & info & "]]>    " & vbCr & _
                 "       </name>   " & vbCr & _
                 "       <LookAt>  " & vbCr & _
-                "         <longitude>" & vbCr & row("lonx_num") & vbCr & "</longitude>     " & vbCr & _
-                "         <latitude>" & vbCr & row("laty_num") & vbCr & "</latitude>      " & vbCr & _
+                "         <longitude>" & vbCr & KmlNum(row("lonx_num")) & vbCr & "</longitude>     " & vbCr & _
+                "         <latitude>" & vbCr & KmlNum(row("laty_num")) & vbCr & "</latitude>      " & vbCr & _
                 "         <range>1000</range> " & vbCr & _
                 "         <tilt>0</tilt>      " & vbCr & _
                 "         <heading>0</heading>      " & vbCr & _
                 "       </LookAt> " & vbCr & _
                 "     <styleUrl> #My_Style2</styleUrl>    " & vbCr & _
                 "       <Point>   " & vbCr & _
-                "         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & vbCr & _
+                "         <coordinates>" & KmlNum(row("lonx_num")) & "," & KmlNum(row("laty_num")) & ",0</coordinates> " & vbCr & _
                 "       </Point>  " & vbCr & _
                 "     </Placemark>      "
                 w2.WriteLine(str)
@@ -138,11 +139,17 @@ Partial Public Class frmDORVANEXMain
               "  </kml>      "
 
         w2.WriteLine(str)
-        ' Closing the writer flushes buffered text and also closes the FileStream under it.
-        w2.Close()
+        Finally
+            ' Closing the writer flushes buffered text and also closes the FileStream under it.
+            w2.Close()
+        End Try
         MsgBox("finished")
 
     End Sub
+
+    Private Function KmlNum(ByVal v As Object) As String
+        Return Convert.ToString(v, System.Globalization.CultureInfo.InvariantCulture)
+    End Function
 
     Private Sub ObjectMarkToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
