@@ -240,7 +240,9 @@ Partial Public Class frmDORVANEXMain
         If MY_OPTION Is "" Then
             MY_OPTION = defaultValue
         Else
-            If MY_OPTION = 2 Then
+            If Not IsNumeric(MY_OPTION) Then
+                MsgBox("Value was neither 1 nor 2...")
+            ElseIf MY_OPTION = 2 Then
                 Load_KML_From_OSM(Me.DORVANEXMap)
             ElseIf MY_OPTION = 1 Then
                 Load_KML(Me.DORVANEXMap, Nothing)
