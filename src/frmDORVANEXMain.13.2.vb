@@ -86,7 +86,9 @@ Partial Public Class frmDORVANEXMain
                 circle = New GMapPolygon(Utilities.DrawCircleSCB(myPosition, 2), "Circle")
 
                 Utilities.Circle_Overlay.Polygons.Add(circle)
-                DORVANEXMap.Overlays.Add(Utilities.Circle_Overlay)
+                If Not DORVANEXMap.Overlays.Contains(Utilities.Circle_Overlay) Then
+                    DORVANEXMap.Overlays.Add(Utilities.Circle_Overlay)
+                End If
                 Draw_Circle_Flag = False
                 Exit Sub
 
@@ -178,6 +180,9 @@ Partial Public Class frmDORVANEXMain
                         Dim AgregarOutlet As frmOnePAGERNorth = New frmOnePAGERNorth
                         AgregarOutlet.INI_(True, CType(Me.lat, Single), CType(Me.lng, Single), Me.DORVANEXMap)
                         AgregarOutlet.Show()
+                        Me.TSB_NewOutlet.Checked = False
+                        Utilities.isCreateNewOutlet = False
+                        Exit Sub
 
                     ElseIf Model = "JPCST" Then
 
@@ -383,7 +388,7 @@ Partial Public Class frmDORVANEXMain
 
 
 
-                    Dim sqlStr = "Update OUTL set  Moved=1, last_modified='" & Utilities.AssembleDateTime(Now) & "', LONX_NUM=" & Me.currentOutlet.Position.Lng & ", LATY_NUM=" & Me.currentOutlet.Position.Lat & " Where OUTL_ID=" & Me.Outlet_ToMove.ToString & ";"
+                    Dim sqlStr = "Update OUTL set  Moved=1, last_modified='" & Utilities.AssembleDateTime(Now) & "', LONX_NUM=" & Me.currentOutlet.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LATY_NUM=" & Me.currentOutlet.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where OUTL_ID=" & Me.Outlet_ToMove.ToString & ";"
 
                     BD.QueryUpdate(sqlStr)
                     Me.currentOutlet = Nothing
@@ -405,7 +410,7 @@ Partial Public Class frmDORVANEXMain
                 If Me.Traffic_ToMove <> "" And Not Me.currentTraffic Is Nothing Then
 
                     Me.currentTraffic.Position = New PointLatLng(Double.Parse(Me.lat), Double.Parse(Me.lng))
-                    Dim sqlStr = "Update FLUJOS set LongX=" & Me.currentTraffic.Position.Lng & ", LatiY=" & Me.currentTraffic.Position.Lat & " Where ID=" & Me.Traffic_ToMove.ToString & ";"
+                    Dim sqlStr = "Update FLUJOS set LongX=" & Me.currentTraffic.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LatiY=" & Me.currentTraffic.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where ID=" & Me.Traffic_ToMove.ToString & ";"
                     Me.currentTraffic = Nothing
 
                     BD.QueryUpdate(sqlStr)
@@ -423,7 +428,7 @@ Partial Public Class frmDORVANEXMain
                 If Me.Demographic_ToMove <> "" And Not Me.currentDemographic Is Nothing Then
 
                     Me.currentDemographic.Position = New PointLatLng(Double.Parse(Me.lat), Double.Parse(Me.lng))
-                    BD.QueryUpdate("Update D set LONX_NUM=" & Me.currentDemographic.Position.Lng & ", LATY_NUM=" & Me.currentDemographic.Position.Lat & " Where DMD_ID='" & Me.Demographic_ToMove.ToString & "';")
+                    BD.QueryUpdate("Update D set LONX_NUM=" & Me.currentDemographic.Position.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LATY_NUM=" & Me.currentDemographic.Position.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where DMD_ID='" & Me.Demographic_ToMove.ToString & "';")
                     Me.currentDemographic = Nothing
                     Utilities.isMoveDemo = False
                     Me.ckbxMoveDemographic.Checked = False
