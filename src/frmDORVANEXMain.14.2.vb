@@ -48,14 +48,16 @@ Partial Public Class frmDORVANEXMain
                 marker11.ToolTipText = Full_ADDRESS
                 objectsMark.Markers.Add(marker11)
 
-                DORVANEXMap.Position = New PointLatLng(Double.Parse(pt.Value.Lat, CultureInfo.InvariantCulture), Double.Parse(pt.Value.Lng, CultureInfo.InvariantCulture))
+                DORVANEXMap.Position = New PointLatLng(pt.Value.Lat, pt.Value.Lng)
             End If
 
+            If pt.HasValue Then
             Dim marker As GMapMarker
             marker = New GMarkerGoogle(pt.Value, GMarkerGoogleType.blue_dot)
             marker.ToolTipText = Full_ADDRESS
 
             objectsMark.Markers.Add(marker)
+            End If
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -139,7 +141,7 @@ Partial Public Class frmDORVANEXMain
         ElseIf Model = "JPCST" Then
             If _AppID = 2 Then
                 Dim frm As New frmRO_JP_Planner
-                If Active_TACTIC_ID > 0 Then frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
+                If Active_TACTIC_ID > 0 Then frm.set_is_a_Tactic(Active_TACTIC_ID)
                 frm.iniID(Outlet_Clicked)
                 frm.Show()
 
