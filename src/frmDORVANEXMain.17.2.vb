@@ -44,7 +44,7 @@ Partial Public Class frmDORVANEXMain
                     ElseIf _AppID = 2 Then  'PLANNER
                         Dim x As New frmRO_JP_Planner
                         If Active_TACTIC_ID > 0 Then
-                            frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
+                            x.set_is_a_Tactic(Active_TACTIC_ID)
                         End If
                         x.iniID(CInt(Outlet_Clicked))
                         x.Show()
@@ -92,7 +92,9 @@ Partial Public Class frmDORVANEXMain
 
                     End If
 
-                ElseIf cboLogoAction.Text = "Review" And _AppID = 2 Then
+                End If
+
+            ElseIf cboLogoAction.Text = "Review" And _AppID = 2 Then
                     If ZALLALIA.Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
                         Dim x As New OUTLET_REVIEW
 
@@ -105,8 +107,6 @@ Partial Public Class frmDORVANEXMain
                         x.iniID(Activity_OUTL, Me.DORVANEXMap)
                         x.Show()
                     End If
-
-                End If
 
             ElseIf cboLogoAction.Text = "Trade Area" Then
                 If _AppID = 1 Then  '---------ANALYZER-----------------
@@ -203,9 +203,10 @@ Partial Public Class frmDORVANEXMain
                     " AND CR." & strDistColumn & "<=" & If(Not (My.Settings.TA_UNIT = "KM"), My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344) & " And CR.FR_OUTL_ID=" & Outlet_Clicked &
                     " AND REF_PROD =" & Active_Product & "; ")
 
-                    ' The circle is centred on the first returned row. When the query returns
-                    ' nothing, Rows(0) throws, the Catch reports it, and no circle is drawn.
-                    Dim MyPT As New GMap.NET.PointLatLng(dt.Rows(0)("laty_num"), dt.Rows(0)("lonx_num"))
+                    ' The circle is centred on the clicked outlet. When that outlet has no row,
+                    ' Rows(0) throws, the Catch reports it, and no circle is drawn.
+                    Dim dtCenter As DataTable = BD.QueryView("Select laty_num, lonx_num From OUTL Where OUTL_ID=" & Outlet_Clicked)
+                    Dim MyPT As New GMap.NET.PointLatLng(dtCenter.Rows(0)("laty_num"), dtCenter.Rows(0)("lonx_num"))
 
                     Dim distanceMiles As Double
                     If Not (My.Settings.TA_UNIT = "KM") Then '--- returns "KM, miles, or "
@@ -295,7 +296,9 @@ Partial Public Class frmDORVANEXMain
         System.Windows.Forms.Clipboard.Clear()
         ' Brackets are stripped so the clipboard holds bare coordinates. Clipboard.SetText throws
         ' when the remaining text is empty.
-        System.Windows.Forms.Clipboard.SetText(TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim())
+        If TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim() <> "" Then
+            System.Windows.Forms.Clipboard.SetText(TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim())
+        End If
     End Sub
 
 End Class
