@@ -161,7 +161,8 @@ Partial Public Class frmDORVANEXMain
     End Function
 
     Private Sub LoadTableToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadTableToolStripMenuItem.Click
-        DORVANEXMap.Overlays.Add(TMP_LAYER_Overlay)
+        If Not DORVANEXMap.Overlays.Contains(TMP_LAYER_Overlay) Then DORVANEXMap.Overlays.Add(TMP_LAYER_Overlay)
+        TMP_LAYER_Overlay.Markers.Clear()
         Dim dt As DataTable = BD.queryDataTable("Select outl_id, Concat(outl_id,' / ',outl_name) as Name, outl_name, p" & Active_Product & "_br_name,TYPE_OF_OPERATION, p" & Active_Product & "_offr_ans, p" & Active_Product & "_vol,  laty_num ,lonx_num From hkdoNE2015.OUTL Order by outl_id;")
         Dim myDORVANEX_HML As String = Logos_Dir & "yellow_small.png"
         Dim icoDORVANEX As Bitmap = TryCast(Image.FromFile(myDORVANEX_HML), Bitmap)
@@ -178,7 +179,7 @@ Partial Public Class frmDORVANEXMain
                 .Tag = "TMP_LAYER|" & Row1("OUTL_ID")
                 .ToolTip = New GMapRoundedToolTip(icoTpm_Layer)
                 .ToolTipMode = MarkerTooltipMode.OnMouseOver
-                .ToolTipText = Row1("Name") & vbCrLf & Row1("P1_BR_NAME")
+                .ToolTipText = Row1("Name") & vbCrLf & Row1("P" & Active_Product & "_BR_NAME")
                 .ToolTip.Fill = Brushes.WhiteSmoke
             End With
             TMP_LAYER_Overlay.Markers.Add(icoTpm_Layer)
@@ -217,7 +218,7 @@ Partial Public Class frmDORVANEXMain
                                 tmpColor = Color.Yellow
                             ElseIf NZ(row(varDORVANEX), 0) >= DORVANEX_RANGO(2) And NZ(row(varDORVANEX), 0) < DORVANEX_RANGO(1) Then
                                 tmpColor = Color.Orange
-                            ElseIf NZ(row(varDORVANEX), 0) > DORVANEX_RANGO(1) Then
+                            ElseIf NZ(row(varDORVANEX), 0) >= DORVANEX_RANGO(1) Then
                                 tmpColor = Color.Red
                             Else
                                 tmpColor = Color.Black
@@ -272,8 +273,9 @@ Partial Public Class frmDORVANEXMain
         Dim dtOwn_Data As DataTable = Nothing
         ' The average leaves out the area being estimated and areas with no income yet. Str()
         ' always writes '.' as the decimal mark.
-        dtOwn_Data = BD.queryDataTable("Select round(Avg(MED_HH_INC_AMT),0),round(avg(HSEHLD_CNT),0), round(POpulation_CNT,0), round(avg(AUTO_CNT),0) From D Where (GETDISTANCE(" & Str(dLaty) & "," & Str(dLONy) & ",LATY_NUM,LONX_NUM)/ 1.609344*1000) < 50 and MED_HH_INC_AMT>0 and DMD_ID<>'" & MySqlHelper.EscapeString(If(Demographic_ToEstimate, "")) & "';")
+        dtOwn_Data = BD.queryDataTable("Select round(Avg(MED_HH_INC_AMT),0),round(avg(HSEHLD_CNT),0), round(avg(POpulation_CNT),0), round(avg(AUTO_CNT),0) From D Where (GETDISTANCE(" & Str(dLaty) & "," & Str(dLONy) & ",LATY_NUM,LONX_NUM)/ 1.609344*1000) < 50 and MED_HH_INC_AMT>0 and DMD_ID<>'" & MySqlHelper.EscapeString(If(Demographic_ToEstimate, "")) & "';")
 
+        If IsDBNull(dtOwn_Data.Rows(0).Item(0)) Then Exit Sub
         BD.QueryUpdate("Update D Set MED_HH_INC_AMT=" & dtOwn_Data.Rows(0).Item(0) & ", HSEHLD_CNT=" & dtOwn_Data.Rows(0).Item(1) & ", POpulation_CNT=" & dtOwn_Data.Rows(0).Item(2) & ", AUTO_CNT=" & dtOwn_Data.Rows(0).Item(3) & " Where DMD_ID='" & MySqlHelper.EscapeString(If(Demographic_ToEstimate, "")) & "';")
 
 
@@ -342,7 +344,7 @@ Partial Public Class frmDORVANEXMain
                     ' formula already holds the new factor value. RAND() runs once per updated
                     ' row. Example: income 4, households 200 gives 200*0.291 = 58.2, plus 0 to 3,
                     ' so 58 to 61 autos.
-                    Dim QUERY1 As String = "Update D Set MED_HH_INC_AMT=" & dt_dem.Rows(0).Item("MED_HH_INC_AMT") & ", HSEHLD_CNT=" & dt_dem.Rows(0).Item("HSEHLD_CNT") & ", POpulation_CNT=" & dt_dem.Rows(0).Item("Population_CNT") & ", AUTO_CNT=ROUND(" & AutoCnt & "* RAND() + HSEHLD_CNT*" & Factor_Rand(dt_dem.Rows(0).Item("MED_HH_INC_AMT")) & ")" & " Where DMD_ID='" & MySqlHelper.EscapeString(AM_DEM(1)) & "';"
+                    Dim QUERY1 As String = "Update D Set MED_HH_INC_AMT=" & dt_dem.Rows(0).Item("MED_HH_INC_AMT") & ", HSEHLD_CNT=" & dt_dem.Rows(0).Item("HSEHLD_CNT") & ", POpulation_CNT=" & dt_dem.Rows(0).Item("Population_CNT") & ", AUTO_CNT=ROUND(" & AutoCnt & "* RAND() + HSEHLD_CNT*" & ToSqlNumber(Factor_Rand(dt_dem.Rows(0).Item("MED_HH_INC_AMT"))) & ")" & " Where DMD_ID='" & MySqlHelper.EscapeString(AM_DEM(1)) & "';"
                     BD.QueryUpdate(QUERY1)
                 End If
 
