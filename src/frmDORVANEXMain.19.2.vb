@@ -71,6 +71,11 @@ Partial Public Class frmDORVANEXMain
                     Exit Sub
                 End If
 
+                If dt.Rows.Count = 0 Then
+                    MsgBox("No demand areas were found in the selected area")
+                    Exit Sub
+                End If
+
                 sql = "Update D " & _
                 " Set D.MED_HH_INC_AMT =" & myValue & " where DMD_ID In ( "
                 ' Every row except the last gets a trailing comma and line break, and the last ID
@@ -420,7 +425,7 @@ Partial Public Class frmDORVANEXMain
         For Each row As DataRow In template.Rows
 
             ' Each template row is applied to every type-8 outlet with the same p1_br_name.
-            selectedrows = EDSData.Select("(p1_br_name='" & row("p1_br_name") & "')")
+            selectedrows = EDSData.Select("(p1_br_name='" & row("p1_br_name").ToString.Replace("'", "''") & "')")
             For Each r As DataRow In selectedrows
                 updatesql = "update OUTL set "
                 For Each col As DataColumn In template.Columns
@@ -450,7 +455,7 @@ Partial Public Class frmDORVANEXMain
                             Case col.DataType.ToString.Contains("String")
                                 updatesql &= "`" & col.ColumnName & "`='" & NZ(row(col.ColumnName), "").ToString.Replace("'", "''") & "',"
                             Case col.DataType.ToString.Contains("DateTime")
-                                updatesql &= "`" & col.ColumnName & "`='" & If(IsDBNull(row(col.ColumnName)), "NULL", AssembleDateTime(row(col.ColumnName))) & "',"
+                                updatesql &= "`" & col.ColumnName & "`=" & If(IsDBNull(row(col.ColumnName)), "NULL", "'" & AssembleDateTime(row(col.ColumnName)) & "'") & ","
                             Case Else
                                 MsgBox("no esta seteado este tipo de columna")
                         End Select
