@@ -109,7 +109,7 @@ Partial Public Class frmDORVANEXMain
                 myrow("LONX_NUM") = p.Lng
                 table_1.Rows.Add(myrow)
 
-                BD.QueryUpdate("Update sicom_2018 Set LATY_NUM=" & p.Lat & ", LONX_NUM=" & p.Lng & " Where sicom_dorvanex_id=" & sicom_tbl.Rows(i)("sicom_dorvanex_id"))
+                BD.QueryUpdate("Update sicom_2018 Set LATY_NUM=" & p.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LONX_NUM=" & p.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where sicom_dorvanex_id=" & sicom_tbl.Rows(i)("sicom_dorvanex_id"))
 
             End If
         Next
@@ -133,7 +133,7 @@ Partial Public Class frmDORVANEXMain
 
             Dim clat As Double = DORVANEXMap.Position.Lat
             Dim [clng] As Double = DORVANEXMap.Position.Lng
-            Dim myroute As GMapPolygon = New GMapPolygon(Isochrone.Generate_Isocrone(clat, [clng], If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance / 1.609344 * 1000)), "polygons") With {
+            Dim myroute As GMapPolygon = New GMapPolygon(Isochrone.Generate_Isocrone(clat, [clng], If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance * 1.609344 * 1000)), "polygons") With {
                 .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50, My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
                 .Name = "Isoline",
                 .Stroke = New Pen(Color.Green, 3),
@@ -215,6 +215,7 @@ Partial Public Class frmDORVANEXMain
 
         Dim fs As New FileStream(My.Settings.SettingPermissFolder & Market_Name & "_Custom_kml.kml", FileMode.Create, FileAccess.Write)
         Dim kmlfile As New StreamWriter(fs, System.Text.Encoding.UTF8)
+        Try
 
         Dim kml As String = "<?xml version=""1.0"" encoding=""utf-8"" standalone=""yes""?>      <kml xmlns=""http://earth.google.com/kml/2.0""> " & vbCrLf & "  <Document>  " & vbCrLf & "  <name>DORVANEX Import</name>" & vbCrLf & "  <Style id=""My_Style"">" & vbCrLf & "  <IconStyle> <Icon> <href>http://markers.example/LogoMarkers/ball.png</href> </Icon></IconStyle>" & vbCrLf & "  </Style>" & vbCrLf & "    <Style id=""polystyle"">    " & vbCrLf & "      <LineStyle>   " & vbCrLf & "        <color>ff7faaff</color>" & vbCrLf & "      </LineStyle>" & vbCrLf & "      <PolyStyle>   " & vbCrLf & "        <fill>0</fill>" & vbCrLf & "      </PolyStyle>" & vbCrLf & "    </Style>" & vbCrLf & "    <Style id=""textstyle"">" & vbCrLf & "        <IconStyle>" & vbCrLf & "          <Icon></Icon>" & vbCrLf & "        </IconStyle>" & vbCrLf & "        <LabelStyle>" & vbCrLf & "          <color>ff0000ff</color>" & vbCrLf & "        </LabelStyle>" & vbCrLf & "    </Style>" & vbCrLf & "    <Style id=""pointstyle"">" & vbCrLf & "        <LabelStyle>" & vbCrLf & "          <color>ff00ff00</color>" & vbCrLf & "        </LabelStyle>" & vbCrLf & "    </Style>" & vbCrLf & "  <Folder>" & vbCrLf & "  <name>Layer STORES</name>"
         kmlfile.WriteLine(kml)
@@ -229,7 +230,9 @@ Partial Public Class frmDORVANEXMain
         Next
         kml = "</Folder>" & vbCr & "  </Document>" & vbCr & "  </kml>"
         kmlfile.WriteLine(kml)
+        Finally
         kmlfile.Close()
+        End Try
 
         MsgBox("finished creating KML...")
 
@@ -349,7 +352,7 @@ Partial Public Class frmDORVANEXMain
         Try
             Dim clat As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
             Dim [clng] As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
-            Dim myroute As GMapPolygon = New GMapPolygon(Isochrone.Generate_Isocrone(clat, [clng], If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance / 1.609344 * 1000)), "polygons") With {
+            Dim myroute As GMapPolygon = New GMapPolygon(Isochrone.Generate_Isocrone(clat, [clng], If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance * 1.609344 * 1000)), "polygons") With {
                                     .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50, My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
                                     .Name = "Isoline",
                                     .Stroke = New Pen(Color.Green, 3),
@@ -371,7 +374,7 @@ Partial Public Class frmDORVANEXMain
         Dim lat As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
         Dim lng As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
         Dim dist As List(Of PointLatLng) = New List(Of PointLatLng)()
-        dist = Isochrone.Generate_Isocrone(lat, lng, If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance / 1.609344 * 1000))
+        dist = Isochrone.Generate_Isocrone(lat, lng, If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance * 1000, My.Settings.TA_Distance * 1.609344 * 1000))
 
         Dim myroute As GMapPolygon = New GMapPolygon(dist, "polygons") With {
             .Fill = New SolidBrush(Color.FromArgb(If(My.Settings.TA_Transparency <= 0, 50, My.Settings.TA_Transparency), My.Settings.TA_COLOR)),
