@@ -86,7 +86,7 @@ Partial Public Class frmDORVANEXMain
         Dim pt As PointLatLng
         For Each pt In poly
             ' seqNum keeps the outline's point order, starting at 1.
-            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & i & "," & pt.Lat & "," & pt.Lng & "," & num & ")")
+            BD.QueryInsert("insert into AREAS_COORDINATES(seqNum, lat,lon,Area_ID) values (" & i & "," & pt.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & pt.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & num & ")")
             i += 1
         Next
         'upadte the GIS area
@@ -95,7 +95,7 @@ Partial Public Class frmDORVANEXMain
                 "Update AREAS  " & _
                 "Set Bounds=( " & _
                  "Select   " & _
-                "ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' ) )  " & _
+                "ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY seqNum) ,'))' ) )  " & _
                 "From(AREAS_COORDINATES)  " & _
                 "Where(AREA_ID = @ID)  " & _
                 "Group by  AREAS_COORDINATES.AREA_ID) " & _
