@@ -67,7 +67,7 @@ Partial Public Class frmDORVANEXMain
             Else
                 query = "Select Laty_NUM, Lonx_NUM from  OUTL Limit 1;"
                 tb = BD.queryDataTable(query)
-                If dt_OUTL.Rows.Count > 0 Then
+                If tb.Rows.Count > 0 Then
                     Me.DORVANEXMap.Position = New PointLatLng(Double.Parse(tb.Rows(0)(0)), Double.Parse(tb.Rows(0)(1)))
 
                 Else
@@ -209,9 +209,9 @@ Partial Public Class frmDORVANEXMain
                 ' is still built from the points gathered so far.
                 Try
                     For intPt = 0 To myCount - 1
-                        oneLong = Me.DORVANEXMap.FromLocalToLatLng(thisPart(intPt).X, thisPart(intPt).Y).Lng
-                        oneLat = Me.DORVANEXMap.FromLocalToLatLng(thisPart(intPt).X, thisPart(intPt).Y).Lat
-                        myPoints.Add(New PointLatLng(oneLong, oneLat))
+                        oneLong = thisPart(intPt).X
+                        oneLat = thisPart(intPt).Y
+                        myPoints.Add(New PointLatLng(oneLat, oneLong))
                     Next
                 Catch ex As IndexOutOfRangeException
                     MessageBox.Show(ex.Message)
@@ -232,10 +232,12 @@ Partial Public Class frmDORVANEXMain
                 layerCantones.IsVisibile = True
                 layerCantones.Polygons.Add(polygon)
                 System.Windows.Forms.Application.DoEvents()
+                myPoints = New List(Of PointLatLng)
 
             Next thisPart
             myPoints.Clear()
         Next myshapes
+        myShape.Dispose()
 
         Me.DORVANEXMap.Refresh()
     End Sub
@@ -390,8 +392,8 @@ Partial Public Class frmDORVANEXMain
         For i = 0 To numSegments
             ' This equals 2*PI*i/segments. For example, 36 segments give steps of 10 degrees.
             curRadian = (PI * (i / (numSegments / 2)))
-            cur_lat = point.X + (m_per_deg_long * Cos(curRadian))
-            cur_long = point.Y + (m_per_deg_lat * Sin(curRadian))
+            cur_lat = point.X + (m_per_deg_lat * Cos(curRadian))
+            cur_long = point.Y + (m_per_deg_long * Sin(curRadian))
             Dim myPoint As New PointLatLng(cur_lat, cur_long)
             Points.Add(myPoint)
         Next
@@ -462,7 +464,7 @@ Partial Public Class frmDORVANEXMain
 
         ElseIf Not ckbxDemographics.Checked Then
             Demographics_Overlay.IsVisibile = False
-            Demographics_Overlay_areas.IsVisibile = True
+            Demographics_Overlay_areas.IsVisibile = False
 
         End If
         ' When _AppID is 2, the demographic editing controls stay hidden whatever the box state.
