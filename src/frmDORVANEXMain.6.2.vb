@@ -161,6 +161,7 @@ Partial Public Class frmDORVANEXMain
                             End With
                         Else
                             MsgBox("This EDS doesn't have an Area set up.")
+                            Me.Cursor = Cursors.Default
                             Exit Sub
                         End If
 
@@ -287,6 +288,14 @@ Partial Public Class frmDORVANEXMain
                                 Dim Q1 As String = ""
                                 Dim TB_SUM As DataTable = Nothing
                                 If My.Settings.TA_Source = 2 Then
+                                    Dim TB_C As DataTable = BD.queryDataTable("Select laty_num, lonx_num, OUTL_NAME From " &
+                                        " ((Select outl_id, laty_num, lonx_num, outl_name from OUTL" &
+                                        " where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & ") " &
+                                        " UNION " &
+                                        " Select outl_id, laty_num, lonx_num, outl_name From OUTL_TAC" &
+                                        " Where TACTIC_ID = " & Active_TACTIC_ID & " )) As TB1" &
+                                        " Where OUTL_ID=" & Outlet_Clicked)
+                                    If TB_C.Rows.Count > 0 Then TB = TB_C
                                     Q1 = "Select 1 As Row, " & Q & ", GetDistance(" & TB.Rows(0).Item("laty_num") & ", " & TB.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  As Dist " &
                                         " from OUTL" &
                                     " where  ST_CONTAINS((Select AREAS.BOUNDS From AREAS where OUTL_ID=" & Outlet_Clicked & ")," &
@@ -317,7 +326,7 @@ Partial Public Class frmDORVANEXMain
                                                         " Where CR.FR_OUTL_ID=" & Outlet_Clicked & " And CR.CONV_RATE <= " & TA_RADIUS & " And (CR.TACTIC_ID=0 Or CR.TACTIC_ID=" & Active_TACTIC_ID & ") ORDER BY CONV_RATE")
 
                                     ElseIf Active_TACTIC_ID = 0 Then
-                                        TB_SUM = BD.queryDataTable("Select CR.FR_OUTL_ID, CR.TO_OUTL_ID,OUTL_NAME, CR.CONV_RATE, OUTL.LATY_NUM, OUTL.LONX_NUM " &
+                                        TB_SUM = BD.queryDataTable("Select 1 as Row, " & Q & ", CR.CONV_RATE " &
                                                 " from OUTL Inner Join CR On OUTL.OUTL_ID=CR.TO_OUTL_ID " &
                                                 " Where CR.FR_OUTL_ID=" & Outlet_Clicked & " And CR.CONV_RATE <= " & TA_RADIUS & " ORDER BY CONV_RATE")
 
@@ -434,16 +443,16 @@ Partial Public Class frmDORVANEXMain
 
                         For i = 0 To TADEMO_TB.Rows.Count - 1
                             Select Case TADEMO_TB.Rows(i).Item("MED_HH_INC_AMT")
-                                Case Is < 2
+                                Case Is < 3
                                     Driveby = "Bajo Ext."
                                     Mark_Color = Color.Gray
-                                Case 3 To 5
+                                Case Is < 6
                                     Driveby = "Bajo"
                                     Mark_Color = Color.Blue
-                                Case 6 To 8
+                                Case Is < 9
                                     Mark_Color = Color.Yellow
                                     Driveby = "Medio"
-                                Case 9 To 11
+                                Case Is <= 11
                                     Mark_Color = Color.Orange
                                     Driveby = "Medio Alto"
                                 Case Is > 11
@@ -606,7 +615,7 @@ Partial Public Class frmDORVANEXMain
             ElseIf xAr(0).ToString.ToUpper = "DEMOGRAPHICS" Then
                 If isMoveDemo Then
                     Demographic_ToMove = xAr(1).ToString
-                    currentDemographic = Demographics_Overlay.Markers(OUTL_POS)
+                    currentDemographic = item
                 Else
                     currentDemographic = Nothing
                     Demographic_ToMove = ""
