@@ -193,9 +193,8 @@ Partial Public Class frmDORVANEXMain
                 Return True
             End If
 
-            ' Every other key is reported as handled while the map has focus, so the base
-            ' command-key processing never sees it.
-            Return True
+            ' Every other key goes on to the base command-key processing.
+            Return MyBase.ProcessCmdKey(msg, keyData)
         Else
             Return MyBase.ProcessCmdKey(msg, keyData)
         End If
@@ -274,10 +273,12 @@ Partial Public Class frmDORVANEXMain
             If TypeName(controla) = "MenuStrip" Then
                 Dim Menustrip_item As MenuStrip = controla
                 Dim menu_itm As ToolStripMenuItem
-                ' The inner Trys cover only the text lookups. A failed item cast leaves the loop
-                ' through the outer Catch, and that strip's remaining items go untranslated.
+                ' The inner Trys cover only the text lookups. Items that are not menu items are
+                ' skipped.
                 Try
-                    For Each menu_itm In Menustrip_item.Items
+                    For Each strip_itm As ToolStripItem In Menustrip_item.Items
+                        menu_itm = TryCast(strip_itm, ToolStripMenuItem)
+                        If menu_itm Is Nothing Then Continue For
                         Try
                             menu_itm.Text = ZALLALIA.Translated_Str(menu_itm.Text)
                         Catch ex As Exception
@@ -285,7 +286,9 @@ Partial Public Class frmDORVANEXMain
                         End Try
 
                         Dim dropd_menu_itm As ToolStripMenuItem
-                        For Each dropd_menu_itm In menu_itm.DropDownItems
+                        For Each dropd_itm As ToolStripItem In menu_itm.DropDownItems
+                            dropd_menu_itm = TryCast(dropd_itm, ToolStripMenuItem)
+                            If dropd_menu_itm Is Nothing Then Continue For
                             Try
                                 dropd_menu_itm.Text = ZALLALIA.Translated_Str(dropd_menu_itm.Text)
                             Catch ex As Exception
@@ -428,9 +431,9 @@ Partial Public Class frmDORVANEXMain
 
 
     Private Sub MainMap_OnPolygonLeave(item As GMap.NET.WindowsForms.GMapPolygon) Handles DORVANEXMap.OnPolygonLeave
+        ' This restores the colour saved by this polygon's own Enter, if it got past the editing check.
+        If currentPolygon Is item Then item.Stroke.Color = Poly_Color
         currentPolygon = Nothing
-        ' This restores the colour saved by the most recent Enter that got past the editing check.
-        item.Stroke.Color = Poly_Color
         TS_LBL_STATUS.Text = ""
         TS_LBL_STATUS.Visible = False
         objectsMark.Markers.Clear()
@@ -496,12 +499,11 @@ Partial Public Class frmDORVANEXMain
         For Each marker As GMap.NET.WindowsForms.GMapMarker In objects.Markers
             If TypeOf (marker) Is BGGmapMarkerRect Then
                 With CType(marker, BGGmapMarkerRect)
-                    .Pen.Color = Color.Red
                     With CType(marker, BGGmapMarkerRect)
                         If .Pen.Color = Color.Red Then
-                            .Pen.Color = Color.Red
-                        Else
                             .Pen.Color = Color.Blue
+                        Else
+                            .Pen.Color = Color.Red
                         End If
 
                     End With
