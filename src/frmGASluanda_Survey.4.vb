@@ -119,6 +119,7 @@ Partial Public Class frmGASluanda_Survey
         If result = DialogResult.OK Then
             txt.Text = frmTeclado._Observaciones
         End If
+        frmTeclado.Dispose()
         txt.Focus()
 
     End Sub
@@ -133,6 +134,7 @@ Partial Public Class frmGASluanda_Survey
         If result = DialogResult.OK Then
             txt.Text = frmTecladoNumerico1._Observaciones
         End If
+        frmTecladoNumerico1.Dispose()
         txt.Focus()
     End Sub
     ''' <summary>
@@ -147,7 +149,7 @@ Partial Public Class frmGASluanda_Survey
             Case "English"
                 Select Case Nombre_Array
                     Case "TYPE_OF_OPERATION"
-                        aa = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
+                        aa = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const.", "Not Included", "Project"}
                     Case "DSL_ACCESS_RATE"
                         aa = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                     Case "VISIBILITY_RATING"
