@@ -17,6 +17,7 @@ Partial Public Class frmGASluanda_Survey
         TabPage1.DrawToBitmap(printBmp, TabPage1.ClientRectangle)
 
         e.Graphics.DrawImage(printBmp, 20, 20)
+        printBmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
 
     End Sub
@@ -144,7 +145,7 @@ Partial Public Class frmGASluanda_Survey
                     Update_Str = Update_Str & Microsoft.VisualBasic.Right(CType(cntl, Object).Tag, Len(CType(cntl, Object).Tag) - 1) & "=" & comboBox_.SelectedIndex & ", "
                     dr(Microsoft.VisualBasic.Right(CType(cntl, Object).Tag, Len(CType(cntl, Object).Tag) - 1)) = comboBox_.SelectedIndex
                 ElseIf Microsoft.VisualBasic.Left(CType(cntl, Object).Tag, 1) = "%" Then
-                    Update_Str = Update_Str & Microsoft.VisualBasic.Right(CType(cntl, Object).Tag, Len(CType(cntl, Object).Tag) - 1) & "=" & Chr(34) & comboBox_.Text & Chr(34) & ", "
+                    Update_Str = Update_Str & Microsoft.VisualBasic.Right(CType(cntl, Object).Tag, Len(CType(cntl, Object).Tag) - 1) & "=" & Chr(34) & Microsoft.VisualBasic.Replace(comboBox_.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ", "
                     dr(Microsoft.VisualBasic.Right(CType(cntl, Object).Tag, Len(CType(cntl, Object).Tag) - 1)) = comboBox_.Text.Trim.ToUpper
                 Else
                     Update_Str = Update_Str & CType(cntl, Object).Tag & "=" & Chr(34) & CType(cntl, Object).Text & Chr(34) & ", "
@@ -161,7 +162,7 @@ Partial Public Class frmGASluanda_Survey
 
                         Else
 
-                            Update_Str = Update_Str & CType(cntl, Object).Tag & "=" & Chr(34) & CType(cntl, Object).Text & Chr(34) & ", "
+                            Update_Str = Update_Str & CType(cntl, Object).Tag & "=" & Chr(34) & Microsoft.VisualBasic.Replace(CType(cntl, Object).Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ", "
                             dr.Item(CType(cntl, Object).Tag) = (CType(cntl, Object).Text).Trim.ToUpper
 
                         End If
@@ -183,7 +184,7 @@ Partial Public Class frmGASluanda_Survey
                 For Each oControl In cntl.Controls
                     If TypeOf oControl Is RadioButtonDORVANEX Then
                         radioDORVANEX = oControl
-                        If radioDORVANEX.BCGfield.Length > 0 Then Update_Str = Update_Str & radioDORVANEX.BCGfield & "=" & radioDORVANEX.Tag & ", "
+                        If radioDORVANEX.BCGfield.Length > 0 And radioDORVANEX.Checked Then Update_Str = Update_Str & radioDORVANEX.BCGfield & "=" & radioDORVANEX.Tag & ", "
                     End If
                 Next
             ElseIf TypeOf cntl Is RadioButtonDORVANEX Then
@@ -193,7 +194,7 @@ Partial Public Class frmGASluanda_Survey
             ElseIf TypeOf cntl Is RadioButton Then
                 myRadioButton = cntl
                 If myRadioButton.Tag <> "" Then
-                    If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then
+                    If myRadioButton.Tag.ToString.Substring(0, 1) <> "" Then
                         If myRadioButton.Checked Then
                             Update_Str = Update_Str & myRadioButton.Tag & "=1" & ", "
                             dr.Item(myRadioButton.Tag) = 1
@@ -245,7 +246,7 @@ Partial Public Class frmGASluanda_Survey
 
                 Next
 
-                Update_Str = Update_Str & " P2_BR_NAME=" & Chr(34) & UCase(cboGASBrand.Text) & Chr(34) & " , LAST_MODIFIED=" & Chr(34) & AssembleDateTime(fecha) & Chr(34) & " "
+                Update_Str = Update_Str & " P2_BR_NAME=" & Chr(34) & Microsoft.VisualBasic.Replace(UCase(cboGASBrand.Text), Chr(34), Chr(34) & Chr(34)) & Chr(34) & " , LAST_MODIFIED=" & Chr(34) & AssembleDateTime(fecha) & Chr(34) & " "
 
                 If outl Then
                     Update_Str = Update_Str & " Where ID=" & dr("ID")
