@@ -996,7 +996,7 @@ Partial Class frmGASluanda_Survey
         'RadioButtonDORVANEX96
         '
         Me.RadioButtonDORVANEX96.AutoSize = True
-        Me.RadioButtonDORVANEX96.BCGfield = "CST_INSIDE_APPEARANCE"
+        Me.RadioButtonDORVANEX96.BCGfield = "CST_PED_RATE"
         Me.RadioButtonDORVANEX96.Location = New System.Drawing.Point(2, 28)
         Me.RadioButtonDORVANEX96.Name = "RadioButtonDORVANEX96"
         Me.RadioButtonDORVANEX96.Size = New System.Drawing.Size(14, 13)
@@ -1008,7 +1008,7 @@ Partial Class frmGASluanda_Survey
         'RadioButtonDORVANEX88
         '
         Me.RadioButtonDORVANEX88.AutoSize = True
-        Me.RadioButtonDORVANEX88.BCGfield = "CST_INSIDE_APPEARANCE"
+        Me.RadioButtonDORVANEX88.BCGfield = "CST_PED_RATE"
         Me.RadioButtonDORVANEX88.Location = New System.Drawing.Point(164, 28)
         Me.RadioButtonDORVANEX88.Name = "RadioButtonDORVANEX88"
         Me.RadioButtonDORVANEX88.Size = New System.Drawing.Size(14, 13)
@@ -1020,7 +1020,7 @@ Partial Class frmGASluanda_Survey
         'RadioButtonDORVANEX89
         '
         Me.RadioButtonDORVANEX89.AutoSize = True
-        Me.RadioButtonDORVANEX89.BCGfield = "CST_INSIDE_APPEARANCE"
+        Me.RadioButtonDORVANEX89.BCGfield = "CST_PED_RATE"
         Me.RadioButtonDORVANEX89.Location = New System.Drawing.Point(130, 28)
         Me.RadioButtonDORVANEX89.Name = "RadioButtonDORVANEX89"
         Me.RadioButtonDORVANEX89.Size = New System.Drawing.Size(14, 13)
@@ -1032,7 +1032,7 @@ Partial Class frmGASluanda_Survey
         'RadioButtonDORVANEX90
         '
         Me.RadioButtonDORVANEX90.AutoSize = True
-        Me.RadioButtonDORVANEX90.BCGfield = "CST_INSIDE_APPEARANCE"
+        Me.RadioButtonDORVANEX90.BCGfield = "CST_PED_RATE"
         Me.RadioButtonDORVANEX90.Location = New System.Drawing.Point(96, 28)
         Me.RadioButtonDORVANEX90.Name = "RadioButtonDORVANEX90"
         Me.RadioButtonDORVANEX90.Size = New System.Drawing.Size(14, 13)
@@ -1044,7 +1044,7 @@ Partial Class frmGASluanda_Survey
         'RadioButtonDORVANEX91
         '
         Me.RadioButtonDORVANEX91.AutoSize = True
-        Me.RadioButtonDORVANEX91.BCGfield = "CST_INSIDE_APPEARANCE"
+        Me.RadioButtonDORVANEX91.BCGfield = "CST_PED_RATE"
         Me.RadioButtonDORVANEX91.Location = New System.Drawing.Point(62, 28)
         Me.RadioButtonDORVANEX91.Name = "RadioButtonDORVANEX91"
         Me.RadioButtonDORVANEX91.Size = New System.Drawing.Size(14, 13)
@@ -1056,7 +1056,7 @@ Partial Class frmGASluanda_Survey
         'RadioButtonDORVANEX92
         '
         Me.RadioButtonDORVANEX92.AutoSize = True
-        Me.RadioButtonDORVANEX92.BCGfield = "CST_INSIDE_APPEARANCE"
+        Me.RadioButtonDORVANEX92.BCGfield = "CST_PED_RATE"
         Me.RadioButtonDORVANEX92.Location = New System.Drawing.Point(31, 28)
         Me.RadioButtonDORVANEX92.Name = "RadioButtonDORVANEX92"
         Me.RadioButtonDORVANEX92.Size = New System.Drawing.Size(14, 13)
