@@ -33,7 +33,7 @@ Partial Public Class frmGasLat
                         ElseIf TypeOf c Is TextBox Then
                             If (Microsoft.VisualBasic.Left(c.Tag, 1) = "#") Then
                                 fields1 = fields1 & Microsoft.VisualBasic.Right(c.Tag, Len(c.Tag) - 1) & ","
-                                fields2 = fields2 & Double.Parse(c.Text) & ","
+                                fields2 = fields2 & If(c.Text.Trim = "", "0", Str(Double.Parse(c.Text))) & ","
                             Else
                                 fields1 = fields1 & c.Tag & ","
                                 fields2 = fields2 & "'" & c.Text.Replace("'", "''") & "',"
