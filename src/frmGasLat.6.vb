@@ -82,9 +82,10 @@ Partial Public Class frmGasLat
         Me.BackColor = Color.White
         ' Only the visible client area of the first tab page is printed, as one unscaled image
         ' offset 20,20 from the page corner. Content beyond the printable area is cut off.
-        Dim bmp As Bitmap = New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
-        TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
-        e.Graphics.DrawImage(bmp, 20, 20)
+        Using bmp As Bitmap = New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
+            TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
+            e.Graphics.DrawImage(bmp, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
