@@ -118,6 +118,7 @@ Partial Public Class frmGasLat
 
         ' Ask the user for the template name.
         Dim TemplateName As Object = InputBox(prompt, title, defaultResponse)
+        If TemplateName = "" Then Return
         Dim testDT = BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & MySqlHelper.EscapeString(TemplateName) & "'")
         If testDT.Rows.Count > 0 Then
 
