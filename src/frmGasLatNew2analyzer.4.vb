@@ -153,8 +153,8 @@ Partial Public Class frmGasLatNew2analyzer
             Me.Text = "Atributos: New"
             NEW_RECORD = True
             ' Proposes the next id as max + 1 (max 120 gives 121). On an empty OUTL table max
-            ' returns NULL and the conversion throws.
-            txtOUTL_ID.Text = (Convert.ToUInt32(BD.QueryView("select max(outl_ID) from OUTL").Rows(0)(0)) + 1).ToString
+            ' returns NULL, which is taken as 0.
+            txtOUTL_ID.Text = (Convert.ToUInt32(Class1.NZ(BD.QueryView("select max(outl_ID) from OUTL").Rows(0)(0), 0)) + 1).ToString
         Else
             ' Expects exactly one matching row; Rows(0) throws if the id is not found.
             dt = BD.QueryView("SELECT * from OUTL Where OUTL_ID= " & myOutlID & ";")
@@ -310,9 +310,10 @@ Partial Public Class frmGasLatNew2analyzer
         ' Only TabPage1 is printed, drawn at 20,20 on the page. The back colour is switched to
         ' white just for the capture, then restored.
         Me.BackColor = Color.White
-        Dim bm As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
-        TabPage1.DrawToBitmap(bm, TabPage1.ClientRectangle)
-        e.Graphics.DrawImage(bm, 20, 20)
+        Using bm As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
+            TabPage1.DrawToBitmap(bm, TabPage1.ClientRectangle)
+            e.Graphics.DrawImage(bm, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
