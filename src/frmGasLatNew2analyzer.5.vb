@@ -29,6 +29,7 @@ Partial Public Class frmGasLatNew2analyzer
             If BD.QueryView("select count(*) from OUTL where OUTL_ID=" & i).Rows(0)(0) > 0 Then
                 MsgBox("Esta OUTL ID ya se encuentra en uso.")
                 Utilities.New_OUTL_ID = 0
+                Me.Cursor = Cursors.Default
                 Exit Sub
             End If
             Dim N As Integer = 0
@@ -68,6 +69,9 @@ Partial Public Class frmGasLatNew2analyzer
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message)
+                NEW_RECORD = False
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             Utilities.New_OUTL_ID = txtOUTL_ID.Text
             NEW_RECORD = False
@@ -234,7 +238,7 @@ Partial Public Class frmGasLatNew2analyzer
         Dim fc As System.Windows.Forms.FormCollection
         'this If determines if the photo form is open
         fc = Application.OpenForms
-        For k = 0 To fc.Count - 1
+        For k = fc.Count - 1 To 0 Step -1
             If fc.Item(k).Name = "MyPhotos1" Then
                 fc.Item(k).Close()
                 Dim frmphotos As New MyPhotos1
@@ -284,7 +288,7 @@ Partial Public Class frmGasLatNew2analyzer
 
         'this If determines if the photo form is open
         fc = Application.OpenForms
-        For k = 0 To fc.Count - 1
+        For k = fc.Count - 1 To 0 Step -1
             If fc.Item(k).Name = "MyPhotos1" Then
                 fc.Item(k).Close()
                 Dim frmphotos As New MyPhotos1
