@@ -88,7 +88,7 @@ Partial Public Class frmGasLatNew2analyzer
                                 ' inserted.
                                 If Strings.Left(Child_Ctrl.Tag, 1) = "#" Then
                                     query = query & Strings.Right(Child_Ctrl.Tag, Len(Child_Ctrl.Tag) - 1) & ","
-                                    queryval = queryval & Double.Parse(Child_Ctrl.Text) & ","
+                                    queryval = queryval & Double.Parse(Child_Ctrl.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                                 Else
                                     query = query & Child_Ctrl.Tag & ","
                                     queryval = queryval & "'" & MySqlHelper.EscapeString(Child_Ctrl.Text) & "'" & ","
@@ -152,10 +152,10 @@ Partial Public Class frmGasLatNew2analyzer
                         If cntl.Tag = "#P1_VOL_MC" Or cntl.Tag = "#P2_VOL_MC" Or cntl.Tag = "#P3_VOL_MC" Or cntl.Tag = "#P4_VOL_MC" Then
                         Else
                             ' Top-level text boxes with an empty tag are left out.
-                            If cntl.Tag.ToString.Length > 0 Then
+                            If Convert.ToString(cntl.Tag).Length > 0 Then
                                 If Strings.Left(cntl.Tag, 1) = "#" Then
                                     query = query & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
-                                    queryval = queryval & Double.Parse(cntl.Text) & ","
+                                    queryval = queryval & Double.Parse(cntl.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                                 Else
                                     query = query & cntl.Tag & ","
                                     queryval = queryval & "'" & MySqlHelper.EscapeString(cntl.Text) & "'" & ","
