@@ -30,6 +30,7 @@ Partial Public Class frmGasLatNew2analyzer
                     sqlUpdateTemplate = sqlUpdateTemplate & dtTqueary.Rows(x).Item("field") & "='" & dtTqueary.Rows(x).Item("SpecificValue").ToString.Replace("'", "''") & "',"
                 End If
             Next
+            If dtTqueary.Rows.Count = 0 Then Exit Sub
             ' Drops the trailing comma left by the loop, e.g. "a=1,b='x'," becomes "a=1,b='x'".
             sqlUpdateTemplate = sqlUpdateTemplate.ToString.Substring(0, sqlUpdateTemplate.Length - 1)
 
@@ -115,7 +116,7 @@ Partial Public Class frmGasLatNew2analyzer
 
         ' Only photo and street-view windows that are already open are closed and reopened for the
         ' new site.
-        For x As Int16 = 0 To formCollection.Count - 1
+        For x As Int16 = formCollection.Count - 1 To 0 Step -1
             If formCollection.Item(x).Name = "MyPhotos1" Then
                 formCollection.Item(x).Close()
 
@@ -132,7 +133,12 @@ Partial Public Class frmGasLatNew2analyzer
 
                 Dim fSteertView As New frmStreetViewDORVANEX
 
-                fSteertView.ini_(Double.Parse(dr("LATY_NUM")), Double.Parse(dr("LONX_NUM")), myOutlID)
+                Try
+                    fSteertView.ini_(Double.Parse(dr("LATY_NUM")), Double.Parse(dr("LONX_NUM")), myOutlID)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    Continue For
+                End Try
 
                 fSteertView.Width = Me.Width + 90
                 fSteertView.Height = Me.Height + 90
