@@ -384,8 +384,8 @@ Partial Public Class frmGasLatNew2planner
             myQryText = myQryText & "P3_VOL=" & "0 ,"
             myQryText = myQryText & "P4_VOL=" & "0 ,"
             myQryText = myQryText & "P2_VOL=" & "0 ,"
-            myQryText = myQryText & "LATY_NUM=" & fY_coord & ","
-            myQryText = myQryText & "LONX_NUM=" & fX_coord & ","
+            myQryText = myQryText & "LATY_NUM=" & Convert.ToString(fY_coord, System.Globalization.CultureInfo.InvariantCulture) & ","
+            myQryText = myQryText & "LONX_NUM=" & Convert.ToString(fX_coord, System.Globalization.CultureInfo.InvariantCulture) & ","
             myQryText = myQryText & "P2_BR_NAME= P1_BR_NAME,"
             myQryText = myQryText & "PMT_POST_PAY=1"
             myQryText = myQryText & " where OUTL_ID=" & outlID + 1 & " and TACTIC_ID= " & myTacticID
@@ -414,6 +414,7 @@ Partial Public Class frmGasLatNew2planner
             Dim f As New Save_Tac_Frm()
             f.setOutl(myOutlID)
             f.ShowDialog()
+            f.Dispose()
             If NB_Cancel_Early Then
                 Exit Sub
             End If
