@@ -43,7 +43,7 @@ Partial Public Class frmGasLatNew2planner
                             If Strings.Left(c.Tag, 1) = "#" Then
                                 Query = Query & Strings.Right(c.Tag, Len(c.Tag) - 1) & ","
 
-                                Query_Val = Query_Val & Double.Parse(c.Text) & ","
+                                Query_Val = Query_Val & If(c.Text.Trim = "", "0", Str(Double.Parse(c.Text))) & ","
 
                             Else
                                 Query = Query & c.Tag & ","
