@@ -82,6 +82,7 @@ Partial Public Class frmGasLatNew2planner
         TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
         ' Only TabPage1 is printed, as one image offset 20 units from the top-left corner.
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
 
     End Sub
