@@ -59,7 +59,7 @@ Partial Public Class frmGasLatNew2planner
         ElseIf TypeOf (cntl) Is RadioButton Then
             myRadioButton = cntl
             If myRadioButton.Tag <> "" Then
-                If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then
+                If myRadioButton.Tag.ToString.Substring(0, 1) <> "*" Then
                     If myRadioButton.Checked Then
                         Update_Str = Update_Str & myRadioButton.Tag & "=1" & ", "
                         dr.Item(myRadioButton.Tag) = 1
@@ -118,41 +118,41 @@ Partial Public Class frmGasLatNew2planner
     End Sub
     Private Sub Set_Error_Mesages()
         QCONTROL_LA.LogicChecks_Lat(dt)
+        If cboTipeOper.SelectedValue < 5 And
+           chbP1_offr_ans.Checked = False And
+           chbP2_offr_ans.Checked = False And
+           chbP3_offr_ans.Checked = False And
+           chbP4_offr_ans.Checked = False Then
+            QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 1) = "Error: There is none product offered"
+            QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 2) = "P1_OFFR_ANS"
+            QCONTROL_LA.Error_Index_Lat = QCONTROL_LA.Error_Index_Lat + 1
+        End If
+        If txtP1_vol.Text.Length = 0 Then txtP1_vol.Text = "0"
+        If txtP2_vol.Text.Length = 0 Then txtP2_vol.Text = "0"
+        If txtP3_vol.Text.Length = 0 Then txtP3_vol.Text = "0"
+        If txtP4_vol.Text.Length = 0 Then txtP4_vol.Text = "0"
+        If cboTipeOper.SelectedValue < 5 And
+            Class1.NZ(txtP1_vol.Text, 0) = 0 And
+            Class1.NZ(txtP2_vol.Text, 0) = 0 And
+            Class1.NZ(txtP3_vol.Text, 0) = 0 And
+            Class1.NZ(txtP4_vol.Text, 0) = 0 Then
+            If chbP1_offr_ans.Checked _
+                Or chbP2_offr_ans.Checked _
+                Or chbP3_offr_ans.Checked _
+                Or chbP4_offr_ans.Checked Then
+                If Not Tipo_Tactica.SelectedIndex = 2 Then
+                    QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 1) = "Error: Please verify this is not a New Build tactic"
+                    QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 2) = "P1_VOL"
+                    QCONTROL_LA.Error_Index_Lat = QCONTROL_LA.Error_Index_Lat + 1
+                End If
+            End If
+        End If
         If QCONTROL_LA.Error_Index_Lat < 1 Then
             With DataGridView1
                 .Visible = False
             End With
             Me.Height = 615
         Else
-            If cboTipeOper.SelectedValue < 5 And
-               chbP1_offr_ans.Checked = False And
-               chbP2_offr_ans.Checked = False And
-               chbP3_offr_ans.Checked = False And
-               chbP4_offr_ans.Checked = False Then
-                QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 1) = "Error: There is none product offered"
-                QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 2) = "P1_OFFR_ANS"
-                QCONTROL_LA.Error_Index_Lat = QCONTROL_LA.Error_Index_Lat + 1
-            End If
-            If txtP1_vol.Text.Length = 0 Then txtP1_vol.Text = "0"
-            If txtP2_vol.Text.Length = 0 Then txtP2_vol.Text = "0"
-            If txtP3_vol.Text.Length = 0 Then txtP3_vol.Text = "0"
-            If txtP4_vol.Text.Length = 0 Then txtP4_vol.Text = "0"
-            If cboTipeOper.SelectedValue < 5 And
-                Class1.NZ(txtP1_vol.Text, 0) = 0 And
-                Class1.NZ(txtP2_vol.Text, 0) = 0 And
-                Class1.NZ(txtP3_vol.Text, 0) = 0 And
-                Class1.NZ(txtP4_vol.Text, 0) = 0 Then
-                If chbP1_offr_ans.Checked _
-                    Or chbP2_offr_ans.Checked _
-                    Or chbP3_offr_ans.Checked _
-                    Or chbP4_offr_ans.Checked Then
-                    If Not Tipo_Tactica.SelectedIndex = 2 Then
-                        QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 1) = "Error: Please verify this is not a New Build tactic"
-                        QCONTROL_LA.Errorlist_Lat(QCONTROL_LA.Error_Index_Lat, 2) = "P1_VOL"
-                        QCONTROL_LA.Error_Index_Lat = QCONTROL_LA.Error_Index_Lat + 1
-                    End If
-                End If
-            End If
 
             With DataGridView1
 
@@ -185,6 +185,8 @@ Partial Public Class frmGasLatNew2planner
                                 Else
                                     If c.Tag <> Nothing Then
                                         cntl_Tag = c.Tag
+                                    Else
+                                        cntl_Tag = ""
                                     End If
                                 End If
                                 If cntl_Tag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -199,6 +201,8 @@ Partial Public Class frmGasLatNew2planner
                             Else
                                 If cntl.Tag <> Nothing Then
                                     cntl_Tag = cntl.Tag
+                                Else
+                                    cntl_Tag = ""
                                 End If
                             End If
                             If cntl_Tag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
