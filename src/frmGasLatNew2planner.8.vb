@@ -137,6 +137,9 @@ Partial Public Class frmGasLatNew2planner
             Default_val = "NewName" ' Set default.
             ' Display message, title, and default value.
             Response1 = MySqlHelper.EscapeString(InputBox(Message, Title, Default_val, -1, -1))
+            If Response1 = "" Then
+                Exit Sub
+            End If
 
             dt1 = BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & Response1 & "'")
 
@@ -204,6 +207,10 @@ Partial Public Class frmGasLatNew2planner
             dt1 = New DataTable
             str1 = ""
             dt1 = BD.queryDataTable("SELECT * from OUTL_TEMPLATE where PLantilla_Name=""" & MySqlHelper.EscapeString(cbo_Templates.Text) & """;")
+            If dt1.Rows.Count = 0 Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
             dr1 = dt1.Rows(0)
 
 
