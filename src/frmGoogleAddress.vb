@@ -41,7 +41,7 @@ Public Class frmGoogleAddress
                     If Not .Columns(columnIndex).ValueType Is Nothing Then
                         If .Columns(columnIndex).ValueType.Name.ToString.Contains("Int") Then
                             .Columns(columnIndex).DefaultCellStyle.Format = "###,###,###"
-                        ElseIf .Columns(columnIndex).ValueType.Name = "Double" Or .Columns(columnIndex).ValueType.Name = "Decimal" And .Columns(columnIndex).Name <> "LATY_NUM" And .Columns(columnIndex).Name <> "LONX_NUM" Then
+                        ElseIf (.Columns(columnIndex).ValueType.Name = "Double" Or .Columns(columnIndex).ValueType.Name = "Decimal") And .Columns(columnIndex).Name.ToUpper <> "LATY_NUM" And .Columns(columnIndex).Name.ToUpper <> "LONX_NUM" Then
                             .Columns(columnIndex).DefaultCellStyle.Format = "###,###,###.##"
                         End If
                     End If
