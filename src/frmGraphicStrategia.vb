@@ -88,6 +88,7 @@ Public Class frmGraphicStrategia
         myPane.Title.IsVisible = True
 
         Dim AFOREO As GraphPane = New GraphPane
+        Me.myPane = AFOREO
 
         AFOREO.CurveList.Clear()
         AFOREO.GraphObjList.Clear()
@@ -102,6 +103,7 @@ Public Class frmGraphicStrategia
             db_dataw = BD.queryDataTable(Sql_Strg)
         Catch ex As Exception
             MsgBox("Error in query ")
+            Exit Sub
         End Try
         If varDisplay = "CALC_VOL" Then
             myPane.Title.Text = "Network Plan - " & Market_Name & " 2010 - Potential New Builds - Calc Vol"
