@@ -48,6 +48,7 @@ Public Class frmHighway
                         End If
                         lastchecked = DataGridView1.CurrentCellAddress.Y
                     Else
+                        If lastchecked = DataGridView1.CurrentCellAddress.Y Then lastchecked = -1
 
 
                     End If
@@ -69,6 +70,7 @@ Public Class frmHighway
             Next
             outl_ids = outl_ids & ")"
             Me.DataGridView1.Columns.Clear()
+            lastchecked = -1
             Me.DataGridView2.Columns.Clear()
             ' FIELD returns 0 for ids not in its list, and firsOutl is never added to it, so the
             ' starting station sorts first. Example: FIELD(ID,12,9) gives 12 -> 1, 9 -> 2 and the
