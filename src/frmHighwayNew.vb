@@ -11,6 +11,7 @@ Public Class frmHighwayNew
     Private myBCGmap As GMapControl
     Private arrayHighwayPoints As Object(,)
     Private arrayHighwayPointsCount As Integer
+    Private myRoute As GMapRoute ' the route this window last drew on the shared routes overlay
 
     Public Sub ini_(ByVal mymap As GMapControl)
         myBCGmap = mymap
@@ -75,8 +76,10 @@ Public Class frmHighwayNew
                     Dim route As GMap.NET.WindowsForms.GMapRoute = Nothing
                     route = New GMap.NET.WindowsForms.GMapRoute(del.Route, "My GM")
                     Dim newRoute As New GMap.NET.WindowsForms.GMapRoute(route.Points, "Route1")
+                    Utilities.routesOverlay.Routes.Remove(myRoute)
+                    myRoute = route
                     Utilities.routesOverlay.Routes.Add(route)
-                    myBCGmap.Overlays.Add(Utilities.routesOverlay)
+                    If Not myBCGmap.Overlays.Contains(Utilities.routesOverlay) Then myBCGmap.Overlays.Add(Utilities.routesOverlay)
 
                     For Each point As PointLatLng In newRoute.Points
                         Dim latText As String = point.Lat.ToString()
