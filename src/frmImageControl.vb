@@ -50,8 +50,12 @@ Public Class frmImageControl
             If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' The filter accepts every file, and the Bitmap constructor throws when the chosen
                 ' file is not a readable image.
-                Dim objImage As System.Drawing.Bitmap = New Bitmap(.FileName)
-                ImageControl1.Image = objImage
+                Try
+                    Dim objImage As System.Drawing.Bitmap = New Bitmap(.FileName)
+                    ImageControl1.Image = objImage
+                Catch ex As ArgumentException
+                    MessageBox.Show(ex.Message, "Open image", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                End Try
             End If
         End With
     End Sub
