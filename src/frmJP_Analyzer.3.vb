@@ -109,7 +109,7 @@ Partial Public Class frmJP_Analyzer
                         ElseIf TypeName(ctrol) = "TextBox" Then
                             ' A leading "#" in the Tag marks a numeric column, the same marker
                             ' getData strips before reading the field.
-                            If ctrol.Tag.StartsWith("#") Then
+                            If ctrol.Tag IsNot Nothing AndAlso ctrol.Tag.StartsWith("#") Then
                                 AddHandler ctrol.KeyPress, AddressOf EventKeyPress
                             End If
                         End If
@@ -129,7 +129,7 @@ Partial Public Class frmJP_Analyzer
 
                     ElseIf TypeName(cntl) = "TextBox" Then
 
-                        If cntl.Tag.StartsWith("#") Then
+                        If cntl.Tag IsNot Nothing AndAlso cntl.Tag.StartsWith("#") Then
                             AddHandler cntl.KeyPress, AddressOf EventKeyPress
                         End If
 
@@ -237,11 +237,13 @@ Partial Public Class frmJP_Analyzer
 
                 ' Checked only when the column holds exactly 1; null and any other value leave it
                 ' unchecked.
-                If Nz(dr.Item(myCheckbox.Tag), 0) = 1 Then
-                    myCheckbox.CheckState = CheckState.Checked
-                Else
-                    myCheckbox.CheckState = CheckState.Unchecked
+                If myCheckbox.Tag <> "" Then
+                    If Nz(dr.Item(myCheckbox.Tag), 0) = 1 Then
+                        myCheckbox.CheckState = CheckState.Checked
+                    Else
+                        myCheckbox.CheckState = CheckState.Unchecked
 
+                    End If
                 End If
 
             ElseIf TypeOf cntl Is RadioButton Then
