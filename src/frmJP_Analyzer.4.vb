@@ -153,6 +153,7 @@ Partial Public Class frmJP_Analyzer
         Me.TabPage1.DrawToBitmap(bmp, Me.TabPage1.ClientRectangle)
         ' Offset of 20 from the top-left of the page, in the Graphics' page units.
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
     Private Sub PrintPreviewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPreviewToolStripMenuItem.Click
