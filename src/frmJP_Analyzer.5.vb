@@ -8,6 +8,14 @@ Partial Public Class frmJP_Analyzer
     Private newLatitud As Single
     Private newLongitud As Single
 
+    Private Function NumText(ByVal s As String) As String
+        Dim d As Double = 0
+        If s IsNot Nothing AndAlso s.Trim <> "" Then
+            If Not Double.TryParse(s.Trim, System.Globalization.NumberStyles.Float Or System.Globalization.NumberStyles.AllowThousands, System.Globalization.CultureInfo.CurrentCulture, d) Then d = 0
+        End If
+        Return d.ToString("R", System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Public Sub setData(ByRef Update_Str As String, ByVal cntl As Object)
         If TypeOf cntl Is ComboDORVANEX Then 'If a ComboDORVANEX object
             combo = CType(cntl, ComboDORVANEX)
@@ -27,8 +35,8 @@ Partial Public Class frmJP_Analyzer
             End If
         ElseIf TypeOf cntl Is TextBox Then
             If Strings.Left(cntl.Tag, 1) = "#" Then
-                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, cntl.Text)) & ", "
-                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, cntl.Text))
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & NumText(cntl.Text) & ", "
+                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = NumText(cntl.Text)
             Else
                 Update_Str = Update_Str & cntl.Tag & "=" & Chr(34) & MySqlClient.MySqlHelper.EscapeString(cntl.Text) & Chr(34) & ", "
                 dr(cntl.Tag) = cntl.Text
@@ -45,7 +53,7 @@ Partial Public Class frmJP_Analyzer
         ElseIf TypeOf cntl Is RadioButton Then
             myRadioButton = CType(cntl, RadioButton)
             If myRadioButton.Tag <> "" Then
-                If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then
+                If myRadioButton.Tag.ToString.Substring(0, 1) <> "" Then
                     If myRadioButton.Checked = True Then
                         Update_Str = Update_Str & myRadioButton.Tag & "=" & 1 & ", "
                         dr(myRadioButton.Tag) = 1
@@ -130,7 +138,7 @@ Partial Public Class frmJP_Analyzer
 
                 Update_Str = Update_Str.Substring(0, Update_Str.Length - 2)
                 If newLatitud <> 0 And newLongitud <> 0 Then
-                    Update_Str = Update_Str & ", " & "LATY_NUM=" & Chr(34) & newLatitud & Chr(34) & ", " & "LONX_NUM=" & Chr(34) & newLongitud & Chr(34)
+                    Update_Str = Update_Str & ", " & "LATY_NUM=" & Chr(34) & newLatitud.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & Chr(34) & ", " & "LONX_NUM=" & Chr(34) & newLongitud.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & Chr(34)
                 End If
                 Update_Str = Update_Str & " Where OUTL_ID=" & txtOUTL_ID.Text
                 BD.QueryUpdate(Update_Str)
@@ -187,6 +195,7 @@ Partial Public Class frmJP_Analyzer
                     For Each cntl In TabControl1.TabPages(tb).Controls
                         If TypeName(cntl) = "GroupBox" Then
                             For Each Obj In cntl.Controls
+                                contrl = ""
                                 If Strings.Left(Obj.Tag, 1) = "#" Then '--- IgnORO JUST THE TEXT,COMBO, Lat,Long--
                                     contrl = Strings.Right(Obj.Tag, Len(Obj.tag) - 1).ToString
                                 ElseIf (Obj.tag <> Nothing) Then
@@ -199,6 +208,7 @@ Partial Public Class frmJP_Analyzer
                                 End If
                             Next
                         Else 'cntl
+                            contrl = ""
                             If Strings.Left(cntl.Tag, 1) = "#" Then '--- IgnORO JUST THE TEXT,COMBO, Lat,Long--
                                 contrl = Strings.Right(cntl.tag, Len(cntl.Tag) - 1).ToString
                             ElseIf (cntl.tag <> Nothing) Then
