@@ -113,6 +113,10 @@ Partial Public Class frmJP_Analyzer
             defaultValue = "NewName"
 
             Dim tmpName = InputBox(message, title, defaultValue)
+            If tmpName = "" Then
+                MsgBox("Template creation was not completed.")
+                Exit Sub
+            End If
             ' If the name exists and replacing is declined, nothing has been written yet.
             If BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & SqlText(tmpName) & "'").Rows.Count > 0 Then
                 If MessageBox.Show(Me, "Template Exist.  Do you want to replace it?  ", "Creating...", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
