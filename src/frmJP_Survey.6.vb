@@ -183,6 +183,7 @@ Partial Public Class frmJP_Survey
         ' The offset of 20, 20 is in page units, which are hundredths of an inch by default, so
         ' the image sits a fifth of an inch in from the corner.
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
