@@ -97,6 +97,8 @@ Partial Public Class frmJP_Survey
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
 
             ZALLALIA.Utilities.New_OUTL_ID = CInt(txtOUTL_ID.Text)
@@ -164,6 +166,8 @@ Partial Public Class frmJP_Survey
                                 Else
                                     If imagep.Tag <> Nothing Then
                                         mytag = imagep.Tag
+                                    Else
+                                        mytag = ""
                                     End If
                                 End If
                                 If mytag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -311,7 +315,7 @@ Partial Public Class frmJP_Survey
         If dt.Rows.Count > 0 Then
             posRow = dt.Rows(0)
             Try
-                _mymap.Position = New GMap.NET.PointLatLng(Double.Parse(posRow.Item("LONX_NUM")), Double.Parse(posRow.Item("LATY_NUM")))
+                _mymap.Position = New GMap.NET.PointLatLng(Double.Parse(posRow.Item("LATY_NUM")), Double.Parse(posRow.Item("LONX_NUM")))
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
@@ -337,8 +341,9 @@ Partial Public Class frmJP_Survey
         NEW_RECORD = False
         newLongitud = 0
         newLatitud = 0
-        If IsNumeric(txtFindOUTL.Text) AndAlso CDbl(txtFindOUTL.Text) > 0 Then
-            myOutlID = CInt(txtFindOUTL.Text)
+        Dim findID As Integer
+        If Integer.TryParse(txtFindOUTL.Text, findID) AndAlso findID > 0 Then
+            myOutlID = findID
         Else
             Exit Sub
         End If
