@@ -39,7 +39,8 @@ Partial Public Class frmLAGAS_2Tabs
 
         ' Needs a PRODS row with REF_PROD=4; with no row, Rows(0) throws and the form does not
         ' load.
-        If BD.QueryView("Select modeled From PRODS Where REF_PROD=4").Rows(0)(0) = False Then
+        Dim p4Modeled As Boolean = Not (BD.QueryView("Select modeled From PRODS Where REF_PROD=4").Rows(0)(0) = False)
+        If Not p4Modeled Then
             Label38.Visible = False
             LabelP5.Visible = False
             TextBox47.Visible = False
@@ -129,7 +130,7 @@ Partial Public Class frmLAGAS_2Tabs
         End If
         txtP1_VOL_MC.Visible = True
         txtP2_VOL_MC.Visible = True
-        txtP4_VOL_MC.Visible = True
+        txtP4_VOL_MC.Visible = p4Modeled
         lblVolMC.Visible = True
 
         Dim myMargins As New System.Drawing.Printing.Margins(10, 10, 10, 10)
@@ -346,6 +347,7 @@ Partial Public Class frmLAGAS_2Tabs
         ' Only TabPage1 is printed, as a single image at 20,20 whatever the margins are. Content
         ' wider than the page is clipped.
         e.Graphics.DrawImage(mybitmap, 20, 20)
+        mybitmap.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
