@@ -70,7 +70,7 @@ Partial Public Class frmLAGAS_2Tabs
                                 text1 = text1 & Microsoft.VisualBasic.Right(ctrl.Tag, Len(ctrl.Tag) - 1) & ","
                                 ' Double.Parse throws on empty or non-numeric text, so every text
                                 ' box with a "#" tag needs a number before saving.
-                                text2 = text2 & (Double.Parse(ctrl.Text)) & ","
+                                text2 = text2 & Double.Parse(ctrl.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                             Else
                                 text1 = text1 & ctrl.Tag & ","
                                 text2 = text2 & "'" & MySqlHelper.EscapeString(ctrl.Text) & "',"
@@ -188,6 +188,7 @@ Partial Public Class frmLAGAS_2Tabs
             Dim Title As String = "Create a New Template"
             Dim DefaultValue As String = "NewName"
             Dim x As Object = InputBox(Message, Title, DefaultValue)
+            If CStr(x) = "" Then Exit Sub
             ' The name is escaped once and reused in every statement below.
             Dim safeName As String = MySqlHelper.EscapeString(CStr(x))
             Dim SQL As String
