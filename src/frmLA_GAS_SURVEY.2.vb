@@ -83,7 +83,7 @@ Partial Public Class frmLA_GAS_SURVEY
         If NEW_RECORD Then
             Me.Text = "Atributos de la Nueva Estación"
             Clear_Form()
-            Me.Text = "Atributos: New"
+            Me.Text = "Atributos de la Nueva Estación"
             NEW_RECORD = True
             txtOUTL_ID.Text = ""
         Else
