@@ -153,23 +153,25 @@ Partial Public Class frmLA_GAS_SURVEY
 
 
     Private Sub txtTecladoMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim myText As TextBox = CType(sender, TextBox)
+        Dim myText As Control = CType(sender, Control)
         Dim myForm As New frmTeclado
         ' The keyboard opens with the current text. The numeric keypad opens empty.
         myForm.txtCodigo.Text = myText.Text()
         If myForm.ShowDialog() = DialogResult.OK Then
             myText.Text = myForm._Observaciones()
         End If
+        myForm.Dispose()
         myText.Focus()
     End Sub
 
     Private Sub txtTecladoNumericoMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
-        Dim myText As TextBox = CType(sender, TextBox)
+        Dim myText As Control = CType(sender, Control)
         Dim myForm As New frmTecladoNumerico1
         myForm.txtCodigo.Text = ""
         If myForm.ShowDialog() = DialogResult.OK Then
             myText.Text = myForm._Observaciones()
         End If
+        myForm.Dispose()
         myText.Focus()
     End Sub
 
