@@ -141,6 +141,7 @@ Partial Public Class frmLA_GAS_SURVEY
         Dim bm As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
         TabPage1.DrawToBitmap(bm, TabPage1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
         BackColor = Color.WhiteSmoke
     End Sub
 
@@ -218,7 +219,7 @@ Partial Public Class frmLA_GAS_SURVEY
             ' "#" and plain-name branches.
             comboBox_.SelectedIndex = 0
         ElseIf TypeOf cntl Is NumericUpDown Then
-            Dim textBox_ As TextBox = CType(cntl, TextBox)
+            Dim textBox_ As NumericUpDown = CType(cntl, NumericUpDown)
             If Strings.Left(textBox_.Tag, 1) = "#" Then
                 textBox_.Text = 0
                 ' MouseClick handlers are attached only before the first full Clear_Form pass
