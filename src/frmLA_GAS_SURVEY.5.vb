@@ -60,16 +60,17 @@ Partial Public Class frmLA_GAS_SURVEY
             ElseIf TypeOf (cntl) Is RadioButton Then
                 myRadioButton = cntl
                 If myRadioButton.Tag <> "" Then
-                    If myRadioButton.Tag.ToString.Substring(0, 1) <> "#" Then
-                        Return False
+                    Dim radioField As String = myRadioButton.Tag.ToString
+                    If radioField.Substring(0, 1) = "#" Then
+                        radioField = radioField.Substring(1)
                     End If
 
                     If myRadioButton.Checked = True Then
-                        Update_Str = Update_Str & myRadioButton.Tag & "=1" & ", "
-                        dr(myRadioButton.Tag) = 1
+                        Update_Str = Update_Str & radioField & "=1" & ", "
+                        dr(radioField) = 1
                     Else
-                        dr(myRadioButton.Tag) = 0
-                        Update_Str = Update_Str & myRadioButton.Tag & "=0" & ", "
+                        dr(radioField) = 0
+                        Update_Str = Update_Str & radioField & "=0" & ", "
                     End If
                 End If
             End If
@@ -165,10 +166,18 @@ Partial Public Class frmLA_GAS_SURVEY
                     For Each cntl In TabControl1.TabPages.Item(index).Controls
                         If TypeName(cntl) = "GroupBox" Then
                             For Each item In cntl.Controls
-                                setData(Update_Str, item)
+                                If setData(Update_Str, item) = False Then
+                                    BDParams.ExecParams("Delete from OUTL where OUTL_ID=@p0", myOUTL_ID)
+                                    Me.Cursor = Cursors.Default
+                                    Exit Sub
+                                End If
                             Next item
                         Else
-                            setData(Update_Str, cntl)
+                            If setData(Update_Str, cntl) = False Then
+                                BDParams.ExecParams("Delete from OUTL where OUTL_ID=@p0", myOUTL_ID)
+                                Me.Cursor = Cursors.Default
+                                Exit Sub
+                            End If
                         End If
                     Next
                     Update_Str = Update_Str.Substring(0, Update_Str.Length - 2)
@@ -178,6 +187,9 @@ Partial Public Class frmLA_GAS_SURVEY
                 Next index
             Catch Ex As Exception
                 MsgBox(Ex.Message)
+                BDParams.ExecParams("Delete from OUTL where OUTL_ID=@p0", myOUTL_ID)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             New_OUTL_ID = CInt(txtOUTL_ID.Text)
             NEW_RECORD = False
@@ -185,6 +197,9 @@ Partial Public Class frmLA_GAS_SURVEY
         Else  ''this is existing record
             If Save_Attributes_to_OUTL1(True, Now()) Then
                 MsgBox("Store attributes have been saved")
+            Else
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End If
         End If
 
