@@ -66,7 +66,7 @@ Public Class frmLabelPricing
             Else
                 ' For each outlet, takes its latest price before the bound; outlets with no such
                 ' price drop out, and duplicates collapse, highest first.
-                query = "Select distinct(P)  from (Select (select PRICE.price from  PRICE  where PRICE.outl_id= OUTL.OUTL_ID  and PRICE.PRODUCT_ID=" & cboProducto.SelectedValue & " and PRICE.DATE1<='" & AssembleDate(Date_Now) & "' order by PRICE.date1 desc limit 1) as P " & sql_2 & ") as o where o.P is not null order by o.P Desc"
+                query = "Select distinct(P)  from (Select (select PRICE.price from  PRICE  where PRICE.outl_id= OUTL.OUTL_ID  and PRICE.PRODUCT_ID=" & cboProducto.SelectedValue & " and PRICE.DATE1<'" & AssembleDate(Date_Now) & "' order by PRICE.date1 desc limit 1) as P " & sql_2 & ") as o where o.P is not null order by o.P Desc"
 
             End If
 
@@ -83,9 +83,8 @@ Public Class frmLabelPricing
             ' d1 is 2.4 and CInt gives rows 1, 4, 6 and 9.
             Dim d1 As Single = CSng((Rangos.Rows.Count) / 5)
 
-            ' Thresholds are held as whole numbers, while each outlet's price is compared as
-            ' Single.
-            Dim val1, val2, val3, val4 As Integer
+            ' Thresholds are held as Single, the same type each outlet's price is compared as.
+            Dim val1, val2, val3, val4 As Single
             ' With fewer than five distinct prices, all four thresholds equal the highest price,
             ' so every priced outlet gets the blue icon.
             If d1 < 1 Then
@@ -107,7 +106,8 @@ Public Class frmLabelPricing
             Dim dt_result_2 = BD.QueryView(query)
 
 
-            If Outlet_Overlay.Markers.Count > 0 Then Outlet_Overlay.Markers.Clear() : objects.Markers.Clear()
+            If Outlet_Overlay.Markers.Count > 0 Then Outlet_Overlay.Markers.Clear()
+            objects.Markers.Clear()
             Dim bmp_2 As Bitmap = Nothing
             Dim color_2 = Color.Red
 
