@@ -56,7 +56,7 @@ Public Class frmLayerSettings
         If My.Settings.DemogStacked = 1 Then
             RadioButton1.Checked = True
         Else
-            RadioButton3.Checked = True
+            RadioButton2.Checked = True
         End If
 
         If My.Settings.TrafficStacked = 1 Then
@@ -213,9 +213,9 @@ Public Class frmLayerSettings
 
     Private Sub RadioButton3_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton3.CheckedChanged
         If RadioButton3.Checked = True Then
-            My.Settings.DemogStacked = 1
+            My.Settings.TrafficStacked = 0
         Else
-            My.Settings.DemogStacked = 0
+            My.Settings.TrafficStacked = 1
         End If
     End Sub
 End Class
