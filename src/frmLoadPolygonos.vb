@@ -236,6 +236,7 @@ Public Class frmLoadPolygonos
             Lat = 0.0
             Lon = 0.0
             MyAreas = QueryView("select Lat, Lon, Area_NAME,AREAS.AREA_ID   from AREAS_COORDINATES inner join AREAS on (AREAS.AREA_ID=AREAS_COORDINATES.AREA_ID )  where AREAS_COORDINATES.Area_ID=" & AREA_ID & " order by AREAS.AREA_ID, SeqNum")
+            If MyAreas.Rows.Count = 0 Then Exit Sub
 
             'Get Area properties from Areas table
             DELETE_Area = QueryView("select AREA_ID,Color,Transparencia, Area_NAME from AREAS where Area_ID=" & AREA_ID & " order by AREAS.AREA_ID")
@@ -261,7 +262,7 @@ Public Class frmLoadPolygonos
             If _AppID = 1 Then 'Select from OUTL Table 
 
                 SELECT_OUTL = "Select OUTL_ID, OUTL_NAME, P1_VOL, P2_VOL , LONX_NUM, LATY_NUM From OUTL Where " &
-                        "LATY_NUM <= " & northeastLAT & "and  LATY_NUM >= " & southwestLAT & " And  LONX_NUM <= " & northeastLNG & "and  LONX_NUM >= " & southwestLNG
+                        "LATY_NUM <= " & northeastLAT.ToString(System.Globalization.CultureInfo.InvariantCulture) & "and  LATY_NUM >= " & southwestLAT.ToString(System.Globalization.CultureInfo.InvariantCulture) & " And  LONX_NUM <= " & northeastLNG.ToString(System.Globalization.CultureInfo.InvariantCulture) & "and  LONX_NUM >= " & southwestLNG.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
             ElseIf _AppID = 2 Then  'Select from VVSR_TAC left Join Outl_Tac Tables ----> Including DORVANEX Tactics
 
@@ -279,7 +280,7 @@ Public Class frmLoadPolygonos
                         " Where TACTIC_ID= " & Active_TACTIC_ID & "  and OUTL_TAC.TYPE_OF_OPERATION<5  )) As Tab1 " &
                         " On VVSR_TAC.OUTL_ID=Tab1.OUTL_ID " &
                         " WHERE (VVSR_TAC.Ref_Prod=1 or Ref_Prod=2)  and (VVSR_TAC.TYPE_OF_OPERATION<5) And (TACTIC_ID= " & Active_TACTIC_ID & ")" &
-                        " And  VVSR_TAC.LATY_NUM <= " & northeastLAT & "and  VVSR_TAC.LATY_NUM >= " & southwestLAT & " And  VVSR_TAC.LONX_NUM <= " & northeastLNG & "and  VVSR_TAC.LONX_NUM >= " & southwestLNG &
+                        " And  VVSR_TAC.LATY_NUM <= " & northeastLAT.ToString(System.Globalization.CultureInfo.InvariantCulture) & "and  VVSR_TAC.LATY_NUM >= " & southwestLAT.ToString(System.Globalization.CultureInfo.InvariantCulture) & " And  VVSR_TAC.LONX_NUM <= " & northeastLNG.ToString(System.Globalization.CultureInfo.InvariantCulture) & "and  VVSR_TAC.LONX_NUM >= " & southwestLNG.ToString(System.Globalization.CultureInfo.InvariantCulture) &
                         " Group by VVSR_TAC.OUTL_ID " &
                         " Order by ABS(DIFF) DESC, VVSR_TAC.OUTL_ID desc;"
             End If
@@ -304,7 +305,7 @@ Public Class frmLoadPolygonos
 
             'set polygon properties
             Polyg = New GMapPolygon(_myOutlList, "polygon")
-            Area_Color = NZ(DELETE_Area.Rows(0)("color"), 0)
+            Area_Color = NZ(DELETE_Area.Rows(0)("color"), "")
             Area_name = NZ(DELETE_Area.Rows(0)("Area_NAME"), "")
             Try
                 Area_Color = NZ(Area_Color, "").trim
@@ -335,7 +336,7 @@ Public Class frmLoadPolygonos
             Marker_AreaName = New GMarkerGoogle(New PointLatLng(Lat, Lon), GMarkerGoogleType.red_big_stop)
 
             With Marker_AreaName
-                .ToolTipText = MyAreas.Rows(0)("AREA_ID")
+                .ToolTipText = Area_name
                 .ToolTipMode = MarkerTooltipMode.Always
             End With
             objects.Markers.Add(Marker_AreaName)
@@ -375,7 +376,7 @@ Public Class frmLoadPolygonos
         If RadioButton1.Checked Then
             FillComboBox(cboAreas, QueryView("Select AREA_Id, Area_NAME  from AREAS where OUTL_ID <> 0   order by OUTL_ID "), True)
         Else
-            FillComboBox(cboAreas, QueryView("Select AREA_Id, Area_NAME from AREAS where OUTL_ID = 0  order by OUTL_ID"), True)
+            FillComboBox(cboAreas, QueryView("Select AREA_Id, Area_NAME from AREAS where OUTL_ID = 0 and SUBMARKET < 1  order by OUTL_ID"), True)
         End If
 
     End Sub
