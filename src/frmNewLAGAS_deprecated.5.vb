@@ -114,11 +114,11 @@ Partial Public Class frmNewLAGAS_deprecated
 
 
 
-        ' This runs after the product 4 block, so txtP4_VOL_MC is visible even when that block hid
-        ' it.
+        ' This runs after the product 4 block, so txtP4_VOL_MC is shown again only when product 4
+        ' is modeled.
         txtP1_VOL_MC.Visible = True
         txtP2_VOL_MC.Visible = True
-        txtP4_VOL_MC.Visible = True
+        If QueryView("Select modeled From PRODS Where REF_PROD=4").Rows(0)(0) <> False Then txtP4_VOL_MC.Visible = True
         lblVolMC.Visible = True
 
         Dim margins As New System.Drawing.Printing.Margins(10, 10, 10, 10)
@@ -158,8 +158,8 @@ Partial Public Class frmNewLAGAS_deprecated
             Me.Text = "Atributos: New"
             NEW_RECORD = True
             ' The next ID is max plus one, so a max of 1200 gives 1201. If OUTL is empty, max
-            ' returns NULL and the conversion throws.
-            txtOUTL_ID.Text = ((Convert.ToUInt32(QueryView("select max(outl_ID) from OUTL").Rows(0)(0)) + 1)).ToString  'ID automático
+            ' returns NULL, which counts as 0.
+            txtOUTL_ID.Text = ((Convert.ToUInt32(NZ(QueryView("select max(outl_ID) from OUTL").Rows(0)(0), 0)) + 1)).ToString  'ID automático
         Else   'Modify
             'ESTO DEBE SER CON BASE EL OUTLID  
             dt = QueryView("SELECT * from OUTL Where OUTL_ID= " & myOutlID & ";")
@@ -338,6 +338,7 @@ Partial Public Class frmNewLAGAS_deprecated
 
         ' Draw the bitmap on the PrintPageEventArgs Graphics.
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
 
 
         Me.BackColor = Color.WhiteSmoke
