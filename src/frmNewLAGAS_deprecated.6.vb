@@ -1,4 +1,5 @@
 Imports System.Drawing.Printing
+Imports System.Globalization
 Imports Syncfusion.Shared.Base
 
 Partial Public Class frmNewLAGAS_deprecated
@@ -31,7 +32,7 @@ Partial Public Class frmNewLAGAS_deprecated
                 LONX_NUM.Text = newLongitud
             End If
 
-            If BD.QueryView("select count(*) from OUTL where OUTL_ID=" & txtOUTL_ID.Text).Rows(0).Item(0) > 0 Then
+            If BD.QueryView("select count(*) from OUTL where OUTL_ID=" & CStr(Old_OuTL_ID)).Rows(0).Item(0) > 0 Then
                 MsgBox("Esta OUTL ID ya se encuentra en uso.")
                 Utilities.New_OUTL_ID = 0
                 Me.Cursor = Cursors.Default
@@ -39,15 +40,23 @@ Partial Public Class frmNewLAGAS_deprecated
             End If
 
             Dim myID As Integer = 0
-            If BD.QueryView("select count(*) from OUTL where ID=" & txtOUTL_ID.Text).Rows(0).Item(0) > 0 Then
+            If BD.QueryView("select count(*) from OUTL where ID=" & CStr(Old_OuTL_ID)).Rows(0).Item(0) > 0 Then
                 myID = Class1.NZ(BD.QueryView("select max(ID) from OUTL ").Rows(0).Item(0), 0) + 1
             Else
                 myID = CInt(txtOUTL_ID.Text)
             End If
-            BD.QueryInsert("Insert into OUTL(ID,OUTL_ID, laty_num, lonx_num) values(" & CStr(myID) & ",'" & txtOUTL_ID.Text & "'," _
-                           & LATY_NUM.Text & "," & LONX_NUM.Text & ")"
+            Dim latVal As Double
+            Dim lonVal As Double
+            If Not Double.TryParse(LATY_NUM.Text, NumberStyles.Float, CultureInfo.CurrentCulture, latVal) _
+               OrElse Not Double.TryParse(LONX_NUM.Text, NumberStyles.Float, CultureInfo.CurrentCulture, lonVal) Then
+                MsgBox("Las coordenadas deben ser numeros.")
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
+            BD.QueryInsert("Insert into OUTL(ID,OUTL_ID, laty_num, lonx_num) values(" & CStr(myID) & ",'" & CStr(Old_OuTL_ID) & "'," _
+                           & latVal.ToString("R", CultureInfo.InvariantCulture) & "," & lonVal.ToString("R", CultureInfo.InvariantCulture) & ")"
                            )
-            dt = BD.QueryView("select * from OUTL where OUTL_ID=" & txtOUTL_ID.Text)
+            dt = BD.QueryView("select * from OUTL where OUTL_ID=" & CStr(Old_OuTL_ID))
             dr = dt.Rows(0)
             myOutlID = dr.Item("OUTL_ID")
             Me.Cursor = Cursors.WaitCursor
@@ -66,7 +75,7 @@ Partial Public Class frmNewLAGAS_deprecated
                         End If
                     Next
                     sqlUpdate = sqlUpdate.Substring(0, sqlUpdate.Length - 2)
-                    sqlUpdate &= ", P2_BR_NAME=" & Chr(34) & UCase(cboGASBrand.Text) & Chr(34)
+                    sqlUpdate &= ", P2_BR_NAME=" & Chr(34) & UCase(cboGASBrand.Text).Replace("\", "\\").Replace(Chr(34), Chr(34) & Chr(34)) & Chr(34)
                     sqlUpdate &= ", PMT_POST_PAY=1,"
                     sqlUpdate &= " LAST_MODIFIED='" & Utilities.AssembleDateTime(Now) & "' "
 
@@ -76,6 +85,8 @@ Partial Public Class frmNewLAGAS_deprecated
                 Next i
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
             Utilities.New_OUTL_ID = CInt(txtOUTL_ID.Text)
             NEW_RECORD = False
@@ -153,6 +164,8 @@ Partial Public Class frmNewLAGAS_deprecated
                                 myTag = Microsoft.VisualBasic.Right(cc.Tag, Len(cc.Tag) - 1).ToString
                             ElseIf cc.Tag <> Nothing Then
                                 myTag = cc.Tag
+                            Else
+                                myTag = ""
                             End If
                             If myTag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                 Btn_CSTORE.SelectedIndex = i
@@ -164,6 +177,8 @@ Partial Public Class frmNewLAGAS_deprecated
                             myTag = Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                         ElseIf cntl.Tag <> Nothing Then
                             myTag = cntl.Tag
+                        Else
+                            myTag = ""
                         End If
                         If myTag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                             Btn_CSTORE.SelectedIndex = i
