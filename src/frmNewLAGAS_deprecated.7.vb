@@ -88,12 +88,16 @@ Partial Public Class frmNewLAGAS_deprecated
                                 ' column name and the text is written without quotes.
                                 If Strings.Left(cntl2.Tag, 1) = "#" Then
                                     sqlinsert += Strings.Right(cntl2.Tag, Len(cntl2.Tag) - 1) & ","
-                                    ' Throws FormatException on empty or non-numeric text. Both
-                                    ' the parse and the concatenation use the current culture's
-                                    ' decimal separator.
-                                    Dim newNum As Double = Double.Parse(cntl2.Text)
+                                    ' Empty text is stored as NULL; other non-numeric text throws
+                                    ' FormatException. The parse uses the current culture and the
+                                    ' value is written with an invariant decimal point.
+                                    If cntl2.Text.Trim() = "" Then
+                                        sqlvalues += "NULL,"
+                                    Else
+                                        Dim newNum As Double = Double.Parse(cntl2.Text)
 
-                                    sqlvalues += newNum & ","
+                                        sqlvalues += newNum.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+                                    End If
 
 
                                 Else
@@ -284,8 +288,8 @@ Partial Public Class frmNewLAGAS_deprecated
             ' Display message, title, and default value.
             value = InputBox(Prompt, Title, Defaultx, -1, -1)
 
-            ' InputBox returns an empty string on Cancel, and that name goes through the same
-            ' lookup and insert.
+            ' InputBox returns an empty string on Cancel, and then nothing is created.
+            If CStr(value) = "" Then Exit Sub
             Dim safeValue As String = MySqlHelper.EscapeString(CStr(value))
 
 
