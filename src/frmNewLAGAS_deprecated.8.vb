@@ -220,7 +220,8 @@ Partial Public Class frmNewLAGAS_deprecated
     End Sub
 
     Private Sub TS_btn_Find_OUTL_Click(sender As Object, e As EventArgs) Handles TS_btn_Find_OUTL.Click
-        If CInt(TS_OUTL_ID.Text) > 0 Then
+        Dim idBuscado As Integer
+        If Integer.TryParse(TS_OUTL_ID.Text, idBuscado) AndAlso idBuscado > 0 Then
             myOutlID = TS_OUTL_ID.Text
         Else
             Exit Sub
@@ -245,16 +246,18 @@ Partial Public Class frmNewLAGAS_deprecated
         ' Photo and street view windows that are already open are closed and reopened for the
         ' newly loaded outlet, placed beside this form.
         Dim Forms As FormCollection = Application.OpenForms
-        For i As Int16 = 0 To Forms.Count - 1
-            If Forms.Item(i).Name = "MyPhotos1" Then
-                Forms.Item(i).Close()
+        Dim Abiertos(Forms.Count - 1) As System.Windows.Forms.Form
+        CType(Forms, System.Collections.ICollection).CopyTo(Abiertos, 0)
+        For i As Int16 = 0 To Abiertos.Length - 1
+            If Abiertos(i).Name = "MyPhotos1" Then
+                Abiertos(i).Close()
                 Dim MyPhts As New MyPhotos1
                 MyPhts.iniID(myOutlID, myDORVANEXMap)
                 MyPhts.Show(Me)
                 MyPhts.Location = New Point(Me.Location.X + Me.Width + 2, Me.Location.Y)
                 MyPhts.Height = 704
-            ElseIf Forms.Item(i).Name = "StreetViewDORVANEX" Then
-                Forms.Item(i).Close()
+            ElseIf Abiertos(i).Name = "StreetViewDORVANEX" Then
+                Abiertos(i).Close()
                 Dim mySW As New frmStreetViewDORVANEX
                 mySW.ini_(Double.Parse(dr.Item("LATY_NUM")), Double.Parse(dr.Item("LONX_NUM")), myOutlID)
                 mySW.Width = Me.Width + 90
