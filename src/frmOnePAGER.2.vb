@@ -131,6 +131,13 @@ Partial Public Class frmOnePAGER
         End If
     End Sub
 
+    Private Sub Release_Logo_Image(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If Me.PictureBox2.Image IsNot Nothing Then
+            Me.PictureBox2.Image.Dispose()
+            Me.PictureBox2.Image = Nothing
+        End If
+    End Sub
+
     ''' <summary>
     ''' This goes only one level into GroupBoxes. It translates texts and attaches help to every
     ''' non-label control.
@@ -155,7 +162,7 @@ Partial Public Class frmOnePAGER
                         HelpProvider1.SetHelpString(des, Help_Str(k.BCGfield & k.Tag.ToString.Replace("#", "").Replace("$", "")))
                         HelpProvider1.SetShowHelp(des, True)
                     ElseIf TypeName(des) <> "Label" Then
-
+                        If des.Tag Is Nothing Then Continue For
                         HelpProvider1.SetHelpString(des, Help_Str(des.Tag.ToString.Replace("#", "").Replace("$", "")))
                         HelpProvider1.SetShowHelp(des, True)
 
