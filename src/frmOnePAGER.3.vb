@@ -39,6 +39,7 @@ Partial Public Class frmOnePAGER
         Dim b As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(b, Panel1.ClientRectangle)
         e.Graphics.DrawImage(b, 20, 20)
+        b.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
     Sub Fill_Form()
@@ -65,6 +66,7 @@ Partial Public Class frmOnePAGER
                         End If
                     End If
 
+                    If comboBCGa.Tag <> "" Then
                     Dim DataValueField = (Class1.NZ(dr(comboBCGa.Tag), 0))
                     Dim Dataval_num = (Class1.NZ(dr2(comboBCGa.Tag), 0))
 
@@ -82,6 +84,7 @@ Partial Public Class frmOnePAGER
                         ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = IIf(IsDBNull((dr(comboBCGa.Tag))), 0, (dr(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Color.Blue
+                    End If
                     End If
 
                 ElseIf TypeOf (ctl) Is ComboBox Then
