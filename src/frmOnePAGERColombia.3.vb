@@ -29,13 +29,14 @@ Partial Public Class frmOnePAGERColombia
         Me.PrintDocument1.DefaultPageSettings.Margins = pagemargins
         PrintDocument1.DefaultPageSettings.Landscape = False
 
-        ' Load goes on after the message, so the queries below run with the zero or negative id.
+        ' Load stops after the message, so no query runs with a zero or negative id.
         If myOutlID <= 0 Then
             If Estacion > 0 Then
                 myOutlID = Estacion
 
             Else
                 MsgBox("Store Id missing...")
+                Exit Sub
             End If
 
         End If
@@ -43,6 +44,8 @@ Partial Public Class frmOnePAGERColombia
         ' Set before the translation step, so Translated_Str receives the whole title including
         ' the id.
         Me.Text = "Atributos de la Estación - " & myOutlID
+
+        tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Utilities.Language & " = '',CODE_NAME," & Utilities.Language & "),LK_GRP_NAME from LK order by BASE_CODE")
 
         '-- See if it is a Tactic
         If IS_THIS_A_TACTIC Then
@@ -56,12 +59,19 @@ Partial Public Class frmOnePAGERColombia
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
             End If
 
+            dr = dt.Rows(0)
+            dr2 = dt2.Rows(0)
+            If formEmpty Then
+                Fill_Form_Empty()
+            Else
+                Fill_Form()
+            End If
+
         Else
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
         End If
 
 
-        tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Utilities.Language & " = '',CODE_NAME," & Utilities.Language & "),LK_GRP_NAME from LK order by BASE_CODE")
         ToolTip1.RemoveAll()
         ToolTip1.Active = True
         ' Only direct children of Panel1 are visited, so controls inside group boxes keep their
@@ -140,7 +150,7 @@ Partial Public Class frmOnePAGERColombia
         dr.Item("CNG_PRICE") = DBNull.Value
 
 
-        ' Set here as well because ROForm_Load assigns it only after setForm has run.
+        ' Set here as well so the table is assigned when this is called outside ROForm_Load.
         tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Utilities.Language & " = '',CODE_NAME," & Utilities.Language & "),LK_GRP_NAME from LK order by BASE_CODE")
 
 
