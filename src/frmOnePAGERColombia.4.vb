@@ -53,7 +53,6 @@ Partial Public Class frmOnePAGERColombia
                     End If
                 ElseIf TypeOf obj Is ComboBox Then
                     combo = obj
-                    combo.Items.Clear()
 
                     combo.SelectedIndex = NZ(dr2.Item(combo.Tag), 0)
                     If NZ(dr.Item(combo.Tag), 0) <> NZ(dr2.Item(combo.Tag), 0) Then
