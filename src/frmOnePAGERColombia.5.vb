@@ -283,6 +283,7 @@ Partial Public Class frmOnePAGERColombia
         Dim bmp As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bmp, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         BackColor = Color.WhiteSmoke
     End Sub
 
@@ -306,6 +307,7 @@ Partial Public Class frmOnePAGERColombia
         Panel1.DrawToBitmap(bmp, Panel1.ClientRectangle)
 
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         BackColor = Color.WhiteSmoke
     End Sub
 
