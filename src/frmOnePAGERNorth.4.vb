@@ -108,6 +108,10 @@ Partial Public Class frmOnePAGERNorth
             Case "English"
                 Select Case Nombre_Array
                     Case "TYPE_OF_OPERATION"
+                        Dim strArray1 = {"N/A", "OPT", "OPD", "Afiliada", "Otro", "Cerrada", "Em Const.", "Proyecto"}
+                        Dim strArray2 = {"CODO", "COCO", "DODO", "OTHER", "CLOSED", "U Const"}
+                        strArray = If(Version1 > 1, strArray1, strArray2)
+                    Case "TYPE_LOCATION"
                         Dim strArray1 = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                         strArray = strArray1
                     Case "DSL_ACCESS_RATE"
@@ -126,7 +130,7 @@ Partial Public Class frmOnePAGERNorth
                     Case "HYPERMARKET_TYPE"
                         Dim strArray1 = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
                         strArray = strArray1
-                    Case "TYPE_LOCATION"
+                    Case "SITE_LOCATION"
                         Dim strArray1 = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                         strArray = strArray1
                     Case "CST_INSIDE_APPEARANCE"
@@ -234,10 +238,11 @@ Partial Public Class frmOnePAGERNorth
         Me.BackColor = Color.White
         ' Only the tab page's client area is captured, at its current on-screen size, and drawn 20
         ' units in from the page's top-left corner.
-        Dim bmpToPrint As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
-        TabPage1.DrawToBitmap(bmpToPrint, TabPage1.ClientRectangle)
-        ' HasMorePages is never set, so the job is always one page.
-        e.Graphics.DrawImage(bmpToPrint, 20, 20)
+        Using bmpToPrint As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
+            TabPage1.DrawToBitmap(bmpToPrint, TabPage1.ClientRectangle)
+            ' HasMorePages is never set, so the job is always one page.
+            e.Graphics.DrawImage(bmpToPrint, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
