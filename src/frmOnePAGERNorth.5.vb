@@ -17,6 +17,7 @@ Partial Public Class frmOnePAGERNorth
         End If
         Cursor = Cursors.WaitCursor
         If NEW_RECORD Then
+            txtOUTL_ID.Text = x.ToString
             ' Coordinates captured for a new station replace the typed ones only when both are
             ' nonzero. Otherwise the text boxes keep whatever the user entered.
             If newLatitud <> 0 And newLongitud <> 0 Then
@@ -75,6 +76,8 @@ Partial Public Class frmOnePAGERNorth
                     Next
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    Cursor = Cursors.Default
+                    Exit Sub
                 End Try
                 Utilities.New_OUTL_ID = txtOUTL_ID.Text
                 NEW_RECORD = False
@@ -256,6 +259,8 @@ Partial Public Class frmOnePAGERNorth
                             Else
                                 If objChild.Tag <> Nothing Then
                                     NewField = objChild.Tag
+                                Else
+                                    NewField = ""
                                 End If
                             End If
                             ' The search does not stop at a match, so if several controls share a
@@ -272,6 +277,8 @@ Partial Public Class frmOnePAGERNorth
                         Else
                             If cntl.Tag <> Nothing Then
                                 NewField = cntl.Tag
+                            Else
+                                NewField = ""
                             End If
                         End If
                         If NewField = DataGridView1(1, e.RowIndex).Value.ToString Then
