@@ -1,3 +1,4 @@
+Imports System.Globalization
 Imports Newtonsoft.Json
 Imports Newtonsoft.Json.Linq
 Imports Syncfusion.Grouping
@@ -48,7 +49,7 @@ Partial Public Class frmOnePAGERNorth
 
                             If Strings.Left(elemento_en_el_Pax.Tag, 1) = "#" Then
                                 sql = sql & Strings.Right(elemento_en_el_Pax.Tag, Len(elemento_en_el_Pax.Tag) - 1) & ","
-                                txtParam = txtParam & Double.Parse(elemento_en_el_Pax.Text) & ","
+                                txtParam = txtParam & SqlNumber(elemento_en_el_Pax.Text) & ","
                             Else
                                 sql = sql & elemento_en_el_Pax.Tag & ","
                                 txtParam = txtParam & "'" & SqlText(elemento_en_el_Pax.Text) & "',"
@@ -98,7 +99,7 @@ Partial Public Class frmOnePAGERNorth
                     If cntl.Tag.ToString.Length > 0 Then
                         If Strings.Left(cntl.Tag, 1) = "#" Then
                             sql = sql & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
-                            txtParam = txtParam & Double.Parse(cntl.Text) & ","
+                            txtParam = txtParam & SqlNumber(cntl.Text) & ","
                         Else
                             sql = sql & cntl.Tag & ","
                             txtParam = txtParam & "'" & SqlText(cntl.Text) & "',"
@@ -144,6 +145,7 @@ Partial Public Class frmOnePAGERNorth
             Dim TTL_Text = "Create a New Template"
             Dim DEF_Text = "NewName"
             Dim tmpTTL = InputBox(MSG_Text, TTL_Text, DEF_Text)
+            If String.IsNullOrWhiteSpace(tmpTTL) Then Exit Sub
             Dim safeTTL As String = SqlText(tmpTTL)
             If BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & safeTTL & "'").Rows.Count > 0 Then
                 If MessageBox.Show(Me, "Template Exist.  Do you want to replace it?  ", "Creating...", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
@@ -208,7 +210,7 @@ Partial Public Class frmOnePAGERNorth
                         ElseIf TypeOf elemento_en_el_Pax Is TextBox Then
                             If Strings.Left(elemento_en_el_Pax.Tag, 1) = "#" Then
                                 sql = sql & Strings.Right(elemento_en_el_Pax.Tag, Len(elemento_en_el_Pax.Tag) - 1) & ","
-                                txtParam = txtParam & Double.Parse(elemento_en_el_Pax.Text) & ","
+                                txtParam = txtParam & SqlNumber(elemento_en_el_Pax.Text) & ","
                             Else
                                 sql = sql & elemento_en_el_Pax.Tag & ","
                                 txtParam = txtParam & "'" & SqlText(elemento_en_el_Pax.Text) & "',"
@@ -253,7 +255,7 @@ Partial Public Class frmOnePAGERNorth
                 ElseIf TypeOf cntl Is TextBox Then
                     If Strings.Left(cntl.Tag, 1) = "#" Then
                         sql = sql & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
-                        txtParam = txtParam & Double.Parse(cntl.Text) & ","
+                        txtParam = txtParam & SqlNumber(cntl.Text) & ","
                     Else
                         sql = sql & cntl.Tag & ","
                         txtParam = txtParam & "'" & SqlText(cntl.Text) & "',"
@@ -290,5 +292,10 @@ Partial Public Class frmOnePAGERNorth
     Private Function SqlText(value As String) As String
         If value Is Nothing Then Return value
         Return value.Replace("\", "\\").Replace("'", "\'").Replace("""", "\""")
+    End Function
+
+    Private Function SqlNumber(value As String) As String
+        If String.IsNullOrWhiteSpace(value) Then Return "NULL"
+        Return Double.Parse(value).ToString(CultureInfo.InvariantCulture)
     End Function
 End Class
