@@ -60,7 +60,7 @@ Partial Public Class frmOnePAGERPrint1
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
 
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
+                        If Not IsDBNull(s0) Then ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
 
                         '---------------------
 
@@ -145,7 +145,7 @@ Partial Public Class frmOnePAGERPrint1
                                 End If
 
                                 If NZ(dr(radioDORVANEX.BCGfield), 0) <> NZ(dr2(radioDORVANEX.BCGfield), 0) Then
-                                    ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2(radioDORVANEX.Tag), "0"))
+                                    ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2(radioDORVANEX.BCGfield), "0"))
                                     radioDORVANEX.ForeColor = Color.Chocolate
                                 End If
                             End If
