@@ -80,7 +80,7 @@ Partial Public Class frmOnePAGER_JP
                                     End If
                                 End If
 
-                                Me.comboBCGa.SelectedValue = dr(Me.comboBCGa.Tag)
+                                Me.comboBCGa.SelectedValue = IIf(IsDBNull(dr(Me.comboBCGa.Tag)), 0, dr(Me.comboBCGa.Tag))
 
                                 ' Colour is reset before the comparison, so a refill clears an
                                 ' earlier highlight. Tooltips are only ever set here, never
@@ -101,7 +101,7 @@ Partial Public Class frmOnePAGER_JP
                                         ToolTip1.SetToolTip(Me.comboBCGa, comboBCGa.Text)
 
                                     End If
-                                    ToolTip1.SetToolTip(Me.comboBCGa, comboBCGa.Text)
+                                    If Not IsDBNull(dr2(comboBCGa.Tag)) Then ToolTip1.SetToolTip(Me.comboBCGa, comboBCGa.Text)
 
                                     ' Restores dr's value as the shown selection, with a null
                                     ' shown as 0.
@@ -120,7 +120,7 @@ Partial Public Class frmOnePAGER_JP
                             combo.ForeColor = Color.Black
 
                             If NZ(dr(combo.Tag), "") <> NZ(dr2(combo.Tag), "") Then
-                                ToolTip1.SetToolTip(combo, combo.Text)
+                                ToolTip1.SetToolTip(combo, NZ(dr2(combo.Tag), ""))
                                 combo.ForeColor = System.Drawing.Color.Chocolate
 
                             End If
