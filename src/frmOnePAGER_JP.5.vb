@@ -39,10 +39,11 @@ Partial Public Class frmOnePAGER_JP
 
         ' The page is a bitmap of whatever Panel1 shows at this moment, drawn 20 units in from the
         ' page's top-left corner.
-        Dim bmp As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
-        Panel1.DrawToBitmap(bmp, Panel1.ClientRectangle)
+        Using bmp As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
+            Panel1.DrawToBitmap(bmp, Panel1.ClientRectangle)
 
-        e.Graphics.DrawImage(bmp, 20, 20)
+            e.Graphics.DrawImage(bmp, 20, 20)
+        End Using
 
         Me.BackColor = Color.WhiteSmoke
 
