@@ -45,12 +45,14 @@ Partial Public Class frmOnePAGERprint2
         PrintDocument1.DefaultPageSettings.Landscape = False
 
         ' An ID passed through iniID takes precedence over Estacion. If neither is positive, the
-        ' message is shown but loading continues with that ID.
+        ' message is shown and the form is closed.
         If myOutlID <= 0 Then
             If Estacion > 0 Then
                 myOutlID = Estacion
             Else
                 MsgBox("Store Id missing...")
+                Me.Close()
+                Exit Sub
             End If
         End If
 
