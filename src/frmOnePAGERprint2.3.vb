@@ -40,7 +40,7 @@ Partial Public Class frmOnePAGERprint2
                     End If
 
 
-                    If Class1.NZ(dr(comboBCGa.Tag), 0) = Class1.NZ(dr2(comboBCGa.Tag), 0) Then
+                    If comboBCGa.Tag = "" OrElse Class1.NZ(dr(comboBCGa.Tag), 0) = Class1.NZ(dr2(comboBCGa.Tag), 0) Then
 
                     Else
                         ''DISPLAY THE ORIGINAL NOT FILTERABLE VALUE
@@ -53,7 +53,7 @@ Partial Public Class frmOnePAGERprint2
 
                         End If
 
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
+                        ToolTip1.SetToolTip(comboBCGa, IIf(IsDBNull(dr2(comboBCGa.Tag)), "NULL", comboBCGa.Text))
 
 
                         comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
