@@ -56,7 +56,7 @@ Partial Public Class frmOnePAGERprint2
                                     End If
 
                                     If Class1.NZ(dr(radioDORVANEX.BCGfield), 0) <> Class1.NZ(dr2(radioDORVANEX.BCGfield), 0) Then
-                                        ToolTip1.SetToolTip(radioDORVANEX, Class1.NZ(dr2(radioDORVANEX.Tag), "0"))
+                                        ToolTip1.SetToolTip(radioDORVANEX, Class1.NZ(dr2(radioDORVANEX.BCGfield), "0"))
                                         radioDORVANEX.ForeColor = Color.Chocolate
 
                                     End If
@@ -152,6 +152,7 @@ Partial Public Class frmOnePAGERprint2
 
         ' Add the bitmap to the clipboard
         Clipboard.SetDataObject(controlBitmap, True)
+        controlBitmap.Dispose()
     End Sub
 
     Private Sub PrintAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintAllToolStripMenuItem.Click
@@ -171,8 +172,8 @@ Partial Public Class frmOnePAGERprint2
         Dim queChart As String = "Select OUTL_ID From OUTL"
         Dim dtOutl As DataTable = BD.queryDataTable(queChart)
         If dtOutl.Rows.Count > 0 Then
-            ' Reads rows 0 to 3, so OUTL must return at least four rows.
-            For i As Integer = 0 To 3
+            ' Reads rows 0 to 3, or fewer when OUTL returns fewer rows.
+            For i As Integer = 0 To Math.Min(3, dtOutl.Rows.Count - 1)
                 dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & dtOutl.Rows(i).Item(0))
                 ' dt2 refers to the same table as dt, so dr2 is the same row as dr. The zeroed
                 ' fields below therefore show no differences.
@@ -279,6 +280,7 @@ Partial Public Class frmOnePAGERprint2
         Panel1.DrawToBitmap(objBitmap, Panel1.ClientRectangle)
 
         e.Graphics.DrawImage(objBitmap, 20, 20)
+        objBitmap.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
