@@ -55,12 +55,13 @@ Partial Public Class frmOnePAGERprintDortavex
         Next
         Me.Text = Translated_Str(Me.Text)
 
-        ' A missing id only warns, and loading continues with it.
+        ' A missing id warns and stops loading.
         If (myOutlID <= 0) Then
             MsgBox("Store Id missing...")
+            Exit Sub
         End If
 
-        Me.Text = "Atributos de la Estación - " & myOutlID
+        Me.Text = Translated_Str("Atributos de la Estación") & " - " & myOutlID
         If IS_THIS_A_TACTIC = True Then
             dt = BD.queryDataTable("SELECT * from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
             ' With TAC_TYPE 2 both tables hold the tactic row; otherwise dt2 holds the station's
@@ -79,14 +80,16 @@ Partial Public Class frmOnePAGERprintDortavex
         ToolTip1.Active = True
 
 
-        ' This reload sets dt and dt2 to the OUTL record whichever branch ran above, so Fill_Form
-        ' shows that record.
-        dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
-        dt2 = dt
+        ' Outside tactic mode dt and dt2 are reloaded from the OUTL record; in tactic mode they keep
+        ' the rows loaded above, and only then is Fill_Form called here.
+        If IS_THIS_A_TACTIC = False Then
+            dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
+            dt2 = dt
+        End If
         dr = dt.Rows(0)
         dr2 = dt2.Rows(0)
         tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Language & " = '',CODE_NAME," & Language & "),LK_GRP_NAME from LK order by BASE_CODE")
-        Fill_Form()
+        If IS_THIS_A_TACTIC = True Then Fill_Form()
     End Sub
 
     ''' <summary>
