@@ -40,7 +40,6 @@ Partial Public Class frmOnePAGERprintDortavex
                             comboBCGa.SelectedValue = dr2(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
 
                         comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                         comboBCGa.ForeColor = Color.Chocolate
@@ -83,7 +82,7 @@ Partial Public Class frmOnePAGERprintDortavex
                         End If
                     Else
                         ctl.Text = NZ(dr(ctl.Tag), "")
-                        If NZ(dr(ctl.Tag), 0) <> NZ(dr2(ctl.Tag), 0) Then
+                        If CStr(NZ(dr(ctl.Tag), 0)) <> CStr(NZ(dr2(ctl.Tag), 0)) Then
                             ToolTip1.SetToolTip(ctl, NZ(dr2(ctl.Tag), ""))
                             ctl.ForeColor = Color.Chocolate
                         End If
