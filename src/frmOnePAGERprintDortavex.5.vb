@@ -39,7 +39,8 @@ Partial Public Class frmOnePAGERprintDortavex
                 Select Case Nombre_Array
                     Case "TYPE_OF_OPERATION"
                         Dim LL As String() = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
-                        Lista_Campo = LL
+                        Dim LL1 As String() = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const."}
+                        Lista_Campo = LL1
                     Case "DSL_ACCESS_RATE"
                         Dim LL As String() = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                         Lista_Campo = LL
@@ -60,15 +61,33 @@ Partial Public Class frmOnePAGERprintDortavex
                         Dim LL As String() = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                         Lista_Campo = LL
 
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
                         Dim LL1 As String() = {"None", "Total", "Partial"}
+                        Lista_Campo = LL1
+                    Case "NEAR_FAR_CORNER"
                         Dim LL2 As String() = {"None", "NEAR", "FAR"}
+                        Lista_Campo = LL2
+                    Case "FORECOURT_LAYOUT"
                         Dim LL3 As String() = {"None", "Paralelo", "Four Square", "SG Fila Unica", "SG Multiplas Filas", "Outros"}
+                        Lista_Campo = LL3
+                    Case "PAYMENT_LOCATION"
                         Dim LL4 As String() = {"None", "Pump Island", "Sales Office"}
+                        Lista_Campo = LL4
+                    Case "LOTFRONT", "LOTDEPTH"
                         Dim LL5 As String() = {"None", "20M or Less", "21-30M", "31-40M", "41-60M", "61-100M", "More than 100M"}
+                        Lista_Campo = LL5
+                    Case "CST_SELLING_AREA"
                         Dim LL6 As String() = {"None", "Less than 40", "40-80", "81-120M", "121-160", "More than 160"}
+                        Lista_Campo = LL6
+                    Case "CST_STORE_TYPE"
                         Dim LL7 As String() = {"None", "C. Store", "Snack Shop", "Stand-Alone"}
+                        Lista_Campo = LL7
+                    Case "CST_GONDOLAS_SIZE"
                         Dim LL8 As String() = {"None", "Small", "Medium", "Large"}
+                        Lista_Campo = LL8
+                    Case "WSH_FAC_TYPE"
                         Dim LL9 As String() = {"None", "Manual", "Automatic"}
+                        Lista_Campo = LL9
                 End Select
             Case "Spanish"
                 ' The Spanish rating scale is replaced before the field lookup, so every Spanish
@@ -200,6 +219,36 @@ Partial Public Class frmOnePAGERprintDortavex
                 Dim LL11 As String() = {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
                 Dim LL12 As String() = {" ", "Pequeno", "Medio", "Grande"}
                 Dim LL13 As String() = {"Nenhum", "Manual", "Automatica"}
+                Select Case Nombre_Array
+                    Case "TYPE_LOCATION"
+                        Lista_Campo = LL
+                    Case "HYPERMARKET_TYPE"
+                        Lista_Campo = LL1
+                    Case "SITE_LOCATION"
+                        Lista_Campo = LL2
+                    Case "TYPE_OF_OPERATION"
+                        Lista_Campo = LL3
+                    Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                        Lista_Campo = LL4
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                        Lista_Campo = LL5
+                    Case "NEAR_FAR_CORNER"
+                        Lista_Campo = LL6
+                    Case "FORECOURT_LAYOUT"
+                        Lista_Campo = LL7
+                    Case "PAYMENT_LOCATION"
+                        Lista_Campo = LL8
+                    Case "LOTFRONT", "LOTDEPTH"
+                        Lista_Campo = LL9
+                    Case "CST_SELLING_AREA"
+                        Lista_Campo = LL10
+                    Case "CST_STORE_TYPE"
+                        Lista_Campo = LL11
+                    Case "CST_GONDOLAS_SIZE"
+                        Lista_Campo = LL12
+                    Case "WSH_FAC_TYPE"
+                        Lista_Campo = LL13
+                End Select
         End Select
         Return Lista_Campo
     End Function
