@@ -212,7 +212,7 @@ Partial Public Class frmOnePAGERprintDortavex
 
         If tmpOUTL_ID.Rows.Count > 0 Then
             ' Only the first four OUTL rows are printed here.
-            For i As Integer = 0 To 3
+            For i As Integer = 0 To Math.Min(3, tmpOUTL_ID.Rows.Count - 1)
                 dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & tmpOUTL_ID.Rows(i)(0))
                 ' dt2 is the same table, so dr2 is the same row as dr: nothing is highlighted, and
                 ' the zeroing below shows in both.
@@ -333,6 +333,7 @@ Partial Public Class frmOnePAGERprintDortavex
         ' Drawn 20 units in from the page corner, in hundredths of an inch, independent of the
         ' page margins.
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
 
         Me.BackColor = Color.WhiteSmoke
 
