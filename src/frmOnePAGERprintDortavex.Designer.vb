@@ -2964,7 +2964,7 @@ Partial Class frmOnePAGERprintDortavex
         Me.TextBox59.Name = "TextBox59"
         Me.TextBox59.Size = New System.Drawing.Size(31, 20)
         Me.TextBox59.TabIndex = 562
-        Me.TextBox59.Tag = "#CST_PRICE_3"
+        Me.TextBox59.Tag = "#CST_MERCH_RATE"
         Me.TextBox59.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'GroupBox4
@@ -3033,7 +3033,7 @@ Partial Class frmOnePAGERprintDortavex
         Me.CheckBox48.Name = "CheckBox48"
         Me.CheckBox48.Size = New System.Drawing.Size(131, 20)
         Me.CheckBox48.TabIndex = 547
-        Me.CheckBox48.Tag = "SERV_ATM"
+        Me.CheckBox48.Tag = "SERV_HOTEL"
         Me.CheckBox48.Text = "Hotel"
         Me.CheckBox48.UseVisualStyleBackColor = False
         '
@@ -3045,7 +3045,7 @@ Partial Class frmOnePAGERprintDortavex
         Me.CheckBox43.Name = "CheckBox43"
         Me.CheckBox43.Size = New System.Drawing.Size(131, 20)
         Me.CheckBox43.TabIndex = 545
-        Me.CheckBox43.Tag = "SERV_ATM"
+        Me.CheckBox43.Tag = "SERV_PARQUEO_MULAS"
         Me.CheckBox43.Text = "Parqueo Caminhao"
         Me.CheckBox43.UseVisualStyleBackColor = False
         '
