@@ -82,12 +82,14 @@ Partial Public Class frmOnePageNicaragua20
 
 
         ' An ID from iniID takes precedence over Estacion. If both are zero or less, a message is
-        ' shown and loading continues with that ID.
+        ' shown and the form is closed.
         If myOutlID <= 0 Then
             If Estacion > 0 Then
                 myOutlID = Estacion
             Else
                 MsgBox("Store Id missing...")
+                Me.Close()
+                Exit Sub
             End If
 
         End If
