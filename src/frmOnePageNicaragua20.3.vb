@@ -54,14 +54,12 @@ Partial Public Class frmOnePageNicaragua20
                             comboBCGa.SelectedValue = dr2(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                         comboBCGa.ForeColor = Color.Chocolate
                     End If
 
                 ElseIf TypeOf (ctrl) Is ComboBox Then
                     combo = CType(ctrl, ComboBox)
-                    combo.Items.Clear()
                     ' The same trick by index: select dr2's index, read Text for the tooltip, then
                     ' restore dr's index.
                     combo.SelectedIndex = NZ(dr2(combo.Tag), 0)
