@@ -41,7 +41,7 @@ Partial Public Class frmOnePageNicaragua20
                                         radioDORVANEX.Checked = False
                                     End If
                                     If NZ(dr(radioDORVANEX.BCGfield), 0) <> NZ(dr2(radioDORVANEX.BCGfield), 0) Then
-                                        ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2(radioDORVANEX.Tag), "0"))
+                                        ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2(radioDORVANEX.BCGfield), "0"))
                                         radioDORVANEX.ForeColor = Color.Chocolate
                                     End If
                                 End If
@@ -253,6 +253,7 @@ Partial Public Class frmOnePageNicaragua20
         Dim newBmp As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(newBmp, Panel1.ClientRectangle)
         e.Graphics.DrawImage(newBmp, 20, 20)
+        newBmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
@@ -275,6 +276,7 @@ Partial Public Class frmOnePageNicaragua20
         Dim newBmp As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(newBmp, Panel1.ClientRectangle)
         e.Graphics.DrawImage(newBmp, 20, 20)
+        newBmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
