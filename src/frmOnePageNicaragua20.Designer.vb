@@ -2706,7 +2706,7 @@ Partial Class frmOnePageNicaragua20
         Me.RadioButtonDORVANEX8.Size = New System.Drawing.Size(52, 17)
         Me.RadioButtonDORVANEX8.TabIndex = 484
         Me.RadioButtonDORVANEX8.TabStop = True
-        Me.RadioButtonDORVANEX8.Tag = "5"
+        Me.RadioButtonDORVANEX8.Tag = "6"
         Me.RadioButtonDORVANEX8.Text = "> 200"
         Me.RadioButtonDORVANEX8.UseVisualStyleBackColor = True
         '
