@@ -29,26 +29,40 @@ Partial Public Class frmOnePagePeru
         PrintDocument1.DefaultPageSettings.Margins = marg
         PrintDocument1.DefaultPageSettings.Landscape = False
         If myOutlID <= 0 Then
-            ' The message does not stop the load, so the queries below still run with an id of
-            ' zero or less.
+            ' Without a default station the message is shown and the load stops before any query
+            ' runs.
             If Estacion > 0 Then
                 myOutlID = Estacion
             Else
                 MsgBox("Store Id missing...")
+                Exit Sub
             End If
         End If
         Me.Text = "Atributos de la Estación - " & myOutlID
+        ToolTip1.RemoveAll()
+        ToolTip1.Active = True
         '' must ad a point to ckeck form data to fill with value from OUT_tac or OUTL
         '' if  a tactic data
         If IS_THIS_A_TACTIC Then '' then heck in outl_tac if data exist and if so then take it otherwise  out
             dt = BD.queryDataTable("SELECT * from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
             Dim type = BD.QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
-            ' Rows(0) throws when OUTL_TAC has no row for this store and tactic. Only type 2 takes
-            ' the row from OUTL_TAC; any other type reads the base OUTL row.
-            If type.Rows(0)(0) = 2 Then 'this tac type equal 2 so tac is completed 
+            ' When OUTL_TAC has no row for this store and tactic the base OUTL row is read. Only
+            ' type 2 takes the row from OUTL_TAC; any other type reads the base OUTL row.
+            If type.Rows.Count > 0 AndAlso type.Rows(0)(0) = 2 Then 'this tac type equal 2 so tac is completed 
                 dt2 = dt
             Else '' tac still active so take form base table outl and fill the form
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
+            End If
+            dr2 = dt2.Rows(0)
+            If dt.Rows.Count > 0 Then
+                dr = dt.Rows(0)
+            Else
+                dr = dr2
+            End If
+            If formEmpty Then
+                Fill_Form_Empty()
+            Else
+                Fill_Form()
             End If
         Else
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
@@ -59,8 +73,6 @@ Partial Public Class frmOnePagePeru
 
 
         Dim ctl As Object
-        ToolTip1.RemoveAll()
-        ToolTip1.Active = True
 
         ' Only direct children of Panel1 are walked, so controls inside group boxes are not
         ' translated.
