@@ -41,7 +41,6 @@ Partial Public Class frmOnePagePeru
                             comboBCGa.SelectedValue = dr2.Item(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
 
                         comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)) = True, 0, dr.Item(comboBCGa.Tag))
 
@@ -52,7 +51,6 @@ Partial Public Class frmOnePagePeru
                 ElseIf TypeOf obj1 Is ComboBox Then
                     combo = obj1
 
-                    combo.Items.Clear()
                     combo.SelectedIndex = NZ(dr2.Item(combo.Tag), 0)
                     Dim Old = NZ(dr.Item(combo.Tag), 0)
                     Dim DORVANEX = NZ(dr2.Item(combo.Tag), 0)
@@ -106,7 +104,7 @@ Partial Public Class frmOnePagePeru
                                 Dim Old = NZ(dr.Item(radioDORVANEX.BCGfield), 0)
                                 Dim DORVANEX = NZ(dr2.Item(radioDORVANEX.BCGfield), 0)
                                 If Old <> DORVANEX Then
-                                    ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2.Item(radioDORVANEX.Tag), "0"))
+                                    ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2.Item(radioDORVANEX.BCGfield), "0"))
                                     radioDORVANEX.ForeColor = Color.Chocolate
                                 End If
                             End If
