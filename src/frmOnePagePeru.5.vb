@@ -42,7 +42,7 @@ Partial Public Class frmOnePagePeru
                                     End If
 
                                     If NZ(dr(radioDORVANEX.BCGfield), 0) <> NZ(dr2(radioDORVANEX.BCGfield), 0) Then
-                                        ToolTip1.SetToolTip(radioDORVANEX, CStr(NZ(dr2(radioDORVANEX.Tag), "0")))
+                                        ToolTip1.SetToolTip(radioDORVANEX, CStr(NZ(dr2(radioDORVANEX.BCGfield), "0")))
                                         radioDORVANEX.ForeColor = Color.Chocolate
                                     End If
                                 End If
@@ -283,6 +283,7 @@ Partial Public Class frmOnePagePeru
         Panel1.DrawToBitmap(img, Panel1.ClientRectangle)
 
         e.Graphics.DrawImage(img, 20, 20)
+        img.Dispose()
         Me.BackColor = Color.WhiteSmoke
 
     End Sub
@@ -307,6 +308,7 @@ Partial Public Class frmOnePagePeru
         Panel1.DrawToBitmap(img, Panel1.ClientRectangle)
 
         e.Graphics.DrawImage(img, 20, 20)
+        img.Dispose()
         Me.BackColor = Color.WhiteSmoke
 
     End Sub
