@@ -168,10 +168,10 @@ Public Class FrmOutletsControl_deprecated
                         area_list.Add(New PointLatLng(Double.Parse(dt.Rows(i)(0).ToString), Double.Parse(dt.Rows(i)(1).ToString)))
                         AddPoint_for_Polygon(New PointLatLng(Double.Parse(dt.Rows(i)(0).ToString), Double.Parse(dt.Rows(i)(1).ToString)))
                     Next
+                    If dt.Rows.Count = 0 Then Continue For
                     Dim polygon As New GMap.NET.WindowsForms.GMapPolygon(area_list, "polygon")
                     polygon.Fill = New SolidBrush(Color.FromArgb(50, Color.Red))
-                    ' Name and Tag come from the last row. An area with no coordinate rows makes
-                    ' the index -1 and throws.
+                    ' Name and Tag come from the last row.
                     polygon.Name = dt.Rows(dt.Rows.Count - 1)(2).ToString
 
                     polygon.Stroke = New Pen(Color.Red, 1)
@@ -195,6 +195,7 @@ Public Class FrmOutletsControl_deprecated
                 For i As Integer = 0 To dt.Rows.Count - 1
                     area_list.Add(New PointLatLng(Double.Parse(dt.Rows(i)(0).ToString), Double.Parse(dt.Rows(i)(1).ToString)))
                 Next
+                If dt.Rows.Count = 0 Then Continue For
                 Dim polygon As New GMap.NET.WindowsForms.GMapPolygon(area_list, "polygon")
                 Try
 
@@ -211,7 +212,7 @@ Public Class FrmOutletsControl_deprecated
 
                 polygon.Name = dt.Rows(dt.Rows.Count - 1)(2).ToString
                 polygon.Stroke = New Pen(Color.Black, 5)
-                polygon.Fill = New SolidBrush(Color.FromArgb(40, Color.Red))
+                polygon.Fill = New SolidBrush(Color.FromArgb(40, CType(polygon.Fill, SolidBrush).Color))
                 polygon.Tag = dt.Rows(dt.Rows.Count - 1)(2).ToString
                 polygons.Polygons.Add(polygon)
             Next 'idx
