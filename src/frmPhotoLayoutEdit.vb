@@ -14,9 +14,9 @@ Public Class frmPhotoLayoutEdit
     Dim itemSet As Integer = 0
     Dim GetAllPosition As Boolean = False
     ''' <summary>
-    ''' New row IDs come from this counter, seeded once from the table's highest ID when the form is
-    ''' created and raised by one per insert in Save. An empty table gives 0, so the first insert
-    ''' uses 1.
+    ''' New row IDs come from this counter, seeded from the table's highest ID when the form is
+    ''' created. Save reads the highest ID again before each insert and uses one more than the
+    ''' larger of the two. An empty table gives 0, so the first insert uses 1.
     ''' </summary>
     Dim id As Integer = NZ(BD.QueryView("select max(ID) from FORM_PHOTO_LAYOUT").Rows(0).Item(0), 0)
     Dim m_Angle As Integer = 0
@@ -106,7 +106,7 @@ Public Class frmPhotoLayoutEdit
 
             ' Arms a one-shot capture: the next click on the picture writes its position into this
             ' row.
-            If DataGridView1.Columns(e.ColumnIndex).Name = "GetPosition" Then
+            If DataGridView1.Columns(e.ColumnIndex).Name = "GetPosition" AndAlso e.RowIndex >= 0 Then
                 GetsinglePosition = True
                 GetsinglePositionID = e.RowIndex
             End If
@@ -180,7 +180,7 @@ Public Class frmPhotoLayoutEdit
             ' Rows without an ID are inserted. The new ID is written back so a later Save updates
             ' the row instead of inserting it again.
             If NZ(DataGridView1.Rows(i).Cells("ID").Value, 0) = 0 Then
-                id += 1
+                id = Math.Max(id, CInt(NZ(BD.QueryView("select max(ID) from FORM_PHOTO_LAYOUT").Rows(0).Item(0), 0))) + 1
                 DataGridView1.Rows(i).Cells("ID").Value = id
 
                 BD.QueryInsert("insert into FORM_PHOTO_LAYOUT(ID,Nro,OUTL_ID,Descripcion_Isla,Description_Pump,Product_ID,Value,Pos_Y,Pos_X,Angle) values(" & id & ",'" &
@@ -209,6 +209,7 @@ Public Class frmPhotoLayoutEdit
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Try
+            vol_total = NZ(BD.QueryView("select sum(value) from  FORM_PHOTO_LAYOUT where product_id<>9 and OUTL_ID=" & myOutlID).Rows(0).Item(0), 0)
 
             Dim img As Bitmap
             Dim imageOri As Image = pic_ori
@@ -223,7 +224,10 @@ Public Class frmPhotoLayoutEdit
             Dim font As New Font("Arial", 9)
 
             For i As Integer = 0 To DataGridView1.RowCount - 2
+                g.Dispose()
                 g = Graphics.FromImage(img)
+                font.Dispose()
+                bg.Dispose()
 
                 ' Total rows (product 9) get larger white text on black. Other rows get black
                 ' text, and product IDs outside 1–4 and 9 get no background box.
@@ -277,6 +281,7 @@ Public Class frmPhotoLayoutEdit
 
                 ' The text needs the same rotate-then-translate sequence as the box so it lands
                 ' inside it.
+                g.Dispose()
                 g = Graphics.FromImage(img)
                 g.RotateTransform(DataGridView1.Rows(i).Cells("Angle").Value)
                 g.TranslateTransform(DataGridView1.Rows(i).Cells("POS_X").Value, DataGridView1.Rows(i).Cells("POS_Y").Value, System.Drawing.Drawing2D.MatrixOrder.Append)
@@ -284,6 +289,9 @@ Public Class frmPhotoLayoutEdit
                 g.DrawString(txt, font, bg, 0, 0)
 
             Next
+            g.Dispose()
+            font.Dispose()
+            bg.Dispose()
             PictureBox1.Image = img
 
 
