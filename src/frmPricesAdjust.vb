@@ -23,8 +23,8 @@ Public Class frmPricesAdjust
                         Exit Sub
                     End If
                 Next
-                DataGridView1.Rows(i).Cells(0).Value = 1
                 BD.QueryInsert("insert into PZ(SO, Competitor_id, type_comp, ref_prod, vol_SO_EFFECT, active, KC,COMMENTS) values('" & SqlText(DataGridView1.Rows(i).Cells("SO").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("Competitor_id").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("type_comp").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("ref_prod").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("vol_SO_EFFECT").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("ACTIVE1").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("KC").Value) & "','" & SqlText(DataGridView1.Rows(i).Cells("COMMENTS").Value) & "')")
+                DataGridView1.Rows(i).Cells(0).Value = BD.QueryView("select max(ID) from PZ").Rows(0)(0)
                 DataGridView1.Rows(i).Cells(0).Tag = ""
             End If
         Next
