@@ -27,6 +27,7 @@ Public Class frmPricesChart
     Dim theDataSet As New DataSet
     Dim Sql_Strg As String
     Dim myPane As GraphPane
+    Dim logoBitmaps As New List(Of Image)
     Dim Text0 As New TextObj
     Dim Text2 As New TextObj
     Dim Text3 As New TextObj
@@ -130,19 +131,23 @@ Public Class frmPricesChart
 
         ' Curves and text labels are cleared first, so a repeated call replaces the previous chart
         ' instead of stacking onto it.
+        For Each bmp As Image In logoBitmaps
+            bmp.Dispose()
+        Next
+        logoBitmaps.Clear()
         myPane.CurveList.Clear()
         myPane.GraphObjList.Clear()
 
-        ' The title assumes the PROD value n of the selected product matches the description at
-        ' index n - 1, in the order the load query returned them.
-        myPane.Title.Text = "Price" & " - " & Nombre_prod(cboProducto.SelectedValue - 1) & " - " & Utilities.Market_Name
+        If cboProducto.SelectedIndex = -1 Then
+            Exit Sub
+        End If
+
+        ' The title takes the description of the selected product by its PROD value.
+        myPane.Title.Text = "Price" & " - " & BDParams.QueryParams("Select DESCRIPTION From PRICE_PRODS Where PROD=@p0", cboProducto.SelectedValue).Rows(0)(0).ToString & " - " & Utilities.Market_Name
         myPane.XAxis.Title.Text = "# Sites "
         myPane.YAxis.Title.Text = "Actual Prices (Pesos) "
 
         'Estructura de los datos tipo PointPairList 
-        If cboProducto.SelectedIndex = -1 Then
-            Exit Sub
-        End If
 
         Dim myDate As Date = cboDate.SelectedValue
 
@@ -196,6 +201,7 @@ Public Class frmPricesChart
                 ' default exists. Image.FromFile then throws, and the exception reaches the Catch
                 ' in setSelected.
                 mapmarker = Image.FromFile(DoesImageexist(mypath), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve1.Symbol.Size = 14
                 myCurve1.Symbol.Border.IsVisible = False
@@ -215,6 +221,7 @@ Public Class frmPricesChart
                 Dim myCurve1 = myPane.AddCurve(list.Rows(a)(0), list1, Color.Black, SymbolType.Square)
                 Dim mypath As String = Utilities.Logos_Dir & list.Rows(a)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve1.Symbol.Size = 14
                 myCurve1.Symbol.Border.IsVisible = False
@@ -232,6 +239,7 @@ Public Class frmPricesChart
                 Dim myCurve2 = myPane.AddCurve(list.Rows(b)(0), list2, Color.Black, SymbolType.Square)
                 Dim mypath2 As String = Utilities.Logos_Dir & list.Rows(b)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath2), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve2.Symbol.Size = 14
                 myCurve2.Symbol.Border.IsVisible = False
@@ -250,6 +258,7 @@ Public Class frmPricesChart
                 Dim myCurve1 = myPane.AddCurve(list.Rows(a)(0), list1, Color.Black, SymbolType.Square)
                 Dim mypath As String = Utilities.Logos_Dir & list.Rows(a)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve1.Symbol.Size = 14
                 myCurve1.Symbol.Border.IsVisible = False
@@ -266,6 +275,7 @@ Public Class frmPricesChart
                 Dim myCurve2 = myPane.AddCurve(list.Rows(b)(0), list2, Color.Black, SymbolType.Square)
                 Dim mypath2 As String = Utilities.Logos_Dir & list.Rows(b)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath2), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve2.Symbol.Size = 14
                 myCurve2.Symbol.Border.IsVisible = False
@@ -283,6 +293,7 @@ Public Class frmPricesChart
                 Dim myCurve3 = myPane.AddCurve(list.Rows(c)(0), list3, Color.Black, SymbolType.Square)
                 Dim mypath3 As String = Utilities.Logos_Dir & list.Rows(c)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath3), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve3.Symbol.Size = 14
                 myCurve3.Symbol.Border.IsVisible = False
@@ -303,6 +314,7 @@ Public Class frmPricesChart
                 Dim myCurve1 = myPane.AddCurve(list.Rows(a)(0), list1, Color.Black, SymbolType.Square)
                 Dim mypath As String = Utilities.Logos_Dir & list.Rows(a)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve1.Symbol.Size = 14
                 myCurve1.Symbol.Border.IsVisible = False
@@ -319,6 +331,7 @@ Public Class frmPricesChart
                 Dim myCurve2 = myPane.AddCurve(list.Rows(b)(0), list2, Color.Black, SymbolType.Square)
                 Dim mypath2 As String = Utilities.Logos_Dir & list.Rows(b)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath2), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve2.Symbol.Size = 14
                 myCurve2.Symbol.Border.IsVisible = False
@@ -336,6 +349,7 @@ Public Class frmPricesChart
                 Dim myCurve3 = myPane.AddCurve(list.Rows(c)(0), list3, Color.Black, SymbolType.Square)
                 Dim mypath3 As String = Utilities.Logos_Dir & list.Rows(c)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath3), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve3.Symbol.Size = 14
                 myCurve3.Symbol.Border.IsVisible = False
@@ -353,6 +367,7 @@ Public Class frmPricesChart
                 Dim myCurve4 = myPane.AddCurve(list.Rows(d)(0), list4, Color.Black, SymbolType.Square)
                 Dim mypath4 As String = Utilities.Logos_Dir & list.Rows(d)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath4), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve4.Symbol.Size = 14
                 myCurve4.Symbol.Border.IsVisible = False
@@ -372,6 +387,7 @@ Public Class frmPricesChart
                 Dim myCurve1 = myPane.AddCurve(list.Rows(a)(0), list1, Color.Black, SymbolType.Square)
                 Dim mypath As String = Utilities.Logos_Dir & list.Rows(a)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve1.Symbol.Size = 14
                 myCurve1.Symbol.Border.IsVisible = False
@@ -388,6 +404,7 @@ Public Class frmPricesChart
                 Dim myCurve2 = myPane.AddCurve(list.Rows(b)(0), list2, Color.Black, SymbolType.Square)
                 Dim mypath2 As String = Utilities.Logos_Dir & list.Rows(b)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath2), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve2.Symbol.Size = 14
                 myCurve2.Symbol.Border.IsVisible = False
@@ -405,6 +422,7 @@ Public Class frmPricesChart
                 Dim myCurve3 = myPane.AddCurve(list.Rows(c)(0), list3, Color.Black, SymbolType.Square)
                 Dim mypath3 As String = Utilities.Logos_Dir & list.Rows(c)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath3), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve3.Symbol.Size = 14
                 myCurve3.Symbol.Border.IsVisible = False
@@ -422,6 +440,7 @@ Public Class frmPricesChart
                 Dim myCurve4 = myPane.AddCurve(list.Rows(d)(0), list4, Color.Black, SymbolType.Square)
                 Dim mypath4 As String = Utilities.Logos_Dir & list.Rows(d)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath4), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve4.Symbol.Size = 14
                 myCurve4.Symbol.Border.IsVisible = False
@@ -439,6 +458,7 @@ Public Class frmPricesChart
                 Dim myCurve5 = myPane.AddCurve(list.Rows(e)(0), list5, Color.Black, SymbolType.Square)
                 Dim mypath5 As String = Utilities.Logos_Dir & list.Rows(e)(0).ToString & ".PNG"
                 mapmarker = Image.FromFile(DoesImageexist(mypath5), True)
+                logoBitmaps.Add(mapmarker)
 
                 myCurve5.Symbol.Size = 14
                 myCurve5.Symbol.Border.IsVisible = False
@@ -557,14 +577,11 @@ Public Class frmPricesChart
     End Sub
 
     ''' <summary>
-    ''' Removes the four TextObj fields from the pane. Removing an object that is not in the list
-    ''' does nothing.
+    ''' Removes the brand labels (TextObj items) from the pane and redraws the chart.
     ''' </summary>
     Private Sub AddBetaPoint(sender As Object, args As EventArgs)
-        myPane.GraphObjList.Remove(Text0)
-        myPane.GraphObjList.Remove(Text2)
-        myPane.GraphObjList.Remove(Text3)
-        myPane.GraphObjList.Remove(Text4)
+        myPane.GraphObjList.RemoveAll(Function(o) TypeOf o Is TextObj)
+        zg1.Invalidate()
     End Sub
 
     Private Sub zg1_ZoomEvent(control As ZedGraphControl, oldState As ZoomState, newState As ZoomState) Handles zg1.ZoomEvent
