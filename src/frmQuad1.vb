@@ -68,6 +68,7 @@ Public Class frmQuad1
     Dim Bubble_Var() As String = {"FAC_SCR", "MERCH_SCR", "Price_SCR", "OPER_SCR"}
     Dim BrandString As String
     Dim marketOrBrand As String
+    Private _logoBitmaps As New List(Of Image)
 
     Public Sub set_is_an_Area(ByVal areaID_ As Integer)
         IS_THIS_AN_AREA = True
@@ -196,7 +197,7 @@ Public Class frmQuad1
             .YDataMember = "CALC_Vol1"
             ' Product 5 combines refs 1 and 2, and several of its queries select no score columns.
             ' So no Z member is bound and every logo gets size 15 below.
-            If cbo_Prod.ComboBox.SelectedValue <> 5 Then .ZDataMember = Bubble_Var(cbo_Bubble.ComboBox.SelectedIndex)
+            If cbo_Prod.ComboBox.SelectedValue <> 5 AndAlso tb1.Columns.Contains(Bubble_Var(cbo_Bubble.ComboBox.SelectedIndex)) Then .ZDataMember = Bubble_Var(cbo_Bubble.ComboBox.SelectedIndex)
             .TagDataMember = "OUTL_ID"
         End With
 
@@ -225,9 +226,9 @@ Public Class frmQuad1
 
             mySympl = New PointF(tb1.Rows(row)("LOC_VOL"), tb1.Rows(row)("CALC_VOL1"))
             xy0 = New PointPair(tb1.Rows(row)("LOC_VOL"), tb1.Rows(row)("CALC_VOL1"))
-            If LABEL_FIELD <> "" Then xy0.Tag = tb1.Rows(row)(LABEL_FIELD)
+            If LABEL_FIELD <> "" AndAlso tb1.Columns.Contains(LABEL_FIELD) Then xy0.Tag = tb1.Rows(row)(LABEL_FIELD)
 
-            If cbo_Prod.ComboBox.SelectedValue = 5 Then
+            If cbo_Prod.ComboBox.SelectedValue = 5 OrElse Not tb1.Columns.Contains(Bubble_Var(cbo_Bubble.ComboBox.SelectedIndex)) Then
                 myReticuleLenght = 15
             Else
                 ' For example, with thresholds 80, 60, 40 and 20, a score of 65 gives size 19 and
@@ -266,6 +267,7 @@ Public Class frmQuad1
             ' string or Nothing, and then FromFile throws; that exception ends the whole redraw
             ' through the handler in Matriz_desempeño.
             mybmp = Image.FromFile(DoesImageexist(Utilities.Logos_Dir & br_name & ".png"), True)
+            _logoBitmaps.Add(mybmp)
             mySymbol = New SymbolObj(mybmp, Color.Transparent, mySympl, myReticuleLenght)
             mySymbol.ZOrder = ZOrder.D_BehindAxis
 
@@ -346,6 +348,10 @@ Public Class frmQuad1
             End If
             myPane.CurveList.Clear()
             myPane.GraphObjList.Clear()
+            For Each bmp As Image In _logoBitmaps
+                bmp.Dispose()
+            Next
+            _logoBitmaps.Clear()
 
             If IS_THIS_A_AREA_IN_TACTIC = True Then
                 myPane.Title.Text = If(Utilities.Language = "Spanish", "Matriz de Desempeño", "Performance Matrix") & " - " & cbo_Prod.ComboBox.Text & " - " & BD.QueryView("select TACTIC_DESC from TACTIC where TACTIC_ID=" & tactic_id1).Rows(0)(0) & " - " & "Area : " & BD.QueryView("select AREA_NAME from AREAS where  Area_id=" & myareaID).Rows(0)(0) & If(cbo_TM.ComboBox.SelectedValue <> 0, " - " & cbo_TM.ComboBox.Text, "")
@@ -374,7 +380,7 @@ Public Class frmQuad1
 
 
                 If IS_THIS_A_AREA_IN_TACTIC = True Then
-                    Sql_Strg = " (select sum(average), sum(LOC_VOL) as AVG_LOC  from ( select avg( " + FIELD_For_Local_AVG + ")  as average, AVG(LOC_VOL) as LOC from VVSR_TAC  inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) + "  where  Tactic_ID=" + CStr(tactic_id1) + " AND REF_PROD=1 and " + FIELD_For_Local_AVG + " >0   UNION  select avg( " + FIELD_For_Local_AVG + ") as average, AVG(LOC_VOL) as LOC_VOL from VVSR_TAC  inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) + "  where Tactic_ID=" + CStr(tactic_id1) + " AND REF_PROD=2 and " + FIELD_For_Local_AVG + " >0) as tab2 ) ;"
+                    Sql_Strg = " (select sum(average), sum(LOC) as AVG_LOC  from ( select avg( " + FIELD_For_Local_AVG + ")  as average, AVG(LOC_VOL) as LOC from VVSR_TAC  inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) + "  where  Tactic_ID=" + CStr(tactic_id1) + " AND REF_PROD=1 and " + FIELD_For_Local_AVG + " >0   UNION  select avg( " + FIELD_For_Local_AVG + ") as average, AVG(LOC_VOL) as LOC_VOL from VVSR_TAC  inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) + "  where Tactic_ID=" + CStr(tactic_id1) + " AND REF_PROD=2 and " + FIELD_For_Local_AVG + " >0) as tab2 ) ;"
                 ElseIf IS_THIS_AN_AREA = True Then
                     Sql_Strg = " (select sum(average), sum(loc) as AVG_LOC  from ( select avg( " + FIELD_For_Local_AVG + ")  as average, avg( LOC_VOL)  as LOC  from VVSR  inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) + "  where REF_PROD=1 and " + FIELD_For_Local_AVG + " >0  UNION  select avg( " + FIELD_For_Local_AVG + ") as average, avg( LOC_VOL)  as LOC  from VVSR  inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) + "  where REF_PROD=2 and " + FIELD_For_Local_AVG + " >0) as tab2 ) ;"
 
@@ -387,13 +393,13 @@ Public Class frmQuad1
                 myAvgCalc = NZ(dsAvgs.Tables(0).Rows(0)(0), 0)
                 myAvgLoc = NZ(dsAvgs.Tables(0).Rows(0)("AVG_LOC"), 0)
             Else
-                ' For single products the averages come from VVSR_TAC for Utilities.Active_Product
-                ' and tactic_id1, not from cbo_Prod or the area. tactic_id1 stays 0 outside
+                ' For single products the averages come from VVSR_TAC for the product in cbo_Prod
+                ' and tactic_id1, kept to the area bounds in area views. tactic_id1 stays 0 outside
                 ' tactics, and the area queries below also read Tactic_ID=0 as the base case.
                 Sql_Strg = "Select AVG(Items.CALC_AFT_CIERRE) as AVG_CALC, MAX(Items.CALC_AFT_CIERRE) as MAX_CALC, MIN(Items.CALC_AFT_CIERRE) as MIN_CALC, " &
                     "  AVG(Items.LOC_VOL) As AVG_LOC, MAX(Items.LOC_VOL) As MAX_LOC, MIN(Items.LOC_VOL) As MAX_CALC  " &
                     "  From   (Select CALC_AFT_CIERRE, Loc_Vol   From VVSR_TAC     " &
-                    "where  (VVSR_TAC.`Ref_Prod`=" + CStr(Utilities.Active_Product) + ")   And  Tactic_ID=" + CStr(tactic_id1) + " And  (VVSR_TAC.CALC_AFT_CIERRE>0)  Order by ABS(VVSR_TAC.Diff) Desc ) AS Items"
+                    "where  (VVSR_TAC.`Ref_Prod`=" + CStr(cbo_Prod.ComboBox.SelectedValue) + ")   And  Tactic_ID=" + CStr(tactic_id1) + " And  (VVSR_TAC.CALC_AFT_CIERRE>0) " + If(IS_THIS_AN_AREA Or IS_THIS_A_AREA_IN_TACTIC, " And VVSR_TAC.OUTL_ID IN (SELECT OUTL_ID From OUTL Where ST_CONTAINS((Select AREAS.BOUNDS From AREAS where AREA_ID=" & myareaID & "), point( OUTL.LATY_NUM, OUTL.LONX_NUM))) ", "") + " Order by ABS(VVSR_TAC.Diff) Desc ) AS Items"
 
                 dsAvgs = BD.queryDataSet(Sql_Strg)
                 myAvgCalc = NZ(dsAvgs.Tables(0).Rows(0)("AVG_CALC"), 0)
@@ -405,7 +411,7 @@ Public Class frmQuad1
             Dim T_operation As String = ""
             ' The filter compares the visible text with the 'ALL' row that Bind_Operacion_Combo
             ' adds as value 0.
-            If cbo_T_OPER.ComboBox.Text <> "ALL" Then T_operation = " And (VVSR.Type_of_Operation=" & cbo_T_OPER.ComboBox.SelectedValue & ")"
+            If cbo_T_OPER.ComboBox.Text <> "ALL" Then T_operation = " And (" & If(IS_THIS_A_AREA_IN_TACTIC Or IS_THIS_AN_AREA Or tactic_id1 > 0, "VVSR_TAC", "VVSR") & ".Type_of_Operation=" & cbo_T_OPER.ComboBox.SelectedValue & ")"
 
             Dim DT_Brands As DataTable
 
@@ -428,7 +434,7 @@ Public Class frmQuad1
                     Loc_Str = "Select VVSR_TAC.OUTL_ID,VVSR_TAC.`BR_NAME`, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, sum(" + FIELD_For_Local_AVG + ") As Calc_Vol1,  sum(Loc_Vol) as Loc_Vol,(select avg(sum1) from (select sum(Loc_Vol) as sum1 from VVSR_TAC where  Tactic_ID=" + CStr(tactic_id1) + " and (Ref_Prod=1 or Ref_Prod=2) group by VVSR_TAC.OUTL_ID) as tab1) as`AVG`, VVSR_TAC.OUTL_NAME, VVSR_TAC.Type_Of_Operation  From VVSR_TAC inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) +
                 " Inner Join  (Select OUTL.outl_id, CLIENT_ID, Client_ANS, p1_br_name,outl_name,JEFE_ZONA_ID, type_of_operation, 0 as tac_id   " &
                 " from OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " + CStr(tactic_id1) + ")   " & Party_maker &
-                " UNION  Select OUTL_TAC.outl_id,VVSR_TAC.`BR_NAME`, CLIENT_ID, Client_ANS, p1_br_name,outl_name,JEFE_ZONA_ID, type_of_operation, TACTIC_ID " &
+                " UNION  Select OUTL_TAC.outl_id, CLIENT_ID, Client_ANS, p1_br_name,outl_name,JEFE_ZONA_ID, type_of_operation, TACTIC_ID " &
                 "   From OUTL_TAC inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=OUTL_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" + CStr(myareaID) +
                 " Where TACTIC_ID= " + CStr(tactic_id1) + " And  JEFE_ZONA_ID=1) as o1 on o1.OUTL_ID= VVSR_TAC.OUTL_ID and VVSR_TAC.TYPE_OF_OPERATION<5     " &
                 "WHERE (VVSR_TAC.Ref_Prod=1 or Ref_Prod=2)  And (o1.TYPE_OF_OPERATION<5) " &
@@ -578,7 +584,7 @@ Public Class frmQuad1
                     Else
                         Sql_Strg = "select max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol, " &
                         " min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt  from (select sum(Calc_Vol) as Max_Vol ," &
-                        " sum(" + FIELD_For_Local_AVG + ") as Max_LVol, " &
+                        " sum(Loc_Vol) as Max_LVol, " &
                         " sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol   From VVSR INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID  where  (VVSR." & FIELD_For_Local_AVG & ">0) And (Ref_Prod=1 or Ref_Prod=2) " & If(cbo_T_OPER.ComboBox.Text = "ALL", "", " And VVSR.Type_of_Operation=" & cbo_T_OPER.ComboBox.SelectedValue) & " " & If(BrandString.Length = 0, "", "AND (" & BrandString.Replace("VVSR_TAC.", "VVSR.") & ")") & "" & " group by VVSR.OUTL_ID) as tab2"
                     End If
 
@@ -590,7 +596,7 @@ Public Class frmQuad1
                      "where  Tactic_ID=" + CStr(tactic_id1) +
                    "  And (VVSR_TAC." + FIELD_For_Local_AVG + ">0) And (VVSR_TAC.`Ref_Prod`=" & cbo_Prod.ComboBox.SelectedValue & If(cbo_T_OPER.ComboBox.Text = "ALL", ")", ") And VVSR_TAC.Type_of_Operation=" & cbo_T_OPER.ComboBox.SelectedValue) &
                    " And VVSR_TAC.OUTL_ID IN (SELECT OUTL_ID From OUTL Where ST_CONTAINS((Select AREAS.BOUNDS" &
-                    " From AREAS where AREA_ID=" & Utilities.AREA_ID & "), point( OUTL.LATY_NUM, OUTL.LONX_NUM)));"
+                    " From AREAS where AREA_ID=" & myareaID & "), point( OUTL.LATY_NUM, OUTL.LONX_NUM)));"
 
                     ElseIf IS_THIS_AN_AREA = True Then
                         Sql_Strg = "Select count(Loc_Vol) as N_Outlt, Max(" + FIELD_For_Local_AVG + ") as Max_Vol , Max(Loc_Vol) as Max_LVol," &
@@ -1185,12 +1191,13 @@ Public Class frmQuad1
 
         'Calculate the width of every item in the collection of items
         Dim newWidth As Integer
-        For Each s As String In Str
-            newWidth = CInt(g.MeasureString(s, myfont).Width()) + vscrollbarwidth
+        For Each s As Object In cbo.ComboBox.Items
+            newWidth = CInt(g.MeasureString(cbo.ComboBox.GetItemText(s), myfont).Width()) + vscrollbarwidth
             If width < newWidth Then
                 width = newWidth
             End If
         Next
+        g.Dispose()
         cbo.ComboBox.DropDownWidth = width
     End Sub
 
