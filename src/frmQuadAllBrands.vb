@@ -140,10 +140,10 @@ Public Class frmQuadAllBrands
                 End If
                 ' This is the threshold for the combined product: the mean of per-outlet totals
                 ' over products 1 and 2, ignoring outlets without positive volume. Outlet totals
-                ' of 100, 200 and 300 give 200. It always sums CALC_AFT_CIERRE, whatever
-                ' Vol_To_Use holds. The text is a bracketed subquery that is inlined into other
+                ' of 100, 200 and 300 give 200. It sums the column named by
+                ' Vol_To_Use. The text is a bracketed subquery that is inlined into other
                 ' SQL and also sent on its own as oQV1 below.
-                SQL_vol = "(select Round(avg(sum1)) from  (Select  outl_id,sum(CALC_AFT_CIERRE) as sum1  From VVSR_TAC Where CALC_AFT_CIERRE>0 And (Ref_prod=1 Or Ref_Prod=2) And TACTIC_ID=" & _Tactic_id & " group by outl_id) as tab1)"
+                SQL_vol = "(select Round(avg(sum1)) from  (Select  outl_id,sum(" & Vol_To_Use & ") as sum1  From VVSR_TAC Where " & Vol_To_Use & ">0 And (Ref_prod=1 Or Ref_Prod=2) And TACTIC_ID=" & _Tactic_id & " group by outl_id) as tab1)"
                 SQL_Loc_vol = "(select Round(avg(sum1)) from  (Select  outl_id,sum(LOC_VOL) as sum1  From VVSR_TAC Where LOC_VOL>0 And (Ref_prod=1 Or Ref_Prod=2) And TACTIC_ID=" & _Tactic_id & " group by outl_id) as tab1)"
                 Dim CL_V_LV_I_Chain As String = "(SELECT Count(*) FROM (select OUTL_ID,BR_NAME, sum(VVSR." & Vol_To_Use & ") as " & Vol_To_Use & ",sum(VVSR.LOC_VOL) as LOC_VOL from VVSR_TAC  where   TACTIC_ID=" & _Tactic_id & " AND (REF_PROD=1 or REF_PROD=2) and " & Vol_To_Use & ">0 group by OUTL_ID,BR_NAME )  AS tab1  where tab1.BR_NAME= tab2.BRAND and tab1." & Vol_To_Use & ">" & SQL_vol & " AND tab1.LOC_VOL<" & SQL_Loc_vol & ")"
                 Dim OutletDiv As String = "/(SELECT Count(*) FROM (select distinct OUTL_ID,BR_NAME from VVSR_TAC  where  TACTIC_ID=" & _Tactic_id & " AND (Ref_Prod=1 or Ref_Prod=2) and " & Vol_To_Use & " >0 )  AS tab1  where tab1.BR_NAME= tab2.BRAND) "
@@ -165,15 +165,15 @@ Public Class frmQuadAllBrands
                 Sq_type4 = "Select BRAND, " & CL_V_LV_I_Chain & " as `# outlets`, Round(100*" & CL_V_LV_I_Chain & OutletDiv & ",1)  as `% Outlets`,  sum(" & Vol_To_Use & ") as `Total Volume`, Round(100*sum(" & Vol_To_Use & ")/" & TotalVolDiv & ",1) as `% Vol` from (" & Sq_type4 & ") as tab2 Where (tab2." & Vol_To_Use & "<" & SQL_vol & ") AND (tab2.LOC_VOL>" & SQL_Loc_vol & ") group by BRAND "
 
                 'Q And F/,Merch/,Price/,Oper
-                Dim sq1 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And " & ProdText & ");   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & " And (" & ProdText & ")  AND " & Vol_To_Use & "> @AVG_VOL AND LOC_VOL< @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Group By Q1.T_VOL Desc;"
+                Dim sq1 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And (" & ProdText & "));   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & " And (" & ProdText & ")  AND " & Vol_To_Use & "> @AVG_VOL AND LOC_VOL< @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Order By Q1.T_VOL Desc;"
                 ' High volume and high LOC_VOL feed DataGridView2, High Potential / High
                 ' Performance.
-                Dim sq2 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And " & ProdText & ");   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  AND " & Vol_To_Use & "> @AVG_VOL AND LOC_VOL> @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Group By Q1.T_VOL Desc;"
+                Dim sq2 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And (" & ProdText & "));   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  AND " & Vol_To_Use & "> @AVG_VOL AND LOC_VOL> @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Order By Q1.T_VOL Desc;"
                 ' Low volume and low LOC_VOL feed DataGridView3, Low Potential / Low Performance.
-                Dim sq3 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And " & ProdText & ");   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  AND " & Vol_To_Use & "< @AVG_VOL AND LOC_VOL< @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Group By Q1.T_VOL Desc;"
+                Dim sq3 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And (" & ProdText & "));   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  AND " & Vol_To_Use & "< @AVG_VOL AND LOC_VOL< @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Order By Q1.T_VOL Desc;"
                 ' Low volume and high LOC_VOL feed DataGridView4, High Potential / Low
                 ' Performance.
-                Dim sq4 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And " & ProdText & ");   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0   And (" & ProdText & ")  AND " & Vol_To_Use & "< @AVG_VOL AND LOC_VOL> @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Group By Q1.T_VOL Desc;"
+                Dim sq4 As String = "SET @TAC=" & _Tactic_id & ";  Set @AVG_VOL:= (Select AVG(" & Vol_To_Use & ") FROM  VVSR_TAC WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 And (" & ProdText & "));   SELECT Q1.BR_NAME As Brand, Q1.T_VOL As Vol, Round(100*Q1.T_VOL/Market.T_VOL,2) As `% Vol`, Q1.Sites, Round(100*Q1.Sites/Market.T_CNT,2) As `% Sites` " & FilterQ1 & " FROM   (  SELECT BR_NAME, SUM(VVSR_TAC." & Vol_To_Use & ") AS T_VOL, COUNT(*) AS T_CNT  From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0 " & "  And (" & ProdText & ")  GROUP BY BR_NAME,REF_PROD   ) AS Market  Right JOIN   (  SELECT BR_NAME, SUM(" & Vol_To_Use & ") AS T_VOL, COUNT(*) AS Sites " & FilterProds & " From VVSR_TAC  WHERE TACTIC_ID=@TAC AND " & Vol_To_Use & ">0   And (" & ProdText & ")  AND " & Vol_To_Use & "< @AVG_VOL AND LOC_VOL> @AVG_VOL  GROUP BY BR_NAME, REF_PROD) Q1  ON Market.BR_NAME=Q1.BR_NAME  Order By Q1.T_VOL Desc;"
                 ' tb1 to tb4 keep the full, unfiltered result, and refresh_me filters copies of
                 ' them by brand.
                 tb1 = BD.QueryView(sq1)
@@ -200,11 +200,11 @@ Public Class frmQuadAllBrands
                     oQV1 = SQL_vol
                     oQV2 = SQL_Loc_vol
                 Else
-                    ' For one product the boxes show the plain row averages of Vol_To_Use and of
-                    ' LOC_Vol over rows above zero. These are rounded to one decimal here and to a
-                    ' whole number below.
+                    ' For one product both boxes show the plain row average of Vol_To_Use over
+                    ' rows above zero, the limit for both Volume and LOC_VOL. These are rounded to
+                    ' one decimal here and to a whole number below.
                     oQV1 = "SELECT Round(avg(VVSR_TAC." & Vol_To_Use & "),1) FROM VVSR_TAC WHERE TACTIC_ID=" & _Tactic_id & " and " & Vol_To_Use & ">0 And Ref_Prod=" & ProductType & "; "
-                    oQV2 = "SELECT Round(avg(VVSR_TAC.LOC_Vol),1) FROM VVSR_TAC WHERE  TACTIC_ID=" & _Tactic_id & " and LOC_Vol>0 And Ref_Prod=" & ProductType & "; "
+                    oQV2 = "SELECT Round(avg(VVSR_TAC." & Vol_To_Use & "),1) FROM VVSR_TAC WHERE  TACTIC_ID=" & _Tactic_id & " and " & Vol_To_Use & ">0 And Ref_Prod=" & ProductType & "; "
                 End If
                 Dim tbQV1 As DataTable
                 Dim tbQV2 As DataTable
@@ -323,6 +323,7 @@ Public Class frmQuadAllBrands
                 Next
             End With
         Catch ex As Exception
+            Throw
 
         End Try
     End Sub
@@ -331,8 +332,15 @@ Public Class frmQuadAllBrands
     ''' Reloads all four grids, then reapplies the ticked brands to the new tables.
     ''' </summary>
     Private Sub cboProducts_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TS_cbo_Products.SelectedIndexChanged
-        doIt()
-        refresh_me()
+        ' doIt passes its errors on, so they are shown here as in Run; while the combo is still
+        ' being bound (SelectedValue is the DataRowView) there is no product to run yet.
+        If TypeOf TS_cbo_Products.ComboBox.SelectedValue Is DataRowView Then Exit Sub
+        Try
+            doIt()
+            refresh_me()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
     ''' <summary>
     ''' Applies the ticked brands to the stored tables in memory, without querying again. With
@@ -694,6 +702,8 @@ Public Class frmQuadAllBrands
         Dim P2ver As New Point(599, 759)
         ' Drawn from the bottom point to the top one so the arrow head points up.
         e.Graphics.DrawLine(p2, P2ver, P1ver)
+        p.Dispose()
+        p2.Dispose()
     End Sub
 
 End Class
