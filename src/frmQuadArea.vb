@@ -151,7 +151,7 @@ Public Class frmQuadAREA
             If TS_cboProducto.ComboBox.SelectedValue = 5 Then
                 ' Drop it and get both Gasoline Regular and Diesel
                 If cboTM.SelectedValue = 99 Then
-                    dtBRands = BD.queryDataTable("Select Distinct `p1_BR_NAME` As `BR_NAME` From OUTL Where P1_BR_NAME='VELRARA' And Type_of_operation<5")
+                    dtBRands = BD.queryDataTable("Select Distinct `p1_BR_NAME` As `BR_NAME` From OUTL Where Type_of_operation<5")
                 Else
                     dtBRands = BD.queryDataTable("Select Distinct `BR_NAME` From " & " VVSR_TAC " & " WHERE " & " Tactic_ID=" & myTacID & " And ABS(diff)>0 And VVSR_TAC.`Ref_Prod`=1")
                 End If
@@ -159,7 +159,7 @@ Public Class frmQuadAREA
                     ' Sums products 1 and 2 per outlet; AVG is the mean of those per-outlet
                     ' location-volume sums. The brand name has backslashes and quotes doubled so
                     ' it fits inside the string literal.
-                    myquery = "Select VVSR_TAC.TYPE_OF_OPERATION, VVSR_TAC.OUTL_ID, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl,  sum(" & qID & ") As Calc_Vol1, Avg(FAC_SCR) AS FAC_SCR , Avg(OPER_SCR) AS OPER_SCR, AVG(MERCH_SCR) AS MERCH_SCR, " & " sum(Loc_Vol) as Loc_Vol, (select avg(sum1) from " & "(select sum(Loc_Vol) as sum1 from VVSR_TAC where (Ref_Prod=1 or Ref_Prod=2 ) and Tactic_ID=" & myTacID & " group by OUTL_ID) as tab1) as`AVG`, VVSR_TAC.OUTL_NAME " & " From " & "VVSR_TAC " & " WHERE  " & " Tactic_ID=" & myTacID & " and ABS(diff)>0 And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2) And BR_NAME='" & Replace(Replace(dtBRands.Rows(i).Item("BR_NAME").ToString, "\", "\\"), "'", "''") & "'" & "  Group by OUTL_ID, `AVG`, OUTL_NAME;"
+                    myquery = "Select VVSR_TAC.TYPE_OF_OPERATION, VVSR_TAC.OUTL_ID, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, (Select OUTL.CLIENT_ID From OUTL Where OUTL.OUTL_ID=VVSR_TAC.OUTL_ID) As CLIENT_ID,  sum(" & qID & ") As Calc_Vol1, Avg(FAC_SCR) AS FAC_SCR , Avg(OPER_SCR) AS OPER_SCR, AVG(MERCH_SCR) AS MERCH_SCR, " & " sum(Loc_Vol) as Loc_Vol, (select avg(sum1) from " & "(select sum(Loc_Vol) as sum1 from VVSR_TAC where (Ref_Prod=1 or Ref_Prod=2 ) and Tactic_ID=" & myTacID & " group by OUTL_ID) as tab1) as`AVG`, VVSR_TAC.OUTL_NAME " & " From " & "VVSR_TAC " & " WHERE  " & " Tactic_ID=" & myTacID & " and ABS(diff)>0 And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2) And BR_NAME='" & Replace(Replace(dtBRands.Rows(i).Item("BR_NAME").ToString, "\", "\\"), "'", "''") & "'" & If(Tipo_Operacion.Text = "ALL", "", " And VVSR_TAC.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & "  Group by OUTL_ID, `AVG`, OUTL_NAME;"
                     createCurve(dtBRands.Rows(i).Item(0), myquery, Color.Blue)
                 Next
             Else
@@ -179,7 +179,7 @@ Public Class frmQuadAREA
 
 
                 If TS_cboProducto.ComboBox.SelectedValue = 5 Then
-                    Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from (select sum(" & qID & ") as sum1 from VVSR where (VVSR." & qID & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, " & "max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol, " & " min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt " & " from " & "(select sum(Calc_Vol) as Max_Vol , sum(" & qID & ") as Max_LVol, " & " sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol " & "  From VVSR INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID " & " where " & Tm & "  VVSR." & qID & ">0 And (Ref_Prod=1 or Ref_Prod=2) " & If(Tipo_Operacion.Text = "ALL", "", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & " " & " group by VVSR.OUTL_ID) as tab2"
+                    Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from (select sum(" & qID & ") as sum1 from VVSR where (VVSR." & qID & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, " & "max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol, " & " min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt " & " from " & "(select sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol, " & " sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol " & "  From VVSR INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID " & " where " & Tm & "  VVSR." & qID & ">0 And (Ref_Prod=1 or Ref_Prod=2) " & If(Tipo_Operacion.Text = "ALL", "", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & " " & " group by VVSR.OUTL_ID) as tab2"
                 Else
                     ' Avg_Vol comes from its own subquery over all outlets of the product, not
                     ' narrowed by TM or type; the Max and Min columns are narrowed.
@@ -418,6 +418,7 @@ Public Class frmQuadAREA
                     Case Else
                         mysize = 6
                 End Select
+                If i = 0 Then Imagen.Dispose()
                 Imagen = Drawing.Image.FromFile(DoesImageexist(Logos_Dir & br_name & ".png"), True)
                 Dim ESSP As New SymbolObj(Imagen, Color.Transparent, myloc, mysize)
                 zg1.GraphPane.GraphObjList.Add(ESSP)
@@ -520,9 +521,8 @@ Public Class frmQuadAREA
         Try
             Dim mypt As PointPair = curve(iPt)
             Dim loc As Location
-            ' The text uses the location of the graph object at the same index as the hovered
-            ' point, not the point's own values. Both branches return the same text.
-            loc = pane.GraphObjList(iPt).Location
+            ' The text uses the hovered point's own values. Both branches return the same text.
+            loc = New Location(mypt.X, mypt.Y, CoordType.AxisXYScale)
             If Labels.Text = "None" Then
                 Return " /Loc-" & loc.X.ToString & " /Real-" & loc.Y.ToString
             End If
