@@ -95,7 +95,7 @@ Partial Class frmQueryGenerator
         Me.Select_str.Location = New System.Drawing.Point(92, 30)
         Me.Select_str.Multiline = True
         Me.Select_str.Name = "Select_str"
-        Me.Select_str.Size = New System.Drawing.Size(644, 132)
+        Me.Select_str.Size = New System.Drawing.Size(644, 70)
         Me.Select_str.TabIndex = 0
         '
         'From_str
