@@ -491,7 +491,7 @@ Public Class frmQueryGenerator
             Next r
 
             With DataGridView2.Rows(0).Cells(x)
-                .Value = LA_DEMAND.DORVANEXRound((mysum(x) / mycount(x)), 0)
+                If mycount(x) > 0 Then .Value = LA_DEMAND.DORVANEXRound((mysum(x) / mycount(x)), 0)
                 .ToolTipText = mysum(x)
                 DataGridView2.Columns(x).Width = DataGridView1.Columns(x).Width
             End With
@@ -563,6 +563,8 @@ Public Class frmQueryGenerator
         Dim RectNumber As Rectangle = New Rectangle(e.RowBounds.Left, e.RowBounds.Top, CurrentDataGridView.RowHeadersWidth, e.RowBounds.Height)
 
         e.Graphics.DrawString(RowNumber, RowFont, SystemBrushes.ControlText, RectNumber, StrFormat)
+        RowFont.Dispose()
+        StrFormat.Dispose()
 
     End Sub
 
@@ -627,9 +629,9 @@ Public Class frmQueryGenerator
                                 myColor = Color.Pink
                         End Select
                         Outlet_Square_Theme(New GMap.NET.PointLatLng(rows(0)("LATY_NUM"), rows(0)("LONX_NUM")), "", myColor, NZ(rows(0)("OUTL_ID"), ""), NZ(rows(0)("OUTL_NAME"), ""), 23, 0)
+                        markerIndex += 1
                     Else
                     End If
-                    markerIndex += 1
                 End If
             Next
         Catch ex As Exception
@@ -680,11 +682,12 @@ Public Class frmQueryGenerator
                 _myDORVANEXMapMark = New GMarkerGoogle(pos.Value, GMarkerGoogleType.green)
                 _myDORVANEXMapMark.ToolTipText = qAddress
                 objectsMark.Markers.Add(_myDORVANEXMapMark)
-                _myDORVANEXMap.Position = New GMap.NET.PointLatLng(Double.Parse(pos.Value.Lat, CultureInfo.InvariantCulture), Double.Parse(pos.Value.Lng, CultureInfo.InvariantCulture))
+                _myDORVANEXMap.Position = New GMap.NET.PointLatLng(pos.Value.Lat, pos.Value.Lng)
+            ElseIf pos.HasValue Then
+                _myDORVANEXMapMark = New GMarkerGoogle(pos.Value, GMarkerGoogleType.blue_dot)
+                _myDORVANEXMapMark.ToolTipText = qAddress
+                objectsMark.Markers.Add(_myDORVANEXMapMark)
             End If
-            _myDORVANEXMapMark = New GMarkerGoogle(pos.Value, GMarkerGoogleType.blue_dot)
-            _myDORVANEXMapMark.ToolTipText = qAddress
-            objectsMark.Markers.Add(_myDORVANEXMapMark)
 
         Catch ex As Exception
             MsgBox(ex.Message)
