@@ -107,7 +107,7 @@ Partial Public Class FrmDORVANEXMain
 
 			If _AppID = 2 Then
 				Dim frmOnePAGERS As New frmRO_JP_Planner
-				If Active_TACTIC_ID > 0 Then frmOpenForm.set_is_a_Tactic(Active_TACTIC_ID)
+				If Active_TACTIC_ID > 0 Then frmOnePAGERS.set_is_a_Tactic(Active_TACTIC_ID)
 				frmOnePAGERS.iniID(Outlet_Clicked)
 				frmOnePAGERS.Show()
 			Else
