@@ -219,6 +219,8 @@ Partial Public Class FrmDORVANEXMain
         If MyValue Is "" Then
             MyValue = [DEFAULT]
 
+        ElseIf Not IsNumeric(MyValue) Then
+            MsgBox("Value was neither 1 nor 2...")
         ElseIf (MyValue = 2) Then
             Load_KML_From_OSM(DORVANEXMap)
         ElseIf (MyValue = 1) Then
