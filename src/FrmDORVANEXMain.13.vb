@@ -93,7 +93,7 @@ Partial Public Class FrmDORVANEXMain
                 Dim circle = New GMapPolygon(DrawCircleSCB(point, 2), "Circle")
 
                 Circle_Overlay.Polygons.Add(circle)
-                DORVANEXMap.Overlays.Add(Circle_Overlay)
+                If Not DORVANEXMap.Overlays.Contains(Circle_Overlay) Then DORVANEXMap.Overlays.Add(Circle_Overlay)
                 Draw_Circle_Flag = False
             End If
 
@@ -198,6 +198,9 @@ Partial Public Class FrmDORVANEXMain
                         A.INI_(True, lat, lng, DORVANEXMap)
 
                         A.Show()
+                        TSB_NewOutlet.Checked = False
+                        isCreateNewOutlet = False
+                        Exit Sub
 
                     ElseIf (Model = "JPCST") Then
 
