@@ -285,7 +285,7 @@ Partial Public Class FrmDORVANEXMain
     Private Sub TS_LATLON_TXT_Click(sender As Object, e As EventArgs) Handles TS_LATLON_TXT.Click
         Clipboard.Clear()
         ' Brackets and outer spaces are removed so that only the coordinate text is copied.
-        Clipboard.SetText(TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim)
+        If TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim <> "" Then Clipboard.SetText(TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim)
     End Sub
 
 End Class
