@@ -299,7 +299,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
     End Sub
     Private Sub TS_LATLON_TXT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TS_LATLON_TXT.Click
         Clipboard.Clear()
-        Clipboard.SetText(TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim)
+        If TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim <> "" Then Clipboard.SetText(TS_LATLON_TXT.Text.Replace("(", "").Replace(")", "").Trim)
 
     End Sub
     Private Sub TS_btN_POI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
