@@ -236,6 +236,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         Dim frmO As New frmOnePAGERNorth
                         frmO.INI_(True, lat, lng, DORVANEXMap)
                         frmO.Show()
+                        TSB_NewOutlet.Checked = False
+                        isCreateNewOutlet = False
+                        Exit Sub
 
                     ElseIf Model = "JPCST" Then
                         If version_RO_FORM = 0 Then
