@@ -393,8 +393,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                 If TA_source = 2 Then 'Defined
                                     ' Dist is measured from the clicked outlet, using the active
                                     ' tactic's copy of it when there is one.
-                                    Dim DTCentre As DataTable = BD.queryDataTable("Select laty_num, lonx_num From (Select outl_id, laty_num, lonx_num From OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & ") " &
-                                        " UNION Select outl_id, laty_num, lonx_num From OUTL_TAC Where TACTIC_ID = " & Active_TACTIC_ID & ") As TB1 Where OUTL_ID=" & Outlet_Clicked)
+                                    Dim DTCentre As DataTable = BD.queryDataTable("Select laty_num, lonx_num, outl_name From (Select outl_id, laty_num, lonx_num, outl_name From OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Active_TACTIC_ID & ") " &
+                                        " UNION Select outl_id, laty_num, lonx_num, outl_name From OUTL_TAC Where TACTIC_ID = " & Active_TACTIC_ID & ") As TB1 Where OUTL_ID=" & Outlet_Clicked)
+                                    DTOutlet = DTCentre ' the summary's title names the clicked outlet
                                     cadenaSQL = "Select 1 As Row, " & Sumar & ", GetDistance(" & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  As Dist " &
                                     " from OUTL where  ST_CONTAINS((Select AREAS.BOUNDS From AREAS where OUTL_ID=" & Outlet_Clicked & "), " &
                                     "point( OUTL.LATY_NUM, " &
