@@ -407,8 +407,9 @@ Partial Public Class FrmDORVANEXMain
                                     ' against OUTL and the joined VVSR_TAC. Distances here are
                                     ' measured from the clicked outlet, using the active
                                     ' tactic's copy of it when there is one.
-                                    Dim DTCentre As DataTable = BD.queryDataTable("Select laty_num, lonx_num From (Select outl_id, laty_num, lonx_num From OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Utilities.Active_TACTIC_ID & ") " &
-                                        " UNION Select outl_id, laty_num, lonx_num From OUTL_TAC Where TACTIC_ID = " & Utilities.Active_TACTIC_ID & ") As TB1 Where OUTL_ID=" & Outlet_Clicked)
+                                    Dim DTCentre As DataTable = BD.queryDataTable("Select laty_num, lonx_num, outl_name From (Select outl_id, laty_num, lonx_num, outl_name From OUTL where outl_id not in (select outl_id From OUTL_TAC Where TACTIC_ID= " & Utilities.Active_TACTIC_ID & ") " &
+                                        " UNION Select outl_id, laty_num, lonx_num, outl_name From OUTL_TAC Where TACTIC_ID = " & Utilities.Active_TACTIC_ID & ") As TB1 Where OUTL_ID=" & Outlet_Clicked)
+                                    TradeRow = DTCentre ' the summary's title names the clicked outlet
                                     StrQuery = "Select 1 As Row, " & TRADEAREA_FIELDS & ", GetDistance(" _
                                                          & DTCentre.Rows(0).Item("laty_num") & ", " & DTCentre.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) " & _
                                                          " As Dist " & _
@@ -876,11 +877,11 @@ Partial Public Class FrmDORVANEXMain
             If Str(0).ToString.ToUpper = "OUTLET" Then
                 CMS_LOGO_Action.Show(Cursor.Position)
             ElseIf Str(0).ToString.ToUpper = "DEMOGRAPHICS" Then
-                ' In move mode the demographic id is kept as the raw tag text, and the marker is
-                ' looked up in Demographics_Overlay by OUTL_POS.
+                ' In move mode the demographic id is kept as the raw tag text, and the clicked
+                ' marker is the one to move.
                 If isMoveDemo Then
                     Demographic_ToMove = Str(1).ToString
-                    currentDemographic = Utilities.Demographics_Overlay.Markers(OUTL_POS)
+                    currentDemographic = item
 
                 Else
                     currentDemographic = Nothing
