@@ -207,8 +207,8 @@ Partial Public Class FrmDORVANEXMain
             End If
         End If
 
-        ' While the map has focus, the function returns True for every command key, not only
-        ' arrows and Escape, so none of them reach the base handler.
+        ' While the map has focus, arrows and Escape are handled here; every other key goes on to
+        ' the base handler.
         If DORVANEXMap.Focused Then
             If keyData = Keys.Left Then
                 DORVANEXMap.Offset(-mLastZ, 0)
@@ -220,6 +220,8 @@ Partial Public Class FrmDORVANEXMain
                 DORVANEXMap.Offset(0, mLastZ)
             ElseIf keyData = Keys.Escape Then
                 ListBox1.Visible = False
+            Else
+                Return MyBase.ProcessCmdKey(msg, keyData)
             End If
         Else
             Return MyBase.ProcessCmdKey(msg, keyData)
@@ -443,11 +445,11 @@ Partial Public Class FrmDORVANEXMain
 
     End Sub
     ''' <summary>
-    ''' This runs in every mode and sets the stroke to whatever Poly_Color last held.
+    ''' This restores the colour saved by this polygon's own Enter, if it got past the editing check.
     ''' </summary>
     Private Sub MainMap_OnPolygonLeave(ByVal item As GMapPolygon) Handles DORVANEXMap.OnPolygonLeave
+        If currentPolygon Is item Then item.Stroke.Color = Poly_Color
         currentPolygon = Nothing
-        item.Stroke.Color = Poly_Color
 
         TS_LBL_STATUS.Text = ""
         TS_LBL_STATUS.Visible = False
