@@ -404,8 +404,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
             ' Only an exact ".JPG" or ".jpg" extension is stripped. Any other file keeps its
             ' extension and then fails the numeric check.
-            If tmpFileName.Substring(tmpFileName.Length - 4, 4) = ".JPG" Then tmpFileName = tmpFileName.Replace(".JPG", "").Trim _
-        Else If tmpFileName.Substring(tmpFileName.Length - 4, 4) = ".jpg" Then tmpFileName = tmpFileName.Replace(".jpg", "").Trim
+            If tmpFileName.EndsWith(".JPG", StringComparison.Ordinal) Then tmpFileName = tmpFileName.Replace(".JPG", "").Trim _
+        Else If tmpFileName.EndsWith(".jpg", StringComparison.Ordinal) Then tmpFileName = tmpFileName.Replace(".jpg", "").Trim
             ' "(Copy)" is removed so a copied photo maps to the same outlet as its original.
             tmpFileName = tmpFileName.Replace("(Copy)", "").Trim
             If IsNumeric(tmpFileName) Then
@@ -902,6 +902,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' FileMode.Create overwrites any earlier Price.kml before the query runs.
         Dim fs As FileStream = New FileStream(My.Settings.SettingPermissFolder + "Price.kml", FileMode.Create, FileAccess.Write)
         Dim sw As StreamWriter = New StreamWriter(fs, System.Text.Encoding.UTF8)
+        Try
         Dim texto As String
         Dim sql As String
         Dim dtb As DataTable
@@ -963,9 +964,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                   " - REG " & NZ(r("p1"), 0) & " - PREM " & NZ(r("p2"), 0) & " - DSL " & NZ(r("p3"), 0) & "]]>      " & vbCr &
                   "       </name>   " & vbCr &
                   "       <LookAt>  " & vbCr &
-                  "         <longitude>" & vbCr & r("lonx_num") & vbCr &
+                  "         <longitude>" & vbCr & Convert.ToString(r("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & vbCr &
                   "</longitude>     " & vbCr &
-                  "         <latitude>" & vbCr & r("laty_num") & vbCr &
+                  "         <latitude>" & vbCr & Convert.ToString(r("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & vbCr &
                   "</latitude>      " & vbCr &
                   "         <range>1000</range> " & vbCr &
                   "         <tilt>0</tilt>      " & vbCr &
@@ -973,7 +974,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                   "       </LookAt> " & vbCr &
                   "     <styleUrl> #My_Style</styleUrl>     " & vbCr &
                   "       <Point>   " & vbCr &
-                  "         <coordinates>" & r("lonx_num") & "," & r("laty_num") & ",0</coordinates> " & vbCr &
+                  "         <coordinates>" & Convert.ToString(r("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(r("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & vbCr &
                   "       </Point>  " & vbCr &
                   "     </Placemark>      "
                 sw.WriteLine(texto)
@@ -983,9 +984,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                   "         <![CDATA[" & r("OUTL_ID") & "]]>    " & vbCr &
                   "       </name>   " & vbCr &
                   "       <LookAt>  " & vbCr &
-                  "         <longitude>" & vbCr & r("lonx_num") & vbCr &
+                  "         <longitude>" & vbCr & Convert.ToString(r("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & vbCr &
                   "</longitude>     " & vbCr &
-                  "         <latitude>" & vbCr & r("laty_num") & vbCr &
+                  "         <latitude>" & vbCr & Convert.ToString(r("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & vbCr &
                   "</latitude>      " & vbCr &
                   "         <range>1000</range> " & vbCr &
                   "         <tilt>0</tilt>      " & vbCr &
@@ -993,7 +994,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                   "       </LookAt> " & vbCr &
                   "     <styleUrl> #My_Style2</styleUrl>    " & vbCr &
                   "       <Point>   " & vbCr &
-                  "         <coordinates>" & r("lonx_num") & "," & r("laty_num") & ",0</coordinates> " & vbCr &
+                  "         <coordinates>" & Convert.ToString(r("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(r("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & vbCr &
                   "       </Point>  " & vbCr &
                   "     </Placemark>      "
                 sw.WriteLine(texto)
@@ -1004,9 +1005,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
           "  </Document> " & vbCr &
           "  </kml>      "
         sw.WriteLine(texto)
-        ' Closing the writer also closes fs and flushes the file. Without it the end of the
-        ' document can be lost.
-        sw.Close()
+        Finally
+            ' Closing the writer also closes fs and flushes the file. Without it the end of the
+            ' document can be lost.
+            sw.Close()
+        End Try
         MsgBox("finished")
     End Sub
 
@@ -1015,6 +1018,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' value must end with a path separator, because the file name is appended directly.
         Dim aFileStream As New FileStream(My.Settings.SettingPermissFolder & "Price.kml", FileMode.Create, FileAccess.Write)
         Dim aStreamWriter As New StreamWriter(aFileStream, System.Text.Encoding.UTF8)
+        Try
         Dim Zone_Style As String = ""
         ' The header defines My_Style and My_Style2, which the placemarks refer to by id. It also
         ' opens the Folder, Document and kml elements that the footer closes.
@@ -1082,9 +1086,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
 "         <![CDATA[" & row("OUTL_ID") & LBL_desc & "]]>   " & Chr(13) &
 "       </name>   " & Chr(13) &
 "       <LookAt>  " & Chr(13) &
-"         <longitude>" & Chr(13) & row("lonx_num") & Chr(13) &
+"         <longitude>" & Chr(13) & Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & Chr(13) &
 "</longitude>     " & Chr(13) &
-"         <latitude>" & Chr(13) & row("laty_num") & Chr(13) &
+"         <latitude>" & Chr(13) & Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & Chr(13) &
 "</latitude>      " & Chr(13) &
 "         <range>1000</range> " & Chr(13) &
 "         <tilt>0</tilt>      " & Chr(13) &
@@ -1092,7 +1096,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 "       </LookAt> " & Chr(13) &
 "     <styleUrl> #My_Style</styleUrl>     " & Chr(13) &
 "       <Point>   " & Chr(13) &
-"         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & Chr(13) &
+"         <coordinates>" & Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & Chr(13) &
 "       </Point>  " & Chr(13) &
 "     </Placemark>      "
                 aStreamWriter.WriteLine(Buffer)
@@ -1114,9 +1118,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
 "       <![CDATA[" & row("OUTL_ID") & Chr(13) & LBL_desc & "]]>    " & Chr(13) &
 "       </name>   " & Chr(13) &
 "       <LookAt>  " & Chr(13) &
-"         <longitude>" & Chr(13) & row("lonx_num") & Chr(13) &
+"         <longitude>" & Chr(13) & Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & Chr(13) &
 "</longitude>     " & Chr(13) &
-"         <latitude>" & Chr(13) & row("laty_num") & Chr(13) &
+"         <latitude>" & Chr(13) & Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & Chr(13) &
 "</latitude>      " & Chr(13) &
 "         <range>1000</range> " & Chr(13) &
 "         <tilt>0</tilt>      " & Chr(13) &
@@ -1124,7 +1128,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 "       </LookAt> " & Chr(13) &
 "     <styleUrl> #My_Style2</styleUrl>    " & Chr(13) &
 "       <Point>   " & Chr(13) &
-"         <coordinates>" & row("lonx_num") & "," & row("laty_num") & ",0</coordinates> " & Chr(13) &
+"         <coordinates>" & Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," & Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates> " & Chr(13) &
 "       </Point>  " & Chr(13) &
 "     </Placemark>      "
                 aStreamWriter.WriteLine(Buffer)
@@ -1136,9 +1140,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
 "  </Document> " & Chr(13) &
 "  </kml>      "
         aStreamWriter.WriteLine(Buffer)
-        ' Closing the writer also closes the FileStream underneath it, and it flushes the text
-        ' that has been buffered.
-        aStreamWriter.Close()
+        Finally
+            ' Closing the writer also closes the FileStream underneath it, and it flushes the text
+            ' that has been buffered.
+            aStreamWriter.Close()
+        End Try
         MsgBox("finished")
     End Sub
 
@@ -1150,6 +1156,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
        IO.FileMode.Create, IO.FileAccess.Write)
         'Create a new StreamWriter object
         Dim objStreamWriter As New System.IO.StreamWriter(objFileStream, System.Text.Encoding.UTF8)
+        Try
         Dim Content As String = "<?xml version=""1.0"" encoding=""utf-8"" standalone=""yes""?>      <kml xmlns=""http://earth.google.com/kml/2.0""> 
   <Document>  
   <name>DORVANEX Import</name>
@@ -1197,8 +1204,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
             "   <styleUrl> #My_Style</styleUrl>" & vbNewLine &
             "     <Point>" & vbNewLine &
             "       <coordinates>" &
-                            row("lonx_num") & "," &
-                            row("laty_num") & ",0</coordinates>" &
+                            Convert.ToString(row("lonx_num"), System.Globalization.CultureInfo.InvariantCulture) & "," &
+                            Convert.ToString(row("laty_num"), System.Globalization.CultureInfo.InvariantCulture) & ",0</coordinates>" &
                             vbNewLine &
             "     </Point>" & vbNewLine &
             "   </Placemark>")
@@ -1212,8 +1219,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         objStreamWriter.WriteLine(Content)
 
-        ' Closing the writer also closes the FileStream under it.
-        objStreamWriter.Close()
+        Finally
+            ' Closing the writer also closes the FileStream under it.
+            objStreamWriter.Close()
+        End Try
 
         MsgBox("finished creating KML...")
     End Sub
@@ -1324,9 +1333,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 s1 = photoFile.Name
 
                 'remove jpg 
-                If s1.Substring(s1.Length - 4, 4) = ".JPG" Then
+                If s1.EndsWith(".JPG", StringComparison.Ordinal) Then
                     s1 = s1.Replace(".JPG", "")
-                ElseIf s1.Substring(s1.Length - 4, 4) = ".jpg" Then
+                ElseIf s1.EndsWith(".jpg", StringComparison.Ordinal) Then
                     s1 = s1.Replace(".jpg", "")
                 End If
                 'remove last character
@@ -1548,7 +1557,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ' Coordinates are stored by sicom_dorvanex_id, so running the same query again
                 ' overwrites them.
                 BD.QueryUpdate(
-                    "Update sicom_2018 Set LATY_NUM=" & addr.Lat & ", LONX_NUM=" & addr.Lng & " Where sicom_dorvanex_id=" &
+                    "Update sicom_2018 Set LATY_NUM=" & addr.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LONX_NUM=" & addr.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where sicom_dorvanex_id=" &
                     dt.Rows(www).Item("sicom_dorvanex_id"))
             End If
 
@@ -1668,8 +1677,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             Case col.DataType.ToString.Contains("String")
                                 QUERY &= "`" & col.ColumnName & "`='" & Class1.NZ(Rw(col.ColumnName), "").ToString.Replace("\", "\\").Replace("'", "''") & "',"
                             Case col.DataType.ToString.Contains("DateTime")
-                                QUERY &= "`" & col.ColumnName & "`='" &
-                                            If(IsDBNull(Rw(col.ColumnName)), "NULL", Utilities.AssembleDateTime(Rw(col.ColumnName))) & "',"
+                                QUERY &= "`" & col.ColumnName & "`=" &
+                                            If(IsDBNull(Rw(col.ColumnName)), "NULL", "'" & Utilities.AssembleDateTime(Rw(col.ColumnName)) & "'") & ","
                             ' An unlisted column type only raises a message. That column is
                             ' left out and the update still runs for the other columns.
                             Case Else
@@ -2067,10 +2076,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Try
 
                     For j As Integer = 0 To num - 1
-                        lngx = DORVANEXMap.FromLocalToLatLng(p.ElementAt(j).X, p.ElementAt(j).Y).Lng
-                        latY = DORVANEXMap.FromLocalToLatLng(p.ElementAt(j).X, p.ElementAt(j).Y).Lat
+                        lngx = p.ElementAt(j).X
+                        latY = p.ElementAt(j).Y
 
-                        points.Add(New GMap.NET.PointLatLng(lngx, latY))
+                        points.Add(New GMap.NET.PointLatLng(latY, lngx))
                     Next j
                 Catch ex As System.IndexOutOfRangeException
                     MessageBox.Show(ex.Message)
@@ -2100,10 +2109,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ' This lets the form repaint and take input during long loads, so any event
                 ' handler, including one that calls this method again, can run at this point.
                 Application.DoEvents()
+                points = New List(Of GMap.NET.PointLatLng)
             Next p
             points.Clear()
 
         Next myPolygon
+        shapefile.Dispose()
         DORVANEXMap.Refresh()
     End Sub
 
