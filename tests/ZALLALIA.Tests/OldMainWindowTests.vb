@@ -189,6 +189,22 @@ Public Class OldMainWindowTests
         End Try
     End Sub
 
+    ' Logo menu "Data" on a JPCST store in the planner with a case active: the planner opens on that case (issue 42).
+    <Fact>
+    Public Sub DataOpensThePlannerOnTheActiveCase()
+        Dim f = Open().f
+        GetType(FrmDORVANEXMain).GetField("Outlet_Clicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "1")
+        Utilities.Active_TACTIC_ID = 7101
+        Try
+            Dialogs.Run(Sub() MainWindowTests.CallProtected(f, "DataToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+            Dim p = Shown(Of frmRO_JP_Planner)()
+            Assert.True(p.Save.Visible And Not p.CreateTactic.Visible) ' a case's sheet saves, it doesn't create a case
+        Finally
+            Utilities.Active_TACTIC_ID = 0
+            CloseAll(f)
+        End Try
+    End Sub
+
     Private Shared Function Flatten(nodes As TreeNodeCollection) As IEnumerable(Of String)
         Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n.Text}.Concat(Flatten(n.Nodes)))
     End Function
