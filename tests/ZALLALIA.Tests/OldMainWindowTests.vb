@@ -205,6 +205,27 @@ Public Class OldMainWindowTests
         End Try
     End Sub
 
+    ' KML option prompt (ToolStripButton58) answered with text: the message, not a cast error (issue 42).
+    <Fact>
+    Public Sub KmlOptionThatIsNotANumberIsRefused()
+        Dim f = Open().f
+        Try
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.GetType Is GetType(Form) AndAlso x.Visible)
+                                   If box Is Nothing Then Return
+                                   t.Stop()
+                                   box.Controls.OfType(Of TextBox).First().Text = "two"
+                                   box.DialogResult = DialogResult.OK
+                               End Sub
+            t.Start()
+            Dim d = Dialogs.Run(Sub() MainWindowTests.CallProtected(f, "ToolStripButton58_Click", Nothing, EventArgs.Empty))
+            Assert.Equal({"Value was neither 1 nor 2..."}, d.Messages)
+        Finally
+            CloseAll(f)
+        End Try
+    End Sub
+
     Private Shared Function Flatten(nodes As TreeNodeCollection) As IEnumerable(Of String)
         Return nodes.Cast(Of TreeNode).SelectMany(Function(n) {n.Text}.Concat(Flatten(n.Nodes)))
     End Function
