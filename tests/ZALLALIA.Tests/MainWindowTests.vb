@@ -115,6 +115,15 @@ Public Class MainWindowTests
         Assert.Equal(n, Utilities.Outlet_Overlay.Markers.Count)
     End Sub
 
+    ' A click on the lat/lon label while it is empty copies nothing and raises no error (issue 42).
+    <Fact>
+    Public Sub EmptyLatLonLabelClickCopiesNothing()
+        Dim m = OpenJapan()
+        Item(Of ToolStripItem)(m, "TS_LATLON_TXT").Text = "( )"
+        CallProtected(m, "TS_LATLON_TXT_Click", Nothing, EventArgs.Empty)
+        Assert.False(Clipboard.ContainsText())
+    End Sub
+
     <Fact>
     Public Sub OrdinaryLoginAsksForALicenceAndClosesTheWindow()
         Utilities.Outlet_Overlay.Markers.Clear() ' no markers left by an earlier window
