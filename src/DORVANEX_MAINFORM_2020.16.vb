@@ -1601,14 +1601,16 @@ Partial Public Class DORVANEX_MAINFORM_2020
 				marker.ToolTipText = address
 				objectsMark.Markers.Add(marker)
 
-				DORVANEXMap.Position = New PointLatLng(Double.Parse(pos1.Value.Lat, Globalization.CultureInfo.InvariantCulture), Double.Parse(pos1.Value.Lng, Globalization.CultureInfo.InvariantCulture))
+				DORVANEXMap.Position = New PointLatLng(pos1.Value.Lat, pos1.Value.Lng)
 
 			End If
 
+			If pos1.HasValue Then
 			marker = New GMarkerGoogle(pos1.Value, GMarkerGoogleType.blue_dot)
 
 			marker.ToolTipText = address
 			objectsMark.Markers.Add(marker)
+			End If
 		Catch ex As Exception
 			MsgBox(ex.Message)
 		End Try
