@@ -45,10 +45,18 @@ Partial Public Class frmGASluanda_Survey
                     For Each cntl In TabControl1.TabPages.Item(i).Controls
                         If TypeName(cntl) = "GroupBox" Then
                             For Each tBox As Object In cntl.Controls
-                                setData(q, tBox)
+                                If Not setData(q, tBox) Then
+                                    BDParams.ExecParams("Delete from OUTL where OUTL_ID=@p0", valueOutlID)
+                                    Me.Cursor = Cursors.Default
+                                    Exit Sub
+                                End If
                             Next
                         Else
-                            setData(q, cntl)
+                            If Not setData(q, cntl) Then
+                                BDParams.ExecParams("Delete from OUTL where OUTL_ID=@p0", valueOutlID)
+                                Me.Cursor = Cursors.Default
+                                Exit Sub
+                            End If
                         End If
                     Next cntl
 
@@ -60,6 +68,9 @@ Partial Public Class frmGASluanda_Survey
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message)
+                BDParams.ExecParams("Delete from OUTL where OUTL_ID=@p0", valueOutlID)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
 
 
@@ -69,6 +80,9 @@ Partial Public Class frmGASluanda_Survey
         Else
             If Save_Attributes_to_OUTL1(True, Now) Then
                 MsgBox("Store attributes have been saved")
+            Else
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End If
         End If
 
