@@ -277,6 +277,7 @@ Partial Public Class frmGASluanda_Survey
         If tecn.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.txtFindOUTL.Text = tecn._Observaciones
         End If
+        tecn.Dispose()
         txtFindOUTL.Focus()
 
     End Sub
@@ -315,6 +316,7 @@ Partial Public Class frmGASluanda_Survey
         If tecn.ShowDialog = Windows.Forms.DialogResult.OK Then
             Me.cboCVSBrand.Text = tecn._Observaciones
         End If
+        tecn.Dispose()
         cboCVSBrand.Focus()
     End Sub
 End Class
