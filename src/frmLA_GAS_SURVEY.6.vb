@@ -200,6 +200,7 @@ Partial Public Class frmLA_GAS_SURVEY
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             cboGASBrand.Text = frm._Observaciones
         End If
+        frm.Dispose()
     End Sub
     ''' <summary>
     ''' This handler is attached to cboCVSBrand.Click, not to ComboDORVANEX1.
@@ -210,6 +211,7 @@ Partial Public Class frmLA_GAS_SURVEY
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             cboCVSBrand.Text = frm._Observaciones
         End If
+        frm.Dispose()
     End Sub
     Private Sub cbCustomer_KeyUp(sender As Object, e As KeyEventArgs) Handles ComboDORVANEX1.DoubleClick
         Me.ComboDORVANEX1.DroppedDown = True
@@ -225,6 +227,7 @@ Partial Public Class frmLA_GAS_SURVEY
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             TS_TXT_Find_OUTL.Text = frm._Observaciones
         End If
+        frm.Dispose()
         TS_TXT_Find_OUTL.Focus()
     End Sub
 
@@ -326,6 +329,7 @@ Partial Public Class frmLA_GAS_SURVEY
         If frm.ShowDialog = Windows.Forms.DialogResult.OK Then
             cboCVSBrand.Text = frm._Observaciones
         End If
+        frm.Dispose()
         cboCVSBrand.Focus()
     End Sub
 
