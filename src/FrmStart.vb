@@ -387,6 +387,7 @@ Public Class FrmStart
         If frmTeclado.ShowDialog() = DialogResult.OK Then
             cajaTexto.Text = frmTeclado._Observaciones
         End If
+        frmTeclado.Dispose()
         cajaTexto.Focus()
     End Sub
     Private Sub txtLogin_Click(sender As Object, e As EventArgs) Handles txtLogin.Click
