@@ -15,7 +15,7 @@ Partial Public Class frmLA_GAS_SURVEY
         If Language = "English" Then
             Select Case Nombre_Array
                 Case "TYPE_OF_OPERATION"
-                    Campo_Array = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
+                    Campo_Array = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const.", "Not Included", "Project"}
                 Case "DSL_ACCESS_RATE"
                     Campo_Array = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                 Case "VISIBILITY_RATING"
