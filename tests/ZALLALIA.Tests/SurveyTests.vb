@@ -296,6 +296,21 @@ Public Class SurveyTests
     End Sub
 
     <Fact>
+    Public Sub LuandaSurveySavesThePedestrianRatingInItsOwnField()
+        LaMarket(1, 1) : Utilities.version_RO_FORM = 1 : Utilities.Market_Name = "DORTAVEX"
+        MakeOutlet("demo_market", 9111)
+        Dim f As New frmGASluanda_Survey
+        f.iniID(9111, New GMapControl)
+        Dialogs.Run(Sub() f.Show())
+        f.RadioButtonDORVANEX89.Checked = True : f.RadioButtonDORVANEX86.Checked = True ' pedestrian 4, inside appearance 2
+        Dim d = Dialogs.Run(Sub() f.Save.PerformClick())
+        Assert.Equal({"Store attributes have been saved"}, d.Messages)
+        Dim r = BD.QueryView("SELECT CST_PED_RATE, CST_INSIDE_APPEARANCE FROM OUTL WHERE OUTL_ID=9111").Rows(0)
+        Assert.Equal({"4", "2"}, {CStr(r(0)), CStr(r(1))})
+        CloseForm(f)
+    End Sub
+
+    <Fact>
     Public Sub GasLatPlannerSavesAnOverrideOfATactic()
         LaMarket(2, 10)
         MakeOutlet("demo_market", 9107)
