@@ -311,6 +311,20 @@ Public Class SurveyTests
     End Sub
 
     <Fact>
+    Public Sub LaGasSurveyWritesNoHistoryRowWhenTheSaveFails()
+        LaMarket(1, 1) : Utilities.version_RO_FORM = 1 : Utilities.Market_Name = "Demo Market"
+        MakeOutlet("demo_market", 9112)
+        Dim f As New frmLA_GAS_SURVEY
+        f.iniID(9112, New GMapControl)
+        Dialogs.Run(Sub() f.Show())
+        f.TextBox71.Text = "abc" ' not a number
+        Dim d = Dialogs.Run(Sub() f.Save.PerformClick())
+        Assert.Equal(1, d.Messages.Count) ' the field's error only
+        Assert.Equal(0, BD.QueryView("SELECT OUTL_ID FROM OUTL_HISTORIC WHERE OUTL_ID=9112").Rows.Count)
+        CloseForm(f)
+    End Sub
+
+    <Fact>
     Public Sub GasLatPlannerSavesAnOverrideOfATactic()
         LaMarket(2, 10)
         MakeOutlet("demo_market", 9107)
