@@ -251,7 +251,7 @@ Partial Public Class frm_OnePG_CST
                         ' parse as a number in the current culture.
                         If Strings.Left(CType(control.Tag, String), 1) = "#" Then
                             sql_col_names = sql_col_names & Strings.Right(CType(control.Tag, String), Len(control.Tag) - 1) & ","
-                            sql_values = sql_values & CStr(Double.Parse(control.Text)) & ","
+                            sql_values = sql_values & If(control.Text.Trim = "", "0", Str(Double.Parse(control.Text))) & ","
                         Else
                             sql_col_names = sql_col_names & control.Tag & ","
                             sql_values = sql_values & "'" & MySqlHelper.EscapeString(control.Text) & "',"
