@@ -299,7 +299,12 @@ Partial Public Class frmGasLatNew2analyzer
             ElseIf fc.Item(k).Name = "StreetViewDORVANEX" Then
                 fc.Item(k).Close()
                 Dim frmStreetViewDORVANEX As New frmStreetViewDORVANEX
-                frmStreetViewDORVANEX.ini_(Double.Parse(dr("LATY_NUM")), Double.Parse(dr("LONX_NUM")), myOutlID)
+                Try
+                    frmStreetViewDORVANEX.ini_(Double.Parse(dr("LATY_NUM")), Double.Parse(dr("LONX_NUM")), myOutlID)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    Continue For
+                End Try
                 frmStreetViewDORVANEX.Width = Me.Width + 90
                 frmStreetViewDORVANEX.Height = Me.Height + 90
                 frmStreetViewDORVANEX.Show()
