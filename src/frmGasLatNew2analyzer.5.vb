@@ -139,7 +139,7 @@ Partial Public Class frmGasLatNew2analyzer
                             If Strings.Left(c.Tag, 1) = "#" Then
                                 s = Strings.Right(c.Tag, Len(c.Tag) - 1).ToString
                             Else
-                                If c.Tag <> Nothing Then s = c.Tag
+                                If c.Tag <> Nothing Then s = c.Tag Else s = ""
                             End If
 
                             If s = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -151,7 +151,7 @@ Partial Public Class frmGasLatNew2analyzer
                         If Strings.Left(cntl.Tag, 1) = "#" Then
                             s = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                         Else
-                            If cntl.Tag <> Nothing Then s = cntl.Tag
+                            If cntl.Tag <> Nothing Then s = cntl.Tag Else s = ""
                         End If
 
                         If s = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
