@@ -335,7 +335,7 @@ Partial Public Class frmLAGAS_2Tabs
 
         ' An open photo window is replaced by one for the new outlet, 2 px right of this form.
         ' Only Next also refreshes street view.
-        For x As Int16 = 0 To myform.Count - 1
+        For x As Int16 = myform.Count - 1 To 0 Step -1
             If myform.Item(x).Name = "MyPhotos1" Then
                 myform.Item(x).Close()
                 Dim frmPhotosLa As New MyPhotos1()
@@ -392,7 +392,7 @@ Partial Public Class frmLAGAS_2Tabs
         myform = Application.OpenForms()
 
 
-        For x As Int16 = 0 To myform.Count - 1
+        For x As Int16 = myform.Count - 1 To 0 Step -1
             If myform.Item(x).Name = "MyPhotos1" Then
                 myform.Item(x).Close()
                 Dim frmPhotosLa As New MyPhotos1()
