@@ -406,7 +406,12 @@ Partial Public Class frmLAGAS_2Tabs
                 Dim frmStreetViewDORVANEX1 As New frmStreetViewDORVANEX
                 ' CSng narrows to Single. Near 58 degrees one step is 2^-18, about 3.8e-6 degrees
                 ' or roughly 0.4 m.
-                frmStreetViewDORVANEX1.ini_(CSng(Double.Parse(dr("LATY_NUM"))), CSng(Double.Parse(dr("LONX_NUM"))), myOutlID)
+                Try
+                    frmStreetViewDORVANEX1.ini_(CSng(Double.Parse(dr("LATY_NUM"))), CSng(Double.Parse(dr("LONX_NUM"))), myOutlID)
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    Continue For
+                End Try
                 ' Street view is 90 px larger than this form and placed 5 px to its right.
                 frmStreetViewDORVANEX1.Width = Me.Width + 90
                 frmStreetViewDORVANEX1.Height = Me.Height + 90
