@@ -218,6 +218,8 @@ Partial Public Class frmLAGAS_2Tabs
                             Else
                                 If mycontrol2.Tag <> Nothing Then
                                     myTag = mycontrol2.Tag
+                                Else
+                                    myTag = ""
                                 End If
                             End If
                             If myTag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -233,6 +235,8 @@ Partial Public Class frmLAGAS_2Tabs
                         Else
                             If cntl.Tag <> Nothing Then
                                 myTag = cntl.Tag
+                            Else
+                                myTag = ""
                             End If
                         End If
                         If myTag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
