@@ -151,15 +151,6 @@ Partial Public Class frmGasLat
 
         QCONTROL_LA.LogicChecks_Lat(dt)
 
-        ' When LogicChecks_Lat reports no errors, the two form-level checks below are not run, and
-        ' the grid is hidden.
-        If QCONTROL_LA.Error_Index_Lat < 1 Then
-            DataGridView1.Visible = False
-            Me.Height = 615
-            Exit Sub
-        End If
-
-
         donor = "P1_OFFR_ANS"
 
         If cboTipeOper.SelectedValue < 5 And chbP1_offr_ans.Checked = False And chbP2_offr_ans.Checked = False And chbP3_offr_ans.Checked = False And chbP4_offr_ans.Checked = False Then
@@ -190,6 +181,13 @@ Partial Public Class frmGasLat
                     QCONTROL_LA.Error_Index_Lat = QCONTROL_LA.Error_Index_Lat + 1
                 End If
             End If
+        End If
+
+        ' With no errors found, the grid is hidden.
+        If QCONTROL_LA.Error_Index_Lat < 1 Then
+            DataGridView1.Visible = False
+            Me.Height = 615
+            Exit Sub
         End If
 
         With DataGridView1
@@ -227,7 +225,7 @@ Partial Public Class frmGasLat
                             For Each ctr In cntl.Controls
                                 ' The "#" prefix is stripped so the name matches the column names
                                 ' stored with each error.
-                                If Strings.Left(ctr.Tag, 1) = "#" Then ctrlName = (Strings.Right(ctr.Tag, Len(ctr.Tag) - 1)).ToString Else If ctr.Tag <> Nothing Then ctrlName = ctr.Tag
+                                If Strings.Left(ctr.Tag, 1) = "#" Then ctrlName = (Strings.Right(ctr.Tag, Len(ctr.Tag) - 1)).ToString Else If ctr.Tag <> Nothing Then ctrlName = ctr.Tag Else ctrlName = ""
                                 If ctrlName = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                     TabControl1.SelectedIndex = i
                                     ctr.Focus()
@@ -236,7 +234,7 @@ Partial Public Class frmGasLat
 
                         Else
 
-                            If Strings.Left(cntl.Tag, 1) = "#" Then ctrlName = (Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)).ToString Else If cntl.Tag <> Nothing Then ctrlName = cntl.Tag
+                            If Strings.Left(cntl.Tag, 1) = "#" Then ctrlName = (Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)).ToString Else If cntl.Tag <> Nothing Then ctrlName = cntl.Tag Else ctrlName = ""
                             'el tag se usa para identificar que control tiene que llevar el error creado
                             If ctrlName = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                 ' The loop does not stop on a match, so if several controls match,
