@@ -228,7 +228,7 @@ Partial Public Class frmRO_JP_Planner
                             If Strings.Left(c.Tag, 1) = "#" Then     'for new Controls use Geo Algorith
                                 focusfield = Strings.Right(c.Tag, Len(c.Tag) - 1).ToString     'Re Adjust codes.
                             Else
-                                If c.Tag <> Nothing Then focusfield = c.Tag
+                                If c.Tag <> Nothing Then focusfield = c.Tag Else focusfield = ""
                             End If
 
                             If focusfield = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -240,7 +240,7 @@ Partial Public Class frmRO_JP_Planner
                         If Strings.Left(cntl.Tag, 1) = "#" Then     'for new Controls use Geo Algorith
                             focusfield = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString     'Re Adjust codes.
                         Else
-                            If cntl.Tag <> Nothing Then focusfield = cntl.Tag
+                            If cntl.Tag <> Nothing Then focusfield = cntl.Tag Else focusfield = ""
                         End If
                         If focusfield = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                             TabControl1.SelectedIndex = tb
