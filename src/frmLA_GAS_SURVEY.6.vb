@@ -27,6 +27,8 @@ Partial Public Class frmLA_GAS_SURVEY
                                 Else
                                     If obj.Tag <> Nothing Then
                                         my_index = obj.Tag
+                                    Else
+                                        my_index = ""
                                     End If
                                 End If
                                 ' The scan does not stop at a match. If several controls carry the
@@ -43,6 +45,8 @@ Partial Public Class frmLA_GAS_SURVEY
                             Else
                                 If cntl.Tag <> Nothing Then
                                     my_index = cntl.Tag
+                                Else
+                                    my_index = ""
                                 End If
                             End If
                             If my_index = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
