@@ -138,6 +138,8 @@ Partial Public Class frmGASluanda_Survey
                             Else
                                 If tBox.Tag <> Nothing Then
                                     STR = tBox.Tag
+                                Else
+                                    STR = ""
                                 End If
                             End If
                             If STR = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -151,6 +153,8 @@ Partial Public Class frmGASluanda_Survey
                         Else
                             If cntl.Tag <> Nothing Then
                                 STR = cntl.Tag
+                            Else
+                                STR = ""
                             End If
                         End If
                         If STR = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
