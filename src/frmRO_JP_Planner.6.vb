@@ -166,6 +166,7 @@ Partial Public Class frmRO_JP_Planner
             defaultValue = "NewName"
 
             myValue = InputBox(msg, title, defaultValue)
+            If myValue = "" Then Exit Sub
             ' Validar si ya existe la plantilla a crear.
             Dim dr As DataRowCollection = BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & MySqlHelper.EscapeString(myValue) & "'").Rows
             If dr.Count > 0 Then
@@ -233,6 +234,7 @@ Partial Public Class frmRO_JP_Planner
             Cursor = Cursors.WaitCursor
 
             dt = BD.queryDataTable("SELECT * from OUTL_TEMPLATE Where PLantilla_Name=""" & MySqlHelper.EscapeString(cbo_Templates.Text) & """;")
+            If dt.Rows.Count = 0 Then Cursor = Cursors.Default : Exit Sub
             ' Only the first row is used. Creating a template deletes any row with the same name
             ' first.
             dr = dt.Rows(0)
