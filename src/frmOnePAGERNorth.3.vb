@@ -70,8 +70,8 @@ Partial Public Class frmOnePAGERNorth
             Me.Text = "Atributos: New"
             NEW_RECORD = True
             ' Proposes the highest existing OUTL_ID plus one, e.g. a maximum of 1041 gives 1042.
-            ' This needs at least one row in OUTL, because max() over an empty table returns NULL.
-            txtOUTL_ID.Text = (Convert.ToUInt32(BD.QueryView("select max(outl_ID) from OUTL").Rows(0).Item(0)) + 1).ToString
+            ' On an empty OUTL max() returns NULL, which is taken as 0.
+            txtOUTL_ID.Text = (Convert.ToUInt32(Class1.NZ(BD.QueryView("select max(outl_ID) from OUTL").Rows(0).Item(0), 0)) + 1).ToString
         Else
             Me.Form_Header.Text = "Outlet Characteristics - " & myOutlID.ToString
             ' Rows(0) requires that an OUTL row with this ID exists. dt and dr must be set before
