@@ -411,8 +411,8 @@ Partial Public Class frmGasLat
             Intert = Intert & "P4_VOL=0 ,"
             Intert = Intert & "P2_VOL=0 ,"
 
-            Intert = Intert & "LATY_NUM=" & fY_coord & ","
-            Intert = Intert & "LONX_NUM=" & fX_coord & ","
+            Intert = Intert & "LATY_NUM=" & Convert.ToString(fY_coord, System.Globalization.CultureInfo.InvariantCulture) & ","
+            Intert = Intert & "LONX_NUM=" & Convert.ToString(fX_coord, System.Globalization.CultureInfo.InvariantCulture) & ","
 
 
             Intert = Intert & "P2_BR_NAME= P1_BR_NAME,"
