@@ -113,8 +113,8 @@ Partial Public Class frm_OnePG_CST
             ' current coordinates, and P2 brand copied from P1.
             query_ins = "UPDATE OUTL_TAC set "
             query_ins = query_ins & "Tac_Type =" & 2 & ",P1_VOL=0,P3_VOL=0 ,P4_VOL=0 ,P2_VOL=0 ,"
-            query_ins = query_ins & "LATY_NUM=" & fY_coord & ","
-            query_ins = query_ins & "LONX_NUM=" & fX_coord & ","
+            query_ins = query_ins & "LATY_NUM=" & Convert.ToString(fY_coord, System.Globalization.CultureInfo.InvariantCulture) & ","
+            query_ins = query_ins & "LONX_NUM=" & Convert.ToString(fX_coord, System.Globalization.CultureInfo.InvariantCulture) & ","
 
 
             query_ins = query_ins & "P2_BR_NAME= P1_BR_NAME,"
