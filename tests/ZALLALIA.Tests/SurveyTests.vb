@@ -144,6 +144,26 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
     ''' <summary>The globals the main window sets for the Japanese market DEMO_JAPAN (user jp, JPCST).</summary>
+    ' Issue 42: an outlet of a tactic that offers no product is reported, and counted in QC_ERRORS, though no rule of the table fires.
+    <Fact>
+    Public Sub PlannerReportsAnOutletOfATacticOfferingNoProduct()
+        LaMarket(2, 11)
+        MakeOutlet("demo_market", 9111)
+        BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID=9111")
+        BD.QueryUpdate("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (9111, 'QC test', NOW(), '', '', 1, 1)")
+        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME NOT IN ('TACTIC_ID', 'Tac_Type')").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
+        BD.QueryUpdate("INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT 9111, 1, " & cols & " FROM OUTL WHERE OUTL_ID=9111")
+        Dim f As New frmGasLatNew2planner
+        f.set_is_a_Tactic(9111)
+        f.iniID(9111, New GMapControl)
+        Dialogs.Run(Sub() f.Show())
+        f.chbP1_offr_ans.Checked = False : f.chbP2_offr_ans.Checked = False : f.chbP3_offr_ans.Checked = False : f.chbP4_offr_ans.Checked = False
+        Dialogs.Run(Sub() f.Save.PerformClick())
+        Assert.Equal("1", CStr(Scalar("SELECT QC_ERRORS FROM OUTL_TAC WHERE OUTL_ID=9111 AND TACTIC_ID=9111")))
+        Assert.Equal("Error: There is none product offered", f.DataGridView1.Item(0, 0).Value)
+        CloseForm(f)
+    End Sub
+
     Private Shared Sub JpMarket(appId As Integer, roForm As Integer)
         Market.UseDemo("DEMO_JAPAN")
         Utilities.Model = "JPCST" : Utilities._AppID = appId : Utilities.Version1 = 1 : Utilities.version_RO_FORM = roForm
