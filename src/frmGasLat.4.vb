@@ -449,6 +449,7 @@ Partial Public Class frmGasLat
 
             frm.setOutl(myOutlID)
             frm.ShowDialog()
+            frm.Dispose()
 
             ' When NB_Cancel_Early is set after the dialog, nothing is created and the form stays
             ' open.
