@@ -320,6 +320,7 @@ Partial Public Class frmRO_JP_Planner
             f.setOutl(myOutlID)
 
             f.ShowDialog(Me)
+            f.Dispose()
             ' Stop here if the save dialog was cancelled.
             If NB_Cancel_Early Then Exit Sub
 
