@@ -201,6 +201,7 @@ Partial Public Class frm_OnePG_CST
             f = New Save_Tac_Frm
             f.setOutl(Me.myOutlID)
             f.ShowDialog()
+            f.Dispose()
             ' The dialog reports back only through these Utilities values: the cancel flag and the
             ' tactic name.
             If Utilities.NB_Cancel_Early = True Then
