@@ -168,6 +168,7 @@ Partial Public Class frmJP_Survey
         If tecl.ShowDialog() = DialogResult.OK Then
             textbox_.Text = tecl._Observaciones
         End If
+        tecl.Dispose()
         textbox_.Focus()
     End Sub
 
