@@ -182,6 +182,8 @@ Partial Public Class frmJP_Survey
                             Else
                                 If cntl.Tag <> Nothing Then
                                     mytag = cntl.Tag
+                                Else
+                                    mytag = ""
                                 End If
                             End If
                             If mytag = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
@@ -332,6 +334,7 @@ Partial Public Class frmJP_Survey
         If (tec.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             txtFindOUTL.Text = tec._Observaciones
         End If
+        tec.Dispose()
 
         txtFindOUTL.Focus()
     End Sub
