@@ -132,7 +132,7 @@ Partial Public Class frmLAGAS_2Tabs
 
                             If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
                                 text1 = text1 & Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
-                                text2 = text2 & (Double.Parse(cntl.Text)) & ","
+                                text2 = text2 & Double.Parse(cntl.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                             Else
                                 text1 = text1 & cntl.Tag & ","
                                 text2 = text2 & "'" & MySqlHelper.EscapeString(cntl.Text) & "',"
