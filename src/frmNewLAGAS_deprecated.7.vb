@@ -194,8 +194,11 @@ Partial Public Class frmNewLAGAS_deprecated
                             If cntl.Tag.ToString.Length > 0 Then
                                 If Strings.Left(cntl.Tag, 1) = "#" Then
                                     sqlinsert += Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
-                                    Dim newNum As Double = Double.Parse(cntl.Text)
-                                    sqlvalues += newNum & ","
+                                    If cntl.Text.Trim() = "" Then
+                                        sqlvalues += "NULL,"
+                                    Else
+                                        sqlvalues += Double.Parse(cntl.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
+                                    End If
 
                                 Else
 
