@@ -56,11 +56,15 @@ Partial Public Class frmLAGAS_2Tabs
         dtP = BD.queryDataTable(Strsql)
         If dtP.Rows.Count > 0 Then
             rowP = dtP.Rows(0)
-            With New frm_OSM_Map_info
-                .iniID(Double.Parse(rowP("LATY_NUM")), Double.Parse(rowP("LONX_NUM")))
-                .StartPosition = FormStartPosition.CenterParent
-                .Show(Me)
-            End With
+            Try
+                With New frm_OSM_Map_info
+                    .iniID(Double.Parse(rowP("LATY_NUM")), Double.Parse(rowP("LONX_NUM")))
+                    .StartPosition = FormStartPosition.CenterParent
+                    .Show(Me)
+                End With
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
         Else
             MsgBox("No outlet number. May need to save RO data...")
         End If
@@ -187,9 +191,11 @@ Partial Public Class frmLAGAS_2Tabs
             Next
             ' Drops the trailing comma, e.g. "update OUTL set A='x',B='y'," becomes "... B='y'"
             ' before " where OUTL_ID= 12" is added.
-            StrS = StrS.ToString.Substring(0, StrS.Length - 1)
-            StrS = StrS & " where OUTL_ID= " & myOutlID.ToString
-            BD.QueryUpdate(StrS)
+            If StrS.EndsWith(",") Then
+                StrS = StrS.ToString.Substring(0, StrS.Length - 1)
+                StrS = StrS & " where OUTL_ID= " & myOutlID.ToString
+                BD.QueryUpdate(StrS)
+            End If
             ' The row is read back so the form shows the values the template wrote.
             Dim dtP As DataTable = BD.QueryView("SELECT * from OUTL Where OUTL_ID = " & myOutlID.ToString)
             If dtP.Rows.Count > 0 Then
@@ -298,8 +304,9 @@ Partial Public Class frmLAGAS_2Tabs
 
     Private Sub TS_btn_Find_OUTL_Click(sender As Object, e As EventArgs) Handles TS_btn_Find_OUTL.Click, ToolStripButton2.Click
         ' Zero or a negative number loads nothing and keeps the current outlet.
-        If CInt(TS_OUTL_ID.Text) > 0 Then
-            myOutlID = CInt(TS_OUTL_ID.Text)
+        Dim findID As Integer
+        If Integer.TryParse(TS_OUTL_ID.Text, findID) AndAlso findID > 0 Then
+            myOutlID = findID
         Else
             Exit Sub
         End If
