@@ -328,7 +328,7 @@ Partial Public Class frmLAGAS_2Tabs
         ' Open photo and street view windows are closed and reopened for the newly loaded outlet
         ' so they follow it.
         Dim currentForms As FormCollection = Application.OpenForms
-        For I As Short = 0 To currentForms.Count - 1
+        For I As Short = currentForms.Count - 1 To 0 Step -1
             If currentForms(I).Name = "MyPhotos1" Then
                 currentForms(I).Close()
                 With New MyPhotos1
