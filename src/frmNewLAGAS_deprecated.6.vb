@@ -257,7 +257,7 @@ Partial Public Class frmNewLAGAS_deprecated
         End If
 
         myForms = System.Windows.Forms.Application.OpenForms
-        For i As Short = 0 To myForms.Count - 1
+        For i As Short = myForms.Count - 1 To 0 Step -1
             If myForms(i).Name = "MyPhotos1" Then
                 myForms(i).Close()
                 Dim LAGAS_PHOTOS As New MyPhotos1
@@ -302,7 +302,7 @@ Partial Public Class frmNewLAGAS_deprecated
 
 
         myForms = System.Windows.Forms.Application.OpenForms
-        For i As Short = 0 To myForms.Count - 1
+        For i As Short = myForms.Count - 1 To 0 Step -1
             If myForms(i).Name = "MyPhotos1" Then
                 myForms(i).Close()
                 Dim LAGAS_PHOTOS As New MyPhotos1
