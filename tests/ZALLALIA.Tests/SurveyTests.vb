@@ -71,6 +71,20 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
+    ' Issue 42: product 4 is not modeled in the seed, so its volume box stays hidden; an empty Find box loads nothing.
+    <Fact>
+    Public Sub LaTwoTabsHidesProduct4VolumeAndIgnoresAnEmptyFind()
+        LaMarket(1, 1)
+        Dim f As New frmLAGAS_2Tabs
+        f.iniID(4, New GMapControl)
+        Dialogs.Run(Sub() f.Show())
+        Assert.False(f.txtP4_VOL_MC.Visible)
+        f.TS_OUTL_ID.Text = ""
+        Assert.Empty(Dialogs.Run(Sub() f.TS_btn_Find_OUTL.PerformClick()).Messages)
+        Assert.Equal("4", f.txtOUTL_ID.Text)
+        CloseForm(f)
+    End Sub
+
     <Fact>
     Public Sub LaTwoTabsCreatesANewOutletFromTheMap()
         LaMarket(1, 1)
