@@ -81,8 +81,8 @@ Partial Public Class frmLAGAS_2Tabs
             Dim mySql As String = ""
             Try
 
-                ' Each tab page gets its own UPDATE. A failure on one tab skips the later tabs,
-                ' but the inserted row stays and the success message still shows.
+                ' Each tab page gets its own UPDATE. A failure on one tab skips the later tabs
+                ' and ends the save; the inserted row stays.
                 For pestaña As Integer = 0 To TabControl1.TabPages.Count - 1
 
                     mySql = "Update OUTL Set "
@@ -115,6 +115,8 @@ Partial Public Class frmLAGAS_2Tabs
                 Next
             Catch ex As Exception
                 MsgBox(ex.Message)
+                Me.Cursor = Cursors.Default
+                Exit Sub
             End Try
 
             New_OUTL_ID = txtOUTL_ID.Text
