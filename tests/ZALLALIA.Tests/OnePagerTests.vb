@@ -224,6 +224,22 @@ Public Class OnePagerTests
         End Try
     End Sub
 
+    ' Issue 42: the DORTAVEX and Peru sheets opened for a tactic show its row; Peru with no tactic row shows the outlet's.
+    <Theory> <InlineData("frmOnePAGERprintDortavex", True)> <InlineData("frmOnePagePeru", True)> <InlineData("frmOnePagePeru", False)>
+    Public Sub OnePagerOpenedForATacticShowsItsRow(form As String, hasRow As Boolean)
+        Const tac = 91403
+        BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
+        If hasRow Then BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, ID, TACTIC_ID, Tac_Type, OUTL_NAME, P1_BR_NAME) select OUTL_ID, ID, " & tac & ", 1, OUTL_NAME, 'BIOMAX' from OUTL where OUTL_ID=2")
+        Try
+            Dim f As Form = Nothing
+            Dim d = Dialogs.Run(Sub() f = Open(form, 2, tactic:=tac))
+            Assert.Empty(d.Messages)
+            Assert.Equal(If(hasRow, "BIOMAX", "PRIMAX"), Tagged(f, "P1_BR_NAME").Text)
+        Finally
+            BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PreviousYearValueThatDiffersGetsItsTooltip()
         ' Seed OUTL_PREV_YR: outlet 1 was PRIMAX with 100,000 (now TERPEL, 120,000).
