@@ -240,6 +240,19 @@ Public Class OnePagerTests
         End Try
     End Sub
 
+    ' Issue 42: the DORTAVEX sheet's hotel and truck-parking boxes and its variety rating show their own columns.
+    <Fact>
+    Public Sub DortavexSheetShowsHotelTruckParkingAndVarietyRating()
+        BD.QueryUpdate("update OUTL set SERV_HOTEL=1, SERV_PARQUEO_MULAS=1, CST_MERCH_RATE=4 where OUTL_ID=1")
+        Try
+            Dim f = Open("frmOnePAGERprintDortavex", 1)
+            Assert.Equal({True, True}, {"CheckBox48", "CheckBox43"}.Select(Function(n) CType(Member(f, n), CheckBox).Checked))
+            Assert.Equal("4", CType(Member(f, "TextBox59"), TextBox).Text)
+        Finally
+            BD.QueryUpdate("update OUTL set SERV_HOTEL=0, SERV_PARQUEO_MULAS=0, CST_MERCH_RATE=0 where OUTL_ID=1")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PreviousYearValueThatDiffersGetsItsTooltip()
         ' Seed OUTL_PREV_YR: outlet 1 was PRIMAX with 100,000 (now TERPEL, 120,000).
