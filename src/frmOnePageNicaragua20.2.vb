@@ -97,13 +97,15 @@ Partial Public Class frmOnePageNicaragua20
         ' The title is built here and translated at the end of Load.
         Me.Text = "Atributos de la Estación - " & myOutlID
 
+        Me.ToolTip1.RemoveAll()
+        Me.ToolTip1.Active = True
         If IS_THIS_A_TACTIC Then
 
             dt = BD.queryDataTable("SELECT * from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
 
             ' Only type 2 uses the tactic row as the base too (dt2 = dt); types 1 and 0 take base
-            ' values from OUTL. Rows(0) expects a matching OUTL_TAC row.
-            If BD.QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0).Item(0) = 2 Then
+            ' values from OUTL, as does a tactic with no OUTL_TAC row.
+            If dt.Rows.Count > 0 AndAlso BD.QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0).Item(0) = 2 Then
                 '2. EXIST 
                 dt2 = dt
             Else
@@ -111,6 +113,9 @@ Partial Public Class frmOnePageNicaragua20
                 '1. BASE NO DATA
                 '0. NO EXIST
             End If
+            dr2 = dt2.Rows(0)
+            dr = If(dt.Rows.Count > 0, dt.Rows(0), dr2)
+            If formEmpty Then Fill_Form_Empty() Else Fill_Form()
         Else
 
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
@@ -120,8 +125,6 @@ Partial Public Class frmOnePageNicaragua20
 
         tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Language & " = '',CODE_NAME," & Language & "),LK_GRP_NAME from LK order by BASE_CODE")
 
-        Me.ToolTip1.RemoveAll()
-        Me.ToolTip1.Active = True
 
         'Translate
         For Each colcontrol In Panel1.Controls
