@@ -57,25 +57,31 @@ Partial Public Class frmOnePAGERprint2
         End If
 
         Me.Text = "Atributos de la Estación - " & myOutlID
-        ' The tactic branch fills dt and dt2 but does not call setForm, so dr, dr2 and the
-        ' Fill_Form calls are left untouched.
+        ToolTip1.RemoveAll()
+        ToolTip1.Active = True
+        ' The tactic branch fills dt and dt2, then dr and dr2 (the base row when the tactic has
+        ' none) and the form.
         If IS_THIS_A_TACTIC Then
             dt = queryDataTable("SELECT * from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
             ' A tactic of type 2 uses its own row as both the current and the base data; any other
-            ' type takes the base data from the outlet's OUTL row. This query expects the OUTL_TAC
-            ' row to exist.
-            If QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0).Item(0) = 2 Then
+            ' type, or no OUTL_TAC row, takes the base data from the outlet's OUTL row.
+            If dt.Rows.Count > 0 AndAlso QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0).Item(0) = 2 Then
                 dt2 = dt
             Else
                 dt2 = queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
+            End If
+            dr2 = dt2.Rows(0)
+            dr = If(dt.Rows.Count > 0, dt.Rows(0), dr2)
+            If formEmpty Then
+                Fill_Form_Empty()
+            Else
+                Fill_Form()
             End If
         Else
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
         End If
         tabComboDORVANEX = QueryView("select BASE_CODE, if(" & Utilities.Language & " = '',CODE_NAME," & Utilities.Language & "),LK_GRP_NAME from LK order by BASE_CODE")
 
-        ToolTip1.RemoveAll()
-        ToolTip1.Active = True
         For Each RB In Panel1.Controls
             ' Only Label, Button and CheckBox controls placed directly on Panel1 are translated. A
             ' failed translation shows its message, and the loop carries on with the next control.
