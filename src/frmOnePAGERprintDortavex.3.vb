@@ -64,9 +64,9 @@ Partial Public Class frmOnePAGERprintDortavex
         Me.Text = Translated_Str("Atributos de la Estación") & " - " & myOutlID
         If IS_THIS_A_TACTIC = True Then
             dt = BD.queryDataTable("SELECT * from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";")
-            ' With TAC_TYPE 2 both tables hold the tactic row; otherwise dt2 holds the station's
-            ' current record.
-            If BD.QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0).Item(0) = 2 Then
+            ' With TAC_TYPE 2 both tables hold the tactic row; otherwise, or with no tactic row, dt2
+            ' holds the station's current record.
+            If dt.Rows.Count > 0 AndAlso BD.QueryView("SELECT TAC_TYpe from OUTL_TAC Where OUTL_ID= " & myOutlID & " And Tactic_ID=" & myTacticID & ";").Rows(0).Item(0) = 2 Then
                 dt2 = dt
             Else
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
@@ -86,8 +86,8 @@ Partial Public Class frmOnePAGERprintDortavex
             dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
             dt2 = dt
         End If
-        dr = dt.Rows(0)
         dr2 = dt2.Rows(0)
+        dr = If(dt.Rows.Count > 0, dt.Rows(0), dr2)
         tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Language & " = '',CODE_NAME," & Language & "),LK_GRP_NAME from LK order by BASE_CODE")
         If IS_THIS_A_TACTIC = True Then Fill_Form()
     End Sub
