@@ -187,6 +187,7 @@ Partial Public Class frmOnePAGERprintDortavex
             .DrawToBitmap(theImage, .ClientRectangle)
             ' True keeps the image on the clipboard after the application exits.
             Clipboard.SetDataObject(theImage, True)
+            theImage.Dispose()
         End With
     End Sub
 
