@@ -120,6 +120,7 @@ Partial Public Class frmOnePageNicaragua20
             Dim bounds As New Rectangle(0, 100, Width, Height)
             Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
             Clipboard.SetDataObject(bm, True)
+            bm.Dispose()
         End With
     End Sub
 
