@@ -134,6 +134,7 @@ Partial Public Class frmOnePagePeru
         Panel1.DrawToBitmap(Img, Panel1.ClientRectangle)
 
         Clipboard.SetDataObject(Img, True)
+        Img.Dispose()
 
     End Sub
     Private Sub PrintAllToolStripMenuItemxx_Click()
