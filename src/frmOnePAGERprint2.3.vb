@@ -105,7 +105,7 @@ Partial Public Class frmOnePAGERprint2
                     Else
                         ctrl.Text = NZ(dr(ctrl.Tag), "")
 
-                        If NZ(dr(ctrl.Tag), 0) <> NZ(dr2(ctrl.Tag), 0) Then
+                        If CStr(NZ(dr(ctrl.Tag), 0)) <> CStr(NZ(dr2(ctrl.Tag), 0)) Then
                             ToolTip1.SetToolTip(ctrl, (NZ(dr2(ctrl.Tag), "")))
 
                             ctrl.ForeColor = Color.Chocolate
