@@ -99,7 +99,7 @@ Partial Public Class frmOnePageNicaragua20
                     Else
                         ctrl.Text = NZ(dr(ctrl.Tag), "")
                         'VERIFAR CAMBIOS DE VARIABLES A COMPLETAR
-                        If NZ(dr(ctrl.Tag), 0) <> NZ(dr2(ctrl.Tag), 0) Then
+                        If CStr(NZ(dr(ctrl.Tag), 0)) <> CStr(NZ(dr2(ctrl.Tag), 0)) Then
                             ToolTip1.SetToolTip(ctrl, NZ(dr2(ctrl.Tag), ""))
                             ctrl.ForeColor = Color.Chocolate
                         End If
