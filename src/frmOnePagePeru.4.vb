@@ -86,7 +86,7 @@ Partial Public Class frmOnePagePeru
                         End If
                     Else
                         obj1.Text = NZ(dr.Item(obj1.Tag), "")
-                        If NZ(dr.Item(obj1.Tag), 0) <> NZ(dr2.Item(obj1.Tag), 0) Then
+                        If CStr(NZ(dr.Item(obj1.Tag), 0)) <> CStr(NZ(dr2.Item(obj1.Tag), 0)) Then
                             ToolTip1.SetToolTip(obj1, NZ(dr2.Item(obj1.Tag), ""))
                             obj1.ForeColor = Color.Chocolate
                         End If
