@@ -241,6 +241,22 @@ Public Class OnePagerTests
         End Try
     End Sub
 
+    ' Issue 42: a text field empty in the tactic row but set in the base row is marked with the base value.
+    <Theory> <InlineData("frmOnePAGERprintDortavex")> <InlineData("frmOnePagePeru")> <InlineData("frmOnePageNicaragua20")> <InlineData("frmOnePAGERprint2")>
+    Public Sub TacticTextFieldEmptiedShowsTheBaseValue(form As String)
+        Const tac = 91404
+        BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
+        BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, ID, TACTIC_ID, Tac_Type, OUTL_NAME, P1_BR_NAME) select OUTL_ID, ID, " & tac & ", 1, OUTL_NAME, NULL from OUTL where OUTL_ID=2")
+        Try
+            Dim f As Form = Nothing
+            Dim d = Dialogs.Run(Sub() f = Open(form, 2, tactic:=tac))
+            Assert.Empty(d.Messages)
+            Assert.Equal("PRIMAX", CType(Member(f, "ToolTip1"), ToolTip).GetToolTip(Tagged(f, "P1_BR_NAME")))
+        Finally
+            BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
+        End Try
+    End Sub
+
     ' Issue 42: the DORTAVEX sheet's hotel and truck-parking boxes and its variety rating show their own columns.
     <Fact>
     Public Sub DortavexSheetShowsHotelTruckParkingAndVarietyRating()
