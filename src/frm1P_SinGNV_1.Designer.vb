@@ -2445,7 +2445,7 @@ Partial Class frm1P_SinGNV_1
         Me.TextBox58.Name = "TextBox58"
         Me.TextBox58.Size = New System.Drawing.Size(24, 20)
         Me.TextBox58.TabIndex = 263
-        Me.TextBox58.Tag = "#CST_PRICE_3"
+        Me.TextBox58.Tag = "#CST_MERCH_RATE"
         Me.TextBox58.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'TextBox67
