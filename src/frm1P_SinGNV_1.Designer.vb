@@ -2555,7 +2555,7 @@ Partial Class frm1P_SinGNV_1
         Me.CheckBox14.Name = "CheckBox14"
         Me.CheckBox14.Size = New System.Drawing.Size(105, 17)
         Me.CheckBox14.TabIndex = 245
-        Me.CheckBox14.Tag = "CST_CIGARRILLOS"
+        Me.CheckBox14.Tag = "CST_HOT_DRINKS"
         Me.CheckBox14.Text = "Bebidas Caliente"
         Me.CheckBox14.UseVisualStyleBackColor = False
         '
@@ -4131,7 +4131,7 @@ Partial Class frm1P_SinGNV_1
         Me.CheckBox19.Name = "CheckBox19"
         Me.CheckBox19.Size = New System.Drawing.Size(105, 17)
         Me.CheckBox19.TabIndex = 558
-        Me.CheckBox19.Tag = "CST_HOT_DRINKS"
+        Me.CheckBox19.Tag = "CST_CIGARRILLOS"
         Me.CheckBox19.Text = "Cigarrillos"
         Me.CheckBox19.UseVisualStyleBackColor = False
         '
