@@ -98,11 +98,12 @@ Partial Module Utilities
 
         If Language = "English" Then
             Select Case Nombre_Array
-                Case "TYPE_OF_OPERATION"
+                Case "TYPE_OF_OPERATION" : arrDatos = If(Version1 > 1, {"N/A", "OPT", "OPD", "Afiliada", "Otro", "Cerrada", "Em Const."}, {"CODO", "COCO", "DODO", "OTHER", "CLOSED", "U Const"})
+                Case "TYPE_LOCATION"
                     arrDatos = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                 Case "DSL_ACCESS_RATE", "VISIBILITY_RATING", "CST_PED_RATE" : arrDatos = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                 Case "HYPERMARKET_TYPE" : arrDatos = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
-                Case "TYPE_LOCATION" : arrDatos = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
+                Case "SITE_LOCATION" : arrDatos = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                 Case "CST_INSIDE_APPEARANCE" : arrDatos = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
             End Select
         ElseIf Language = "Spanish" Then
