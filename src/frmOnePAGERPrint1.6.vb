@@ -230,6 +230,7 @@ Partial Public Class frmOnePAGERPrint1
         Dim bm As New System.Drawing.Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
@@ -253,6 +254,7 @@ Partial Public Class frmOnePAGERPrint1
         Dim bm As New System.Drawing.Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
     Private Sub PrintBlankFormToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintBlankFormToolStripMenuItem.Click
