@@ -315,6 +315,7 @@ Partial Public Class frmGasLat
                             HelpProvider1.SetShowHelp(cntl_, True)
                         Else
                             If TypeName(cntl_) <> "Label" Then
+                                If cntl_.Tag Is Nothing Then Continue For
                                 HelpProvider1.SetHelpString(cntl_, Help_Str(cntl_.Tag.ToString.Replace("#", "").Replace("$", "")))
                                 HelpProvider1.SetShowHelp(cntl_, True)
                             End If
