@@ -160,8 +160,8 @@ Partial Public Class frm_OnePG_CST
                         Me.HelpProvider1.SetHelpString(control, Utilities.Help_Str((myradio.BCGfield & myradio.Tag.ToString.Replace("#", "").Replace("$", ""))))
                         Me.HelpProvider1.SetShowHelp(control, True)
                     ElseIf TypeName(control) <> "Label" Then
-                        ' Inside group boxes the tag is read without a check, so every control
-                        ' there other than a label needs a Tag.
+                        ' Inside group boxes too, controls without a Tag get no help text.
+                        If control.Tag Is Nothing Then Continue For
                         Me.HelpProvider1.SetHelpString(control, Utilities.Help_Str(control.Tag.ToString.Replace("#", "").Replace("$", "")))
                         Me.HelpProvider1.SetShowHelp(control, True)
                     End If
