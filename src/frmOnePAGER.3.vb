@@ -81,7 +81,7 @@ Partial Public Class frmOnePAGER
                             comboBCGa.SelectedValue = dr2(comboBCGa.Tag)
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
+                        If Not IsDBNull(dr2(comboBCGa.Tag)) Then ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = IIf(IsDBNull((dr(comboBCGa.Tag))), 0, (dr(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Color.Blue
                     End If
