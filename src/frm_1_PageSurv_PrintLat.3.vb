@@ -44,7 +44,7 @@ Partial Public Class frm_1_PageSurv_PrintLat
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
 
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
+                        If Not IsDBNull(dr2.Item(comboBCGa.Tag)) Then ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
                         comboBCGa.ForeColor = Color.Chocolate
                     End If
