@@ -208,7 +208,7 @@ Partial Public Class frm_1_PageSurv_PrintLat
                                     If (NZ(dr(radioDORVANEX.BCGfield), 0) = radioDORVANEX.Tag) Then radioDORVANEX.Checked = False
 
                                     If Not (NZ(dr(radioDORVANEX.BCGfield), 0)) = (NZ(dr2(radioDORVANEX.BCGfield), 0)) Then ' fija el tool tip con la data de la 2da vista
-                                        ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2(radioDORVANEX.Tag), "0"))
+                                        ToolTip1.SetToolTip(radioDORVANEX, NZ(dr2(radioDORVANEX.BCGfield), "0"))
                                         radioDORVANEX.ForeColor = Color.Chocolate
                                     End If
 
