@@ -82,6 +82,15 @@ Partial Public Class frm_1_PageSurv_PrintLat
             Else
                 dt2 = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
             End If
+            If dt.Rows.Count > 0 AndAlso dt2.Rows.Count > 0 Then
+                dr = dt.Rows(0)
+                dr2 = dt2.Rows(0)
+                If formEmpty Then
+                    Fill_Form_Empty()
+                Else
+                    Fill_Form()
+                End If
+            End If
         Else
             setForm("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
         End If
