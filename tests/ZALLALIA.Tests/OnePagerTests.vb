@@ -205,7 +205,7 @@ Public Class OnePagerTests
     End Sub
 
     ' Issue 40: the Paraguay-type sheets opened for a tactic show the tactic's row, a radio changed from the base included.
-    <Theory> <InlineData("frm1P_SinGNV_1")> <InlineData("frm1P_Paraguay")> <InlineData("frm1P_PRReduced")>
+    <Theory> <InlineData("frm1P_SinGNV_1")> <InlineData("frm1P_Paraguay")> <InlineData("frm1P_PRReduced")> <InlineData("frmOnePAGERPrint1")> <InlineData("frmOnePAGERColombia")>
     Public Sub TacticSheetShowsTheTacticsValues(form As String)
         ' Tactic 91402 rebrands seed outlet 2 from PRIMAX to BIOMAX and gives it the largest lot depth (code 6, "> 100M").
         Const tac = 91402
