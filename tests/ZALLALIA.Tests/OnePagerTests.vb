@@ -306,6 +306,26 @@ Public Class OnePagerTests
         End Try
     End Sub
 
+    ' Issue 42: a new outlet's id typed with decimals passes the number check and is saved under the whole id.
+    <Fact>
+    Public Sub NorthNewOutletWithADecimalIdIsSavedUnderTheWholeId()
+        Const id = 91203
+        BD.QueryDelete("delete from OUTL where OUTL_ID=" & id) : BD.QueryDelete("delete from OUTL_HISTORIC where OUTL_ID=" & id)
+        Try
+            Dim f As New frmOnePAGERNorth
+            opened.Add(f)
+            f.INI_(True, 4.6, -74.1, Nothing)
+            f.Show()
+            Application.DoEvents()
+            CType(Member(f, "txtOUTL_ID"), TextBox).Text = "91202.6"
+            Dim d = Dialogs.Run(Sub() CType(Member(f, "Save"), ToolStripItem).PerformClick())
+            Assert.Equal({"Store attributes have been saved"}, d.Messages.Take(1))
+            Assert.Equal(1, Count("select count(*) from OUTL where OUTL_ID=" & id))
+        Finally
+            BD.QueryDelete("delete from OUTL where OUTL_ID=" & id) : BD.QueryDelete("delete from OUTL_HISTORIC where OUTL_ID=" & id)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CstSheetInTheActiveTacticSavesTheTacticRow()
         Const id = 91301, tac = 91301
