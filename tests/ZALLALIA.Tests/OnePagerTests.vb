@@ -176,6 +176,15 @@ Public Class OnePagerTests
         Assert.Contains("Store Id missing...", d.Messages)
     End Sub
 
+    ' Issue 42: the Colombia sheet opened without a store id says so and opens, without querying for id 0.
+    <Fact>
+    Public Sub ColombiaSheetWithoutAStoreIdSaysSoAndOpens()
+        Dim f As Form = Nothing
+        Dim d = Dialogs.Run(Sub() f = Open("frmOnePAGERColombia", 0))
+        Assert.Equal({"Store Id missing..."}, d.Messages)
+        Assert.True(f.Visible)
+    End Sub
+
     ' ---- Fill rules ----
 
     <Fact>
