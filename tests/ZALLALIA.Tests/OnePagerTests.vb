@@ -196,6 +196,21 @@ Public Class OnePagerTests
         Assert.True(radios.Count > 1)
     End Sub
 
+    ' Issue 42: the hot drinks box shows CST_HOT_DRINKS, not the cigarettes field.
+    <Theory> <InlineData("frmOnePAGERPrint1")> <InlineData("frmOnePAGERColombia")>
+    Public Sub HotDrinksBoxShowsTheHotDrinksField(form As String)
+        Const id = 91204
+        BD.QueryDelete("delete from OUTL where OUTL_ID=" & id)
+        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME, CST_HOT_DRINKS, CST_CIGARRILLOS) values (" & id & "," & id & ",'Hot drinks', 1, 0)")
+        Try
+            Dim f = Open(form, id)
+            Assert.True(CType(f.Controls.Find("CheckBox14", True)(0), CheckBox).Checked) ' "Bebidas Caliente"
+            Assert.False(CType(f.Controls.Find("CheckBox19", True)(0), CheckBox).Checked) ' "Cigarrillos"
+        Finally
+            BD.QueryDelete("delete from OUTL where OUTL_ID=" & id)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TacticValueThatDiffersFromTheBaseCarriesTheBaseValueInItsTooltip()
         ' Tactic 91401 rebrands seed outlet 2 from PRIMAX to BIOMAX.
