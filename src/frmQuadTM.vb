@@ -231,7 +231,7 @@ Partial Public Class frmQuadTM
                     Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from " & _
                         "(select sum(" & xaxisCampaña & ") as sum1 from VVSR VVSR_TAC where (VVSR_TAC." & xaxisCampaña & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, " & _
                         "count(Max_Vol) as N_Outlt  from (select " & _
-                        "sum(Calc_Vol) as Max_Vol , sum(" & xaxisCampaña & ") as Max_LVol,  sum(Calc_Vol) as Min_Vol , " & _
+                        "sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol,  sum(Calc_Vol) as Min_Vol , " & _
                         "sum(Loc_Vol) as Min_LVol   From VVSR VVSR_TAC INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " & _
                         " where " & StoreTypeFilter & "  VVSR_TAC." & xaxisCampaña & ">0 And (Ref_Prod=1 or Ref_Prod=2) " & _
                         If(Me.cbo_TOP.ComboBox.Text = "ALL", "", " And VVSR_TAC.Type_of_Operation=" & Me.cbo_TOP.ComboBox.SelectedValue) & _
