@@ -32,6 +32,7 @@ Public Class frmQuadAREA
     Private myTacID As Integer = 0
     Private myCurvex As LineItem
     Private myCurve2 As LineItem
+    Private _logoBitmaps As New List(Of Image)
     ''' <summary>
     ''' Parallel to the cbo_Bubble_Var items (Facility, Operation, Merchandising Score) and indexed
     ''' by its SelectedIndex, so both lists must keep the same order.
@@ -130,6 +131,10 @@ Public Class frmQuadAREA
             ' refresh starts empty.
             myPane.CurveList.Clear()
             myPane.GraphObjList.Clear()
+            For Each bmp As Image In _logoBitmaps
+                bmp.Dispose()
+            Next
+            _logoBitmaps.Clear()
             myPane.Title.Text = IIf(Language = "Spanish", "Cuadrante de Desempeño", "Performance Quadrant") & " - " & TS_cboProducto.ComboBox.Text & " - " & Market_Name
             myPane.XAxis.Title.Text = IIf(Language = "Spanish", "Volumen Ubicación ", "Location Volume ") & Nombre_Unidad(TS_cboProducto.ComboBox.SelectedValue)
             myPane.YAxis.Title.Text = IIf(Language = "Spanish", "Volumen Real ", "Actual Volume ") & Nombre_Unidad(TS_cboProducto.ComboBox.SelectedValue)
@@ -420,6 +425,7 @@ Public Class frmQuadAREA
                 End Select
                 If i = 0 Then Imagen.Dispose()
                 Imagen = Drawing.Image.FromFile(DoesImageexist(Logos_Dir & br_name & ".png"), True)
+                _logoBitmaps.Add(Imagen)
                 Dim ESSP As New SymbolObj(Imagen, Color.Transparent, myloc, mysize)
                 zg1.GraphPane.GraphObjList.Add(ESSP)
                 If Not Labels.Text = "None" Then MyZEDGLabels(mypt, newColor)
