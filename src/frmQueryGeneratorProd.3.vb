@@ -444,7 +444,7 @@ Partial Public Class frmQueryGeneratorProd
                 If DataGridView1.Columns(a).Name = "OUTL_ID" Then
                     .Value = RowCount(a)
                     .ToolTipText = RowCount(a)
-                Else
+                ElseIf RowCount(a) > 0 Then
                     .Value = Math.Round(TotalCount(a) / RowCount(a), 0)
                     .ToolTipText = TotalCount(a)
                 End If
