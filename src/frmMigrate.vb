@@ -57,6 +57,7 @@ Public Class frmMigrate
                 MsgBox("Contact admin to config the database to migrate tactics.")
                 Me.DialogResult = DialogResult.Cancel
                 Me.Close()
+                Exit Sub
             End If
         Catch ex As Exception
             MsgBox("Contact admin to config the database to migrate tactics.")
@@ -330,7 +331,7 @@ Public Class frmMigrate
 
                                 Dim treeSubItemAR4 As New TreeNodeAdvSubItem()
                                 With treeSubItemAR4
-                                    .Text = rowTact.Item("RUN_ERROR")
+                                    .Text = rowTact.Item("RUN_ERROR").ToString
                                     .HelpText = treeSubItemAR.Text
                                     .Alignment = StringAlignment.Center
                                 End With
@@ -408,7 +409,8 @@ Public Class frmMigrate
 
             Else
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     Private Sub AutomaticTacticSelectedToolStripMenuItem_Click(sender As Object, e As EventArgs)
@@ -662,9 +664,13 @@ Public Class frmMigrate
                             Case COL_NAME.DataType.ToString.Contains("Int") Or COL_NAME.DataType.ToString.Contains("Byte")
                                 SQLVALUES += NZ(RowTAC(COL_NAME.ColumnName), 0) & ","
                             Case COL_NAME.DataType.ToString.Contains("Double") Or COL_NAME.DataType.ToString.Contains("Decimal")
-                                SQLVALUES += NZ(RowTAC(COL_NAME.ColumnName), 0) & ","
+                                SQLVALUES += Convert.ToString(NZ(RowTAC(COL_NAME.ColumnName), 0), System.Globalization.CultureInfo.InvariantCulture) & ","
                             Case COL_NAME.DataType.ToString.Contains("Single")
-                                SQLVALUES += NZ(RowTAC(COL_NAME.ColumnName), 0) & ","
+                                SQLVALUES += Convert.ToString(NZ(RowTAC(COL_NAME.ColumnName), 0), System.Globalization.CultureInfo.InvariantCulture) & ","
+                            Case COL_NAME.DataType.ToString.Contains("Boolean")
+                                SQLVALUES += If(IsDBNull(RowTAC(COL_NAME.ColumnName)), "NULL", If(CBool(RowTAC(COL_NAME.ColumnName)), "1", "0")) & ","
+                            Case COL_NAME.DataType.ToString.Contains("TimeSpan")
+                                SQLVALUES += If(IsDBNull(RowTAC(COL_NAME.ColumnName)), "NULL", "'" & RowTAC(COL_NAME.ColumnName).ToString & "'") & ","
                             Case COL_NAME.DataType.ToString.Contains("String")
                                 ' Only text and date values are quoted. Text is passed through
                                 ' SqlText first.
