@@ -191,6 +191,7 @@ Public Class frmPICTURElayers
                 gbr = New PointLatLng(r.Rows(0)("SW_laty_num"), r.Rows(0)("NE_lonx_num"))
                 ' This handler reads the gtl, gbr and clouds1 fields, so it resizes whichever
                 ' overlay was loaded last.
+                RemoveHandler dorvanexMap.OnMapZoomChanged, AddressOf mapControl_OnMapZoomChanged
                 AddHandler dorvanexMap.OnMapZoomChanged, AddressOf mapControl_OnMapZoomChanged
 
                 clouds1 = New GMapImage1(gtl)
@@ -199,7 +200,10 @@ Public Class frmPICTURElayers
                 Dim dir As String = r.Rows(0)("url")
                 Dim err1 As String = ""
 
-                LoadWebImageToPictureBox(img, dir, err1)
+                If Not LoadWebImageToPictureBox(img, dir, err1) Then
+                    MsgBox(err1)
+                    Exit For
+                End If
 
                 clouds1.Image = img.Image
 
