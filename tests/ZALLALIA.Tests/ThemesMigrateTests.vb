@@ -246,6 +246,24 @@ Public Class ThemesMigrateTests
             s.Save()
         End Try
     End Sub
+    ' Opening the screen keeps a side-by-side demographic choice; traffic "Side by Side" stores not stacked (issue 42).
+    <Fact>
+    Public Sub LayerSettingsKeepEachStackingChoice()
+        Dim s = ZALLALIA.My.MySettings.Default
+        Dim kept = {s.DemogStacked, s.TrafficStacked}
+        Try
+            s.DemogStacked = False : s.TrafficStacked = True
+            Dim f As New frmLayerSettings
+            f.INI(New GMap.NET.WindowsForms.GMapControl)
+            Dialogs.Run(AddressOf f.Show)
+            Assert.True(f.RadioButton2.Checked) ' demographics: Side by Side
+            f.RadioButton3.Checked = True ' traffic: Side by Side
+            Assert.Equal({False, False}, {s.DemogStacked, s.TrafficStacked})
+            f.Close()
+        Finally
+            s.DemogStacked = kept(0) : s.TrafficStacked = kept(1)
+        End Try
+    End Sub
     ' ---- Wave 5, helper h7: outlet theme, traffic theme, outlet pickers, template view, migrate tree. Rows 77xx.
     Private Shared Sub Outlets7700()
         AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
