@@ -392,6 +392,29 @@ Public Class PolygonsTests
         f.Close()
     End Sub
 
+    ' Loading ticked areas (edit off): an area keeps its stored colour, one without vertices is passed over (issue 42).
+    <Fact>
+    Public Sub OutletsControlDrawsEachAreaInItsColour()
+        QuadData.Make()
+        QuadData.Sql("UPDATE AREAS SET Color = '#00FF00' WHERE AREA_ID = 7401")
+        QuadData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (7402, 0, 1, 'Other Area', 'Polygons', 'Tests', 0)")
+        Dim f As New frmOutletsControl_deprecated
+        f.INI(QuadData.Map())
+        Dialogs.Run(AddressOf f.Show)
+        Dim list = CType(TacData.Ctl(f, "cklistPolygons"), CheckedListBox)
+        list.SetItemChecked(list.Items.IndexOf("7401 / Quad Area"), True)
+        list.SetItemChecked(list.Items.IndexOf("7402 / Other Area"), True)
+        Dim before = Utilities.polygons.Polygons.Count
+        Try
+            TacData.Invoke(f, "btn_Load_Poly_Click", Nothing, EventArgs.Empty)
+            Dim p = Utilities.polygons.Polygons.Skip(before).Single()
+            Assert.Equal(Drawing.Color.FromArgb(40, 0, 255, 0).ToArgb(), CType(p.Fill, Drawing.SolidBrush).Color.ToArgb())
+        Finally
+            While Utilities.polygons.Polygons.Count > before : Utilities.polygons.Polygons.RemoveAt(before) : End While
+            f.Close()
+        End Try
+    End Sub
+
     ' M20 TrechosToolStripMenuItem_Click: ini_(map) + Show lists the highway's outlets; the same outlet twice is refused.
     <Fact>
     Public Sub HighwaySegmentListsTheHighwayOutletsAndRefusesOneOutletTwice()
