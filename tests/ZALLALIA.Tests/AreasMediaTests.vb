@@ -393,11 +393,29 @@ Public Class AreasMoreTests
             Dim p = Utilities.polygons.Polygons.Last()
             Assert.Equal("Test Area", p.Name)
             Assert.Equal(5, p.Points.Count) ' the ring is closed
-            Assert.Equal("9101", CStr(Utilities.objects.Markers.Last().ToolTipText))
+            Assert.Equal("Test Area", CStr(Utilities.objects.Markers.Last().ToolTipText)) ' the marker shows the area name
         Finally
             If Utilities.polygons.Polygons.Count > before Then Utilities.polygons.Polygons.RemoveAt(before)
             If Utilities.objects.Markers.Count > marks Then Utilities.objects.Markers.RemoveAt(marks)
         End Try
+    End Sub
+
+    ' Load pressed on the placeholder row: nothing is drawn and the screen stays open (issue 42).
+    <Fact>
+    Public Sub LoadAreaOnThePlaceholderDrawsNothing()
+        Market.UseDemo()
+        Dim before = Utilities.polygons.Polygons.Count
+        Dim f As New frmLoadPolygonos
+        f.INI(New GMap.NET.WindowsForms.GMapControl, Nothing)
+        Dialogs.Run(Sub()
+                        f.Show()
+                        f.RadioButton2.Checked = True
+                        f.cboAreas.SelectedIndex = 0
+                        f.but_Load.PerformClick()
+                    End Sub)
+        Assert.False(f.IsDisposed)
+        Assert.Equal(before, Utilities.polygons.Polygons.Count)
+        f.Close()
     End Sub
     ' M20 StreetviewToolStripMenuItem_Click: ini_(outlet position, outlet) + Show opens the street view on the WebView2 stand-in.
     <Fact>
