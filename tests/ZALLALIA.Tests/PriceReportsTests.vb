@@ -102,6 +102,19 @@ Public Class PriceReportsTests
         Assert.Equal("Price - GASOLINE 93 - Demo Market", f.zg1.GraphPane.Title.Text)
     End Sub
 
+    ' The chart menu's "Remove Label" takes the brand names off the chart (issue 42).
+    <Fact>
+    Public Sub PriceChartRemoveLabelTakesTheBrandNamesOff()
+        Dim f As New frmPricesChart
+        f.Show()
+        f.cboDate.SelectedIndex = f.cboDate.Items.Cast(Of DataRowView).ToList().FindIndex(Function(x) CDate(x(0)) = #11/15/2026#)
+        Dialogs.Run(Sub() f.Button1.PerformClick())
+        Dim labels = Function() f.zg1.GraphPane.GraphObjList.OfType(Of ZedGraph.TextObj).Count()
+        Assert.Equal(3, labels())
+        Invoke(f, "AddBetaPoint", Nothing, EventArgs.Empty)
+        Assert.Equal(0, labels())
+    End Sub
+
     <Fact>
     Public Sub PriceChartZoneOutlinesItsHull()
         BD.QueryInsert("insert into PRICE_ZONES (ZONE_ID) values (7300)")
