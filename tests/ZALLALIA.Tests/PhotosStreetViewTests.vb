@@ -104,6 +104,22 @@ Public Class PhotoLayoutTests
         f.Close()
     End Sub
 
+    ' A click on the GetPosition header arms nothing, so the next click on the photo places no row (issue 42).
+    <Fact>
+    Public Sub LayoutHeaderClickPlacesNoRow()
+        PhotoData.Setup()
+        AreasData.Sql("INSERT INTO FORM_PHOTO_LAYOUT (ID, Nro, OUTL_ID, Product_ID, Value, Pos_X, Pos_Y, Angle) VALUES (7501, 1, 7501, 1, 300, 0, 0, 0)")
+        Dim f As New frmPhotoLayoutEdit
+        f.iniID(7501)
+        Dialogs.Run(Sub()
+                        f.Show()
+                        TacData.Invoke(f, "DataGridView1_CellClick", f.DataGridView1, New DataGridViewCellEventArgs(f.DataGridView1.Columns("GetPosition").Index, -1))
+                        TacData.Invoke(f, "PictureBox1_MouseClick", f.PictureBox1, New MouseEventArgs(MouseButtons.Left, 1, 40, 20, 0))
+                    End Sub)
+        Assert.Equal(0, CInt(f.DataGridView1.Rows(0).Cells("Pos_X").Value))
+        f.Close()
+    End Sub
+
     ' The two label boxes: light green (product 1) from the clicked point 40,20; salmon (product 2) from 100,50; none before them.
     Private Shared Sub Labels(img As Drawing.Image)
         Assert.True(PhotoData.Px(img, Drawing.Color.LightGreen, 40, 20, 60, 30) > 20)
