@@ -371,6 +371,22 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
+    ' Two brands with the same total both stay listed in their quadrant (issue 42).
+    <Fact>
+    Public Sub QuadByBrandListsBrandsWithEqualTotals()
+        QuadTactic()
+        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES (9104,9101,1,'MOBIL','TA Far',1,500,500,100,500,1)")
+        Dim f As New frmQuadAllBrands
+        Dialogs.Run(Sub()
+                        f.ini_(New GMap.NET.WindowsForms.GMapControl, 9101)
+                        f.Show()
+                        f.TS_cbo_Products.ComboBox.SelectedIndex = -1
+                        f.TS_cbo_Products.ComboBox.SelectedIndex = f.TS_cbo_Products.ComboBox.FindStringExact(CStr(AreasData.Scalar("SELECT PROD_NAME FROM PRODS WHERE Ref_PROD = 1")))
+                    End Sub)
+        Assert.Equal({"MOBIL", "PRIMAX"}, Column(f.DataGridView1, "Brand").OrderBy(Function(b) b))
+        f.Close()
+    End Sub
+
     ' Old main window Load_Polygon_Click: INI + Show; a general area chosen and Load draws it on the map.
     <Fact>
     Public Sub LoadAreaDrawsItsPolygonOnTheMap()
