@@ -519,6 +519,21 @@ Public Class AddressRouteTests
         f.Close()
     End Sub
 
+    ' Issue 42 (frmGoogleAddress): the screen's own query gives laty_num/lonx_num as doubles; they show unrounded.
+    <Fact>
+    Public Sub GeocoderListShowsCoordinatesUnrounded()
+        PhotoData.Setup()
+        AreasData.Sql("UPDATE OUTL SET LATY_NUM = 4.56789 WHERE OUTL_ID = 7501")
+        Dim f As New frmGoogleAddress
+        Dialogs.Run(Sub()
+                        f.Show()
+                        f.Button3.PerformClick()
+                    End Sub)
+        Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("outl_id").Value) = 7501)
+        Assert.Equal(4.56789.ToString(), row.Cells("laty_num").FormattedValue)
+        f.Close()
+    End Sub
+
     ' TACTIC_MAIN ChangeRoutingMethod: the dialog offers the engines of the model and returns only a known one.
     <Fact>
     Public Sub RoutingMethodAcceptsOnlyAKnownEngine()
