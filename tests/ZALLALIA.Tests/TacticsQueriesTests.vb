@@ -157,6 +157,23 @@ Public Class TacticsTests
                      t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
     End Sub
 
+    ' Issue 42 (frmAutoTactics2): an outlet whose name has an apostrophe is copied into the tactic.
+    <Fact>
+    Public Sub OutletWithAnApostropheIsCopiedIntoTheTactic()
+        TacData.Tactic(9535, "Tac apostrophe")
+        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME) values (9535, 9535, 'O''Hara')")
+        Try
+            Dim f As New frmAutoTactics2
+            f.Show()
+            f.cboTactics.SelectedIndex = 1 ' Closure
+            Dim d = Dialogs.Run(Sub() f.runOneTacticTemplate(9535, 9535))
+            Assert.Empty(d.Messages)
+            Assert.Equal("O'Hara|3", TacData.Scalar("select concat(OUTL_NAME, '|', Tac_Type) from OUTL_TAC where TACTIC_ID=9535"))
+        Finally
+            BD.QueryDelete("delete from OUTL where OUTL_ID=9535")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub MassTacticsNeedATemplate()
         Dim f As New frmAutoTactics2
