@@ -56,7 +56,7 @@ Public Class Frm_Create_HiWay_Boundary
             r = New GMapRoute(dirs.Route, "My GM")
             Dim r2 = New GMapRoute(r.Points, "Route1")
             routesOverlay.Routes.Add(r)
-            myBCGmap.Overlays.Add(routesOverlay)
+            If Not myBCGmap.Overlays.Contains(routesOverlay) Then myBCGmap.Overlays.Add(routesOverlay)
             For Each lp In r2.Points
                 Dim y As String = lp.Lat.ToString
                 Dim x As String = lp.Lng.ToString
