@@ -324,7 +324,7 @@ Public Class Frm_Traaffic_Theme
             ' Tracks build up in routesOverlay; nothing here removes them.
             routesOverlay.Routes.Add(newTrack)
 
-            _myDORVANEXMap.Overlays.Add(Utilities.routesOverlay)
+            If Not _myDORVANEXMap.Overlays.Contains(Utilities.routesOverlay) Then _myDORVANEXMap.Overlays.Add(Utilities.routesOverlay)
 
         Else
             MsgBox("No route generated for traffic Id: ")
@@ -375,7 +375,7 @@ Public Class Frm_Traaffic_Theme
                 End With
 
                 routesOverlay.Routes.Add(newTrack)
-                _myDORVANEXMap.Overlays.Add(Utilities.routesOverlay)
+                If Not _myDORVANEXMap.Overlays.Contains(Utilities.routesOverlay) Then _myDORVANEXMap.Overlays.Add(Utilities.routesOverlay)
             End If
             counter = counter + 1
         Next
