@@ -357,7 +357,7 @@ Partial Public Class frmQueryGeneratorProd
             End If
             routesOverlay.Routes.Add(r)
 
-            _myDORVANEXMap.Overlays.Add(routesOverlay)
+            If Not _myDORVANEXMap.Overlays.Contains(routesOverlay) Then _myDORVANEXMap.Overlays.Add(routesOverlay)
 
             If r IsNot Nothing Then
                 _myDORVANEXMap.ZoomAndCenterRoute(route)
