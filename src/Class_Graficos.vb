@@ -123,7 +123,7 @@ Public Class Traffic_Poly_Functions
 
             Next
             ' The overlay is added once, after all routes are built.
-            Mymap.Overlays.Add(Utilities.routesOverlay)
+            If Not Mymap.Overlays.Contains(Utilities.routesOverlay) Then Mymap.Overlays.Add(Utilities.routesOverlay)
         Catch ex As Exception
             MsgBox("Something did no go right, humn --- " & ex.Message)
         End Try
@@ -201,7 +201,7 @@ Public Class Traffic_Poly_Functions
 
                         Utilities.routesOverlay.Routes.Add(routeFlu)
 
-                        Mymap.Overlays.Add(Utilities.routesOverlay)
+                        If Not Mymap.Overlays.Contains(Utilities.routesOverlay) Then Mymap.Overlays.Add(Utilities.routesOverlay)
                     End If
                     c_legs += 1
                 Next
