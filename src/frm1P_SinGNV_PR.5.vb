@@ -16,6 +16,7 @@ Partial Public Class frm1P_SinGNV_PR
                 End If
             Next
 
+            If PictureBox3.Image IsNot Nothing Then PictureBox3.Image.Dispose()
             PictureBox3.Image = Nothing
 
             If Market_Name.ToLower.Contains("guatemala") Then
@@ -68,8 +69,10 @@ Partial Public Class frm1P_SinGNV_PR
             Else
                 myOutlID = dr.Item("OUTL_ID")
                 If Web_Exist(Photos_Dir & myOutlID & "A.JPG") Then
-                    Dim Bitmap1 As Bitmap = New Bitmap(New IO.MemoryStream(New System.Net.WebClient().DownloadData(Photos_Dir & myOutlID & "A.JPG")))
-                    PictureBox3.Image = Bitmap1
+                    Using wc As New System.Net.WebClient()
+                        Dim Bitmap1 As Bitmap = New Bitmap(New IO.MemoryStream(wc.DownloadData(Photos_Dir & myOutlID & "A.JPG")))
+                        PictureBox3.Image = Bitmap1
+                    End Using
                     Refresh()
                 Else
                     PictureBox3.Image = Nothing
