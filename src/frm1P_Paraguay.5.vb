@@ -190,7 +190,9 @@ Partial Public Class frm1P_Paraguay
 
                 ' The web photo is found by TextBox10 and the "A" suffix rather than OUTL_ID and
                 ' "L". It is shown whole, not cropped.
-                PictureBox3.Image = New System.Drawing.Bitmap(New System.IO.MemoryStream(New System.Net.WebClient().DownloadData(Utilities.Photos_Dir & TextBox10.Text & "A.JPG")))
+                Using wc As New System.Net.WebClient()
+                    PictureBox3.Image = New System.Drawing.Bitmap(New System.IO.MemoryStream(wc.DownloadData(Utilities.Photos_Dir & TextBox10.Text & "A.JPG")))
+                End Using
                 PictureBox3.SizeMode = PictureBoxSizeMode.Zoom
             Else
                 PictureBox3.Image = Nothing
