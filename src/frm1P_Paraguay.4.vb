@@ -175,7 +175,9 @@ Partial Public Class frm1P_Paraguay
                 g.DrawImage(PictureBox3.Image, [to], from, GraphicsUnit.Pixel)
 
             End Using
+            Dim bmOriginal As Image = PictureBox3.Image
             PictureBox3.Image = bitmap1
+            bmOriginal.Dispose()
             End If
 
         End If
