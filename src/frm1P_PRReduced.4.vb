@@ -105,7 +105,9 @@ Partial Public Class frm1P_PRReduced
                 g.DrawImage(PictureBox3.Image, cropped, cropArea, GraphicsUnit.Pixel)
             End Using
 
+            Dim bmOriginal As Image = PictureBox3.Image
             PictureBox3.Image = cropBmp
+            bmOriginal.Dispose()
             End If
 
         End If
