@@ -546,6 +546,16 @@ Public Class TacticReportsTests
         Assert.Equal({20000.0, 40000}, Enumerable.Range(0, 2).Select(Function(i) p.CurveList(0).Points(i).Y))
         Assert.Equal({30000.0, 9000}, Enumerable.Range(0, 2).Select(Function(i) p.CurveList(1).Points(i).Y))
     End Sub
+
+    ' Issue 42 (frmGraphicStrategia): the chart's "Remove Label" menu item runs on the chart shown.
+    <Fact>
+    Public Sub NewBuildsChartRemovesItsLabels()
+        Dim f As New frmGraphicStrategia
+        f.setWhere("tactic_id=9630", "CALC_VOL")
+        Dialogs.Run(Sub() f.Show())
+        Dim d = Dialogs.Run(Sub() TacData.Invoke(f, "AddBetaPoint", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+    End Sub
 End Class
 
 ''' <summary>The charts and reports the main window and TACTIC_MAIN open: tactics and outlets 97xx.</summary>
