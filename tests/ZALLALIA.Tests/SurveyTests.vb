@@ -113,17 +113,22 @@ Public Class SurveyTests
         Assert.Equal({"El OUTL ID debe ser un numero."}, d.Messages)
         CloseForm(f)
     End Sub
+    ''' <summary>Outlet n in tactic n (OUTL_TAC copied from OUTL), opened in the LA planner as the tactic tree opens it.</summary>
+    Private Shared Function TacticOutletPlanner(n As Integer, desc As String) As frmGasLatNew2planner
+        LaMarket(2, 11)
+        MakeOutlet("demo_market", n)
+        BDParams.ExecParams("DELETE FROM TACTIC WHERE TACTIC_ID=@p0", n)
+        BDParams.ExecParams("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (@p0, @p1, NOW(), '', '', 1, 1)", n, desc)
+        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME NOT IN ('TACTIC_ID', 'Tac_Type')").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
+        BDParams.ExecParams("INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT @p0, 1, " & cols & " FROM OUTL WHERE OUTL_ID=@p0", n)
+        Dim f As New frmGasLatNew2planner
+        f.set_is_a_Tactic(n)
+        f.iniID(n, New GMapControl)
+        Return f
+    End Function
     <Fact>
     Public Sub PlannerSavesAnOutletOfATactic()
-        LaMarket(2, 11)
-        MakeOutlet("demo_market", 9103)
-        BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID=9103")
-        BD.QueryUpdate("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (9103, 'Survey test', NOW(), '', '', 1, 1)")
-        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME NOT IN ('TACTIC_ID', 'Tac_Type')").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
-        BD.QueryUpdate("INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT 9103, 1, " & cols & " FROM OUTL WHERE OUTL_ID=9103")
-        Dim f As New frmGasLatNew2planner
-        f.set_is_a_Tactic(9103)
-        f.iniID(9103, New GMapControl)
+        Dim f = TacticOutletPlanner(9103, "Survey test")
         Dim d = Dialogs.Run(Sub() f.Show())
         Assert.Empty(d.Messages)
         Assert.Equal("9,103", f.txtOUTL_ID.Text) ' N0, as getData formats numbers
@@ -157,19 +162,10 @@ Public Class SurveyTests
         Assert.Equal("0", f.txtOverrideAreaScore1.Text)
         CloseForm(f)
     End Sub
-    ''' <summary>The globals the main window sets for the Japanese market DEMO_JAPAN (user jp, JPCST).</summary>
     ' Issue 42: an outlet of a tactic that offers no product is reported, and counted in QC_ERRORS, though no rule of the table fires.
     <Fact>
     Public Sub PlannerReportsAnOutletOfATacticOfferingNoProduct()
-        LaMarket(2, 11)
-        MakeOutlet("demo_market", 9111)
-        BD.QueryUpdate("DELETE FROM TACTIC WHERE TACTIC_ID=9111")
-        BD.QueryUpdate("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, level1, level2, UserID, RAN) VALUES (9111, 'QC test', NOW(), '', '', 1, 1)")
-        Dim cols = String.Join(",", BD.QueryView("SELECT c.COLUMN_NAME FROM information_schema.COLUMNS c JOIN information_schema.COLUMNS t ON t.TABLE_SCHEMA=c.TABLE_SCHEMA AND t.TABLE_NAME='OUTL_TAC' AND t.COLUMN_NAME=c.COLUMN_NAME WHERE c.TABLE_SCHEMA=DATABASE() AND c.TABLE_NAME='OUTL' AND c.COLUMN_NAME NOT IN ('TACTIC_ID', 'Tac_Type')").Rows.Cast(Of DataRow).Select(Function(c) "`" & CStr(c(0)) & "`"))
-        BD.QueryUpdate("INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT 9111, 1, " & cols & " FROM OUTL WHERE OUTL_ID=9111")
-        Dim f As New frmGasLatNew2planner
-        f.set_is_a_Tactic(9111)
-        f.iniID(9111, New GMapControl)
+        Dim f = TacticOutletPlanner(9111, "QC test")
         Dialogs.Run(Sub() f.Show())
         f.chbP1_offr_ans.Checked = False : f.chbP2_offr_ans.Checked = False : f.chbP3_offr_ans.Checked = False : f.chbP4_offr_ans.Checked = False
         Dialogs.Run(Sub() f.Save.PerformClick())
@@ -178,6 +174,7 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
+    ''' <summary>The globals the main window sets for the Japanese market DEMO_JAPAN (user jp, JPCST).</summary>
     Private Shared Sub JpMarket(appId As Integer, roForm As Integer)
         Market.UseDemo("DEMO_JAPAN")
         Utilities.Model = "JPCST" : Utilities._AppID = appId : Utilities.Version1 = 1 : Utilities.version_RO_FORM = roForm
