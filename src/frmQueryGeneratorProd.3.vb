@@ -77,11 +77,11 @@ Partial Public Class frmQueryGeneratorProd
     Private Sub CheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles TS_CKBX_Add_ID.CheckedChanged
         If TS_CKBX_Add_ID.Checked Then
             ' The ID and name columns come from OUTL, so an empty FROM defaults to OUTL.
-            Select_str_RT.Text = "OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name" & Select_str_RT.Text
+            Select_str_RT.Text = "OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name" & If(Select_str_RT.Text.Length > 0, ", ", "") & Select_str_RT.Text
         Else
             ' Unchecking removes only this exact text, so an edited copy of it stays in the
             ' select.
-            Select_str_RT.Text = Select_str_RT.Text.Replace("OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name", "")
+            Select_str_RT.Text = Select_str_RT.Text.Replace("OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name, ", "").Replace("OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name", "")
         End If
         If FROM_STR_RT.Text.Length = 0 Then FROM_STR_RT.Text = "OUTL"
     End Sub
@@ -339,7 +339,8 @@ Partial Public Class frmQueryGeneratorProd
         'Select all cells
         DataGridView1.SelectAll()
         'Add datagridview into clipboard data
-        Clipboard.SetDataObject(Me.DataGridView1.GetClipboardContent())
+        Dim content As DataObject = Me.DataGridView1.GetClipboardContent()
+        If content IsNot Nothing Then Clipboard.SetDataObject(content)
     End Sub
 
 
