@@ -47,9 +47,12 @@ Partial Public Class frmQueryGeneratorProd
 
             Dim counter2 = 0
             Dim pix As Image = New Bitmap(300, 100)
+            pix.Dispose()
             pix = Image.FromFile(Logos_Dir + "VELRARA.png")
-            Dim g As Graphics = Graphics.FromImage(pix)
-            g.DrawImage(Image.FromFile(Logos_Dir + "arrowGreen.png"), New Point(1, 1))
+            Using g As Graphics = Graphics.FromImage(pix), arrow As Image = Image.FromFile(Logos_Dir + "arrowGreen.png")
+                g.DrawImage(arrow, New Point(1, 1))
+            End Using
+            pix.Dispose()
             Dim col_key_index As Integer = 0
 
             ' Only the first column named MARCA, BRAND, P1_BR_NAME or BR_NAME is used. Index 0
@@ -208,6 +211,7 @@ Partial Public Class frmQueryGeneratorProd
         'Show following Form
         Dim sqlString2 As String = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= '" & MySqlHelper.EscapeString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("ID1").Value.ToString()) & "';"
         Dim dt As DataTable = BD.queryDataTable(sqlString2)
+        If dt.Rows.Count = 0 Then Exit Sub
 
 
         With New Streetview_Image
@@ -354,6 +358,9 @@ Partial Public Class frmQueryGeneratorProd
                 ' r.Distance is in km. Miles divide by 1.609344, for example 16.09344 km gives "10
                 ' M". The value is rounded to 3 places.
                 Me.Text = "OSM:" & If(My.Settings.TA_UNIT = "KM", LA_DEMAND.DORVANEXRound(r.Distance, 3) & " Km", LA_DEMAND.DORVANEXRound(r.Distance / 1.609344, 3) & " M").ToString
+            Else
+                MsgBox("Route not found")
+                Exit Sub
             End If
             routesOverlay.Routes.Add(r)
 
@@ -374,6 +381,7 @@ Partial Public Class frmQueryGeneratorProd
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 #End Region
@@ -392,6 +400,7 @@ Partial Public Class frmQueryGeneratorProd
 
         Dim sqlString2 As String = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= '" & MySqlHelper.EscapeString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("ID1").Value.ToString()) & "';"
         Dim dt As DataTable = BD.queryDataTable(sqlString2)
+        If dt.Rows.Count = 0 Then Exit Sub
 
 
         ' The street view form opens over this form at the same size. Top and Left are set after
@@ -425,7 +434,7 @@ Partial Public Class frmQueryGeneratorProd
             sqlString2 = "SELECT LONX_NUM, LATY_NUM from D where DMD_ID= '" & MySqlHelper.EscapeString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("DMD_ID").Value.ToString()) & "';"
 
         ElseIf DataGridView1.Columns.Contains("D.DMD_ID") Then
-            sqlString2 = "SELECT LONX_NUM, LATY_NUM from D where OUTL_ID= '" & MySqlHelper.EscapeString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("D.DMD_ID").Value.ToString()) & "';"
+            sqlString2 = "SELECT LONX_NUM, LATY_NUM from D where DMD_ID= '" & MySqlHelper.EscapeString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("D.DMD_ID").Value.ToString()) & "';"
 
         Else
             MsgBox("This action requieres that the Query contains a column DMD or D.DMD...Exiting.")
