@@ -11,7 +11,7 @@ Partial Public Class frmQueryGeneratorProd
 
         Try
             Dim address As String = DataGridView1.Rows(mouseLocation.RowIndex).Cells("ADDRESS").Value & "," & DataGridView1.Rows(mouseLocation.RowIndex).Cells("City").Value & "," & DataGridView1.Rows(mouseLocation.RowIndex).Cells("State").Value & "," & DataGridView1.Rows(mouseLocation.RowIndex).Cells("Country").Value
-            If address = "" Then
+            If address.Replace(",", "").Trim() = "" Then
                 MsgBox("Outlet's Address is missing...")
                 Exit Sub
             End If
@@ -130,7 +130,7 @@ Partial Public Class frmQueryGeneratorProd
                                 .Fill = New SolidBrush(Color.FromArgb(My.Settings.TA_Transparency, Color.Green))
                                 Utilities.Circle_Overlay.Polygons.Add(CircleTA)
                             ElseIf fila.Cells("TIER").Value = 3 Then
-                                .Fill = New SolidBrush(Color.FromArgb(My.Settings.TA_Transparency, Color.Green))
+                                .Fill = New SolidBrush(Color.FromArgb(My.Settings.TA_Transparency, Color.Blue))
                                 Utilities.Circle_Overlay.Polygons.Add(CircleTA)
                             End If
                         End With
@@ -150,11 +150,12 @@ Partial Public Class frmQueryGeneratorProd
     End Sub
     Private Sub FontToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FontToolStripMenuItem.Click
 
-        Dim myNewFont As New FontDialog
-        ' Any result other than Cancel applies the chosen font.
-        If myNewFont.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel Then
-            Me.DataGridView1.Font = myNewFont.Font
-        End If
+        Using myNewFont As New FontDialog
+            ' Any result other than Cancel applies the chosen font.
+            If myNewFont.ShowDialog() <> System.Windows.Forms.DialogResult.Cancel Then
+                Me.DataGridView1.Font = myNewFont.Font
+            End If
+        End Using
 
 
     End Sub
@@ -172,6 +173,7 @@ Partial Public Class frmQueryGeneratorProd
                     Me.DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.ForeColor = Color.Red
 
                 Else
+                    Me.DataGridView1.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.ForeColor = Color.Empty
 
 
                 End If
@@ -191,7 +193,7 @@ Partial Public Class frmQueryGeneratorProd
                 ' The invariant culture expects "." as the decimal separator, as in "19.43",
                 ' whatever the user's locale. Only LATY_NUM's presence is checked, so LONX_NUM
                 ' must also be in the result.
-                _myDORVANEXMap.Position = New PointLatLng(Double.Parse(CStr(DataGridView1.Rows(mouseLocation.RowIndex).Cells("LATY_NUM").Value), CultureInfo.InvariantCulture), Double.Parse(CStr(DataGridView1.Rows(mouseLocation.RowIndex).Cells("LONX_NUM").Value), CultureInfo.InvariantCulture))
+                _myDORVANEXMap.Position = New PointLatLng(Double.Parse(Convert.ToString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("LATY_NUM").Value, CultureInfo.InvariantCulture), CultureInfo.InvariantCulture), Double.Parse(Convert.ToString(DataGridView1.Rows(mouseLocation.RowIndex).Cells("LONX_NUM").Value, CultureInfo.InvariantCulture), CultureInfo.InvariantCulture))
             Else
                 MsgBox("Outlet is missing geo coordinates...")
             End If
