@@ -22,7 +22,7 @@ Partial Public Class frmRO_JP_Planner
 
     Public Sub INI(ByVal entr As Boolean)
 
-        entro = True
+        entro = entr
     End Sub
 
     Private Sub RO_Entry_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -245,8 +245,10 @@ Partial Public Class frmRO_JP_Planner
             If dr_ROData("OUTL_ID").ToString = myOutlID.ToString Then
                 Current_Row = row2
                 NEW_RECORD = False
+                Dim wasDirty As Boolean = is_Dirty
                 Fill_Form()
                 Set_Error_Mesages()
+                is_Dirty = wasDirty
                 Exit For
             Else
             End If
@@ -262,7 +264,7 @@ Partial Public Class frmRO_JP_Planner
                 If TypeOf cntl Is ComboDORVANEX Then
                     combo = cntl
                     combo.Items.Clear()
-                    combo.SelectedIndex = 0
+                    combo.SelectedIndex = -1
                 ElseIf TypeOf cntl Is TextBox Then
                     ' A Tag starting with "#" marks a numeric field, which is reset to 0 instead
                     ' of empty.
