@@ -87,6 +87,7 @@ Partial Public Class FrmSelectLabels
     Private Sub BtnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         Dim selectStr As String = "OUTL.OUTL_ID "
         Dim selectStrTacFull As String = "OUTL_TAC.OUTL_ID "
+        If DORVANEX_Tooltip_Font IsNot Nothing Then DORVANEX_Tooltip_Font.Dispose()
         DORVANEX_Tooltip_Font = New Font(myfont, mysize, style)
         For Each i As GMap.NET.WindowsForms.GMapMarker In Outlet_Overlay.Markers
             If i.Tag.ToString.Substring(0, 3).ToUpper = "OUT" Then
@@ -106,6 +107,10 @@ Partial Public Class FrmSelectLabels
                 For Each row As DataGridViewRow In DataGridView1.Rows
                     Dim DataB As Boolean = CBool(row.Cells("Selected_Item").Value)
                     If DataB Then
+                        If counter >= 10 Then
+                            MsgBox("You have exceeded the amount of variables to assign per outlet (10)")
+                            Exit Sub
+                        End If
                         VAR(counter) = row.Cells(0).Value.ToString.Trim()
                         VAR(counter) = row.Cells(0).Value.ToString.Replace("VVSR.", "VVSR_TAC.")
 
@@ -117,10 +122,6 @@ Partial Public Class FrmSelectLabels
                         End If
                         Format_arr(counter) = row.Cells("FORMAT").Value.ToString
                         counter = counter + 1
-                        If counter > 10 Then
-                            MsgBox("You have exceeded the amount of variables to assign per outlet (10)")
-                            Exit Sub
-                        End If
                     End If
                 Next
                 counter = counter - 1
@@ -153,7 +154,7 @@ Partial Public Class FrmSelectLabels
 
 
                 Dim output As System.Data.DataTable = BD.queryDataTable(myRES)
-                If dtLabels.Rows.Count = 0 Then
+                If output.Rows.Count = 0 Then
                     If _AppID = 2 Then
                         myRES = " Select * From (Select " & selectStr & "  From OUTL  Where OUTL_ID " &
                          "Not In (Select OUTL_ID from OUTL_TAC Where Tactic_ID= " & New_Tactic_id &
@@ -215,8 +216,8 @@ Partial Public Class FrmSelectLabels
 
                             If Tag(1) = outID Then
                                 i.ToolTipText = auxString
-                                i.ToolTip.TextPadding = New Size(10, 10)
                                 If auxString.Length > 0 Then
+                                    i.ToolTip.TextPadding = New Size(10, 10)
                                     With i.ToolTip
                                         .Font = DORVANEX_Tooltip_Font
                                         .Foreground = mycolor
@@ -307,6 +308,7 @@ Partial Public Class FrmSelectLabels
                 For Each it In DataGridView1.Rows
                     it.Visible = True
                 Next
+                DataGridView1.CurrentCell = Nothing
                 Try
                     For Each row As DataGridViewRow In DataGridView1.Rows
                         If (row.Cells(1).Value.ToString.ToUpper Like "*" & Search_BOX.Text.ToUpper & "*") Then
