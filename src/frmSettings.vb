@@ -104,10 +104,11 @@ Public Class frmSettings
             My.Settings.SettingPermissFolder = txtFolder.Text
             If txt_OUTL_FILTER.Text.Trim.Length > 0 Then
                 My.Settings.OUTL_FILTER = txt_OUTL_FILTER.Text
-                ' The in-memory filter is only updated when the text is non-empty.
+                ' The in-memory filter is updated together with the saved setting.
                 OUTL_FILTER = txt_OUTL_FILTER.Text()
             Else
                 My.Settings.OUTL_FILTER = ""
+                OUTL_FILTER = ""
             End If
 
             ' Native names are mapped back to English names, and Language below takes the mapped
