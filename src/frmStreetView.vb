@@ -18,9 +18,9 @@ Public Class frmStreetView
         ' Values matching no branch keep zoom 1.
         If freec < 50 Then
             myam = 1
-        ElseIf freec < 140 And freec > 70 Then
+        ElseIf freec < 140 And freec >= 70 Then
             myam = 2
-        ElseIf freec < 360 And freec > 140 Then
+        ElseIf freec < 360 And freec >= 140 Then
             myam = 3
         ElseIf freec >= 360 Then
             myam = 4
