@@ -54,7 +54,7 @@ Public Class frmStreetViewGoogle
             webBrowser1.Size = New System.Drawing.Size(Me.Width, Me.Height)
             AddHandler webBrowser1.DocumentCompleted, AddressOf webBrowser_DocumentCompleted
             Run_View()
-            webBrowser1.Document.InvokeScript("hidemap", New Object() {"inline", Nothing})
+            If webBrowser1.Document IsNot Nothing Then webBrowser1.Document.InvokeScript("hidemap", New Object() {"inline", Nothing})
             TS_MENU_TOGGLE.Text = "HIDE"
 
 
@@ -68,8 +68,8 @@ Public Class frmStreetViewGoogle
         Dim dt As DataTable
         Try
             ' An id of 0 means no outlet, so there is nothing to generate a picture for.
-            If _OUTLID = 0 Then GeneratePictureToolStripMenuItem.Visible = False
-            webBrowser1.Document.InvokeScript("setPanoramaViewDORVANEX", New Object() {_Latitudes, _Longitudes, Nothing})
+            GeneratePictureToolStripMenuItem.Visible = (_OUTLID <> 0)
+            If webBrowser1.Document IsNot Nothing Then webBrowser1.Document.InvokeScript("setPanoramaViewDORVANEX", New Object() {_Latitudes, _Longitudes, Nothing})
             If Model = "JPCST" And _OUTLID <> 0 Then
                 dt = BD.queryDataTable("Select ACC_RATE, BUILDING_APPEARANCE_RATE, VIS_RATE FROM OUTL Where OUTL_ID=" & _OUTLID)
                 ' The row indexes follow the SELECT list: 0 is ACC_RATE, 1 is
@@ -129,7 +129,9 @@ Public Class frmStreetViewGoogle
 
         ' The next outlet is the smallest id above the current one, e.g. with ids 12, 17 and 25 it
         ' goes from 17 to 25. When none is above, the NULL from Min becomes 0.
-        _OUTLID = NZ(BD.QueryView("select Min(OUTL_ID) from OUTL Where OUTL_ID>" & _OUTLID & " Order by OUTL_ID;").Rows(0)(0), 0)
+        Dim nextId As Integer = NZ(BD.QueryView("select Min(OUTL_ID) from OUTL Where OUTL_ID>" & _OUTLID & " Order by OUTL_ID;").Rows(0)(0), 0)
+        If nextId = 0 Then Exit Sub
+        _OUTLID = nextId
         dt = BD.queryDataTable("select LATY_NUM, LONX_NUM from OUTL Where OUTL_ID=" & _OUTLID & " ;")
         _Latitudes = dt.Rows(0)(0)
         _Longitudes = dt.Rows(0)(1)
@@ -140,7 +142,9 @@ Public Class frmStreetViewGoogle
         Dim dt As DataTable
 
         ' The previous outlet is the largest id below the current one, e.g. from 17 to 12.
-        _OUTLID = NZ(BD.QueryView("select Max(OUTL_ID) from OUTL Where OUTL_ID<" & _OUTLID & "  Order by OUTL_ID;").Rows(0)(0), 0)
+        Dim prevId As Integer = NZ(BD.QueryView("select Max(OUTL_ID) from OUTL Where OUTL_ID<" & _OUTLID & "  Order by OUTL_ID;").Rows(0)(0), 0)
+        If prevId = 0 Then Exit Sub
+        _OUTLID = prevId
         dt = BD.queryDataTable("select LATY_NUM, LONX_NUM from OUTL Where OUTL_ID=" & _OUTLID & " ;")
         _Latitudes = dt.Rows(0)(0)
         _Longitudes = dt.Rows(0)(1)
