@@ -143,6 +143,7 @@ Public Class frmTASummaryFields
                     ' Cells(1) is the editable Variable copy and Cells(0) the hidden original
                     ' VAR_Name, so a rename sets the new name where the old one matches.
                     BD.QueryUpdate("update " & mytable & " set VAR_Name=""" & SqlText(DataGridViewLabels.Rows(Row).Cells(1).Value) & """,AVAILABLE= " & If(DataGridViewLabels.Rows(Row).Cells("select").Value Is Nothing, 0, DataGridViewLabels.Rows(Row).Cells("select").Value) & ",SORT_ORDER=""" & SqlText(DataGridViewLabels.Rows(Row).Cells("SORT_ORDER").Value) & """  where VAR_Name=""" & SqlText(DataGridViewLabels.Rows(Row).Cells(0).Value) & """")
+                    DataGridViewLabels.Rows(Row).Cells(0).Value = DataGridViewLabels.Rows(Row).Cells(1).Value
                     DataGridViewLabels.Rows(Row).Cells("changed").Value = 0
                 End If
             End If
