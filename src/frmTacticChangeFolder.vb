@@ -26,6 +26,6 @@ Public Class frmTacticChangeFolder
         ' SelectedValue is a DataRowView while no ValueMember is set yet, so skip until it holds
         ' the folder text.
         If TypeOf (cboFolder.SelectedValue) Is DataRowView Then : Exit Sub : End If
-        FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 like '" & MySqlHelper.EscapeString(Convert.ToString(cboFolder.SelectedValue)) & "' and level2 <> '' order by Level2"), True, "")
+        FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 = '" & MySqlHelper.EscapeString(Convert.ToString(cboFolder.SelectedValue)) & "' and level2 <> '' order by Level2"), True, "")
     End Sub
 End Class
