@@ -42,6 +42,9 @@ Partial Public Class frmTrend
 
         Dim myPane1 As GraphPane = New GraphPane
         myPane1.CurveList.Clear()
+        For Each obj As GraphObj In MyPane.GraphObjList
+            If TypeOf obj Is ZedGraph.ImageObj AndAlso CType(obj, ZedGraph.ImageObj).Image IsNot Nothing Then CType(obj, ZedGraph.ImageObj).Image.Dispose()
+        Next
         MyPane.GraphObjList.Clear()
         Dim dt As New DataTable
         Dim dr As DataRow
@@ -74,10 +77,11 @@ Partial Public Class frmTrend
             If Sql_Strg = "" Then Exit Sub
             dt = BD.queryDataTable(Sql_Strg)
         Catch ex As Exception
-            ' If the query fails, dt stays an empty table, so every array below is sized from a
-            ' count of zero.
+            ' If the query fails, the error is shown and no chart is drawn.
             MsgBox("Error in query " & Var_Name(TS_CBO_VARIABLE.SelectedIndex))
         End Try
+        ' A failed query (here or in BD, which shows its own message) leaves dt without columns.
+        If dt.Columns.Count = 0 Then Exit Sub
 
         'Definen el fianl de los Array por la tabla
         ReDim Average(dt.Rows.Count - 1)
