@@ -126,7 +126,8 @@ Partial Public Class frmTrend
                     ' j is the zero-based row index, so j + 1 is the slice number. Row 0 maps to
                     ' pieItem1, and row 5 maps to pieItem6.
                     Select Case j + 1
-                        Case 2 : pieItem2.LabelDetail.FontSpec.FontColor = Color.Blue
+                        Case 1 : pieItem1.LabelDetail.FontSpec.FontColor = Color.Blue : pieItem1.LabelDetail.FontSpec.Size = pieItem1.LabelDetail.FontSpec.Size + 1 : pieItem1.LabelDetail.FontSpec.IsBold = True
+                        Case 2 : pieItem2.LabelDetail.FontSpec.FontColor = Color.Blue : pieItem2.LabelDetail.FontSpec.Size = pieItem2.LabelDetail.FontSpec.Size + 1 : pieItem2.LabelDetail.FontSpec.IsBold = True
                         ' Marks the client slice's percent label blue and bold, and makes it one
                         ' point larger. For example, a 10-point label becomes 11. Each PieItem is
                         ' styled through its own LabelDetail.FontSpec.
@@ -293,7 +294,7 @@ Partial Public Class frmTrend
                         Case 7 : pieItem7.LabelDetail.FontSpec.FontColor = Color.Blue : pieItem7.LabelDetail.FontSpec.Size = pieItem7.LabelDetail.FontSpec.Size + 2 : pieItem7.LabelDetail.FontSpec.IsBold = True
                         Case 8 : pieItem8.LabelDetail.FontSpec.FontColor = Color.Blue : pieItem8.LabelDetail.FontSpec.Size = pieItem8.LabelDetail.FontSpec.Size + 2 : pieItem8.LabelDetail.FontSpec.IsBold = True
                         Case 9 : pieItem9.LabelDetail.FontSpec.FontColor = Color.Blue : pieItem9.LabelDetail.FontSpec.IsBold = True : pieItem9.LabelDetail.FontSpec.Size = pieItem9.LabelDetail.FontSpec.Size + 2
-                        Case 10 : pieItem10.LabelDetail.FontSpec.FontColor = Color.Blue
+                        Case 10 : pieItem10.LabelDetail.FontSpec.FontColor = Color.Blue : pieItem10.LabelDetail.FontSpec.Size = pieItem10.LabelDetail.FontSpec.Size + 2 : pieItem10.LabelDetail.FontSpec.IsBold = True
                     End Select
                 End If
             Next
@@ -366,7 +367,7 @@ Partial Public Class frmTrend
             Dim pieItem9 As PieItem = mypane.AddPieSlice(pie_val(8), Colorcito(8), Color2(8), 10.0, Displacement(8), Pie_Title(8) & " - " & Format(pie_val(8), "###,###"))
             Dim pieItem10 As PieItem = mypane.AddPieSlice(pie_val(9), Colorcito(9), Color2(9), 10.0, Displacement(9), Pie_Title(9) & " - " & Format(pie_val(9), "###,###"))
             Dim pieItem11 As PieItem = mypane.AddPieSlice(pie_val(10), Colorcito(10), Color2(10), 30.0, Displacement(10), Pie_Title(10) & " - " & Format(pie_val(10), "###,###"))
-            Dim pieItem12 As PieItem = mypane.AddPieSlice(pie_val(11), Colorcito(11), Color2(0), 30.0, Displacement(11), Pie_Title(11) & " - " & Format(pie_val(11), "###,###"))
+            Dim pieItem12 As PieItem = mypane.AddPieSlice(pie_val(11), Colorcito(11), Color2(11), 30.0, Displacement(11), Pie_Title(11) & " - " & Format(pie_val(11), "###,###"))
             pieItem1.LabelType = PieLabelType.Percent
             pieItem2.LabelType = PieLabelType.Percent
             pieItem3.LabelType = PieLabelType.Percent
