@@ -46,7 +46,7 @@ Partial Public Class frmTrend
                     ' Slides are added in loop order, so measure i lands on slide i + 1 of the new
                     ' presentation.
                     ppSlide = Presentation.Slides.Add(Index:=i + 1, Layout:=11) 'layout 11 = title only
-                    Dim s As String = ""
+                    Dim s As String = TS_CBO_VARIABLE.Text
                     ppSlide.Shapes.Title.TextFrame.TextRange.Text = s.ToUpper
                     ' Under the title-only layout the title is shape 1, so the pasted chart
                     ' becomes shape 2 below.
