@@ -16,8 +16,10 @@ Public Class frmViewPicturesByQuery
             ' Photos_Dir, not ImageURL, decides between web and disk.
             If Utilities.Photos_Dir.ToUpper.StartsWith("HTTP") Then
                 asset = Trim(ImageURL)
-                Dim wc As WebClient = New WebClient()
-                Dim bts() As Byte = wc.DownloadData(asset)
+                Dim bts() As Byte
+                Using wc As WebClient = New WebClient()
+                    bts = wc.DownloadData(asset)
+                End Using
                 ' GDI+ reads from this stream for the whole life of the image, so it must not be
                 ' disposed here.
                 Dim ms As MemoryStream = New MemoryStream(bts)
@@ -56,6 +58,15 @@ Public Class frmViewPicturesByQuery
             Me.Cursor = Cursors.WaitCursor
             ' Clearing first drops the image and Sort columns of the previous load so they are not
             ' added twice.
+            For Each row As DataGridViewRow In DataGridView1.Rows
+                If Not row.IsNewRow Then
+                    For Each cell As DataGridViewCell In row.Cells
+                        ' A photo opened alone (double-click) is that window's image too, so it is kept.
+                        If TypeOf cell Is DataGridViewImageCell AndAlso TypeOf cell.Value Is Image AndAlso
+                            Not Application.OpenForms.OfType(Of frmEditPicturesOpenOne).Any(Function(v) v.ImageControl1.Image Is cell.Value) Then DirectCast(cell.Value, Image).Dispose()
+                    Next
+                End If
+            Next
             DataGridView1.Columns.Clear()
 
             ' Runs the whole query only to count all rows; the page itself comes from a second
@@ -217,7 +228,7 @@ Public Class frmViewPicturesByQuery
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         Try
             ' Val gives 0 for non-numeric text, which makes To 10.
-            TextBox2.Text = Val(TextBox1.Text) + 10
+            Me.BeginInvoke(New MethodInvoker(Sub() TextBox2.Text = Val(TextBox1.Text) + 10))
         Catch ex As Exception
         End Try
     End Sub
