@@ -105,15 +105,15 @@ Partial Public Class frmViewTactic
                     drNew("S") = "RB"
                     drNew("PROD") = Nombre_Productos(r("Ref_Prod"))
                     drNew("Name") = r("OUTL_Name")
-                    ' These volumes are copied as stored; the NPERIODS factor from the first query
-                    ' is not applied to RB rows.
-                    drNew("Loc Vol") = (r("Loc_Vol"))
-                    drNew("Fac Vol") = (r("FL_Vol"))
-                    drNew("Brand Vol") = (r("BRD_Vol"))
-                    drNew("Price Vol") = (r("PRICE_Vol"))
-                    drNew("Oper Vol") = (r("OPER_Vol"))
-                    drNew("Calc Vol") = (r("CALC_Vol"))
-                    drNew("ABS_Delta") = IIf(NZ(r("Diff"), 0) < 1, LA_DEMAND.DORVANEXRound(NZ(r("Diff"), 0), 0) * -1, LA_DEMAND.DORVANEXRound(NZ(r("Diff"), 0), 0))
+                    ' These volumes pass through RBVol, which applies the same daily factor as the
+                    ' first query when daily volumes are shown.
+                    drNew("Loc Vol") = RBVol(r("Loc_Vol"))
+                    drNew("Fac Vol") = RBVol(r("FL_Vol"))
+                    drNew("Brand Vol") = RBVol(r("BRD_Vol"))
+                    drNew("Price Vol") = RBVol(r("PRICE_Vol"))
+                    drNew("Oper Vol") = RBVol(r("OPER_Vol"))
+                    drNew("Calc Vol") = RBVol(r("CALC_Vol"))
+                    drNew("ABS_Delta") = IIf(NZ(r("Diff"), 0) < 0, LA_DEMAND.DORVANEXRound(NZ(r("Diff"), 0), 0) * -1, LA_DEMAND.DORVANEXRound(NZ(r("Diff"), 0), 0))
                     drNew("DMD SCR") = r("DMD_Scr")
                     drNew("TRAFFIC SCR") = r("Traffic_Scr")
                     drNew("MERCH SCR") = r("Merch_Scr")
@@ -167,6 +167,7 @@ Partial Public Class frmViewTactic
 
             Dim imgColumn As New DataGridViewImageColumn()
             ' Image.FromFile keeps the file locked while the bitmap is alive.
+            If myBmp IsNot Nothing Then myBmp.Dispose()
             myBmp = Image.FromFile(Logos_Dir & "INDEPENDIENTE.BMP")
             imgColumn.Image = myBmp
             imgColumn.HeaderText = "BRAND"
@@ -195,6 +196,7 @@ Partial Public Class frmViewTactic
                         End If
                     End If
                 Next
+            Else
                 DataGridView1.Columns("Brand").Visible = True
                 DataGridView1.Columns("LOGO").Visible = False
             End If
@@ -419,11 +421,13 @@ Partial Public Class frmViewTactic
         BitBlt(tgthDC, -5, 0, Me.ClientRectangle.Width, Me.ClientRectangle.Height, desthDC, 0, 50, SRCCOPY)
         g.ReleaseHdc(desthDC)
         fg.ReleaseHdc(tgthDC)
+        fg.Dispose()
+        g.Dispose()
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs)
         ' Drives Excel through late-bound COM. Cells are 1-based, hence the +1 on both indices.
-        Dim excel As Object = CreateObject("Excel.Application")
+        Dim excel As Object
         Dim wBook As Object
         Dim wSheet As Object
         Dim misValue As Object = System.Reflection.Missing.Value
@@ -434,9 +438,9 @@ Partial Public Class frmViewTactic
         Dim i As Integer
         Dim j As Integer
 
-        For i = 0 To DataGridView1.RowCount - 2
+        For i = 0 To DataGridView1.RowCount - If(DataGridView1.AllowUserToAddRows, 2, 1)
             For j = 0 To DataGridView1.ColumnCount - 1
-                wSheet.Cells(i + 1, j + 1) = DataGridView1(j, i).Value.ToString()
+                wSheet.Cells(i + 1, j + 1) = Convert.ToString(DataGridView1(j, i).Value)
 
             Next
 
@@ -451,6 +455,13 @@ Partial Public Class frmViewTactic
         MsgBox("You can find the file C:\DORVANEX\DORVANEX.xlsx")
 
     End Sub
+
+    Private Function RBVol(ByVal v As Object) As Object
+        If Daily_Vol.Checked AndAlso Not IsDBNull(v) Then
+            Return LA_DEMAND.DORVANEXRound(v / 365, 0)
+        End If
+        Return v
+    End Function
 
     Private Sub releaseObject(ByVal obj As Object)
         Try
@@ -467,6 +478,7 @@ Partial Public Class frmViewTactic
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
         ' Hiding the scroll bars and nudging the height forces a relayout, so the captured image
         ' shows no scroll bars.
+        Dim oldScrollBars As ScrollBars = DataGridView1.ScrollBars
         DataGridView1.ScrollBars = ScrollBars.None
         Me.Height += 1
         Refresh()
@@ -477,7 +489,7 @@ Partial Public Class frmViewTactic
         bmp = CaptureControl(DataGridView1)
         Clipboard.Clear()
         Clipboard.SetImage(bmp)
-        DataGridView1.ScrollBars = ScrollBars.Vertical
+        DataGridView1.ScrollBars = oldScrollBars
         Me.Height -= 1
         Refresh()
 
@@ -543,6 +555,8 @@ Partial Public Class frmViewTactic
         Else
 
             DataGridView1.Columns.Remove("Select")
+            DataGridView1.ReadOnly = True
+            DataGridView1.EditMode = DataGridViewEditMode.EditProgrammatically
             StopBlink()
             butDrawSelectedZone.Visible = False
         End If
