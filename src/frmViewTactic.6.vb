@@ -32,15 +32,21 @@ Partial Public Class frmViewTactic
                     ' get a fallback bitmap chosen by Model.
                     If System.IO.File.Exists(Utilities.Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value & ".PNG") Then
                         ' Every logo is scaled to 16 by 16 pixels to fit the row height.
-                        myBmp = (Image.FromFile(Utilities.Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value & ".PNG")).GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                        Using fullImg As Image = Image.FromFile(Utilities.Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value & ".PNG")
+                            myBmp = fullImg.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                        End Using
                         '  Cell Value is an Image
                         e.Value = myBmp
 
                     Else
                         If Model = "JPCST" Or Model = "HOCST" Or Model = "CLSUPER" Then
-                            myBmp = (Image.FromFile(Utilities.Logos_Dir & "CVS.BMP")).GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            Using fullImg As Image = Image.FromFile(Utilities.Logos_Dir & "CVS.BMP")
+                                myBmp = fullImg.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            End Using
                         Else
-                            myBmp = (Image.FromFile(Utilities.Logos_Dir & "INDEPENDIENTE.BMP")).GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            Using fullImg As Image = Image.FromFile(Utilities.Logos_Dir & "INDEPENDIENTE.BMP")
+                                myBmp = fullImg.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            End Using
                         End If
                         e.Value = myBmp
                     End If
@@ -175,9 +181,9 @@ Partial Public Class frmViewTactic
     End Sub
     Public Sub StopBlink()
 
-        blinkTimer.Stop()
+        Timer1.Stop()
 
-        For Each marcador As GMapMarker In objects.Markers
+        For Each marcador As GMapMarker In Outlet_Overlay.Markers
 
             If TypeOf marcador Is GMapMarkerImage Then
 
@@ -198,8 +204,8 @@ Partial Public Class frmViewTactic
 
     Private Sub dgvGrid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.CellMouseClick
         If e.Button = MouseButtons.Right Then
-            ' The header row (-1) and row 0 both fail this test.
-            If e.RowIndex > 0 Then
+            ' The header row (-1) fails this test.
+            If e.RowIndex >= 0 Then
                 Dim RowNumber As Integer
                 RowNumber = e.RowIndex
                 ' Moving the current cell first makes a right-click select the cell under the
