@@ -115,8 +115,10 @@ Partial Public Class frm_1_PageSurv_PrintLat
         Next
         'traduccion del titulo de la forma
         Me.Text = Translated_Str(Me.Text)
-        dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
-        dt2 = dt
+        If Not IS_THIS_A_TACTIC Then
+            dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
+            dt2 = dt
+        End If
         dr = dt.Rows(0)
         dr2 = dt2.Rows(0)
         tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Language & " = '',CODE_NAME," & Language & "),LK_GRP_NAME from LK order by BASE_CODE")
