@@ -51,9 +51,10 @@ Partial Public Class frm_1_PageSurv_PrintLat
         Else
             e.HasMorePages = False
         End If
-        Dim bm As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
-        Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
-        e.Graphics.DrawImage(bm, 20, 20)
+        Using bm As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
+            Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
+            e.Graphics.DrawImage(bm, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
