@@ -77,7 +77,7 @@ Public Class frm_OUTL_THEME
                 Longitudes(c) = NZ(dr("LONX_NUM"), 0)
                 Label(c) = NZ(dr("OUTL_NAME"), "")
                 HTML_LABEL(c) = NZ(dr("OUTL_NAME"), "")
-                Brand(c) = NZ(dr("P1_BR_Name").ToString.ToUpper, "CVS")
+                Brand(c) = NZ(dr("P1_BR_Name"), "CVS").ToString.ToUpper
                 OUTL_ID(c) = dr("OUTL_ID")
                 TYPE_OF_BUSINESS(c) = NZ(dr("TYPE_OF_OPERATION"), 0)
                 If NZ(dr("TYPE_OF_OPERATION"), 0) = 7 Then
@@ -149,19 +149,19 @@ Public Class frm_OUTL_THEME
             If dtValores.Rows.Count = 0 Then Exit Sub
             intervalo = dtValores.Rows.Count / 5
 
-            Dim limite1, limite2, limite3, limite4 As Integer
+            Dim limite1, limite2, limite3, limite4 As Double
             Dim mystring As String = intervalo
             If intervalo < 1 Then
                 intervalo = 1
-                limite1 = CInt(dtValores.Rows(CInt(intervalo - 1))(0))
-                limite2 = CInt(dtValores.Rows(CInt(intervalo - 1))(0))
-                limite3 = CInt(dtValores.Rows(CInt(intervalo - 1))(0))
-                limite4 = CInt(dtValores.Rows(CInt(intervalo - 1))(0))
+                limite1 = CDbl(dtValores.Rows(CInt(intervalo - 1))(0))
+                limite2 = CDbl(dtValores.Rows(CInt(intervalo - 1))(0))
+                limite3 = CDbl(dtValores.Rows(CInt(intervalo - 1))(0))
+                limite4 = CDbl(dtValores.Rows(CInt(intervalo - 1))(0))
             Else
-                limite1 = CInt(dtValores.Rows(CInt(intervalo - 1))(0))
-                limite2 = CInt(dtValores.Rows(CInt(intervalo * 2 - 1))(0))
-                limite3 = CInt(dtValores.Rows(CInt(intervalo * 3 - 1))(0))
-                limite4 = CInt(dtValores.Rows(CInt(intervalo * 4 - 1))(0))
+                limite1 = CDbl(dtValores.Rows(CInt(intervalo - 1))(0))
+                limite2 = CDbl(dtValores.Rows(CInt(intervalo * 2 - 1))(0))
+                limite3 = CDbl(dtValores.Rows(CInt(intervalo * 3 - 1))(0))
+                limite4 = CDbl(dtValores.Rows(CInt(intervalo * 4 - 1))(0))
             End If
             txtMinRango1.Text = limite1
             txtMinRango2.Text = limite2
@@ -183,7 +183,7 @@ Public Class frm_OUTL_THEME
 
             For i8 As Integer = 0 To Num_Outl - 1
 
-                If Latitudes(i8) <> 0 And Latitudes(i8) <> 0 Then
+                If Latitudes(i8) <> 0 And Longitudes(i8) <> 0 Then
                     param(0) = Latitudes(i8)
                     param(1) = Longitudes(i8)
                     param(2) = Label(i8)
@@ -235,12 +235,12 @@ Public Class frm_OUTL_THEME
 
             Next
 
-            lblRange0.Text = j0.ToString & " (" & Math.Round(((j0 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange1.Text = j1.ToString & " (" & Math.Round(((j1 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange2.Text = j2.ToString & " (" & Math.Round(((j2 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange3.Text = j3.ToString & " (" & Math.Round(((j3 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange4.Text = j4.ToString & " (" & Math.Round(((j4 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange5.Text = j5.ToString & " (" & Math.Round(((j5 * 100) / Num_Outl), 0).ToString & "%)"
+            lblRange0.Text = j0.ToString & " (" & Math.Round(((j0 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange1.Text = j1.ToString & " (" & Math.Round(((j1 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange2.Text = j2.ToString & " (" & Math.Round(((j2 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange3.Text = j3.ToString & " (" & Math.Round(((j3 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange4.Text = j4.ToString & " (" & Math.Round(((j4 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange5.Text = j5.ToString & " (" & Math.Round(((j5 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
             Dim Paramsend(0) As Object
             Paramsend(0) = Convert.ToInt32(My.Settings.Setting_cluster_Zoom)
            
@@ -284,7 +284,7 @@ Public Class frm_OUTL_THEME
 
             For i As Integer = 0 To Num_Outl - 1
 
-                If Latitudes(i) <> 0 And Latitudes(i) <> 0 Then
+                If Latitudes(i) <> 0 And Longitudes(i) <> 0 Then
                     param(0) = Latitudes(i)
                     param(1) = Longitudes(i)
                     param(2) = Label(i)
@@ -343,17 +343,17 @@ Public Class frm_OUTL_THEME
                 lblRange0.Visible = True
                 lbldesc0.Visible = True
             End If
-            lblRange0.Text = j0.ToString & " (" & Math.Round(((j0 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange1.Text = j1.ToString & " (" & Math.Round(((j1 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange2.Text = j2.ToString & " (" & Math.Round(((j2 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange3.Text = j3.ToString & " (" & Math.Round(((j3 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange4.Text = j4.ToString & " (" & Math.Round(((j4 * 100) / Num_Outl), 0).ToString & "%)"
-            lblRange5.Text = j5.ToString & " (" & Math.Round(((j5 * 100) / Num_Outl), 0).ToString & "%)"
+            lblRange0.Text = j0.ToString & " (" & Math.Round(((j0 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange1.Text = j1.ToString & " (" & Math.Round(((j1 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange2.Text = j2.ToString & " (" & Math.Round(((j2 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange3.Text = j3.ToString & " (" & Math.Round(((j3 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange4.Text = j4.ToString & " (" & Math.Round(((j4 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
+            lblRange5.Text = j5.ToString & " (" & Math.Round(((j5 * 100) / Math.Max(Num_Outl, 1)), 0).ToString & "%)"
             Dim Paramsend(0) As Object
             Paramsend(0) = Convert.ToInt32(My.Settings.Setting_cluster_Zoom)
           
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
      
     End Sub
