@@ -25,7 +25,7 @@ Partial Public Class frm_OnePG_CST
                             comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
                         End If
                     End If
-                    comboBCGa.SelectedValue = dr.Item(comboBCGa.Tag)
+                    comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
                     comboBCGa.ForeColor = Color.Black
                 End If
             ElseIf TypeOf ctl Is ComboBox Then
@@ -41,8 +41,8 @@ Partial Public Class frm_OnePG_CST
                     combo.Text = NZ(dr(Strings.Right(ctl.Tag, Len(ctl.Tag) - 1)), "")
                 Else
                     combo.Items.Clear()
-                    combo.Items.AddRange(DLookup_Array(comboBox_.Tag))
-                    combo.SelectedIndex = NZ(dr(comboBox_.Tag), 0)
+                    combo.Items.AddRange(DLookup_Array(ctl.Tag))
+                    combo.SelectedIndex = NZ(dr(ctl.Tag), 0)
                 End If
             ElseIf TypeOf ctl Is TextBox Then
                 ctl.ForeColor = Color.Black
