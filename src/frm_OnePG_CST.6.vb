@@ -63,7 +63,7 @@ Partial Public Class frm_OnePG_CST
         ElseIf TypeOf (cntl) Is RadioButton Then
             myRadioButton = cntl
             If myRadioButton.Tag <> "" Then
-                If myRadioButton.Tag.ToString.Substring(0, 1) <> "" Then Exit Sub
+                If myRadioButton.Tag.ToString.Substring(0, 1) = "*" Then Exit Sub
 
                 If myRadioButton.Checked Then
                     Update_Str = Update_Str & myRadioButton.Tag & "=1" & ", "
