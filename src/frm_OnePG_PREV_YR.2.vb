@@ -18,13 +18,13 @@ Partial Public Class frm_OnePG_PREV_YR
         ' logo. Bitmap.FromFile throws if the file is missing.
         If Utilities._AppID = 2 Then
             'Planner
-            PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir & "Planner" & ".jpg"), Bitmap)
+            PictureBox2.Image = Load_Logo(Logos_Dir & "Planner" & ".jpg")
         Else
             If Utilities._AppID = 1 Then
                 'Analyzer
-                PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir & "Analyzer" & ".jpg"), Bitmap)
+                PictureBox2.Image = Load_Logo(Logos_Dir & "Analyzer" & ".jpg")
             Else
-                PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir & "DORVANEXLogo" & ".jpg"), Bitmap)
+                PictureBox2.Image = Load_Logo(Logos_Dir & "DORVANEXLogo" & ".jpg")
             End If
         End If
 
@@ -91,6 +91,17 @@ Partial Public Class frm_OnePG_PREV_YR
 
         Me.Text = Translated_Str(Me.Text)
 
+    End Sub
+
+    Private Function Load_Logo(path As String) As Bitmap
+        Using img As Image = Bitmap.FromFile(path)
+            Return New Bitmap(img)
+        End Using
+    End Function
+
+    Private Sub frm_OnePG_PREV_YR_Logo_Closed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
+        PictureBox2.Image = Nothing
     End Sub
 
 End Class
