@@ -43,7 +43,7 @@ Partial Public Class frm_OnePG_PREV_YR
                                 comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
                             End If
                         End If
-                        comboBCGa.SelectedValue = dr(comboBCGa.Tag)
+                        comboBCGa.SelectedValue = IIf(IsDBNull(dr(comboBCGa.Tag)), 0, dr(comboBCGa.Tag))
 
                         comboBCGa.ForeColor = Color.Black
                         ' NZ maps DBNull to 0, so null and 0 count as equal and are not marked.
