@@ -49,7 +49,7 @@ Public Class frm_Quad_Rank_List
             ' Goal is the average, over outlets of this tactic with CALC_VOL>0, of summed Loc_Vol
             ' for products 1 and 2. Example: sums 100, 200, 300 give 200, and an outlet with Loc
             ' 250 and Real 150 becomes 'Hi Pot-Low Perf'.
-            Dim goal As Integer = BD.QueryView("select Round(avg(sum1)) from  (Select  outl_id,sum(Loc_Vol) as sum1  From VVSR_TAC Where CALC_VOL>0 And (Ref_prod=1 Or Ref_Prod=2) And TACTIC_ID=" & tacid & " group by outl_id) as tab1").Rows(0)(0)
+            Dim goal As Integer = NZ(BD.QueryView("select Round(avg(sum1)) from  (Select  outl_id,sum(Loc_Vol) as sum1  From VVSR_TAC Where CALC_VOL>0 And (Ref_prod=1 Or Ref_Prod=2) And TACTIC_ID=" & tacid & " group by outl_id) as tab1").Rows(0)(0), 0)
             ' The comparisons are strict, so an outlet whose Loc or Real sum equals goal gets an
             ' empty quadrant and no row colour. The descending text sort lists Low-Low, Low-Hi,
             ' Hi-Low, Hi-Hi, then empty.
@@ -202,6 +202,7 @@ Public Class frm_Quad_Rank_List
         Dim dtz As New DataTable
         Dim drx As DataRow
         Dim stz As String
+        If mouseLocation Is Nothing OrElse mouseLocation.RowIndex < 0 Then Exit Sub
         ' mouseLocation holds the last cell the pointer entered, so context-menu actions use the
         ' row under the mouse, not the selected row.
         stz = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & DataGridView1.Rows(mouseLocation.RowIndex).Cells("DORVANEX ID").Value.ToString & ";"
@@ -219,6 +220,7 @@ Public Class frm_Quad_Rank_List
     End Sub
 
     Private Sub FotoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FotoToolStripMenuItem.Click
+        If mouseLocation Is Nothing OrElse mouseLocation.RowIndex < 0 Then Exit Sub
         Dim id As Integer = DataGridView1.Rows(mouseLocation.RowIndex).Cells("DORVANEX ID").Value
         ' Both extension cases are tried because the photo location may treat file names
         ' case-sensitively.
@@ -244,6 +246,7 @@ Public Class frm_Quad_Rank_List
     End Sub
 
     Private Sub BenchmarkVolsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BenchmarkVolsToolStripMenuItem.Click
+        If mouseLocation Is Nothing OrElse mouseLocation.RowIndex < 0 Then Exit Sub
         Dim frmGraph As New frmGraphTacticResults
         frmGraph.ini_(DataGridView1.Rows(mouseLocation.RowIndex).Cells("DORVANEX ID").Value.ToString, tacid)
         frmGraph.Show()
@@ -252,10 +255,12 @@ Public Class frm_Quad_Rank_List
     Private Sub btn_Copy_Click(sender As Object, e As EventArgs) Handles TS_btn_Copy.Click
 
         ' formImage is replaced on every copy.
+        Dim oldImage As Bitmap = formImage
         GetFormImage()
 
         ' place image on Clipboard
         Clipboard.SetDataObject(formImage)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub GetFormImage()
@@ -295,6 +300,8 @@ Public Class frm_Quad_Rank_List
         ' release device contexts
         g1.ReleaseHdc(dc1)
         g2.ReleaseHdc(dc2)
+        g1.Dispose()
+        g2.Dispose()
     End Sub
 
     Private Declare Function BitBlt Lib "gdi32.dll" (
