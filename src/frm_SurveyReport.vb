@@ -116,8 +116,8 @@ Public Class frm_SurveyReport
     Sub ApplyNumber2AllRows()
         ''Aplicar número a la fila cabecera
 
-        For c = 1 To Me.DataGridView1.Rows.Count - 1
-            Me.DataGridView1.Rows(c).HeaderCell.Value = String.Format("{0}", c.ToString)
+        For c = 0 To Me.DataGridView1.Rows.Count - 1
+            Me.DataGridView1.Rows(c).HeaderCell.Value = String.Format("{0}", (c + 1).ToString)
         Next
 
 
@@ -131,6 +131,12 @@ Public Class frm_SurveyReport
     Private Sub dataGridView_CellMouseEnter(sender As Object, location As DataGridViewCellEventArgs) Handles DataGridView1.CellMouseEnter
         mouseLocation = location
     End Sub
+
+    Private Function HoveredRowHasID() As Boolean
+        If mouseLocation Is Nothing OrElse mouseLocation.RowIndex < 0 Then Return False
+        Dim v As Object = Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("OUTL_ID").Value
+        Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso v.ToString <> ""
+    End Function
     Private Sub MapaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MapaToolStripMenuItem.Click
         Dim mTable As New DataTable
         Dim SQL As String = ""
@@ -140,7 +146,7 @@ Public Class frm_SurveyReport
         If Me.DataGridView1.Columns.Contains("ID1") Then
             SQL = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("ID1").Value.ToString & ";"
         ElseIf Me.DataGridView1.Columns.Contains("OUTL_ID") Then
-
+            If Not HoveredRowHasID() Then Exit Sub
 
             SQL = "SELECT LONX_NUM, LATY_NUM from OUTL where OUTL_ID= " & CInt(Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("OUTL_ID").Value).ToString & ";"
 
@@ -166,6 +172,7 @@ Public Class frm_SurveyReport
     End Sub
 
     Private Sub FotoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FotoToolStripMenuItem.Click
+        If Not HoveredRowHasID() Then Exit Sub
         Dim ID As Integer = Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("OUTL_ID").Value
         Dim fotos_vta As New MyPhotos1
         fotos_vta.iniID(ID, _myDORVANEXMap)
@@ -174,6 +181,7 @@ Public Class frm_SurveyReport
 
     Private Sub DatosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DatosToolStripMenuItem.Click
 
+        If Not HoveredRowHasID() Then Exit Sub
         Dim ID As Integer = Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("OUTL_ID").Value
 
         If Model = "JPCST" Then
@@ -197,6 +205,7 @@ Public Class frm_SurveyReport
     End Sub
 
     Private Sub StreetViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StreetViewToolStripMenuItem.Click
+        If Not HoveredRowHasID() Then Exit Sub
         Dim ID As Integer = Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("OUTL_ID").Value
         Dim SQL As String = "SELECT LONX_NUM, LATY_NUM, OUTL_NAME, EX_KANJI_BRAND from OUTL where OUTL_ID= " & ID.ToString & ";"
         Dim mTable As DataTable
@@ -206,7 +215,7 @@ Public Class frm_SurveyReport
         Dim StreetView As New FrmStreetViewGoogle()
         StreetView.ini_(CSng(mTable.Rows(0).Item("LATY_NUM")), CSng(mTable.Rows(0).Item("LONX_NUM")), CInt(Me.DataGridView1.Rows(mouseLocation.RowIndex).Cells("OUTL_ID").Value.ToString))
 
-        Me.Text = "DORVANEX ID: " & ID.ToString & "  Name: " & StreetView.Width
+        Me.Text = "DORVANEX ID: " & ID.ToString & "  Name: " & NZ(mTable.Rows(0).Item("OUTL_NAME"), "")
         ' The street view takes this form's size and position, so it opens on top of it.
         StreetView.Width = Me.Width
 
