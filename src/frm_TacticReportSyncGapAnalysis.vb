@@ -120,7 +120,7 @@ Public Class frm_TacticReportSyncGapAnalysis
             New GridSummaryColumnDescriptor("Fac", SummaryType.DoubleAggregate, "Calc Vol", "{Sum:##,###}")}))
 
         ' Grouping makes the collapse button need CollapseAllGroups as well as CollapseAllRecords.
-        Me.GridGroupingControl2.TableDescriptor.GroupedColumns.Add("OUTL_ID", ComponentModel.ListSortDirection.Ascending)
+        Me.GridGroupingControl2.TableDescriptor.GroupedColumns.Add("DORVANEX ID", ComponentModel.ListSortDirection.Ascending)
         GridGroupingControl2.Appearance.AlternateRecordFieldCell.BackColor = Color.LightSkyBlue
         GridGroupingControl2.AllowProportionalColumnSizing = True
         Dim excelFilter As New GridExcelFilter()
@@ -135,7 +135,8 @@ Public Class frm_TacticReportSyncGapAnalysis
         GridGroupingControl2.Table.DefaultColumnHeaderRowHeight = 50
         ' Every row already has Calc Vol > 0 from the query, so this filter keeps all rows. The
         ' result is the plain average of Loc Vol.
-        avg_loc = dt_TAC.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
+        Dim avgLocObj As Object = dt_TAC.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
+        avg_loc = If(IsDBNull(avgLocObj), 0, CDbl(avgLocObj))
 
         GridGroupingControl2.ContextMenuStrip = Me.contextMenuStrip1
 
@@ -161,6 +162,7 @@ Public Class frm_TacticReportSyncGapAnalysis
 
     Private Sub CenterMapToolStripMenuItem_Click(sender As Object, e As EventArgs)
         Dim CurrentRow As Record = Me.GridGroupingControl2.Table.CurrentRecord
+        If CurrentRow Is Nothing Then Exit Sub
         ' Coordinates are read again from the view for the selected outlet and this tactic, not
         ' taken from the grid.
         Dim Sql As String = "SELECT LONX_NUM, LATY_NUM from VVSR_TAC where OUTL_ID= " & CurrentRow.GetValue("DORVANEX ID").ToString() & " And TACTIC_ID=" & _TACTIC_ID & ";"
@@ -182,6 +184,7 @@ Public Class frm_TacticReportSyncGapAnalysis
 
     Private Sub ROToolStripMenuItem_Click(sender As Object, e As EventArgs)
         Dim CurrentRow = Me.GridGroupingControl2.Table.CurrentRecord
+        If CurrentRow Is Nothing Then Exit Sub
         ' The data sheet form depends on the study Model. Other models get only a message.
         If Model = "JPCST" Then
             Dim RO As New frmOnePAGER_JP
@@ -198,6 +201,7 @@ Public Class frm_TacticReportSyncGapAnalysis
 
     Private Sub PhotoToolStripMenuItem_Click(sender As Object, e As EventArgs)
         Dim CurrentRow = Me.GridGroupingControl2.Table.CurrentRecord
+        If CurrentRow Is Nothing Then Exit Sub
         Dim Photo As New MyPhotos1
         Photo.iniID(CurrentRow.GetValue("DORVANEX ID").ToString, _MyMap)
         Photo.Show()
@@ -267,8 +271,8 @@ Public Class frm_TacticReportSyncGapAnalysis
         ' Column 0 of record rows shows the brand image from _ImageList instead of text.
         If (e.TableCellIdentity.ColIndex = 0 AndAlso e.Style.TableCellIdentity.DisplayElement.Kind = DisplayElementKind.Record) Then
             If (e.Style.TableCellIdentity.DisplayElement.Kind = DisplayElementKind.Record) Then
-                ' Only rows whose display index is below the loaded row count get the image.
-                If (e.TableCellIdentity.RowIndex < dt_TAC.Rows.Count) Then
+                ' Only rows that have a parent record get the image.
+                If (e.TableCellIdentity.DisplayElement.ParentRecord IsNot Nothing) Then
                     Dim MARCA As String = e.TableCellIdentity.DisplayElement.ParentRecord.GetValue("Brand").ToString()
                     e.Style.CellType = GridCellTypeName.Image
                     e.Style.ImageList = _ImageList
