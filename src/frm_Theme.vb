@@ -55,9 +55,9 @@ Public Class frm_Theme
                 rango3 = tbRangos.Rows(myVar - 1)("Theme_Var")
                 rango4 = tbRangos.Rows(myVar - 1)("Theme_Var")
             Else '5 or more outlets
-                rango1 = tbRangos.Rows(myVar - 1)("Theme_Var")
-                rango2 = tbRangos.Rows((myVar * 2) - 1)("Theme_Var")
-                rango3 = tbRangos.Rows((myVar * 3) - 1)("Theme_Var")
+                rango1 = NZ(tbRangos.Rows(myVar - 1)("Theme_Var"), 0)
+                rango2 = NZ(tbRangos.Rows((myVar * 2) - 1)("Theme_Var"), 0)
+                rango3 = NZ(tbRangos.Rows((myVar * 3) - 1)("Theme_Var"), 0)
                 rango4 = NZ(tbRangos.Rows((myVar * 4) - 1)("Theme_Var"), 0)
             End If
             '
@@ -145,9 +145,11 @@ Public Class frm_Theme
         Try
             Get_Data_4_THEME()
             ' Range box text is converted to numbers while comparing; a failure ends the run
-            ' without a message.
+            ' with a message.
             Create_Theme()
-        Catch : End Try
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
     Private Sub Create_Theme()
 
@@ -196,20 +198,20 @@ Public Class frm_Theme
         Next
         ' Rounded to whole percent with ties to even, so 1 of 8 (12.5) shows 12% and shares need
         ' not add to 100.
-        lblRange0.Text = band0.ToString & " (" & Math.Round((band0 * 100) / Num_Outl, 0).ToString & "%)"
-        lblRange1.Text = band1.ToString & " (" & Math.Round((band1 * 100) / Num_Outl, 0).ToString & "%)"
-        lblRange2.Text = band2.ToString & " (" & Math.Round((band2 * 100) / Num_Outl, 0).ToString & "%)"
-        lblRange3.Text = band3.ToString & " (" & Math.Round((band3 * 100) / Num_Outl, 0).ToString & "%)"
-        lblRange4.Text = band4.ToString & " (" & Math.Round((band4 * 100) / Num_Outl, 0).ToString & "%)"
-        lblRange5.Text = band5.ToString & " (" & Math.Round((band5 * 100) / Num_Outl, 0).ToString & "%)"
+        lblRange0.Text = band0.ToString & " (" & Math.Round((band0 * 100) / Math.Max(Num_Outl, 1), 0).ToString & "%)"
+        lblRange1.Text = band1.ToString & " (" & Math.Round((band1 * 100) / Math.Max(Num_Outl, 1), 0).ToString & "%)"
+        lblRange2.Text = band2.ToString & " (" & Math.Round((band2 * 100) / Math.Max(Num_Outl, 1), 0).ToString & "%)"
+        lblRange3.Text = band3.ToString & " (" & Math.Round((band3 * 100) / Math.Max(Num_Outl, 1), 0).ToString & "%)"
+        lblRange4.Text = band4.ToString & " (" & Math.Round((band4 * 100) / Math.Max(Num_Outl, 1), 0).ToString & "%)"
+        lblRange5.Text = band5.ToString & " (" & Math.Round((band5 * 100) / Math.Max(Num_Outl, 1), 0).ToString & "%)"
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
         If first_run Then Exit Sub
         Get_Data_4_THEME()
-        ' Markers use the cutoffs already in the boxes; run_default then re-queries and refills
-        ' them for the next Calculate.
-        Create_Theme()
+        ' run_default re-queries and refills the boxes with the new variable's cutoffs before
+        ' the markers are drawn.
         run_default()
+        Create_Theme()
     End Sub
 End Class
