@@ -171,9 +171,9 @@ Public Class Frm_View_tactic_Results
         Dim dt1 As DataTable = New DataTable()
         ' The 35 here must match PageSize. Page 3 skips 70 rows and takes rows 71 to 105.
         If dt_simul.Rows.Count >= 35 Then
-            dt1 = dt_simul.AsEnumerable().Skip((page - 1) * PageSize).Take(PageSize).CopyToDataTable()
+            dt1 = dt_simul.DefaultView.ToTable().AsEnumerable().Skip((page - 1) * PageSize).Take(PageSize).CopyToDataTable()
         Else
-            dt1 = dt_simul.Copy()
+            dt1 = dt_simul.DefaultView.ToTable()
         End If
         'Return current records that will be displayed in datagridview
         Return dt1
@@ -262,13 +262,19 @@ Public Class Frm_View_tactic_Results
                     Dim myBmp1 As New Bitmap(16, 16)
                     If File.Exists(Logos_Dir & Class1.NZ(DataGridView1.Rows(row).Cells("Brand").Value, "") & ".png") Then
                         ' Image.FromFile keeps the file open until the image is disposed.
-                        myBmp1 = Image.FromFile(Logos_Dir & DataGridView1.Rows(row).Cells("Brand").Value.ToString & ".png").GetThumbnailImage(16, 16, CallBack, Nothing)
+                        Using img As Image = Image.FromFile(Logos_Dir & DataGridView1.Rows(row).Cells("Brand").Value.ToString & ".png")
+                            myBmp1 = img.GetThumbnailImage(16, 16, CallBack, Nothing)
+                        End Using
                         DataGridView1.Rows(row).Cells("LOGOBRAND").Value = myBmp1
                     Else
                         If Model = "JPCST" Or Model = "HOCST" Or Model = "CLSUPER" Then
-                            myBmp1 = Image.FromFile(Logos_Dir & "CVS.png").GetThumbnailImage(16, 16, CallBack, Nothing)
+                            Using img As Image = Image.FromFile(Logos_Dir & "CVS.png")
+                                myBmp1 = img.GetThumbnailImage(16, 16, CallBack, Nothing)
+                            End Using
                         Else
-                            myBmp1 = Image.FromFile(Logos_Dir & "GAS1.png").GetThumbnailImage(16, 16, CallBack, Nothing)
+                            Using img As Image = Image.FromFile(Logos_Dir & "GAS1.png")
+                                myBmp1 = img.GetThumbnailImage(16, 16, CallBack, Nothing)
+                            End Using
                         End If
                         DataGridView1.Rows(row).Cells("LOGOBRAND").Value = myBmp1
 
@@ -364,15 +370,15 @@ Public Class Frm_View_tactic_Results
                         .HeaderCell.Style.BackColor = Color.MediumSeaGreen
                         .ToolTipText = "Demand or Residential Support"
                     End If
-                    If .Name = "Traf SCR" And .Visible = True Then
+                    If .Name = "Traffic SCR" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.MediumSeaGreen
                         .ToolTipText = "TRAFFIC"
                     End If
-                    If .Name = "Fac SCR" And .Visible = True Then
+                    If .Name = "FAC SCR" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.Yellow
                         .ToolTipText = "FACILITIES"
                     End If
-                    If .Name = "BA SCR" And .Visible = True Then
+                    If .Name = "BA Scr" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.LightSalmon
                         .ToolTipText = "BRAND PRESENCE"
                     End If
@@ -383,7 +389,7 @@ Public Class Frm_View_tactic_Results
                         .DefaultCellStyle.Format = "0.00"
                     End If
 
-                    If .Name = "Traf SCR" And .Visible = True Then
+                    If .Name = "Price SCR" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.Orange
                         .ToolTipText = "PRICE"
                     End If
@@ -391,11 +397,14 @@ Public Class Frm_View_tactic_Results
                     If .Name = "Merch SCR" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.LightBlue
                         .ToolTipText = "MERCHANDISING PRACTICES"
+                    End If
+
+                    If .Name = "AREA SCR" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.LightBlue
                         .ToolTipText = "AREA SCORE"
                     End If
 
-                    If .Name = "OP SCR" And .Visible = True Then
+                    If .Name = "OPER SCR" And .Visible = True Then
                         .HeaderCell.Style.BackColor = Color.Black
                         .HeaderCell.Style.ForeColor = Color.White
                         .ToolTipText = "OPERATIONS or INTANGIBLES"
@@ -483,10 +492,16 @@ Public Class Frm_View_tactic_Results
             End If
 
         End If
-        ' Only dt_simul and TotalPage change here; the grid keeps its old rows until a page button
-        ' rebinds it.
+        ' dt_simul and TotalPage change here; once the grid is bound it is shown again from page 1.
         Select_Tactic(CInt(cbo_Tactics.SelectedValue))
         CalculateTotalPages()
+        CurrentPageIndex = 1
+        If DataGridView1.DataSource IsNot Nothing Then
+            DataGridView1.DataSource = GetCurrentRecords(CurrentPageIndex)
+            If CkBx_Cell_Formatting.Checked Then format_cells()
+            Load_BrandLogos()
+            Lbl_PageNum.Text = "     Page " & CurrentPageIndex
+        End If
 
     End Sub
 End Class
