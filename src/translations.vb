@@ -23,9 +23,9 @@ Public Module Translations
                 hwrequest.ContentType = "application/x-www-form-urlencoded"
                 Dim encoding As New UTF8Encoding
                 Dim to_language As String = "en"
-                ' Source is fixed to Japanese (sl=ja) and target to English. Only spaces become
-                ' '+'; the rest of the text is not changed.
-                Dim poststring As String = "js=y&prev=_t&hl=ja&ie=UTF-8&layout=1&eotf=1&text=" + Trans_Strg.Replace(" ", "+") + "+&file=&sl=ja&tl=" + to_language
+                ' Source is fixed to Japanese (sl=ja) and target to English. The text is
+                ' form-encoded, so spaces become '+'.
+                Dim poststring As String = "js=y&prev=_t&hl=ja&ie=UTF-8&layout=1&eotf=1&text=" + WebUtility.UrlEncode(Trans_Strg) + "+&file=&sl=ja&tl=" + to_language
                 Dim postByteArray() As Byte = encoding.GetBytes(poststring)
 
                 ' Length is the UTF-8 byte count, not the character count. For example, two
@@ -73,12 +73,13 @@ Public Module Translations
 
     Public Function TranslateText(ByVal input As String, ByVal languagePair As String) As String
 
-        Dim url As [String] = String.Format("http://www.google.com/translate_t?hl=en&ie=UTF8&text={0}&langpair={1}", input, languagePair)
+        Dim url As [String] = String.Format("http://www.google.com/translate_t?hl=en&ie=UTF8&text={0}&langpair={1}", WebUtility.UrlEncode(input), languagePair)
         Dim webClient As New WebClient
         webClient.Encoding = System.Text.Encoding.UTF8
         Dim result As String = webClient.DownloadString(url)
         ' Starts 22 characters past "id=result_box" and keeps at most 478 characters. Math.Min
         ' keeps the length within the page.
+        If result.IndexOf("id=result_box") < 0 Then Throw New InvalidOperationException("Translation result not found in response.")
         result = result.Substring(result.IndexOf("id=result_box") + 22, Math.Min(478, result.Length - (result.IndexOf("id=result_box") + 22)))         'Clean out unwanted text before translation
         ' Unlike WRequest, failures here are not caught and reach the caller.
         result = result.Substring(0, result.IndexOf("</div"))         'Clean out unwanted text after translation
