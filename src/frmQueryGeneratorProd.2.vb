@@ -158,6 +158,7 @@ Partial Public Class frmQueryGeneratorProd
                     Load_DGWV1()
                 End If
             End With
+            If DataGridView1.Columns.Count = 0 Then Return False
             Dim ChkBxColumn As DataGridViewCheckBoxColumn
             If TS_CKBX_Columns.Checked Then
                 DataGridView1.Columns(0).Visible = False
