@@ -26,9 +26,14 @@ Partial Public Class frmQueryGeneratorProd
 
             Dim POINT_NUM As Integer = 0
             Dim Bitmap_01 As Image = New Bitmap(300, 100)
+            Bitmap_01.Dispose()
             Bitmap_01 = Image.FromFile(Logos_Dir & "PUMA.png")
             Dim Graphics_01 As Graphics = Graphics.FromImage(Bitmap_01)
-            Graphics_01.DrawImage(Image.FromFile(Logos_Dir & "arrowGreen.png"), New Point(1, 1))
+            Dim Arrow_Image As Image = Image.FromFile(Logos_Dir & "arrowGreen.png")
+            Graphics_01.DrawImage(Arrow_Image, New Point(1, 1))
+            Graphics_01.Dispose()
+            Arrow_Image.Dispose()
+            Bitmap_01.Dispose()
             Dim BRAND_Column As Integer = 0
             Dim DATA_Column As Integer = 0
             ' The first column whose upper-cased name matches wins, so the name match is
@@ -127,6 +132,7 @@ Partial Public Class frmQueryGeneratorProd
                             .ToolTipMode = MarkerTooltipMode.OnMouseOver
                             .ToolTipText = dataGridRow.Cells("OUTL_Name").Value & vbCrLf & dataGridRow.Cells("OUTL_ID").Value
                         End With
+                        objectsMark.Markers.Add(marker)
 
                         Dim Outlet_Color As System.Drawing.Color
 
@@ -259,12 +265,12 @@ Partial Public Class frmQueryGeneratorProd
                 ' Only an OK status writes a distance; for any other status that outlet's
                 ' DISTANCE_PREV stays as it was.
                 If dirStatus = DirectionsStatusCode.OK Then
-                    ' When TA_UNIT is "KM" the DistanceValue is stored as returned. Otherwise it
-                    ' is divided by 1609.344 and rounded to 3 places, so 5000 gives 3.107. IIf
-                    ' evaluates both branches, so the division always runs.
+                    ' When TA_UNIT is "KM" the DistanceValue is divided by 1000 and rounded to 3
+                    ' places. Otherwise it is divided by 1609.344 and rounded to 3 places, so 5000
+                    ' gives 3.107. IIf evaluates both branches, so both divisions always run.
                     BD.QueryUpdate("Update HIGHWAY_OUTL " & "SET HIGHWAY_OUTL.DISTANCE_PREV =" &
                     Convert.ToString(IIf(My.Settings.TA_UNIT = "KM",
-                    direction.DistanceValue,
+                    DORVANEXRound(direction.DistanceValue / 1000, 3),
                     DORVANEXRound(direction.DistanceValue / 1609.344, 3)), CultureInfo.InvariantCulture) & " Where OUTL_ID=" & dt.Rows(I).Item("OUTL_ID") & "; ")
                 End If
 
