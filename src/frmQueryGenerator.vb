@@ -202,9 +202,9 @@ Public Class frmQueryGenerator
 
     Private Sub CheckBox2_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles CheckBox2.CheckedChanged
         If CheckBox2.Checked = True Then
-            Select_str.Text = "OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name" & Select_str.Text
+            Select_str.Text = "OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name" & If(Select_str.Text.Length > 0, ", ", "") & Select_str.Text
         Else
-            Select_str.Text = Select_str.Text.Replace("OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name", "")
+            Select_str.Text = Select_str.Text.Replace("OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name, ", "").Replace("OUTL.OUTL_ID as ID, OUTL.OUTL_NAME as Name", "")
         End If
         If From_str.Text.Length = 0 Then
             From_str.Text = "OUTL"
