@@ -414,7 +414,8 @@ Public Class frmQueryGenerator
 
         DataGridView1.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
         DataGridView1.SelectAll()
-        Clipboard.SetDataObject(DataGridView1.GetClipboardContent())
+        Dim content As DataObject = DataGridView1.GetClipboardContent()
+        If content IsNot Nothing Then Clipboard.SetDataObject(content)
     End Sub
 
     Private Sub SyntaxToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SyntaxToolStripMenuItem.Click
