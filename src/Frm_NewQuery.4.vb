@@ -367,9 +367,9 @@ Partial Public Class Frm_NewQuery
                 ' Any status other than OK leaves DISTANCE_PREV unchanged for that outlet and the
                 ' loop continues.
                 If status = GMap.NET.DirectionsStatusCode.OK Then
-                    ' For KM the raw DistanceValue is stored; otherwise it is divided by 1609.344
-                    ' and rounded to 3 decimals, e.g. 16093.44 gives 10.
-                    BD.QueryUpdate("Update HIGHWAY_OUTL SET HIGHWAY_OUTL.DISTANCE_PREV =" & Convert.ToString(If(My.Settings.TA_UNIT = "KM", dTRAVEL_INFO.DistanceValue, LA_DEMAND.DORVANEXRound(dTRAVEL_INFO.DistanceValue / 1609.344, 3)), CultureInfo.InvariantCulture) & " Where OUTL_ID=" & dt.Rows(i)("OUTL_ID") & "; ")
+                    ' For KM the DistanceValue is divided by 1000, otherwise by 1609.344, and
+                    ' rounded to 3 decimals, e.g. 16093.44 gives 16.093 or 10.
+                    BD.QueryUpdate("Update HIGHWAY_OUTL SET HIGHWAY_OUTL.DISTANCE_PREV =" & Convert.ToString(If(My.Settings.TA_UNIT = "KM", LA_DEMAND.DORVANEXRound(dTRAVEL_INFO.DistanceValue / 1000, 3), LA_DEMAND.DORVANEXRound(dTRAVEL_INFO.DistanceValue / 1609.344, 3)), CultureInfo.InvariantCulture) & " Where OUTL_ID=" & dt.Rows(i)("OUTL_ID") & "; ")
                 End If
 
             Next
