@@ -78,15 +78,16 @@ Partial Public Class Frm_NewQuery
     End Sub
 
     Private Sub TS_btn_Font_Click(sender As Object, e As EventArgs) Handles TS_btn_Font.Click
-        Dim font As System.Windows.Forms.FontDialog = New FontDialog
-        ' Cancel leaves every font as it was.
-        If font.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        DataGridView1.Font = font.Font
-        Select_str_RT.Font = font.Font
-        FROM_STR_RT.Font = font.Font
-        Where_str.Font = font.Font
-        having_Str.Font = font.Font
-        Orderby_str.Font = font.Font
+        Using font As System.Windows.Forms.FontDialog = New FontDialog
+            ' Cancel leaves every font as it was.
+            If font.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            DataGridView1.Font = font.Font
+            Select_str_RT.Font = font.Font
+            FROM_STR_RT.Font = font.Font
+            Where_str.Font = font.Font
+            having_Str.Font = font.Font
+            Orderby_str.Font = font.Font
+        End Using
     End Sub
 
     ''' <summary>
