@@ -570,12 +570,12 @@ Public Class Frm_Smart_Quad2
 
         ' For the combined product, the value is the mean over outlets of each outlet's summed
         ' volume across Ref_Prod 1 and 2. For example, outlets totalling 1,000 and 3,000 give
-        ' 2,000. Any other product averages the single rows. An empty result leaves DBNull, and
-        ' assigning it to the Double throws.
+        ' 2,000, or 0 when no outlet has volume. Any other product averages the single rows. An
+        ' empty result there leaves DBNull, and assigning it to the Double throws.
         If (cbo_Products.ComboBox.SelectedValue) = 5 Then
             Dim str2 = "select Round(avg(sum1)) from  (Select  outl_id, sum(" + Vol_To_Use + ") as sum1  From VVSR_TAC Where CALC_VOL>0 And (Ref_prod=1 Or Ref_Prod=2) And TACTIC_ID=" & tactic_id1 & " group by outl_id) as tab1"
             Dim DT_VOL As DataTable = BD.QueryView(str2)
-            Mkt_avg = DT_VOL.Rows(0).Item(0)
+            Mkt_avg = Class1.NZ(DT_VOL.Rows(0).Item(0), 0)
 
         Else
             Dim str As String = "Select  Round(AVG(" + Vol_To_Use + "),0) From VVSR_TAC Where " + Vol_To_Use + ">0  And Ref_prod=" & cbo_Products.ComboBox.SelectedValue & " And TACTIC_ID=" & tactic_id1.ToString
