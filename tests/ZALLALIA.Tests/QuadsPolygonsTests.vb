@@ -713,4 +713,20 @@ Public Class AreaJobsTests
         Assert.Equal(-76.49, map.Position.Lng, 3)
         f.Close()
     End Sub
+    ' The same list on "GAS & DSL" for a tactic where no outlet has volume: an empty list.
+    <Fact>
+    Public Sub QuadRankListOfATacticWithoutVolumeIsEmpty()
+        Make()
+        Dim f As New frm_Quad_Rank_List
+        Dim d = Dialogs.Run(Sub()
+                                f.ini("8001", "", QuadData.Map())
+                                f.Show()
+                                f.CBO_TM.ComboBox.Text = ""
+                                f.cboProducts.ComboBox.SelectedIndex = f.cboProducts.ComboBox.FindStringExact("GAS & DSL")
+                                f.TS_RUN.PerformClick()
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Assert.Empty(QuadData.Column(f.DataGridView1, "DORVANEX ID"))
+        f.Close()
+    End Sub
 End Class
