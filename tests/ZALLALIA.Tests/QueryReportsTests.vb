@@ -203,6 +203,15 @@ Public Class QueryReportsTests
         Assert.Equal(0, f.DataGridView1.RowCount)
     End Sub
     <Fact>
+    Public Sub AreaQueryAddsIdAndNameBeforeTheTypedFields()
+        Dim f = AreaQuery()
+        f.Select_str_RT.Text = "LATY_NUM"
+        f.TS_CKBX_Add_ID.Checked = True
+        Dim d = Dialogs.Run(Sub() Invoke(f, "PictureBox1_Click", Nothing, EventArgs.Empty))
+        Assert.Empty(d.Messages)
+        Assert.Equal({"ID", "Name", "LATY_NUM"}, f.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name).ToArray())
+    End Sub
+    <Fact>
     Public Sub QueryGeneratorRunsThePickedFieldsWithTheirAverages()
         Dim f As New frmQueryGenerator ' nothing opens it: as its own Load expects
         Dialogs.Run(Sub() f.Show())
