@@ -212,6 +212,25 @@ Public Class QueryReportsTests
         Assert.Equal({"ID", "Name", "LATY_NUM"}, f.DataGridView1.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name).ToArray())
     End Sub
     <Fact>
+    Public Sub AreaQueryLayerPutsTheTickedOutletsOnTheMap()
+        Dim f = AreaQuery()
+        f.INI(New GMapControl)
+        f.Select_str_RT.Text = "OUTL_ID, OUTL_NAME, 'RED' as BRAND, LATY_NUM, LONX_NUM"
+        f.TS_CKBX_Columns.Checked = True ' the tick column
+        Dialogs.Run(Sub() Invoke(f, "PictureBox1_Click", Nothing, EventArgs.Empty))
+        f.DataGridView1.Rows(0).Cells("Selected_Item").Value = 1
+        Dim n = Utilities.objectsMark.Markers.Count, sq = Utilities.objectsSquare.Markers.Count
+        Try
+            Dim d = Dialogs.Run(Sub() Invoke(f, "CreateLayerToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+            Assert.Equal({"New Layer has been created..."}, d.Messages)
+            Assert.Equal(n + 1, Utilities.objectsMark.Markers.Count)
+            Assert.Equal("TEMP||0", CStr(Utilities.objectsMark.Markers(n).Tag))
+        Finally
+            While Utilities.objectsMark.Markers.Count > n : Utilities.objectsMark.Markers.RemoveAt(n) : End While
+            While Utilities.objectsSquare.Markers.Count > sq : Utilities.objectsSquare.Markers.RemoveAt(sq) : End While
+        End Try
+    End Sub
+    <Fact>
     Public Sub QueryGeneratorRunsThePickedFieldsWithTheirAverages()
         Dim f As New frmQueryGenerator ' nothing opens it: as its own Load expects
         Dialogs.Run(Sub() f.Show())
