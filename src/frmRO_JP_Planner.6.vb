@@ -48,7 +48,7 @@ Partial Public Class frmRO_JP_Planner
                                     Campos = Campos & Microsoft.VisualBasic.Right(ctrl2.Tag, Microsoft.VisualBasic.Len(ctrl2.Tag) - 1) & ","
                                     ' Text that is not a number throws here. The Catch reports it
                                     ' and no insert runs.
-                                    Valores = Valores & Double.Parse(ctrl2.Text.ToString) & ","
+                                    Valores = Valores & Double.Parse(ctrl2.Text.ToString).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                                 Else
                                     Campos = Campos & ctrl2.Tag & ","
                                     Valores = Valores & """" & MySqlHelper.EscapeString(ctrl2.Text) & ""","
@@ -93,7 +93,7 @@ Partial Public Class frmRO_JP_Planner
                             If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
                                 If cntl.Text.Length = 0 Then cntl.Text = 0
                                 Campos = Campos & Microsoft.VisualBasic.Right(cntl.Tag, Microsoft.VisualBasic.Len(cntl.Tag) - 1) & ","
-                                Valores = Valores & Double.Parse(cntl.Text.ToString) & ","
+                                Valores = Valores & Double.Parse(cntl.Text.ToString).ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
                             Else
                                 Campos = Campos & cntl.Tag & ","
                                 Valores = Valores & """" & MySqlHelper.EscapeString(cntl.Text) & ""","
