@@ -55,7 +55,7 @@ Public Class Save_Tac_Frm
             LBL_TACTIC_LIST.Visible = True
             lbl_TAC_NAME.Visible = False
 
-            Dim dt_tactics As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0  And Level1 Like'" & SqlText(cboFolder.SelectedValue) & "' order by Level1,Level2;")
+            Dim dt_tactics As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0  And Level1 ='" & SqlText(cboFolder.SelectedValue) & "' order by Level1,Level2;")
 
             For Each r As DataRow In dt_tactics.Rows
                 ListBox1.Items.Add(r("DESCRIP"))
@@ -84,12 +84,12 @@ Public Class Save_Tac_Frm
     Private Sub cboFolder_TextChanged(sender As Object, e As EventArgs) Handles cboFolder.SelectedValueChanged
         If TypeOf cboFolder.SelectedValue Is DataRowView Then Exit Sub
         FillComboBox(cboSubfolder,
-                      BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0  And Level1 Like '" & SqlText(cboFolder.SelectedValue) & "' order by Level2"), True, "")
+                      BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0  And Level1 = '" & SqlText(cboFolder.SelectedValue) & "' order by Level2"), True, "")
 
         If TS_CKBX_Exitent_TAC.Checked = True Then
             ListBox1.Items.Clear()
             ListBox1.Visible = True
-            Dim dt_tactics As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 Like'" & SqlText(cboFolder.SelectedValue) & "' order by Level1,Level2;")
+            Dim dt_tactics As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 ='" & SqlText(cboFolder.SelectedValue) & "' order by Level1,Level2;")
 
             For Each r As DataRow In dt_tactics.Rows
                 ListBox1.Items.Add(r("DESCRIP"))
@@ -110,7 +110,7 @@ Public Class Save_Tac_Frm
             ListBox1.Items.Clear()
             ListBox1.Visible = True
 
-            Dim dt_tactics As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 Like'" & SqlText(cboFolder.SelectedValue) & "' And Level2 Like '" & SqlText(cboSubfolder.SelectedValue) & "' order by Level1,Level2;")
+            Dim dt_tactics As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 ='" & SqlText(cboFolder.SelectedValue) & "' And Level2 = '" & SqlText(cboSubfolder.SelectedValue) & "' order by Level1,Level2;")
 
             For Each r As DataRow In dt_tactics.Rows
                 ListBox1.Items.Add(r("DESCRIP"))
