@@ -46,7 +46,7 @@ Public Class Save_Merged_Tacs_Frm
         If Táctica_Existente.Checked Then
             ListBox1.Items.Clear()
             ListBox1.Visible = True
-            Dim cbodt As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0  And Level1 Like'" & SqlText(cboFolder.SelectedValue) & "' order by Level1,Level2;")
+            Dim cbodt As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0  And Level1 ='" & SqlText(cboFolder.SelectedValue) & "' order by Level1,Level2;")
 
             For Each dr2 As DataRow In cbodt.Rows
                 ListBox1.Items.Add(dr2.Item("DESCRIP"))
@@ -128,11 +128,11 @@ Public Class Save_Merged_Tacs_Frm
         If TypeOf Me.cboFolder.SelectedValue Is DataRowView Then
             Exit Sub
         End If
-        FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0  And Level1 Like '" & SqlText(Me.cboFolder.SelectedValue) & "' order by Level2"), True, "")
+        FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0  And Level1 = '" & SqlText(Me.cboFolder.SelectedValue) & "' order by Level2"), True, "")
         If Táctica_Existente.Checked Then
             ListBox1.Items.Clear()
             ListBox1.Visible = True
-            Dim sdt As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 Like'" & SqlText(Me.cboFolder.SelectedValue) & "' order by Level1,Level2;")
+            Dim sdt As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 ='" & SqlText(Me.cboFolder.SelectedValue) & "' order by Level1,Level2;")
 
             For Each dr As DataRow In sdt.Rows
                 ListBox1.Items.Add(dr.Item("DESCRIP"))
@@ -152,7 +152,7 @@ Public Class Save_Merged_Tacs_Frm
             ListBox1.Visible = True
             ' Once a subfolder is chosen, the list is narrowed to the folder and subfolder
             ' together.
-            Dim sfdt As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 Like'" & SqlText(Me.cboFolder.SelectedValue) & "' And Level2 Like '" & SqlText(Me.cboSubfolder.SelectedValue) & "' order by Level1,Level2;")
+            Dim sfdt As DataTable = BD.queryDataTable("Select Tactic_DESC as DESCRIP FROM TACTIC WHERE TACTIC_ID>0 And Level1 ='" & SqlText(Me.cboFolder.SelectedValue) & "' And Level2 = '" & SqlText(Me.cboSubfolder.SelectedValue) & "' order by Level1,Level2;")
 
             For Each dr2 As DataRow In sfdt.Rows
                 ListBox1.Items.Add(dr2.Item("DESCRIP"))
