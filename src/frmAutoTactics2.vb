@@ -258,7 +258,7 @@ Public Class frmAutoTactics2
             Exit Sub
         End If
 
-        FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 like '" & SqlText(cboFolder.SelectedValue) & "' and level2 <> '' order by Level2"), True, "")
+        FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 = '" & SqlText(cboFolder.SelectedValue) & "' and level2 <> '' order by Level2"), True, "")
     End Sub
     Sub NewOneTactic()
 #Region "prueba"
