@@ -232,6 +232,12 @@ Public Class TacticsTests
         Ctl(f, "ChangeFolderToolStripMenuItem").PerformClick()
         Assert.Equal("Moved", CStr(TacData.Scalar("select LEVEL2 from TACTIC where TACTIC_ID=9570")))
         Assert.Equal("Moved", Node(f.MultiColumnTreeView1.Nodes, "9570").Parent.Text) ' the tree is reloaded
+        ' A folder named with an underscore lists its own subfolders only, not those of Tests (issue 44).
+        BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, UserID) values (9571, 'Tac odd', 'Te_ts', 'Odd', 1)")
+        Dim g As New frmTacticChangeFolder
+        g.Show()
+        Ctl(g, "cboFolder").SelectedValue = "Te_ts"
+        Assert.Equal({"", "Odd"}, CType(Ctl(g, "cboSubfolder").DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(1))))
     End Sub
 
     <Fact>
