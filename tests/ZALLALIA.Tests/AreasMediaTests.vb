@@ -787,6 +787,11 @@ Public Class AreasMediaMoreTests
             Assert.Equal({"Labels have been assigned..."}, d.Messages)
             Assert.EndsWith("1234", m.ToolTipText)
             Assert.NotNull(m.ToolTip)
+            ' No variable ticked (issue 44): every label is emptied, none stops the others.
+            f.DataGridView1.Rows(0).Cells("Selected_Item").Value = 0
+            d = Dialogs.Run(Sub() f.btnOk.PerformClick())
+            Assert.Equal({"Labels have been assigned..."}, d.Messages)
+            Assert.Equal("", m.ToolTipText)
         Finally
             Utilities.Outlet_Overlay.Markers.Remove(m)
             Utilities.Language = lang
