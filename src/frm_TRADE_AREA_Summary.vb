@@ -95,7 +95,7 @@ Public Class frm_TRADE_AREA_Summary
                 DataGridView1.Rows(i).Cells(0).Value = i + 1
             Next
 
-            Dim rhdescriptor(20) As GridSummaryColumnDescriptor
+            Dim rhdescriptor(_myDT.Columns.Count) As GridSummaryColumnDescriptor
             Dim counter As Integer = 0
             Dim desired_height As Integer
             ' Fits the form to the rows, e.g. 10 rows of 22 pixels give 10*22 + 40 + 25 = 285.
@@ -114,7 +114,7 @@ Public Class frm_TRADE_AREA_Summary
                         ' trailing decimal zeros are dropped, e.g. 1234.50 shows as 1,234.5.
                         If .Columns(j).ValueType.Name.ToString.Contains("Int") Then
                             .Columns(j).DefaultCellStyle.Format = "###,###,###"
-                        ElseIf .Columns(j).ValueType.Name = "Double" Or .Columns(j).ValueType.Name = "Double" Or .Columns(j).ValueType.Name = "Decimal" Then
+                        ElseIf .Columns(j).ValueType.Name = "Double" Or .Columns(j).ValueType.Name = "Single" Or .Columns(j).ValueType.Name = "Decimal" Then
                             .Columns(j).DefaultCellStyle.Format = "###,###,###.##"
                         End If
                     End If
@@ -169,6 +169,10 @@ Public Class frm_TRADE_AREA_Summary
                     rhsummary.SummaryColumns.AddRange(New GridSummaryColumnDescriptor() {rhdescriptor(0), rhdescriptor(1), rhdescriptor(2), rhdescriptor(3), rhdescriptor(4)})
                 Case 6
                     rhsummary.SummaryColumns.AddRange(New GridSummaryColumnDescriptor() {rhdescriptor(0), rhdescriptor(1), rhdescriptor(2), rhdescriptor(3), rhdescriptor(4), rhdescriptor(5)})
+                Case Else
+                    For k As Integer = 0 To counter - 1
+                        rhsummary.SummaryColumns.Add(rhdescriptor(k))
+                    Next
             End Select
 
             GridGroupingControl2.TableDescriptor.SummaryRows.Add(rhsummary)
@@ -294,7 +298,7 @@ Public Class frm_TRADE_AREA_Summary
             'Close Area.
             Dim dtPoint As DataTable = BD.queryDataTable("Select * From AREAS_COORDINATES Where(AREA_ID = " & AREA_ID & ")")
             If dtPoint.Rows.Count > 0 Then
-                If dtPoint.Rows(0).Item("LAT") <> dtPoint.Rows(dtPoint.Rows.Count - 1).Item("LAT") And dtPoint.Rows(0).Item("LON") <> dtPoint.Rows(dtPoint.Rows.Count - 1).Item("LON") Then
+                If dtPoint.Rows(0).Item("LAT") <> dtPoint.Rows(dtPoint.Rows.Count - 1).Item("LAT") Or dtPoint.Rows(0).Item("LON") <> dtPoint.Rows(dtPoint.Rows.Count - 1).Item("LON") Then
                     BD.QueryInsert("Insert into AREAS_COORDINATES (Seqnum, LAT, LON, Area_ID) Values (" & dtPoint.Rows(dtPoint.Rows.Count - 1).Item("Seqnum") + 1 & ", " & Convert.ToString(dtPoint.Rows(0).Item("LAT"), System.Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(dtPoint.Rows(0).Item("LON"), System.Globalization.CultureInfo.InvariantCulture) & ", " & AREA_ID & " )")
                 End If
             End If
@@ -318,13 +322,14 @@ Public Class frm_TRADE_AREA_Summary
 
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         Try
-            Dim sfd As New SaveFileDialog
+            Using sfd As New SaveFileDialog
             sfd.Filter = "Files(*.XLS)|*.XLS"
             sfd.AddExtension = True
             sfd.DefaultExt = ".XLS"
             If sfd.ShowDialog() = DialogResult.OK AndAlso sfd.CheckPathExists Then
                 'Create an instance of GridGroupingExcelConverterControl.
                 Dim converter As New GroupingGridExcelConverterControl()
+                Try
                 converter.ExportStyle = False
                 converter.ExportBorders = True
                 converter.HeaderBackColor = Color.DodgerBlue
@@ -338,7 +343,10 @@ Public Class frm_TRADE_AREA_Summary
                 converter.GroupingGridToExcel(GridGroupingControl2, sfd.FileName, _
                                                 Syncfusion.GridExcelConverter.ConverterOptions.Default)
 
-                converter.Dispose()
+                Finally
+                    RemoveHandler converter.QueryExportPreviewRowInfo, AddressOf Me.converter_QueryExportPreviewRowInfo
+                    converter.Dispose()
+                End Try
 
                 'Ask the user whether to view the file.
                 If MessageBox.Show("Want to open the file?", "Excel Export", MessageBoxButtons.YesNo,
@@ -352,6 +360,7 @@ Public Class frm_TRADE_AREA_Summary
                     myProcess.Start()
                 End If
             End If
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
