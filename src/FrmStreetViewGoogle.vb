@@ -55,7 +55,7 @@ Public Class FrmStreetViewGoogle
             para(0) = _Latitudes
             para(1) = _Longitudes
             Dim resultado As Object
-            resultado = WebBrowser3.Document.InvokeScript("setPanoramaViewDORVANEX", para)
+            If WebBrowser3.Document IsNot Nothing Then resultado = WebBrowser3.Document.InvokeScript("setPanoramaViewDORVANEX", para)
             If Model = "JPCST" And _OUTLID <> 0 Then
                 ' Rows(0) needs an OUTL row with this id; otherwise the exception is caught and
                 ' shown in a message box.
@@ -67,7 +67,7 @@ Public Class FrmStreetViewGoogle
             End If
             Dim para2(1) As Object
             para2(0) = "inline"
-            resultado = WebBrowser3.Document.InvokeScript("hidemap", para2)
+            If WebBrowser3.Document IsNot Nothing Then resultado = WebBrowser3.Document.InvokeScript("hidemap", para2)
             ' ts_toglle compares against "HIDE", so the text must be set to exactly that to match
             ' the "inline" sent above.
             TS_MENU_TOGGLE.Text = "HIDE"
@@ -79,9 +79,7 @@ Public Class FrmStreetViewGoogle
 
     Private Sub Run_View()
         Try
-            If _OUTLID = 0 Then
-                GeneratePictureToolStripMenuItem.Visible = False
-            End If
+            GeneratePictureToolStripMenuItem.Visible = (_OUTLID <> 0)
 
             Dim para(2) As Object
             para(0) = _Latitudes
