@@ -97,7 +97,7 @@ Public Class frmStreetViewDORVANEX
 
     End Sub
     Private Sub Run_View()
-        If _OUTLID = 0 Then GetImage.Visible = False
+        GetImage.Visible = (_OUTLID <> 0)
         'invoke javascript function here
         Dim args(2) As Object
         args(0) = _Latitudes
