@@ -454,8 +454,9 @@ Public Class AreasMoreTests
         Dim g As New FrmStreetViewGoogle
         g.ini_(4.56F, -74.19F, 9101)
         Dim d = Dialogs.Run(AddressOf g.Show)
-        ' Mono's WebBrowser has no engine, so the page has no Document: Load reports it and the title stays.
-        Assert.Equal({"Object reference not set to an instance of an object"}, d.Messages)
+        ' Mono's WebBrowser has no engine, so the page has no Document: Load leaves the page to DocumentCompleted.
+        Assert.Empty(d.Messages)
+        Assert.Equal({"Streetview for Outlet: 9101", "HIDE"}, {g.Text, g.TS_MENU_TOGGLE.Text})
         Assert.True(g.Visible)
         Assert.Equal({4.56F, -74.19F}, {g._Latitudes, g._Longitudes})
         g.Close()

@@ -674,7 +674,7 @@ Public Class MediaGapTests
     End Sub
 
     ' frm_SurveyReport "Street View": ini_ + Show; Next/Prev move the panorama's position to the neighbouring outlet
-    ' (Mono's WebBrowser has no page, so each Run_View reports the missing Document, as on opening).
+    ' (Mono's WebBrowser has no page, so each Run_View reports the missing Document).
     <Fact>
     Public Sub GoogleStreetViewStepsToTheNextAndPreviousOutlet()
         Dim g As New FrmStreetViewGoogle
