@@ -374,6 +374,12 @@ Public Class QueriesTests
         Assert.Equal({"Have been saved.?"}, d.Messages)
         Dim t = BD.QueryView("select VAR_NAME, Available, SORT_ORDER from QUERY_FIELDS where VAR_NAME like 'TAC\_%' order by VAR_NAME")
         Assert.Equal({"TAC_CALC_VOL 1 2", "TAC_LOC_VOL 0 7"}, t.Rows.Cast(Of DataRow).Select(Function(x) String.Join(" ", x.ItemArray)).ToArray())
+        ' A rename saved, then the same row edited and saved again without reloading: both land.
+        r.Cells(1).Value = "TAC_LOC_V2" : r.Cells("changed").Value = 1
+        Dialogs.Run(Sub() Ctl(f, "Button1").PerformClick())
+        r.Cells("changed").Value = 1 : r.Cells("SORT_ORDER").Value = 8
+        Dialogs.Run(Sub() Ctl(f, "Button1").PerformClick())
+        Assert.Equal("8", CStr(BD.QueryView("select SORT_ORDER from QUERY_FIELDS where VAR_NAME = 'TAC_LOC_V2'").Rows(0)(0)))
         BD.QueryDelete("delete from QUERY_FIELDS where VAR_NAME like 'TAC\_%'")
     End Sub
 
