@@ -141,6 +141,11 @@ Public Class QueryReportsTests
             Assert.Equal(5, CInt(TacData.Scalar("select count(*) from AREAS_COORDINATES where AREA_ID=" & a))) ' closed: the first point again
             Assert.Equal("1 7220", String.Join(" ", BD.QueryView("select OUTL_ID from AREAS_OUTL where AREA_ID=" & a & " and (OUTL_ID <= 6 or OUTL_ID = 7220) order by OUTL_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))) ' of the seed outlets and its own
             Assert.Equal(1, CInt(TacData.Scalar("select count(*) from AREAS where AREA_ID=" & a & " and Bounds is not null")))
+            ' Saved again with a last point on the first one's latitude: the ring is still closed and the shape kept.
+            p.Points(3) = New PointLatLng(4.58, -74.07)
+            Assert.Equal({"Done"}, Dialogs.Run(Sub() Ctl(f, "ToolStripButton3").PerformClick()).Messages)
+            Assert.Equal(5, CInt(TacData.Scalar("select count(*) from AREAS_COORDINATES where AREA_ID=" & a)))
+            Assert.Equal(1, CInt(TacData.Scalar("select count(*) from AREAS where AREA_ID=" & a & " and Bounds is not null")))
         Finally
             Utilities.Circle_Overlay.Polygons.Remove(p)
             Utilities._AppID = 2
