@@ -78,6 +78,9 @@ Public Class QueryReportsTests
             d = Dialogs.Run(Sub() f.MapaToolStripMenuItem.PerformClick())
             Assert.Empty(d.Messages)
             Assert.Equal(4.611, map.Position.Lat, 3)
+            ' The menu opened with the pointer last on a column header: "Photo" does nothing.
+            Invoke(f, "dataGridView_CellMouseEnter", g, New DataGridViewCellEventArgs(0, -1))
+            Assert.Empty(Dialogs.Run(Sub() f.FotoToolStripMenuItem.PerformClick()).Messages)
         Finally
             While Utilities.objectsSquare.Markers.Count > n : Utilities.objectsSquare.Markers.RemoveAt(n) : End While
         End Try
