@@ -27,6 +27,11 @@ Partial Public Class frmTrend
 
         Dim myMasterPane As MasterPane = base.MasterPane
 
+        For Each oldPane As GraphPane In myMasterPane.PaneList
+            For Each obj As GraphObj In oldPane.GraphObjList
+                If TypeOf obj Is ImageObj AndAlso CType(obj, ImageObj).Image IsNot Nothing Then CType(obj, ImageObj).Image.Dispose()
+            Next
+        Next
         ' Only one pane is left after each refresh, which is why the refresh handler can reach it
         ' as MasterPane(0).
         myMasterPane.PaneList.Clear()
