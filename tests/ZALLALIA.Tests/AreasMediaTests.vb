@@ -558,6 +558,30 @@ Public Class MediaTests
         f.Close()
     End Sub
 
+    ' M20 Theme, another variable picked (VVSR_TAC.CALC_VOL, joined for 9101-9104 only): the markers take its own cutoffs; no value counts as 0.
+    <Fact>
+    Public Sub ThemeOfAnotherVariableUsesItsOwnCutoffs()
+        AreasData.Outlets()
+        ZALLALIA.My.MySettings.Default.OUTL_FILTER = ""
+        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, CALC_VOL) SELECT OUTL_ID, 9101, 1, P1_VOL FROM OUTL WHERE OUTL_ID BETWEEN 9101 AND 9104")
+        AreasData.Sql("INSERT INTO OUTL_LABEL (NameID, English, thematic) VALUES ('VVSR_TAC.CALC_VOL', 'Calc volume', 1)")
+        Utilities.Active_TACTIC_ID = 9101
+        Dim f As New frm_Theme
+        Try
+            Dim d = Dialogs.Run(Sub()
+                                    f.Show()
+                                    f.ComboBox1.SelectedIndex = 1
+                                End Sub)
+            Assert.Empty(d.Messages)
+            Assert.Equal("4000", f.txtMaxRango1.Text)
+            Assert.Equal({"14", "3", "1", "0", "0", "0"}, {f.lblRange0, f.lblRange1, f.lblRange2, f.lblRange3, f.lblRange4, f.lblRange5}.Select(Function(l) l.Text.Split(" "c)(0)))
+        Finally
+            f.Close()
+            Utilities.Active_TACTIC_ID = 0
+            AreasData.Sql("DELETE FROM OUTL_LABEL WHERE NameID = 'VVSR_TAC.CALC_VOL'")
+        End Try
+    End Sub
+
     ' M20 TsbFacMerch_Click: Show gives the facility summary of the first product, by brand, with a MARKET row last.
     <Fact>
     Public Sub FacilitySummaryListsBrandsAndTheMarket()
