@@ -640,6 +640,18 @@ Public Class ChartsTests
         Assert.Equal(102500, avg.Points(0).Y, 2)
         Dim bars = p.CurveList.First(Function(c) c.Label.Text = "2024") ' the period's bars
         Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
+        ' The region view over a stored query that fails (BD shows why): no chart, and the screen goes on.
+        BD.QueryInsert("insert into DORVANEX_GENERIC_TBLS.REGIONAL_QUERIES_ (ID, `QUERY`) values (1, 'select * from NO_SUCH_TABLE')")
+        Try
+            d = Dialogs.Run(Sub()
+                                Ctl(f, "TS_rb_Region").Checked = True
+                                Ctl(f, "TS_REFRESH").PerformClick()
+                            End Sub)
+            Assert.Single(d.Messages)
+            Assert.Empty(f.zg1.MasterPane.PaneList)
+        Finally
+            BD.QueryInsert("delete from DORVANEX_GENERIC_TBLS.REGIONAL_QUERIES_ where ID = 1")
+        End Try
     End Sub
     <Fact>
     Public Sub RadarComparesTheTradeAreaAverageWithTheNearestOutlet()
