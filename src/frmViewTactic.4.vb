@@ -63,7 +63,7 @@ Partial Public Class frmViewTactic
                               "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & mytacticid & ")*100 AS MS,	 " &
                               "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & mytacticid & ")*100 AS OS	 " &
                               "	From VVSR_TAC	 " &
-                              "	Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & mytacticid & "  and Calc_vol>0" &
+                              "	Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & mytacticid & "  and CALC_AFT_CIERRE>0" &
                               "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " &
                               "	Order By BR_Name, TYPE_OF_Operation	 " &
                              "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " &
@@ -86,7 +86,7 @@ Partial Public Class frmViewTactic
                              "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and  (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & mytacticid & ")*100 AS MS,	 " &
                              "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & mytacticid & ")*100 AS OS	 " &
                              "	From VVSR_TAC	 " &
-                             "	Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & mytacticid & "  and Calc_vol>0	 " &
+                             "	Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & mytacticid & "  and CALC_AFT_CIERRE>0	 " &
                              "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " &
                              "	Order By BR_Name, TYPE_OF_Operation	 " &
                              "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " &
@@ -129,7 +129,7 @@ Partial Public Class frmViewTactic
                                 "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ") AND TACTIC_ID=" & mytacticid & "	)*100 AS MS,	 " &
                                 "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "	)*100 AS OS	 " &
                                 "	From VVSR_TAC	 " &
-                                "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & "  and Calc_vol>0" &
+                                "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & "  and CALC_AFT_CIERRE>0" &
                                 "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " &
                                 "	Order By BR_Name, TYPE_OF_Operation	 " &
                                 "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " &
@@ -152,7 +152,7 @@ Partial Public Class frmViewTactic
                                 "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "	)*100 AS MS,	 " &
                                 "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "	)*100 AS OS	 " &
                                 "	From VVSR_TAC	 " &
-                                "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & " and Calc_vol>0" &
+                                "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & " and CALC_AFT_CIERRE>0" &
                                 "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " &
                                 "	Order By BR_Name, TYPE_OF_Operation	 " &
                                 "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " &
@@ -178,7 +178,7 @@ Partial Public Class frmViewTactic
                                 "where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ") AND TACTIC_ID=" & mytacticid & ")*100 AS MS, " &
                                 "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "   )*100 AS OS " &
                                 "From VVSR_TAC " &
-                                "Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & "  and Calc_vol>0 " &
+                                "Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & "  and CALC_AFT_CIERRE>0 " &
                                 "Group By Ref_Prod,BR_Name " &
                                 "Order By BR_Name   )  as tab2 on tab1.br_name=tab2.br_name " &
                                 "UNION " &
@@ -202,7 +202,7 @@ Partial Public Class frmViewTactic
                                 "Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE)  from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & " )*100 AS MS, " &
                                 "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE)  from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "  )*100 AS OS " &
                                 "From VVSR_TAC " &
-                                "Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & " and Calc_vol>0 " &
+                                "Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & " and CALC_AFT_CIERRE>0 " &
                                 "Group By Ref_Prod,BR_Name  " &
                                 "Order By BR_Name) " &
                                 "as tab2 on tab1.br_name=tab2.br_name " &
@@ -234,7 +234,7 @@ Partial Public Class frmViewTactic
                               "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ") AND TACTIC_ID=" & mytacticid & "	)*100 AS MS,	 " &
                               "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "	)*100 AS OS	 " &
                               "	From VVSR_TAC	 " &
-                              "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & "  and Calc_vol>0" &
+                              "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & "  and CALC_AFT_CIERRE>0" &
                               "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " &
                               "	Order By BR_Name, TYPE_OF_Operation	 " &
                               "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " &
@@ -257,7 +257,7 @@ Partial Public Class frmViewTactic
                               "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "	)*100 AS MS,	 " &
                               "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & productId & ")AND TACTIC_ID=" & mytacticid & "	)*100 AS OS	 " &
                               "	From VVSR_TAC	 " &
-                              "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & " and Calc_vol>0" &
+                              "	Where Ref_Prod=" & productId & " and Tactic_ID=" & mytacticid & " and CALC_AFT_CIERRE>0" &
                               "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " &
                               "	Order By BR_Name, TYPE_OF_Operation	 " &
                               "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " &
@@ -279,17 +279,17 @@ Partial Public Class frmViewTactic
             newRow(0) = "MARKET"
             ' The 'All' rows are already per-brand totals, so they are left out here; otherwise
             ' every brand would be counted twice in the market row.
-            newRow("EDS Bef") = mydata.Compute("Sum(`EDS Bef`)", "[T Oper] <> 'All'")
-            newRow("EDS Aft") = mydata.Compute("Sum(`EDS Aft`)", "[T Oper] <> 'All'")
-            newRow("EDS Diff") = mydata.Compute("Sum(`EDS Diff`)", "[T Oper] <> 'All'")
-            newRow("Tot Vol Bef") = mydata.Compute("Sum(`Tot Vol Bef`)", "[T Oper] <> 'All'")
-            newRow("Tot Vol Aft") = mydata.Compute("Sum(`Tot Vol Aft`)", "[T Oper] <> 'All'")
-            newRow("Tot Vol Diff") = mydata.Compute("Sum(`Tot Vol Diff`)", "[T Oper] <> 'All'")
+            newRow("EDS Bef") = mydata.Compute("Sum(`EDS Bef`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("EDS Aft") = mydata.Compute("Sum(`EDS Aft`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("EDS Diff") = mydata.Compute("Sum(`EDS Diff`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("Tot Vol Bef") = mydata.Compute("Sum(`Tot Vol Bef`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("Tot Vol Aft") = mydata.Compute("Sum(`Tot Vol Aft`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("Tot Vol Diff") = mydata.Compute("Sum(`Tot Vol Diff`)", "ISNULL([T Oper], '') <> 'All'")
             ' This is the plain average of the group averages, not weighted by outlets. Groups
             ' averaging 10 and 30 give 20 whether they hold 1 outlet or 100.
-            newRow("AVG Vol Bef") = mydata.Compute("AVG(`AVG Vol Bef`)", "[T Oper] <> 'All'")
-            newRow("AVG Vol Aft") = mydata.Compute("AVG(`AVG Vol Aft`)", "[T Oper] <> 'All'")
-            newRow("AVG Vol Diff") = mydata.Compute("AVG(`AVG Vol Diff`)", "[T Oper] <> 'All'")
+            newRow("AVG Vol Bef") = mydata.Compute("AVG(`AVG Vol Bef`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("AVG Vol Aft") = mydata.Compute("AVG(`AVG Vol Aft`)", "ISNULL([T Oper], '') <> 'All'")
+            newRow("AVG Vol Diff") = mydata.Compute("AVG(`AVG Vol Diff`)", "ISNULL([T Oper], '') <> 'All'")
             ' The market is the whole of itself, so its shares are fixed at 100 and its efficiency
             ' at 100 / 100 = 1 instead of being computed from the rows.
             newRow("MS Bef") = 100
@@ -369,7 +369,7 @@ Partial Public Class frmViewTactic
 
                     '******************************Set the Colors less than  1 red  greater than 1 in blue Only For ME ******************************
 
-                    If .Columns(z).Name = "ME" Then
+                    If (.Columns(z).Name = "ME Bef") Or (.Columns(z).Name = "ME Aft") Then
                         For B As Integer = 0 To DataGridView1.Rows.Count - 2
                             If NZ(.Item(z, B).Value, 0) < 1 Then
                                 .Item(z, B).Style.ForeColor = Color.Red
@@ -382,7 +382,7 @@ Partial Public Class frmViewTactic
                     End If
 
                     ' *************************************  Avg Vol Painting
-                    If .Columns(z).Name = "Avg Vol" Then
+                    If (.Columns(z).Name = "Avg Vol Bef") Or (.Columns(z).Name = "Avg Vol Aft") Then
                         For C As Integer = 0 To DataGridView1.Rows.Count - 2
                             If NZ(.Item(z, C).Value, 0) < NZ(.Item(z, DataGridView1.Rows.Count - 1).Value, 0) Then
                                 .Item(z, C).Style.ForeColor = Color.Red
@@ -405,6 +405,7 @@ Partial Public Class frmViewTactic
             ' Every row of the column shows this one image. FromFile throws if the file is
             ' missing, which lands in the catch after the data columns are already shown. GDI+
             ' keeps the file open while the bitmap is in use.
+            If myBmp IsNot Nothing Then myBmp.Dispose()
             myBmp = System.Drawing.Bitmap.FromFile(Utilities.Logos_Dir + "INDEPENDIENTE" + ".BMP")
             myLogos.Image = myBmp
             myLogos.HeaderText = "BRAND"
