@@ -203,6 +203,7 @@ Partial Public Class frmViewTactic
         ' An unbound image column. Every row shows the column's default image, because no cell
         ' value is set here.
         Dim MyDataGridViewColumn = New DataGridViewImageColumn()
+        If myBmp IsNot Nothing Then myBmp.Dispose()
         myBmp = Image.FromFile(Utilities.Logos_Dir & "INDEPENDIENTE.BMP")
         MyDataGridViewColumn.Image = myBmp
         MyDataGridViewColumn.HeaderText = "BRAND"
