@@ -417,7 +417,7 @@ Public Class Frm_TACTIC_SHARES
                  & "Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & (mytacticid) & ")*100 AS MS,	 	" _
                  & "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & (mytacticid) & ")*100 AS OS	 	" _
                  & "From VVSR_TAC	 	" _
-                 & "Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & (mytacticid) & "  and Calc_vol>0	" _
+                 & "Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & (mytacticid) & "  and CALC_AFT_CIERRE>0	" _
                  & "Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 	" _
                  & "Order By BR_Name, TYPE_OF_Operation	 	" _
                  & ")  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 	" _
@@ -440,7 +440,7 @@ Public Class Frm_TACTIC_SHARES
                  & "Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and  (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & (mytacticid) & ")*100 AS MS,	 	" _
                  & "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" & (mytacticid) & ")*100 AS OS	 	" _
                  & "From VVSR_TAC	 	" _
-                 & "Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & (mytacticid) & "  and Calc_vol>0	 	" _
+                 & "Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" & (mytacticid) & "  and CALC_AFT_CIERRE>0	 	" _
                  & "Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 	" _
                  & "Order By BR_Name, TYPE_OF_Operation	 	" _
                  & ")  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " _
@@ -479,7 +479,7 @@ Public Class Frm_TACTIC_SHARES
                 & "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ") AND TACTIC_ID=" & (mytacticid) & "	)*100 AS MS,	 " _
                 & "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "	)*100 AS OS	 " _
                 & "	From VVSR_TAC	 " _
-                & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & "  and Calc_vol>0" _
+                & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & "  and CALC_AFT_CIERRE>0" _
                 & "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " _
                 & "	Order By BR_Name, TYPE_OF_Operation	 " _
                 & "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " _
@@ -502,7 +502,7 @@ Public Class Frm_TACTIC_SHARES
                 & "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "	)*100 AS MS,	 " _
                 & "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "	)*100 AS OS	 " _
                 & "	From VVSR_TAC	 " _
-                & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & " and Calc_vol>0" _
+                & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & " and CALC_AFT_CIERRE>0" _
                 & "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " _
                 & "	Order By BR_Name, TYPE_OF_Operation	 " _
                 & "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " _
@@ -529,7 +529,7 @@ Public Class Frm_TACTIC_SHARES
                 & "where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ") AND TACTIC_ID=" & (mytacticid) & ")*100 AS MS, " _
                 & "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "   )*100 AS OS " _
                 & "From VVSR_TAC " _
-                & "Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & "  and Calc_vol>0 " _
+                & "Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & "  and CALC_AFT_CIERRE>0 " _
                 & "Group By Ref_Prod,BR_Name " _
                 & "Order By BR_Name   )  as tab2 on tab1.br_name=tab2.br_name " _
                 & "UNION " _
@@ -553,7 +553,7 @@ Public Class Frm_TACTIC_SHARES
                 & "Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE)  from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & " )*100 AS MS, " _
                 & "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE)  from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "  )*100 AS OS " _
                 & "From VVSR_TAC " _
-                & "Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & " and Calc_vol>0 " _
+                & "Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & " and CALC_AFT_CIERRE>0 " _
                 & "Group By Ref_Prod,BR_Name " _
                 & "Order By BR_Name) " _
                 & "as tab2 on tab1.br_name=tab2.br_name " _
@@ -586,7 +586,7 @@ Public Class Frm_TACTIC_SHARES
                   & "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ") AND TACTIC_ID=" & (mytacticid) & "	)*100 AS MS,	 " _
                   & "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "	)*100 AS OS	 " _
                   & "	From VVSR_TAC	 " _
-                  & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & "  and Calc_vol>0" _
+                  & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & "  and CALC_AFT_CIERRE>0" _
                   & "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " _
                   & "	Order By BR_Name, TYPE_OF_Operation	 " _
                   & "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " _
@@ -609,7 +609,7 @@ Public Class Frm_TACTIC_SHARES
                   & "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "	)*100 AS MS,	 " _
                   & "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & ")AND TACTIC_ID=" & (mytacticid) & "	)*100 AS OS	 " _
                   & "	From VVSR_TAC	 " _
-                  & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & " and Calc_vol>0" _
+                  & "	Where Ref_Prod=" & TS_CBO_PRODUCT.ComboBox.SelectedValue & " and Tactic_ID=" & (mytacticid) & " and CALC_AFT_CIERRE>0" _
                   & "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " _
                   & "	Order By BR_Name, TYPE_OF_Operation	 " _
                   & "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " _
@@ -629,18 +629,18 @@ Public Class Frm_TACTIC_SHARES
             Dim workRow As DataRow = dt.NewRow
             workRow(0) = "MARKET"
             workRow("T Oper") = "ALL"
-            workRow("EDS Bef") = dt.Compute("Sum(`EDS Bef`)", "[T Oper] <> 'All'")
-            workRow("EDS Aft") = dt.Compute("Sum(`EDS Aft`)", "[T Oper] <> 'All'")
-            workRow("EDS Diff") = dt.Compute("Sum(`EDS Diff`)", "[T Oper] <> 'All'")
-            workRow("Tot Vol Bef") = dt.Compute("Sum(`Tot Vol Bef`)", "[T Oper] <> 'All'")
-            workRow("Tot Vol Aft") = dt.Compute("Sum(`Tot Vol Aft`)", "[T Oper] <> 'All'")
-            workRow("Tot Vol Diff") = dt.Compute("Sum(`Tot Vol Diff`)", "[T Oper] <> 'All'")
+            workRow("EDS Bef") = dt.Compute("Sum(`EDS Bef`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("EDS Aft") = dt.Compute("Sum(`EDS Aft`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("EDS Diff") = dt.Compute("Sum(`EDS Diff`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("Tot Vol Bef") = dt.Compute("Sum(`Tot Vol Bef`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("Tot Vol Aft") = dt.Compute("Sum(`Tot Vol Aft`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("Tot Vol Diff") = dt.Compute("Sum(`Tot Vol Diff`)", "ISNULL([T Oper], '') <> 'All'")
             ' AVG over per-row averages is unweighted: rows averaging 30,000 and 50,000 give
             ' 40,000 whatever their outlet counts. "AVG Vol Bef" reaches the "Avg Vol Bef" column
             ' through the case-insensitive column lookup.
-            workRow("AVG Vol Bef") = dt.Compute("AVG(`AVG Vol Bef`)", "[T Oper] <> 'All'")
-            workRow("AVG Vol Aft") = dt.Compute("AVG(`AVG Vol Aft`)", "[T Oper] <> 'All'")
-            workRow("AVG Vol Diff") = dt.Compute("AVG(`AVG Vol Diff`)", "[T Oper] <> 'All'")
+            workRow("AVG Vol Bef") = dt.Compute("AVG(`AVG Vol Bef`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("AVG Vol Aft") = dt.Compute("AVG(`AVG Vol Aft`)", "ISNULL([T Oper], '') <> 'All'")
+            workRow("AVG Vol Diff") = dt.Compute("AVG(`AVG Vol Diff`)", "ISNULL([T Oper], '') <> 'All'")
             workRow("MS Bef") = 100
             workRow("MS Aft") = 100
             workRow("MS Diff") = 0.0
