@@ -276,9 +276,9 @@ Public Class frm_TACTIC_SYNFUSION
                     dr3("Price Vol") = tmpRow("PRICE_Vol")
                     dr3("Oper Vol") = tmpRow("OPER_Vol")
                     dr3("Calc Vol") = tmpRow("CALC_Vol")
-                    ' A Diff below 1 is negated, so -30 gives 30. The value feeds the same sort as
+                    ' A negative Diff is negated, so -30 gives 30. The value feeds the same sort as
                     ' the query rows.
-                    dr3("ABS_Delta") = Honduras_Var.IIf(Class1.NZ(tmpRow("Diff"), 0) < 1, LA_DEMAND.DORVANEXRound(Class1.NZ(tmpRow("Diff"), 0), 0) * (-1), LA_DEMAND.DORVANEXRound(Class1.NZ(tmpRow("Diff"), 0), 0))
+                    dr3("ABS_Delta") = Honduras_Var.IIf(Class1.NZ(tmpRow("Diff"), 0) < 0, LA_DEMAND.DORVANEXRound(Class1.NZ(tmpRow("Diff"), 0), 0) * (-1), LA_DEMAND.DORVANEXRound(Class1.NZ(tmpRow("Diff"), 0), 0))
                     dr3("DMD SCR") = tmpRow("DMD_Scr")
                     dr3("TRAFFIC SCR") = tmpRow("Traffic_Scr")
                     dr3("MERCH SCR") = tmpRow("Merch_Scr")
@@ -410,7 +410,7 @@ Public Class frm_TACTIC_SYNFUSION
 
         For i As Integer = 0 To GridDataBoundGrid1.Model.ColCount - 1
             If GridDataBoundGrid1.Binder.InternalColumns(i).Hidden = False Then
-                full_width += GridDataBoundGrid1.Model.ColWidths(i)
+                full_width += GridDataBoundGrid1.Model.ColWidths(i + 1)
                 visible_columns += 1
             Else
                 hidden_columns += 1
@@ -425,7 +425,7 @@ Public Class frm_TACTIC_SYNFUSION
 
         For i As Integer = 0 To GridDataBoundGrid1.Model.ColCount - 1
             If GridDataBoundGrid1.Binder.InternalColumns(i).Hidden = False Then
-                GridDataBoundGrid1.Model.ColWidths(i) = CInt(GridDataBoundGrid1.Model.ColWidths(i) * GridDataBoundGrid1.ClientSize.Width / full_width)
+                GridDataBoundGrid1.Model.ColWidths(i + 1) = CInt(GridDataBoundGrid1.Model.ColWidths(i + 1) * GridDataBoundGrid1.ClientSize.Width / full_width)
             End If
         Next
 
@@ -577,10 +577,10 @@ Public Class frm_TACTIC_SYNFUSION
             str = str & ")"
             Dim dtPoly As DataTable = BD.queryDataTable("Select OUTL_TABLE.LATY_NUM, OUTL_TABLE.LONX_NUM, OUTL_TABLE.OUTL_ID " &
                                                         "From   (  SELECT OUTL_ID, LATY_NUM, LONX_NUM, P1_BR_NAME FROM OUTL " &
-                                                        " WHERE OUTL_ID NOT IN (SELECT OUTL_ID FROM OUTL_TAC) " &
+                                                        " WHERE OUTL_ID NOT IN (SELECT OUTL_ID FROM OUTL_TAC WHERE TACTIC_ID=" & loadTacticID & ") " &
                                                         " UNION " &
                                                         " SELECT OUTL_ID, LATY_NUM, LONX_NUM, P1_BR_NAME FROM OUTL_TAC " &
-                                                        " WHERE OUTL_ID   ) As OUTL_TABLE " &
+                                                        " WHERE OUTL_ID AND TACTIC_ID=" & loadTacticID & " ) As OUTL_TABLE " &
                                                         "Where OUTL_TABLE.OUTL_ID in " & str & ";")
             Dim tmpPoly As List(Of GMap.NET.PointLatLng) = Utilities.Create__ConvexHull(dtPoly, False)
             savePoly(myOUTLtacConvex, tmpPoly)
@@ -603,8 +603,8 @@ Public Class frm_TACTIC_SYNFUSION
             Dim dtOUTL_TAC As DataTable = BD.QueryView("select count(*) from AREAS where OUTL_ID=" & inputOutl_ID)
             If dtOUTL_TAC.Rows(0)(0) > 0 Then
                 resp = MsgBox("The area associated to this ID already exist, do you want to override it? ", vbYesNo + vbDefaultButton2, " Notification ")
-                ' Overriding reuses the existing AREA_ID and clears its coordinates and outlet
-                ' links before the rows below are written. Answering No leaves everything
+                ' Overriding reuses the existing AREA_ID and clears its area row, coordinates and
+                ' outlet links before the rows below are written. Answering No leaves everything
                 ' unchanged.
                 If resp = vbYes Then
                     areaID = BD.QueryView("Select AREA_ID from AREAS where OUTL_ID=" & inputOutl_ID).Rows(0)(0)
@@ -902,21 +902,21 @@ Public Class frm_TACTIC_SYNFUSION
                             e.Style.ImageIndex = Key_Num(GridDataBoundGrid1.Item(e.RowIndex, 3).CellValue, cbo_Prod.ComboBox.SelectedValue)
 
                         End If
+                    End If
 
-                        If e.ColIndex = GridDataBoundGrid1.Binder.NameToColIndex("Loc Vol") Then
-                            If e.Style.CellValue.ToString <> "" Then
-                                ' The average leaves out rows whose Calc Vol is zero or negative.
-                                ' If no row qualifies, Compute returns DBNull and the assignment
-                                ' to Double throws. The empty Catch then leaves the cell in its
-                                ' default colour.
-                                Prom = dt.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
-                                If Class1.NZ(e.Style.CellValue, 0) < Prom Then
-                                    e.Style.TextColor = System.Drawing.Color.Red
+                    If e.ColIndex = GridDataBoundGrid1.Binder.NameToColIndex("Loc Vol") Then
+                        If e.Style.CellValue.ToString <> "" Then
+                            ' The average leaves out rows whose Calc Vol is zero or negative.
+                            ' If no row qualifies, Compute returns DBNull and the assignment
+                            ' to Double throws. The empty Catch then leaves the cell in its
+                            ' default colour.
+                            Prom = dt.Compute("Avg([Loc Vol])", "[Calc Vol]>0")
+                            If Class1.NZ(e.Style.CellValue, 0) < Prom Then
+                                e.Style.TextColor = System.Drawing.Color.Red
 
-                                Else
-                                    e.Style.TextColor = System.Drawing.Color.Blue
+                            Else
+                                e.Style.TextColor = System.Drawing.Color.Blue
 
-                                End If
                             End If
                         End If
                     End If
@@ -930,24 +930,24 @@ Public Class frm_TACTIC_SYNFUSION
                         If e.ColIndex = FAC_SCR_COL + FCOL Then
                             If CDbl(Class1.NZ(e.Style.CellValue, 0)) < Class1.NZ(GridDataBoundGrid1.Item(e.RowIndex, e.ColIndex - 1).CellValue, 0) Then
                                 e.Style.TextColor = System.Drawing.Color.Red
-                                ' The case labels are fixed column positions, and dt is read with
-                                ' the grid row and column numbers. Reordering or adding columns in
-                                ' the SELECT changes which message a cell shows. Positions outside
-                                ' 7 to 11 get an empty tip.
+                                ' The case labels count from the "Fac Vol" column, and the tip
+                                ' values are read from the grid cells shown. Reordering or adding
+                                ' columns in the SELECT changes which message a cell shows. Columns
+                                ' past "Calc Vol" get an empty tip.
                                 Select Case e.ColIndex
-                                    Case 7
-                                        e.Style.CellTipText = "Fac below Avg-> : " & (Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex), 0) - Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex - 1), 0))
-                                    Case 8
-                                        e.Style.CellTipText = "Brand below Avg-> : " & (Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex), 0) - Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex - 1), 0))
+                                    Case FAC_SCR_COL
+                                        e.Style.CellTipText = "Fac below Avg-> : " & (CDbl(Class1.NZ(e.Style.CellValue, 0)) - CDbl(Class1.NZ(GridDataBoundGrid1.Item(e.RowIndex, e.ColIndex - 1).CellValue, 0)))
+                                    Case FAC_SCR_COL + 1
+                                        e.Style.CellTipText = "Brand below Avg-> : " & (CDbl(Class1.NZ(e.Style.CellValue, 0)) - CDbl(Class1.NZ(GridDataBoundGrid1.Item(e.RowIndex, e.ColIndex - 1).CellValue, 0)))
 
-                                    Case 9
+                                    Case FAC_SCR_COL + 2
 
-                                        e.Style.CellTipText = "High Prices-> : " & (Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex), 0) - Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex - 1), 0))
+                                        e.Style.CellTipText = "High Prices-> : " & (CDbl(Class1.NZ(e.Style.CellValue, 0)) - CDbl(Class1.NZ(GridDataBoundGrid1.Item(e.RowIndex, e.ColIndex - 1).CellValue, 0)))
 
-                                    Case 10
-                                        e.Style.CellTipText = "(Merch & Area S.) Neg Contribution-> : " & (Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex), 0) - Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex - 1), 0))
-                                    Case 11
-                                        e.Style.CellTipText = "Bad operations Avg-> : " & (Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex), 0) - Class1.NZ(dt.Rows(e.RowIndex).Item(e.ColIndex - 1), 0))
+                                    Case FAC_SCR_COL + 3
+                                        e.Style.CellTipText = "(Merch & Area S.) Neg Contribution-> : " & (CDbl(Class1.NZ(e.Style.CellValue, 0)) - CDbl(Class1.NZ(GridDataBoundGrid1.Item(e.RowIndex, e.ColIndex - 1).CellValue, 0)))
+                                    Case FAC_SCR_COL + 4
+                                        e.Style.CellTipText = "Bad operations Avg-> : " & (CDbl(Class1.NZ(e.Style.CellValue, 0)) - CDbl(Class1.NZ(GridDataBoundGrid1.Item(e.RowIndex, e.ColIndex - 1).CellValue, 0)))
 
                                     Case Else
                                         e.Style.CellTipText = ""
