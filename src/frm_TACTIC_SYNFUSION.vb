@@ -678,7 +678,7 @@ Public Class frm_TACTIC_SYNFUSION
 
     ''' <summary>
     ''' Runs every 500 ms. Only the Checked state blinks; Unchecked and Indeterminate both clear the
-    ''' outlines on each tick.
+    ''' outlines and stop the timer through StopBlink.
     ''' </summary>
     Private Sub blink_ck(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' The array starts with 201 slots and grows one slot at a time past that.
@@ -752,9 +752,9 @@ Public Class frm_TACTIC_SYNFUSION
     ''' outlive the window.
     ''' </summary>
     Public Sub StopBlink()
-        BlinkTimer.Stop()
+        Timer1.Stop()
 
-        For Each mkr As GMapMarker In objects.Markers
+        For Each mkr As GMapMarker In Outlet_Overlay.Markers
             If TypeOf mkr Is GMapMarkerImage Then
                 Dim mkrImage As GMapMarkerImage = TryCast(mkr, GMapMarkerImage)
                 If mkrImage.OutPen IsNot Nothing Then
