@@ -249,13 +249,14 @@ Public Class frm_TACTIC_SYNFUSION
         ' rows are appended only when a single product is selected.
         If cbo_Prod.ComboBox.SelectedValue <> 5 Then
 
-            ' Adds outlets with Tac_Type 1 from VVSR, tagged "RB". These rows skip the daily
-            ' factor, the volume limit and the S filter of the main query.
+            ' Adds outlets with Tac_Type 1 from VVSR, tagged "RB". These rows skip the volume
+            ' limit and the S filter of the main query; rbVol gives their volumes its daily factor.
             strQuery = "SELECT OUTL_TAC.Tac_Type, GET_LK(VVSR_TAC.TYPE_OF_OPERATION, " & If(Utilities.Language = "Spanish", 1, 2) & ",'TYPE_OF_OPERATION') as 'T Oper', VVSR.*, ""B"" as S , VVSR_TAC.Diff " & _
                 "FROM (OUTL_TAC INNER JOIN VVSR ON OUTL_TAC.OUTL_ID = VVSR.OUTL_ID) " & _
                 " INNER JOIN VVSR_TAC ON (VVSR.Ref_Prod = VVSR_TAC.Ref_Prod) AND (OUTL_TAC.OUTL_ID = VVSR_TAC.OUTL_ID) AND (OUTL_TAC.TACTIC_ID = VVSR_TAC.TACTIC_ID) " & _
                 "Where  OUTL_TAC.Tac_Type=1 and VVSR.Ref_Prod=" & prodID & " AND VVSR_TAC.TACTIC_ID=" & mytacticid & " ;"
             tmprwb = BD.queryDataTable(strQuery)
+            Dim rbVol = Function(v As Object) If(TS_CKBX_DAILY.Checked AndAlso Not IsDBNull(v), LA_DEMAND.DORVANEXRound(v / 365, 0), v)
             If tmprwb.Rows.Count > 0 Then
                 For idx As Integer = 0 To tmprwb.Rows.Count - 1
                     Dim dr3 As DataRow = dt.NewRow
@@ -270,12 +271,12 @@ Public Class frm_TACTIC_SYNFUSION
                     dr3("PROD") = Utilities.Nombre_Productos(tmpRow("Ref_Prod"))
                     dr3("Name") = tmpRow("OUTL_Name")
                     dr3("T Oper") = tmpRow("T Oper")
-                    dr3("Loc Vol") = tmpRow("Loc_Vol")
-                    dr3("Fac Vol") = tmpRow("FL_Vol")
-                    dr3("Brand Vol") = tmpRow("BRD_Vol")
-                    dr3("Price Vol") = tmpRow("PRICE_Vol")
-                    dr3("Oper Vol") = tmpRow("OPER_Vol")
-                    dr3("Calc Vol") = tmpRow("CALC_Vol")
+                    dr3("Loc Vol") = rbVol(tmpRow("Loc_Vol"))
+                    dr3("Fac Vol") = rbVol(tmpRow("FL_Vol"))
+                    dr3("Brand Vol") = rbVol(tmpRow("BRD_Vol"))
+                    dr3("Price Vol") = rbVol(tmpRow("PRICE_Vol"))
+                    dr3("Oper Vol") = rbVol(tmpRow("OPER_Vol"))
+                    dr3("Calc Vol") = rbVol(tmpRow("CALC_Vol"))
                     ' A negative Diff is negated, so -30 gives 30. The value feeds the same sort as
                     ' the query rows.
                     dr3("ABS_Delta") = Honduras_Var.IIf(Class1.NZ(tmpRow("Diff"), 0) < 0, LA_DEMAND.DORVANEXRound(Class1.NZ(tmpRow("Diff"), 0), 0) * (-1), LA_DEMAND.DORVANEXRound(Class1.NZ(tmpRow("Diff"), 0), 0))
