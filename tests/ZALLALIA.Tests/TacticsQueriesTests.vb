@@ -730,6 +730,12 @@ Public Class MoreTacticScreensTests
         ' Loc Vol is 1.3 x Calc, Fac 1.2, Brand 1.1: gaps -0.1 each; the GAS average is 75000.
         Assert.Equal({"1 GAS Base -33000 11000 HPot-HPer", "9810 GAS New BUILD -12000 4000 LPot-LPer"},
                      g.Rows.Cast(Of DataRow).Select(Function(r) r("DORVANEX ID") & " " & r("Prod") & " " & r("Strat") & " " & r("Loc Gap") & " " & r("Brand Gap") * -1 & " " & r("QUAD")).ToArray())
+        ' A tactic not run yet opens with no rows.
+        TacData.Tactic(9811, "Tac not run")
+        Dim notRun As New frm_TacticReportSyncGapAnalysis With {._TACTIC_ID = 9811, ._ImageList = New ImageList}
+        Assert.Empty(Dialogs.Run(Sub() notRun.Show()).Messages)
+        Assert.Equal(0, CType(notRun.GridGroupingControl2.DataSource, DataTable).Rows.Count)
+        Assert.NotNull(notRun.GridGroupingControl2.ContextMenuStrip) ' set at the end of the load
     End Sub
 
     <Fact>
