@@ -739,6 +739,20 @@ Public Class MoreTacticScreensTests
     End Sub
 
     <Fact>
+    Public Sub TacticResultsViewShowsTheChosenTacticBiggestChangeFirst()
+        TacData.Tactic(9812, "Tac view results", 9812)
+        TacData.Result(9812, 1, 1, 0, "TERPEL", 120000, 119000)
+        TacData.Result(9812, 9812, 1, 2, "TERPEL", 0, 40000)
+        Dim f As New Frm_View_tactic_Results ' as the main window's tactic results button opens it
+        Dim d = Dialogs.Run(Sub()
+                                f.Show()
+                                f.cbo_Tactics.SelectedValue = "9812"
+                            End Sub)
+        Assert.Empty(d.Messages)
+        Assert.Equal({"9812 N", "1 B"}, f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("STORE").Value & " " & r.Cells("S").Value).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub BenchmarkGraphShowsTheOutletsVolumeComponentsPerProduct()
         TacData.Tactic(9820, "Tac bench", 9820)
         TacData.Result(9820, 9820, 1, 2, "TERPEL", 0, 40000) : TacData.Result(9820, 9820, 2, 2, "TERPEL", 0, 10000)
