@@ -51,7 +51,7 @@ Public Class TacticPlannerSheetTests
     ' TACTIC_MAIN Impact Report, StatusStripButton1 on all rows, then again with "override" (frm_TACTIC_SYNFUSION.savePoly).
     <Fact>
     Public Sub ImpactReportTradeAreaHoldsItsOutletsAndOverrideReplacesIt()
-        ' Outlet 2 rebranded, as the seed's tactic 1 does with another brand: its point comes twice into the hull.
+        ' Outlet 2 rebranded, as the seed's tactic 1 does with another brand: only this tactic's position of it comes into the hull.
         TacData.Tactic(9544, "Tac area")
         BD.QueryInsert("insert into OUTL_TAC (OUTL_ID, TACTIC_ID, Tac_Type, LATY_NUM, LONX_NUM, P1_BR_NAME, OUTL_NAME) values (2, 9544, 1, 4.702, -74.056, 'TERPEL', 'Autopista Norte')")
         ' Two outlets of this test's own (where seed outlets 4 and 6 stand), so no other test's tactic moves them.
