@@ -301,6 +301,7 @@ Partial Public Class frm_1_PageSurv_PrintLat
 
         ' True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(window_bm, True)
+        window_bm.Dispose()
     End Sub
 
 
@@ -324,7 +325,7 @@ Partial Public Class frm_1_PageSurv_PrintLat
         Me.Text = "Atributos de la Estación - " & myOutlID
 
         Dim tabListPrint As DataTable
-        tabListPrint = BD.queryDataTable("Select OUTL_ID From OUTL where outl_id=0")
+        tabListPrint = BD.queryDataTable("Select OUTL_ID From OUTL where outl_id=" & CInt(myOutlID))
 
         If tabListPrint.Rows.Count > 0 Then ' si hay datos,
             Dim In_outl_id As Integer = 0
