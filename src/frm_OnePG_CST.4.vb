@@ -139,6 +139,11 @@ Partial Public Class frm_OnePG_CST
         Me.Text = Utilities.Translated_Str(Me.Text)
     End Sub
 
+    Private Sub Release_Logo_Image(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        If Me.PictureBox2.Image IsNot Nothing Then Me.PictureBox2.Image.Dispose()
+        Me.PictureBox2.Image = Nothing
+    End Sub
+
     Private Sub Apply_help_to_controls()
         For Each cntl In Me.Panel1.Controls
             If TypeName(cntl) = "GroupBox" Then
