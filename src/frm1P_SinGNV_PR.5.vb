@@ -220,6 +220,7 @@ Partial Public Class frm1P_SinGNV_PR
             .DrawToBitmap(bm, .ClientRectangle)
         End With
         Clipboard.SetDataObject(bm, True)
+        bm.Dispose()
         Exit Sub
 
     End Sub
@@ -417,6 +418,7 @@ Partial Public Class frm1P_SinGNV_PR
         Dim bm As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
@@ -440,6 +442,7 @@ Partial Public Class frm1P_SinGNV_PR
         Dim bm As New Bitmap(Panel1.ClientRectangle.Width, Panel1.ClientRectangle.Height)
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
