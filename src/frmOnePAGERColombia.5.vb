@@ -144,6 +144,7 @@ Partial Public Class frmOnePAGERColombia
         Panel1.DrawToBitmap(b, Panel1.ClientRectangle)
         ' True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(b, True)
+        b.Dispose()
 
     End Sub
 
