@@ -105,6 +105,7 @@ Partial Public Class frmOnePAGERPrint1
         Dim bm As Bitmap = New Bitmap(parentPanelSize.Width(), parentPanelSize.Height())
         Panel1.DrawToBitmap(bm, Panel1.ClientRectangle)
         Clipboard.SetDataObject(bm, True)
+        bm.Dispose()
     End Sub
 
     Private Sub PrintAllToolStripMenuItemxx_Click()
