@@ -20,6 +20,7 @@ Partial Public Class frmOnePAGER
 
         ' Passing True keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(m_bm, True)            'Assign to clipboard
+        m_bm.Dispose()
     End Sub
 
     Private Sub PrintAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintAllToolStripMenuItem.Click
