@@ -121,6 +121,7 @@ Partial Public Class frmOnePAGER_JP
         End With
         ' The True argument keeps the image on the clipboard after the application exits.
         Clipboard.SetDataObject(MyImage, True)
+        MyImage.Dispose()
     End Sub
 
     Private Sub PrintAllToolStripMenuItem_Click(sender As Object, e As EventArgs)
