@@ -248,9 +248,10 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issue 42: the one-pagers opened for a tactic show its row; with no tactic row they show the outlet's.
+    ' Issues 42, 44: the one-pagers opened for a tactic show its row; with no tactic row they show the outlet's.
     <Theory> <InlineData("frmOnePAGERprintDortavex", True)> <InlineData("frmOnePagePeru", True)> <InlineData("frmOnePagePeru", False)>
     <InlineData("frmOnePAGERprintDortavex", False)> <InlineData("frmOnePageNicaragua20", True)> <InlineData("frmOnePAGERprint2", False)>
+    <InlineData("frm_1_PageSurv_PrintLat", True)>
     Public Sub OnePagerOpenedForATacticShowsItsRow(form As String, hasRow As Boolean)
         Const tac = 91403
         BD.QueryDelete("delete from OUTL_TAC where TACTIC_ID=" & tac)
