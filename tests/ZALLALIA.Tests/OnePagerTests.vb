@@ -306,6 +306,21 @@ Public Class OnePagerTests
         Assert.Equal(Color.Black, Tagged(f, "OUTL_NAME").ForeColor)
     End Sub
 
+    ' Issue 44: a lookup empty this year and last year shows the lookup's code 0, not a blank combo.
+    <Fact>
+    Public Sub PreviousYearLookupWithoutAValueShowsCodeZero()
+        Const id = 91205
+        For Each t In {"OUTL", "OUTL_PREV_YR"}
+            BD.QueryDelete("delete from " & t & " where OUTL_ID=" & id)
+            BD.QueryInsert("insert into " & t & " (OUTL_ID, ID, OUTL_NAME, CST_STORE_TYPE) values (" & id & "," & id & ",'No store type', NULL)")
+        Next
+        Try
+            Assert.Equal("Not Qualifies", Tagged(Open("frm_OnePG_PREV_YR", id), "CST_STORE_TYPE").Text)
+        Finally
+            BD.QueryDelete("delete from OUTL where OUTL_ID=" & id) : BD.QueryDelete("delete from OUTL_PREV_YR where OUTL_ID=" & id)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PreviousYearWithoutLastYearsRowSaysSo()
         Dim d = Dialogs.Run(Sub() Open("frm_OnePG_PREV_YR", 987654))
