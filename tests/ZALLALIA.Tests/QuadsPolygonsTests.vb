@@ -697,13 +697,7 @@ Public Class AreaJobsTests
                      "(8001,8001,1,'TERPEL','J Centre',1,100,100,100,100,1),(8002,8001,1,'PRIMAX','J Near',1,500,500,100,500,1),(8003,8001,1,'TEXACO','J Mid',2,600,600,900,600,1)")
         Dim map = QuadData.Map()
         Dim f As New frm_Quad_Rank_List
-        Dim d = Dialogs.Run(Sub()
-                                f.ini("8001", "", map)
-                                f.Show()
-                                f.CBO_TM.ComboBox.Text = ""
-                                f.cboProducts.ComboBox.SelectedIndex = f.cboProducts.ComboBox.FindStringExact("GAS & DSL")
-                                f.TS_RUN.PerformClick()
-                            End Sub)
+        Dim d = RunRankList(f, map)
         Assert.Empty(d.Messages)
         Dim row = QuadData.Column(f.DataGridView1, "DORVANEX ID").IndexOf("8003")
         TacData.Invoke(f, "dataGridView_CellMouseEnter", f.DataGridView1, New DataGridViewCellEventArgs(0, row))
@@ -713,18 +707,22 @@ Public Class AreaJobsTests
         Assert.Equal(-76.49, map.Position.Lng, 3)
         f.Close()
     End Sub
+    ' Opens the list on tactic 8001 and runs it on "GAS & DSL".
+    Private Shared Function RunRankList(f As frm_Quad_Rank_List, map As GMap.NET.WindowsForms.GMapControl) As Dialogs
+        Return Dialogs.Run(Sub()
+                               f.ini("8001", "", map)
+                               f.Show()
+                               f.CBO_TM.ComboBox.Text = ""
+                               f.cboProducts.ComboBox.SelectedIndex = f.cboProducts.ComboBox.FindStringExact("GAS & DSL")
+                               f.TS_RUN.PerformClick()
+                           End Sub)
+    End Function
     ' The same list on "GAS & DSL" for a tactic where no outlet has volume: an empty list.
     <Fact>
     Public Sub QuadRankListOfATacticWithoutVolumeIsEmpty()
         Make()
         Dim f As New frm_Quad_Rank_List
-        Dim d = Dialogs.Run(Sub()
-                                f.ini("8001", "", QuadData.Map())
-                                f.Show()
-                                f.CBO_TM.ComboBox.Text = ""
-                                f.cboProducts.ComboBox.SelectedIndex = f.cboProducts.ComboBox.FindStringExact("GAS & DSL")
-                                f.TS_RUN.PerformClick()
-                            End Sub)
+        Dim d = RunRankList(f, QuadData.Map())
         Assert.Empty(d.Messages)
         Assert.Empty(QuadData.Column(f.DataGridView1, "DORVANEX ID"))
         f.Close()
