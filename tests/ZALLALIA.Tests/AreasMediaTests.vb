@@ -314,7 +314,7 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
-    ' Issue 38: the refresh button rebuilds the rows; each row's tick stays on its own overlay (a hidden layer does not hide the outlets).
+    ' The refresh button rebuilds the rows; each row's tick stays on its own overlay (a hidden layer does not hide the outlets).
     <Fact>
     Public Sub LayerControlRefreshKeepsEachOverlaysVisibility()
         Dim map As New GMap.NET.WindowsForms.GMapControl
@@ -371,7 +371,7 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
-    ' Two brands with the same total both stay listed in their quadrant (issue 42).
+    ' Two brands with the same total both stay listed in their quadrant.
     <Fact>
     Public Sub QuadByBrandListsBrandsWithEqualTotals()
         QuadTactic()
@@ -416,7 +416,7 @@ Public Class AreasMoreTests
         End Try
     End Sub
 
-    ' Load pressed on the placeholder row: nothing is drawn and the screen stays open (issue 42).
+    ' Load pressed on the placeholder row: nothing is drawn and the screen stays open.
     <Fact>
     Public Sub LoadAreaOnThePlaceholderDrawsNothing()
         Market.UseDemo()
@@ -661,7 +661,7 @@ Public Class MediaTests
         Assert.Equal("PHOTOS OF OUTL (9101) TA Centre", f.Text)
         Assert.NotNull(f.tsbX.Image)
         d = Dialogs.Run(Sub() f.ButDelete.PerformClick(), answer:=DialogResult.Yes)
-        ' Load shows A and only makes the L button visible (issue 40), so A is the one deleted.
+        ' Load shows A and only makes the L button visible, so A is the one deleted.
         Assert.Equal({"Are you sure you want to delete the pic 'A'? ", "Photo has been eliminated..."}, d.Messages)
         Assert.False(IO.File.Exists(dir & "9101A.JPG"))
         Assert.True(IO.File.Exists(dir & "9101L.JPG"))
@@ -753,7 +753,7 @@ Public Class AreasMediaMoreTests
         End Try
     End Sub
 
-    ' Issue 38: after "Calc traffic", "Assign" lists the counts without a marker; a correction typed there is written to the count.
+    ' After "Calc traffic", "Assign" lists the counts without a marker; a correction typed there is written to the count.
     <Fact>
     Public Sub TrafficEntryWritesACorrectionToACountListedByAssign()
         Market.UseDemo()
@@ -812,7 +812,7 @@ Public Class AreasMediaMoreTests
             Assert.Equal({"Labels have been assigned..."}, d.Messages)
             Assert.EndsWith("1234", m.ToolTipText)
             Assert.NotNull(m.ToolTip)
-            ' No variable ticked (issue 44): every label is emptied, none stops the others.
+            ' No variable ticked: every label is emptied, none stops the others.
             f.DataGridView1.Rows(0).Cells("Selected_Item").Value = 0
             d = Dialogs.Run(Sub() f.btnOk.PerformClick())
             Assert.Equal({"Labels have been assigned..."}, d.Messages)

@@ -182,7 +182,7 @@ Public Class CoreTests
         BD.QueryDelete("delete from TRANSLATIONS where ID=9401")
     End Sub
 
-    ' Support > Translations (issues 31, 35): keys and texts typed into the new (*) row, Tab between them and Enter after each text, are all saved.
+    ' Support > Translations: keys and texts typed into the new (*) row, Tab between them and Enter after each text, are all saved.
     <Fact>
     Public Sub NewTranslationsEndedWithEnterAreAllSaved()
         Market.UseDemo()
@@ -208,7 +208,7 @@ Public Class CoreTests
         End Try
     End Sub
 
-    ' DORVANEX Prod > Missing Items (issue 31): outlet 1's photo in the seed's local photo folder (db/setup.sh) is found.
+    ' DORVANEX Prod > Missing Items: outlet 1's photo in the seed's local photo folder (db/setup.sh) is found.
     <Fact>
     Public Sub MissingItemsFindsOutlet1sLocalPhoto()
         Dim s = ZALLALIA.My.MySettings.Default, photos = s.LOCAL_PHOTOS_DIR, folder = s.SettingPermissFolder

@@ -4,7 +4,7 @@ Imports GMap.NET.WindowsForms
 Imports System.Windows.Forms
 
 ''' <summary>
-''' Issue 23, the JP store screens (frmJP_Analyzer, frmRO_JP_Planner, frmOnePAGER_JP): every tagged field the form's
+''' The JP store screens (frmJP_Analyzer, frmRO_JP_Planner, frmOnePAGER_JP): every tagged field the form's
 ''' Fill_Form walks shows its column of one store, and a Save writes what was changed.
 ''' </summary>
 <Collection("ui")>

@@ -7,7 +7,7 @@ Imports Xunit
 Imports ZALLALIA
 
 ''' <summary>
-''' Issue 23: frmLAGAS_2Tabs and frmOnePAGERNorth get the layout their code reads, opened as the main window opens them
+''' frmLAGAS_2Tabs and frmOnePAGERNorth get the layout their code reads, opened as the main window opens them
 ''' (New, iniID(outlet, map), Show) on the LA seed market.
 ''' </summary>
 <Collection("ui")>

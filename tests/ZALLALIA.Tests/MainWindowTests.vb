@@ -115,7 +115,7 @@ Public Class MainWindowTests
         Assert.Equal(n, Utilities.Outlet_Overlay.Markers.Count)
     End Sub
 
-    ' A click on the lat/lon label while it is empty copies nothing and raises no error (issue 42).
+    ' A click on the lat/lon label while it is empty copies nothing and raises no error.
     <Fact>
     Public Sub EmptyLatLonLabelClickCopiesNothing()
         Dim m = OpenJapan()
@@ -164,7 +164,7 @@ Public Class MainWindowTests
         Dim f = Login("jp", localServer:=True)
         WhenLoaded(Sub(m)
                        Item(Of ToolStripButton)(m, "TS_BTN_ExitPGM").PerformClick()
-                       If m.DialogResult = DialogResult.None Then m.Close() ' still open (issue 31): only a second close and question end it
+                       If m.DialogResult = DialogResult.None Then m.Close() ' still open: only a second close and question end it
                    End Sub)
         Dim d = Dialogs.Run(AddressOf f.Login1, answer:=DialogResult.Yes)
         Assert.Single(d.Messages) ' the one exit question
@@ -361,7 +361,7 @@ Public Class MainWindowTests
         Assert.True(TypeOf left Is Date, String.Join(";", d.Messages))
     End Sub
 
-    ' Issue 25 ---------------------------------------------------------------------------------------------------
+    ' Login, licence and market switch; the map's outlet, KML and demographic menus ------------------------------
 
     ''' <summary>The licence check stays in force: answered No at the exit question, the unregistered window still closes
     ''' and writes the leaving time (a window still open after 5 s is recorded and closed).</summary>

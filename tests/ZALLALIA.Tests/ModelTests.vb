@@ -4,7 +4,7 @@ Imports Xunit
 Imports ZALLALIA
 
 ''' <summary>
-''' The scoring models (issue 6) on the seed market DEMO_MARKET (LAGAS, Colombia, MKT version 1) of db/seed.sql:
+''' The scoring models on the seed market DEMO_MARKET (LAGAS, Colombia, MKT version 1) of db/seed.sql:
 ''' the tactic run, the LA scorer, demand, market averages, the rule-table checks and the trade-area grid.
 ''' Tactics made here use ids 601-609 and the new outlet 601; each test's tactic rows are removed after it.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports ZALLALIA
 
-''' <summary>Issue 27: jobs that failed only under Mono, and the grid stand-in's hidden columns.</summary>
+''' <summary>Jobs that failed only under Mono, and the grid stand-in's hidden columns.</summary>
 <Collection("ui")>
 Public Class MonoTests
     Implements IDisposable
@@ -92,7 +92,7 @@ Public Class MonoTests
         Assert.Equal("3 2 2", CStr(TacData.Scalar("select concat(CST_STORE_TYPE, ' ', TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) from OUTL_TAC where OUTL_ID=92701 and TACTIC_ID=92701")))
     End Sub
 
-    ' Issue 31: the C-store sheet on seed outlet 4 (DODO, diesel 30,000) opens and lists its check message.
+    ' The C-store sheet on seed outlet 4 (DODO, diesel 30,000) opens and lists its check message.
     <Fact>
     Public Sub CstSheetOpensAndListsTheOutletsCheck()
         Market.UseDemo()

@@ -189,7 +189,7 @@ Public Class OldMainWindowTests
         End Try
     End Sub
 
-    ' Logo menu "Data" on a JPCST store in the planner with a case active: the planner opens on that case (issue 42).
+    ' Logo menu "Data" on a JPCST store in the planner with a case active: the planner opens on that case.
     <Fact>
     Public Sub DataOpensThePlannerOnTheActiveCase()
         Dim f = Open().f
@@ -205,7 +205,7 @@ Public Class OldMainWindowTests
         End Try
     End Sub
 
-    ' KML option prompt (ToolStripButton58) answered with text: the message, not a cast error (issue 42).
+    ' KML option prompt (ToolStripButton58) answered with text: the message, not a cast error.
     <Fact>
     Public Sub KmlOptionThatIsNotANumberIsRefused()
         Dim f = Open().f

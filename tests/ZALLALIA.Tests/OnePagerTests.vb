@@ -6,7 +6,7 @@ Imports Xunit
 Imports ZALLALIA
 
 ''' <summary>
-''' The one-page reports (issues 12-14), opened as the main window opens them (New form, iniID(outlet), Show)
+''' The one-page reports, opened as the main window opens them (New form, iniID(outlet), Show)
 ''' on the seed outlets of db/seed.sql. Pages are rendered by the forms' own PrintPage handlers onto a bitmap
 ''' (no printer under Mono); print dialogs are closed, so the handlers stop before PrintDocument.Print.
 ''' </summary>
@@ -136,7 +136,7 @@ Public Class OnePagerTests
         Assert.Single(Pages(Member(f, "PrintDocument1")))
     End Sub
 
-    ' Issue 26: "Print All empty" prints one blank page per listed outlet (frmOnePAGERprint2 lists zona 2) without an error.
+    ' "Print All empty" prints one blank page per listed outlet (frmOnePAGERprint2 lists zona 2) without an error.
     <Theory>
     <InlineData("frmOnePAGERPrint1")> <InlineData("frm1P_SinGNV_PR")> <InlineData("frm1P_SinGNV_1")> <InlineData("frmOnePAGERColombia")>
     <InlineData("frmOnePageNicaragua20")> <InlineData("frmOnePagePeru")> <InlineData("frmOnePAGERprint2")>
@@ -160,7 +160,7 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issue 26: the Nicaragua sheet's price boxes sit in Panel3; the sheet shows outlet 1's prices and the blank form clears them.
+    ' The Nicaragua sheet's price boxes sit in Panel3; the sheet shows outlet 1's prices and the blank form clears them.
     <Fact>
     Public Sub NicaraguaSheetShowsThePricesAndTheBlankFormClearsThem()
         Dim f = Open("frmOnePageNicaragua20", 1)
@@ -176,7 +176,7 @@ Public Class OnePagerTests
         Assert.Contains("Store Id missing...", d.Messages)
     End Sub
 
-    ' Issue 42: the Colombia sheet opened without a store id says so and opens, without querying for id 0.
+    ' The Colombia sheet opened without a store id says so and opens, without querying for id 0.
     <Fact>
     Public Sub ColombiaSheetWithoutAStoreIdSaysSoAndOpens()
         Dim f As Form = Nothing
@@ -196,7 +196,7 @@ Public Class OnePagerTests
         Assert.True(radios.Count > 1)
     End Sub
 
-    ' Issue 42: the hot drinks box shows CST_HOT_DRINKS, not the cigarettes field.
+    ' The hot drinks box shows CST_HOT_DRINKS, not the cigarettes field.
     <Theory> <InlineData("frmOnePAGERPrint1")> <InlineData("frmOnePAGERColombia")>
     Public Sub HotDrinksBoxShowsTheHotDrinksField(form As String)
         Const id = 91204
@@ -228,7 +228,7 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issue 40: the Paraguay-type sheets opened for a tactic show the tactic's row, a radio changed from the base included.
+    ' The Paraguay-type sheets opened for a tactic show the tactic's row, a radio changed from the base included.
     <Theory> <InlineData("frm1P_SinGNV_1")> <InlineData("frm1P_Paraguay")> <InlineData("frm1P_PRReduced")> <InlineData("frmOnePAGERPrint1")> <InlineData("frmOnePAGERColombia")>
     Public Sub TacticSheetShowsTheTacticsValues(form As String)
         ' Tactic 91402 rebrands seed outlet 2 from PRIMAX to BIOMAX and gives it the largest lot depth (code 6, "> 100M").
@@ -248,7 +248,7 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issues 42, 44: the one-pagers opened for a tactic show its row; with no tactic row they show the outlet's.
+    ' The one-pagers opened for a tactic show its row; with no tactic row they show the outlet's.
     <Theory> <InlineData("frmOnePAGERprintDortavex", True)> <InlineData("frmOnePagePeru", True)> <InlineData("frmOnePagePeru", False)>
     <InlineData("frmOnePAGERprintDortavex", False)> <InlineData("frmOnePageNicaragua20", True)> <InlineData("frmOnePAGERprint2", False)>
     <InlineData("frm_1_PageSurv_PrintLat", True)>
@@ -266,7 +266,7 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issue 42: a text field empty in the tactic row but set in the base row is marked with the base value.
+    ' A text field empty in the tactic row but set in the base row is marked with the base value.
     <Theory> <InlineData("frmOnePAGERprintDortavex")> <InlineData("frmOnePagePeru")> <InlineData("frmOnePageNicaragua20")> <InlineData("frmOnePAGERprint2")>
     Public Sub TacticTextFieldEmptiedShowsTheBaseValue(form As String)
         Const tac = 91404
@@ -282,7 +282,7 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issue 42: the DORTAVEX sheet's hotel and truck-parking boxes and its variety rating show their own columns.
+    ' The DORTAVEX sheet's hotel and truck-parking boxes and its variety rating show their own columns.
     <Fact>
     Public Sub DortavexSheetShowsHotelTruckParkingAndVarietyRating()
         BD.QueryUpdate("update OUTL set SERV_HOTEL=1, SERV_PARQUEO_MULAS=1, CST_MERCH_RATE=4 where OUTL_ID=1")
@@ -306,7 +306,7 @@ Public Class OnePagerTests
         Assert.Equal(Color.Black, Tagged(f, "OUTL_NAME").ForeColor)
     End Sub
 
-    ' Issue 44: a lookup empty this year and last year shows the lookup's code 0, not a blank combo.
+    ' A lookup empty this year and last year shows the lookup's code 0, not a blank combo.
     <Fact>
     Public Sub PreviousYearLookupWithoutAValueShowsCodeZero()
         Const id = 91205
@@ -346,7 +346,7 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' Issue 42: a new outlet's id typed with decimals passes the number check and is saved under the whole id.
+    ' A new outlet's id typed with decimals passes the number check and is saved under the whole id.
     <Fact>
     Public Sub NorthNewOutletWithADecimalIdIsSavedUnderTheWholeId()
         Const id = 91203
@@ -401,7 +401,7 @@ Public Class OnePagerTests
         Assert.Equal("Error: Could not find indicated Outlet", d.Messages.First)
     End Sub
 
-    ' ---- Issue 32: the JP one-pager against history (Compare, the analyzer's History, the planner's Compare History) ----
+    ' ---- The JP one-pager against history (Compare, the analyzer's History, the planner's Compare History) ----
 
     ''' <summary>frmOnePAGER_JP on a DEMO_JAPAN store in historic mode, as those buttons open it.</summary>
     Private Function JpHistoric(id As Integer) As frmOnePAGER_JP

@@ -104,7 +104,7 @@ Public Class PhotoLayoutTests
         f.Close()
     End Sub
 
-    ' A click on the GetPosition header arms nothing, so the next click on the photo places no row (issue 42).
+    ' A click on the GetPosition header arms nothing, so the next click on the photo places no row.
     <Fact>
     Public Sub LayoutHeaderClickPlacesNoRow()
         PhotoData.Setup()
@@ -519,7 +519,7 @@ Public Class AddressRouteTests
         f.Close()
     End Sub
 
-    ' Issue 42 (frmGoogleAddress): the screen's own query gives laty_num/lonx_num as doubles; they show unrounded.
+    ' frmGoogleAddress: the screen's own query gives laty_num/lonx_num as doubles; they show unrounded.
     <Fact>
     Public Sub GeocoderListShowsCoordinatesUnrounded()
         PhotoData.Setup()
@@ -734,7 +734,7 @@ Public Class MediaGapTests
     End Sub
 End Class
 
-''' <summary>Issues 31/32: the seed's photo folder (SETTINGS.PHOTOS_DIR file:///var/lib/zallalia/photos/, made by db/setup.sh)
+''' <summary>The seed's photo folder (SETTINGS.PHOTOS_DIR file:///var/lib/zallalia/photos/, made by db/setup.sh)
 ''' as the main window reads it, and the photo tests' clean-up of SETTINGS.</summary>
 <Collection("ui")>
 Public Class SeedPhotoFolderTests
@@ -772,7 +772,7 @@ Public Class SeedPhotoFolderTests
         End Try
     End Sub
 
-    ' Issue 40: without the crop file (drive X: not mapped) the sheet still opens and fills outlet 1.
+    ' Without the crop file (drive X: not mapped) the sheet still opens and fills outlet 1.
     <Fact>
     Public Sub SheetWithoutCngOpensWithoutTheCropFile()
         IO.File.Delete("X:\DORVANEX_AREA\Market 2017\Guatemala\L\1L.JPG")
@@ -817,7 +817,7 @@ Public Class SeedPhotoFolderTests
         f.Close()
     End Sub
 
-    ' Issue 35: the Demo Japan main window (local server) ends its photo folder, SETTINGS.LOCAL_PHOTOS_DIR, with a separator;
+    ' The Demo Japan main window (local server) ends its photo folder, SETTINGS.LOCAL_PHOTOS_DIR, with a separator;
     ' the outlet review of store 1 (M20 Out Review: setselectedEDS_ID + iniID + Show) finds its photo there, and Pics opens it.
     <Fact>
     Public Sub OutletReviewFindsStoreOnesPhotoOnDemoJapan()
@@ -837,7 +837,7 @@ Public Class SeedPhotoFolderTests
         End Try
     End Sub
 
-    ' Issue 32: the photo tests change SETTINGS.PHOTOS_UPLOAD_PATH; their clean-up puts back the value they found, so that after
+    ' The photo tests change SETTINGS.PHOTOS_UPLOAD_PATH; their clean-up puts back the value they found, so that after
     ' a test run the LA photo viewer (M20 photo menu: iniID + Show) still opens instead of asking for the upload path.
     <Fact>
     Public Sub PhotoTestsLeaveSettingsAsTheyFoundThem()

@@ -102,7 +102,7 @@ Public Class PriceReportsTests
         Assert.Equal("Price - GASOLINE 93 - Demo Market", f.zg1.GraphPane.Title.Text)
     End Sub
 
-    ' The chart menu's "Remove Label" takes the brand names off the chart (issue 42).
+    ' The chart menu's "Remove Label" takes the brand names off the chart.
     <Fact>
     Public Sub PriceChartRemoveLabelTakesTheBrandNamesOff()
         Dim f As New frmPricesChart

@@ -7,7 +7,7 @@ Imports Xunit
 Imports ZALLALIA
 
 ''' <summary>
-''' Issue 23: frm_1_PageSurv_PrintLat, frm1P_SinGNV_1 and frmQueryGeneratorProd, opened as the program opens
+''' frm_1_PageSurv_PrintLat, frm1P_SinGNV_1 and frmQueryGeneratorProd, opened as the program opens
 ''' them, create every control their code declares; the sheets show each tagged field of an outlet as Fill_Form reads it,
 ''' also at the moment PrintPage draws the panel.
 ''' </summary>
@@ -151,7 +151,7 @@ Public Class PrintSheetLayoutTests
         End Try
     End Sub
 
-    ' Issue 32: "Print all empty" on the Paraguay and PR Reduced sheets prints a blank page, with no message.
+    ' "Print all empty" on the Paraguay and PR Reduced sheets prints a blank page, with no message.
     <Theory> <InlineData("frm1P_Paraguay")> <InlineData("frm1P_PRReduced")>
     Public Sub PrintAllEmptyPrintsABlankSheet(name As String)
         ' As the main window's PgParaguay menu and PR_Reduced button open them for the outlet chosen in its list.
@@ -171,7 +171,7 @@ Public Class PrintSheetLayoutTests
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) If(TypeOf x Is TextBox AndAlso CStr(x.Tag) <> "" AndAlso x.Text.Trim <> "", {CStr(x.Tag) & " '" & x.Text & "'"}, Filled(x))).ToArray()
     End Function
 
-    ' Issue 32: the DORTAVEX sheet's "Print all empty" prints the identity fields of region 'Troncal 40' (a seed outlet), nothing else.
+    ' The DORTAVEX sheet's "Print all empty" prints the identity fields of region 'Troncal 40' (a seed outlet), nothing else.
     <Fact>
     Public Sub DortavexPrintAllEmptyPrintsTheOutletsOfItsRegion()
         ' As the main window's "one pager Dortavex" opens it for the outlet chosen in its list.

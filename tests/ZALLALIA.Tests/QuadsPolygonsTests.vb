@@ -392,7 +392,7 @@ Public Class PolygonsTests
         f.Close()
     End Sub
 
-    ' Loading ticked areas (edit off): an area keeps its stored colour, one without vertices is passed over (issue 42).
+    ' Loading ticked areas (edit off): an area keeps its stored colour, one without vertices is passed over.
     <Fact>
     Public Sub OutletsControlDrawsEachAreaInItsColour()
         QuadData.Make()

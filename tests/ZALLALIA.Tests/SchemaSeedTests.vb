@@ -5,7 +5,7 @@ Imports Xunit
 Imports ZALLALIA
 
 ''' <summary>
-''' Jobs that run on the seed once db/ holds what they read (issue 24): the production layers, trade-area bounds,
+''' Jobs that run on the seed once db/ holds what they read: the production layers, trade-area bounds,
 ''' demand areas, traffic counts, photos, classification, trend, templates and the cleared C-store, on DEMO_MARKET
 ''' (and the trend on DEMO_JAPAN), as the main window and its screens open them.
 ''' </summary>

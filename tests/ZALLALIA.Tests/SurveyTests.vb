@@ -71,7 +71,7 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
-    ' Issue 42: product 4 is not modeled in the seed, so its volume box stays hidden; an empty Find box loads nothing.
+    ' Product 4 is not modeled in the seed, so its volume box stays hidden; an empty Find box loads nothing.
     <Fact>
     Public Sub LaTwoTabsHidesProduct4VolumeAndIgnoresAnEmptyFind()
         LaMarket(1, 1)
@@ -162,7 +162,7 @@ Public Class SurveyTests
         Assert.Equal("0", f.txtOverrideAreaScore1.Text)
         CloseForm(f)
     End Sub
-    ' Issue 42: an outlet of a tactic that offers no product is reported, and counted in QC_ERRORS, though no rule of the table fires.
+    ' An outlet of a tactic that offers no product is reported, and counted in QC_ERRORS, though no rule of the table fires.
     <Fact>
     Public Sub PlannerReportsAnOutletOfATacticOfferingNoProduct()
         Dim f = TacticOutletPlanner(9111, "QC test")
@@ -202,7 +202,7 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
-    ' Issue 38: a numeric box of the JP survey (as TextBox15, at most 24) left holding only a minus sign keeps it, with no error.
+    ' A numeric box of the JP survey (as TextBox15, at most 24) left holding only a minus sign keeps it, with no error.
     <Fact>
     Public Sub NumericBoxLeftWithOnlyAMinusSignKeepsIt()
         Dim box As New CuadroDeTexto With {.Numerico_EsNumerico = True, .ValorMaximo = 24}
@@ -422,7 +422,7 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
-    ' Issue 32: a NAGAS outlet made by a map click (DORVANEX_MAINFORM_2020.9: INI_(True, lat, lng, map), Show) saves the
+    ' A NAGAS outlet made by a map click (DORVANEX_MAINFORM_2020.9: INI_(True, lat, lng, map), Show) saves the
     ' outlet and its history row with what was typed; the chain names are text, the C-store price rating a code.
     <Fact>
     Public Sub NorthSurveySavesANewOutletFromTheMap()

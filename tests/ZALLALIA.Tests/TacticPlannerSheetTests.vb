@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports ZALLALIA
 
-''' <summary>Issue 26: the slips of the tactic reports, the JP planner and the one-page sheets, each through its opener's call.</summary>
+''' <summary>The slips of the tactic reports, the JP planner and the one-page sheets, each through its opener's call.</summary>
 <Collection("ui")>
 Public Class TacticPlannerSheetTests
     Implements IDisposable

@@ -157,7 +157,7 @@ Public Class TacticsTests
                      t.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray())
     End Sub
 
-    ' Issue 42 (frmAutoTactics2): an outlet whose name has an apostrophe is copied into the tactic.
+    ' frmAutoTactics2: an outlet whose name has an apostrophe is copied into the tactic.
     <Fact>
     Public Sub OutletWithAnApostropheIsCopiedIntoTheTactic()
         TacData.Tactic(9535, "Tac apostrophe")
@@ -232,7 +232,7 @@ Public Class TacticsTests
         Ctl(f, "ChangeFolderToolStripMenuItem").PerformClick()
         Assert.Equal("Moved", CStr(TacData.Scalar("select LEVEL2 from TACTIC where TACTIC_ID=9570")))
         Assert.Equal("Moved", Node(f.MultiColumnTreeView1.Nodes, "9570").Parent.Text) ' the tree is reloaded
-        ' A folder named with an underscore lists its own subfolders only, not those of Tests (issue 44).
+        ' A folder named with an underscore lists its own subfolders only, not those of Tests.
         BD.QueryInsert("insert into TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, UserID) values (9571, 'Tac odd', 'Te_ts', 'Odd', 1)")
         Dim g As New frmTacticChangeFolder
         g.Show()
@@ -559,7 +559,7 @@ Public Class TacticReportsTests
         Assert.Equal({30000.0, 9000}, Enumerable.Range(0, 2).Select(Function(i) p.CurveList(1).Points(i).Y))
     End Sub
 
-    ' Issue 42 (frmGraphicStrategia): the chart's "Remove Label" menu item runs on the chart shown.
+    ' frmGraphicStrategia: the chart's "Remove Label" menu item runs on the chart shown.
     <Fact>
     Public Sub NewBuildsChartRemovesItsLabels()
         Dim f As New frmGraphicStrategia

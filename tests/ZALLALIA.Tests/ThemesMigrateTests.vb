@@ -61,7 +61,7 @@ Public Class ThemesMigrateTests
         f.Close()
     End Sub
 
-    ' Delete answered No keeps the template and says nothing more (issue 38: "Select a cell" is for no selected row).
+    ' Delete answered No keeps the template and says nothing more ("Select a cell" is for no selected row).
     <Fact>
     Public Sub TemplateDeleteAnsweredNoKeepsIt()
         Templates()
@@ -97,7 +97,7 @@ Public Class ThemesMigrateTests
         t.Close()
     End Sub
 
-    ' Issue 38: a Modify save with a rule row whose field is empty stops before the stored rules are deleted.
+    ' A Modify save with a rule row whose field is empty stops before the stored rules are deleted.
     <Fact>
     Public Sub TemplateSaveWithAnEmptyFieldKeepsItsRules()
         Templates()
@@ -147,7 +147,7 @@ Public Class ThemesMigrateTests
         Return seen
     End Function
 
-    ' Issue 31: M20 Templates, New: two variables picked in "Choose variable" are saved as the template's rows (the
+    ' M20 Templates, New: two variables picked in "Choose variable" are saved as the template's rows (the
     ' grid, enabled, shows them); Modify changes one value in the grid.
     <Fact>
     Public Sub TemplateGetsTwoChosenFieldsAndModifyChangesOne()
@@ -246,7 +246,7 @@ Public Class ThemesMigrateTests
             s.Save()
         End Try
     End Sub
-    ' Opening the screen keeps a side-by-side demographic choice; traffic "Side by Side" stores not stacked (issue 42).
+    ' Opening the screen keeps a side-by-side demographic choice; traffic "Side by Side" stores not stacked.
     <Fact>
     Public Sub LayerSettingsKeepEachStackingChoice()
         Dim s = ZALLALIA.My.MySettings.Default
