@@ -56,7 +56,7 @@ INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english, Spanish, thematic) VALUES ('O
 -- Brand summary of the seed outlets (quads list brands from it).
 INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('TERPEL', 1, 2), ('PRIMAX', 1, 1), ('BIOMAX', 1, 1), ('TEXACO', 1, 1), ('MOBIL', 1, 1),
   ('TERPEL', 2, 2), ('PRIMAX', 2, 1), ('BIOMAX', 2, 1), ('TEXACO', 2, 1), ('MOBIL', 2, 1);
--- Scoring models (issue 6): the regression coefficients of the tactic run (RC b0..b16, per product), base-case
+-- Scoring models: the regression coefficients of the tactic run (RC b0..b16, per product), base-case
 -- scores of the seed outlets, their base-case convenience ratings (CR, tactic 0: straight-line km, no override)
 -- and one demand point (D) at Carrera 15 # 85 (4.6800, -74.0800), where the tests open a new outlet.
 INSERT INTO RC (Ref_Prod, b0, b1, b2, b3, b4, b5, b6, b7, b8, b9, b10, b11, b12, b13, b14, b15, b16) VALUES
@@ -77,7 +77,7 @@ UPDATE OUTL SET GAS_ATTD_GRD1_PRICE = ELT(OUTL_ID, 150, 160, 175, 0, 0, 0), GAS_
   DSL_ATTD_GRD1_PRICE = ELT(OUTL_ID, 140, 150, 0, 0, 0, 0), WSH_VOL = ELT(OUTL_ID, 300, 0, 0, 500, 0, 0), OIL_CHANGE_VOL = ELT(OUTL_ID, 0, 60, 0, 0, 0, 0);
 UPDATE MKT SET GAS_PRICE_ATTD_GRD1_AVG = 162, GAS_PRICE_ATTD_GRD2_AVG = 175, DSL_PRICE_ATTD_GRD1_AVG = 145, WSH_VOL_AVG = 400, OIL_CHANGE_AVG = 60,
   QSR_SALES_AVG = 0, GAS_OBS_VOL_AVG = 650000 / 6, DSL_OBS_VOL_AVG = 55000, CST_PRICE_1_AVG = 2000;
--- The local-server (Japanese survey) path (issue 5): FrmStart's "Local Server Setup" opens only a JPCST market.
+-- The local-server (Japanese survey) path: FrmStart's "Local Server Setup" opens only a JPCST market.
 -- User 'jp' (password 'jp' -> 'anA=') has one model, DEMO_JAPAN: convenience stores in Sapporo (ten, with those below).
 USE DORVANEX_USERS;
 INSERT INTO INFO_ (ID_, Name_, name_Display, SOURCE_, UID_, PWD_, PORT_) VALUES (3, 'DEMO_JAPAN', 'Demo Japan', '127.0.0.1', 'root', '', '3306');
@@ -106,7 +106,7 @@ INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, CITY, LATY_NUM, LONX_NUM, TYP
   (3, 3, 'Sapporo Station', 'Kita 6 Nishi 4', 'Sapporo', 43.0686, 141.3508, 1, 1, 'CVS', 1, 7000, NOW()),
   (4, 4, 'Maruyama', 'Minami 1 Nishi 27', 'Sapporo', 43.0540, 141.3160, 1, 1, 'CVS', 1, 4000, NOW());
 USE DEMO_MARKET;
--- One-page reports (issues 12-14): product 4 (CNG, not modeled: the sheets hide its fields), the lookup groups the
+-- One-page reports: product 4 (CNG, not modeled: the sheets hide its fields), the lookup groups the
 -- sheets take captions from, area 25909's outlets (batch prints), last year's survey (outlet 1 had another
 -- brand and volume) and a tactic row (outlet 2 rebranded in tactic 1).
 INSERT INTO PRODS (Ref_Prod, PROD_NAME, Abreviacion, PROD_DESC_TXT, producto, Modeled, VOL_UNIT, CLIENT_NAME, Closed_Prod) VALUES
@@ -129,7 +129,7 @@ INSERT INTO OUTL_TAC SELECT 1, OUTL.* FROM OUTL WHERE OUTL_ID = 2;
 UPDATE OUTL_TAC SET P1_BR_NAME = 'BIOMAX', P2_BR_NAME = 'BIOMAX', Tac_Type = 1, TACTIC_DESC = 'Rebrand Autopista Norte' WHERE OUTL_ID = 2 AND TACTIC_ID = 1;
 -- Price-zone settings (one row): the mass price tactics are the tactics whose description holds this text.
 INSERT INTO DEMO_MARKET.PRICE_ZONES_SETTINGS (MASS_TACTIC_NAME, MIN_NUM_KC, MIN_VOL_CNG) VALUES ('Price -3', 0, 0);
--- Price zones and zones of the earlier main window (issue 7): the client brand, the mass price tactics' text, limits.
+-- Price zones and zones of the earlier main window: the client brand, the mass price tactics' text, limits.
 USE DEMO_JAPAN;
 INSERT INTO PRICE_ZONES_SETTINGS (CLIENT_NAME1, MASS_TACTIC_NAME, MIN_NUM_KC, MIN_VOL_CNG) VALUES ('CVS', 'Price -3', 10, 1000);
 INSERT INTO ZONES_SETTINGS (CLIENT_NAME) VALUES ('CVS');
@@ -139,14 +139,14 @@ USE DORVANEX_GENERIC_TBLS;
 INSERT INTO LOGIC_ERROR_LA (ID, DORVANEX_PRODUCT, Producto, formula, English, Spanish, Japanese, ErrorMessage, focusField) VALUES
   (1, 0, 1, 'P1_OFFR_ANS=1 AND (P1_VOL IS NULL OR P1_VOL=0)', 'Warning: Gasoline offered but its volume is 0', 'Advertencia: ofrece gasolina pero su volumen es 0', '', 'Warning: Gasoline offered but its volume is 0', 'P1_VOL'),
   (2, 0, 2, 'P2_OFFR_ANS=1 AND P2_VOL<35000 AND TYPE_OF_OPERATION=3', 'Warning: DODO outlet with a diesel volume below 35000', 'Advertencia: DODO con volumen de diesel menor a 35000', '', 'Warning: DODO outlet with a diesel volume below 35000', 'P2_VOL');
--- Tactics and queries (issues 15-16): the tactic-type letters of the result grids (0 base, 1 changed, 2 new, 3 closed).
+-- Tactics and queries: the tactic-type letters of the result grids (0 base, 1 changed, 2 new, 3 closed).
 USE DEMO_MARKET;
 INSERT INTO TAC_DESCRIPTION (Code, Abbrev) VALUES (0, 'B'), (1, 'M'), (2, 'N'), (3, 'C');
 INSERT INTO DEMO_JAPAN.TAC_DESCRIPTION SELECT * FROM TAC_DESCRIPTION;
--- Surveys (issues 9-11): Client_ANS is a check box on the LA planner/survey screens (0/1, as they write it).
+-- Surveys: Client_ANS is a check box on the LA planner/survey screens (0/1, as they write it).
 USE DEMO_MARKET;
 UPDATE OUTL SET Client_ANS = '0';
--- The Japan model (issue 6) on DEMO_JAPAN: the market averages (the facility points divide by the fixture, area and
+-- The Japan model on DEMO_JAPAN: the market averages (the facility points divide by the fixture, area and
 -- parking ones, so they must not be 0; only milk and egg have price averages, the other items score 0), the rating
 -- coefficients, base-case scores (calibrated further below), straight-line convenience ratings,
 -- one demand zone at Odori (CST demand = (households + 0.06 enrolment2 + 0.16 enrolment3 + employees)^0.4 = 1000^0.4)
@@ -167,11 +167,11 @@ INSERT INTO D (DMD_ID, TACTIC_ID, LATY_NUM, LONX_NUM, CST_DEMAND, HSEHLD_CNT, EN
 USE DORVANEX_GENERIC_TBLS;
 INSERT INTO LOGIC_ERROR_JP (ID, DORVANEX_PRODUCT, Producto, formula, English, Spanish, Japanese, ErrorMessage, focusField) VALUES
   (1, 0, 0, 'P1_VOL < 4500', 'Warning: store sales below 4500', 'Advertencia: ventas de la tienda menores a 4500', '', 'Warning: store sales below 4500', 'P1_VOL');
--- Japanese surveys and planner (issue 8): the tactic types the JP planner lists.
+-- Japanese surveys and planner: the tactic types the JP planner lists.
 INSERT INTO DEMO_JAPAN.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
   ('TACTIC_TYPE', 0, 'Change', 'Change', 'Cambio', ''), ('TACTIC_TYPE', 1, 'Rebrand', 'Rebrand', 'Cambio de marca', ''),
   ('TACTIC_TYPE', 2, 'New Build', 'New Build', 'Nueva EDS', '');
--- The JP store-attribute screens (issue 23: frmJP_Analyzer, frmRO_JP_Planner, frmOnePAGER_JP): the lookup groups their
+-- The JP store-attribute screens (frmJP_Analyzer, frmRO_JP_Planner, frmOnePAGER_JP): the lookup groups their
 -- ComboDORVANEX fields read (LookUp), captioned as frmJP_Survey's answers; code 0 is the entry an unset column selects.
 INSERT INTO DEMO_JAPAN.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME) VALUES
   ('NEW_ALTER_CLOSE', 0, 'Existing'), ('NEW_ALTER_CLOSE', 1, 'New'), ('NEW_ALTER_CLOSE', 2, 'Closed'),
@@ -288,16 +288,16 @@ INSERT INTO DEMO_JAPAN.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME) VALUES
   ('DORVANEX_NEW_RATING', 0, 'N/A'), ('DORVANEX_NEW_RATING', 1, 'Inferior'), ('DORVANEX_NEW_RATING', 2, 'Below Avg'),
   ('DORVANEX_NEW_RATING', 3, 'Average'), ('DORVANEX_NEW_RATING', 4, 'Above Avg'),
   ('DORVANEX_NEW_RATING', 5, 'Superior');
--- Trend report (issue 16): one survey period, read from this market's own VVSR.
+-- Trend report: one survey period, read from this market's own VVSR.
 INSERT INTO DEMO_MARKET.TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_MARKET', 1, '2024');
--- Price screens (issue 16): the fuels priced in PRICE (PRODUCT_ID = PROD) and the client brand of the price zones.
+-- Price screens: the fuels priced in PRICE (PRODUCT_ID = PROD) and the client brand of the price zones.
 INSERT INTO DEMO_MARKET.PRICE_PRODS (REF_PROD, ABREVIATION, ACTIVE, PROD, DESCRIPTION) VALUES (1, 'GAS 93', 1, 1, 'GASOLINE 93'), (4, 'DSL', 1, 4, 'DIESEL');
 INSERT INTO DEMO_MARKET.ZONES_SETTINGS (CLIENT_NAME) VALUES ('TERPEL');
--- C-store sheet (issue 27): the store types its STORE_TYPE combo lists (3 is a convenience store, which opens that sheet).
+-- C-store sheet: the store types its STORE_TYPE combo lists (3 is a convenience store, which opens that sheet).
 INSERT INTO DEMO_MARKET.LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish, Japanese) VALUES
   ('STORE_TYPE', 0, 'Not Qualifies', 'Not Qualifies', 'No califica', ''), ('STORE_TYPE', 1, 'Variety', 'Variety', 'Variedad', ''),
   ('STORE_TYPE', 2, 'QSR', 'QSR', 'Comida rapida', ''), ('STORE_TYPE', 3, 'Convenience', 'Convenience', 'Tienda', '');
--- Main window and login (issue 25), on the local-server path: 'survey' (password 'survey') is a Survey-edition
+-- Main window and login, on the local-server path: 'survey' (password 'survey') is a Survey-edition
 -- (APP_ID 4) user of company DEMO on DEMO_JAPAN; 'jpmulti' (password 'jpmulti', company DORVANEX) has two JPCST
 -- models, DEMO_JAPAN and a second entry for it, so the model step and Switch Market show; as Planner (APP_ID 2) it
 -- opens DEMO_JAPAN's store planner and tactics.
@@ -307,7 +307,7 @@ INSERT INTO USERS (USERS_ID, user_level, user_name, OUTL_ID, empresa, User_Login
   (25, 1, 'Survey User', 0, 'DEMO', 'survey', 'c3VydmV5', 900000, NOW(), 'survey@example.com'),
   (26, 1, 'Japan Multi User', 0, 'DORVANEX', 'jpmulti', 'anBtdWx0aQ==', 900000, NOW(), 'jpmulti@example.com');
 INSERT INTO USERS_MODEL (USER_ID, MODEL_ID, APP_ID) VALUES (25, 3, 4), (26, 3, 1), (26, 25, 1), (26, 3, 2);
--- What the jobs read (issue 24). DEMO_MARKET: eight more TERPEL outlets, so one brand has the ten that frmTrend's
+-- What the jobs read. DEMO_MARKET: eight more TERPEL outlets, so one brand has the ten that frmTrend's
 -- default minimum per brand asks for, with their base-case scores and convenience ratings.
 USE DEMO_MARKET;
 INSERT INTO OUTL (OUTL_ID, ID, OUTL_NAME, ADDRESS, Municipio, Departamento, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION, JEFE_ZONA_ID,
@@ -332,7 +332,7 @@ INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
   WHERE a.OUTL_ID BETWEEN 7 AND 14 OR b.OUTL_ID BETWEEN 7 AND 14;
 UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
 UPDATE BRAND SET N_Sites = 10 WHERE BR_NAME = 'TERPEL';
--- A calibrated base case (issue 32): each outlet's facility, merchandise, price and traffic scores are those the tactic
+-- A calibrated base case: each outlet's facility, merchandise, price and traffic scores are those the tactic
 -- run's scorer (LatinAmerica.Calc_LA_Scores_2012, MKT version 1) gives its survey; the intercepts b0 put the model at the
 -- outlets' mean log volume, and each outlet's operation score is its residual, 100 x surveyed / model volume, so an
 -- outlet that a tactic leaves unchanged keeps its surveyed volume.
@@ -447,7 +447,7 @@ INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ATCF, ORIG_CR)
   WHERE a.OUTL_ID BETWEEN 5 AND 10 OR b.OUTL_ID BETWEEN 5 AND 10;
 UPDATE CR SET ATCF = CONV_RATE, ORIG_CR = CONV_RATE WHERE TACTIC_ID = 0;
 INSERT INTO BRAND (BR_NAME, Ref_Prod, N_Sites) VALUES ('CVS', 1, 10);
--- A calibrated base case (issue 32), as DEMO_MARKET's: the scores Japan.Calc_JP_Scores_2012 gives each store (these bare
+-- A calibrated base case, as DEMO_MARKET's: the scores Japan.Calc_JP_Scores_2012 gives each store (these bare
 -- convenience stores: facility 26, merchandise 10, price 141, traffic 10), the intercept b0 at the stores' mean log sales,
 -- and each store's operation score as its residual (100 x surveyed / model sales).
 UPDATE RC SET b0 = 1.771 WHERE Ref_Prod = 1;
@@ -458,7 +458,7 @@ INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_
   SELECT OUTL_ID, 0, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL,
   ACTIVE, DMD_SCR, TRAFFIC_SCR, FAC_SCR, MERCH_SCR, PRICE_SCR, AREA_SCR, OPER_SCR, BA_SCR, BC_SCR FROM VVSR;
 INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english, Spanish, Japanese, thematic) VALUES ('OUTL.P1_VOL', 'OUTL.P1_VOL', 'Store sales', 'Ventas de la tienda', '', 1);
--- The earlier survey period (issue 32): DEMO_JAPAN_2023, the stores' fields of the JP one-pager (OUTL) and the trend's
+-- The earlier survey period: DEMO_JAPAN_2023, the stores' fields of the JP one-pager (OUTL) and the trend's
 -- VVSR columns, when stores 1-3 sold less. The one-pager compares a store with the first TREND_ANALYSIS row as stored
 -- (the earlier period, inserted first); the trend orders the rows by id, the newest first. Store 1's saved snapshot of
 -- that period is its OUTL_HISTORIC row (the one-pager's "compare with date").
@@ -487,7 +487,7 @@ INSERT INTO TREND_ANALYSIS (BD, id, alias) VALUES ('DEMO_JAPAN_2023', 2, '2023')
 INSERT INTO OUTL_HISTORIC SELECT OUTL.*, '2023-06-30' FROM OUTL WHERE OUTL_ID = 1;
 UPDATE OUTL_HISTORIC SET P1_VOL = 4500 WHERE OUTL_ID = 1;
 INSERT INTO OUTL_TEMPLATE (Plantilla_NAME, P1_BR_NAME, P1_OFFR_ANS, TYPE_OF_OPERATION, Type_Business_LK) VALUES ('NEW STORE', 'CVS', 1, 1, 1);
--- Executive summary (issue 26): the brand summary's figures of the base case, as its by-brand pies read them (the same
+-- Executive summary: the brand summary's figures of the base case, as its by-brand pies read them (the same
 -- sums frmCompare2tactics writes for a tactic); a brand summary without them gives the pies no rows.
 USE DEMO_MARKET;
 UPDATE BRAND b JOIN (SELECT Ref_Prod, BR_NAME, AVG(CALC_AFT_CIERRE) a, SUM(CALC_AFT_CIERRE) t, COUNT(*) n FROM VVSR_TAC WHERE TACTIC_ID = 0 AND CALC_AFT_CIERRE > 0 GROUP BY Ref_Prod, BR_NAME) v
