@@ -192,7 +192,7 @@ Public Class CoreTests
             f.Show()
             f.ComboBox1.Text = "English"
             Dim g = f.DataGridView1
-            For Each k In {"ISSUE35_A", "ISSUE35_B"}
+            For Each k In {"TEST_KEY_A", "TEST_KEY_B"}
                 g.CurrentCell = g.Rows(g.NewRowIndex).Cells(1) ' a click in the new row
                 g.BeginEdit(False) : g.EditingControl.Text = k : g.EndEdit()
                 g.CurrentCell = g.Rows(g.CurrentCell.RowIndex).Cells(2) ' Tab
@@ -201,10 +201,10 @@ Public Class CoreTests
             Next
             Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
             Assert.Equal({"saved"}, d.Messages)
-            Assert.Equal({"ISSUE35_A=ISSUE35_A text", "ISSUE35_B=ISSUE35_B text"}, BD.QueryView("select TEXTO, English from TRANSLATIONS where TEXTO like 'ISSUE35_%' or English like 'ISSUE35_%' order by TEXTO").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1)))
+            Assert.Equal({"TEST_KEY_A=TEST_KEY_A text", "TEST_KEY_B=TEST_KEY_B text"}, BD.QueryView("select TEXTO, English from TRANSLATIONS where TEXTO like 'TEST_KEY_%' or English like 'TEST_KEY_%' order by TEXTO").Rows.Cast(Of DataRow).Select(Function(r) r(0) & "=" & r(1)))
         Finally
             f.Close()
-            BD.QueryDelete("delete from TRANSLATIONS where TEXTO like 'ISSUE35_%' or English like 'ISSUE35_%'")
+            BD.QueryDelete("delete from TRANSLATIONS where TEXTO like 'TEST_KEY_%' or English like 'TEST_KEY_%'")
         End Try
     End Sub
 

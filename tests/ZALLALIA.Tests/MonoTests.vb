@@ -10,7 +10,7 @@ Public Class MonoTests
     Public Sub Dispose() Implements IDisposable.Dispose
         AreasData.Clear()
         TacData.Clear()
-        BD.QueryDelete("delete from TRANSLATIONS where TEXTO='ISSUE27_KEY'")
+        BD.QueryDelete("delete from TRANSLATIONS where TEXTO='TEST_KEY'")
         BD.QueryDelete("delete from OUTL where OUTL_ID=92701")
         BD.QueryDelete("delete from OUTL_TAC where OUTL_ID=92701")
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -46,13 +46,13 @@ Public Class MonoTests
         f.ComboBox1.Text = "English"
         Dim g = f.DataGridView1
         g.CurrentCell = g.Rows(g.RowCount - 1).Cells(1) ' a click in the new row (Mono adds an empty row above it)
-        g.BeginEdit(False) : g.EditingControl.Text = "ISSUE27_KEY" : g.EndEdit()
+        g.BeginEdit(False) : g.EditingControl.Text = "TEST_KEY" : g.EndEdit()
         g.CurrentCell = g.Rows(g.CurrentCell.RowIndex).Cells(2) ' Tab
-        g.BeginEdit(False) : g.EditingControl.Text = "Issue text" : g.EndEdit()
+        g.BeginEdit(False) : g.EditingControl.Text = "Test text" : g.EndEdit()
         Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
         Assert.Equal({"saved"}, d.Messages)
-        Assert.Equal("Issue text", CStr(TacData.Scalar("select English from TRANSLATIONS where TEXTO='ISSUE27_KEY'")))
-        Assert.Equal(1L, CLng(TacData.Scalar("select count(*) from TRANSLATIONS where TEXTO='ISSUE27_KEY' or TEXTO=''")))
+        Assert.Equal("Test text", CStr(TacData.Scalar("select English from TRANSLATIONS where TEXTO='TEST_KEY'")))
+        Assert.Equal(1L, CLng(TacData.Scalar("select count(*) from TRANSLATIONS where TEXTO='TEST_KEY' or TEXTO=''")))
     End Sub
 
     ''' <summary>A one-page sheet opened on an outlet as the main window opens it (New, iniID, Show), with the lookups it loads at its start.</summary>
