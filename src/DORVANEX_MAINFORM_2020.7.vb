@@ -201,7 +201,6 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 #Region "PLCE"
 
-    'DORVANEX-414
     Private Sub tsbCrearSequence_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' The sequence counter restarts on every toggle, both on and off.
@@ -225,7 +224,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
         Else
 
-            Me.Text = "DORVANEX Analyzer" 'NUEVO DORVANEX-746
+            Me.Text = "DORVANEX Analyzer"
 
         End If
 
@@ -308,7 +307,6 @@ Partial Public Class DORVANEX_MAINFORM_2020
     End Sub
 
     Private Sub CkBxDemographics_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        'DORVANEX-588
         If My.Settings.DisplayTxtDemog Then
             ' This only turns DisplayDemogText on; it is never turned off here.
             DisplayDemogText = True
@@ -325,24 +323,24 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                 Demographics_Overlay.IsVisibile = True
 
-                Demographics_Overlay_areas.IsVisibile = True 'DORVANEX-613
+                Demographics_Overlay_areas.IsVisibile = True
 
             End If
 
         ElseIf Me.ckbx_Demographics_TurnOn.Checked = False Then
             Demographics_Overlay.IsVisibile = False
 
-            Demographics_Overlay_areas.IsVisibile = False 'DORVANEX-613
+            Demographics_Overlay_areas.IsVisibile = False
 
         End If
 
-        'DORVANEX-675 Use the Dorvanex main and trealplan together
+        'Use the Dorvanex main and trealplan together
         If _AppID = 1 Then
             Me.ckbxMoveDemographic.Visible = Me.ckbx_Demographics_TurnOn.Checked
             Me.tchNewDemographics.Visible = Me.ckbx_Demographics_TurnOn.Checked
         ElseIf _AppID = 2 Then
             Me.ckbxMoveDemographic.Visible = False
-            If Active_TACTIC_ID > 0 Then 'DORVANEX-712
+            If Active_TACTIC_ID > 0 Then
                 Me.tchNewDemographics.Visible = True
             Else
                 Me.tchNewDemographics.Visible = False
@@ -362,7 +360,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         f.Dispose()
 
 
-    End Sub   'DORVANEX-367
+    End Sub
 
     Private Sub TSB_CREATE_THEMATIC_MAP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
@@ -388,7 +386,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         f.Left = Me.Left
 
 
-    End Sub 'DORVANEX-378
+    End Sub
 
     Private Sub TSB_Choose_Label_Click_1(ByVal sender As Object, ByVal e As EventArgs)
         Dim frm As New FrmSelectLabels
