@@ -1,4 +1,0 @@
-Partial Class frm1P_Paraguay
-    Inherits System.Windows.Forms.Form
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmDORVANEXMain
-    Inherits Syncfusion.Windows.Forms.Tools.RibbonForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frmOnePAGERPrint1
-    Inherits System.Windows.Forms.Form
-
-End Class
