@@ -744,7 +744,7 @@ Public Class SeedPhotoFolderTests
 
     Public Sub New()
         Market.UseDemo()
-        Utilities.Photos_Dir = CStr(AreasData.Scalar("SELECT PHOTOS_DIR FROM SETTINGS")) ' as DORVANEX_MAINFORM_2020.4 reads it
+        Utilities.Photos_Dir = CStr(AreasData.Scalar("SELECT PHOTOS_DIR FROM SETTINGS")) ' as DORVANEX_MAINFORM_2020.FormLoad reads it
         Utilities.Model = "LAGAS"
     End Sub
 

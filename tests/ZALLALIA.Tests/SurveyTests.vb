@@ -20,7 +20,7 @@ Public Class SurveyTests
         Next
         made.Clear()
     End Sub
-    ''' <summary>The globals the main window sets at login and load for an LA market (DORVANEX_MAINFORM_2020.4).</summary>
+    ''' <summary>The globals the main window sets at login and load for an LA market (DORVANEX_MAINFORM_2020.FormLoad).</summary>
     Private Shared Sub LaMarket(appId As Integer, version As Integer)
         Market.UseDemo()
         Utilities.Model = "LAGAS" : Utilities._AppID = appId : Utilities.Version1 = version
@@ -422,7 +422,7 @@ Public Class SurveyTests
         CloseForm(f)
     End Sub
 
-    ' A NAGAS outlet made by a map click (DORVANEX_MAINFORM_2020.9: INI_(True, lat, lng, map), Show) saves the
+    ' A NAGAS outlet made by a map click (DORVANEX_MAINFORM_2020.MapMouseClick: INI_(True, lat, lng, map), Show) saves the
     ' outlet and its history row with what was typed; the chain names are text, the C-store price rating a code.
     <Fact>
     Public Sub NorthSurveySavesANewOutletFromTheMap()

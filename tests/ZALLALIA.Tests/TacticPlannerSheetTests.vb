@@ -30,7 +30,7 @@ Public Class TacticPlannerSheetTests
         Utilities.app_for_JPsurvey = False ' MainWindowTests.OpenJapan sets it, as FrmStart.doIniJP1 does
     End Sub
 
-    ' TACTIC_MAIN View results, radio Shares, Button1 (frmViewTactic.3.vb:139).
+    ' TACTIC_MAIN View results, radio Shares, Button1 (frmViewTactic.PopulateShares.vb:139).
     <Fact>
     Public Sub SharesViewListsTheBrandsOfTheTactic()
         TacData.Tactic(9543, "Tac shares", 9543)
@@ -104,7 +104,7 @@ Public Class TacticPlannerSheetTests
         Assert.StartsWith("Trade Area - EDS: 2 ", Application.OpenForms.OfType(Of Entor_Gen).Single().Text)
     End Sub
 
-    ' A NAGAS store clicked on the map (DORVANEX_MAINFORM_2020.8: New frmOnePAGERNorth, iniID(outlet, map), Show): Centre map
+    ' A NAGAS store clicked on the map (DORVANEX_MAINFORM_2020.MarkerClick: New frmOnePAGERNorth, iniID(outlet, map), Show): Centre map
     ' moves the map to it, ErrorCheck lists its check message.
     <Fact>
     Public Sub NorthSheetFromAStoreClickCentresTheMapAndListsItsErrors()

@@ -19,7 +19,7 @@ Friend Module TacData
         f.GetType.GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance).Invoke(f, args)
     End Sub
 
-    ''' <summary>The globals the main window sets for a planner (LA) market, as DORVANEX_MAINFORM_2020.4 does.</summary>
+    ''' <summary>The globals the main window sets for a planner (LA) market, as DORVANEX_MAINFORM_2020.FormLoad does.</summary>
     Friend Sub Planner()
         Market.UseDemo()
         Utilities.Model = "LAGAS" : Utilities._AppID = 2 : Utilities.Version1 = 1
