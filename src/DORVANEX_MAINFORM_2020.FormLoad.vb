@@ -310,7 +310,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             Else
                 tbHelp = BD.QueryView("Select " & langColumn & ", upper(TEXTO) as `TEXT` from DORVANEX_GENERIC_TBLS.HELP_LA  where " & langColumn & " is not null  and " & langColumn & " not like '';")
             End If
-            ToolStripTextBox1.Text = ApplicationUsernAME
+            ToolStripTextBox1.Text = ApplicationUserName
             Me.Font = Font_Arial_9_Bold
 
             ' Editions 1, 2 and 4 each set the title, the icon, the splash screen and the visible

@@ -198,7 +198,7 @@ Partial Public Class FrmDORVANEXMain
                 ToolStripTabItem11.Visible = True
             End If
 
-            ToolStripTextBox1.Text = ApplicationUsernAME
+            ToolStripTextBox1.Text = ApplicationUserName
             '#End Region
 
             'ANALYZER MODE

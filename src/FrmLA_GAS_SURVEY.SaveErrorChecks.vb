@@ -123,7 +123,7 @@ Partial Public Class frmLA_GAS_SURVEY
         End Try
     End Function
     Private Sub Save_Click(sender As Object, e As EventArgs) Handles Save.Click
-        TXTpERSONA.Text = ApplicationUsernAME
+        TXTpERSONA.Text = ApplicationUserName
         Dim myOUTL_ID As Integer
         Try
             myOUTL_ID = CInt(txtOUTL_ID.Text)

@@ -168,7 +168,7 @@ Partial Public Module Utilities
     Public ApplicationUserPassword As String = ""
     Public ApplicationUserID As Integer = 0
     Public ApplicationUserTypeID As Integer = 0
-    Public ApplicationUsernAME As String = ""
+    Public ApplicationUserName As String = ""
 
     Public timebomb As Integer = 900000 '                      - This determines how long a customer can use the trial version.
     Public EntroDORVANEX As Boolean = False

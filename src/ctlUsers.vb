@@ -20,7 +20,7 @@ Public Class ctlUsers
         ' negative, so callers must check the return value before trusting them.
         Utilities.ApplicationUserID = clsUsu._UserID
         Utilities.ApplicationUserTypeID = clsUsu._TypeUserID
-        Utilities.ApplicationUsernAME = clsUsu._Name
+        Utilities.ApplicationUserName = clsUsu._Name
         Utilities.ApplicationUserTerritory = clsUsu._OUTL_ID
         If existe > 0 Then
             'validacion
@@ -83,7 +83,7 @@ Public Class ctlUsers
 
             Utilities.ApplicationUserTypeID = clsUsu._TypeUserID
             Utilities.ApplicationUserID = clsUsu._UserID
-            Utilities.ApplicationUsernAME = clsUsu._Name
+            Utilities.ApplicationUserName = clsUsu._Name
             Utilities.ApplicationUserTerritory = clsUsu._OUTL_ID
             Return clsUsu._UserID
         Else

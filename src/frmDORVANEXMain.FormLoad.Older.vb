@@ -171,7 +171,7 @@ Partial Public Class frmDORVANEXMain
                 ToolStripTabItem11.Visible = True
             End If
 
-            ToolStripTextBox1.Text = ApplicationUsernAME
+            ToolStripTextBox1.Text = ApplicationUserName
 
             '   This section should not be changed
             '___________________________________________________

@@ -5,7 +5,7 @@ Partial Public Class frmGASluanda_Survey
     Inherits System.Windows.Forms.Form
 
     Private Sub Save_Click(sender As Object, e As EventArgs) Handles Save.Click
-        TXTpERSONA.Text = ApplicationUsernAME
+        TXTpERSONA.Text = ApplicationUserName
 
         Dim valueOutlID As Integer
         Try

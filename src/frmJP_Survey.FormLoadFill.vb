@@ -146,8 +146,8 @@ Partial Public Class frmJP_Survey
                             If Not ctl Is Nothing Then
                                 If Not ctl.Tag Is Nothing Then
                                     If TypeName(ctl) = "RadioButtonDORVANEX" Then
-                                        Dim rAdBoTnDORVANEX As RadioButtonDORVANEX = DirectCast(ctl, RadioButtonDORVANEX)
-                                        HelpProvider1.SetHelpString(ctl, Help_Str(rAdBoTnDORVANEX.BCGfield + rAdBoTnDORVANEX.Tag.ToString.Replace("#", "")))
+                                        Dim radioButtonDORVANEX As RadioButtonDORVANEX = DirectCast(ctl, RadioButtonDORVANEX)
+                                        HelpProvider1.SetHelpString(ctl, Help_Str(radioButtonDORVANEX.BCGfield + radioButtonDORVANEX.Tag.ToString.Replace("#", "")))
                                         HelpProvider1.SetShowHelp(ctl, True)
                                     ElseIf Not TypeName(ctl) = "Label" Then
                                         HelpProvider1.SetHelpString(ctl, Help_Str(ctl.Tag.ToString.Replace("#", "")))
@@ -164,8 +164,8 @@ Partial Public Class frmJP_Survey
                     End Try
                 Else
                     If TypeName(ctlPage) = "RadioButtonDORVANEX" Then
-                        Dim rAdBoTnDORVANEX As RadioButtonDORVANEX = DirectCast(ctlPage, RadioButtonDORVANEX)
-                        HelpProvider1.SetHelpString(ctlPage, Help_Str(rAdBoTnDORVANEX.BCGfield + rAdBoTnDORVANEX.Tag.ToString.Replace("#", "")))
+                        Dim radioButtonDORVANEX As RadioButtonDORVANEX = DirectCast(ctlPage, RadioButtonDORVANEX)
+                        HelpProvider1.SetHelpString(ctlPage, Help_Str(radioButtonDORVANEX.BCGfield + radioButtonDORVANEX.Tag.ToString.Replace("#", "")))
                         HelpProvider1.SetShowHelp(ctlPage, True)
                     ElseIf Not TypeName(ctlPage) = "Label" Then
                         If ctlPage.tag Is Nothing Then

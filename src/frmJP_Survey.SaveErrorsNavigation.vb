@@ -32,7 +32,7 @@ Partial Public Class frmJP_Survey
             MsgBox(ZALLALIA.Utilities.Translated_Str("Not saved"))
             Exit Sub
         End If
-        TXTpERSONA.Text = ZALLALIA.Utilities.ApplicationUsernAME
+        TXTpERSONA.Text = ZALLALIA.Utilities.ApplicationUserName
 
         TextBox71.Text = ZALLALIA.Utilities.AssembleDate(Now())
 

@@ -7,7 +7,7 @@ Imports GMap.NET.WindowsForms.Markers
 Partial Public Class frmLAGAS_2Tabs
     Inherits Syncfusion.Windows.Forms.MetroForm
 
-#Region "pROPERTIES"
+#Region "Properties"
     ''' <summary>
     ''' Stores the outlet number and a reference to the caller's map control, not a copy, so changes
     ''' this window makes to the map show on the caller's map. The number is not checked here.

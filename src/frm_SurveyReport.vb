@@ -21,7 +21,7 @@ Public Class frm_SurveyReport
         ' Stops before any grid setup or map drawing when the territory has no rows in
         ' TERRITORY_OUTL.
         If BD.QueryView("Select AREA_ID  From (TERRITORY_OUTL) Where TERRITORY_OUTL.Area_ID=" & ApplicationUserTerritory).Rows.Count = 0 Then
-            MsgBox("The territory of " & ApplicationUsernAME & " does not have Stores assigned in list")
+            MsgBox("The territory of " & ApplicationUserName & " does not have Stores assigned in list")
             Exit Sub
         End If
 

@@ -22,7 +22,7 @@ Public Class JpScreenLayoutTests
     Private Shared Sub JpMarket(appId As Integer, roForm As Integer)
         Market.UseDemo("DEMO_JAPAN")
         Utilities.Model = "JPCST" : Utilities._AppID = appId : Utilities.Version1 = 1 : Utilities.version_RO_FORM = roForm
-        Utilities.Language = "English" : Utilities.ApplicationEmpresaUser = "DEMO" : Utilities.ApplicationUsernAME = "jp"
+        Utilities.Language = "English" : Utilities.ApplicationEmpresaUser = "DEMO" : Utilities.ApplicationUserName = "jp"
         Utilities.Active_TACTIC_ID = 0 : Utilities.New_EDS = False
     End Sub
 

@@ -92,7 +92,7 @@ Public Class QueryReportsTests
         Dim f As New frm_SurveyReport
         f.INI(New GMapControl)
         Dim d = Dialogs.Run(Sub() f.Show())
-        Assert.Equal({"The territory of " & Utilities.ApplicationUsernAME & " does not have Stores assigned in list"}, d.Messages)
+        Assert.Equal({"The territory of " & Utilities.ApplicationUserName & " does not have Stores assigned in list"}, d.Messages)
     End Sub
 
     ''' <summary>A trade-area table as the main window's "Trade Area" action builds it.</summary>
