@@ -324,7 +324,7 @@ Partial Public Class frmGasLatNew2analyzer
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
     End Sub
 
-    ' setData, Save_Attributes_to_OUTL1 and Clear_Form are called here but were written nowhere in this class: the rules of SurveyData.
+    ' setData, Save_Attributes_to_OUTL1 and Clear_Form follow the rules of SurveyData.
     Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
         Return SurveySetData(Update_Str, cntl, dr)
     End Function

@@ -368,7 +368,7 @@ Partial Public Class frmJP_Survey
 
     End Sub
 
-    ' setData, Save_Attributes_to_OUTL1 are called here but were written nowhere in this class: the rules of SurveyData.
+    ' setData and Save_Attributes_to_OUTL1 follow the rules of SurveyData.
     Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
         Return SurveySetData(Update_Str, cntl, dr)
     End Function

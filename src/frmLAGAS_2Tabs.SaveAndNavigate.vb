@@ -445,7 +445,7 @@ Partial Public Class frmLAGAS_2Tabs
 
 #End Region
 
-    ' setData, Save_Attributes_to_OUTL1 and Clear_Form are called here but were written nowhere in this class: the rules of SurveyData.
+    ' setData, Save_Attributes_to_OUTL1 and Clear_Form follow the rules of SurveyData.
     Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
         Return SurveySetData(Update_Str, cntl, dr)
     End Function

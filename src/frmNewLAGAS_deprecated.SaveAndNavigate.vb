@@ -335,7 +335,7 @@ Partial Public Class frmNewLAGAS_deprecated
     Private Sub Button1_Click(sender As Object, e As EventArgs)
 
     End Sub
-    ' setData, Save_Attributes_to_OUTL1 and Clear_Form are called here but were written nowhere in this class: the rules of SurveyData.
+    ' setData, Save_Attributes_to_OUTL1 and Clear_Form follow the rules of SurveyData.
     Public Function setData(ByRef Update_Str As String, cntl As Object) As Boolean
         Return SurveySetData(Update_Str, cntl, dr)
     End Function
