@@ -204,7 +204,7 @@ Namespace Syncfusion.Windows.Forms.Grid
             Me.Store = If(store, New GridStyleInfoStore)
         End Sub
         Public Sub New(other As GridStyleInfo)
-            Me.New(CType(other.Store.Clone(), GridStyleInfoStore))
+            Me.New(other.Store.Clone())
         End Sub
 
         Protected Function GetV(Of T)(name As String, Optional def As T = Nothing) As T
