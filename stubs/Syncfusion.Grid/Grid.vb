@@ -840,8 +840,7 @@ Namespace Syncfusion.Windows.Forms.Grid
                     s.Sink = Sub(v) cell.Value = v
                 End If
             Else
-                Dim r = row, c = col
-                s.Sink = Sub(v) Grid?.InvalidateCellAt(r, c)
+                s.Sink = Sub(v) Grid?.InvalidateCellAt(row, col)
             End If
             Return s
         End Function
@@ -1220,8 +1219,7 @@ Namespace Syncfusion.Windows.Forms.Grid
             If IsDataBound Then Return
             Dim n = Math.Max(0, Model.ColCount)
             While Columns.Count < n
-                Dim c As New DataGridViewTextBoxColumn With {.SortMode = DataGridViewColumnSortMode.NotSortable, .Width = Model.DefaultColWidth}
-                Columns.Add(c)
+                Columns.Add(New DataGridViewTextBoxColumn With {.SortMode = DataGridViewColumnSortMode.NotSortable, .Width = Model.DefaultColWidth})
             End While
             While Columns.Count > n
                 Columns.RemoveAt(Columns.Count - 1)
