@@ -814,8 +814,7 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
                 s.ModifyStyle(If(row Mod 2 = 0, ap.AlternateRecordFieldCell, ap.RecordFieldCell))
                 If id.Column IsNot Nothing Then s.ModifyStyle(id.Column.Appearance.AnyCell) : s.ModifyStyle(id.Column.Appearance.AnyRecordFieldCell)
                 If gc IsNot Nothing Then
-                    Dim cell = r.Cells(col)
-                    s.Store.Values("CellValue") = cell.Value
+                    s.Store.Values("CellValue") = r.Cells(col).Value
                 End If
             End If
             Owner.OnQueryCellStyleInfo(New GridTableCellStyleInfoEventArgs(s))
@@ -975,7 +974,6 @@ Namespace Syncfusion.Windows.Forms.Grid.Grouping
             If TableOptions.RecordRowHeight > 0 Then TableControl.RowTemplate.Height = TableOptions.RecordRowHeight
             If AllowProportionalColumnSizing Then TableControl.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
             For i = 0 To TableControl.Columns.Count - 1
-                Dim e As New GridRowColSizeEventArgs(i, 0)
                 Dim w = TableModel.ColWidths(i)
             Next
             UpdateSummaries()
