@@ -166,8 +166,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         Friend Sub SetValue(value As Object)
-            Dim v As XLCellValue = If(value Is Nothing OrElse TypeOf value Is DBNull, Blank.Value, XLCellValue.FromObject(value, Globalization.CultureInfo.CurrentCulture))
-            R.Value = v
+            R.Value = If(value Is Nothing OrElse TypeOf value Is DBNull, Blank.Value, XLCellValue.FromObject(value, Globalization.CultureInfo.CurrentCulture))
         End Sub
 
         Public ReadOnly Property Font As New Font(Me)
