@@ -233,32 +233,32 @@ Namespace Syncfusion.XlsIO.Implementation
 
     Public Class FontImpl
         Implements IFont
-        Private ReadOnly _f As IXLFont, _get As IXLFont
-        Friend Sub New(f As IXLFont, read As IXLFont)
-            _f = f : _get = read
+        Private ReadOnly _write As IXLFont, _read As IXLFont
+        Friend Sub New(write As IXLFont, read As IXLFont)
+            _write = write : _read = read
         End Sub
         Public Property Bold As Boolean Implements IFont.Bold
             Get
-                Return _get.Bold
+                Return _read.Bold
             End Get
             Set(value As Boolean)
-                _f.Bold = value
+                _write.Bold = value
             End Set
         End Property
         Public Property Size As Double Implements IFont.Size
             Get
-                Return _get.FontSize
+                Return _read.FontSize
             End Get
             Set(value As Double)
-                _f.FontSize = value
+                _write.FontSize = value
             End Set
         End Property
         Public Property RGBColor As Color Implements IFont.RGBColor
             Get
-                Return If(_get.FontColor.ColorType = XLColorType.Color, _get.FontColor.Color, Color.Black)
+                Return If(_read.FontColor.ColorType = XLColorType.Color, _read.FontColor.Color, Color.Black)
             End Get
             Set(value As Color)
-                _f.FontColor = XLColor.FromColor(value)
+                _write.FontColor = XLColor.FromColor(value)
             End Set
         End Property
     End Class
