@@ -129,19 +129,19 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
             ' Legend at the right: one entry per series, or per slice for a pie.
             If Legends.Count > 0 AndAlso Series.Count > 0 Then
-                Dim names As New List(Of String), cols As New List(Of Color)
+                Dim names As New List(Of String), colors As New List(Of Color)
                 If pie Then
                     For j = 0 To shown(0).Points.Count - 1
-                        names.Add(shown(0).Points(j).AxisLabel) : cols.Add(ColorOf(shown(0), j, shown(0).Points(j)))
+                        names.Add(shown(0).Points(j).AxisLabel) : colors.Add(ColorOf(shown(0), j, shown(0).Points(j)))
                     Next
                 Else
                     For i = 0 To Series.Count - 1
-                        names.Add(Series(i).Name) : cols.Add(Palette(i Mod Palette.Length))
+                        names.Add(Series(i).Name) : colors.Add(Palette(i Mod Palette.Length))
                     Next
                 End If
                 Dim lw = names.Max(Function(t) CInt(g.MeasureString(t, Font).Width)) + 22
                 For k = 0 To names.Count - 1
-                    Using b As New SolidBrush(cols(k))
+                    Using b As New SolidBrush(colors(k))
                         g.FillRectangle(b, area.Right - lw, area.Top + k * (Font.Height + 2) + 2, 12, Font.Height - 2)
                     End Using
                     g.DrawString(names(k), Font, Brushes.Black, area.Right - lw + 16, area.Top + k * (Font.Height + 2))
