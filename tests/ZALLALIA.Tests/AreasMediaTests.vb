@@ -65,7 +65,7 @@ Public Class AreasTests
         AreasData.Clear()
     End Sub
 
-    ' M20 OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show.
+    ' Main window OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show.
     <Fact>
     Public Sub OutletReviewListsTheTradeAreaOfTheOutlet()
         AreasData.Outlets()
@@ -82,7 +82,7 @@ Public Class AreasTests
         f.Close()
     End Sub
 
-    ' M20 logo action "Trade Area": IniID + TA_LIST(outlets of the area) + Show.
+    ' Main window logo action "Trade Area": IniID + TA_LIST(outlets of the area) + Show.
     <Fact>
     Public Sub TradeAreaReviewListsTheAreaOutletsNearestFirstWithAverages()
         AreasData.Outlets()
@@ -117,7 +117,7 @@ Public Class AreasTests
         f.Close()
     End Sub
 
-    ' M20 logo action "QUAD" / areas screen "Quadrant": set_is_an_Area + INI + Show draws the matrix.
+    ' Main window logo action "QUAD" / areas screen "Quadrant": set_is_an_Area + INI + Show draws the matrix.
     <Fact>
     Public Sub QuadrantOfAnAreaPlotsTheAreaOutlets()
         AreasData.Outlets()
@@ -149,7 +149,7 @@ Public Class AreasTests
         Return f
     End Function
 
-    ' M20 TS_DD_AreasPoly_display_Click: INI + Show lists the areas; "Update outlets" and "Save to bounds" on area 9101.
+    ' Main window TS_DD_AreasPoly_display_Click: INI + Show lists the areas; "Update outlets" and "Save to bounds" on area 9101.
     <Fact>
     Public Sub AreasScreenListsTheAreaFindsItsOutletsAndSavesItsBounds()
         AreasData.Outlets()
@@ -211,7 +211,7 @@ Public Class AreasTests
         f.Close()
     End Sub
 
-    ' M20 TS_TRADEAREA_SETTINGS_Click: Show, change the distance and unit, Save; the other choices keep their saved values.
+    ' Main window TS_TRADEAREA_SETTINGS_Click: Show, change the distance and unit, Save; the other choices keep their saved values.
     <Fact>
     Public Sub TradeAreaSettingsAreSaved()
         Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Transparency, s.TA_Distance}, unit = s.TA_UNIT
@@ -234,7 +234,7 @@ Public Class AreasTests
         End Try
     End Sub
 
-    ' M20 TS_BTN_HIWAY_RPT1_Click: ini_(outlet ids, first outlet) + Show; choosing the product loads the report.
+    ' Main window TS_BTN_HIWAY_RPT1_Click: ini_(outlet ids, first outlet) + Show; choosing the product loads the report.
     <Fact>
     Public Sub HighwayReportOrdersOutletsByNearestNeighbour()
         AreasData.Outlets()
@@ -251,7 +251,7 @@ Public Class AreasTests
         f.Close()
     End Sub
 
-    ' M20 TS_BTN_CREATE_BUFFER_Click: ini_ + Show; "Create buffer" needs a route, which no route service gives here.
+    ' Main window TS_BTN_CREATE_BUFFER_Click: ini_ + Show; "Create buffer" needs a route, which no route service gives here.
     <Fact>
     Public Sub HighwayBufferWithoutARouteSaysSo()
         Dim f As New Frm_Create_HiWay_Boundary
@@ -288,7 +288,7 @@ Public Class AreasMoreTests
         Return g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToList()
     End Function
 
-    ' M20 Btn_Layer_control_Click: ini_(map) + Show lists the overlays; the Clear button and the check box act on them.
+    ' Main window Btn_Layer_control_Click: ini_(map) + Show lists the overlays; the Clear button and the check box act on them.
     <Fact>
     Public Sub LayerControlListsOverlaysClearsAndHidesThem()
         Dim map As New GMap.NET.WindowsForms.GMapControl
@@ -331,7 +331,7 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
-    ' M20 TS_BTN_QuadRank_Click: ini(tactic) + Show, then Run on "GAS & DSL" places each outlet against the mean location volume.
+    ' Main window TS_BTN_QuadRank_Click: ini(tactic) + Show, then Run on "GAS & DSL" places each outlet against the mean location volume.
     <Fact>
     Public Sub QuadRankListPlacesOutletsAgainstTheMeanLocationVolume()
         QuadTactic()
@@ -351,7 +351,7 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
-    ' M20 TS_BTN_QuadAllBrands_Click: ini_(map, tactic) + Show; choosing a product fills the four quadrant grids by brand.
+    ' Main window TS_BTN_QuadAllBrands_Click: ini_(map, tactic) + Show; choosing a product fills the four quadrant grids by brand.
     <Fact>
     Public Sub QuadByBrandSplitsBrandsIntoTheFourQuadrants()
         QuadTactic()
@@ -433,7 +433,7 @@ Public Class AreasMoreTests
         Assert.Equal(before, Utilities.polygons.Polygons.Count)
         f.Close()
     End Sub
-    ' M20 StreetviewToolStripMenuItem_Click: ini_(outlet position, outlet) + Show opens the street view on the WebView2 stand-in.
+    ' Main window StreetviewToolStripMenuItem_Click: ini_(outlet position, outlet) + Show opens the street view on the WebView2 stand-in.
     <Fact>
     Public Sub StreetViewOpensOnTheOutletPosition()
         AreasData.Outlets()
@@ -447,7 +447,7 @@ Public Class AreasMoreTests
         f.Close()
     End Sub
 
-    ' Old main window "Street View" and M20 Leaflet: the two WebBrowser screens open with their coordinates.
+    ' Old main window "Street View" and the main window's Leaflet: the two WebBrowser screens open with their coordinates.
     <Fact>
     Public Sub GoogleStreetViewAndLeafletOpen()
         AreasData.Outlets()
@@ -480,7 +480,7 @@ Public Class MediaTests
         Utilities.Active_TACTIC_ID = 0
     End Sub
 
-    ' M20 DORVANEXMap_MouseClick (new demographic): row pre-inserted, setLatLon + Create_New_DMD_AREA, Save.
+    ' Main window DORVANEXMap_MouseClick (new demographic): row pre-inserted, setLatLon + Create_New_DMD_AREA, Save.
     <Fact>
     Public Sub DemographicPointIsSaved()
         AreasData.Outlets()
@@ -519,7 +519,7 @@ Public Class MediaTests
         f.Close()
     End Sub
 
-    ' M20 traffic marker click: editFlujo(id) + Show, then Save (company user).
+    ' Main window traffic marker click: editFlujo(id) + Show, then Save (company user).
     <Fact>
     Public Sub TrafficCountIsEdited()
         AreasData.Outlets()
@@ -537,7 +537,7 @@ Public Class MediaTests
         f.Dispose()
     End Sub
 
-    ' M20 TSB_CREATE_THEMATIC_MAP_Click: Show, then Calculate colours the outlet markers in five bands.
+    ' Main window TSB_CREATE_THEMATIC_MAP_Click: Show, then Calculate colours the outlet markers in five bands.
     <Fact>
     Public Sub ThemeColoursEveryOutletWithAVolume()
         AreasData.Outlets()
@@ -558,7 +558,7 @@ Public Class MediaTests
         f.Close()
     End Sub
 
-    ' M20 Theme, another variable picked (VVSR_TAC.CALC_VOL, joined for 9101-9104 only): the markers take its own cutoffs; no value counts as 0.
+    ' Main window Theme, another variable picked (VVSR_TAC.CALC_VOL, joined for 9101-9104 only): the markers take its own cutoffs; no value counts as 0.
     <Fact>
     Public Sub ThemeOfAnotherVariableUsesItsOwnCutoffs()
         AreasData.Outlets()
@@ -582,7 +582,7 @@ Public Class MediaTests
         End Try
     End Sub
 
-    ' M20 TsbFacMerch_Click: Show gives the facility summary of the first product, by brand, with a MARKET row last.
+    ' Main window TsbFacMerch_Click: Show gives the facility summary of the first product, by brand, with a MARKET row last.
     <Fact>
     Public Sub FacilitySummaryListsBrandsAndTheMarket()
         AreasData.Outlets()
@@ -631,7 +631,7 @@ Public Class MediaTests
         g.Close()
     End Sub
 
-    ' M20 PhotoToolStripMenuItem_Click: iniID + Show over a local photo folder; Delete (company user) removes the shown photo.
+    ' Main window PhotoToolStripMenuItem_Click: iniID + Show over a local photo folder; Delete (company user) removes the shown photo.
     <Fact>
     Public Sub PhotosOfAnOutletShowAndDelete()
         AreasData.Outlets()
@@ -772,7 +772,7 @@ Public Class AreasMediaMoreTests
         f.Close()
     End Sub
 
-    ' M10 DataEntryToolStripMenuItem_Click: Show lists the territories; "Calc traffic" averages the counts marked for use.
+    ' Main window DataEntryToolStripMenuItem_Click: Show lists the territories; "Calc traffic" averages the counts marked for use.
     <Fact>
     Public Sub TrafficEntryAveragesTheCountsOfATerritory()
         Market.UseDemo()
@@ -792,7 +792,7 @@ Public Class AreasMediaMoreTests
         f.Close()
     End Sub
 
-    ' M7 TSB_Choose_Label_Click_1: INI(False, map) + Show lists OUTL_LABEL; ticking a variable and OK labels the outlet markers.
+    ' Main window TSB_Choose_Label_Click_1: INI(False, map) + Show lists OUTL_LABEL; ticking a variable and OK labels the outlet markers.
     <Fact>
     Public Sub SelectLabelsWritesTheChosenVariableOnTheOutletMarkers()
         Market.UseDemo()

@@ -144,7 +144,7 @@ Public Class PhotoLayoutTests
         f.Close()
     End Sub
 
-    ' M20 logo action "Photo Layout": iniID + Show. A local photo folder gives <id>L.JPG; a total row (product 9) is white on black;
+    ' Main window logo action "Photo Layout": iniID + Show. A local photo folder gives <id>L.JPG; a total row (product 9) is white on black;
     ' without a local folder and without <id>_FC.JPG the screen closes.
     <Fact>
     Public Sub LayoutShowUsesTheLocalPhotoOrClosesWithoutOne()
@@ -166,7 +166,7 @@ Public Class PhotoLayoutTests
         Assert.True(t.IsDisposed)
     End Sub
 
-    ' M20 ImageOverlayStripMenuItem_Click: ini_(map) + Show; one overlay moved to the chosen list and Load puts its image on the map.
+    ' Main window ImageOverlayStripMenuItem_Click: ini_(map) + Show; one overlay moved to the chosen list and Load puts its image on the map.
     <Fact>
     Public Sub PictureOverlayIsFittedToItsBounds()
         PhotoData.Setup()
@@ -206,7 +206,7 @@ Public Class PhotoLayoutTests
         End Try
     End Sub
 
-    ' M20 TS_QUERYBYPIC_Click: Show, a query and 2 photos per row, Go: each outlet row gets its A and B photos.
+    ' Main window TS_QUERYBYPIC_Click: Show, a query and 2 photos per row, Go: each outlet row gets its A and B photos.
     <Fact>
     Public Sub PicturesByQueryShowTheOutletPhotos()
         PhotoData.Setup()
@@ -306,7 +306,7 @@ Public Class StreetViewScreensTests
         PhotoData.Clear()
     End Sub
 
-    ' M20 TS_btn_ImportFiles_Click: Show; a JPG chosen is resized to 1024 wide into the public folder, then the FTP upload fails (no server).
+    ' Main window TS_btn_ImportFiles_Click: Show; a JPG chosen is resized to 1024 wide into the public folder, then the FTP upload fails (no server).
     <Fact>
     Public Sub FtpUploadResizesThePhotoThenReportsTheFtpFailure()
         PhotoData.Setup()
@@ -418,7 +418,7 @@ Public Class StreetViewScreensTests
         f.Close()
     End Sub
 
-    ' M20 logo action "Panorama View": INI("lat, lon") + Show puts the panorama control on the screen at that place.
+    ' Main window logo action "Panorama View": INI("lat, lon") + Show puts the panorama control on the screen at that place.
     <Fact>
     Public Sub PanoramaControlTakesTheCoordinates()
         PhotoData.Setup()
@@ -586,7 +586,7 @@ Public Class MediaGapTests
         PhotoData.Clear()
     End Sub
 
-    ' M20 traffic marker click: editFlujo + Show; Assign writes the count on the site's Prim. address; a future year is refused; Delete.
+    ' Main window traffic marker click: editFlujo + Show; Assign writes the count on the site's Prim. address; a future year is refused; Delete.
     <Fact>
     Public Sub TrafficCountIsAssignedToItsOutletThenDeleted()
         Utilities.ApplicationEmpresaUser = "DORVANEX"
@@ -610,7 +610,7 @@ Public Class MediaGapTests
         Assert.True(f.IsDisposed)
     End Sub
 
-    ' M20 DataEntryToolStripMenuItem_Click: Show; "Import from markers" adds the marker under the territory; "Assign" averages the counts
+    ' Main window DataEntryToolStripMenuItem_Click: Show; "Import from markers" adds the marker under the territory; "Assign" averages the counts
     ' onto the marker; "Traffic to OUTL" (no clean) fills the outlet's Sec. address from it.
     <Fact>
     Public Sub TrafficEntryImportsMarkersAveragesThemAndPushesThemToOutlets()
@@ -641,7 +641,7 @@ Public Class MediaGapTests
         f.Close()
     End Sub
 
-    ' M20 DEMOGRAPHICS marker click: editDMD + Show; Delete removes the point and closes (no confirm).
+    ' Main window DEMOGRAPHICS marker click: editDMD + Show; Delete removes the point and closes (no confirm).
     <Fact>
     Public Sub DemographicPointIsDeleted()
         Utilities.ApplicationEmpresaUser = "DORVANEX"
@@ -655,7 +655,7 @@ Public Class MediaGapTests
         If Not f.IsDisposed Then f.Close()
     End Sub
 
-    ' M20 StreetviewToolStripMenuItem_Click: ini_ + Show; Next/Prev step to the neighbouring OUTL_ID.
+    ' Main window StreetviewToolStripMenuItem_Click: ini_ + Show; Next/Prev step to the neighbouring OUTL_ID.
     <Fact>
     Public Sub StreetViewStepsToTheNextAndPreviousOutlet()
         Dim f As New NewStreet_View
@@ -703,7 +703,7 @@ Public Class MediaGapTests
         g.Close()
     End Sub
 
-    ' M20 PhotoToolStripMenuItem_Click, then Import: the chosen JPG (what Selectfile fills) goes resized into the next free letter,
+    ' Main window PhotoToolStripMenuItem_Click, then Import: the chosen JPG (what Selectfile fills) goes resized into the next free letter,
     ' the source is deleted; a file that is not a JPG is refused.
     <Fact>
     Public Sub ImportedPhotoTakesTheNextFreeLetter()
@@ -752,7 +752,7 @@ Public Class SeedPhotoFolderTests
         Utilities.Photos_Dir = CStr(kept(0)) : Utilities.Model = CStr(kept(1)) : ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(kept(2))
     End Sub
 
-    ' M20 print menu "1  P Sin GNV": iniID + Show on outlet 1; its photo <PHOTOS_DIR>1L.JPG is the seed's, and the crop file is
+    ' Main window print menu "1  P Sin GNV": iniID + Show on outlet 1; its photo <PHOTOS_DIR>1L.JPG is the seed's, and the crop file is
     ' the one a user places (README).
     <Fact>
     Public Sub SheetWithoutCngOpensOnOutletOneWithTheSeedsLayoutPhoto()
@@ -787,7 +787,7 @@ Public Class SeedPhotoFolderTests
         End Try
     End Sub
 
-    ' M20 logo action "Photo Layout" (DORVANEX): iniID + Show on outlet 1, with the users' local photo folder of the seed.
+    ' Main window logo action "Photo Layout" (DORVANEX): iniID + Show on outlet 1, with the users' local photo folder of the seed.
     <Fact>
     Public Sub PhotoLayoutOpensOnOutletOne()
         ZALLALIA.My.MySettings.Default.LOCAL_PHOTOS_DIR = CStr(AreasData.Scalar("SELECT LOCAL_PHOTOS_DIR FROM DORVANEX_USERS.USER_PREFERENCES WHERE USER_ID = 26"))
@@ -799,7 +799,7 @@ Public Class SeedPhotoFolderTests
         s.Close()
     End Sub
 
-    ' M20 OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show on outlet 1 finds its photo; Pics opens the viewer on it.
+    ' Main window OutReviewToolStripMenuItem_Click: setselectedEDS_ID + iniID + Show on outlet 1 finds its photo; Pics opens the viewer on it.
     <Fact>
     Public Sub OutletReviewFindsOutletOnesPhoto()
         Dim f As New OUTLET_REVIEW
@@ -818,7 +818,7 @@ Public Class SeedPhotoFolderTests
     End Sub
 
     ' The Demo Japan main window (local server) ends its photo folder, SETTINGS.LOCAL_PHOTOS_DIR, with a separator;
-    ' the outlet review of store 1 (M20 Out Review: setselectedEDS_ID + iniID + Show) finds its photo there, and Pics opens it.
+    ' the outlet review of store 1 (main window Out Review: setselectedEDS_ID + iniID + Show) finds its photo there, and Pics opens it.
     <Fact>
     Public Sub OutletReviewFindsStoreOnesPhotoOnDemoJapan()
         Dim m = MainWindowTests.OpenJapan()
@@ -838,7 +838,7 @@ Public Class SeedPhotoFolderTests
     End Sub
 
     ' The photo tests change SETTINGS.PHOTOS_UPLOAD_PATH; their clean-up puts back the value they found, so that after
-    ' a test run the LA photo viewer (M20 photo menu: iniID + Show) still opens instead of asking for the upload path.
+    ' a test run the LA photo viewer (main window photo menu: iniID + Show) still opens instead of asking for the upload path.
     <Fact>
     Public Sub PhotoTestsLeaveSettingsAsTheyFoundThem()
         Dim before = BD.queryDataTable("SELECT * FROM SETTINGS").Rows(0).ItemArray

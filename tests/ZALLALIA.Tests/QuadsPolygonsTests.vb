@@ -93,7 +93,7 @@ Public Class QuadsTests
         f.Close()
     End Sub
 
-    ' frmQuad1 from the M20 logo action "QUAD" on an outlet with an area: set_is_an_Area + INI + INI_OUTL rings the outlet.
+    ' frmQuad1 from the main window's logo action "QUAD" on an outlet with an area: set_is_an_Area + INI + INI_OUTL rings the outlet.
     <Fact>
     Public Sub QuadrantOnAnOutletRingsThatOutlet()
         QuadData.Make()
@@ -182,7 +182,7 @@ Public Class QuadsTests
         l.Close() : a.Close()
     End Sub
 
-    ' M20 TS_btn_Smart_Quad_Click: IniMap + Quadini(4, area, 0) + Show pre-ticks only the product's client brand (none
+    ' Main window TS_btn_Smart_Quad_Click: IniMap + Quadini(4, area, 0) + Show pre-ticks only the product's client brand (none
     ' on the seed), so it asks for a brand; ticking brands and Refresh draws a bubble per outlet of those brands.
     <Fact>
     Public Sub SmartQuadAsksForABrandThenDrawsABubblePerOutlet()
@@ -207,7 +207,7 @@ Public Class QuadsTests
         f.Close()
     End Sub
 
-    ' M8 marker action "NEW QUAD": Quadini(1, the outlet's area, outlet) rings the outlet at its own volumes, read back
+    ' Main window marker action "NEW QUAD": Quadini(1, the outlet's area, outlet) rings the outlet at its own volumes, read back
     ' from the table under the x-axis label the query gives them.
     <Fact>
     Public Sub SmartQuadOfAnOutletRingsItInItsArea()
@@ -323,7 +323,7 @@ Public Class PolygonsTests
         f.Close()
     End Sub
 
-    ' M20 ShapeFilesToolStripMenuItem1_Click -> LoadShapfile("Census"): it opens one fixed file (no file is asked for),
+    ' Main window ShapeFilesToolStripMenuItem1_Click -> LoadShapfile("Census"): it opens one fixed file (no file is asked for),
     ' U:\DORVANEX_WORK_AREA\...\PAN_adm2.shp, which under Mono is a file of that name in the working folder. A one-ring
     ' polygon written there (with its .dbf) becomes a polygon of the "Shapes" overlay, tagged with its first attribute.
     <Fact>
@@ -415,7 +415,7 @@ Public Class PolygonsTests
         End Try
     End Sub
 
-    ' M20 TrechosToolStripMenuItem_Click: ini_(map) + Show lists the highway's outlets; the same outlet twice is refused.
+    ' Main window TrechosToolStripMenuItem_Click: ini_(map) + Show lists the highway's outlets; the same outlet twice is refused.
     <Fact>
     Public Sub HighwaySegmentListsTheHighwayOutletsAndRefusesOneOutletTwice()
         QuadData.Make()
@@ -487,7 +487,7 @@ Public Class AreaJobsTests
         Return n.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).SelectMany(Function(x) {x}.Concat(Walk(x.Nodes)))
     End Function
 
-    ' FRM_AREAS_POLYGONS_NEW (M20 TS_DD_AreasPoly_display_Click): Load with no area ticked asks for one; "Set colour" then
+    ' FRM_AREAS_POLYGONS_NEW (main window TS_DD_AreasPoly_display_Click): Load with no area ticked asks for one; "Set colour" then
     ' Load draws the ticked area in that colour; "Centre" centres the map; traffic counts inside; network classification.
     <Fact>
     Public Sub AreasScreenColoursDrawsCentresCountsTrafficAndClassifiesTheArea()
@@ -537,7 +537,7 @@ Public Class AreaJobsTests
         Return c.Items.Cast(Of DataRowView).Select(Function(r) CStr(r("ID"))).ToList()
     End Function
 
-    ' OUTLET_REVIEW (M20 OutReviewToolStripMenuItem_Click): choosing a brand lists that brand's outlets; "zone manager"
+    ' OUTLET_REVIEW (main window OutReviewToolStripMenuItem_Click): choosing a brand lists that brand's outlets; "zone manager"
     ' lists the managers instead, and a manager lists the outlets of the zone.
     <Fact>
     Public Sub OutletReviewListsTheOutletsOfTheChosenBrandOrZoneManager()
@@ -565,7 +565,7 @@ Public Class AreaJobsTests
         f.Close()
     End Sub
 
-    ' Frm_Create_HiWay_Boundary (M20 TS_BTN_CREATE_BUFFER_Click) "Create area": the named highway takes the outlets inside
+    ' Frm_Create_HiWay_Boundary (main window TS_BTN_CREATE_BUFFER_Click) "Create area": the named highway takes the outlets inside
     ' the buffer polygon; the same name again, not replaced, changes nothing.
     <Fact>
     Public Sub HighwaySavesTheOutletsInsideTheBufferAndKeepsAnExistingName()
@@ -659,7 +659,7 @@ Public Class AreaJobsTests
             f.Close()
         End Try
     End Sub
-    ' Outlet_ViewerCST (M20 logo action "Outlet Review", models other than LAGAS/NAGAS): setselectedEDS_ID + iniID + Show
+    ' Outlet_ViewerCST (main window logo action "Outlet Review", models other than LAGAS/NAGAS): setselectedEDS_ID + iniID + Show
     ' lists the outlets within the trade-area radius (5 miles of CR; 8003 is 8 away) with the area average row.
     <Fact>
     Public Sub OutletViewerListsTheTradeAreaWithinTheRadius()
@@ -688,7 +688,7 @@ Public Class AreaJobsTests
             f.Close()
         End Try
     End Sub
-    ' frm_Quad_Rank_List (M20 TS_BTN_QuadRank_Click) "Map" on the row under the mouse centres the map on that outlet.
+    ' frm_Quad_Rank_List (main window TS_BTN_QuadRank_Click) "Map" on the row under the mouse centres the map on that outlet.
     <Fact>
     Public Sub QuadRankListCentresTheMapOnTheRowUnderTheMouse()
         Make()

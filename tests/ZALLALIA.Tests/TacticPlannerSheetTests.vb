@@ -71,8 +71,8 @@ Public Class TacticPlannerSheetTests
         Assert.Equal(3, CInt(TacData.Scalar("select count(*) from OUTL, AREAS where Tactic_ID=9544 and OUTL.OUTL_ID in (2, 9547, 9548) and ST_INTERSECTS(Bounds, POINT(OUTL.LATY_NUM, OUTL.LONX_NUM))")))
     End Sub
 
-    ' Main window on the JPCST market as a planner (AppID 2): RO Data by a store click (.8), the Action button (.13) and the logo
-    ' menu's Data (.17) hand the planner the map (Centre map); its trade-area button and Outlet_ViewerCST's General show the store's own area.
+    ' Main window on the JPCST market as a planner (AppID 2): RO Data by a store click (MarkerClick), the Action button (LogoActions) and the logo
+    ' menu's Data (OutletDataMenu) hand the planner the map (Centre map); its trade-area button and Outlet_ViewerCST's General show the store's own area.
     <Fact>
     Public Sub JpPlannerFromTheMainWindowCentresTheMapAndShowsItsStoresTradeArea()
         Dim m = MainWindowTests.OpenJapan()

@@ -42,7 +42,7 @@ Public Class ThemesMigrateTests
         AreasData.Sql("INSERT INTO TEMPLATE_ALTER (Template_ID, field, SpecificValue, Rule) VALUES (7600, 'P1_VOL', 5, 'x2')")
     End Sub
 
-    ' M20 TemplatesToolStripMenuItem_Click: the list shows the templates with New_tactica = 0; Delete (Yes) removes one with its rules.
+    ' Main window TemplatesToolStripMenuItem_Click: the list shows the templates with New_tactica = 0; Delete (Yes) removes one with its rules.
     <Fact>
     Public Sub TemplatesAreListedAndOneIsDeleted()
         Templates()
@@ -147,7 +147,7 @@ Public Class ThemesMigrateTests
         Return seen
     End Function
 
-    ' M20 Templates, New: two variables picked in "Choose variable" are saved as the template's rows (the
+    ' Main window Templates, New: two variables picked in "Choose variable" are saved as the template's rows (the
     ' grid, enabled, shows them); Modify changes one value in the grid.
     <Fact>
     Public Sub TemplateGetsTwoChosenFieldsAndModifyChangesOne()
@@ -217,7 +217,7 @@ Public Class ThemesMigrateTests
         Assert.Equal("Contact admin to config the database to migrate tactics.", String.Join("|", d.Messages))
         Assert.Equal(DialogResult.Cancel, f.DialogResult)
     End Sub
-    ' M20 TS_btn_Traf_Demog_settingsClick: INI(map) + Show; the ticked boxes and Save write My.Settings.
+    ' Main window TS_btn_Traf_Demog_settingsClick: INI(map) + Show; the ticked boxes and Save write My.Settings.
     <Fact>
     Public Sub LayerSettingsAreSaved()
         Dim s = ZALLALIA.My.MySettings.Default
@@ -321,7 +321,7 @@ Public Class ThemesMigrateTests
         Return f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells("Traffic_ID").Value) = id)
     End Function
 
-    ' M20 TS_btn_Traf_Them_Create_Click: INI(map) + Show lists FLUJOS_TRECHOS with a tick column bound to Visible;
+    ' Main window TS_btn_Traf_Them_Create_Click: INI(map) + Show lists FLUJOS_TRECHOS with a tick column bound to Visible;
     ' "From"/"To" write the map centre to the one ticked segment; no tick / two ticks say so.
     <Fact>
     Public Sub TrafficSegmentEndsAreSetFromTheMapCentre()
