@@ -265,7 +265,7 @@ Public Class AreasTests
     End Sub
 End Class
 
-''' <summary>Wave 3: layers, quad rankings and the areas loaded onto the map.</summary>
+''' <summary>Layers, quad rankings and the areas loaded onto the map.</summary>
 <Collection("ui")>
 Public Class AreasMoreTests
     Implements IDisposable
@@ -715,7 +715,7 @@ Public Class MediaTests
     End Sub
 End Class
 
-''' <summary>Wave 4: traffic settings and entry, outlet labels. Rows 98xx.</summary>
+''' <summary>Traffic settings and entry, outlet labels. Rows 98xx.</summary>
 <Collection("ui")>
 Public Class AreasMediaMoreTests
     Implements IDisposable

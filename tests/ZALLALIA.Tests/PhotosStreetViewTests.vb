@@ -560,8 +560,8 @@ Public Class AddressRouteTests
     End Sub
 End Class
 
-''' <summary>Wave 7: media jobs no test ran (traffic assign/delete, traffic entry import/push, demographic delete,
-''' street view next/previous, photo import). Rows 8050-8099.</summary>
+''' <summary>Media jobs: traffic assign/delete, traffic entry import/push, demographic delete,
+''' street view next/previous, photo import. Rows 8050-8099.</summary>
 <Collection("ui")>
 Public Class MediaGapTests
     Implements IDisposable

@@ -440,7 +440,7 @@ Public Class PolygonsTests
     End Sub
 End Class
 
-''' <summary>Wave 7: area jobs not run before (outlets 8001-8003, area 8001 holding 8001/8002, highway 8000-8001).</summary>
+''' <summary>Area jobs (outlets 8001-8003, area 8001 holding 8001/8002, highway 8000-8001).</summary>
 <Collection("ui")>
 Public Class AreaJobsTests
     Implements IDisposable

@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports Xunit
 Imports ZALLALIA
 
-''' <summary>Wave 5, part "media": templates list/delete/modify/copy, migrate, layer settings. Rows 76xx.</summary>
+''' <summary>Part "media": templates list/delete/modify/copy, migrate, layer settings. Rows 76xx.</summary>
 <Collection("ui")>
 Public Class ThemesMigrateTests
     Implements IDisposable
@@ -264,7 +264,7 @@ Public Class ThemesMigrateTests
             s.DemogStacked = kept(0) : s.TrafficStacked = kept(1)
         End Try
     End Sub
-    ' ---- Wave 5, helper h7: outlet theme, traffic theme, outlet pickers, template view, migrate tree. Rows 77xx.
+    ' ---- Outlet theme, traffic theme, outlet pickers, template view, migrate tree. Rows 77xx.
     Private Shared Sub Outlets7700()
         AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
         AreasData.Sql("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME, Type_Of_Operation, P1_VOL) VALUES " &
