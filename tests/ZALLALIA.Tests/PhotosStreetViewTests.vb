@@ -47,7 +47,6 @@ Friend Module PhotoData
         Utilities.Model = CStr(kept(3))
     End Sub
 
-    ''' <summary>The colour at a pixel of a picture box's image, as text (e.g. "ff90ee90").</summary>
     ''' <summary>How many pixels of the colour lie in the rectangle x0..x1, y0..y1 of the image.</summary>
     Friend Function Px(img As Drawing.Image, c As Drawing.Color, x0 As Integer, y0 As Integer, x1 As Integer, y1 As Integer) As Integer
         Dim b = CType(img, Drawing.Bitmap), n = 0
