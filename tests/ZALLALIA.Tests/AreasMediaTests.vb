@@ -226,7 +226,7 @@ Public Class AreasTests
                                 End Sub)
             Assert.Empty(d.Messages)
             Assert.True(f.IsDisposed)
-            Assert.Equal({2.0, 75.0, 7.0}, {CDbl(s.TA_Source), CDbl(s.TA_Transparency), CDbl(s.TA_Distance)})
+            Assert.Equal({2.0, 75.0, 7.0}, {CDbl(s.TA_Source), CDbl(s.TA_Transparency), s.TA_Distance})
             Assert.Equal("KM", s.TA_UNIT)
         Finally
             s.TA_Source = CInt(kept(0)) : s.TA_Transparency = CInt(kept(1)) : s.TA_Distance = kept(2) : s.TA_UNIT = unit

@@ -94,7 +94,7 @@ Public Class CoreTests
             ZALLALIA.My.MySettings.Default.TA_Distance = 9
             c.LoadPreferences(9401) ' a row: the settings come from it
             Assert.Equal("OUTL_ID<>'9'", ZALLALIA.My.MySettings.Default.OUTL_FILTER)
-            Assert.Equal(2.5, CDbl(ZALLALIA.My.MySettings.Default.TA_Distance))
+            Assert.Equal(2.5, ZALLALIA.My.MySettings.Default.TA_Distance)
         Finally
             BD.QueryDelete("delete from USER_PREFERENCES where USER_ID=9401")
             ZALLALIA.My.MySettings.Default.OUTL_FILTER = keep
@@ -126,7 +126,7 @@ Public Class CoreTests
         ZALLALIA.My.MySettings.Default.Reload()
         Assert.Equal("Spanish", ZALLALIA.My.MySettings.Default.Setting_Language)
         Assert.Equal(1, CInt(ZALLALIA.My.MySettings.Default.RO_FORM))
-        Assert.Equal(17, CInt(ZALLALIA.My.MySettings.Default.Setting_Label_Zoom))
+        Assert.Equal(17, ZALLALIA.My.MySettings.Default.Setting_Label_Zoom)
         Dim g As New frmSettings
         g.INI_(lbl)
         g.Show()
