@@ -409,7 +409,7 @@ Public Class AreasMoreTests
             Dim p = Utilities.polygons.Polygons.Last()
             Assert.Equal("Test Area", p.Name)
             Assert.Equal(5, p.Points.Count) ' the ring is closed
-            Assert.Equal("Test Area", CStr(Utilities.objects.Markers.Last().ToolTipText)) ' the marker shows the area name
+            Assert.Equal("Test Area", Utilities.objects.Markers.Last().ToolTipText) ' the marker shows the area name
         Finally
             If Utilities.polygons.Polygons.Count > before Then Utilities.polygons.Polygons.RemoveAt(before)
             If Utilities.objects.Markers.Count > marks Then Utilities.objects.Markers.RemoveAt(marks)
