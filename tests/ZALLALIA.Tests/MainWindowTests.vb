@@ -212,8 +212,7 @@ Public Class MainWindowTests
         CallProtected(m.DORVANEXMap, "OnKeyPress", New KeyPressEventArgs("+"c))
         Assert.Equal(16, m.DORVANEXMap.Zoom)
         Dim lng = m.DORVANEXMap.Position.Lng
-        Dim msg As New Message
-        CallProtected(m, "ProcessCmdKey", msg, Keys.Left)
+        CallProtected(m, "ProcessCmdKey", New Message, Keys.Left)
         Assert.True(m.DORVANEXMap.Position.Lng < lng)
     End Sub
 

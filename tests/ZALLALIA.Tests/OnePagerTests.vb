@@ -428,8 +428,7 @@ Public Class OnePagerTests
         BD.QueryInsert("insert into OUTL_HISTORIC (ID, OUTL_ID, OUTL_NAME, P1_VOL, Fecha) values (1, 1, 'Odori', 3210, '2022-03-31')")
         Try
             Dim f = JpHistoric(1)
-            Dim i = f.cboDates.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) IsDate(r("ID")) AndAlso CDate(r("ID")) = #3/31/2022#)
-            f.cboDates.SelectedIndex = i
+            f.cboDates.SelectedIndex = f.cboDates.Items.Cast(Of DataRowView).ToList.FindIndex(Function(r) IsDate(r("ID")) AndAlso CDate(r("ID")) = #3/31/2022#)
             Dim vol = Tagged(f.Panel1, "#P1_VOL")
             Assert.Equal({CDbl(3210).ToString("N0"), "Chocolate"}, {vol.Text, vol.ForeColor.Name}) ' the snapshot, against the store now
         Finally
