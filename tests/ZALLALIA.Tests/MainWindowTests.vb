@@ -441,7 +441,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub KmlPointClickedWithActionKmlAddsAnOutlet()
         Dim m = OpenJapan()
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "h25.kml")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "kml_store.kml")
         IO.File.WriteAllText(file, "<kml xmlns=""http://www.opengis.net/kml/2.2""><Document><Placemark><name>KML Store 25</name>" &
                              "<Point><coordinates>141.36,43.065,0</coordinates></Point></Placemark></Document></kml>")
         Try

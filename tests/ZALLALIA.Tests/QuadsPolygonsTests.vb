@@ -329,7 +329,7 @@ Public Class PolygonsTests
     <Fact>
     Public Sub ShapeFileImportDrawsThePolygonsOfTheFixedFile()
         Const shp = "U:\DORVANEX_WORK_AREA\Markets2014\Panama\Administrative Areas\PAN_adm\PAN_adm2"
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "h4shape"), cwd = Environment.CurrentDirectory
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "shapefile_import"), cwd = Environment.CurrentDirectory
         IO.Directory.CreateDirectory(dir)
         Dim m As New DORVANEX_MAINFORM_2020
         Try
