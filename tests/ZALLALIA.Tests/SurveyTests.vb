@@ -99,9 +99,9 @@ Public Class SurveyTests
         f.txtOUTL_ID.Text = "9102" : f.txtOUTLname.Text = "Carrera 15" : f.cboGASBrand.Text = "TERPEL"
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal({"Store attributes have been saved"}, d.Messages)
-        Dim nb = "", nn = ""
-        Assert.Equal(9102, f.getNew_OUTL_ID(nb, nn))
-        Assert.Equal({"TERPEL", "Carrera 15"}, {nb, nn})
+        Dim newBrand = "", newName = ""
+        Assert.Equal(9102, f.getNew_OUTL_ID(newBrand, newName))
+        Assert.Equal({"TERPEL", "Carrera 15"}, {newBrand, newName})
         Dim r = BD.QueryView("SELECT OUTL_NAME, P2_BR_NAME, ROUND(LATY_NUM,2) FROM OUTL WHERE OUTL_ID=9102").Rows(0)
         Assert.Equal({"Carrera 15", "TERPEL", "4.68"}, {CStr(r(0)), CStr(r(1)), CStr(r(2))})
         ' The same id again is refused.
