@@ -212,8 +212,7 @@ Public Class MainWindowTests
         CallProtected(m.DORVANEXMap, "OnKeyPress", New KeyPressEventArgs("+"c))
         Assert.Equal(16, m.DORVANEXMap.Zoom)
         Dim lng = m.DORVANEXMap.Position.Lng
-        Dim msg As New Message
-        CallProtected(m, "ProcessCmdKey", msg, Keys.Left)
+        CallProtected(m, "ProcessCmdKey", New Message, Keys.Left)
         Assert.True(m.DORVANEXMap.Position.Lng < lng)
     End Sub
 
@@ -442,7 +441,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub KmlPointClickedWithActionKmlAddsAnOutlet()
         Dim m = OpenJapan()
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "h25.kml")
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "kml_store.kml")
         IO.File.WriteAllText(file, "<kml xmlns=""http://www.opengis.net/kml/2.2""><Document><Placemark><name>KML Store 25</name>" &
                              "<Point><coordinates>141.36,43.065,0</coordinates></Point></Placemark></Document></kml>")
         Try
