@@ -1,5 +1,5 @@
-' Written for the forms added from their callers: their new SQL, with values as MySqlCommand
-' parameters (@p0, @p1, ...), on the connection the BD module is using.
+' Runs SQL with its values as MySqlCommand parameters (@p0, @p1, ...), on the connection the BD
+' module is using.
 Imports MySql.Data.MySqlClient
 
 Public Module BDParams

@@ -1,4 +1,4 @@
-' Written from its callers (tactic result grids): a right-click on the column headers opens a
+' Used by the tactic result grids: a right-click on the column headers opens a
 ' checked list that shows or hides the grid's columns.
 Namespace DGVColumnSelector
 

@@ -1,4 +1,4 @@
-' Written from its callers: the application (edition) ids that Utilities._AppID holds; the main window names the Planner (2).
+' The application (edition) ids that Utilities._AppID holds; the main window names the Planner (2).
 Public Module EnumModB
     Public Enum EnumApplication
         DORVANEX_PLANNER2020 = 2

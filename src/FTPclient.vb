@@ -1,4 +1,4 @@
-' Written from its callers (photo, picture and backup uploads): an FTP client over FtpWebRequest.
+' Used for photo, picture and backup uploads: an FTP client over FtpWebRequest.
 ' Paths are relative to the server address given to the constructor.
 Imports System.IO
 Imports System.Net

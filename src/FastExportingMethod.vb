@@ -1,4 +1,4 @@
-' Written from its callers: writes every table of a DataSet as a sheet of an Excel 2003 XML workbook (opens in Excel as .xls).
+' Writes every table of a DataSet as a sheet of an Excel 2003 XML workbook (opens in Excel as .xls).
 Public Class FastExportingMethod
     Public Shared Sub ExportToExcel(ds As DataSet, fileName As String)
         Dim esc = Function(v As Object) System.Security.SecurityElement.Escape(If(IsDBNull(v) OrElse v Is Nothing, "", v.ToString))

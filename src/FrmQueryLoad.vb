@@ -1,4 +1,4 @@
-' Written from its callers (the query generators): lists the saved queries - the model's QUERIES
+' Opened from the query generators: lists the saved queries - the model's QUERIES
 ' (sourceQueryID 1) and the client's DORVANEX_GENERIC_TBLS.QUERIES_<client> (sourceQueryID 2) -
 ' and returns the chosen one in LoadQueryID / sourceQueryID (0 when nothing is chosen).
 Public Class FrmQueryLoad

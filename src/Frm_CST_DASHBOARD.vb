@@ -1,4 +1,4 @@
-' Written from its caller (the main form's demographics of a drawn polygon): iniID(table) shows
+' Opened from the main form's demographics of a drawn polygon: iniID(table) shows
 ' each column of the table's first row (Pop, HHLD, Inc, AUTOS) as a tile.
 Public Class Frm_CST_DASHBOARD
 

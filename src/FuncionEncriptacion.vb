@@ -1,4 +1,4 @@
-' Written from its callers (clsUSERS): the reversible pair that stores passwords in USERS.
+' Used by clsUSERS: the reversible pair that stores passwords in USERS.
 ' EncriptarStr = Base64 of the UTF-8 bytes, DesencriptarStr = back; the database seed uses the same pair.
 Public Module FuncionEncriptacion
 

@@ -1,4 +1,4 @@
-' Written from its callers (the street-view forms): lets a page script move the form to a position.
+' Used by the street-view forms: lets a page script move the form to a position.
 Namespace MISAVEL.WebControlInWinforms
 
     Public Interface IMapControlInteractable

@@ -1,4 +1,4 @@
-' Written from its callers (photo and street-view forms): a picture viewer with zoom (buttons and
+' Used by the photo and street-view forms: a picture viewer with zoom (buttons and
 ' mouse wheel), drag to pan, stretch-to-fit and rotate/flip.
 Imports System.ComponentModel
 

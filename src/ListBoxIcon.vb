@@ -1,4 +1,4 @@
-' Written from its callers (the outlet search list under the main form's ribbon): a ListBox that
+' Used by the outlet search list under the main form's ribbon: a ListBox that
 ' draws each ListBoxIconItem with its brand image from ImageList, as ComboIcon does for combos.
 Public Class ListBoxIcon
     Inherits ListBox

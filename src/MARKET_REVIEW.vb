@@ -1,4 +1,4 @@
-' Written from its callers (main form, tactic and areas screens): ini_(areaId, map, tacticId)
+' Opened from the main form, tactic and areas screens: ini_(areaId, map, tacticId)
 ' lists the outlets of the area (all outlets when areaId is 0) with brand and volume for the
 ' active product (VVSR), and a summary by brand with outlet count, volume and share.
 Imports GMap.NET.WindowsForms

@@ -1,4 +1,4 @@
-' Written from its callers: frmViewTactic's print button calls PrintDGV.Print_DataGridView(DataGridView1).
+' frmViewTactic's print button calls PrintDGV.Print_DataGridView(DataGridView1).
 ' Prints the grid's visible columns (header, then rows, page after page) through the print dialog.
 Imports System.Drawing.Printing
 

@@ -1,4 +1,4 @@
-' Written from its callers (the main form's start-up): a borderless splash shown while the
+' Used by the main form's start-up: a borderless splash shown while the
 ' Analyzer loads and closed by the main form when loading ends.
 Public Class SplashScreenAnalyzer
     Inherits Form

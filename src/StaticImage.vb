@@ -1,4 +1,4 @@
-' Written from its callers (the main form's static image button): INI(map) takes a picture of the
+' Opened from the main form's static image button: INI(map) takes a picture of the
 ' map as it is shown; the picture can be saved as PNG or copied to the clipboard.
 Imports GMap.NET.WindowsForms
 

@@ -1,5 +1,5 @@
-' Written from its callers: setData, Save_Attributes_to_OUTL1 and Clear_Form, which frmJP_Survey, frmLAGAS_2Tabs,
-' frmGasLatNew2analyzer and frmNewLAGAS_deprecated call but do not hold. The rules are those of frmLA_GAS_SURVEY's
+' The shared bodies of setData, Save_Attributes_to_OUTL1 and Clear_Form for frmJP_Survey, frmLAGAS_2Tabs,
+' frmGasLatNew2analyzer and frmNewLAGAS_deprecated. The rules are those of frmLA_GAS_SURVEY's
 ' own copies (Tag "#COL" numeric, "%COL" free text, plain COL text; RadioButtonDORVANEX writes BCGfield=Tag).
 Imports MySql.Data.MySqlClient
 

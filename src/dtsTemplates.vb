@@ -1,4 +1,4 @@
-' Written from its callers (FrmTemplates, FrmEntTemplates): a typed DataSet with one table,
+' Used by FrmTemplates and FrmEntTemplates: a typed DataSet with one table,
 ' Templates (Template_ID, Template_Name, New_tactica, For_Tactics, Area_RO), filled from TEMPLATES.
 <System.ComponentModel.DesignerCategory("code")>
 Public Class dtsTemplates

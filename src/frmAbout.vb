@@ -1,4 +1,4 @@
-' Written from its callers (the main form's About button): shows the program's name, version,
+' Opened from the main form's About button: shows the program's name, version,
 ' company and copyright from the assembly information.
 Public Class frmAbout
 

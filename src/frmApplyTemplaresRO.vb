@@ -1,4 +1,4 @@
-' Written from its callers (survey and one-page forms' template buttons): lists the TEMPLATES of
+' Opened from the survey and one-page forms' template buttons: lists the TEMPLATES of
 ' the area set in Area_RO; Apply returns the chosen template's id in TemplateID with OK.
 Public Class frmApplyTemplaresRO
     Public Property Area_RO As String = ""

@@ -1,4 +1,4 @@
-' Written from its caller (FrmStart's config button): edits the database server settings
+' Opened from FrmStart's config button: edits the database server settings
 ' (My.Settings DefaultBDsource, DefaultBDUID, DefaultBDpwd, DefaultBDport) and saves them.
 Public Class frmConfigServer
 

@@ -1,4 +1,4 @@
-' Written from its caller (FrmStart's new-version check): downloadIT(url, folder) downloads the
+' Opened from FrmStart's new-version check: downloadIT(url, folder) downloads the
 ' file at url into folder with WebClient, showing progress, and says where it was saved.
 Imports System.IO
 Imports System.Net

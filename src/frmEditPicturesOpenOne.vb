@@ -1,4 +1,4 @@
-' Written from its caller (frmViewPicturesByQuery, double-click on a photo cell): setPic(value)
+' Opened from frmViewPicturesByQuery by a double-click on a photo cell: setPic(value)
 ' shows that photo (an Image, image bytes or a file path) in a zoomable ImageControl.
 Imports System.IO
 

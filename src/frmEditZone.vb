@@ -1,4 +1,4 @@
-' Written from its callers (the main form's zone button, next to the price zones): lists ZONES
+' Opened from the main form's zone button, next to the price zones: lists ZONES
 ' (ZONE_ID, Zone_Name); names can be edited and new zones added, Save writes them back.
 Public Class frmEditZone
     Private _tb As DataTable

@@ -1,4 +1,4 @@
-' Written from its callers (the main form's Find Address button): ini_(map) then the user types
+' Opened from the main form's Find Address button: ini_(map) then the user types
 ' "lat, lng" or an address (geocoded by Geocode_with_Here); the map centres there with a marker.
 Imports GMap.NET
 Imports GMap.NET.WindowsForms

@@ -1,4 +1,4 @@
-' Written from its callers (the main form's Load KML button): INI(map); opens KML files and draws
+' Opened from the main form's Load KML button: INI(map); opens KML files and draws
 ' their placemarks (polygons, lines, points) on KML_Overlay; Clear removes them.
 Imports GMap.NET.WindowsForms
 

@@ -1,4 +1,4 @@
-' Written from its callers (photo viewers' Sort button): ini_(outlet) lists the outlet's photos
+' Opened from the photo viewers' Sort button: ini_(outlet) lists the outlet's photos
 ' <id>A.JPG, <id>B.JPG ... in the photo folder (Utilities.Photos_Dir, when it is a local folder);
 ' Up/Down change the order and Save renames the files so A, B, C ... follow it.
 Imports System.IO

@@ -1,4 +1,4 @@
-' Written from its callers (the main form's Save Polygon button): ini_(sqlFrom, map, form) then
+' Opened from the main form's Save Polygon button: ini_(sqlFrom, map, form) then
 ' saves the polygon drawn with the vertex markers of the polygons overlay as a new AREAS row with
 ' its AREAS_COORDINATES, and links the outlets inside it (read with "Select OUTL_ID, LATY_NUM,
 ' LONX_NUM" & sqlFrom) in AREAS_OUTL.

@@ -1,4 +1,4 @@
-' Written from its callers (tablet survey and login fields): an on-screen numeric keyboard that edits
+' Used by the tablet survey and login fields: an on-screen numeric keyboard that edits
 ' txtCodigo; OK returns the text in _Observaciones with DialogResult.OK.
 Public Class frmTecladoNumerico1
 

@@ -1,4 +1,4 @@
-' Written from its callers (the demographic-areas buttons): the legend of the household-income
+' Used by the demographic-areas buttons: the legend of the household-income
 ' classes (MED_HH_INC_AMT) that Display_DEMOG_AREAS colours the areas by.
 Public Class frmThematicIncome
 

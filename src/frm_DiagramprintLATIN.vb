@@ -1,4 +1,4 @@
-' Written from its callers (Print ROs > 1_Pg_Diagram): a one-page site-diagram sheet for the
+' Opened from Print ROs > 1_Pg_Diagram: a one-page site-diagram sheet for the
 ' Latin-American surveys (header fields and a squared drawing area), previewed and printed.
 Imports System.Drawing.Printing
 

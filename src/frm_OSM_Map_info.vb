@@ -1,4 +1,4 @@
-' Written from its callers (the main form's Location Info tool, the survey form): iniID(lat, lng)
+' Opened from the main form's Location Info tool and the survey form: iniID(lat, lng)
 ' shows the point, the ten nearest outlets of OUTL with their distance (Distance1), and a link
 ' that opens the point on openstreetmap.org.
 Public Class frm_OSM_Map_info

@@ -1,4 +1,4 @@
-' Written from its callers (the main form's Routing button): INI(map, form); from two points
+' Opened from the main form's Routing button: INI(map, form); from two points
 ' ("lat, lng", the first starting at the map centre) it draws the straight leg on the routes
 ' overlay and gives its great-circle length (Distance1). No route service is called.
 Imports GMap.NET

@@ -1,4 +1,4 @@
-' Written from its caller (FrmExecSummary's bar colours button): lists BRAND_COLORS (brand and
+' Opened from FrmExecSummary's bar colours button: lists BRAND_COLORS (brand and
 ' colour as #RRGGBB); a click on a colour cell picks a new one, Save writes the changes back.
 Public Class frm_SET_COLORS
     Private _tb As DataTable
