@@ -388,7 +388,7 @@ Partial Public Class frmViewTactic
     End Sub
 
     ''' <summary>
-    ''' Written from its caller (the "Select" header click): colours the grid rows of the given store
+    ''' Called on the "Select" header click: colours the grid rows of the given store
     ''' as selected (True) or back to default_color (False).
     ''' </summary>
     Private Sub set_color_gdo_row(ByVal store As Object, ByVal selected As Boolean)

@@ -384,7 +384,7 @@ Partial Public Module Utilities
     End Sub
 
     ''' <summary>
-    ''' Written from its callers (load the market's demand areas): the D_POLYGONS areas inside the
+    ''' Used to load the market's demand areas: the D_POLYGONS areas inside the
     ''' map's current view, drawn as Display_SOCIODEMOG_AREAS draws them.
     ''' </summary>
     Public Sub Display_DEMOG_AREAS(center_point As PointLatLng, myDORVANEX As GMapControl,

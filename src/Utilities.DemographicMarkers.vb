@@ -396,7 +396,7 @@ Partial Public Module Utilities
 
 
     ''' <summary>
-    ''' Written from its callers: the FLUJOS traffic counts as markers on Traffic_Overlay, tagged
+    ''' Shows the FLUJOS traffic counts as markers on Traffic_Overlay, tagged
     ''' "TRAFFIC|ID|index" as a new count is when it is created on the map.
     ''' </summary>
     Public Sub Load_or_Display_Traffic()

@@ -197,7 +197,7 @@ Partial Public Module Utilities
         ' This message is shown even when some rows failed.
         MsgBox("Task completed. Review data...")
     End Sub
-    ' Written from its callers: the product and square-size codes the outlet themes compare with.
+    ' The product and square-size codes the outlet themes compare with.
     Public Enum Product
         GASOLINE_REGU = 1
     End Enum
@@ -206,7 +206,7 @@ Partial Public Module Utilities
     End Enum
 
     ''' <summary>
-    ''' Written from its callers: True when the photo exists, a local or shared path through the file
+    ''' True when the photo exists, a local or shared path through the file
     ''' system, a file: address (a local photo folder) as ExistWebPic finds it, an http address when
     ''' a HEAD request answers 200. No answer returns False.
     ''' </summary>

@@ -348,7 +348,7 @@ Partial Public Module Utilities
     End Function
 
     ''' <summary>
-    ''' Written from its callers: one vertex of the polygon being drawn, a small marker tagged
+    ''' Adds one vertex of the polygon being drawn, a small marker tagged
     ''' "POLYGON_VERTICE|n" on the polygons overlay.
     ''' </summary>
     Public Sub AddPoint_for_Polygon(MyPolyPoint As PointLatLng)
@@ -359,7 +359,7 @@ Partial Public Module Utilities
     End Sub
 
     ''' <summary>
-    ''' Written from its callers: rebuilds the drawn polygon from the vertex markers, in overlay
+    ''' Rebuilds the drawn polygon from the vertex markers, in overlay
     ''' order, renumbering their tags from 0. Other polygons on the overlay stay.
     ''' </summary>
     Public Sub RegeneratePolygon(myMap As GMapControl)
@@ -377,7 +377,7 @@ Partial Public Module Utilities
     End Sub
 
     ''' <summary>
-    ''' Written from its callers: the convex hull of the rows' LATY_NUM/LONX_NUM drawn on _Overlay,
+    ''' Draws the convex hull of the rows' LATY_NUM/LONX_NUM on _Overlay,
     ''' tagged myTag and named myName; with Center the map is centred on the points.
     ''' </summary>
     Public Sub Draw_Center_Polygon_Hull(myMap As GMapControl, Center As Boolean, dt As DataTable, _Overlay As GMapOverlay, myTag As String, myName As String)
@@ -397,7 +397,7 @@ Partial Public Module Utilities
     End Sub
 
     ''' <summary>
-    ''' Written from its callers: draws the ST_BUFFER ring around a street ("lat lon,lat lon,...",
+    ''' Draws the ST_BUFFER ring around a street ("lat lon,lat lon,...",
     ''' the text inside POLYGON(( )) as the callers cut it) on the polygons overlay and keeps it in
     ''' polygonHighway, the area the highway outlets are picked from.
     ''' </summary>

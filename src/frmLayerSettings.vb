@@ -15,7 +15,7 @@ Public Class frmLayerSettings
         myBCGmap = mymap
     End Sub
 
-    ' Written from its caller (Button4_Click): draws each KML <coordinates> list ("lng,lat[,alt] ...") as a polygon on the map.
+    ' Called from Button4_Click: draws each KML <coordinates> list ("lng,lat[,alt] ...") as a polygon on the map.
     Private Sub displayKML(doc As XmlDocument)
         Dim ov As New GMap.NET.WindowsForms.GMapOverlay("KML")
         For Each c As XmlNode In doc.GetElementsByTagName("coordinates")

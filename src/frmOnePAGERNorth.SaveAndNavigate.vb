@@ -139,7 +139,7 @@ Partial Public Class frmOnePAGERNorth
             End With
         End If
     End Sub
-    ' Written from its callers (Save_Click, ToolStripButton4_Click), as in the sibling LA surveys: adds
+    ' Called from Save_Click and ToolStripButton4_Click, as in the sibling LA surveys: adds
     ' "column=value, " for one tagged control to Update_Str and copies the value into dr.
     Public Function setData(ByRef Update_Str As String, ByVal cntl As Object) As Boolean
         Try
@@ -189,7 +189,7 @@ Partial Public Class frmOnePAGERNorth
         End Try
     End Function
 
-    ' Written from its callers (Save_Click): one UPDATE per tab page of OUTL by ID, or of the
+    ' Called from Save_Click: one UPDATE per tab page of OUTL by ID, or of the
     ' OUTL_HISTORIC row this form inserted (ID + LAST_MODIFIED = fecha).
     Public Function Save_Attributes_to_OUTL1(ByVal outl As Boolean, ByVal fecha As Date) As Boolean
         Try
@@ -219,7 +219,7 @@ Partial Public Class frmOnePAGERNorth
         End Try
     End Function
 
-    ' Written from its caller (Load of a new outlet): blanks the tagged controls of every tab page.
+    ' Called on Load of a new outlet: blanks the tagged controls of every tab page.
     Private Sub Clear_Form()
         For tab As Integer = 0 To TabControl1.TabPages.Count - 1
             For Each cntl In TabControl1.TabPages(tab).Controls

@@ -43,7 +43,7 @@ Public Class frmPricesChart
         ' Subscribed here after InitializeComponent, because zg1 exists only from that point.
         AddHandler zg1.PointValueEvent, AddressOf MyPointValueEvent
     End Sub
-    ' Written from its caller (AddHandler zg1.PointValueEvent in New): the tooltip shows the curve's label and the point's value.
+    ' Attached by AddHandler zg1.PointValueEvent in New: the tooltip shows the curve's label and the point's value.
     Private Function MyPointValueEvent(ByVal control As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String
         Dim pt As PointPair = curve(iPt)
         Return curve.Label.Text & ": " & pt.Y.ToString("N2")

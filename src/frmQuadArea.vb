@@ -45,7 +45,7 @@ Public Class frmQuadAREA
         AddHandler zg1.MouseClick, AddressOf zedGraphControl2_MouseClick
     End Sub
 
-    ' Written from its AddHandler in New (as frmQuad1's "Center On Map" action): a click on a point whose
+    ' Attached by the AddHandler in New (as frmQuad1's "Center On Map" action): a click on a point whose
     ' label starts with an OUTL_ID centres the map on that outlet.
     Private Sub zedGraphControl2_MouseClick(ByVal sender As Object, e As MouseEventArgs)
         Dim rt0 As CurveItem = Nothing
