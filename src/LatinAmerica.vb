@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Imports ZALLALIA.Utilities
 
 Partial Public Module LatinAmerica
-    ' Not constructed here: Mono's OleDbConnection throws NotImplementedException, which made the whole module fail to load (none of the three is used).
+    ' Left unconstructed: Mono's OleDbConnection throws NotImplementedException, which would make the whole module fail to load (none of the three is used).
     Dim con As OleDbConnection
     Dim cmd As OleDbCommand
     Dim da As OleDbDataAdapter

@@ -186,8 +186,6 @@ Partial Module Utilities
         Return arrDatos
     End Function
 
-    ' Repeats the declaration in Utilities.vb: Public Declare Function WNetAddConnection2 Lib "mpr.dll" Alias "WNetAddConnection2A" (ByRef lpNetResource As NETRESOURCE, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpPassword As String, <MarshalAs(UnmanagedType.VBByRefStr)> ByRef lpUserName As String, ByVal dwFlags As Integer) As Integer
-
     Sub buttonStopBlink_Click(sender As Object, e As EventArgs)
         blinkTimer.[Stop]()
         For Each marker As GMapMarker In objects.Markers

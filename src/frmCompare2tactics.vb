@@ -33,7 +33,7 @@ Public Class frmCompare2tactics
         ' Only products with Modeled=1 can be chosen.
         Dim Productos As DataTable = BD.queryDataTable("Select Ref_Prod, Abreviacion From PRODS Where Modeled=1")
         Utilities.FillComboBox(cboProduct.ComboBox, Productos, False, "")
-        cboProduct.ComboBox.SelectedValue = CStr(Utilities.Active_Product) ' the product combo (was cboTactic2); FillComboBox keeps ids as text
+        cboProduct.ComboBox.SelectedValue = CStr(Utilities.Active_Product) ' FillComboBox keeps ids as text
         With DataGridView1
             .RowHeadersVisible = False
             .AutoGenerateColumns = True

@@ -110,7 +110,7 @@ Public Class frmTranslation
     End Sub
 
     Private Sub DataGridView1_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
-        ' Mono commits a new row only when the next is added: a click into the new row after Enter cancelled it, and below listed rows the next cell went to a further row. Commit each cell's edit.
+        ' Mono commits a new row only when the next is added: a click into the new row after Enter would cancel it, and below listed rows the next cell would go to a further row. Commit each cell's edit.
         DataGridView1.BindingContext(DataGridView1.DataSource).EndCurrentEdit()
     End Sub
 
