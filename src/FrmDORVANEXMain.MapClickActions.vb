@@ -389,8 +389,8 @@ Partial Public Class FrmDORVANEXMain
 
             ElseIf isMoveOutl = True Then
 
-                Dim ForLat = CDbl(DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lat)
-                Dim ForLng = CDbl(DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng)
+                Dim ForLat = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lat
+                Dim ForLng = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng
                 If Outlet_ToMove <> "" Then
 
 

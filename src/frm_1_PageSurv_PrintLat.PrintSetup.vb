@@ -325,7 +325,7 @@ Partial Public Class frm_1_PageSurv_PrintLat
         Me.Text = "Atributos de la Estación - " & myOutlID
 
         Dim tabListPrint As DataTable
-        tabListPrint = BD.queryDataTable("Select OUTL_ID From OUTL where outl_id=" & CInt(myOutlID))
+        tabListPrint = BD.queryDataTable("Select OUTL_ID From OUTL where outl_id=" & myOutlID)
 
         If tabListPrint.Rows.Count > 0 Then ' si hay datos,
             Dim In_outl_id As Integer = 0
