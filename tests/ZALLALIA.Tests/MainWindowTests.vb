@@ -272,19 +272,19 @@ Public Class MainWindowTests
                                Dim f = Application.OpenForms.OfType(Of frmPolygonosSave).FirstOrDefault()
                                If f Is Nothing OrElse Not f.Visible Then Return
                                t.Stop()
-                               f.txtName.Text = "mainrun3 test polygon"
+                               f.txtName.Text = "test polygon"
                                f.btnSave.PerformClick()
                            End Sub
         Try
             t.Start()
             Dim d = Dialogs.Run(Sub() Item(Of ToolStripItem)(m, "But_Save_Poly").PerformClick())
-            Assert.Contains("Polygon 'mainrun3 test polygon' saved with 3 outlets.", d.Messages) ' stores 1, 2, 3 of the seed
-            Dim id = BD.QueryView("select AREA_ID from AREAS where Area_Name='mainrun3 test polygon'").Rows(0)(0)
+            Assert.Contains("Polygon 'test polygon' saved with 3 outlets.", d.Messages) ' stores 1, 2, 3 of the seed
+            Dim id = BD.QueryView("select AREA_ID from AREAS where Area_Name='test polygon'").Rows(0)(0)
             Assert.Equal(4L, CLng(BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=" & id).Rows(0)(0)))
         Finally
             t.Dispose()
             For Each tb In {"AREAS_COORDINATES", "AREAS_OUTL", "AREAS"}
-                BD.QueryUpdate("delete from " & tb & " where Area_ID in (select * from (select AREA_ID from AREAS where Area_Name='mainrun3 test polygon') x)")
+                BD.QueryUpdate("delete from " & tb & " where Area_ID in (select * from (select AREA_ID from AREAS where Area_Name='test polygon') x)")
             Next
             Utilities.polygons.Polygons.Clear() : Utilities.polygons.Markers.Clear()
         End Try

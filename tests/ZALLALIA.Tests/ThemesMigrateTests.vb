@@ -20,11 +20,11 @@ Public Class ThemesMigrateTests
     End Sub
 
     Private Shared Sub Clear()
-        AreasData.Sql("DELETE FROM TEMPLATE_ALTER WHERE Template_ID IN (SELECT template_id FROM TEMPLATES WHERE Template_Name LIKE 'h6 tpl%')")
-        AreasData.Sql("DELETE FROM TEMPLATES WHERE Template_Name LIKE 'h6 tpl%'")
-        AreasData.Sql("DELETE FROM OUTL_LABEL WHERE english LIKE 'h6 %'")
-        AreasData.Sql("DELETE FROM OUTL_TAC WHERE TACTIC_ID IN (SELECT TACTIC_ID FROM TACTIC WHERE LEVEL2 LIKE 'h6 %')")
-        AreasData.Sql("DELETE FROM TACTIC WHERE LEVEL2 LIKE 'h6 %'")
+        AreasData.Sql("DELETE FROM TEMPLATE_ALTER WHERE Template_ID IN (SELECT template_id FROM TEMPLATES WHERE Template_Name LIKE 'test tpl%')")
+        AreasData.Sql("DELETE FROM TEMPLATES WHERE Template_Name LIKE 'test tpl%'")
+        AreasData.Sql("DELETE FROM OUTL_LABEL WHERE english LIKE 'test %'")
+        AreasData.Sql("DELETE FROM OUTL_TAC WHERE TACTIC_ID IN (SELECT TACTIC_ID FROM TACTIC WHERE LEVEL2 LIKE 'test %')")
+        AreasData.Sql("DELETE FROM TACTIC WHERE LEVEL2 LIKE 'test %'")
         AreasData.Sql("DELETE FROM VVSR_TAC WHERE OUTL_ID BETWEEN 7600 AND 7699")
         AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7600 AND 7699")
         AreasData.Sql("DELETE FROM FLUJOS_TRECHOS WHERE Traffic_ID BETWEEN 7600 AND 7699")
@@ -38,7 +38,7 @@ Public Class ThemesMigrateTests
 
     ' Template 7600 (listed, one rule row) and 7601 (a new-tactic template, not listed).
     Private Shared Sub Templates()
-        AreasData.Sql("INSERT INTO TEMPLATES (template_id, Template_Name, New_tactica, For_Tactics, Area_RO) VALUES (7600, 'h6 tpl A', 0, 1, ''), (7601, 'h6 tpl New', 1, 1, '')")
+        AreasData.Sql("INSERT INTO TEMPLATES (template_id, Template_Name, New_tactica, For_Tactics, Area_RO) VALUES (7600, 'test tpl A', 0, 1, ''), (7601, 'test tpl New', 1, 1, '')")
         AreasData.Sql("INSERT INTO TEMPLATE_ALTER (Template_ID, field, SpecificValue, Rule) VALUES (7600, 'P1_VOL', 5, 'x2')")
     End Sub
 
@@ -50,14 +50,14 @@ Public Class ThemesMigrateTests
         Dim d = Dialogs.Run(AddressOf f.Show)
         Assert.Empty(d.Messages)
         Dim names = Rows(f.dgvTemplates, "Template_Name")
-        Assert.Contains("h6 tpl A", names)
-        Assert.DoesNotContain("h6 tpl New", names)
-        f.GeneralBindingSource.Position = names.IndexOf("h6 tpl A")
+        Assert.Contains("test tpl A", names)
+        Assert.DoesNotContain("test tpl New", names)
+        f.GeneralBindingSource.Position = names.IndexOf("test tpl A")
         d = Dialogs.Run(AddressOf f.Delete, answer:=DialogResult.Yes)
         Assert.Equal({" youu want to delete it? "}, d.Messages)
         Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATES WHERE template_id = 7600")))
         Assert.Equal(0L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATE_ALTER WHERE Template_ID = 7600")))
-        Assert.DoesNotContain("h6 tpl A", Rows(f.dgvTemplates, "Template_Name"))
+        Assert.DoesNotContain("test tpl A", Rows(f.dgvTemplates, "Template_Name"))
         f.Close()
     End Sub
 
@@ -67,7 +67,7 @@ Public Class ThemesMigrateTests
         Templates()
         Dim f As New FrmTemplates
         Dialogs.Run(AddressOf f.Show)
-        f.GeneralBindingSource.Position = Rows(f.dgvTemplates, "Template_Name").IndexOf("h6 tpl A")
+        f.GeneralBindingSource.Position = Rows(f.dgvTemplates, "Template_Name").IndexOf("test tpl A")
         Dim d = Dialogs.Run(AddressOf f.Delete, answer:=DialogResult.No)
         Assert.Equal({" youu want to delete it? "}, d.Messages)
         Assert.Equal(1L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATES WHERE template_id = 7600")))
@@ -80,18 +80,18 @@ Public Class ThemesMigrateTests
         Templates()
         Dim t As New FrmTemplates
         Dialogs.Run(AddressOf t.Show)
-        t.GeneralBindingSource.Position = Rows(t.dgvTemplates, "Template_Name").IndexOf("h6 tpl A")
+        t.GeneralBindingSource.Position = Rows(t.dgvTemplates, "Template_Name").IndexOf("test tpl A")
         Dim shown = Dialogs.Run(AddressOf t.Modify, closeTypes:={"FrmEntTemplates"})
         Assert.Equal({"FrmEntTemplates"}, shown.Shown)
         Dim f As New FrmEntTemplates With {.Text = "Modify Template"} ' the call Modify makes, on a shown editor
-        f.CargarDatos(0, t.dgvGeneral, 7600, "h6 tpl A", False, True, "")
+        f.CargarDatos(0, t.dgvGeneral, 7600, "test tpl A", False, True, "")
         f.Show()
         Assert.Equal({"P1_VOL"}, Rows(f.dgvAccess, "field"))
-        f.txtDescription.Text = "h6 tpl A2"
+        f.txtDescription.Text = "test tpl A2"
         CType(f.dgvAccess.DataSource, DataTable).Rows.Add(7600, "P2_VOL", DBNull.Value, "")
         Dim d = Dialogs.Run(Sub() f.Save())
         Assert.Equal({"Data saved."}, d.Messages)
-        Assert.Equal("h6 tpl A2", CStr(AreasData.Scalar("SELECT Template_Name FROM TEMPLATES WHERE template_id = 7600")))
+        Assert.Equal("test tpl A2", CStr(AreasData.Scalar("SELECT Template_Name FROM TEMPLATES WHERE template_id = 7600")))
         Assert.Equal("P1_VOL,P2_VOL", CStr(AreasData.Scalar("SELECT GROUP_CONCAT(field ORDER BY field) FROM TEMPLATE_ALTER WHERE Template_ID = 7600")))
         f.Close()
         t.Close()
@@ -102,7 +102,7 @@ Public Class ThemesMigrateTests
     Public Sub TemplateSaveWithAnEmptyFieldKeepsItsRules()
         Templates()
         Dim f As New FrmEntTemplates With {.Text = "Modify Template"}
-        f.CargarDatos(0, New DataGridView, 7600, "h6 tpl A", False, True, "")
+        f.CargarDatos(0, New DataGridView, 7600, "test tpl A", False, True, "")
         f.Show()
         Dim t = CType(f.dgvAccess.DataSource, DataTable), r = t.NewRow()
         r("field") = ""
@@ -120,10 +120,10 @@ Public Class ThemesMigrateTests
         Dim f As New FrmEntTemplates With {.Text = "Copy Template"}
         f.CargarDatos(0, New DataGridView, 7600, "", False, True, "")
         f.Show()
-        f.txtDescription.Text = "h6 tpl Copy"
+        f.txtDescription.Text = "test tpl Copy"
         Dim d = Dialogs.Run(Sub() f.Save())
         Assert.Equal({"Data saved."}, d.Messages)
-        Dim id = CInt(AreasData.Scalar("SELECT template_id FROM TEMPLATES WHERE Template_Name = 'h6 tpl Copy'"))
+        Dim id = CInt(AreasData.Scalar("SELECT template_id FROM TEMPLATES WHERE Template_Name = 'test tpl Copy'"))
         Assert.NotEqual(7600, id)
         Assert.Equal("P1_VOL", CStr(AreasData.Scalar("SELECT field FROM TEMPLATE_ALTER WHERE Template_ID = " & id)))
         Assert.Equal(1L, CLng(AreasData.Scalar("SELECT COUNT(*) FROM TEMPLATE_ALTER WHERE Template_ID = 7600")))
@@ -151,18 +151,18 @@ Public Class ThemesMigrateTests
     ' grid, enabled, shows them); Modify changes one value in the grid.
     <Fact>
     Public Sub TemplateGetsTwoChosenFieldsAndModifyChangesOne()
-        AreasData.Sql("INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english) VALUES ('OUTL.P2_VOL', 'OUTL.P2_VOL', 'h6 Diesel volume')")
+        AreasData.Sql("INSERT INTO OUTL_LABEL (NameID, VAR_NAME, english) VALUES ('OUTL.P2_VOL', 'OUTL.P2_VOL', 'test Diesel volume')")
         Dim t As New FrmTemplates
         Dialogs.Run(AddressOf t.Show)
         Dim seen = InEditor(t.butNuevo, Sub(f)
-                                            f.txtDescription.Text = "h6 tpl Two"
+                                            f.txtDescription.Text = "test tpl Two"
                                             f.ComboBox1.SelectedValue = "OUTL.P1_VOL"
                                             f.ComboBox1.SelectedValue = "OUTL.P2_VOL"
                                         End Sub)
         Assert.Equal("enabled True Data saved.", seen)
-        Dim id = CInt(AreasData.Scalar("SELECT template_id FROM TEMPLATES WHERE Template_Name = 'h6 tpl Two'"))
+        Dim id = CInt(AreasData.Scalar("SELECT template_id FROM TEMPLATES WHERE Template_Name = 'test tpl Two'"))
         Assert.Equal("P1_VOL,P2_VOL", CStr(AreasData.Scalar("SELECT GROUP_CONCAT(field ORDER BY field) FROM TEMPLATE_ALTER WHERE Template_ID = " & id)))
-        t.GeneralBindingSource.Position = Rows(t.dgvTemplates, "Template_Name").IndexOf("h6 tpl Two")
+        t.GeneralBindingSource.Position = Rows(t.dgvTemplates, "Template_Name").IndexOf("test tpl Two")
         seen = InEditor(t.butModificar, Sub(f)
                                             Dim g = f.dgvAccess
                                             g.CurrentCell = g.Rows(Rows(g, "field").IndexOf("P2_VOL")).Cells(2)
@@ -173,11 +173,11 @@ Public Class ThemesMigrateTests
         t.Close()
     End Sub
 
-    ' Source tactic 7600 in folder Tests/"h6 source" with two outlets, in the database SETTINGS.MIGRATE_TACTIC_FROM names.
+    ' Source tactic 7600 in folder Tests/"test source" with two outlets, in the database SETTINGS.MIGRATE_TACTIC_FROM names.
     Private Shared Sub SourceTactic()
-        AreasData.Sql("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, LEVEL1, LEVEL2, RAN, UserID, RUN_ERROR) VALUES (7600, 'h6 tactic', NOW(), 'Tests', 'h6 source', 0, 1, '')")
+        AreasData.Sql("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, TACTIC_DATE, LEVEL1, LEVEL2, RAN, UserID, RUN_ERROR) VALUES (7600, 'test tactic', NOW(), 'Tests', 'test source', 0, 1, '')")
         AreasData.Sql("INSERT INTO OUTL_TAC (OUTL_ID, TACTIC_ID, OUTL_NAME, P1_BR_NAME, TAC_TYPE, TACTIC_DESC, QC_ERRORS, LATY_NUM, LONX_NUM) VALUES " &
-                      "(7600, 7600, 'h6 one', 'TERPEL', 2, 'h6 tactic', 0, 4.6, -74.1), (7601, 7600, 'h6 two', 'MOBIL', 1, 'h6 tactic', 0, 4.7, -74.1)")
+                      "(7600, 7600, 'test one', 'TERPEL', 2, 'test tactic', 0, 4.6, -74.1), (7601, 7600, 'test two', 'MOBIL', 1, 'test tactic', 0, 4.7, -74.1)")
         For Each k In {"DORVANEXLogo", "FOLDER", "FOLDER_OPEN", "SUBFOLDER", "SUBFOLDER_OPEN", "UNRAN_TATIC"}
             If Not Utilities.photoList.Images.ContainsKey(k) Then Utilities.photoList.Images.Add(k, New Drawing.Bitmap(16, 16)) ' the main window's logos
         Next
@@ -194,17 +194,17 @@ Public Class ThemesMigrateTests
         Assert.Equal("demo_market", f.MultiColumnTreeView1.Nodes(0).Text)
         ' Expanding the empty root fills the tree (folder > subfolder > tactic > outlets); tick the tactic, press Migrate.
         Dim tac = f.MultiColumnTreeView1.Nodes(0).Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).First(Function(n) n.Text = "Tests") _
-            .Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).First(Function(n) n.Text = "h6 source").Nodes(0)
-        Assert.Equal({"h6 tactic", "7600", "7600,7601"}, {tac.Text, CStr(tac.Tag), String.Join(",", tac.Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).Select(Function(n) n.Text))})
+            .Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).First(Function(n) n.Text = "test source").Nodes(0)
+        Assert.Equal({"test tactic", "7600", "7600,7601"}, {tac.Text, CStr(tac.Tag), String.Join(",", tac.Nodes.Cast(Of Syncfusion.Windows.Forms.Tools.MultiColumnTreeView.TreeNodeAdv).Select(Function(n) n.Text))})
         tac.Checked = True
-        f.cboFolder.Text = "Tests" : f.cboSubfolder.Text = "h6 migrated"
+        f.cboFolder.Text = "Tests" : f.cboSubfolder.Text = "test migrated"
         d = Dialogs.Run(AddressOf f.Button5.PerformClick)
         Assert.Equal({"Tactics have been moved..."}, d.Messages)
         Assert.Equal(1, f.countSelectedTactics)
-        Dim r = BD.queryDataTable("SELECT TACTIC_ID, TACTIC_DESC FROM TACTIC WHERE LEVEL2 = 'h6 migrated'")
+        Dim r = BD.queryDataTable("SELECT TACTIC_ID, TACTIC_DESC FROM TACTIC WHERE LEVEL2 = 'test migrated'")
         Assert.Equal(1, r.Rows.Count)
         Assert.Equal(maxId + 1, CInt(r.Rows(0)(0)))
-        Assert.Equal("h6 tactic", CStr(r.Rows(0)(1)))
+        Assert.Equal("test tactic", CStr(r.Rows(0)(1)))
         Assert.Equal("7600:2,7601:1", CStr(AreasData.Scalar("SELECT GROUP_CONCAT(CONCAT(OUTL_ID, ':', TAC_TYPE) ORDER BY OUTL_ID) FROM OUTL_TAC WHERE TACTIC_ID = " & (maxId + 1))))
         f.Close()
     End Sub
@@ -268,8 +268,8 @@ Public Class ThemesMigrateTests
     Private Shared Sub Outlets7700()
         AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
         AreasData.Sql("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME, Type_Of_Operation, P1_VOL) VALUES " &
-                      "(7700, 'h7 a', 0.51, 0.5, 'TERPEL', 1, 100), (7701, 'h7 b', 0.52, 0.5, 'MOBIL', 1, 200), (7702, 'h7 c', 0.53, 0.5, 'ESSO', 1, 300), " &
-                      "(7703, 'h7 d', 0.54, 0.5, 'TEXACO', 1, 400), (7704, 'h7 e', 0.55, 0.5, 'BIOMAX', 1, 500)")
+                      "(7700, 'sample a', 0.51, 0.5, 'TERPEL', 1, 100), (7701, 'sample b', 0.52, 0.5, 'MOBIL', 1, 200), (7702, 'sample c', 0.53, 0.5, 'ESSO', 1, 300), " &
+                      "(7703, 'sample d', 0.54, 0.5, 'TEXACO', 1, 400), (7704, 'sample e', 0.55, 0.5, 'BIOMAX', 1, 500)")
     End Sub
 
     ' frm_OUTL_THEME (nothing opens it): ini_(variable, FROM/WHERE, name) + Show gives 5 ranges from the variable's distinct
@@ -303,8 +303,8 @@ Public Class ThemesMigrateTests
     ' Create_Marker_Theme (TSB_Choose_Label, a theme variable chosen) with a tactic active: each outlet of the tactic gets its band marker.
     <Fact>
     Public Sub ThemeOfTheActiveTacticDrawsItsOutlets()
-        AreasData.Sql("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME, Type_Of_Operation, P1_VOL) VALUES (7610, 'h6 a', 0.51, 0.5, 'TERPEL', 1, 100), (7611, 'h6 b', 0.52, 0.5, 'MOBIL', 1, 200)")
-        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, OUTL_NAME, LATY_NUM, LONX_NUM, CALC_AFT_CIERRE) VALUES (7610, 7610, 1, 'h6 a', 0.51, 0.5, 150), (7611, 7610, 1, 'h6 b', 0.52, 0.5, 250)")
+        AreasData.Sql("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_BR_NAME, Type_Of_Operation, P1_VOL) VALUES (7610, 'test a', 0.51, 0.5, 'TERPEL', 1, 100), (7611, 'test b', 0.52, 0.5, 'MOBIL', 1, 200)")
+        AreasData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, OUTL_NAME, LATY_NUM, LONX_NUM, CALC_AFT_CIERRE) VALUES (7610, 7610, 1, 'test a', 0.51, 0.5, 150), (7611, 7610, 1, 'test b', 0.52, 0.5, 250)")
         Dim kept = {Utilities.Active_TACTIC_ID, Utilities.New_Tactic_id, Utilities.Active_Product, Utilities._AppID}
         Try
             Utilities.Active_TACTIC_ID = 7610 : Utilities.New_Tactic_id = 7610 : Utilities.Active_Product = 1 : Utilities._AppID = 2
@@ -386,16 +386,16 @@ Public Class ThemesMigrateTests
         Try
             Dim f As New frmNewCombobox
             Dialogs.Run(AddressOf f.Show)
-            Assert.Contains("7702/ h7 c", f.ComboBoxOri.Items.Cast(Of String))
-            Assert.True(f.ComboBoxOri.AutoCompleteCustomSource.Contains("h7 c"))
+            Assert.Contains("7702/ sample c", f.ComboBoxOri.Items.Cast(Of String))
+            Assert.True(f.ComboBoxOri.AutoCompleteCustomSource.Contains("sample c"))
             f.ComboBox1.SelectedValue = 7702
             f.ComboBox3.SelectedItem = "Nombre"
             Assert.Equal(7702, CInt(f.ComboBox1.SelectedValue))
-            Dim names = CType(f.ComboBox1.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("Nombre"))).Where(Function(n) n.StartsWith("h7 ")).ToList()
-            Assert.Equal({"h7 a", "h7 b", "h7 c", "h7 d", "h7 e"}, names)
-            f.ComboBoxOri.Text = "7702/ h7 c"
+            Dim names = CType(f.ComboBox1.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) CStr(r("Nombre"))).Where(Function(n) n.StartsWith("sample ")).ToList()
+            Assert.Equal({"sample a", "sample b", "sample c", "sample d", "sample e"}, names)
+            f.ComboBoxOri.Text = "7702/ sample c"
             Dim d = Dialogs.Run(AddressOf f.Button1.PerformClick)
-            Assert.Equal({"7702/ h7 c"}, d.Messages)
+            Assert.Equal({"7702/ sample c"}, d.Messages)
             f.Close()
         Finally
             AreasData.Sql("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 7700 AND 7799")
