@@ -1,4 +1,4 @@
-' Written from the form's code and its sibling designers (frmJP_Survey, frmGasLatNew2planner): every control the
+' Laid out like its sibling designers (frmJP_Survey, frmGasLatNew2planner): every control the
 ' form declares, on the parents its code walks, with the Tags, lookups and captions of the JP store attributes.
 Partial Class frmOnePAGER_JP
     <System.Diagnostics.DebuggerStepThrough()>
