@@ -1,4 +1,5 @@
-' Stand-in for Microsoft.Web.WebView2 (not served here): a plain control without a browser engine.
+' Stand-in for Microsoft.Web.WebView2 (the served package's control needs the WebView2 runtime, whose
+' WebView2Loader.dll Mono here lacks): a plain control without a browser engine.
 ' Initialization completes at once; navigation loads no page and reports NavigationCompleted with
 ' IsSuccess False; scripts do not run and return "null".
 Imports System.ComponentModel
