@@ -149,7 +149,7 @@ Partial Public Module Utilities
                 Dim TsWhiteBorder As Boolean = False
                 Dim Vol As Integer = NZ(row("P" & Active_Product & "_VOL"), 0)
                 Dim Field_Name As String = ""
-                If Model = "" And (_AppID = 1 Or _AppID = 4) Then
+                If Model = "" And (_AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey) Then
                     Field_Name = ""
 
                     Select Case NZ(row(Field_Name), 0)
@@ -203,7 +203,7 @@ Partial Public Module Utilities
 
             If bolFound = False Then
                 Dim bt As Bitmap
-                If _AppID = 1 Then
+                If _AppID = Utilities.AppID.Analyzer Then
                     ' This path is relative to the working directory, not Logos_Dir.
                     bt = Image.FromFile("Analyzer.bmp")
                 Else

@@ -72,7 +72,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
             ' App ID 2 opens the analyzer whatever version_RO_FORM is set to.
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
 
                 frmOpenForm = New frmJP_Analyzer
                 frmOpenForm.iniID(outlet_ID, DORVANEXMap)

@@ -181,7 +181,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Dim tbBrands As DataTable
                 ' Edition 2 also lists brands taken from OUTL_TAC, so logos for those brands are
                 ' loaded as well.
-                If _AppID = 2 Then
+                If _AppID = Utilities.AppID.Planner Then
                     tbBrands = BD.queryDataTable("Select distinct BR_NAME from (Select distinct P1_BR_NAME As BR_NAME From OUTL union Select distinct P2_BR_NAME As BR_NAME From OUTL union Select distinct P3_BR_NAME As BR_NAME From OUTL union Select distinct P4_BR_NAME As BR_NAME From OUTL union Select DISTINCT P1_BR_NAME As BR_NAME From OUTL_TAC union Select DISTINCT P3_BR_NAME As BR_NAME From OUTL_TAC) As tab1")
                 Else
                     tbBrands = BD.queryDataTable("Select distinct BR_NAME from (Select distinct P1_BR_NAME As BR_NAME From OUTL union Select distinct P2_BR_NAME As BR_NAME From OUTL union Select distinct P3_BR_NAME As BR_NAME From OUTL union Select distinct P4_BR_NAME As BR_NAME From OUTL) As tab1")
@@ -316,7 +316,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             ' Editions 1, 2 and 4 each set the title, the icon, the splash screen and the visible
             ' tools.
             Select Case _AppID
-                Case 1
+                Case Utilities.AppID.Analyzer
                     ' For this model and user, the settings are forced to Japanese and saved for
                     ' the next start. tbTranslation and tbHelp have already been loaded with the
                     ' earlier Language.
@@ -338,7 +338,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     frmSplash.Show()
                     tsbExport.Visible = False
                     OutReviewToolStripMenuItem.Visible = False
-                Case 2
+                Case Utilities.AppID.Planner
                     ckbxMoveDemographic.Visible = False
                     tchNewDemographics.Visible = False
                     CkBxNewTraffic.Visible = False
@@ -356,7 +356,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     Catch ex As Exception
                     End Try
                     tsbExport.Visible = False
-                Case 4
+                Case Utilities.AppID.Survey
                     ' Here Language is updated too, so the LK query further down uses Japanese.
                     ' The translation tables loaded above do not change.
                     If Model = "JPCST" And ApplicationEmpresaUser.ToUpper() = "TALDEFEN" Then
@@ -411,7 +411,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ' Edition 1 combines rows for DORVANEX_PRODUCT 0 and 1; the other editions combine
                 ' 0 and 2.
                 errorTable = BD.queryDataTable("select formula,focusField,English as ErrorMessage from DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP where(producto = 0) or Producto in (select REF_PROD from PRODS where Modeled=1)")
-            ElseIf _AppID = 1 Then
+            ElseIf _AppID = Utilities.AppID.Analyzer Then
                 errorTable = BD.queryDataTable("Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=0  Union  Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=1")
             Else
                 errorTable = BD.queryDataTable("Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=0  Union  Select * From DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA Where ((Producto = 0) Or Producto In (Select REF_PROD From PRODS Where Modeled = 1)) And DORVANEX_PRODUCT=2")
@@ -459,7 +459,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 txbDORVANEX.Visible = True
                 TS_CHECK_Production.Visible = True
                 TS_btn_Traf_Them_Create.Visible = True
-                If _AppID = 4 Then
+                If _AppID = Utilities.AppID.Survey Then
                     ' The Items lookup by name returns Nothing when there is no such item, which
                     ' is why each one is checked first.
                     If CMS_LOGO_Action.Items("DemandRptToolStripMenuItem") IsNot Nothing Then CMS_LOGO_Action.Items("DemandRptToolStripMenuItem").Visible = False
@@ -496,7 +496,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 Else
                     ' Two named machines are excluded. If the DRIVE_LETTER column does not exist,
                     ' CacheLocation is not set in this branch.
-                    If Model = "JPCST" And (_AppID = 4 Or _AppID = 1) And My.Computer.Name <> "SPC-6002" And My.Computer.Name <> "HPBCG-PC" Then
+                    If Model = "JPCST" And (_AppID = Utilities.AppID.Survey Or _AppID = Utilities.AppID.Analyzer) And My.Computer.Name <> "SPC-6002" And My.Computer.Name <> "HPBCG-PC" Then
                         If Field_Exits_in_Table("SETTINGS", "DRIVE_LETTER") Then
                             Dim tbDrive As DataTable = BD.queryDataTable("Select SETTINGS.LOCAL_PHOTOS_DIR, SETTINGS.MAP_DIR, SETTINGS.DRIVE_LETTER From SETTINGS")
                             ' A non-empty LOCAL_PHOTOS_DIR replaces the folder read from SETTINGS,
@@ -572,7 +572,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             End With
             DORVANEXMap.DisableAltForSelection = False
 
-            If _AppID = 4 Then
+            If _AppID = Utilities.AppID.Survey Then
                 With cboLogoAction
                     .Items.Add("RO Data")
                     .Items.Add("Photo")
@@ -585,12 +585,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     .Items.Add("RO Data")
                     .Items.Add("Photo")
                     .Items.Add("Trade Area")
-                    If _AppID = 2 Then
+                    If _AppID = Utilities.AppID.Planner Then
                         .Items.Add("Outlet Review")
                         .Items.Add("Vol Chart")
                         .Items.Add("Radar")
                         .Items.Add("NEW QUAD")
-                    ElseIf _AppID = 1 Or _AppID = 4 Then
+                    ElseIf _AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey Then
                         .Items.Add("Delete")
                         If ApplicationEmpresaUser = "DORVANEX" Then .Items.Add("KML")
                     End If
@@ -609,7 +609,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             ' any tile is requested.
             GMapProvider.UserAgent = "DORVANEXPlanner"
             With cboMapType
-                If _AppID = 4 Then
+                If _AppID = Utilities.AppID.Survey Then
                     .Items.Add(GMapProviders.OpenStreetMap)
                     .Items.Add(GMapProviders.BingHybridMap)
                     If Country_name.ToUpper() <> "JAPAN" Then
@@ -639,7 +639,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 If Model = "JPCST" And ApplicationEmpresaUser.ToUpper() = "TALDEFEN" Then
                     .SelectedIndex = 1
                     DORVANEXMap.Position = New PointLatLng(43.04886, 141.3521)
-                ElseIf _AppID = 4 Then
+                ElseIf _AppID = Utilities.AppID.Survey Then
                     .SelectedIndex = 0
                     DORVANEXMap.Position = New PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
                 Else

@@ -21,7 +21,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 OBJ.Show()
             ElseIf cboLogoAction.Text = "RO Data" Then
                 If Model = "JPCST" Then
-                    If _AppID = 1 Then
+                    If _AppID = Utilities.AppID.Analyzer Then
                         'Editor
 
                         If version_RO_FORM = 1 Then
@@ -36,7 +36,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             OBJ.Show(Me)
                         End If
 
-                    ElseIf _AppID = 2 Then
+                    ElseIf _AppID = Utilities.AppID.Planner Then
                         'Viewer
                         Dim OBJ As New frmRO_JP_Planner
 
@@ -46,7 +46,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                         OBJ.INI(DORVANEXMap, Me)
                         OBJ.iniID(Outlet_Clicked)
                         OBJ.Show()
-                    ElseIf _AppID = 4 Then
+                    ElseIf _AppID = Utilities.AppID.Survey Then
                         Dim OBJ As New frmJP_Survey
                         OBJ.iniID(Outlet_Clicked, DORVANEXMap)
                         OBJ.Show(Me)
@@ -54,7 +54,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ElseIf Model = "CLSUPER" Then
 
                 ElseIf Model = "LAGAS" Then
-                    If _AppID = 1 Then
+                    If _AppID = Utilities.AppID.Analyzer Then
                         'Editor
                         If Version1 >= 11 Then
 
@@ -67,7 +67,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             frmOpenForm.Show(Me)
                         End If
 
-                    ElseIf _AppID = 2 Then
+                    ElseIf _AppID = Utilities.AppID.Planner Then
                         If Version1 >= 11 Then
                             frmOpenForm = New frmGasLatNew2planner
                             ' When a tactic is active, it is passed to the planner before iniID
@@ -91,7 +91,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     End If
                 End If
 
-            ElseIf cboLogoAction.Text = "Review" And _AppID = 2 Then
+            ElseIf cboLogoAction.Text = "Review" And _AppID = Utilities.AppID.Planner Then
                 If Model = "LAGAS" Or Model = "NAGAS" Then
                     Dim OBJ_LAGAS As New OUTLET_REVIEW
                     OBJ_LAGAS.setselectedEDS_ID(OUTLID)
@@ -105,7 +105,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 End If
 
             ElseIf cboLogoAction.Text = "Trade Area" Then
-                If _AppID = 1 Then
+                If _AppID = Utilities.AppID.Analyzer Then
                     'Editor
                     Dim OUTLS As DataTable = BD.QueryView("Select laty_num, lonx_num, OUTL_NAME From OUTL Where OUTL_ID=" & Outlet_Clicked)
                     ' If the outlet has no row, Rows(0) throws, and the message box in the Catch
@@ -204,7 +204,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     gmp.Name = Outlet_Clicked
                     Circle_Overlay.Polygons.Add(gmp)
                     ' The trade-area report opens only when the setting is on and the app id is 2.
-                    If My.Settings.TA_REVIEW_RPT And _AppID = 2 Then
+                    If My.Settings.TA_REVIEW_RPT And _AppID = Utilities.AppID.Planner Then
                         Dim CLL As New FRM_Trade_AREA_VV
 
                         CLL.IniID(Outlet_Clicked)

@@ -48,7 +48,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             lng = DORVANEXMap.FromLocalToLatLng(e.X, e.Y).Lng
 
             If isCreateNewDemographic Then
-                If _AppID = 1 Then
+                If _AppID = Utilities.AppID.Analyzer Then
                     Dim newDemo_ID As String = BD.QueryView("Select COALESCE(MAX(DMD_ID),0)+1 From D").Rows(0).Item(0)
 
 
@@ -151,7 +151,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     Exit Sub
                 End If
 
-                If _AppID = 2 Then 'DORVANEX Planner
+                If _AppID = Utilities.AppID.Planner Then 'DORVANEX Planner
                     Outlet_Clicked = 0  ' This must be <> 0 in order to update, with 0 to insert
                     Utilities.NB_Cancel_Early = False
                     Utilities.New_EDS = True
@@ -209,7 +209,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     ElseIf Model = "CLSUPER" Then
                         Dim iRet2 As MsgBoxResult = MsgBox("Not yet")
                     End If
-                ElseIf _AppID = 1 Or _AppID = 4 Then
+                ElseIf _AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey Then
 
 
                     Dim NEW_BR_NAME As String = ""

@@ -82,7 +82,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                     Case "RO Data"
                         ' The form depends on _AppID and Model; HOCST and CLSUPER open nothing.
-                        If _AppID = 2 Then
+                        If _AppID = Utilities.AppID.Planner Then
                             If Model = "HOCST" Then
                             ElseIf Model = "CLSUPER" Then
                             ElseIf Model = "JPCST" Then
@@ -113,7 +113,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                 frmOpenForm.Show(Me)
                             Else
                             End If
-                        ElseIf _AppID = 1 Then
+                        ElseIf _AppID = Utilities.AppID.Analyzer Then
                             If Model = "LAGAS" Then
                                 If Version1 >= 11 Then
                                     frmOpenForm = New frmGasLatNew2analyzer()
@@ -163,7 +163,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                                 frmOpenForm.Show(Me)
                             End If
 
-                        ElseIf _AppID = 4 Then
+                        ElseIf _AppID = Utilities.AppID.Survey Then
                             If Model = "JPCST" Then
                                 If version_RO_FORM = 1 Then
                                     Dim FrmJPONE1 As New frmOnePAGER_JP
@@ -358,7 +358,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             Where = Microsoft.VisualBasic.Left(Where, Len(Where) - 1) & ")"
 
                             'Define el objeto FRM al iniciar el mismo
-                            If My.Settings.TA_REVIEW_RPT And _AppID = 2 Then
+                            If My.Settings.TA_REVIEW_RPT And _AppID = Utilities.AppID.Planner Then
                                 Dim FRM As New FRM_Trade_AREA_VV
                                 FRM.IniID(Outlet_Clicked)
                                 FRM.TA_LIST(Where)
@@ -758,7 +758,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
             ElseIf Marker_Type(0).ToString().ToUpper() = "KML" Then
                 If cboLogoAction.Text = "KML" Then
                     ' KML import into OUTL runs only for _AppID 1 with the DORVANEX user.
-                    If _AppID = 1 And ApplicationEmpresaUser = "DORVANEX" Then
+                    If _AppID = Utilities.AppID.Analyzer And ApplicationEmpresaUser = "DORVANEX" Then
 
                         ' Next id is MAX(OUTL_ID) + 1, e.g. 340 gives 341. ID and OUTL_ID get the
                         ' same value.

@@ -9,7 +9,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
     Private Sub DataToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DataToolStripMenuItem.Click
         If Utilities.Model = "LAGAS" Then
-            If Utilities._AppID = 1 Then
+            If Utilities._AppID = Utilities.AppID.Analyzer Then
                 If Utilities.Version1 >= 11 Then
 
                     ' CLng throws unless Outlet_Clicked is numeric, and Rows(0) throws when no
@@ -73,7 +73,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     End If
                 End If
             Else
-                If _AppID = 2 Then
+                If _AppID = Utilities.AppID.Planner Then
                     If Version1 >= 11 Then
                         Dim myCST As Boolean = False
 
@@ -144,7 +144,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
         ElseIf Model = "JPCST" Then
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
 
                 frmOpenForm = New frmRO_JP_Planner
 

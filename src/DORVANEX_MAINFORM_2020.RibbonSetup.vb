@@ -90,7 +90,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ' The Planner tab reaches the header only when Utilities._AppID is 2. Its
                 ' Analysis, Simulations and Quadrant strips are still built and bound further
                 ' down, so the Planner fields are set in either case.
-                If Utilities._AppID = 2 Then
+                If Utilities._AppID = Utilities.AppID.Planner Then
                     .AddMainItem(Planner)
                 End If
 

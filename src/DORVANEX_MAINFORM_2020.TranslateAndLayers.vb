@@ -249,7 +249,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         End If
 
         ' Only _AppID 1 shows the traffic editing tools, and only while the layer is shown.
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             Me.tsbCrearSequence.Visible = Me.CkBx_Traffic_Show.Checked
             Me.ckbxMoveTraffic.Visible = Me.CkBx_Traffic_Show.Checked
             Me.CkBxNewTraffic.Visible = Me.CkBx_Traffic_Show.Checked
@@ -335,10 +335,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
         End If
 
         'Use the Dorvanex main and trealplan together
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             Me.ckbxMoveDemographic.Visible = Me.ckbx_Demographics_TurnOn.Checked
             Me.tchNewDemographics.Visible = Me.ckbx_Demographics_TurnOn.Checked
-        ElseIf _AppID = 2 Then
+        ElseIf _AppID = Utilities.AppID.Planner Then
             Me.ckbxMoveDemographic.Visible = False
             If Active_TACTIC_ID > 0 Then
                 Me.tchNewDemographics.Visible = True

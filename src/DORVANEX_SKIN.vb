@@ -20,11 +20,11 @@ Module DORVANEX_SKIN
             .CaptionButtonHoverColor = Color.White
             ' _AppID picks the logo: 2 and 1 have their own files, and any other value uses the
             ' default logo.
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
                 ' Logos_Dir is joined without a separator, so it must end with one. A missing file
                 ' throws here.
                 logoImg = TryCast(Bitmap.FromFile(Logos_Dir & "Planner.jpg"), Bitmap)
-            ElseIf _AppID = 1 Then
+            ElseIf _AppID = Utilities.AppID.Analyzer Then
                 logoImg = TryCast(Bitmap.FromFile(Logos_Dir & "Analyzer.jpg"), Bitmap)
             Else
                 logoImg = TryCast(Bitmap.FromFile(Logos_Dir & "DORVANEXLogo.jpg"), Bitmap)

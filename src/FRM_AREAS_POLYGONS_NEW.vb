@@ -128,7 +128,7 @@ Public Class FRM_AREAS_POLYGONS_NEW
         Else
             BD.ConsultWithOutAlerts("ALTER TABLE AREAS ADD `N_OUTLETS` INT NULL DEFAULT 0 AFTER Transparencia")
         End If
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             ReportesToolStripMenuItem.Visible = True
             NetworkClassificationToolStripMenuItem.Visible = True
         Else

@@ -14,7 +14,7 @@ Partial Public Class FrmDORVANEXMain
         If My.Settings.DisplayTxtDemog = True Then Utilities.DisplayDemogText = True
         ' For application 1, the move and new-demographic tools are shown only while demographics
         ' are checked.
-        If Utilities._AppID = 1 Then
+        If Utilities._AppID = Utilities.AppID.Analyzer Then
             Me.ckbxMoveDemographic.Visible = Me.ckbxDemographics.Checked
             Me.tchNewDemographics.Visible = Me.ckbxDemographics.Checked
         End If

@@ -45,7 +45,7 @@ Partial Public Class FrmDORVANEXMain
             End If
         ElseIf Model = "JPCST" Then
             ' App id 2 always gets the analyzer, whatever the form version.
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
                 frmOpenForm = New frmJP_Analyzer
                 frmOpenForm.iniID(_outlID, DORVANEXMap)
                 frmOpenForm.Show(Me)

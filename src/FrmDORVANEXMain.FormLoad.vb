@@ -51,7 +51,7 @@ Partial Public Class FrmDORVANEXMain
 
         Try
             Dim sub_dorvanex As DataTable
-            If _AppID = 2 Then '_AppID = 2 - Planner
+            If _AppID = Utilities.AppID.Planner Then '_AppID = Utilities.AppID.Planner - Planner
                 ' The Planner also takes brand names from OUTL_TAC (P1 and P3 only), so tactic
                 ' outlets get their logos. UNION already removes duplicates across the
                 ' columns.
@@ -204,7 +204,7 @@ Partial Public Class FrmDORVANEXMain
             'ANALYZER MODE
             Select Case _AppID
                 'AnalyzerDORVANEX
-                Case 1
+                Case Utilities.AppID.Analyzer
                     'JUST CVS_PROD_USER
                     If Model = "JPCST" And ApplicationEmpresaUser.ToUpper = "TALDEFEN" Then
                         ToolStripEx3.Visible = True
@@ -229,7 +229,7 @@ Partial Public Class FrmDORVANEXMain
                     OutReviewToolStripMenuItem.Visible = False
 
                     'Planner
-                Case 2
+                Case Utilities.AppID.Planner
                     ckbxMoveDemographic.Visible = False
                     tchNewDemographics.Visible = True
                     CkBxNewTraffic.Visible = False
@@ -256,9 +256,9 @@ Partial Public Class FrmDORVANEXMain
                     tsbExport.Visible = False
 
                     'System Admin
-                Case 3
+                Case Utilities.AppID.Optimizer
 
-                Case 4
+                Case Utilities.AppID.Survey
                     'JAPAN MODEL VISIBILITY
                     'JUST CVS_PROD USER
                     If Model = "JPCST" And ApplicationEmpresaUser.ToUpper = "TALDEFEN" Then
@@ -336,7 +336,7 @@ Partial Public Class FrmDORVANEXMain
                 errorTable = BD.queryDataTable("select formula,focusField,English as ErrorMessage from DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP where(producto = 0) or Producto in (select REF_PROD from PRODS where Modeled=1)")
             Else
                 'If DORVANEX product in errorTable = 0 only show on analyzer, otherwise (show in planner), then show planner and analyzer both
-                If _AppID = 1 Then
+                If _AppID = Utilities.AppID.Analyzer Then
                     ' The Analyzer loads rules flagged 0 or 1 and the other editions load 0 or
                     ' 2. Either way, only rules for product 0 or a modeled product are
                     ' included, and UNION removes duplicate rows.
@@ -435,7 +435,7 @@ Partial Public Class FrmDORVANEXMain
                 Else
                     ' For this branch, if SETTINGS has no DRIVE_LETTER column, no cache
                     ' location is set at all.
-                    If Model = "JPCST" And (_AppID = 4 Or _AppID = 1) And My.Computer.Name <> "SPC-6002" And My.Computer.Name <> "HPBCG-PC" Then
+                    If Model = "JPCST" And (_AppID = Utilities.AppID.Survey Or _AppID = Utilities.AppID.Analyzer) And My.Computer.Name <> "SPC-6002" And My.Computer.Name <> "HPBCG-PC" Then
 
                         If Field_Exits_in_Table("SETTINGS", "DRIVE_LETTER") = True Then
                             Dim settings_paths As DataTable = BD.queryDataTable("Select SETTINGS.LOCAL_PHOTOS_DIR, SETTINGS.MAP_DIR, SETTINGS.DRIVE_LETTER From SETTINGS")
@@ -524,7 +524,7 @@ Partial Public Class FrmDORVANEXMain
                 .Add(objectsPoi)
             End With
 
-            If _AppID = 4 Then
+            If _AppID = Utilities.AppID.Survey Then
                 'supervisor application: just the RO data and the photo
                 With cboLogoAction
                     .Items.Add("RO Data")
@@ -536,13 +536,13 @@ Partial Public Class FrmDORVANEXMain
                     .Items.Add("RO Data")
                     .Items.Add("Photo")
                     .Items.Add("Trade Area")
-                    If _AppID = 2 Then
+                    If _AppID = Utilities.AppID.Planner Then
                         .Items.Add("Outlet Review")
                         .Items.Add("Vol Chart")
                         .Items.Add("QUAD")
                         .Items.Add("Radar")
                         .Items.Add("NEW QUAD")
-                    ElseIf _AppID = 1 Or _AppID = 4 Then
+                    ElseIf _AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey Then
                         .Items.Add("Delete")
                         If ApplicationEmpresaUser = "DORVANEX" Then .Items.Add("KML")
                     End If
@@ -552,7 +552,7 @@ Partial Public Class FrmDORVANEXMain
                     End If
 
                     'add street view as a default action
-                    If _AppID <> 4 Then .Items.Add("Street View") 'for all but not for supervisors
+                    If _AppID <> Utilities.AppID.Survey Then .Items.Add("Street View") 'for all but not for supervisors
 
 
                     .SelectedIndex = 0
@@ -565,7 +565,7 @@ Partial Public Class FrmDORVANEXMain
             Action_String = "RO Data"
 
             With cboMapType
-                If _AppID = 4 Then
+                If _AppID = Utilities.AppID.Survey Then
                     'supervisor application just works with two modes
                     .Items.Add(GMapProviders.OpenStreetMap)
                     .Items.Add(GMapProviders.BingHybridMap)

@@ -31,7 +31,7 @@ Partial Public Class FrmDORVANEXMain
                     ' JPCST opens a different form for each _AppID; in app 1 the form also depends
                     ' on version_RO_FORM.
                     If Model = "JPCST" Then 'Change the test code to select the New RETAIL OUTLET FORM JPCST added on Nov 2022
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             If version_RO_FORM = 1 Then
                             ElseIf version_RO_FORM = 0 Then
 
@@ -47,14 +47,14 @@ Partial Public Class FrmDORVANEXMain
 
                             End If
 
-                        ElseIf _AppID = 2 Then
+                        ElseIf _AppID = Utilities.AppID.Planner Then
                             Dim Frm_Planner As New frmRO_JP_Planner
                             If Active_TACTIC_ID > 0 Then
                                 Frm_Planner.set_is_a_Tactic(Active_TACTIC_ID)
                             End If
                             Frm_Planner.iniID(Outlet_Clicked)
                             Frm_Planner.Show()
-                        ElseIf _AppID = 4 Then
+                        ElseIf _AppID = Utilities.AppID.Survey Then
                             Dim frmJP_Data_entry As New frmJP_Survey
                             frmJP_Data_entry.iniID(Outlet_Clicked, DORVANEXMap)
                             frmJP_Data_entry.Show(Me)
@@ -62,7 +62,7 @@ Partial Public Class FrmDORVANEXMain
                     ElseIf Model = "CLSUPER" Then
 
                     ElseIf Model = "LAGAS" Then
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             ' From Version1 11 onward the newer LAGAS forms are used.
                             If Version1 >= 11 Then
 
@@ -77,7 +77,7 @@ Partial Public Class FrmDORVANEXMain
                                 frmOpenForm.iniID(Outlet_Clicked, DORVANEXMap)
                                 frmOpenForm.Show(Me)
                             End If
-                        ElseIf _AppID = 2 Then
+                        ElseIf _AppID = Utilities.AppID.Planner Then
 
                             If Version1 >= 11 Then
                                 frmOpenForm = New frmGasLatNew2planner
@@ -103,7 +103,7 @@ Partial Public Class FrmDORVANEXMain
                 Case "Review"
                         ' Review only opens in app 2; LAGAS and NAGAS get OUTLET_REVIEW, other
                         ' models Outlet_ViewerCST.
-                        If cboLogoAction.Text = "Review" And _AppID = 2 Then
+                        If cboLogoAction.Text = "Review" And _AppID = Utilities.AppID.Planner Then
                             If Model = "LAGAS" Or Model = "NAGAS" Then
                                 Dim frmReview As New OUTLET_REVIEW
                                 frmReview.setselectedEDS_ID(Selected_EDS_ID)
@@ -118,7 +118,7 @@ Partial Public Class FrmDORVANEXMain
                         End If
 
                 Case "Trade Area"
-                    If _AppID = 1 Then
+                    If _AppID = Utilities.AppID.Analyzer Then
                         Dim OutlData As DataTable
                         ' A missing outlet makes Rows(0) throw, and the error is shown by the
                         ' Catch below.
@@ -217,7 +217,7 @@ Partial Public Class FrmDORVANEXMain
 
                         ' The review report opens only in app 2 and only when TA_REVIEW_RPT is
                         ' set.
-                        If My.Settings.TA_REVIEW_RPT And _AppID = 2 Then
+                        If My.Settings.TA_REVIEW_RPT And _AppID = Utilities.AppID.Planner Then
                             Dim ShowTAreviewReport As New FRM_Trade_AREA_VV
                             ShowTAreviewReport.IniID(CInt(Outlet_Clicked))
                             ShowTAreviewReport.Show()

@@ -110,7 +110,7 @@ Partial Public Class FrmDORVANEXMain
                 If IS_NB_With_in_Bounds(lat, lng) = False Then
                     Exit Sub
                 End If
-                If _AppID = 2 Then
+                If _AppID = Utilities.AppID.Planner Then
                     '//Planner
 
                     Outlet_Clicked = 0
@@ -171,7 +171,7 @@ Partial Public Class FrmDORVANEXMain
 
                     End If
 
-                ElseIf (_AppID = 1 Or _AppID = 4) Then
+                ElseIf (_AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey) Then
                     Dim OUTL_P1 As String = ""
                     Dim OUTL_NAME As String = ""
                     Dim ID_A1 As Integer

@@ -316,7 +316,7 @@ Partial Public Class FrmDORVANEXMain
             Traffic_Overlay.IsVisibile = False
         End If
         ' With _AppID 1 the traffic editing controls are visible only while the layer is shown.
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             tsbCrearSequence.Visible = CkBx_Traffic_Show.Checked
             ckbxMoveTraffic.Visible = CkBx_Traffic_Show.Checked
             CkBxNewTraffic.Visible = CkBx_Traffic_Show.Checked
@@ -450,10 +450,10 @@ Partial Public Class FrmDORVANEXMain
         End If
         ' With _AppID 2, moving is always hidden, and adding demographics is offered only while a
         ' case is active.
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             ckbxMoveDemographic.Visible = ckbxDemographics.Checked
             tchNewDemographics.Visible = ckbxDemographics.Checked
-        ElseIf _AppID = 2 Then
+        ElseIf _AppID = Utilities.AppID.Planner Then
             ckbxMoveDemographic.Visible = False
             If Active_TACTIC_ID > 0 Then
                 tchNewDemographics.Visible = True

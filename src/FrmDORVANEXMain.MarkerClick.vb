@@ -77,7 +77,7 @@ Partial Public Class FrmDORVANEXMain
                 ' The Case strings must match the combo text exactly.
                 Select Case cboLogoAction.Text
                     Case "RO Data"
-                        If Utilities._AppID = 2 Then
+                        If Utilities._AppID = Utilities.AppID.Planner Then
                             ' HOCST and CLSUPER open nothing, so the click only shows the wait
                             ' cursor.
                             If Utilities.Model = "HOCST" Then
@@ -116,7 +116,7 @@ Partial Public Class FrmDORVANEXMain
                                 frmOpenForm.Show(Me)
                             End If
 
-                        ElseIf Utilities._AppID = 1 Then
+                        ElseIf Utilities._AppID = Utilities.AppID.Analyzer Then
                             If Utilities.Model = "LAGAS" Then
                                 If Utilities.Version1 >= 11 Then
                                     frmOpenForm = New frmGasLatNew2analyzer
@@ -171,7 +171,7 @@ Partial Public Class FrmDORVANEXMain
 
                             End If
 
-                        ElseIf Utilities._AppID = 4 Then
+                        ElseIf Utilities._AppID = Utilities.AppID.Survey Then
                             If Utilities.Model = "JPCST" Then
                                 If Utilities.version_RO_FORM = 1 Then
                                     Dim FRM_SL As New frmOnePAGER_JP
@@ -367,7 +367,7 @@ Partial Public Class FrmDORVANEXMain
                                                           "T.A." & "|" & Outlet_Clicked, Outlet_Clicked)
                             End If
                             ' The review report opens only in application 2.
-                            If My.Settings.TA_REVIEW_RPT = True And Utilities._AppID = 2 Then
+                            If My.Settings.TA_REVIEW_RPT = True And Utilities._AppID = Utilities.AppID.Planner Then
                                 Dim TA_REVIEW As New FRM_Trade_AREA_VV
                                 TA_REVIEW.IniID(Outlet_Clicked)
                                 TA_REVIEW.Show()
@@ -821,7 +821,7 @@ Partial Public Class FrmDORVANEXMain
 
             ElseIf Str(0).ToString.ToUpper = "KML" Then
                 If cboLogoAction.Text = "KML" Then
-                    If Utilities._AppID = 1 And Utilities.ApplicationEmpresaUser = "DORVANEX" Then
+                    If Utilities._AppID = Utilities.AppID.Analyzer And Utilities.ApplicationEmpresaUser = "DORVANEX" Then
                         ' The new id is the largest OUTL_ID plus one, so a maximum of 512 gives
                         ' 513. When OUTL is empty, NZ turns the NULL maximum into 0 and the id is
                         ' 1.

@@ -42,7 +42,7 @@ Partial Public Class FrmDORVANEXMain
 
         If Model = "LAGAS" Then
 
-            If _AppID = 1 Then
+            If _AppID = Utilities.AppID.Analyzer Then
 
                 If Version1 >= 11 Then
                     frmOpenForm = New frmGasLatNew2analyzer
@@ -87,7 +87,7 @@ Partial Public Class FrmDORVANEXMain
 
 				End If
 
-            ElseIf _AppID = 2 Then
+            ElseIf _AppID = Utilities.AppID.Planner Then
                 If Version1 >= 11 Then
                     frmOpenForm = New frmGasLatNew2planner
                     ' Only a positive Active_TACTIC_ID marks the planner as a tactic.
@@ -105,7 +105,7 @@ Partial Public Class FrmDORVANEXMain
 
 		ElseIf Model = "JPCST" Then
 
-			If _AppID = 2 Then
+			If _AppID = Utilities.AppID.Planner Then
 				Dim frmOnePAGERS As New frmRO_JP_Planner
 				If Active_TACTIC_ID > 0 Then frmOnePAGERS.set_is_a_Tactic(Active_TACTIC_ID)
 				frmOnePAGERS.iniID(Outlet_Clicked)

@@ -33,7 +33,7 @@ Public Class Frm_Polygons_Areas_Deprecated
     Private Sub Frm_Polygons_Areas_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' Reports are offered only when _AppID is 2.
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             ReportesToolStripMenuItem.Visible = True
         Else
             ReportesToolStripMenuItem.Visible = False

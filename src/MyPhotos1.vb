@@ -76,7 +76,7 @@ Public Class MyPhotos1
             Dim dt As DataTable
             ' When _AppID is 1 the name comes from OUTL. Otherwise it comes from OUTL_TAC for the
             ' active tactic, falling back to OUTL when there is no row.
-            If _AppID = 1 Then
+            If _AppID = Utilities.AppID.Analyzer Then
 
                 dt = BD.QueryView("Select OUTL_NAME From OUTL Where OUTL_ID=" & myOutlID)
                 If dt.Rows.Count > 0 Then

@@ -54,49 +54,49 @@ Partial Public Module Utilities
                 ' previous row's image, or Nothing on the first row.
                 Select Case MED_HH_INC_AMT
                     Case 0
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "black.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_black.png"), Bitmap)
                         End If
                     Case 1 To 2
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "gray_small.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_gray.png"), Bitmap)
                         End If
                     Case 3 To 4
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "blue.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_blue.png"), Bitmap)
                         End If
                     Case 5 To 6
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "green.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_green.png"), Bitmap)
                         End If
                     Case 7 To 8
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "yellow.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_yellow.png"), Bitmap)
                         End If
                     Case 9 To 10
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "orange.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_orange.png"), Bitmap)
                         End If
                     Case 11 To 12
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "red.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_red.png"), Bitmap)
                         End If
                     Case Is > 12
-                        If _AppID = 1 Then
+                        If _AppID = Utilities.AppID.Analyzer Then
                             img = TryCast(Image.FromFile(Logos_Dir & "dark_red.png"), Bitmap)
                         Else
                             img = TryCast(Image.FromFile(Logos_Dir & "pop_dark_red.png"), Bitmap)

@@ -115,7 +115,7 @@ Partial Public Module Utilities
             Else
             End If
             Dim FieldVol As String = ""
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
                 If New_Tactic_id = 0 Then
                     FieldVol = "CALC_VOL"
                 Else

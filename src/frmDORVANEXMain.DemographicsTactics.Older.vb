@@ -231,7 +231,7 @@ Partial Public Class frmDORVANEXMain
         If My.Settings.DisplayTxtDemog Then DisplayDemogText = True
         ' Only for application 1 do the move and new-demographic checkboxes appear and
         ' disappear along with the main demographics box.
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             ckbxMoveDemographic.Visible = ckbxDemographics.Checked
             tchNewDemographics.Visible = ckbxDemographics.Checked
         End If

@@ -43,7 +43,7 @@ Partial Public Class frmDORVANEXMain
 
             If Model = "JPCST" Then
                 ' App id 2 opens the analyzer whatever the form version.
-                If _AppID = 2 Then
+                If _AppID = Utilities.AppID.Planner Then
                     frmOpenForm = New frmJP_Analyzer
                     frmOpenForm.iniID(idrecord, DORVANEXMap)
                     frmOpenForm.Show(Me)

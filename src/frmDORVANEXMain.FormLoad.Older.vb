@@ -27,7 +27,7 @@ Partial Public Class frmDORVANEXMain
         Try
             Dim dt As DataTable
             ' The Planner edition also takes brand names from the P1 and P3 columns of OUTL_TAC.
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
                 dt = BD.queryDataTable("Select distinct BR_NAME from (Select distinct P1_BR_NAME As BR_NAME From OUTL union Select distinct P2_BR_NAME As BR_NAME From OUTL union Select distinct P3_BR_NAME As BR_NAME From OUTL union Select distinct P4_BR_NAME As BR_NAME From OUTL union Select DISTINCT P1_BR_NAME As BR_NAME From OUTL_TAC union Select DISTINCT P3_BR_NAME As BR_NAME From OUTL_TAC) As tab1")
             Else
                 dt = BD.queryDataTable("Select distinct BR_NAME from (Select distinct P1_BR_NAME As BR_NAME From OUTL union Select distinct P2_BR_NAME As BR_NAME From OUTL union Select distinct P3_BR_NAME As BR_NAME From OUTL union Select distinct P4_BR_NAME As BR_NAME From OUTL) As tab1")
@@ -176,7 +176,7 @@ Partial Public Class frmDORVANEXMain
             '   This section should not be changed
             '___________________________________________________
             Select Case _AppID
-                Case 1
+                Case Utilities.AppID.Analyzer
                     ' For JPCST with company TALDEFEN, language and form settings are saved for
                     ' later sessions. In this case the Language used for the current session is
                     ' not changed.
@@ -195,7 +195,7 @@ Partial Public Class frmDORVANEXMain
                     tsbExport.Visible = False
 
                     OutReviewToolStripMenuItem.Visible = False
-                Case 2
+                Case Utilities.AppID.Planner
                     ckbxMoveDemographic.Visible = False
                     tchNewDemographics.Visible = False
                     CkBxNewTraffic.Visible = False
@@ -217,9 +217,9 @@ Partial Public Class frmDORVANEXMain
 
                     tsbExport.Visible = False
 
-                Case 3
+                Case Utilities.AppID.Optimizer
 
-                Case 4
+                Case Utilities.AppID.Survey
                     '.........................
                     ' AFTER DESIGN CONFIGURATIONS
                     If Model = "JPCST" And ApplicationEmpresaUser.ToUpper = "TALDEFEN" Then
@@ -298,7 +298,7 @@ Partial Public Class frmDORVANEXMain
                 '********************* CREATE LOGIC_ERRORS TABLE FOR CHECKING ************************
                 errorTable = BD.queryDataTable("select formula,focusField,English as ErrorMessage from DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP where(producto = 0) or Producto in (select REF_PROD from PRODS where Modeled=1)")
             Else
-                If _AppID = 1 Then
+                If _AppID = Utilities.AppID.Analyzer Then
                     ' Analyzer loads rules tagged with product 0 and 1, while every other
                     ' non-JPCST edition loads product 0 and 2. Both sets are limited to generic
                     ' rules or modelled products.
@@ -403,7 +403,7 @@ Partial Public Class frmDORVANEXMain
                     Else
                         .CacheLocation = "C:\DORVANEX\" & Market_Name.ToUpper & "\"
                     End If
-                ElseIf Model = "JPCST" And (_AppID = 4 Or _AppID = 1) And My.Computer.Name <> "SPC-6002" And My.Computer.Name <> "HPBCG-PC" Then
+                ElseIf Model = "JPCST" And (_AppID = Utilities.AppID.Survey Or _AppID = Utilities.AppID.Analyzer) And My.Computer.Name <> "SPC-6002" And My.Computer.Name <> "HPBCG-PC" Then
                     ' If SETTINGS has no DRIVE_LETTER column, this branch leaves CacheLocation
                     ' unchanged.
                     If Field_Exits_in_Table("SETTINGS", "DRIVE_LETTER") Then
@@ -482,7 +482,7 @@ Partial Public Class frmDORVANEXMain
 
             ' Every edition starts with "RO Data" at index 0, which matches the Action_String set
             ' below.
-            If _AppID = 4 Then
+            If _AppID = Utilities.AppID.Survey Then
                 '   _Analyzer_Survey    
                 With cboLogoAction
                     .Items.Add("RO Data")
@@ -495,14 +495,14 @@ Partial Public Class frmDORVANEXMain
                     .Items.Add("RO Data")
                     .Items.Add("Photo")
                     .Items.Add("Trade Area")
-                    If _AppID = 2 Then
+                    If _AppID = Utilities.AppID.Planner Then
                         '_Planner"
                         .Items.Add("Outlet Review")
                         .Items.Add("Vol Chart")
                         .Items.Add("QUAD")
                         .Items.Add("Radar")
                         .Items.Add("NEW QUAD")
-                    ElseIf _AppID = 1 Or _AppID = 4 Then
+                    ElseIf _AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey Then
                         '_Analyzer"
                         .Items.Add("Delete")
                         If ApplicationEmpresaUser = "DORVANEX" Then
@@ -513,7 +513,7 @@ Partial Public Class frmDORVANEXMain
                         .Items.Add("DORVANEX STREETVIEW")
                         .Items.Add("Photo Layout")
                     End If
-                    If Not _AppID = 4 Then
+                    If Not _AppID = Utilities.AppID.Survey Then
                         .Items.Add("Street View")
                     End If
 
@@ -522,7 +522,7 @@ Partial Public Class frmDORVANEXMain
             End If
             Action_String = "RO Data"
             With cboMapType
-                If _AppID = 4 Then
+                If _AppID = Utilities.AppID.Survey Then
                     '_Analyzer_Survey
                     .Items.Add(GMap.NET.MapProviders.GMapProviders.OpenStreetMap)
                     .Items.Add(GMap.NET.MapProviders.GMapProviders.BingHybridMap)

@@ -24,7 +24,7 @@ Partial Public Class frmDORVANEXMain
 
             ElseIf cboLogoAction.Text = "RO Data" Then
                 If Model = "JPCST" Then
-                    If _AppID = 1 Then  '-----ANALYZER---------------------------------------------
+                    If _AppID = Utilities.AppID.Analyzer Then  '-----ANALYZER---------------------------------------------
                         If version_RO_FORM = 1 Then
 
                         ElseIf version_RO_FORM = 0 Then  'GRID, MSA, PHOTOS...
@@ -41,7 +41,7 @@ Partial Public Class frmDORVANEXMain
 
                         End If
 
-                    ElseIf _AppID = 2 Then  'PLANNER
+                    ElseIf _AppID = Utilities.AppID.Planner Then  'PLANNER
                         Dim x As New frmRO_JP_Planner
                         If Active_TACTIC_ID > 0 Then
                             x.set_is_a_Tactic(Active_TACTIC_ID)
@@ -49,7 +49,7 @@ Partial Public Class frmDORVANEXMain
                         x.iniID(CInt(Outlet_Clicked))
                         x.Show()
 
-                    ElseIf _AppID = 4 Then
+                    ElseIf _AppID = Utilities.AppID.Survey Then
                         Dim x As New frmJP_Survey
                         x.iniID(Outlet_Clicked, Me.DORVANEXMap)
                         x.Show(Me)
@@ -60,7 +60,7 @@ Partial Public Class frmDORVANEXMain
 
                 ElseIf Model = "LAGAS" Then
 
-                    If _AppID = 1 Then  '-----ANALYZER---------------------------------------------
+                    If _AppID = Utilities.AppID.Analyzer Then  '-----ANALYZER---------------------------------------------
                         ' Version 11 and later use the newer form. Lower versions keep the two-tab
                         ' form.
                         If Version1 >= 11 Then
@@ -73,7 +73,7 @@ Partial Public Class frmDORVANEXMain
                             frmOpenForm.Show(Me)
                         End If
 
-                    ElseIf _AppID = 2 Then
+                    ElseIf _AppID = Utilities.AppID.Planner Then
                         If Version1 >= 11 Then
                             frmOpenForm = New frmGasLatNew2planner
                             If Active_TACTIC_ID > 0 Then
@@ -94,7 +94,7 @@ Partial Public Class frmDORVANEXMain
 
                 End If
 
-            ElseIf cboLogoAction.Text = "Review" And _AppID = 2 Then
+            ElseIf cboLogoAction.Text = "Review" And _AppID = Utilities.AppID.Planner Then
                     If ZALLALIA.Utilities.Model = "LAGAS" Or Utilities.Model = "NAGAS" Then
                         Dim x As New OUTLET_REVIEW
 
@@ -109,7 +109,7 @@ Partial Public Class frmDORVANEXMain
                     End If
 
             ElseIf cboLogoAction.Text = "Trade Area" Then
-                If _AppID = 1 Then  '---------ANALYZER-----------------
+                If _AppID = Utilities.AppID.Analyzer Then  '---------ANALYZER-----------------
                     '-------TRADE AREA------------------------------------------------
                     Dim dtGridData As DataTable
 
@@ -223,7 +223,7 @@ Partial Public Class frmDORVANEXMain
                     Circle_Overlay.Polygons.Add(isCircle)
                     ' This branch runs for every app id other than 1, so the _AppID check limits
                     ' the report to the planner.
-                    If My.Settings.TA_REVIEW_RPT = True And Utilities._AppID = 2 Then
+                    If My.Settings.TA_REVIEW_RPT = True And Utilities._AppID = Utilities.AppID.Planner Then
                         Dim FRM_Trade_AREA As New FRM_Trade_AREA_VV
                         FRM_Trade_AREA.IniID(Outlet_Clicked)
                         FRM_Trade_AREA.Show()

@@ -102,7 +102,7 @@ Partial Public Class frmDORVANEXMain
                 If Not IS_NB_With_in_Bounds(Me.lat, Me.lng) Then
                     Exit Sub
                 End If
-                If _AppID = 2 Then
+                If _AppID = Utilities.AppID.Planner Then
 
                     Me.Outlet_Clicked = 0
                     Utilities.NB_Cancel_Early = False
@@ -157,7 +157,7 @@ Partial Public Class frmDORVANEXMain
                     End If
 
 
-                ElseIf _AppID = 1 Or _AppID = 4 Then
+                ElseIf _AppID = Utilities.AppID.Analyzer Or _AppID = Utilities.AppID.Survey Then
                     Dim New_p1_br_name As String = ""
                     Dim New_outl_name As String = ""
                     Dim New_Outlet As Integer = 0

@@ -342,7 +342,7 @@ Partial Public Class frmDORVANEXMain
         End If
         ' When _AppID is 1, the traffic editing controls appear and disappear together with the
         ' layer.
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             Me.tsbCrearSequence.Visible = CkBx_Traffic_Show.Checked
             Me.ckbxMoveTraffic.Visible = CkBx_Traffic_Show.Checked
             Me.CkBxNewTraffic.Visible = CkBx_Traffic_Show.Checked
@@ -468,10 +468,10 @@ Partial Public Class frmDORVANEXMain
 
         End If
         ' When _AppID is 2, the demographic editing controls stay hidden whatever the box state.
-        If _AppID = 1 Then
+        If _AppID = Utilities.AppID.Analyzer Then
             Me.ckbxMoveDemographic.Visible = ckbxDemographics.Checked
             Me.tchNewDemographics.Visible = ckbxDemographics.Checked
-        ElseIf _AppID = 2 Then
+        ElseIf _AppID = Utilities.AppID.Planner Then
             Me.ckbxMoveDemographic.Visible = False
             Me.tchNewDemographics.Visible = False
         End If

@@ -41,7 +41,7 @@ Partial Public Class frmDORVANEXMain
             If xAr(0).ToString.ToUpper = "OUTLET" Then
                 Select Case CType(cboLogoAction, ToolStripComboBox).Text
                     Case Is = "RO Data"
-                        If _AppID = 2 Then
+                        If _AppID = Utilities.AppID.Planner Then
                             If Model = "HOCST" Then
                             ElseIf Model = "CLSUPER" Then
                             ElseIf Model = "JPCST" Then
@@ -76,7 +76,7 @@ Partial Public Class frmDORVANEXMain
                                 frmOpenForm.Show(Me)
                             End If
                             Exit Select
-                        ElseIf _AppID = 1 Then
+                        ElseIf _AppID = Utilities.AppID.Analyzer Then
                             If Model = "LAGAS" Then
                                 If Version1 >= 11 Then
                                     frmOpenForm = New frmGasLatNew2analyzer
@@ -121,7 +121,7 @@ Partial Public Class frmDORVANEXMain
                                 frmOpenForm.iniID(Outlet_Clicked, DORVANEXMap)
                                 frmOpenForm.Show(Me)
                             End If
-                        ElseIf _AppID = 4 Then
+                        ElseIf _AppID = Utilities.AppID.Survey Then
                             If Model = "JPCST" Then
                                 If version_RO_FORM = 1 Then
                                     Dim x As New frmOnePAGER_JP
@@ -266,7 +266,7 @@ Partial Public Class frmDORVANEXMain
                                     End If
                                     Draw_Center_Polygon_Hull(Me.DORVANEXMap, True, TB, Circle_Overlay, "T.A." & "|" & Outlet_Clicked, Outlet_Clicked)
                             End Select
-                            If My.Settings.TA_REVIEW_RPT And _AppID = 2 Then
+                            If My.Settings.TA_REVIEW_RPT And _AppID = Utilities.AppID.Planner Then
                                 Dim frm As New FRM_Trade_AREA_VV
                                 frm.IniID(Outlet_Clicked)
                                 frm.Show()
@@ -568,7 +568,7 @@ Partial Public Class frmDORVANEXMain
                     End If
                 ElseIf xAr(0).ToString.ToUpper = "KML" Then
                     If CType(cboLogoAction, ToolStripComboBox).Text = "KML" Then
-                        If _AppID = 1 And ApplicationEmpresaUser = "DORVANEX" Then
+                        If _AppID = Utilities.AppID.Analyzer And ApplicationEmpresaUser = "DORVANEX" Then
 
 
                             If Market_Name = "" Then

@@ -88,7 +88,7 @@ Partial Public Class frmDORVANEXMain
     Private Sub Open_RO_FORM()
 
         If Model = "LAGAS" Then
-            If _AppID = 1 Then
+            If _AppID = Utilities.AppID.Analyzer Then
                 If Version1 >= 11 Then
                     frmOpenForm = New frmGasLatNew2analyzer
                     frmOpenForm.iniID(Outlet_Clicked, DORVANEXMap)
@@ -122,7 +122,7 @@ Partial Public Class frmDORVANEXMain
                         End If
                     End If
                 End If
-            ElseIf _AppID = 2 Then
+            ElseIf _AppID = Utilities.AppID.Planner Then
                 If Version1 >= 11 Then
                     frmOpenForm = New frmGasLatNew2planner
                     ' The tactic is passed only when one is active, that is when its id is above
@@ -139,7 +139,7 @@ Partial Public Class frmDORVANEXMain
             End If
 
         ElseIf Model = "JPCST" Then
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
                 Dim frm As New frmRO_JP_Planner
                 If Active_TACTIC_ID > 0 Then frm.set_is_a_Tactic(Active_TACTIC_ID)
                 frm.iniID(Outlet_Clicked)

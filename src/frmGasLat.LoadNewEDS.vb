@@ -15,7 +15,7 @@ Partial Public Class frmGasLat
         Refresh()
 
         ' For _AppID 2 the four product volumes can be viewed but not typed in.
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             txtP1_vol.ReadOnly = True
             txtP2_vol.ReadOnly = True
             txtP3_vol.ReadOnly = True

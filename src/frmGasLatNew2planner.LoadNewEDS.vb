@@ -41,7 +41,7 @@ Partial Public Class frmGasLatNew2planner
         If Country_name = "MEXICO" Then
             ComboBox19.Visible = False
         End If
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             txtP1_vol.ReadOnly = True
             txtP2_vol.ReadOnly = True
             txtP3_vol.ReadOnly = True

@@ -8,7 +8,7 @@ Partial Public Class frmJP_Survey
     Inherits System.Windows.Forms.Form
 
     Private Sub ROForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If _AppID = 2 Then Save.Visible = False
+        If _AppID = Utilities.AppID.Planner Then Save.Visible = False
 
         If ApplicationEmpresaUser = "DORVANEX" Then
             butDORVANEXNext.Visible = True
@@ -41,7 +41,7 @@ Partial Public Class frmJP_Survey
             TabPage4.Text = "4ページ目"
         End If
 
-        If Model = "JPCST" And _AppID = 4 Then
+        If Model = "JPCST" And _AppID = Utilities.AppID.Survey Then
 
             txtOUTL_ID.ReadOnly = True
         End If

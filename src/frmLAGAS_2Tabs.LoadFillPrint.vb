@@ -14,7 +14,7 @@ Partial Public Class frmLAGAS_2Tabs
         ' Removed before the fill and translation loops, so TabPage3's controls are neither loaded
         ' from the record nor translated.
         TabControl1.TabPages.Remove(TabPage3)
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             TextBox71.ReadOnly = True
             TextBox65.ReadOnly = True
             txtVolP4.ReadOnly = True

@@ -52,10 +52,10 @@ Public Class frmLoadPolygonos
         'Set Skin&Format
         DORVANEX_background(Me, Logos_Dir & "DORVANEX1.bmp")
         ' AppID 2 starts with both reports ticked. AppID 1 hides them.
-        If Utilities._AppID = 2 Then
+        If Utilities._AppID = Utilities.AppID.Planner Then
             chbReport4.Checked = True
             chbReport3.Checked = True
-        ElseIf Utilities._AppID = 1 Then
+        ElseIf Utilities._AppID = Utilities.AppID.Analyzer Then
 
             chbReport4.Visible = False
             chbReport3.Visible = False
@@ -259,12 +259,12 @@ Public Class frmLoadPolygonos
             northeastLAT = _myOutlList.Max(Function(p) p.Lat)
 
             SELECT_OUTL = ""
-            If _AppID = 1 Then 'Select from OUTL Table 
+            If _AppID = Utilities.AppID.Analyzer Then 'Select from OUTL Table 
 
                 SELECT_OUTL = "Select OUTL_ID, OUTL_NAME, P1_VOL, P2_VOL , LONX_NUM, LATY_NUM From OUTL Where " &
                         "LATY_NUM <= " & northeastLAT.ToString(System.Globalization.CultureInfo.InvariantCulture) & "and  LATY_NUM >= " & southwestLAT.ToString(System.Globalization.CultureInfo.InvariantCulture) & " And  LONX_NUM <= " & northeastLNG.ToString(System.Globalization.CultureInfo.InvariantCulture) & "and  LONX_NUM >= " & southwestLNG.ToString(System.Globalization.CultureInfo.InvariantCulture)
 
-            ElseIf _AppID = 2 Then  'Select from VVSR_TAC left Join Outl_Tac Tables ----> Including DORVANEX Tactics
+            ElseIf _AppID = Utilities.AppID.Planner Then  'Select from VVSR_TAC left Join Outl_Tac Tables ----> Including DORVANEX Tactics
 
                 ' Outlets not in the active tactic come from OUTL, and the tactic's own copies
                 ' come from OUTL_TAC. Tab1 keeps LONX_NUM and LATY_NUM under those names because

@@ -19,7 +19,7 @@ Partial Public Class frmNewLAGAS_deprecated
         ' space.
         Me.Btn_CSTORE.ItemSize = New System.Drawing.Size(0, 1)
 
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             TextBox71.ReadOnly = True
             TextBox65.ReadOnly = True
             TextBox66.ReadOnly = True

@@ -21,9 +21,9 @@ Partial Public Class frmOnePAGER
     End Sub
 
     Private Sub ROForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             Me.PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir + "Planner.jpg"), Bitmap)
-        ElseIf _AppID = 1 Then
+        ElseIf _AppID = Utilities.AppID.Analyzer Then
             Me.PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir + "Analyzer.jpg"), Bitmap)
         Else
             Me.PictureBox2.Image = TryCast(Bitmap.FromFile(Logos_Dir + "DORVANEXLogo.jpg"), Bitmap)

@@ -116,7 +116,7 @@ Partial Public Class frmOnePAGER_JP
                 End If
             End If
         Next
-        If _AppID = 2 Then
+        If _AppID = Utilities.AppID.Planner Then
             Me.ToolStripButton1.Visible = False
         End If
 

@@ -140,7 +140,7 @@ Partial Public Class FrmSelectLabels
 
                 End If
                 Dim myRES As String
-                If _AppID = 2 Then
+                If _AppID = Utilities.AppID.Planner Then
                     myRES = " Select * From (Select " & selectStr & "  From OUTL  Left Join VVSR_TAC on OUTL.OUTL_ID=VVSR_TAC.OUTL_ID " &
                       " And VVSR_TAC.TACTIC_ID=" & New_Tactic_id & " and VVSR_TAC.Ref_Prod=" & Active_Product &
                       " Where OUTL.OUTL_ID Not In (Select OUTL_ID from OUTL_TAC Where Tactic_ID= " &
@@ -155,7 +155,7 @@ Partial Public Class FrmSelectLabels
 
                 Dim output As System.Data.DataTable = BD.queryDataTable(myRES)
                 If output.Rows.Count = 0 Then
-                    If _AppID = 2 Then
+                    If _AppID = Utilities.AppID.Planner Then
                         myRES = " Select * From (Select " & selectStr & "  From OUTL  Where OUTL_ID " &
                          "Not In (Select OUTL_ID from OUTL_TAC Where Tactic_ID= " & New_Tactic_id &
                                 " ) " & OUTL_FILTER & ") as tab1"

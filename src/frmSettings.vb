@@ -37,7 +37,7 @@ Public Class frmSettings
 
                 End If
             End If
-            If _AppID = 4 Then
+            If _AppID = Utilities.AppID.Survey Then
                 Label9.Visible = False
                 TxtFolderMap.Visible = False
                 Button5.Visible = False
@@ -139,7 +139,7 @@ Public Class frmSettings
             My.Settings.LOAD_OUTL_atSTART = Ckbx_LoadOUTLatStart.Checked
             My.Settings.Save()
 
-            If Model = "JPCST" And _AppID = 1 Then
+            If Model = "JPCST" And _AppID = Utilities.AppID.Analyzer Then
                 If TxtFolderMap.Text <> "" Then
                     ' This literal uses double-quote delimiters, so embedded double quotes are
                     ' doubled instead of single quotes.

@@ -16,11 +16,11 @@ Partial Public Class frm_OnePG_PREV_YR
     Private Sub ROForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' _AppID 2 shows the Planner logo, 1 the Analyzer logo, and any other value the default
         ' logo. Bitmap.FromFile throws if the file is missing.
-        If Utilities._AppID = 2 Then
+        If Utilities._AppID = Utilities.AppID.Planner Then
             'Planner
             PictureBox2.Image = Load_Logo(Logos_Dir & "Planner" & ".jpg")
         Else
-            If Utilities._AppID = 1 Then
+            If Utilities._AppID = Utilities.AppID.Analyzer Then
                 'Analyzer
                 PictureBox2.Image = Load_Logo(Logos_Dir & "Analyzer" & ".jpg")
             Else

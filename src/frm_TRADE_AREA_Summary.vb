@@ -42,7 +42,7 @@ Public Class frm_TRADE_AREA_Summary
         Try
             ' Application 2 hides the Save Area button. A missing icon file is ignored and the
             ' default icon stays.
-            If _AppID = 2 Then
+            If _AppID = Utilities.AppID.Planner Then
                 Dim formIcon As New Icon(Logos_Dir & "Planner" & ".ico")
                 Me.Icon = formIcon
                 Me.ToolStripButton3.Visible = False
