@@ -204,8 +204,8 @@ Partial Module Utilities
 
         Dim NetRes As New NETRESOURCE
         With NetRes
-            ' 1 is RESOURCETYPE_DISK, a drive mapping rather than a printer.
-            .dwType = 1
+            ' A drive mapping rather than a printer.
+            .dwType = RESOURCETYPE_DISK
             .lpLocalName = DriveLetter & ":"
             .lpRemoteName = UncPath
         End With
