@@ -25,7 +25,7 @@ Partial Public Class frmTrend
     Function ByBrandQueryGenerator(ByVal prod_code As Integer, ByVal var_code As Integer) As String
         ' Stays empty when the table is missing or has no rows or more than four rows, so callers
         ' must treat "" as "no query".
-        Dim myALD As String = ""
+        Dim brandQuery As String = ""
         ' Checking that the table exists first turns a missing setup into a message instead of a
         ' query error.
         Dim DT As DataTable = BD.QueryView("SHOW TABLES LIKE 'TREND_ANALYSIS'")
@@ -39,15 +39,15 @@ Partial Public Class frmTrend
             ' with suffix d, row 1 2013/c, row 2 2012/b, and row 3 2011/a. Reordering ids changes
             ' which database is treated as the newest.
             DT = BD.QueryView("select * from TREND_ANALYSIS order by id")
-            ' Only counts 1 to 4 are handled. Any other count matches no Case and leaves myALD
-            ' empty.
+            ' Only counts 1 to 4 are handled. Any other count matches no Case and leaves
+            ' brandQuery empty.
             Select Case DT.Rows.Count
                 Case 1
 
                     ' The year numbers are literals assigned in the innermost SELECT, not read
                     ' from the data. The IF(...IN (year)) pivot must use the same literal as the
                     ' matching "as year1", or that column stays NULL.
-                    myALD = "Select  Brand,   " +
+                    brandQuery = "Select  Brand,   " +
                     "(AVG(_" & var_code & "d)) as '" & DT.Rows(0)("alias") & "' , AVG(_1d) as NroMArca " +
                     "from ( " +
                     " SELECT tab0.Brand, " +
@@ -95,7 +95,7 @@ Partial Public Class frmTrend
                     ' Metric columns run from oldest to newest, each named by its row's alias.
                     ' NroMArca2 here is the 2013 store count, so the suffix numbers do not mean
                     ' the same year in every Case.
-                    myALD = "Select  Brand,  " +
+                    brandQuery = "Select  Brand,  " +
                     "(AVG(_" & var_code & "c)) as '" & DT.Rows(1)("alias") & "', " +
                     "(AVG(_" & var_code & "d)) as '" & DT.Rows(0)("alias") & "'  , AVG(_1c) as NroMArca2, " +
                     "AVG(_1d) as NroMArca " +
@@ -161,7 +161,7 @@ Partial Public Class frmTrend
                     ' The output order is Brand, the metric for 2012, 2013 and 2014 under their
                     ' aliases, and then the store counts NroMArca2 (2012), NroMArca1 (2013) and
                     ' NroMArca (2014).
-                    myALD = "Select  Brand,  " +
+                    brandQuery = "Select  Brand,  " +
                     "(AVG(_" & var_code & "b)) as '" & DT.Rows(2)("alias") & "', (AVG(_" & var_code & "c)) as '" & DT.Rows(1)("alias") & "', (AVG(_" & var_code & "d)) as '" & DT.Rows(0)("alias") & "' , AVG(_1b) as NroMArca2, AVG(_1c) as NroMArca1, AVG(_1d) as NroMArca " +
                     "from ( " +
                     " SELECT tab0.Brand, " +
@@ -242,7 +242,7 @@ Partial Public Class frmTrend
                     ' The output order is Brand, the metric for 2011 to 2014 under their aliases,
                     ' and then the store counts NroMArca3 (2011), NroMArca2, NroMArca1 and
                     ' NroMArca (2014).
-                    myALD = "Select  Brand, " +
+                    brandQuery = "Select  Brand, " +
                     "(AVG(_" & var_code & "a)) as '" & DT.Rows(3)("alias") & "', (AVG(_" & var_code & "b)) as '" & DT.Rows(2)("alias") & "', (AVG(_" & var_code & "c)) as '" & DT.Rows(1)("alias") & "', (AVG(_" & var_code & "d)) as '" & DT.Rows(0)("alias") & "' , " +
                     " AVG(_1a) as NroMArca3, AVG(_1b) as NroMArca2,AVG(_1c) as NroMArca1, AVG(_1d) as NroMArca " +
                     "from ( " +
@@ -338,6 +338,6 @@ Partial Public Class frmTrend
             End Select
         End If
         ' Only the SQL text is returned, and running it is left to the caller.
-        Return myALD
+        Return brandQuery
     End Function
 End Class
