@@ -221,24 +221,24 @@ Partial Public Class frmTrend
 
         ReDim Data_Client(DT.Rows.Count - 1)
 
-        Dim K11 As Integer
+        Dim rowIndex As Integer
 
-        K11 = 0
+        rowIndex = 0
 
         Dim B = New PointPairList()
         ' A nonzero count converts to True. With zero rows the loop is skipped and all arrays stay
         ' empty.
         If DT.Rows.Count Then
             For I = 0 To DT.Rows.Count - 1
-                row = DT.Rows(K11)
+                row = DT.Rows(rowIndex)
 
                 If UCase(row.Item(0)) = UCase(Client_Name1) Then
-                    Data_Client(K11) = 2
+                    Data_Client(rowIndex) = 2
                 Else
-                    Data_Client(K11) = 1
+                    Data_Client(rowIndex) = 1
                 End If
 
-                B.Add(New PointPair(Data_Last_Measure(K11), Data_Gas(K11), Data_Client(K11)))
+                B.Add(New PointPair(Data_Last_Measure(rowIndex), Data_Gas(rowIndex), Data_Client(rowIndex)))
 
                 ' The period count decides how many value columns precede the label columns in
                 ' each DT row.
@@ -246,33 +246,33 @@ Partial Public Class frmTrend
 
                     Case 1
 
-                        Data_Last_Year(K11) = NZ(row.Item(1), 0)
+                        Data_Last_Year(rowIndex) = NZ(row.Item(1), 0)
                         ' Example: row ("North", 71.4, 3.6) gives 71.4 and the label "North (4)".
                         ' CInt rounds, and a null becomes 0.
-                        X_Axis(K11) = row.Item(0) & " (" & CInt(NZ(row.Item(2), 0)) & ")"
+                        X_Axis(rowIndex) = row.Item(0) & " (" & CInt(NZ(row.Item(2), 0)) & ")"
 
                     Case 2
-                        Data_Last_Year(K11) = NZ(row.Item(1), 0)
-                        Prev_Data_Last_Year(K11) = NZ(row.Item(2), 0)
+                        Data_Last_Year(rowIndex) = NZ(row.Item(1), 0)
+                        Prev_Data_Last_Year(rowIndex) = NZ(row.Item(2), 0)
                         ' Example: row ("North", 71.4, 68.0, 3, 5) gives the label "North (3-5)".
-                        X_Axis(K11) = row.Item(0) & " (" & CInt(NZ(row.Item(3), 0)) & "-" &
+                        X_Axis(rowIndex) = row.Item(0) & " (" & CInt(NZ(row.Item(3), 0)) & "-" &
                                       CInt(NZ(row.Item(4), 0)) & ")"
 
                     Case 3
-                        Data_Last_Year(K11) = NZ(row.Item(1), 0)
-                        Prev_Data_Last_Year(K11) = NZ(row.Item(2), 0)
-                        Last_Data_Last_Year(K11) = NZ(row.Item(3), 0)
-                        X_Axis(K11) = row.Item(0) & " (" & CInt(NZ(row.Item(4), 0)) & "-" & CInt(NZ(row.Item(5), 0)) & "-" &
+                        Data_Last_Year(rowIndex) = NZ(row.Item(1), 0)
+                        Prev_Data_Last_Year(rowIndex) = NZ(row.Item(2), 0)
+                        Last_Data_Last_Year(rowIndex) = NZ(row.Item(3), 0)
+                        X_Axis(rowIndex) = row.Item(0) & " (" & CInt(NZ(row.Item(4), 0)) & "-" & CInt(NZ(row.Item(5), 0)) & "-" &
                                       CInt(NZ(row.Item(6), 0)) & ")"
                     Case 4
-                        Data_Last_Year(K11) = NZ(row.Item(1), 0)
-                        Prev_Data_Last_Year(K11) = NZ(row.Item(2), 0)
-                        Last_Data_Last_Year(K11) = NZ(row.Item(3), 0)
-                        Data_Pre_Last_Measure(K11) = NZ(row.Item(4), 0)
-                        X_Axis(K11) = row.Item(0) & " (" & CInt(NZ(row.Item(5), 0)) & "-" & CInt(NZ(row.Item(6), 0)) & "-" &
+                        Data_Last_Year(rowIndex) = NZ(row.Item(1), 0)
+                        Prev_Data_Last_Year(rowIndex) = NZ(row.Item(2), 0)
+                        Last_Data_Last_Year(rowIndex) = NZ(row.Item(3), 0)
+                        Data_Pre_Last_Measure(rowIndex) = NZ(row.Item(4), 0)
+                        X_Axis(rowIndex) = row.Item(0) & " (" & CInt(NZ(row.Item(5), 0)) & "-" & CInt(NZ(row.Item(6), 0)) & "-" &
                                       CInt(NZ(row.Item(7), 0)) & "-" & CInt(NZ(row.Item(8), 0)) & ")"
                 End Select
-                K11 = K11 + 1
+                rowIndex = rowIndex + 1
             Next
         End If
 
