@@ -299,23 +299,23 @@ Partial Public Class OUTLET_REVIEW
     End Sub
 
     Private Sub ToolStripEx1_click(sender As Object, e As EventArgs) Handles TSB4.Click, TSB5.Click, TSCB6.Click, TSCB7.Click, TSCB8.Click, TSCB9.Click, TSCB10.Click
-        Dim Appd As String = ""
+        Dim photoSuffix As String = ""
 
         ' The "C-ST" button maps to suffix "T"; any other button uses its own text as the suffix.
         ' For example, outlet 1203 with "C-ST" gives Photos_Dir & "1203T.JPG".
         If sender.ToString = "C-ST" Then
-            Appd = "T"
+            photoSuffix = "T"
         Else
-            Appd = sender.ToString
+            photoSuffix = sender.ToString
         End If
 
-        If Utilities.Web_Exist(Utilities.Photos_Dir & myOutlID & Appd & ".JPG") Then
-            Dim the_url = Utilities.Photos_Dir & myOutlID & Appd & ".JPG"
-            WebBrowser1.Url = New Uri(Utilities.Photos_Dir & myOutlID & Appd & ".JPG")
-            LoadWebImageToPictureBox(PictureBox1, Utilities.Photos_Dir & myOutlID & Appd & ".JPG", "")
+        If Utilities.Web_Exist(Utilities.Photos_Dir & myOutlID & photoSuffix & ".JPG") Then
+            Dim the_url = Utilities.Photos_Dir & myOutlID & photoSuffix & ".JPG"
+            WebBrowser1.Url = New Uri(Utilities.Photos_Dir & myOutlID & photoSuffix & ".JPG")
+            LoadWebImageToPictureBox(PictureBox1, Utilities.Photos_Dir & myOutlID & photoSuffix & ".JPG", "")
 
-        ElseIf Utilities.Web_Exist(Utilities.Photos_Dir & myOutlID & Appd & ".jpg") Then
-            WebBrowser1.Url = New Uri(Utilities.Photos_Dir & myOutlID & Appd & ".jpg")
+        ElseIf Utilities.Web_Exist(Utilities.Photos_Dir & myOutlID & photoSuffix & ".jpg") Then
+            WebBrowser1.Url = New Uri(Utilities.Photos_Dir & myOutlID & photoSuffix & ".jpg")
         End If
 
     End Sub
