@@ -338,9 +338,9 @@ Partial Public Class OUTLET_REVIEW
         Dim IMAGE As String = Photos_Dir & myOutlID & ("A.JPG")
         ' The viewer opens only when the outlet's "A" photo exists.
         If Web_Exist(IMAGE) Then
-            Dim myRem As New MyPhotos1
-            myRem.iniID(myOutlID, _MyDORVANEXMap)
-            myRem.Show()
+            Dim photoViewer As New MyPhotos1
+            photoViewer.iniID(myOutlID, _MyDORVANEXMap)
+            photoViewer.Show()
         Else
             MsgBox("No Picture available for outlet " & myOutlID)
         End If
