@@ -172,8 +172,8 @@ Partial Public Class OUTLET_REVIEW
 
                 End If
 
-                Dim ds_OLD_GRID As New DataSet
-                ds_OLD_GRID = BD.queryDataSet(myQuery)
+                Dim ds_GRID As New DataSet
+                ds_GRID = BD.queryDataSet(myQuery)
 
                 Dim Sum_Val As Integer
 
@@ -184,7 +184,7 @@ Partial Public Class OUTLET_REVIEW
                 ' rounded to a whole number before dividing, e.g. 1234.6 becomes 1235.
                 For myCol_Index = 2 To 14
 
-                    Sum_Val = CInt(DORVANEXRound(NZ(ds_OLD_GRID.Tables(0).Compute("Sum([" & ds_OLD_GRID.Tables(0).Columns(myCol_Index).ColumnName.ToString & "])", "[Rank] <> -1"), 0), 0))
+                    Sum_Val = CInt(DORVANEXRound(NZ(ds_GRID.Tables(0).Compute("Sum([" & ds_GRID.Tables(0).Columns(myCol_Index).ColumnName.ToString & "])", "[Rank] <> -1"), 0), 0))
                     Grid_Averages(myCol_Index) = CDbl(DORVANEXRound(Sum_Val / (DataGridView1.Rows.Count - 1), 0))
                 Next
                 ' These values are set after the loop, so index 12 replaces the average computed
@@ -204,7 +204,7 @@ Partial Public Class OUTLET_REVIEW
                     .Columns.Clear()
                     Dim sizeMode = .AutoSizeColumnsMode ' Mono's DataGridView fails sizing cells while it binds
                     .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
-                    .DataSource = ds_OLD_GRID.Tables(0)
+                    .DataSource = ds_GRID.Tables(0)
 
                     Dim myImgColumn As New DataGridViewImageColumn
                     Dim imageBMP16 As New Bitmap(16, 16)
