@@ -6,7 +6,7 @@ Partial Public Class OUTLET_REVIEW
             ' While loading is set, nothing is rebuilt, so changes to the combo during form setup
             ' do not run queries.
             If Not loading Then
-                CreateGraphOLD(zg1)
+                CreatePerformanceGraph(zg1)
                 myOutlID = Cbo_OUTL_ID.SelectedValue
 
                 Dim Concurr As String = ""

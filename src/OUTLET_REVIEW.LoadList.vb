@@ -16,7 +16,7 @@ Partial Public Class OUTLET_REVIEW
                 ' previous one.
                 PictureBox1.Image = Nothing
 
-                CreateGraphOLD(zg1)
+                CreatePerformanceGraph(zg1)
 
                 ' Fails when no outlet is selected. The Catch below then reports it and nothing is
                 ' rebuilt.

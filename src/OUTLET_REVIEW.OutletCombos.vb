@@ -59,7 +59,7 @@ Partial Public Class OUTLET_REVIEW
 
     End Sub
 
-    Private Sub CreateGraphOLD(ByVal zg1 As ZedGraphControl)
+    Private Sub CreatePerformanceGraph(ByVal zg1 As ZedGraphControl)
 
         ' Skips the calls made while the combo is still being bound, when SelectedValue is the row
         ' object rather than an id.
