@@ -69,9 +69,9 @@ Partial Public Class frmQueryGeneratorProd
             Next
 
             ' Each image is loaded once and shared by every marker. The names do not follow the
-            ' files: "black" holds gray_small.png and G4 holds black_small.png.
+            ' files: G4 holds black_small.png.
             Dim blue As Bitmap = TryCast(Image.FromFile(Logos_Dir + "blue.png"), Bitmap)
-            Dim black As Bitmap = TryCast(Image.FromFile(Logos_Dir + "gray_small.png"), Bitmap)
+            Dim gray As Bitmap = TryCast(Image.FromFile(Logos_Dir + "gray_small.png"), Bitmap)
             Dim green As Bitmap = TryCast(Image.FromFile(Logos_Dir + "green.png"), Bitmap)
             Dim yellow As Bitmap = TryCast(Image.FromFile(Logos_Dir + "yellow.png"), Bitmap)
             Dim orange As Bitmap = TryCast(Image.FromFile(Logos_Dir + "orange.png"), Bitmap)
@@ -120,7 +120,7 @@ Partial Public Class frmQueryGeneratorProd
                                 Case "BLACK"
                                     customer_image = G4
                                 Case "GRAY"
-                                    customer_image = black
+                                    customer_image = gray
                                 Case Else
                                     customer_image = photoList.Images.Item(Key_Num(cust_plantilla, Active_Product))
                                     'grouped value
