@@ -68,15 +68,14 @@ Partial Public Class frmQueryGeneratorProd
                 End If
             Next
 
-            ' Each image is loaded once and shared by every marker. The names do not follow the
-            ' files: G4 holds black_small.png.
+            ' Each image is loaded once and shared by every marker.
             Dim blue As Bitmap = TryCast(Image.FromFile(Logos_Dir + "blue.png"), Bitmap)
             Dim gray As Bitmap = TryCast(Image.FromFile(Logos_Dir + "gray_small.png"), Bitmap)
             Dim green As Bitmap = TryCast(Image.FromFile(Logos_Dir + "green.png"), Bitmap)
             Dim yellow As Bitmap = TryCast(Image.FromFile(Logos_Dir + "yellow.png"), Bitmap)
             Dim orange As Bitmap = TryCast(Image.FromFile(Logos_Dir + "orange.png"), Bitmap)
             Dim red As Bitmap = TryCast(Image.FromFile(Logos_Dir + "red.png"), Bitmap)
-            Dim G4 As Bitmap = TryCast(Image.FromFile(Logos_Dir + "black_small.png"), Bitmap)
+            Dim black As Bitmap = TryCast(Image.FromFile(Logos_Dir + "black_small.png"), Bitmap)
             For Each row As DataGridViewRow In Me.DataGridView1.Rows
 
                 Dim ch As Boolean = row.Cells("Selected_Item").Value
@@ -118,7 +117,7 @@ Partial Public Class frmQueryGeneratorProd
                                 Case "RED"
                                     customer_image = red
                                 Case "BLACK"
-                                    customer_image = G4
+                                    customer_image = black
                                 Case "GRAY"
                                     customer_image = gray
                                 Case Else
