@@ -246,7 +246,7 @@ Partial Public Class Frm_NewQuery
             'GET THE LOGOS.........
             Dim imageI As Image
             Dim Ronda_blue_small As Bitmap = TryCast(Image.FromFile(Utilities.Logos_Dir & "blue.png"), Bitmap)
-            Dim Ronda_purple_smal As Bitmap = TryCast(Image.FromFile(Utilities.Logos_Dir & "gray_small.png"), Bitmap)
+            Dim Ronda_gray_small As Bitmap = TryCast(Image.FromFile(Utilities.Logos_Dir & "gray_small.png"), Bitmap)
             Dim Ronda_green_small As Bitmap = TryCast(Image.FromFile(Utilities.Logos_Dir & "green.png"), Bitmap)
             Dim Ronda_yellow_small As Bitmap = TryCast(Image.FromFile(Utilities.Logos_Dir & "yellow.png"), Bitmap)
             Dim Ronda_orange_small As Bitmap = TryCast(Image.FromFile(Utilities.Logos_Dir & "orange.png"), Bitmap)
@@ -308,7 +308,7 @@ Partial Public Class Frm_NewQuery
                             ElseIf colo_.ToUpper = "BLACK" Then
                                 imageI = Ronda_black_small
                             ElseIf colo_.ToUpper = "GRAY" Then
-                                imageI = Ronda_purple_smal
+                                imageI = Ronda_gray_small
                             Else
                                 imageI = photoList.Images(Key_Num(colo_, Active_Product))
                             End If
