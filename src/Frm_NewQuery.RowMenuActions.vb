@@ -400,9 +400,9 @@ Partial Public Class Frm_NewQuery
     Private Sub FotoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FotoToolStripMenuItem.Click
         Dim My_id As Integer = Get_id_if_any()
         If My_id <= 0 Then Exit Sub
-        Dim trustzone As MyPhotos1 = New MyPhotos1
-        trustzone.iniID(My_id, _myDORVANEXMap)
-        trustzone.Show()
+        Dim photoForm As MyPhotos1 = New MyPhotos1
+        photoForm.iniID(My_id, _myDORVANEXMap)
+        photoForm.Show()
     End Sub
 
     Private Sub DatosToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DatosToolStripMenuItem.Click
@@ -416,9 +416,9 @@ Partial Public Class Frm_NewQuery
                 Dim _2tabs As New frmLAGAS_2Tabs
                 _2tabs.Show()
             Else
-                Dim trustzone As frmLA_GAS_SURVEY = New frmLA_GAS_SURVEY
-                trustzone.iniID(My_id, _myDORVANEXMap)
-                trustzone.Show()
+                Dim surveyForm As frmLA_GAS_SURVEY = New frmLA_GAS_SURVEY
+                surveyForm.iniID(My_id, _myDORVANEXMap)
+                surveyForm.Show()
             End If
 
         Else
