@@ -31,15 +31,15 @@ Partial Public Class FrmExecSummary
         V_Pane.GraphObjList.Clear()
 
         If TS_CKBX_BACHGRND.Checked = True Then
-            Dim bislight As Color = colorPickerButton1.SelectedColor 'SET THE COLOR FOR THE BACKGROUND gradfill.B
+            Dim backgroundColor As Color = colorPickerButton1.SelectedColor 'SET THE COLOR FOR THE BACKGROUND gradfill.B
 
             ' The same colour at all three gradient stops gives a solid fill.
-            Q_Pane.Fill = New Fill(bislight, bislight, bislight, 45) 'SET THE GRAPHS PANES BACKGROUND 
+            Q_Pane.Fill = New Fill(backgroundColor, backgroundColor, backgroundColor, 45) 'SET THE GRAPHS PANES BACKGROUND 
             Q_Pane.Border.Color = Color.Black
             Q_Pane.Border.Width = 3
 
 
-            Q_Pane.Chart.Fill = New Fill(bislight, bislight, bislight, 45) 'SET THE GRAPHS PANE AREA BACKGROUND 
+            Q_Pane.Chart.Fill = New Fill(backgroundColor, backgroundColor, backgroundColor, 45) 'SET THE GRAPHS PANE AREA BACKGROUND 
 
 
         Else
@@ -156,8 +156,8 @@ Partial Public Class FrmExecSummary
 
                 .Chart.Fill = New Fill(Color.White, Color.White, 45)
                 If TS_CKBX_BACHGRND.Checked = True Then
-                    Dim bislight As Color = colorPickerButton1.SelectedColor
-                    .Fill = New Fill(bislight, bislight, bislight, 45)
+                    Dim backgroundColor As Color = colorPickerButton1.SelectedColor
+                    .Fill = New Fill(backgroundColor, backgroundColor, backgroundColor, 45)
                 Else
                     .Fill = New Fill(Color.SteelBlue, Color.SteelBlue, Color.SteelBlue, 45)
                 End If
@@ -178,11 +178,11 @@ Partial Public Class FrmExecSummary
                 ' colour.
                 .PaneList(0).Chart.Fill = New Fill(Color.White, Color.White, 45)
                 If TS_CKBX_BACHGRND.Checked = True Then
-                    Dim bislight As Color = colorPickerButton1.SelectedColor
-                    .Fill = New Fill(bislight, bislight, bislight, 45)
+                    Dim backgroundColor As Color = colorPickerButton1.SelectedColor
+                    .Fill = New Fill(backgroundColor, backgroundColor, backgroundColor, 45)
                     .Border.Color = Color.Black
                     .Border.Width = 3
-                    .PaneList(0).Fill = New Fill(bislight, bislight, bislight, 45)
+                    .PaneList(0).Fill = New Fill(backgroundColor, backgroundColor, backgroundColor, 45)
 
                 Else
                     .Border.GradientFill = New Fill(Color.LightSteelBlue, Color.LightSteelBlue, Color.LightSteelBlue, 45)
