@@ -45,7 +45,7 @@ Partial Public Class FrmExecSummary
         Dim Values_dt As New DataTable
         Dim myRow As DataRow
         Dim Final_Values(), y_Values(), Variable_Values(), tmp_Share(), tmp_Price_Commercial(), tmp_Real(), tmp_Operational(), tmp_Market_Effectiveness() As Double
-        Dim Xdq() As Double
+        Dim x_Values() As Double
         Dim Var_Name_Big() As String
         Dim BarColor_Arr() As Color
         Dim ptList As New PointPairList
@@ -61,9 +61,9 @@ Partial Public Class FrmExecSummary
         End Try
         ReDim Final_Values(Values_dt.Rows.Count - 1)
         ReDim Variable_Values(Values_dt.Rows.Count - 1)
-        ' Xdq stays all zero. It only gives every series the same length as the rows. The x axis
+        ' x_Values stays all zero. It only gives every series the same length as the rows. The x axis
         ' is set to Text below, so points are laid out in row order against Var_Name_Big.
-        ReDim Xdq(Values_dt.Rows.Count - 1)
+        ReDim x_Values(Values_dt.Rows.Count - 1)
         ReDim Var_Name_Big(Values_dt.Rows.Count - 1)
         ReDim tmp_Share(Values_dt.Rows.Count - 1)
         ReDim tmp_Price_Commercial(Values_dt.Rows.Count - 1)
@@ -82,7 +82,7 @@ Partial Public Class FrmExecSummary
                 ' 3 and Z = 2 picks the third brand colour.
                 y_Values(y) = y
                 BarColor_Arr(y) = Brand_Color(myRow.Item(0))
-                ptList.Add(New PointPair(Xdq(y), Final_Values(y), y_Values(y)))
+                ptList.Add(New PointPair(x_Values(y), Final_Values(y), y_Values(y)))
                 ' For variable 12 the query returns nine columns: brand, value, five component
                 ' scores (columns 2 to 6), the average (7) and the label suffix (8). Every other
                 ' variable returns brand, value, average (2) and label suffix (3).
@@ -116,11 +116,11 @@ Partial Public Class FrmExecSummary
             Dim myBar0 As BarItem = myPane2.AddBar(IIf(TS_CBO_VARIABLE.SelectedIndex = 12, "Ubic", Var_Name(TS_CBO_VARIABLE.SelectedIndex)), ptList, Color.LightGreen)
             ' Component series take columns 2 to 6 in this order, matching the legend labels
             ' below.
-            Dim myBar1 As BarItem = myPane2.AddBar("Inver.", Xdq, tmp_Share, Color.Yellow)
-            Dim myBar2 As BarItem = myPane2.AddBar("Marca", Xdq, tmp_Price_Commercial, Color.LightSalmon)
-            Dim myBar3 As BarItem = myPane2.AddBar("Price", Xdq, tmp_Operational, Color.Orange)
-            Dim myBar4 As BarItem = myPane2.AddBar("Oper.", Xdq, tmp_Real, Color.LightSkyBlue)
-            Dim myBar5 As BarItem = myPane2.AddBar("Real", Xdq, tmp_Market_Effectiveness, Color.Black)
+            Dim myBar1 As BarItem = myPane2.AddBar("Inver.", x_Values, tmp_Share, Color.Yellow)
+            Dim myBar2 As BarItem = myPane2.AddBar("Marca", x_Values, tmp_Price_Commercial, Color.LightSalmon)
+            Dim myBar3 As BarItem = myPane2.AddBar("Price", x_Values, tmp_Operational, Color.Orange)
+            Dim myBar4 As BarItem = myPane2.AddBar("Oper.", x_Values, tmp_Real, Color.LightSkyBlue)
+            Dim myBar5 As BarItem = myPane2.AddBar("Real", x_Values, tmp_Market_Effectiveness, Color.Black)
             myPane2.Legend.FontSpec.Size = 10
             Average_Variable_name = Values_dt.Columns(7).ColumnName
         Else
@@ -148,7 +148,7 @@ Partial Public Class FrmExecSummary
         ' Total volume (index 2) gets no average line. Every other variable draws the average as a
         ' black dash per brand.
         If TS_CBO_VARIABLE.SelectedIndex <> 2 Then
-            Dim myCurve As LineItem = myPane2.AddCurve(Average_Variable_name, Xdq, Variable_Values, Color.Black, SymbolType.HDash)
+            Dim myCurve As LineItem = myPane2.AddCurve(Average_Variable_name, x_Values, Variable_Values, Color.Black, SymbolType.HDash)
             myCurve.Line.Width = 3
         End If
 
