@@ -29,13 +29,13 @@ Partial Public Class FrmExecSummary
         ' volume, 2 facility, 3 brand, 4 merchandising, 5 price, and 6 the site count.
         Sql_Strg = "SELECT Avg(" & Vol_TO_USE & "),Avg(loc_VOL),Avg(FAC_SCR) As Fac_Scr, Avg(BA_SCR) As  BA_Scr, Avg(MERCH_SCR) As Merch_Scr, Avg(Price_SCR) As Price_Scr, Count(*) as N_SITES FROM VVSR_TAC WHERE " & Vol_TO_USE & ">0  And TACTIC_ID=" & Active_TACTIC_ID & "  And Ref_Prod =" & prod_code & " GROUP BY Ref_Prod ;"
 
-        Dim MArX_DT As DataTable = BD.queryDataTable(Sql_Strg)
+        Dim Mkt_Avg_DT As DataTable = BD.queryDataTable(Sql_Strg)
 
         ' With no matching rows, every Mkt_Avg slot stays unset, and the cases that splice Mkt_Avg
         ' into the SQL get an empty value.
-        If MArX_DT.Rows.Count > 0 Then
+        If Mkt_Avg_DT.Rows.Count > 0 Then
 
-            Dim mxrr As DataRow = MArX_DT.Rows(0)
+            Dim mxrr As DataRow = Mkt_Avg_DT.Rows(0)
 
             For Z As Object = 0 To 6
                 ' Int(x + 0.5) rounds halves upward, so 1234.5 becomes 1235 and 1234.4 becomes
@@ -44,7 +44,7 @@ Partial Public Class FrmExecSummary
             Next
         End If
 
-        MArX_DT.Dispose()
+        Mkt_Avg_DT.Dispose()
 
         Select Case var_code
 
