@@ -35,12 +35,12 @@ Partial Public Class FrmExecSummary
         ' into the SQL get an empty value.
         If Mkt_Avg_DT.Rows.Count > 0 Then
 
-            Dim mxrr As DataRow = Mkt_Avg_DT.Rows(0)
+            Dim Mkt_Avg_Row As DataRow = Mkt_Avg_DT.Rows(0)
 
             For Z As Object = 0 To 6
                 ' Int(x + 0.5) rounds halves upward, so 1234.5 becomes 1235 and 1234.4 becomes
                 ' 1234.
-                Mkt_Avg(Z) = Int(mxrr.Item(Z) + 0.5)
+                Mkt_Avg(Z) = Int(Mkt_Avg_Row.Item(Z) + 0.5)
             Next
         End If
 
