@@ -213,8 +213,8 @@ Partial Public Class FrmExecSummary
 
             ' The average line is drawn only for indices 3 to 11, except 8.
             If TS_CBO_VARIABLE.SelectedIndex > 2 And TS_CBO_VARIABLE.SelectedIndex <> 8 Then
-                Dim line_bvt As LineItem = MyPane1.AddCurve(Average_Variable_name, Nothing, scr_price, Color.Black, SymbolType.HDash)
-                line_bvt.Line.Width = 3
+                Dim Average_Line As LineItem = MyPane1.AddCurve(Average_Variable_name, Nothing, scr_price, Color.Black, SymbolType.HDash)
+                Average_Line.Line.Width = 3
             End If
 
             MyPane1.XAxis.MajorTic.IsBetweenLabels = True
