@@ -102,13 +102,13 @@ Partial Public Class FrmExecSummary
         Dim titulo As String
 
         ' ======================================== [CREA POWERPOINT PRESENTACION NVA] ======================================== 
-            Dim ms_power_point_Test_1 = CreateObject("PowerPoint.Application")
+            Dim ms_power_point_App = CreateObject("PowerPoint.Application")
             Dim ms_power_point_Test_pre As Object 'Microsoft.Office.Interop.PowerPoint.Presentation
             Dim sld As Object 'Microsoft.Office.Interop.PowerPoint.slide
 
-            ms_power_point_Test_pre = ms_power_point_Test_1.Presentations.Add(1)
+            ms_power_point_Test_pre = ms_power_point_App.Presentations.Add(1)
 
-            ms_power_point_Test_1.Visible = True
+            ms_power_point_App.Visible = True
 
             Try
             ' The template is looked up in the process working directory. If it cannot be applied,
@@ -217,7 +217,7 @@ Partial Public Class FrmExecSummary
             Exit Sub
         End Try
 
-        ms_power_point_Test_1 = Nothing
+        ms_power_point_App = Nothing
         MsgBox("Finished ok...")
 
         Catch ex As Exception
