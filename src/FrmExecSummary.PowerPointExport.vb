@@ -103,17 +103,17 @@ Partial Public Class FrmExecSummary
 
         ' ======================================== [CREA POWERPOINT PRESENTACION NVA] ======================================== 
             Dim ms_power_point_App = CreateObject("PowerPoint.Application")
-            Dim ms_power_point_Test_pre As Object 'Microsoft.Office.Interop.PowerPoint.Presentation
+            Dim ms_power_point_Presentation As Object 'Microsoft.Office.Interop.PowerPoint.Presentation
             Dim sld As Object 'Microsoft.Office.Interop.PowerPoint.slide
 
-            ms_power_point_Test_pre = ms_power_point_App.Presentations.Add(1)
+            ms_power_point_Presentation = ms_power_point_App.Presentations.Add(1)
 
             ms_power_point_App.Visible = True
 
             Try
             ' The template is looked up in the process working directory. If it cannot be applied,
             ' a message is shown and the deck continues with the default design.
-            ms_power_point_Test_pre.ApplyTemplate(System.IO.Directory.GetCurrentDirectory() + "\DORVANEX_Template.potx")
+            ms_power_point_Presentation.ApplyTemplate(System.IO.Directory.GetCurrentDirectory() + "\DORVANEX_Template.potx")
 
 
             Catch ex As Exception
@@ -169,7 +169,7 @@ Partial Public Class FrmExecSummary
                 SetSize()
 
                     ' ======================================== [CREA DIAPOSITIVA FORMATO 2] ======================================== 
-                    sld = ms_power_point_Test_pre.Slides.Add(i + 1, 11)
+                    sld = ms_power_point_Presentation.Slides.Add(i + 1, 11)
                 titulo = ""
                 sld.Shapes.Title.TextFrame.TextRange.Text = titulo.ToUpper
                 sld.Shapes(1).TextFrame.TextRange.Font.Name = "ARIAL"
@@ -203,8 +203,8 @@ Partial Public Class FrmExecSummary
                         ' extra 17 lowers the picture below the title.
                         .LockAspectRatio = MsoTriState.msoCTrue
                         .Height = 300
-                        .Left = ms_power_point_Test_pre.PageSetup.SlideWidth \ 2 - .Width \ 2
-                        .Top = ms_power_point_Test_pre.PageSetup.SlideHeight \ 2 - .Height \ 2 + 17
+                        .Left = ms_power_point_Presentation.PageSetup.SlideWidth \ 2 - .Width \ 2
+                        .Top = ms_power_point_Presentation.PageSetup.SlideHeight \ 2 - .Height \ 2 + 17
                     End With
                     Circle_Overlay.Polygons.Clear()
 
