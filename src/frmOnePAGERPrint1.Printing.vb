@@ -193,8 +193,8 @@ Partial Public Class frmOnePAGERPrint1
         IprintAll = 0
         dtPrintAll = QueryView("Select * From OUTL")                 ' Load Tot Array to print
         Dim myQuery = "Select OUTL_ID  From (AREAS_OUTL) Where AREAS_OUTL.Area_ID=376"
-        Dim Myq = DORVANEXCollectDataInput1("Query to select range to be printed:", myQuery)
-        dtPrintAll = QueryView(Myq)
+        Dim rangeQuery = DORVANEXCollectDataInput1("Query to select range to be printed:", myQuery)
+        dtPrintAll = QueryView(rangeQuery)
         If PrintDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             PrintDocument1.Print()
         End If
