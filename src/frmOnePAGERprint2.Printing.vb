@@ -169,8 +169,8 @@ Partial Public Class frmOnePAGERprint2
             End If
         End If
         Me.Text = "Atributos de la Estación - " & myOutlID
-        Dim queChart As String = "Select OUTL_ID From OUTL"
-        Dim dtOutl As DataTable = BD.queryDataTable(queChart)
+        Dim outlIdQuery As String = "Select OUTL_ID From OUTL"
+        Dim dtOutl As DataTable = BD.queryDataTable(outlIdQuery)
         If dtOutl.Rows.Count > 0 Then
             ' Reads rows 0 to 3, or fewer when OUTL returns fewer rows.
             For i As Integer = 0 To Math.Min(3, dtOutl.Rows.Count - 1)
