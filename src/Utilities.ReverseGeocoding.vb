@@ -117,13 +117,13 @@ Partial Public Module Utilities
     End Function
 
     Public Sub MY_Loc_info_Data()
-        Dim totalMachinesFromTAgeolocation As DataTable = BD.queryDataTable("Select DMD_ID, LATY_NUM, LONX_NUM From D Where Municipio=DMD_TXT;")
-        Dim total = totalMachinesFromTAgeolocation.Rows.Count
+        Dim demandRowsToGeocode As DataTable = BD.queryDataTable("Select DMD_ID, LATY_NUM, LONX_NUM From D Where Municipio=DMD_TXT;")
+        Dim total = demandRowsToGeocode.Rows.Count
         For i As Integer = 0 To total - 1 Step 1
             ' The Try sits inside the loop, so a failed lookup shows a message and the loop moves
             ' on to the next row.
             Try
-                Dim mysql_web_address As String = "https://nominatim.openstreetmap.org/reverse?format=jsonv2&lat=" & totalMachinesFromTAgeolocation.Rows(i)("LATY_NUM") & "&lon=" & totalMachinesFromTAgeolocation.Rows(i)("LONX_NUM") & "&zoom=18&addressdetails=1"
+                Dim mysql_web_address As String = "https://nominatim.openstreetmap.org/reverse?format=jsonv2&lat=" & demandRowsToGeocode.Rows(i)("LATY_NUM") & "&lon=" & demandRowsToGeocode.Rows(i)("LONX_NUM") & "&zoom=18&addressdetails=1"
                 Dim request As Net.HttpWebRequest
                 Dim response As Net.HttpWebResponse = Nothing
                 Dim reader As IO.StreamReader
@@ -188,7 +188,7 @@ Partial Public Module Utilities
                 ' The neighbourhood value is written to DMD_TXT_NEW. Text values pass through
                 ' MySqlHelper.EscapeString before being joined into the statement.
                 BD.QueryUpdate(
-                    "Update D set Address='" & MySqlHelper.EscapeString(tag_display_name(0).InnerText) & "', Muni='" & MySqlHelper.EscapeString(Muni) & "', DMD_TXT_NEW='" & MySqlHelper.EscapeString(Vereda) & "' Where DMD_ID=" & totalMachinesFromTAgeolocation.Rows(i)("DMD_ID"))
+                    "Update D set Address='" & MySqlHelper.EscapeString(tag_display_name(0).InnerText) & "', Muni='" & MySqlHelper.EscapeString(Muni) & "', DMD_TXT_NEW='" & MySqlHelper.EscapeString(Vereda) & "' Where DMD_ID=" & demandRowsToGeocode.Rows(i)("DMD_ID"))
 
             Catch ex As Exception
                 MsgBox(ex.Message & vbCrLf & "From: ")
