@@ -101,14 +101,14 @@ Partial Public Module Utilities
 
             ' Later fields are picked by position among the address children, so each label
             ' depends on the order in which the service lists them.
-            Dim tag_VGas_Address As XmlNodeList = tag_address.Item(0).ChildNodes
+            Dim tag_address_parts As XmlNodeList = tag_address.Item(0).ChildNodes
 
 
             DORVANEXInputBox.DORVANEXCollectDataInput1("Map Info: ", tag_display_name(0).InnerText & vbCrLf &
-                                             "Road:" & Convert.ToString(tag_VGas_Address(1).InnerText) & vbCrLf &
-                                             "Town:" & Convert.ToString(tag_VGas_Address(2).InnerText) & vbCrLf &
-                                             "City:" & Convert.ToString(tag_VGas_Address(3).InnerText) & vbCrLf &
-                                             "State:" & Convert.ToString(tag_VGas_Address(4).InnerText))
+                                             "Road:" & Convert.ToString(tag_address_parts(1).InnerText) & vbCrLf &
+                                             "Town:" & Convert.ToString(tag_address_parts(2).InnerText) & vbCrLf &
+                                             "City:" & Convert.ToString(tag_address_parts(3).InnerText) & vbCrLf &
+                                             "State:" & Convert.ToString(tag_address_parts(4).InnerText))
             Return True
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "From: " & lat & ", " & lon)
@@ -144,43 +144,43 @@ Partial Public Module Utilities
                 Dim root As XmlElement = xml.DocumentElement
                 Dim tag_display_name As XmlNodeList = root.GetElementsByTagName("display_name")
                 Dim tag_address As XmlNodeList = root.GetElementsByTagName("address")
-                Dim tag_VGas_Address As XmlNodeList = tag_address.Item(0).ChildNodes
+                Dim tag_address_parts As XmlNodeList = tag_address.Item(0).ChildNodes
                 Dim Muni = ""
                 Dim Vereda = ""
 
                 ' Only the first six address children are checked. The first one named
                 ' "municipality" or whose text contains "(Municipio)" wins. If none matches, an
                 ' empty string is stored.
-                If tag_VGas_Address(0).Name = "municipality" Or tag_VGas_Address(0).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(0).InnerText
-                ElseIf tag_VGas_Address(1).Name = "municipality" Or tag_VGas_Address(1).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(1).InnerText
-                ElseIf tag_VGas_Address(2).Name = "municipality" Or tag_VGas_Address(2).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(2).InnerText
-                ElseIf tag_VGas_Address(3).Name = "municipality" Or tag_VGas_Address(3).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(3).InnerText
-                ElseIf tag_VGas_Address.Count > 4 AndAlso (tag_VGas_Address(4).Name = "municipality" Or tag_VGas_Address(4).InnerText Like "*(Municipio)*") Then
-                    Muni = tag_VGas_Address.Item(4).InnerText
-                ElseIf tag_VGas_Address.Count > 5 AndAlso (tag_VGas_Address(5).Name = "municipality" Or tag_VGas_Address(5).InnerText Like "*(Municipio)*") Then
-                    Muni = tag_VGas_Address.Item(5).InnerText
+                If tag_address_parts(0).Name = "municipality" Or tag_address_parts(0).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(0).InnerText
+                ElseIf tag_address_parts(1).Name = "municipality" Or tag_address_parts(1).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(1).InnerText
+                ElseIf tag_address_parts(2).Name = "municipality" Or tag_address_parts(2).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(2).InnerText
+                ElseIf tag_address_parts(3).Name = "municipality" Or tag_address_parts(3).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(3).InnerText
+                ElseIf tag_address_parts.Count > 4 AndAlso (tag_address_parts(4).Name = "municipality" Or tag_address_parts(4).InnerText Like "*(Municipio)*") Then
+                    Muni = tag_address_parts.Item(4).InnerText
+                ElseIf tag_address_parts.Count > 5 AndAlso (tag_address_parts(5).Name = "municipality" Or tag_address_parts(5).InnerText Like "*(Municipio)*") Then
+                    Muni = tag_address_parts.Item(5).InnerText
                 Else
                     Muni = ""
                 End If
 
                 ' The first of the first six children named neighborhood, hamlet, town or suburb
                 ' wins. If none matches, an empty string is stored.
-                If tag_VGas_Address(0).Name = "neighborhood" Or tag_VGas_Address(0).Name = "hamlet" Or tag_VGas_Address(0).Name = "town" Or tag_VGas_Address(0).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(0).InnerText
-                ElseIf tag_VGas_Address(1).Name = "neighborhood" Or tag_VGas_Address(1).Name = "hamlet" Or tag_VGas_Address(1).Name = "town" Or tag_VGas_Address(1).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(1).InnerText
-                ElseIf tag_VGas_Address(2).Name = "neighborhood" Or tag_VGas_Address(2).Name = "hamlet" Or tag_VGas_Address(2).Name = "town" Or tag_VGas_Address(2).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(2).InnerText
-                ElseIf tag_VGas_Address(3).Name = "neighborhood" Or tag_VGas_Address(3).Name = "hamlet" Or tag_VGas_Address(3).Name = "town" Or tag_VGas_Address(3).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(3).InnerText
-                ElseIf tag_VGas_Address.Count > 4 AndAlso (tag_VGas_Address(4).Name = "neighborhood" Or tag_VGas_Address(4).Name = "hamlet" Or tag_VGas_Address(4).Name = "town" Or tag_VGas_Address(4).Name = "suburb") Then
-                    Vereda = tag_VGas_Address.Item(4).InnerText
-                ElseIf tag_VGas_Address.Count > 5 AndAlso (tag_VGas_Address(5).Name = "neighborhood" Or tag_VGas_Address(5).Name = "hamlet" Or tag_VGas_Address(5).Name = "town" Or tag_VGas_Address(5).Name = "suburb") Then
-                    Vereda = tag_VGas_Address.Item(5).InnerText
+                If tag_address_parts(0).Name = "neighborhood" Or tag_address_parts(0).Name = "hamlet" Or tag_address_parts(0).Name = "town" Or tag_address_parts(0).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(0).InnerText
+                ElseIf tag_address_parts(1).Name = "neighborhood" Or tag_address_parts(1).Name = "hamlet" Or tag_address_parts(1).Name = "town" Or tag_address_parts(1).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(1).InnerText
+                ElseIf tag_address_parts(2).Name = "neighborhood" Or tag_address_parts(2).Name = "hamlet" Or tag_address_parts(2).Name = "town" Or tag_address_parts(2).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(2).InnerText
+                ElseIf tag_address_parts(3).Name = "neighborhood" Or tag_address_parts(3).Name = "hamlet" Or tag_address_parts(3).Name = "town" Or tag_address_parts(3).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(3).InnerText
+                ElseIf tag_address_parts.Count > 4 AndAlso (tag_address_parts(4).Name = "neighborhood" Or tag_address_parts(4).Name = "hamlet" Or tag_address_parts(4).Name = "town" Or tag_address_parts(4).Name = "suburb") Then
+                    Vereda = tag_address_parts.Item(4).InnerText
+                ElseIf tag_address_parts.Count > 5 AndAlso (tag_address_parts(5).Name = "neighborhood" Or tag_address_parts(5).Name = "hamlet" Or tag_address_parts(5).Name = "town" Or tag_address_parts(5).Name = "suburb") Then
+                    Vereda = tag_address_parts.Item(5).InnerText
                 Else
                     Vereda = ""
                 End If
