@@ -175,14 +175,14 @@ Partial Public Module Utilities
         Dim Min As Single
         Dim Max As Single
         If lblVar.Length > 0 Then
-            Dim ban_Max_DORVANEX As String = lblVar
-            Dim tb_max_min As DataTable = BD.QueryView("Select MAX(" & ban_Max_DORVANEX & "), MIN(" & ban_Max_DORVANEX & ")" & BD_for_SCR & " where VVSR_TAC.TACTIC_ID=0 And " & ban_Max_DORVANEX & " is not null and " & ban_Max_DORVANEX & ">0")
+            Dim scoreColumn As String = lblVar
+            Dim tb_max_min As DataTable = BD.QueryView("Select MAX(" & scoreColumn & "), MIN(" & scoreColumn & ")" & BD_for_SCR & " where VVSR_TAC.TACTIC_ID=0 And " & scoreColumn & " is not null and " & scoreColumn & ">0")
             Max = NZ(tb_max_min.Rows(0)(0), 0)
             Min = NZ(tb_max_min.Rows(0)(1), 0)
             Max = Max - Min
             Dim rw() As DataRow
             ' Testing the column in WHERE drops the outlets that found no VVSR_TAC match.
-            Dim tbSCR As DataTable = BD.QueryView("Select distinct " & ban_Max_DORVANEX & BD_for_SCR & " where " & ban_Max_DORVANEX & " is not null" & " and " & ban_Max_DORVANEX & ">0 order by " & ban_Max_DORVANEX & " desc;")
+            Dim tbSCR As DataTable = BD.QueryView("Select distinct " & scoreColumn & BD_for_SCR & " where " & scoreColumn & " is not null" & " and " & scoreColumn & ">0 order by " & scoreColumn & " desc;")
             ' With no positive values, every slot is returned as 0 and DORVANEX_RANGO is left
             ' unchanged.
             If tbSCR.Rows.Count = 0 Then Return M_Structure
@@ -231,7 +231,7 @@ Partial Public Module Utilities
             End If
             ' For this exact column name, the computed cuts are replaced by fixed bounds, whatever
             ' the data.
-            If ban_Max_DORVANEX = "VVSR_TAC.AREA_SCR" Then
+            If scoreColumn = "VVSR_TAC.AREA_SCR" Then
                 M_Structure(4) = 86
                 M_Structure(3) = 122
                 M_Structure(2) = 157
