@@ -1,13 +1,13 @@
 Partial Public Module LatinAmerica
     Private Function New_Dsl_Traffic()
-        Dim r : r = Class1.NZ(INTERSTATE_CONVENIENCE_RATING, 0)
-        Dim n : n = NEAR_FAR_CORNER
-        Dim m : m = ADDRESS1_BARRIER
-        Dim l : l = ADDRESS2_BARRIER
-        Dim i : i = DSL_ADR1_AADT_TRAFF
-        Dim h : h = ADDRESS1_THRU_LANES
-        Dim j : j = DSL_ADR2_AADT_TRAFF
-        Dim f : f = ADDRESS2_THRU_LANES
+        Dim convenienceRating : convenienceRating = Class1.NZ(INTERSTATE_CONVENIENCE_RATING, 0)
+        Dim nearFarCorner : nearFarCorner = NEAR_FAR_CORNER
+        Dim barrier1 : barrier1 = ADDRESS1_BARRIER
+        Dim barrier2 : barrier2 = ADDRESS2_BARRIER
+        Dim traffic1 : traffic1 = DSL_ADR1_AADT_TRAFF
+        Dim thruLanes1 : thruLanes1 = ADDRESS1_THRU_LANES
+        Dim traffic2 : traffic2 = DSL_ADR2_AADT_TRAFF
+        Dim thruLanes2 : thruLanes2 = ADDRESS2_THRU_LANES
         Dim tc1 : tc1 = ADDRESS1_NEAR_TRAFFIC_CONTROL
         Dim tc2 : tc2 = ADDRESS2_NEAR_TRAFFIC_CONTROL
         Dim s : s = SITE_LOCATION
@@ -21,25 +21,25 @@ Partial Public Module LatinAmerica
             Else
                 f5 = 0
             End If
-            If (s = 1) And (j > 0) Then
+            If (s = 1) And (traffic2 > 0) Then
                 ' Barrier 1 or 3 halves the count here and again through f6 below. For example,
                 ' 10000 becomes 2500 effective. Barriers 0 and 2 are forced to 1, so they get only
                 ' the f6 halving.
-                If (l = 1) Or (l = 3) Then
-                    j = j / 2
+                If (barrier2 = 1) Or (barrier2 = 3) Then
+                    traffic2 = traffic2 / 2
                 End If
-                If ((l = 2) Or (l = 0)) Then
-                    l = 1
+                If ((barrier2 = 2) Or (barrier2 = 0)) Then
+                    barrier2 = 1
                 End If
             End If
         Else
             f5 = ACCESS_TO_3RD_STREET
-            If (s = 4) And (j > 0) Then
-                If (l = 1) Or (l = 3) Then
-                    j = j / 2
+            If (s = 4) And (traffic2 > 0) Then
+                If (barrier2 = 1) Or (barrier2 = 3) Then
+                    traffic2 = traffic2 / 2
                 End If
-                If ((l = 2) Or (l = 0)) Then
-                    l = 1
+                If ((barrier2 = 2) Or (barrier2 = 0)) Then
+                    barrier2 = 1
                 End If
             End If
         End If
@@ -48,19 +48,19 @@ Partial Public Module LatinAmerica
         Dim f6 : f6 = 1
         Dim TraffAdtValue : TraffAdtValue = 0
 
-        If m = 1 Then
+        If barrier1 = 1 Then
             f1 = 0.5
-        ElseIf m = 2 Then
+        ElseIf barrier1 = 2 Then
             f1 = 0.75
-        ElseIf m = 3 Then
+        ElseIf barrier1 = 3 Then
             f1 = 0.5
         End If
 
-        If l = 1 Then
+        If barrier2 = 1 Then
             f6 = 0.5
-        ElseIf l = 2 Then
+        ElseIf barrier2 = 2 Then
             f6 = 0.75
-        ElseIf l = 3 Then
+        ElseIf barrier2 = 3 Then
             f6 = 0.5
         End If
 
@@ -71,28 +71,28 @@ Partial Public Module LatinAmerica
         Dim f11 : f11 = 1
         Dim f12 : f12 = 1
 
-        If (h = 2) Then
+        If (thruLanes1 = 2) Then
             f3 = f3 * 0.9
-        ElseIf (h = 3) Then
+        ElseIf (thruLanes1 = 3) Then
             f3 = f3 * 0.8
-        ElseIf (h = 4) Then
+        ElseIf (thruLanes1 = 4) Then
             f3 = f3 * 0.7
-        ElseIf (h > 4) Then
+        ElseIf (thruLanes1 > 4) Then
             f3 = f3 * 0.6
         End If
 
-        If (f = 2) Then
+        If (thruLanes2 = 2) Then
             f7 = f7 * 0.9
-        ElseIf (f = 3) Then
+        ElseIf (thruLanes2 = 3) Then
             f7 = f7 * 0.8
-        ElseIf (f = 4) Then
+        ElseIf (thruLanes2 = 4) Then
             f7 = f7 * 0.7
-        ElseIf (f > 4) Then
+        ElseIf (thruLanes2 > 4) Then
             f7 = f7 * 0.6
         End If
 
         ' A near corner with a signal nets 0.8 × 1.2 = 0.96, not 1.2.
-        If ((n = 1) And (tc1 = 1)) Then
+        If ((nearFarCorner = 1) And (tc1 = 1)) Then
             f11 = f11 * 0.8
         End If
 
@@ -113,49 +113,49 @@ Partial Public Module LatinAmerica
 
         ' A rating outside 0–5 leaves q1 and q2 at 0, so only the second street's access term and
         ' any bonus can remain.
-        If (r = 0) Then
+        If (convenienceRating = 0) Then
             c1 = 1
-        ElseIf (r = 1) Then
+        ElseIf (convenienceRating = 1) Then
             c1 = 1.1
-        ElseIf (r = 2) Then
+        ElseIf (convenienceRating = 2) Then
             c1 = 1.2
-        ElseIf (r = 3) Then
+        ElseIf (convenienceRating = 3) Then
             c1 = 1.4
-        ElseIf (r = 4) Then
+        ElseIf (convenienceRating = 4) Then
             c1 = 1.7
-        ElseIf (r = 5) Then
+        ElseIf (convenienceRating = 5) Then
             c1 = 1
         End If
 
         Dim c1e1 : c1e1 = c1 * f3
         Dim c1e2 : c1e2 = c1 * f7
 
-        If (r = 0) Then
-            q1 = i * 1 * f3
-        ElseIf (r = 1) Then
-            q1 = i * 1.1 * f3
-        ElseIf (r = 2) Then
-            q1 = i * 1.2 * f3
-        ElseIf (r = 3) Then
-            q1 = i * 1.4 * f3
-        ElseIf (r = 4) Then
-            q1 = i * 1.7 * f3
-        ElseIf (r = 5) Then
-            q1 = i * 1 * f3
+        If (convenienceRating = 0) Then
+            q1 = traffic1 * 1 * f3
+        ElseIf (convenienceRating = 1) Then
+            q1 = traffic1 * 1.1 * f3
+        ElseIf (convenienceRating = 2) Then
+            q1 = traffic1 * 1.2 * f3
+        ElseIf (convenienceRating = 3) Then
+            q1 = traffic1 * 1.4 * f3
+        ElseIf (convenienceRating = 4) Then
+            q1 = traffic1 * 1.7 * f3
+        ElseIf (convenienceRating = 5) Then
+            q1 = traffic1 * 1 * f3
         End If
 
-        If (r = 0) Then
-            q2 = j * 1 * f7
-        ElseIf (r = 1) Then
-            q2 = j * 1.1 * f7
-        ElseIf (r = 2) Then
-            q2 = j * 1.2 * f7
-        ElseIf (r = 3) Then
-            q2 = j * 1.4 * f7
-        ElseIf (r = 4) Then
-            q2 = j * 1.7 * f7
-        ElseIf (r = 5) Then
-            q2 = j * 1 * f7
+        If (convenienceRating = 0) Then
+            q2 = traffic2 * 1 * f7
+        ElseIf (convenienceRating = 1) Then
+            q2 = traffic2 * 1.1 * f7
+        ElseIf (convenienceRating = 2) Then
+            q2 = traffic2 * 1.2 * f7
+        ElseIf (convenienceRating = 3) Then
+            q2 = traffic2 * 1.4 * f7
+        ElseIf (convenienceRating = 4) Then
+            q2 = traffic2 * 1.7 * f7
+        ElseIf (convenienceRating = 5) Then
+            q2 = traffic2 * 1 * f7
         End If
 
         ' Versions 5 and up scale counts to thousands. Below 5, raw counts go into the power. For
