@@ -8,8 +8,8 @@ Partial Public Module LatinAmerica
         ' at run time.
         Dim ACCESS_RATING, TOTAL_Points
         Dim x11, X12, SFP_CANOPY_ATTD, SFP_ATTD, SFP_CANOPY_SRV, SFP_SRV, SELF_ATTD, SELF_SRV, SELF_PROD
-        Dim TOTAL_PROD, X24, X25, X26, X27
-        Dim X23 As Integer
+        Dim TOTAL_PROD, REGISTER_POINTS, PUMP_COUNT, STORE_POINTS, WASH_POINTS
+        Dim PUMPS_LEFT As Integer
         x11 = 100
         X12 = 0
         TOTAL_Points = 0
@@ -97,57 +97,57 @@ Partial Public Module LatinAmerica
         End If
         ' Pump counts are kept within 0 to 10. Any other value, including a negative one, counts
         ' as 10.
-        X25 = DSL_ATTD_CANOPY_SFP
-        SELECT CASE X25
+        PUMP_COUNT = DSL_ATTD_CANOPY_SFP
+        SELECT CASE PUMP_COUNT
             CASE 0
                 SFP_CANOPY_ATTD = 0
             CASE 1, 2, 3, 4, 5, 6, 7, 8, 9, 10
-                SFP_CANOPY_ATTD = X25 * 1
+                SFP_CANOPY_ATTD = PUMP_COUNT * 1
             case else
                 SFP_CANOPY_ATTD = 10
         End Select
-        X25 = DSL_ATTD_NO_CANOPY_SFP
+        PUMP_COUNT = DSL_ATTD_NO_CANOPY_SFP
         ' Positions without a canopy may only fill what canopy positions leave of 10. For example,
         ' 7 with a canopy and 5 without keeps just 3 without.
-        X23 = 10 - SFP_CANOPY_ATTD
-        If X23 = 0 Then
-            X25 = 0
+        PUMPS_LEFT = 10 - SFP_CANOPY_ATTD
+        If PUMPS_LEFT = 0 Then
+            PUMP_COUNT = 0
         Else
-            If X25 > X23 Then
-                X25 = X23
+            If PUMP_COUNT > PUMPS_LEFT Then
+                PUMP_COUNT = PUMPS_LEFT
             End If
         End If
-        Select Case X25
+        Select Case PUMP_COUNT
             Case 0
                 SFP_ATTD = 0
             Case 1, 2, 3, 4, 5, 6, 7, 8, 9, 10
-                SFP_ATTD = X25 * 1
+                SFP_ATTD = PUMP_COUNT * 1
             Case Else
                 SFP_ATTD = 10
         End Select
-        X25 = DSL_SELF_CANOPY_SFP
-        SELECT CASE X25
+        PUMP_COUNT = DSL_SELF_CANOPY_SFP
+        SELECT CASE PUMP_COUNT
             CASE 0
                 SFP_CANOPY_SRV = 0
             CASE 1, 2, 3, 4, 5, 6, 7, 8, 9, 10
-                SFP_CANOPY_SRV = X25 * 1
+                SFP_CANOPY_SRV = PUMP_COUNT * 1
             case else
                 SFP_CANOPY_SRV = 10
         End Select
-        X25 = DSL_SELF_NO_CANOPY_SFP
-        X23 = 10 - SFP_CANOPY_SRV
-        If X23 = 0 Then
-            X25 = 0
+        PUMP_COUNT = DSL_SELF_NO_CANOPY_SFP
+        PUMPS_LEFT = 10 - SFP_CANOPY_SRV
+        If PUMPS_LEFT = 0 Then
+            PUMP_COUNT = 0
         Else
-            If X25 > X23 Then
-                X25 = X23
+            If PUMP_COUNT > PUMPS_LEFT Then
+                PUMP_COUNT = PUMPS_LEFT
             End If
         End If
-        Select Case X25
+        Select Case PUMP_COUNT
             Case 0
                 SFP_SRV = 0
             Case 1, 2, 3, 4, 5, 6, 7, 8, 9, 10
-                SFP_SRV = X25 * 1
+                SFP_SRV = PUMP_COUNT * 1
             Case Else
                 SFP_SRV = 10
         End Select
@@ -187,93 +187,93 @@ Partial Public Module LatinAmerica
 
         ' Selling area, inside appearance and the food-module bonus always count. Coolers,
         ' gondolas and registers count only when Version1 is above 17.
-        x26 = 0
+        STORE_POINTS = 0
         SELECT CASE CST_SELLING_AREA
             CASE 1
-                x26 = x26 + 1
+                STORE_POINTS = STORE_POINTS + 1
             CASE 2
-                x26 = x26 + 3
+                STORE_POINTS = STORE_POINTS + 3
             CASE 3
-                x26 = x26 + 5
+                STORE_POINTS = STORE_POINTS + 5
             CASE 4
-                x26 = x26 + 6
+                STORE_POINTS = STORE_POINTS + 6
             CASE 5
-                x26 = x26 + 7
+                STORE_POINTS = STORE_POINTS + 7
             CASE 6
-                x26 = x26 + 8
+                STORE_POINTS = STORE_POINTS + 8
         End SELECT
         SELECT CASE CST_INSIDE_APPEARANCE
             CASE 0, 1
-                x26 = x26 + 0
+                STORE_POINTS = STORE_POINTS + 0
             CASE 2
-                x26 = x26 + 1
+                STORE_POINTS = STORE_POINTS + 1
             CASE 3
-                x26 = x26 + 2
+                STORE_POINTS = STORE_POINTS + 2
             CASE 4
-                x26 = x26 + 3
+                STORE_POINTS = STORE_POINTS + 3
             CASE 5
-                x26 = x26 + 3
+                STORE_POINTS = STORE_POINTS + 3
 
         End SELECT
         If Version1 > 17 Then
             SELECT CASE CST_COOLER_DOORS
                 CASE 1
-                    x26 = x26 + 3
+                    STORE_POINTS = STORE_POINTS + 3
                 CASE 2
-                    x26 = x26 + 6
+                    STORE_POINTS = STORE_POINTS + 6
                 CASE 3
-                    x26 = x26 + 9
+                    STORE_POINTS = STORE_POINTS + 9
                 CASE 4
-                    x26 = x26 + 12
+                    STORE_POINTS = STORE_POINTS + 12
                 CASE 5
-                    x26 = x26 + 14
+                    STORE_POINTS = STORE_POINTS + 14
                 CASE 6
-                    x26 = x26 + 16
+                    STORE_POINTS = STORE_POINTS + 16
                 CASE 7
-                    x26 = x26 + 17
+                    STORE_POINTS = STORE_POINTS + 17
                 CASE 8
-                    x26 = x26 + 19
+                    STORE_POINTS = STORE_POINTS + 19
                 CASE 9
-                    x26 = x26 + 21
+                    STORE_POINTS = STORE_POINTS + 21
                 CASE 10
-                    x26 = x26 + 22
+                    STORE_POINTS = STORE_POINTS + 22
                 CASE 11
-                    x26 = x26 + 24
+                    STORE_POINTS = STORE_POINTS + 24
                 CASE 12
-                    x26 = x26 + 25
+                    STORE_POINTS = STORE_POINTS + 25
                 CASE 13
-                    x26 = x26 + 26
+                    STORE_POINTS = STORE_POINTS + 26
                 CASE 14
-                    x26 = x26 + 27
+                    STORE_POINTS = STORE_POINTS + 27
                 CASE 15
-                    x26 = x26 + 28
+                    STORE_POINTS = STORE_POINTS + 28
                 CASE 16
-                    x26 = x26 + 29
+                    STORE_POINTS = STORE_POINTS + 29
                 CASE Is > 16
-                    x26 = x26 + 30
+                    STORE_POINTS = STORE_POINTS + 30
             End SELECT
             SELECT CASE CST_GONDOLAS_SIZE
                 CASE 1
-                    x26 = x26 + 2
+                    STORE_POINTS = STORE_POINTS + 2
                 CASE 2
-                    x26 = x26 + 4
+                    STORE_POINTS = STORE_POINTS + 4
                 CASE 3
-                    x26 = x26 + 6
+                    STORE_POINTS = STORE_POINTS + 6
             End SELECT
             ' A gondola count of 0 skips the gondola points, but registers are still scored.
             SELECT CASE CST_GONDOLAS
                 CASE 0
                     GoTo l139
                 CASE 1
-                    x26 = x26 + 2
+                    STORE_POINTS = STORE_POINTS + 2
                 CASE 2
-                    x26 = x26 + 4
+                    STORE_POINTS = STORE_POINTS + 4
                 CASE 3
-                    x26 = x26 + 6
+                    STORE_POINTS = STORE_POINTS + 6
                 CASE 4
-                    x26 = x26 + 8
+                    STORE_POINTS = STORE_POINTS + 8
                 CASE Else
-                    x26 = x26 + 8
+                    STORE_POINTS = STORE_POINTS + 8
             End SELECT
 l139:
             SELECT CASE NO_OF_REGISTERS
@@ -288,55 +288,55 @@ l139:
             End SELECT
             ' The store total is scaled before the cap of 30, so raw store points of 80 give 32,
             ' which is capped to 30.
-            x26 = x26 * 0.4
-            If X26 > 30 Then X26 = 30
+            STORE_POINTS = STORE_POINTS * 0.4
+            If STORE_POINTS > 30 Then STORE_POINTS = 30
         End If
         If CST_FF_MODULE = 1 Then
-            x26 = x26 + 10
+            STORE_POINTS = STORE_POINTS + 10
         End If
         ' The module bonus is added after the cap, so store points top out at (30 + 10) * 0.6 =
         ' 24.
-        x26 = x26 * 0.6
-        TOTAL_Points = TOTAL_Points + x26
-        ' X27 starts at 0 so a site without truck washing adds nothing.
-        X27 = 0
+        STORE_POINTS = STORE_POINTS * 0.6
+        TOTAL_Points = TOTAL_Points + STORE_POINTS
+        ' WASH_POINTS starts at 0 so a site without truck washing adds nothing.
+        WASH_POINTS = 0
         If WSH_TRUCKS = 1 Then
             If WSH_BY_HAND = 1 Then
-                X27 = X27 + 1
+                WASH_POINTS = WASH_POINTS + 1
             End If
             If WSH_BRUSH = 1 Then
-                X27 = X27 + 3
+                WASH_POINTS = WASH_POINTS + 3
             End If
             If WSH_CLOTH = 1 Then
-                X27 = X27 + 4
+                WASH_POINTS = WASH_POINTS + 4
             End If
             If WSH_BRUSHLESS = 1 Then
-                X27 = X27 + 5
+                WASH_POINTS = WASH_POINTS + 5
             End If
             If WSH_DRYER = 1 Then
-                X27 = X27 + 1
+                WASH_POINTS = WASH_POINTS + 1
             End If
             If WSH_UNDERBODY = 1 Then
-                X27 = X27 + 1
+                WASH_POINTS = WASH_POINTS + 1
             End If
             If WSH_WAX = 1 Then
-                X27 = X27 + 1
+                WASH_POINTS = WASH_POINTS + 1
             End If
             ' Wash features are capped at 8 before the bay multiplier, so the most a wash can add
             ' is 8 * 1.3 = 10.4.
-            If X27 > 8 Then
-                X27 = 8
+            If WASH_POINTS > 8 Then
+                WASH_POINTS = 8
             End If
             Select Case WSH_BAYS
                 Case 0, 1
-                    X27 = X27
+                    WASH_POINTS = WASH_POINTS
                 Case 2
-                    X27 = X27 * 1.2
+                    WASH_POINTS = WASH_POINTS * 1.2
                 Case Else
-                    X27 = X27 * 1.3
+                    WASH_POINTS = WASH_POINTS * 1.3
             End Select
         End If
-        TOTAL_Points = TOTAL_Points + X27
+        TOTAL_Points = TOTAL_Points + WASH_POINTS
         ' Quick and normal bays each add points, so a site with both gets 4.
         If SERV_TRUCK_OIL_CHG = 1 Then
             If QUICK_OIL_CHANGE_BAYS > 0 Then
@@ -350,9 +350,9 @@ l139:
         ' Registers are scored here again, apart from the version check above: 3 each, up to 6,
         ' whenever self-serve nozzles exist.
         If DSL_SELF_NOZ > 0 Then
-            X24 = NO_OF_REGISTERS * 3
-            If X24 > 6 Then X24 = 6
-            TOTAL_Points = TOTAL_Points + X24
+            REGISTER_POINTS = NO_OF_REGISTERS * 3
+            If REGISTER_POINTS > 6 Then REGISTER_POINTS = 6
+            TOTAL_Points = TOTAL_Points + REGISTER_POINTS
         End If
         If QSR_Drive_Up = 1 Then
             TOTAL_Points = TOTAL_Points + 3
