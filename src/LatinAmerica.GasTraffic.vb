@@ -6,7 +6,7 @@ Partial Public Module LatinAmerica
     ''' counts as 0.
     ''' </summary>
     Private Function New_Traffic()
-        Dim MERCH_SCR As Object
+        Dim Traffic_Score As Object
 
         Dim Interstate As Object = NZ(INTERSTATE_CONVENIENCE_RATING, 0)
         Dim NFC As Object = NEAR_FAR_CORNER
@@ -47,7 +47,7 @@ Partial Public Module LatinAmerica
 
         A1B_Adj = 1.0
         A2B_Adj = 1.0
-        MERCH_SCR = 0.0
+        Traffic_Score = 0.0
 
         ' Barrier codes 1 and 3 halve a street's traffic and 2 takes 75%. Any other code
         ' leaves it whole.
@@ -156,20 +156,20 @@ Partial Public Module LatinAmerica
         ' and no second street gives (30*20)^0.7 ≈ 88.0, or ≈ 114.4 from version 6. Versions
         ' below 5 use raw counts.
         If Version1 = 5 Then
-            MERCH_SCR = (30 * (((A1TA / 1000) * A1B_Adj) * 1 + ((A2TA / 1000) * A2B_Adj * (0.5 + A2I * 0.5)))) ^ 0.7
+            Traffic_Score = (30 * (((A1TA / 1000) * A1B_Adj) * 1 + ((A2TA / 1000) * A2B_Adj * (0.5 + A2I * 0.5)))) ^ 0.7
         ElseIf Version1 >= 6 Then
-            MERCH_SCR = 1.3 * (30 * (((A1TA / 1000) * A1B_Adj) * 1 + ((A2TA / 1000) * A2B_Adj * (0.5 + A2I * 0.5)))) ^ 0.7
+            Traffic_Score = 1.3 * (30 * (((A1TA / 1000) * A1B_Adj) * 1 + ((A2TA / 1000) * A2B_Adj * (0.5 + A2I * 0.5)))) ^ 0.7
         Else
-            MERCH_SCR = (30 * ((A1TA * A1B_Adj) * 1 + ((A2TA * A2B_Adj) * (0.5 + A2I * 0.5)))) ^ 0.7
+            Traffic_Score = (30 * ((A1TA * A1B_Adj) * 1 + ((A2TA * A2B_Adj) * (0.5 + A2I * 0.5)))) ^ 0.7
         End If
 
         ' The bonus is added after the power and the 1.3 factor, so it is always exactly 5
         ' points.
         If Two_Street_Site = 1 Then
-            MERCH_SCR = MERCH_SCR + 5
+            Traffic_Score = Traffic_Score + 5
         End If
 
-        New_Traffic = MERCH_SCR
+        New_Traffic = Traffic_Score
 
         Return New_Traffic
     End Function
