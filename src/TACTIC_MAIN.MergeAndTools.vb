@@ -203,18 +203,18 @@ Partial Public Class TACTIC_MAIN
                                 MsgBox("Outlet " & CheckedNodest_dt.Rows(i).Item("Outl_ID").ToString & " is already in the destinationa tactic.  It will not be merged.")
                             Else
                                 Dim sql_insert_tac As String = ""
-                                Dim JJ As DataTable
+                                Dim outl_tac_columns As DataTable
 
                                 ' "limit 0" returns no rows, only the column set, so the INSERT
                                 ' follows the current OUTL_TAC schema without listing columns by
                                 ' hand.
-                                JJ = BD.QueryView("Select * from OUTL_TAC limit 0")
+                                outl_tac_columns = BD.QueryView("Select * from OUTL_TAC limit 0")
                                 sql_insert_tac = "Insert Into OUTL_TAC ( "
 
                                 ' ID is left out of both the column list and the SELECT list. Both
-                                ' loops walk JJ.Columns in the same order, so the two lists stay
+                                ' loops walk outl_tac_columns.Columns in the same order, so the two lists stay
                                 ' position-aligned.
-                                For Each Column As DataColumn In JJ.Columns
+                                For Each Column As DataColumn In outl_tac_columns.Columns
                                     If Not Column.ColumnName = "ID" Then
                                         sql_insert_tac &= "`" & Column.ColumnName & "`" & ","
                                     End If
@@ -223,7 +223,7 @@ Partial Public Class TACTIC_MAIN
                                 ' becomes "`OUTL_ID`,`TACTIC_ID`".
                                 sql_insert_tac = Strings.Left(sql_insert_tac, Len(sql_insert_tac) - 1)
                                 sql_insert_tac &= " ) " & "Select "
-                                For Each Column As DataColumn In JJ.Columns
+                                For Each Column As DataColumn In outl_tac_columns.Columns
                                     ' TACTIC_ID is written as the destination id literal, so the
                                     ' copied row lands in the new tactic while every other column
                                     ' keeps the source row's value.
