@@ -569,7 +569,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
     Private Sub CheckMarketErrorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckMarketErrorsToolStripMenuItem.Click
 
-        Dim dt_PRODS As New DataTable
+        Dim dtOutlets As New DataTable
         Dim RowCount As Integer
         Dim OUTL_ID As Integer
         Dim fs As IO.FileStream = Nothing
@@ -578,9 +578,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
             If Model = "JPCST" Then
-                dt_PRODS = BD.queryDataTable("Select OUTL.*, LK.Code_name as LK_TYPE_STORE From OUTL left join LK on(LK.BASE_CODE=Type_Business_LK and LK.LK_GRP_NAME = 'TYPE_STORE')")
+                dtOutlets = BD.queryDataTable("Select OUTL.*, LK.Code_name as LK_TYPE_STORE From OUTL left join LK on(LK.BASE_CODE=Type_Business_LK and LK.LK_GRP_NAME = 'TYPE_STORE')")
             Else
-                dt_PRODS = BD.queryDataTable("Select OUTL.* From OUTL")
+                dtOutlets = BD.queryDataTable("Select OUTL.* From OUTL")
             End If
 
             fs = New IO.FileStream(My.Settings.SettingPermissFolder & "Quality_Control_Run " & Market_Name & " " & AssembleDate(Now) & " .CSV", IO.FileMode.Create, IO.FileAccess.Write)
@@ -590,12 +590,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
             Dim dt_logic_qc As DataTable = BD.queryDataTable("select formula,focusField,if(" & Language & " = '',ErrorMessage," & Language & ") as ErrorMessage from " & IIf(Model = "JPCST", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA") & " where(producto = 0) or Producto in (select REF_PROD from PRODS where Modeled=1)")
             Dim dt_OUTL_QC As DataTable = BD.queryDataTable("select * from OUTL  order by outl_id")
             Dim dr As DataRow
-            For RowCount = 0 To dt_PRODS.Rows.Count - 1
-                dr = dt_PRODS.Rows(RowCount)
+            For RowCount = 0 To dtOutlets.Rows.Count - 1
+                dr = dtOutlets.Rows(RowCount)
                 If Model = "LAGAS" Then
                     If NZ(dr("Type_Of_Operation"), 6) < 5 Then
-                        Dim dtTemp As DataTable = dt_PRODS.Clone
-                        Dim drs As DataRow() = dt_PRODS.Select("outl_id=" & dt_PRODS.Rows(RowCount).Item("outl_id"))
+                        Dim dtTemp As DataTable = dtOutlets.Clone
+                        Dim drs As DataRow() = dtOutlets.Select("outl_id=" & dtOutlets.Rows(RowCount).Item("outl_id"))
                         Dim dr2 As DataRow
                         For Each dr2 In drs
                             dtTemp.ImportRow(dr2)
