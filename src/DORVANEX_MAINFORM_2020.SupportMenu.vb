@@ -440,7 +440,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' right by WidthLng, and closed by repeating the first corner. Lat 4.7, Lng -74.1,
         ' HeightLat 0.1, WidthLng 0.2 give 4.7 -74.1, 4.6 -74.1, 4.6 -73.9, 4.7 -73.9, 4.7 -74.1.
         ' Only rows of AREA_ID inside it are deleted.
-        Dim qquer = "delete from AREAS_COORDINATES  where  ST_CONTAINS((" _
+        Dim deleteQuery = "delete from AREAS_COORDINATES  where  ST_CONTAINS((" _
                     & "  ST_PolygonFromText('POLYGON((" & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
                     & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
                     & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng + DORVANEXMap.SelectedArea.WidthLng) & "," _
@@ -448,7 +448,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "))')    " _
                     & "), point( Lat, Lon)) and Area_id=" & AREA_ID
 
-        BD.ExecuteQuerytAlter(qquer)
+        BD.ExecuteQuerytAlter(deleteQuery)
 
     End Sub
 
