@@ -1532,10 +1532,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' missing one throws.
         Dim dt As DataTable = BD.QueryView(q1st)
 
-        For www As Integer = 0 To dt.Rows.Count - 1
+        For rowIndex As Integer = 0 To dt.Rows.Count - 1
 
-            Dim search_string As String = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
-                                           dt.Rows(www).Item("DEPARTAMENTO") & " Colombia"
+            Dim search_string As String = dt.Rows(rowIndex).Item("DIRECCION") & " " & dt.Rows(rowIndex).Item("CIUDAD") & " " &
+                                           dt.Rows(rowIndex).Item("DEPARTAMENTO") & " Colombia"
 
             Dim addr As New GMap.NET.PointLatLng
             addr = Geocode_with_Here(search_string)
@@ -1544,13 +1544,13 @@ Partial Public Class DORVANEX_MAINFORM_2020
             ' and no database update.
             If addr.Lat <> 0 Then
                 Dim mm0 As New GMap.NET.WindowsForms.Markers.GMarkerGoogle(addr, GMarkerGoogleType.green)
-                mm0.ToolTipText = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine & search_string
+                mm0.ToolTipText = dt.Rows(rowIndex).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine & search_string
                 Utilities.objectsMark.Markers.Add(mm0)
                 dw = dt_For_KML.NewRow
-                dw.Item("Label1") = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine &
-                                     dt.Rows(www).Item("NOMBRE_DEL_ESTABLECIMIENTO")
-                dw.Item("Label2") = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
-                                           dt.Rows(www).Item("DEPARTAMENTO")
+                dw.Item("Label1") = dt.Rows(rowIndex).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine &
+                                     dt.Rows(rowIndex).Item("NOMBRE_DEL_ESTABLECIMIENTO")
+                dw.Item("Label2") = dt.Rows(rowIndex).Item("DIRECCION") & " " & dt.Rows(rowIndex).Item("CIUDAD") & " " &
+                                           dt.Rows(rowIndex).Item("DEPARTAMENTO")
                 dw.Item("LATY_NUM") = addr.Lat
                 dw.Item("LONX_NUM") = addr.Lng
                 dt_For_KML.Rows.Add(dw)
@@ -1558,7 +1558,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ' overwrites them.
                 BD.QueryUpdate(
                     "Update sicom_2018 Set LATY_NUM=" & addr.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LONX_NUM=" & addr.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where sicom_dorvanex_id=" &
-                    dt.Rows(www).Item("sicom_dorvanex_id"))
+                    dt.Rows(rowIndex).Item("sicom_dorvanex_id"))
             End If
 
         Next
