@@ -140,16 +140,16 @@ Partial Public Class FrmDORVANEXMain
 
                         If Version1 >= 11 Then
 
-                            Dim Fmobil As frmGasLatNew2planner = New frmGasLatNew2planner
-                            Fmobil.set_is_a_Tactic(New_Tactic_id)
-                            Fmobil.iniID(0, DORVANEXMap)
-                            Fmobil.Show()
+                            Dim plannerForm As frmGasLatNew2planner = New frmGasLatNew2planner
+                            plannerForm.set_is_a_Tactic(New_Tactic_id)
+                            plannerForm.iniID(0, DORVANEXMap)
+                            plannerForm.Show()
 
                         Else
-                            Dim Fmobil As frmGasLat = New frmGasLat
-                            Fmobil.set_is_a_Tactic(New_Tactic_id)
-                            Fmobil.iniID(0, DORVANEXMap)
-                            Fmobil.Show()
+                            Dim plannerForm As frmGasLat = New frmGasLat
+                            plannerForm.set_is_a_Tactic(New_Tactic_id)
+                            plannerForm.iniID(0, DORVANEXMap)
+                            plannerForm.Show()
                         End If
 
                     ElseIf (Model = "JPCST") Then
@@ -157,10 +157,10 @@ Partial Public Class FrmDORVANEXMain
                         If IsLoaded(frmRO_JP_Planner) = True Then
                             frmRO_JP_Planner.Close()
                         End If
-                        Dim Fmobil As frmRO_JP_Planner = New frmRO_JP_Planner
-                        Fmobil.set_is_a_Tactic(New_Tactic_id)
-                        Fmobil.iniID(0)
-                        Fmobil.Show()
+                        Dim plannerForm As frmRO_JP_Planner = New frmRO_JP_Planner
+                        plannerForm.set_is_a_Tactic(New_Tactic_id)
+                        plannerForm.iniID(0)
+                        plannerForm.Show()
 
                     ElseIf (Model = "HOCST") Then
 
