@@ -48,7 +48,7 @@ Partial Public Class FrmDORVANEXMain
     End Sub
     Private Sub ToolStripButton9_Click_1(sender As Object, e As EventArgs) Handles ToolStripButton9.Click
         Try
-            Dim outlet_location_latitude As Double = DORVANEXMap.Position.Lat
+            Dim LAT_For_Isochrone As Double = DORVANEXMap.Position.Lat
 
             Dim newloo As New GMap.NET.PointLatLng
             Dim srcds As GMap.NET.WindowsForms.GMapPolygon
@@ -58,7 +58,7 @@ Partial Public Class FrmDORVANEXMain
 
             ' The third argument is TA_Distance scaled by 1000. With TA_UNIT "KM", 5 gives 5000;
             ' otherwise 5 gives 5*1.609344*1000 ≈ 8046.7.
-            Dim poly As List(Of GMap.NET.PointLatLng) = Generate_Isocrone(outlet_location_latitude,
+            Dim poly As List(Of GMap.NET.PointLatLng) = Generate_Isocrone(LAT_For_Isochrone,
                                                                      LNG_For_Isochrone,
                                                                        If(My.Settings.TA_UNIT = "KM",
                                                                        My.Settings.TA_Distance * 1000,
