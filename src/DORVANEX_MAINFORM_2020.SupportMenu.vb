@@ -440,7 +440,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' right by WidthLng, and closed by repeating the first corner. Lat 4.7, Lng -74.1,
         ' HeightLat 0.1, WidthLng 0.2 give 4.7 -74.1, 4.6 -74.1, 4.6 -73.9, 4.7 -73.9, 4.7 -74.1.
         ' Only rows of AREA_ID inside it are deleted.
-        Dim qquer = "delete from AREAS_COORDINATES  where  ST_CONTAINS((" _
+        Dim deleteQuery = "delete from AREAS_COORDINATES  where  ST_CONTAINS((" _
                     & "  ST_PolygonFromText('POLYGON((" & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
                     & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "," _
                     & Double.Parse(DORVANEXMap.SelectedArea.Lat - DORVANEXMap.SelectedArea.HeightLat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng + DORVANEXMap.SelectedArea.WidthLng) & "," _
@@ -448,7 +448,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     & Double.Parse(DORVANEXMap.SelectedArea.Lat) & " " & Double.Parse(DORVANEXMap.SelectedArea.Lng) & "))')    " _
                     & "), point( Lat, Lon)) and Area_id=" & AREA_ID
 
-        BD.ExecuteQuerytAlter(qquer)
+        BD.ExecuteQuerytAlter(deleteQuery)
 
     End Sub
 
@@ -569,7 +569,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
     Private Sub CheckMarketErrorsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckMarketErrorsToolStripMenuItem.Click
 
-        Dim dt_PRODS As New DataTable
+        Dim dtOutlets As New DataTable
         Dim RowCount As Integer
         Dim OUTL_ID As Integer
         Dim fs As IO.FileStream = Nothing
@@ -578,9 +578,9 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
 
             If Model = "JPCST" Then
-                dt_PRODS = BD.queryDataTable("Select OUTL.*, LK.Code_name as LK_TYPE_STORE From OUTL left join LK on(LK.BASE_CODE=Type_Business_LK and LK.LK_GRP_NAME = 'TYPE_STORE')")
+                dtOutlets = BD.queryDataTable("Select OUTL.*, LK.Code_name as LK_TYPE_STORE From OUTL left join LK on(LK.BASE_CODE=Type_Business_LK and LK.LK_GRP_NAME = 'TYPE_STORE')")
             Else
-                dt_PRODS = BD.queryDataTable("Select OUTL.* From OUTL")
+                dtOutlets = BD.queryDataTable("Select OUTL.* From OUTL")
             End If
 
             fs = New IO.FileStream(My.Settings.SettingPermissFolder & "Quality_Control_Run " & Market_Name & " " & AssembleDate(Now) & " .CSV", IO.FileMode.Create, IO.FileAccess.Write)
@@ -590,12 +590,12 @@ Partial Public Class DORVANEX_MAINFORM_2020
             Dim dt_logic_qc As DataTable = BD.queryDataTable("select formula,focusField,if(" & Language & " = '',ErrorMessage," & Language & ") as ErrorMessage from " & IIf(Model = "JPCST", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_JP", "DORVANEX_GENERIC_TBLS.LOGIC_ERROR_LA") & " where(producto = 0) or Producto in (select REF_PROD from PRODS where Modeled=1)")
             Dim dt_OUTL_QC As DataTable = BD.queryDataTable("select * from OUTL  order by outl_id")
             Dim dr As DataRow
-            For RowCount = 0 To dt_PRODS.Rows.Count - 1
-                dr = dt_PRODS.Rows(RowCount)
+            For RowCount = 0 To dtOutlets.Rows.Count - 1
+                dr = dtOutlets.Rows(RowCount)
                 If Model = "LAGAS" Then
                     If NZ(dr("Type_Of_Operation"), 6) < 5 Then
-                        Dim dtTemp As DataTable = dt_PRODS.Clone
-                        Dim drs As DataRow() = dt_PRODS.Select("outl_id=" & dt_PRODS.Rows(RowCount).Item("outl_id"))
+                        Dim dtTemp As DataTable = dtOutlets.Clone
+                        Dim drs As DataRow() = dtOutlets.Select("outl_id=" & dtOutlets.Rows(RowCount).Item("outl_id"))
                         Dim dr2 As DataRow
                         For Each dr2 In drs
                             dtTemp.ImportRow(dr2)
@@ -1532,10 +1532,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
         ' missing one throws.
         Dim dt As DataTable = BD.QueryView(q1st)
 
-        For www As Integer = 0 To dt.Rows.Count - 1
+        For rowIndex As Integer = 0 To dt.Rows.Count - 1
 
-            Dim search_string As String = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
-                                           dt.Rows(www).Item("DEPARTAMENTO") & " Colombia"
+            Dim search_string As String = dt.Rows(rowIndex).Item("DIRECCION") & " " & dt.Rows(rowIndex).Item("CIUDAD") & " " &
+                                           dt.Rows(rowIndex).Item("DEPARTAMENTO") & " Colombia"
 
             Dim addr As New GMap.NET.PointLatLng
             addr = Geocode_with_Here(search_string)
@@ -1544,13 +1544,13 @@ Partial Public Class DORVANEX_MAINFORM_2020
             ' and no database update.
             If addr.Lat <> 0 Then
                 Dim mm0 As New GMap.NET.WindowsForms.Markers.GMarkerGoogle(addr, GMarkerGoogleType.green)
-                mm0.ToolTipText = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine & search_string
+                mm0.ToolTipText = dt.Rows(rowIndex).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine & search_string
                 Utilities.objectsMark.Markers.Add(mm0)
                 dw = dt_For_KML.NewRow
-                dw.Item("Label1") = dt.Rows(www).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine &
-                                     dt.Rows(www).Item("NOMBRE_DEL_ESTABLECIMIENTO")
-                dw.Item("Label2") = dt.Rows(www).Item("DIRECCION") & " " & dt.Rows(www).Item("CIUDAD") & " " &
-                                           dt.Rows(www).Item("DEPARTAMENTO")
+                dw.Item("Label1") = dt.Rows(rowIndex).Item("RAZON_SOCIAL_OPERADOR") & vbNewLine &
+                                     dt.Rows(rowIndex).Item("NOMBRE_DEL_ESTABLECIMIENTO")
+                dw.Item("Label2") = dt.Rows(rowIndex).Item("DIRECCION") & " " & dt.Rows(rowIndex).Item("CIUDAD") & " " &
+                                           dt.Rows(rowIndex).Item("DEPARTAMENTO")
                 dw.Item("LATY_NUM") = addr.Lat
                 dw.Item("LONX_NUM") = addr.Lng
                 dt_For_KML.Rows.Add(dw)
@@ -1558,7 +1558,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                 ' overwrites them.
                 BD.QueryUpdate(
                     "Update sicom_2018 Set LATY_NUM=" & addr.Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", LONX_NUM=" & addr.Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & " Where sicom_dorvanex_id=" &
-                    dt.Rows(www).Item("sicom_dorvanex_id"))
+                    dt.Rows(rowIndex).Item("sicom_dorvanex_id"))
             End If
 
         Next

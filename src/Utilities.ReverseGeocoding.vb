@@ -101,14 +101,14 @@ Partial Public Module Utilities
 
             ' Later fields are picked by position among the address children, so each label
             ' depends on the order in which the service lists them.
-            Dim tag_VGas_Address As XmlNodeList = tag_address.Item(0).ChildNodes
+            Dim tag_address_parts As XmlNodeList = tag_address.Item(0).ChildNodes
 
 
             DORVANEXInputBox.DORVANEXCollectDataInput1("Map Info: ", tag_display_name(0).InnerText & vbCrLf &
-                                             "Road:" & Convert.ToString(tag_VGas_Address(1).InnerText) & vbCrLf &
-                                             "Town:" & Convert.ToString(tag_VGas_Address(2).InnerText) & vbCrLf &
-                                             "City:" & Convert.ToString(tag_VGas_Address(3).InnerText) & vbCrLf &
-                                             "State:" & Convert.ToString(tag_VGas_Address(4).InnerText))
+                                             "Road:" & Convert.ToString(tag_address_parts(1).InnerText) & vbCrLf &
+                                             "Town:" & Convert.ToString(tag_address_parts(2).InnerText) & vbCrLf &
+                                             "City:" & Convert.ToString(tag_address_parts(3).InnerText) & vbCrLf &
+                                             "State:" & Convert.ToString(tag_address_parts(4).InnerText))
             Return True
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "From: " & lat & ", " & lon)
@@ -117,13 +117,13 @@ Partial Public Module Utilities
     End Function
 
     Public Sub MY_Loc_info_Data()
-        Dim totalMachinesFromTAgeolocation As DataTable = BD.queryDataTable("Select DMD_ID, LATY_NUM, LONX_NUM From D Where Municipio=DMD_TXT;")
-        Dim total = totalMachinesFromTAgeolocation.Rows.Count
+        Dim demandRowsToGeocode As DataTable = BD.queryDataTable("Select DMD_ID, LATY_NUM, LONX_NUM From D Where Municipio=DMD_TXT;")
+        Dim total = demandRowsToGeocode.Rows.Count
         For i As Integer = 0 To total - 1 Step 1
             ' The Try sits inside the loop, so a failed lookup shows a message and the loop moves
             ' on to the next row.
             Try
-                Dim mysql_web_address As String = "https://nominatim.openstreetmap.org/reverse?format=jsonv2&lat=" & totalMachinesFromTAgeolocation.Rows(i)("LATY_NUM") & "&lon=" & totalMachinesFromTAgeolocation.Rows(i)("LONX_NUM") & "&zoom=18&addressdetails=1"
+                Dim mysql_web_address As String = "https://nominatim.openstreetmap.org/reverse?format=jsonv2&lat=" & demandRowsToGeocode.Rows(i)("LATY_NUM") & "&lon=" & demandRowsToGeocode.Rows(i)("LONX_NUM") & "&zoom=18&addressdetails=1"
                 Dim request As Net.HttpWebRequest
                 Dim response As Net.HttpWebResponse = Nothing
                 Dim reader As IO.StreamReader
@@ -144,43 +144,43 @@ Partial Public Module Utilities
                 Dim root As XmlElement = xml.DocumentElement
                 Dim tag_display_name As XmlNodeList = root.GetElementsByTagName("display_name")
                 Dim tag_address As XmlNodeList = root.GetElementsByTagName("address")
-                Dim tag_VGas_Address As XmlNodeList = tag_address.Item(0).ChildNodes
+                Dim tag_address_parts As XmlNodeList = tag_address.Item(0).ChildNodes
                 Dim Muni = ""
                 Dim Vereda = ""
 
                 ' Only the first six address children are checked. The first one named
                 ' "municipality" or whose text contains "(Municipio)" wins. If none matches, an
                 ' empty string is stored.
-                If tag_VGas_Address(0).Name = "municipality" Or tag_VGas_Address(0).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(0).InnerText
-                ElseIf tag_VGas_Address(1).Name = "municipality" Or tag_VGas_Address(1).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(1).InnerText
-                ElseIf tag_VGas_Address(2).Name = "municipality" Or tag_VGas_Address(2).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(2).InnerText
-                ElseIf tag_VGas_Address(3).Name = "municipality" Or tag_VGas_Address(3).InnerText Like "*(Municipio)*" Then
-                    Muni = tag_VGas_Address.Item(3).InnerText
-                ElseIf tag_VGas_Address.Count > 4 AndAlso (tag_VGas_Address(4).Name = "municipality" Or tag_VGas_Address(4).InnerText Like "*(Municipio)*") Then
-                    Muni = tag_VGas_Address.Item(4).InnerText
-                ElseIf tag_VGas_Address.Count > 5 AndAlso (tag_VGas_Address(5).Name = "municipality" Or tag_VGas_Address(5).InnerText Like "*(Municipio)*") Then
-                    Muni = tag_VGas_Address.Item(5).InnerText
+                If tag_address_parts(0).Name = "municipality" Or tag_address_parts(0).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(0).InnerText
+                ElseIf tag_address_parts(1).Name = "municipality" Or tag_address_parts(1).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(1).InnerText
+                ElseIf tag_address_parts(2).Name = "municipality" Or tag_address_parts(2).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(2).InnerText
+                ElseIf tag_address_parts(3).Name = "municipality" Or tag_address_parts(3).InnerText Like "*(Municipio)*" Then
+                    Muni = tag_address_parts.Item(3).InnerText
+                ElseIf tag_address_parts.Count > 4 AndAlso (tag_address_parts(4).Name = "municipality" Or tag_address_parts(4).InnerText Like "*(Municipio)*") Then
+                    Muni = tag_address_parts.Item(4).InnerText
+                ElseIf tag_address_parts.Count > 5 AndAlso (tag_address_parts(5).Name = "municipality" Or tag_address_parts(5).InnerText Like "*(Municipio)*") Then
+                    Muni = tag_address_parts.Item(5).InnerText
                 Else
                     Muni = ""
                 End If
 
                 ' The first of the first six children named neighborhood, hamlet, town or suburb
                 ' wins. If none matches, an empty string is stored.
-                If tag_VGas_Address(0).Name = "neighborhood" Or tag_VGas_Address(0).Name = "hamlet" Or tag_VGas_Address(0).Name = "town" Or tag_VGas_Address(0).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(0).InnerText
-                ElseIf tag_VGas_Address(1).Name = "neighborhood" Or tag_VGas_Address(1).Name = "hamlet" Or tag_VGas_Address(1).Name = "town" Or tag_VGas_Address(1).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(1).InnerText
-                ElseIf tag_VGas_Address(2).Name = "neighborhood" Or tag_VGas_Address(2).Name = "hamlet" Or tag_VGas_Address(2).Name = "town" Or tag_VGas_Address(2).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(2).InnerText
-                ElseIf tag_VGas_Address(3).Name = "neighborhood" Or tag_VGas_Address(3).Name = "hamlet" Or tag_VGas_Address(3).Name = "town" Or tag_VGas_Address(3).Name = "suburb" Then
-                    Vereda = tag_VGas_Address.Item(3).InnerText
-                ElseIf tag_VGas_Address.Count > 4 AndAlso (tag_VGas_Address(4).Name = "neighborhood" Or tag_VGas_Address(4).Name = "hamlet" Or tag_VGas_Address(4).Name = "town" Or tag_VGas_Address(4).Name = "suburb") Then
-                    Vereda = tag_VGas_Address.Item(4).InnerText
-                ElseIf tag_VGas_Address.Count > 5 AndAlso (tag_VGas_Address(5).Name = "neighborhood" Or tag_VGas_Address(5).Name = "hamlet" Or tag_VGas_Address(5).Name = "town" Or tag_VGas_Address(5).Name = "suburb") Then
-                    Vereda = tag_VGas_Address.Item(5).InnerText
+                If tag_address_parts(0).Name = "neighborhood" Or tag_address_parts(0).Name = "hamlet" Or tag_address_parts(0).Name = "town" Or tag_address_parts(0).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(0).InnerText
+                ElseIf tag_address_parts(1).Name = "neighborhood" Or tag_address_parts(1).Name = "hamlet" Or tag_address_parts(1).Name = "town" Or tag_address_parts(1).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(1).InnerText
+                ElseIf tag_address_parts(2).Name = "neighborhood" Or tag_address_parts(2).Name = "hamlet" Or tag_address_parts(2).Name = "town" Or tag_address_parts(2).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(2).InnerText
+                ElseIf tag_address_parts(3).Name = "neighborhood" Or tag_address_parts(3).Name = "hamlet" Or tag_address_parts(3).Name = "town" Or tag_address_parts(3).Name = "suburb" Then
+                    Vereda = tag_address_parts.Item(3).InnerText
+                ElseIf tag_address_parts.Count > 4 AndAlso (tag_address_parts(4).Name = "neighborhood" Or tag_address_parts(4).Name = "hamlet" Or tag_address_parts(4).Name = "town" Or tag_address_parts(4).Name = "suburb") Then
+                    Vereda = tag_address_parts.Item(4).InnerText
+                ElseIf tag_address_parts.Count > 5 AndAlso (tag_address_parts(5).Name = "neighborhood" Or tag_address_parts(5).Name = "hamlet" Or tag_address_parts(5).Name = "town" Or tag_address_parts(5).Name = "suburb") Then
+                    Vereda = tag_address_parts.Item(5).InnerText
                 Else
                     Vereda = ""
                 End If
@@ -188,7 +188,7 @@ Partial Public Module Utilities
                 ' The neighbourhood value is written to DMD_TXT_NEW. Text values pass through
                 ' MySqlHelper.EscapeString before being joined into the statement.
                 BD.QueryUpdate(
-                    "Update D set Address='" & MySqlHelper.EscapeString(tag_display_name(0).InnerText) & "', Muni='" & MySqlHelper.EscapeString(Muni) & "', DMD_TXT_NEW='" & MySqlHelper.EscapeString(Vereda) & "' Where DMD_ID=" & totalMachinesFromTAgeolocation.Rows(i)("DMD_ID"))
+                    "Update D set Address='" & MySqlHelper.EscapeString(tag_display_name(0).InnerText) & "', Muni='" & MySqlHelper.EscapeString(Muni) & "', DMD_TXT_NEW='" & MySqlHelper.EscapeString(Vereda) & "' Where DMD_ID=" & demandRowsToGeocode.Rows(i)("DMD_ID"))
 
             Catch ex As Exception
                 MsgBox(ex.Message & vbCrLf & "From: ")
