@@ -26,8 +26,8 @@ Partial Public Class frmRO_JP_Planner
                             cntl.Text = Dr_template(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1))
                         End If
                     Else
-                        Dim bValueE3 As Boolean = (Not IsDBNull(Dr_template(cntl.Tag)))
-                        If bValueE3 And NZ(Dr_template(cntl.Tag), "").ToString.Trim.Length <> 0 Then
+                        Dim hasValue As Boolean = (Not IsDBNull(Dr_template(cntl.Tag)))
+                        If hasValue And NZ(Dr_template(cntl.Tag), "").ToString.Trim.Length <> 0 Then
                             cntl.Text = Dr_template(cntl.Tag)
                         End If
                     End If
