@@ -27,11 +27,11 @@ Partial Public Class frmRO_JP_Planner
     ''' <summary>
     ''' Neither reference is checked, so a Nothing map is stored as given.
     ''' </summary>
-    Public Sub INI(mymap As GMapControl, winny As Form)
+    Public Sub INI(mymap As GMapControl, mainForm As Form)
         _myBCGmap = mymap
-        ' CType throws InvalidCastException if winny is any other kind of form, so only the main
+        ' CType throws InvalidCastException if mainForm is any other kind of form, so only the main
         ' form type can be passed. A Nothing argument passes through and is stored as Nothing.
-        _mymainForm = CType(winny, DORVANEX_MAINFORM_2020)
+        _mymainForm = CType(mainForm, DORVANEX_MAINFORM_2020)
     End Sub
 
     ''' <summary>
