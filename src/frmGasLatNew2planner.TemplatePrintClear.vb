@@ -36,9 +36,9 @@ Partial Public Class frmGasLatNew2planner
                             cntl.Text = Dr_template(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1))
                         End If
                     Else
-                        Dim Y1 As Boolean = (Not IsDBNull(Dr_template(cntl.Tag)))
+                        Dim hasValue As Boolean = (Not IsDBNull(Dr_template(cntl.Tag)))
                         ' Plain fields keep their current text when the column is null or blank.
-                        If Y1 And Class1.NZ(Dr_template(cntl.Tag), "").ToString.Trim.Length <> 0 Then
+                        If hasValue And Class1.NZ(Dr_template(cntl.Tag), "").ToString.Trim.Length <> 0 Then
                             cntl.Text = Dr_template(cntl.Tag)
                         End If
                     End If
