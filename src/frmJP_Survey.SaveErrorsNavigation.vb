@@ -306,9 +306,9 @@ Partial Public Class frmJP_Survey
     End Sub
 
     Private Sub tsbPhoto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbPhoto.Click
-        Dim mymypic As New MyPhotos1
-        mymypic.iniID(myOutlID, _mymap)
-        mymypic.Show()
+        Dim photosForm As New MyPhotos1
+        photosForm.iniID(myOutlID, _mymap)
+        photosForm.Show()
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim dt As New DataTable, posRow As DataRow
