@@ -49,16 +49,16 @@ Partial Public Class frmOnePAGER_JP
 
             dt = BD.queryDataTable("SELECT * from OUTL Where OUTL_ID= " & myOutlID)
 
-            Dim tabSQLmath As DataTable
-            tabSQLmath = BD.queryDataTable("select BD from TREND_ANALYSIS")
-            If tabSQLmath.Rows.Count = 0 Then
+            Dim trendSchemaTable As DataTable
+            trendSchemaTable = BD.queryDataTable("select BD from TREND_ANALYSIS")
+            If trendSchemaTable.Rows.Count = 0 Then
                 MsgBox("Table Trend Analysis isnt filled")
             Else
 
 
                 ' The first row of TREND_ANALYSIS gives a schema name, so the comparison is read
                 ' from that schema's OUTL table.
-                dt2 = BD.queryDataTable("SELECT * from " & tabSQLmath.Rows(0).Item(0) & ".OUTL Where OUTL_ID= " & myOutlID & "")
+                dt2 = BD.queryDataTable("SELECT * from " & trendSchemaTable.Rows(0).Item(0) & ".OUTL Where OUTL_ID= " & myOutlID & "")
 
             End If
         Else
