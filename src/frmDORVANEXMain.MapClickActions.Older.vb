@@ -466,8 +466,8 @@ Partial Public Class frmDORVANEXMain
     End Sub
 
     Private Sub OutReviewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OutReviewToolStripMenuItem.Click
-        Dim hjmv As OUTLET_REVIEW = New OUTLET_REVIEW
-        With hjmv
+        Dim reviewForm As OUTLET_REVIEW = New OUTLET_REVIEW
+        With reviewForm
             .setselectedEDS_ID(Me.Outlet_Clicked)
             .iniID(Me.Outlet_Clicked, Me.DORVANEXMap)
             .Show(Me)
