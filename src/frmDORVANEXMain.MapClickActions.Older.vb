@@ -129,15 +129,15 @@ Partial Public Class frmDORVANEXMain
                             frmGasLat.Close()
                         End If
                         If Version1 >= 11 Then
-                            Dim cta As frmGasLatNew2planner = New frmGasLatNew2planner
-                            cta.set_is_a_Tactic(Utilities.New_Tactic_id)
-                            cta.iniID(0, DORVANEXMap)
-                            cta.Show()
+                            Dim outletForm As frmGasLatNew2planner = New frmGasLatNew2planner
+                            outletForm.set_is_a_Tactic(Utilities.New_Tactic_id)
+                            outletForm.iniID(0, DORVANEXMap)
+                            outletForm.Show()
                         Else
-                            Dim cta As frmGasLat = New frmGasLat
-                            cta.set_is_a_Tactic(Utilities.New_Tactic_id)
-                            cta.iniID(0, DORVANEXMap)
-                            cta.Show()
+                            Dim outletForm As frmGasLat = New frmGasLat
+                            outletForm.set_is_a_Tactic(Utilities.New_Tactic_id)
+                            outletForm.iniID(0, DORVANEXMap)
+                            outletForm.Show()
                         End If
 
 
@@ -145,10 +145,10 @@ Partial Public Class frmDORVANEXMain
                         If IsLoaded(frmRO_JP_Planner) Then
                             frmRO_JP_Planner.Close()
                         End If
-                        Dim cta As frmRO_JP_Planner = New frmRO_JP_Planner
-                        cta.set_is_a_Tactic(Utilities.New_Tactic_id)
-                        cta.iniID(0)
-                        cta.Show()
+                        Dim outletForm As frmRO_JP_Planner = New frmRO_JP_Planner
+                        outletForm.set_is_a_Tactic(Utilities.New_Tactic_id)
+                        outletForm.iniID(0)
+                        outletForm.Show()
                     ElseIf Model = "HOCST" Then
                         MsgBox("Not yet")
 
@@ -187,17 +187,17 @@ Partial Public Class frmDORVANEXMain
                     ElseIf Model = "JPCST" Then
 
                         If version_RO_FORM = 0 Then
-                            Dim cta As frmJP_Analyzer = New frmJP_Analyzer
-                            cta.iniID(0, DORVANEXMap)
-                            cta.INI(True, CType(Me.lat, Single), CType(Me.lng, Single))
-                            cta.ShowDialog()
-                            New_Outlet = cta.getNew_OUTL_ID(New_p1_br_name, New_outl_name)
+                            Dim outletForm As frmJP_Analyzer = New frmJP_Analyzer
+                            outletForm.iniID(0, DORVANEXMap)
+                            outletForm.INI(True, CType(Me.lat, Single), CType(Me.lng, Single))
+                            outletForm.ShowDialog()
+                            New_Outlet = outletForm.getNew_OUTL_ID(New_p1_br_name, New_outl_name)
                         Else
-                            Dim cta As frmJP_Survey = New frmJP_Survey
-                            cta.INI(True, CType(Me.lat, Single), CType(Me.lng, Single))
-                            cta.iniID(0, DORVANEXMap)
-                            cta.ShowDialog()
-                            New_Outlet = cta.getNew_OUTL_ID(New_p1_br_name, New_outl_name)
+                            Dim outletForm As frmJP_Survey = New frmJP_Survey
+                            outletForm.INI(True, CType(Me.lat, Single), CType(Me.lng, Single))
+                            outletForm.iniID(0, DORVANEXMap)
+                            outletForm.ShowDialog()
+                            New_Outlet = outletForm.getNew_OUTL_ID(New_p1_br_name, New_outl_name)
                         End If
                         If New_Outlet = 0 Then
                             MsgBox("didn`t save")
