@@ -564,8 +564,8 @@ Partial Public Class frmDORVANEXMain
 #End Region
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
 
-        Dim nnueff As New frmSelectLabels
-        nnueff.Show(Me)
+        Dim labelsForm As New frmSelectLabels
+        labelsForm.Show(Me)
     End Sub
 
     Private Sub cboMapType_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cboMapType.SelectedIndexChanged
