@@ -324,9 +324,9 @@ Partial Public Class frmDORVANEXMain
 
     Private Sub MapToolStripMenuItem_Click(sender As Object, e As EventArgs)
 
-        Dim frm__ As New FrmOutletsControl_deprecated
-        frm__.Show(Me)
-        frm__.INI(DORVANEXMap)
+        Dim outletsForm As New FrmOutletsControl_deprecated
+        outletsForm.Show(Me)
+        outletsForm.INI(DORVANEXMap)
 
     End Sub
     Private Sub PolygonsAreasToolStripMenuItem_Click(sender As Object, e As EventArgs)
