@@ -213,17 +213,17 @@ Partial Public Class frmDORVANEXMain
                 ' empty final entry, written as a blank line.
                 Dim rows() As String = content.ToString.Trim.Split(";")
                 Dim line As String = ""
-                Dim file__1 As System.IO.StreamWriter
+                Dim writer As System.IO.StreamWriter
                 ' The writer appends, so running this twice duplicates the rows.
-                file__1 = My.Computer.FileSystem.OpenTextFileWriter("U:\DORVANEX_WORK_AREA\Markets2014\El Salvador\Fuleado\FuleadoListaNewscb.txt", True)
+                writer = My.Computer.FileSystem.OpenTextFileWriter("U:\DORVANEX_WORK_AREA\Markets2014\El Salvador\Fuleado\FuleadoListaNewscb.txt", True)
                 Dim counter As Integer = 0
                 For i = 0 To rows.Length - 1 ' building outlets 
 
-                    file__1.WriteLine(rows(i).ToString().Replace(vbCr, "").Replace(vbLf, ""))
+                    writer.WriteLine(rows(i).ToString().Replace(vbCr, "").Replace(vbLf, ""))
 
                 Next
 
-                file__1.Close()
+                writer.Close()
             End Using
         Catch ex As Exception
 
