@@ -169,13 +169,13 @@ Partial Public Class frmDORVANEXMain
     End Sub
     Private Sub btn_Save_Poly_Click(ByVal sender As Object, ByVal e As EventArgs) Handles But_Save_Poly.Click
 
-        Dim Fred As New frmPolygonosSave
-        With Fred
+        Dim polygonSaveForm As New frmPolygonosSave
+        With polygonSaveForm
             .ini_(" From OUTL order by OUTL.OUTL_ID", DORVANEXMap, Me)
 
         End With
 
-        Fred.ShowDialog()
+        polygonSaveForm.ShowDialog()
 
     End Sub
     Private Sub KMLToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
