@@ -138,9 +138,9 @@ Partial Public Class frmDORVANEXMain
 
                         End If
                     Case Is = "Photo"
-                        Dim x5 As New MyPhotos1
-                        x5.iniID(Outlet_Clicked, Me.DORVANEXMap)
-                        x5.Show(Me)
+                        Dim photosForm As New MyPhotos1
+                        photosForm.iniID(Outlet_Clicked, Me.DORVANEXMap)
+                        photosForm.Show(Me)
                     Case Is = "QUAD"
                         Dim frm As New frmQuad1
                         Dim TB_Area As DataTable = BD.queryDataTable("Select AREA_ID FROM AREAS Where OUTL_ID=" & Outlet_Clicked)
