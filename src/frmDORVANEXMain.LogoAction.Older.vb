@@ -260,9 +260,9 @@ Partial Public Class frmDORVANEXMain
     End Sub
 
     Private Sub ToolStripButton6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-        Dim frmStreener As New frm_Quad_Rank_List
+        Dim quadForm As New frm_Quad_Rank_List
 
-        With frmStreener
+        With quadForm
             ' The quadrant list takes the tactic id as a string.
             .ini(CStr(Active_TACTIC_ID), "", DORVANEXMap)
             .Show()
@@ -270,9 +270,9 @@ Partial Public Class frmDORVANEXMain
     End Sub
 
     Private Sub ToolStripButton7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click
-        Dim frmStreener As New frmQuadAllBrands
+        Dim quadForm As New frmQuadAllBrands
 
-        With frmStreener
+        With quadForm
             .ini_(DORVANEXMap, Active_TACTIC_ID)
             .Show()
         End With
