@@ -145,10 +145,10 @@ Partial Public Class frmDORVANEXMain
         Dim ConnectedLatLng As List(Of PointLatLng), HullLatLng As List(Of PointLatLng)
         Dim ConvexHullDORVANEX As ConvexHullDORVANEX
         Dim myPolygon As GMapPolygon
-        Dim stuffupdateQuery As String
+        Dim outletQuery As String
         Dim dt_CHull As DataTable
-        stuffupdateQuery = "select OUTL.outl_id, laty_num ,lonx_num from OUTL where outl_id in (select outl_id from AREAS_OUTL where area_id=113)"
-        dt_CHull = BD.QueryView(stuffupdateQuery)
+        outletQuery = "select OUTL.outl_id, laty_num ,lonx_num from OUTL where outl_id in (select outl_id from AREAS_OUTL where area_id=113)"
+        dt_CHull = BD.QueryView(outletQuery)
         ConnectedLatLng = New List(Of PointLatLng)
         HullLatLng = New List(Of PointLatLng)
 
@@ -307,9 +307,9 @@ Partial Public Class frmDORVANEXMain
    "Layer STORES</name>"
 
         m_WriteFile.WriteLine(strToWrite)
-        Dim stuffupdateQuery As String = "Select OUTL_ID, OUTL_NAME,  LONX_NUM, LATY_NUM" +
+        Dim outletQuery As String = "Select OUTL_ID, OUTL_NAME,  LONX_NUM, LATY_NUM" +
                                          "  From OUTL where outl_id in (select outl_id from AREAS_OUTL where area_id=1)"
-        Dim QueryCustom = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input query:", stuffupdateQuery)
+        Dim QueryCustom = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input query:", outletQuery)
         Dim dt_CARIB As DataTable = BD.QueryView(QueryCustom)
         For Each row In dt_CARIB.Rows
             strToWrite = "     <Placemark>" + vbNewLine +
