@@ -373,15 +373,15 @@ vbCr +
                 dr_OUTL_QC = dt_OUTL_LOGIC.Rows(i)
                 If Model = "LAGAS" Then
                     If NZ(dr_OUTL_QC("Type_Of_Operation"), 6) < 5 Then
-                        Dim dt_flesict As DataTable = dt_OUTL_LOGIC.Clone
-                        Dim dr_flesict() As DataRow
+                        Dim dt_ThisOutlet As DataTable = dt_OUTL_LOGIC.Clone
+                        Dim dr_ThisOutlet() As DataRow
 
-                        dr_flesict = dt_OUTL_LOGIC.Select("outl_id=" & dt_OUTL_LOGIC.Rows(i)("outl_id"))
+                        dr_ThisOutlet = dt_OUTL_LOGIC.Select("outl_id=" & dt_OUTL_LOGIC.Rows(i)("outl_id"))
                         Dim row As DataRow
-                        For Each row In dr_flesict
-                            dt_flesict.ImportRow(row)
+                        For Each row In dr_ThisOutlet
+                            dt_ThisOutlet.ImportRow(row)
                         Next
-                        QCONTROL_LA.LogicChecks_Lat(dt_flesict)
+                        QCONTROL_LA.LogicChecks_Lat(dt_ThisOutlet)
                         For PointIndex = 0 To Error_Index_Lat - 1
                             wr.WriteLine(CStr(i) + ", " & dr_OUTL_QC("OUTL_ID") & ", " & Errorlist_Lat(PointIndex, 1) & "| " & Errorlist_Lat(PointIndex, 2))
 
