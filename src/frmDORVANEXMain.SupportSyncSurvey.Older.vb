@@ -324,18 +324,18 @@ Partial Public Class frmDORVANEXMain
         ' The outlets of area 101 are read latitude first, matching the PointLatLng(lat, lng)
         ' constructor below.
         Dim dt1 As System.Data.DataTable = BD.queryDataTable("Select LATY_NUM, LONX_NUM  From OUTL Inner Join AREAS_OUTL on OUTL.OUTL_id=AREAS_OUTL.OUTL_ID Where(AREAS_OUTL.Area_ID = 101)")
-        Dim listgoes As New List(Of GMap.NET.PointLatLng)
+        Dim outletPoints As New List(Of GMap.NET.PointLatLng)
         For i As Integer = 0 To dt1.Rows.Count - 1
-            listgoes.Add(New PointLatLng(dt1.Rows(i)(0), dt1.Rows(i)(1)))
+            outletPoints.Add(New PointLatLng(dt1.Rows(i)(0), dt1.Rows(i)(1)))
         Next
 
-        Dim outgoesC1 As New List(Of PointLatLng)
-        Dim chs1 As New ConvexHullDORVANEX
+        Dim vertexPoints As New List(Of PointLatLng)
+        Dim convexHull As New ConvexHullDORVANEX
         ' The hull output becomes the survey area outline, so the polygon encloses every outlet of
         ' the area.
-        chs1.chainHull_2D(listgoes, listgoes.Count, outgoesC1)
+        convexHull.chainHull_2D(outletPoints, outletPoints.Count, vertexPoints)
 
-        Dim pl As New GMap.NET.WindowsForms.GMapPolygon(outgoesC1, "SVY_T1")
+        Dim pl As New GMap.NET.WindowsForms.GMapPolygon(vertexPoints, "SVY_T1")
         ' Alpha 50 of 255 keeps the fill at about 20% opacity so outlets stay visible under it.
         pl.Fill = New SolidBrush(Color.FromArgb(50, Color.Red))
         pl.Name = "My boundary"
