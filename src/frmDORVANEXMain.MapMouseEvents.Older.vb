@@ -213,17 +213,17 @@ Partial Public Class frmDORVANEXMain
                 ' empty final entry, written as a blank line.
                 Dim rows() As String = content.ToString.Trim.Split(";")
                 Dim line As String = ""
-                Dim file__1 As System.IO.StreamWriter
+                Dim writer As System.IO.StreamWriter
                 ' The writer appends, so running this twice duplicates the rows.
-                file__1 = My.Computer.FileSystem.OpenTextFileWriter("U:\DORVANEX_WORK_AREA\Markets2014\El Salvador\Fuleado\FuleadoListaNewscb.txt", True)
+                writer = My.Computer.FileSystem.OpenTextFileWriter("U:\DORVANEX_WORK_AREA\Markets2014\El Salvador\Fuleado\FuleadoListaNewscb.txt", True)
                 Dim counter As Integer = 0
                 For i = 0 To rows.Length - 1 ' building outlets 
 
-                    file__1.WriteLine(rows(i).ToString().Replace(vbCr, "").Replace(vbLf, ""))
+                    writer.WriteLine(rows(i).ToString().Replace(vbCr, "").Replace(vbLf, ""))
 
                 Next
 
-                file__1.Close()
+                writer.Close()
             End Using
         Catch ex As Exception
 
@@ -324,9 +324,9 @@ Partial Public Class frmDORVANEXMain
 
     Private Sub MapToolStripMenuItem_Click(sender As Object, e As EventArgs)
 
-        Dim frm__ As New FrmOutletsControl_deprecated
-        frm__.Show(Me)
-        frm__.INI(DORVANEXMap)
+        Dim outletsForm As New FrmOutletsControl_deprecated
+        outletsForm.Show(Me)
+        outletsForm.INI(DORVANEXMap)
 
     End Sub
     Private Sub PolygonsAreasToolStripMenuItem_Click(sender As Object, e As EventArgs)
@@ -564,8 +564,8 @@ Partial Public Class frmDORVANEXMain
 #End Region
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs)
 
-        Dim nnueff As New frmSelectLabels
-        nnueff.Show(Me)
+        Dim labelsForm As New frmSelectLabels
+        labelsForm.Show(Me)
     End Sub
 
     Private Sub cboMapType_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles cboMapType.SelectedIndexChanged

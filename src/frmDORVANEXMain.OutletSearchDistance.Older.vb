@@ -145,10 +145,10 @@ Partial Public Class frmDORVANEXMain
         Dim ConnectedLatLng As List(Of PointLatLng), HullLatLng As List(Of PointLatLng)
         Dim ConvexHullDORVANEX As ConvexHullDORVANEX
         Dim myPolygon As GMapPolygon
-        Dim stuffupdateQuery As String
+        Dim outletQuery As String
         Dim dt_CHull As DataTable
-        stuffupdateQuery = "select OUTL.outl_id, laty_num ,lonx_num from OUTL where outl_id in (select outl_id from AREAS_OUTL where area_id=113)"
-        dt_CHull = BD.QueryView(stuffupdateQuery)
+        outletQuery = "select OUTL.outl_id, laty_num ,lonx_num from OUTL where outl_id in (select outl_id from AREAS_OUTL where area_id=113)"
+        dt_CHull = BD.QueryView(outletQuery)
         ConnectedLatLng = New List(Of PointLatLng)
         HullLatLng = New List(Of PointLatLng)
 
@@ -307,9 +307,9 @@ Partial Public Class frmDORVANEXMain
    "Layer STORES</name>"
 
         m_WriteFile.WriteLine(strToWrite)
-        Dim stuffupdateQuery As String = "Select OUTL_ID, OUTL_NAME,  LONX_NUM, LATY_NUM" +
+        Dim outletQuery As String = "Select OUTL_ID, OUTL_NAME,  LONX_NUM, LATY_NUM" +
                                          "  From OUTL where outl_id in (select outl_id from AREAS_OUTL where area_id=1)"
-        Dim QueryCustom = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input query:", stuffupdateQuery)
+        Dim QueryCustom = DORVANEXInputBox.DORVANEXCollectDataInput1("Please input query:", outletQuery)
         Dim dt_CARIB As DataTable = BD.QueryView(QueryCustom)
         For Each row In dt_CARIB.Rows
             strToWrite = "     <Placemark>" + vbNewLine +
@@ -373,15 +373,15 @@ vbCr +
                 dr_OUTL_QC = dt_OUTL_LOGIC.Rows(i)
                 If Model = "LAGAS" Then
                     If NZ(dr_OUTL_QC("Type_Of_Operation"), 6) < 5 Then
-                        Dim dt_flesict As DataTable = dt_OUTL_LOGIC.Clone
-                        Dim dr_flesict() As DataRow
+                        Dim dt_ThisOutlet As DataTable = dt_OUTL_LOGIC.Clone
+                        Dim dr_ThisOutlet() As DataRow
 
-                        dr_flesict = dt_OUTL_LOGIC.Select("outl_id=" & dt_OUTL_LOGIC.Rows(i)("outl_id"))
+                        dr_ThisOutlet = dt_OUTL_LOGIC.Select("outl_id=" & dt_OUTL_LOGIC.Rows(i)("outl_id"))
                         Dim row As DataRow
-                        For Each row In dr_flesict
-                            dt_flesict.ImportRow(row)
+                        For Each row In dr_ThisOutlet
+                            dt_ThisOutlet.ImportRow(row)
                         Next
-                        QCONTROL_LA.LogicChecks_Lat(dt_flesict)
+                        QCONTROL_LA.LogicChecks_Lat(dt_ThisOutlet)
                         For PointIndex = 0 To Error_Index_Lat - 1
                             wr.WriteLine(CStr(i) + ", " & dr_OUTL_QC("OUTL_ID") & ", " & Errorlist_Lat(PointIndex, 1) & "| " & Errorlist_Lat(PointIndex, 2))
 
