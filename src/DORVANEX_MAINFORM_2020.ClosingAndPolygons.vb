@@ -89,7 +89,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
     Private Sub TS_BTN_HIWAY_RPT1_Click(sender As Object, e As EventArgs)
 
         Dim frmNew As New frmHighway
-        Dim dt As DataTable = queryDataTable("Select * From ")
+        Dim dt As DataTable = queryDataTable("Select * From HIGHWAY_OUTL")
         Dim MainHighway(2) As Integer
         With frmNew
             .ini_(MainHighway, 1)

@@ -29,7 +29,7 @@ Partial Public Class FrmDORVANEXMain
         Dim dt As DataTable
         Dim ar3(2) As Integer
         With New frmHighway
-            dt = BD.queryDataTable("Select * From ")
+            dt = BD.queryDataTable("Select * From HIGHWAY_OUTL")
             .ini_(ar3, 1)
             .Show()
         End With

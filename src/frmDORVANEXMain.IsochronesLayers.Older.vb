@@ -48,7 +48,7 @@ Partial Public Class frmDORVANEXMain
         Dim myHighway As New frmHighway
         Dim mydatatable As DataTable
         Dim positions(2) As Integer
-        mydatatable = BD.queryDataTable("Select * From ")
+        mydatatable = BD.queryDataTable("Select * From HIGHWAY_OUTL")
         With myHighway
             .ini_(positions, 1)
             .Show()

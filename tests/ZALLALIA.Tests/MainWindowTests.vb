@@ -341,6 +341,16 @@ Public Class MainWindowTests
         Assert.NotEmpty(Utilities.Outlet_Overlay.Markers) ' the stores are loaded again
     End Sub
 
+    ''' <summary>Areas ▸ Report 1 opens the highway report without a database error.</summary>
+    <Fact>
+    Public Sub HighwayReportOpensWithoutADatabaseError()
+        Dim m = OpenJapan()
+        Utilities.ghighwayId = 0 ' no highway chosen yet (the whole market)
+        Dim d = Dialogs.Run(Sub() Item(Of ToolStripItem)(m, "TS_BTN_HIWAY_RPT1").PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(x) TypeOf x Is frmHighway)
+    End Sub
+
     ''' <summary>Switch Market closes the other screens and the window without the exit question, writing the leaving time
     ''' (a direct login like jp's then ends, as FrmStart.ini_Login does; only the model-choice path shows the login again).</summary>
     <Fact>

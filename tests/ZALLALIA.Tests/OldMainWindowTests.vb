@@ -159,6 +159,16 @@ Public Class OldMainWindowTests
     End Sub
 
     <Fact>
+    Public Sub HighwayReportOpensWithoutADatabaseError()
+        Dim f = Open().f
+        Utilities.ghighwayId = 0 ' no highway chosen yet (the whole market)
+        Dim d = Dialogs.Run(Sub() f.TS_BTN_HIWAY_RPT1.PerformClick())
+        Assert.Empty(d.Messages)
+        Assert.Contains("All Market", Shown(Of frmHighway)().Text)
+        CloseAll(f)
+    End Sub
+
+    <Fact>
     Public Sub ZoneScreensShowTheZones()
         Dim f = Open().f
         f.ToolStripButton18.PerformClick()
