@@ -538,7 +538,7 @@ Partial Public Class frmDORVANEXMain
 
                         gfx.CopyFromScreen(PointToScreen(New Point()).X, PointToScreen(New Point()).Y, 0, 0, New Size(Me.Width, Me.Height))
 
-                        Throw New NotImplementedException("Not implemeted for PocketPC")
+                        bitmap_ = New System.Drawing.Bitmap(bmp)
 
 
                     End Using
