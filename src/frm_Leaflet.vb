@@ -65,7 +65,7 @@ Public Class frm_Leaflet
         For i = 0 To tb.Rows.Count - 1
             ' Each row becomes a line such as [ 40.1, 22.9, "15 / Shop"], and the final "];"
             ' closes the array.
-            stw.WriteLine("[ " & tb.Rows(i)("LATY_NUM") & ", " & tb.Rows(i)("LONX_NUM") & ", """ & tb.Rows(i)("name") & """],")
+            stw.WriteLine("[ " & tb.Rows(i)("LATY_NUM") & ", " & tb.Rows(i)("LONX_NUM") & ", " & System.Web.HttpUtility.JavaScriptStringEncode(tb.Rows(i)("name"), True) & "],")
         Next
         stw.WriteLine("];")
 
