@@ -683,16 +683,16 @@ Public Class FRM_AREAS_POLYGONS_NEW
                 CONT = dt_poly.Rows(i)("AREA_ID")
                 points_ = New List(Of PointLatLng)
                 points_.Add(New PointLatLng(Double.Parse(dt_poly.Rows(i)("lat").ToString), Double.Parse(dt_poly.Rows(i)("lon").ToString)))
-                counter_lat += dt_poly.Rows(i)("lat")
-                Counter_long = counter_lat + dt_poly.Rows(i)("lon")
             Else
                 points_.Add(New PointLatLng(Double.Parse(dt_poly.Rows(i)("lat").ToString), Double.Parse(dt_poly.Rows(i)("lon").ToString)))
             End If
+            counter_lat += dt_poly.Rows(i)("lat")
+            Counter_long += dt_poly.Rows(i)("lon")
 
         Next
 
-        counter_lat = counter_lat / dt_poly.Rows.Count
-        Counter_long = Counter_long / dt_poly.Rows.Count
+        counter_lat = counter_lat / (rowc + 1)
+        Counter_long = Counter_long / (rowc + 1)
         Dim mark As GMarkerGoogle
         mark = New GMarkerGoogle(New PointLatLng(counter_lat, Counter_long), GMarkerGoogleType.black_small)
         With mark

@@ -1260,7 +1260,7 @@ Public Class Frm_TA_PRICES
                 activePolygonList.Add(New GMap.NET.PointLatLng(Double.Parse(Row2("lat").ToString), Double.Parse(Row2("lon").ToString)))
 
                 avgLatitude += Row2("lat")
-                avgLongitude = avgLatitude + Row2("lon")
+                avgLongitude += Row2("lon")
 
             Else
                 activePolygonList.Add(New GMap.NET.PointLatLng(Double.Parse(Row2("lat").ToString), Double.Parse(Row2("lon").ToString)))

@@ -518,6 +518,11 @@ Public Class AreaJobsTests
             Dim p = Utilities.polygons.Polygons.Last()
             Assert.Equal("J Area", p.Name)
             Assert.Equal(Drawing.Color.FromArgb(alpha, Drawing.Color.Orange).ToArgb(), CType(p.Fill, Drawing.SolidBrush).Color.ToArgb())
+            ' The area's marker stands inside it.
+            Dim m = Utilities.objects.Markers.Last()
+            Assert.Equal("8001", m.ToolTipText)
+            Assert.InRange(m.Position.Lat, 3.055, 3.07)
+            Assert.InRange(m.Position.Lng, -76.495, -76.485)
         Finally
             While Utilities.polygons.Polygons.Count > before : Utilities.polygons.Polygons.RemoveAt(before) : End While
             While Utilities.objects.Markers.Count > marks : Utilities.objects.Markers.RemoveAt(marks) : End While
