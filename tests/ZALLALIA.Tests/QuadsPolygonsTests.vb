@@ -571,7 +571,7 @@ Public Class AreaJobsTests
     End Sub
 
     ' Frm_Create_HiWay_Boundary (main window TS_BTN_CREATE_BUFFER_Click) "Create area": the named highway takes the outlets inside
-    ' the buffer polygon; the same name again, not replaced, changes nothing.
+    ' the buffer polygon; the same name again, not replaced, changes nothing, and replaced, links each outlet once.
     <Fact>
     Public Sub HighwaySavesTheOutletsInsideTheBufferAndKeepsAnExistingName()
         Make()
@@ -593,6 +593,10 @@ Public Class AreaJobsTests
             d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.No)
             Assert.Equal({"this highway already exist, You want to replace it? J Road"}, d.Messages)
             Assert.Equal(1L, CLng(QuadData.Scalar("SELECT COUNT(*) FROM HIGHWAY WHERE NAME = 'J Road'")))
+            Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
+            AnswerInputBox("J Road")
+            d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.Yes)
+            Assert.Equal({"this highway already exist, You want to replace it? J Road", "Finished"}, d.Messages)
             Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
         Finally
             Utilities.polygonHighway = kept
