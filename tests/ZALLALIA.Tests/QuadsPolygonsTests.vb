@@ -518,6 +518,11 @@ Public Class AreaJobsTests
             Dim p = Utilities.polygons.Polygons.Last()
             Assert.Equal("J Area", p.Name)
             Assert.Equal(Drawing.Color.FromArgb(alpha, Drawing.Color.Orange).ToArgb(), CType(p.Fill, Drawing.SolidBrush).Color.ToArgb())
+            ' The area's marker stands inside it.
+            Dim m = Utilities.objects.Markers.Last()
+            Assert.Equal("8001", m.ToolTipText)
+            Assert.InRange(m.Position.Lat, 3.055, 3.07)
+            Assert.InRange(m.Position.Lng, -76.495, -76.485)
         Finally
             While Utilities.polygons.Polygons.Count > before : Utilities.polygons.Polygons.RemoveAt(before) : End While
             While Utilities.objects.Markers.Count > marks : Utilities.objects.Markers.RemoveAt(marks) : End While
@@ -566,7 +571,7 @@ Public Class AreaJobsTests
     End Sub
 
     ' Frm_Create_HiWay_Boundary (main window TS_BTN_CREATE_BUFFER_Click) "Create area": the named highway takes the outlets inside
-    ' the buffer polygon; the same name again, not replaced, changes nothing.
+    ' the buffer polygon; the same name again, not replaced, changes nothing, and replaced, links each outlet once.
     <Fact>
     Public Sub HighwaySavesTheOutletsInsideTheBufferAndKeepsAnExistingName()
         Make()
@@ -588,6 +593,10 @@ Public Class AreaJobsTests
             d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.No)
             Assert.Equal({"this highway already exist, You want to replace it? J Road"}, d.Messages)
             Assert.Equal(1L, CLng(QuadData.Scalar("SELECT COUNT(*) FROM HIGHWAY WHERE NAME = 'J Road'")))
+            Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
+            AnswerInputBox("J Road")
+            d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.Yes)
+            Assert.Equal({"this highway already exist, You want to replace it? J Road", "Finished"}, d.Messages)
             Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
         Finally
             Utilities.polygonHighway = kept
