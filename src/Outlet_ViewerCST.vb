@@ -421,7 +421,7 @@ Public Class Outlet_ViewerCST
             "And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " " &
             " AND CR." & My_Column & "<= " & LARadius & "   " &
             "  And CR.FR_OUTL_ID=" & myOutlID & "  " &
-            "AND REF_PROD =(REF_PROD =1 or REF_PROD =2) Union " &
+            "AND (REF_PROD =1 or REF_PROD =2) Union " &
             " SELECT 'T. Area' As ID,  " &
             " Round(Avg(VVSR_TAC.LOC_VOL),0) AS `Vol Ubic`, " &
             " Round(Avg(VVSR_TAC.FL_Vol),0) AS `Vol Inver`,   " &

@@ -688,6 +688,30 @@ Public Class AreaJobsTests
             f.Close()
         End Try
     End Sub
+    ' The same list holds a nearby store's product 2 (diesel) row beside its product 1 row.
+    <Fact>
+    Public Sub OutletViewerListsTheProductTwoRowsOfNearbyStores()
+        Make()
+        QuadData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES (8002,0,2,'PRIMAX','J Near',1,3.065,-76.49,700,700,700,700,1)")
+        QuadData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (8001,8001,0,0,0),(8001,8002,0,1,1)")
+        Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Distance}, unit = s.TA_UNIT
+        s.TA_Source = 1 : s.TA_Distance = 5 : s.TA_UNIT = "MILES"
+        Dim photos = Utilities.Photos_Dir : Utilities.Photos_Dir = "http://127.0.0.1:9/"
+        Dim f As New Outlet_ViewerCST
+        Try
+            Dim d = Dialogs.Run(Sub()
+                                    f.setselectedEDS_ID(8001)
+                                    f.iniID(8001, QuadData.Map())
+                                    f.Show()
+                                End Sub)
+            Assert.Empty(d.Messages)
+            Assert.Equal({"J Centre", "J Near", "J Near", "T. Area"}, QuadData.Column(f.DataGridView1, "NAME").OrderBy(Function(x) x))
+        Finally
+            s.TA_Source = CInt(kept(0)) : s.TA_Distance = kept(1) : s.TA_UNIT = unit : s.Save()
+            Utilities.Photos_Dir = photos
+            f.Close()
+        End Try
+    End Sub
     ' frm_Quad_Rank_List (main window TS_BTN_QuadRank_Click) "Map" on the row under the mouse centres the map on that outlet.
     <Fact>
     Public Sub QuadRankListCentresTheMapOnTheRowUnderTheMouse()
