@@ -185,7 +185,7 @@ Partial Public Class OUTLET_REVIEW
                 For myCol_Index = 2 To 14
 
                     Sum_Val = CInt(DORVANEXRound(NZ(ds_GRID.Tables(0).Compute("Sum([" & ds_GRID.Tables(0).Columns(myCol_Index).ColumnName.ToString & "])", "[Rank] <> -1"), 0), 0))
-                    Grid_Averages(myCol_Index) = CDbl(DORVANEXRound(Sum_Val / (DataGridView1.Rows.Count - 1), 0))
+                    Grid_Averages(myCol_Index) = CDbl(DORVANEXRound(Sum_Val / ds_GRID.Tables(0).Select("[Rank] <> -1").Length, 0))
                 Next
                 ' These values are set after the loop, so index 12 replaces the average computed
                 ' for it. Grid_Averages must have at least 17 entries.

@@ -82,6 +82,21 @@ Public Class AreasTests
         f.Close()
     End Sub
 
+    ' The same list: the averages its cells are coloured against are those of the listed outlets (Vol Real: 1000, 2000, 3000).
+    <Fact>
+    Public Sub OutletReviewAveragesTheListedOutlets()
+        AreasData.Outlets()
+        Dim f As New OUTLET_REVIEW
+        Dialogs.Run(Sub()
+                        f.setselectedEDS_ID(9101)
+                        f.iniID(9101, Nothing)
+                        f.Show()
+                    End Sub)
+        Dim averages = CType(GetType(OUTLET_REVIEW).GetField("Grid_Averages", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Double())
+        Assert.Equal(2000.0, averages(6))
+        f.Close()
+    End Sub
+
     ' Main window logo action "Trade Area": IniID + TA_LIST(outlets of the area) + Show.
     <Fact>
     Public Sub TradeAreaReviewListsTheAreaOutletsNearestFirstWithAverages()
