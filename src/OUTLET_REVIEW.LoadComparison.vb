@@ -67,7 +67,7 @@ Partial Public Class OUTLET_REVIEW
                         " WHERE(VVSR_TAC.Calc_Vol > 0)  " &
                         " AND CR.TACTIC_ID=" & Active_TACTIC_ID &
                         "  And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID &
-                        "  AND CR." & Concurr & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) &
+                        "  AND CR." & Concurr & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) &
                         "   And CR.FR_OUTL_ID=" & myOutlID &
                         "      And REF_PROD In ( Select ref_prod from VVSR_TAC where OUTL_ID = " & myOutlID & " And  Calc_Vol>0 )  " &
                         " Group by REF_PROD " &
