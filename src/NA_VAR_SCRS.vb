@@ -327,13 +327,10 @@ Partial Public Module NA_VAR_SCRS
     End Function
 
     ''' <summary>
-    ''' The return type is Boolean, so the chosen argument is converted to Boolean. 0 and Nothing
-    ''' become False, any other number becomes True, and the strings "True" and "False" convert.
-    ''' Other strings throw InvalidCastException. For example, IIf_Renamed(x &gt; 0, 5, 0) returns
-    ''' True or False, never 5 or 0. Both vTrue and vFalse are evaluated by the caller before the
-    ''' call, unlike the If operator.
+    ''' Returns the chosen argument as it is. For example, IIf_Renamed(x &gt; 0, 5, 0) returns 5 or 0.
+    ''' Both vTrue and vFalse are evaluated by the caller before the call, unlike the If operator.
     ''' </summary>
-    Public Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue As Object, ByRef vFalse As Object) As Boolean
+    Public Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue As Object, ByRef vFalse As Object) As Object
         ' vBool is typed Boolean, so an Object passed here is converted at the call, and a value
         ' that cannot convert throws there.
         If vBool = True Then

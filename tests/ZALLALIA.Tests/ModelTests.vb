@@ -235,6 +235,13 @@ Public Class ModelTests
         Assert.True(s.Cast(Of Integer).All(Function(v) v = 0))
     End Sub
 
+    ' The NA scorer's two-way choice gives back the chosen value itself.
+    <Fact>
+    Public Sub NaChoiceGivesTheChosenValue()
+        Assert.Equal(Of Object)(5, NA_VAR_SCRS.IIf_Renamed(True, 5, 0))
+        Assert.Equal(Of Object)("no", NA_VAR_SCRS.IIf_Renamed(False, "yes", "no"))
+    End Sub
+
     ' Demand at a point: the sum of D demand / e^(distance x att) within 10; att 1 for LAGAS, 2.8 for JPCST (CST_Demand).
     <Theory>
     <InlineData("LAGAS", 4.68, -74.08, 1, 2000)>
