@@ -140,10 +140,10 @@ Public Class FrmAHeredarEnt
 
         For Each mycontrol In Me.Controls
 
-            ' Focusing each control in turn makes the previous one lose focus and run its
+            ' Focusing each selectable control in turn makes the previous one lose focus and run its
             ' validation. If validation keeps focus elsewhere, Focused stays False and the save
             ' ends with nothing saved.
-            If mycontrol.Visible And mycontrol.Enabled And TypeName(mycontrol) <> "RadioButton" Then
+            If mycontrol.CanSelect And TypeName(mycontrol) <> "RadioButton" Then
                 mycontrol.Focus()
 
                 If TypeName(mycontrol) = "CuadroDeTexto" Then
