@@ -121,8 +121,8 @@ Public Class Frm_Shares_Compare_SF
             "SET @MKT_N_SITES=(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD )AND TACTIC_ID=@TAC_ID); " &
             "SET @MKT_TOT_VOL2=(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD) AND TACTIC_ID=@TAC_ID2 ); " &
             "SET @MKT_N_SITES2=(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD )AND TACTIC_ID=@TAC_ID2); " &
-            "SET @MKT_AVG_VOL=(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD) AND TACTIC_ID=@TAC_ID ); " &
-            "SET @MKT_AVG_VOL2=(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD )AND TACTIC_ID=@TAC_ID2); " & "" &
+            "SET @MKT_AVG_VOL=(select avg(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD) AND TACTIC_ID=@TAC_ID ); " &
+            "SET @MKT_AVG_VOL2=(select avg(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=@PROD )AND TACTIC_ID=@TAC_ID2); " & "" &
             "SELECT TacTbl1.BR_NAME As Brand, " &
             "TacTbl1.N_Sites As 'N. Outlets', TacTbl1.N_Sites-TacTbl2.N_Sites AS 'OUTL Diff', " &
             "TacTbl1.Total_VOl AS 'T Vol', TacTbl1.Total_VOl - TacTbl2.Total_VOl AS 'T Vol Diff'," &
@@ -153,7 +153,7 @@ Public Class Frm_Shares_Compare_SF
             "ORDER BY VVSR_TAC.Ref_Prod" & ") AS TacTbl2 " &
             "ON TacTbl1.BR_NAME=TacTbl2.BR_NAME " &
             "UNION " &
-            "SELECT 'Market',@MKT_N_SITES,@MKT_N_SITES-@MKT_N_SITES2,100.0,0.0,@MKT_TOT_VOL,0,@MKT_AVG_VOL,@MKT_AVG_VOL-@MKT_AVG_VOL2,100,0,1,0")
+            "SELECT 'Market',@MKT_N_SITES,@MKT_N_SITES-@MKT_N_SITES2,@MKT_TOT_VOL,@MKT_TOT_VOL-@MKT_TOT_VOL2,@MKT_AVG_VOL,@MKT_AVG_VOL-@MKT_AVG_VOL2,100.0,0.0,100,0,1,0")
         Grid_dt = BD.queryDataTable(my_query)
         Grid_dt.TableName = Market_Name
         GridGroupingControl1.DataSource = Grid_dt
