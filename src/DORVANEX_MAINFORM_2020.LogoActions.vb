@@ -185,7 +185,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     ' with tactic 10 and the active product, within the same radius in miles.
                     Dim OUTLS As DataTable = BD.QueryView("Select OUTL_ID, LATY_NUM, LONX_NUM " &
                                   "  FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID     Where(VVSR_TAC.TACTIC_ID = 10) " &
-                                  " AND CR." & ATType & "<=" & If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344) & " And CR.FR_OUTL_ID=" & Outlet_Clicked & " AND REF_PROD =" & Active_Product & "; ")
+                                  " AND CR." & ATType & "<=" & If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344).ToString(Globalization.CultureInfo.InvariantCulture) & " And CR.FR_OUTL_ID=" & Outlet_Clicked & " AND REF_PROD =" & Active_Product & "; ")
                     ' The circle is centred on the chosen outlet.
                     Dim CentreData As DataTable = BD.QueryView("Select laty_num, lonx_num From OUTL Where OUTL_ID=" & Outlet_Clicked)
                     Dim Position As PointLatLng = New PointLatLng(CentreData.Rows(0).Item("laty_num"), CentreData.Rows(0).Item("lonx_num"))

@@ -134,13 +134,13 @@ Public Class FRM_Trade_AREA_VV
 
                 c = "ATCF"
                 strAreas = " AND CR." & c & "<=" &
-                If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "  "
+                If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) & "  "
 
             ElseIf My.Settings.TA_Source = 1 Then
                 'conv_rate   ....id's A_IdUltra_TA_CR_Pol
                 c = "CONV_RATE"
                 strAreas = " AND CR." & c & "<=" &
-                If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "  " 'IDULTRA
+                If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) & "  " 'IDULTRA
 
             ElseIf My.Settings.TA_Source = 2 Then
                 'CommercePath
@@ -151,7 +151,7 @@ Public Class FRM_Trade_AREA_VV
                 Else
                     c = "CONV_RATE"
                     strAreas = " AND CR." & c & "<=" &
-                        If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "  " 'IDULTRA
+                        If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) & "  " 'IDULTRA
 
                 End If
             End If

@@ -419,7 +419,7 @@ Public Class Outlet_ViewerCST
             " WHERE(" &
             "VVSR_TAC.Calc_Vol > 0)    " &
             "And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " " &
-            " AND CR." & My_Column & "<= " & LARadius & "   " &
+            " AND CR." & My_Column & "<= " & LARadius.ToString(Globalization.CultureInfo.InvariantCulture) & "   " &
             "  And CR.FR_OUTL_ID=" & myOutlID & "  " &
             "AND (REF_PROD =1 or REF_PROD =2) Union " &
             " SELECT 'T. Area' As ID,  " &
@@ -441,7 +441,7 @@ Public Class Outlet_ViewerCST
             "   0 as Dist , -1 as Rank, ref_prod, OUTL_NAME, 'NADA1'  " &
             "  FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID   " &
             "WHERE(VVSR_TAC.Calc_Vol > 0)   " &
-            "AND CR." & My_Column & "<= " & LARadius & " And CR.FR_OUTL_ID=" & myOutlID & " AND (REF_PROD =1 or REF_PROD =2)  " &
+            "AND CR." & My_Column & "<= " & LARadius.ToString(Globalization.CultureInfo.InvariantCulture) & " And CR.FR_OUTL_ID=" & myOutlID & " AND (REF_PROD =1 or REF_PROD =2)  " &
             "And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & ") tab1  " &
         "inner join  PRODS ON PRODS.ref_prod=tab1.ref_prod  order by tab1.rank "
 
