@@ -79,19 +79,7 @@ Public Class AreasTests
         Dim names = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells("OUTL_NAME").Value)).ToList()
         Assert.Equal({"T. Area", "TA Centre", "TA Near", "TA Mid"}, names)
         Assert.StartsWith("DORVANEX ID: ", f.Text)
-        f.Close()
-    End Sub
-
-    ' The same list: the averages its cells are coloured against are those of the listed outlets (Vol Real: 1000, 2000, 3000).
-    <Fact>
-    Public Sub OutletReviewAveragesTheListedOutlets()
-        AreasData.Outlets()
-        Dim f As New OUTLET_REVIEW
-        Dialogs.Run(Sub()
-                        f.setselectedEDS_ID(9101)
-                        f.iniID(9101, Nothing)
-                        f.Show()
-                    End Sub)
+        ' The averages its cells are coloured against are those of the listed outlets (Vol Real: 1000, 2000, 3000).
         Dim averages = CType(GetType(OUTLET_REVIEW).GetField("Grid_Averages", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), Double())
         Assert.Equal(2000.0, averages(6))
         f.Close()

@@ -34,26 +34,14 @@ Public Class MonoTests
         Assert.Equal({"No Picture available for outlet 9101"}, d.Messages) ' (no photo server here)
         Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("Prod").Value & " " & r.Cells("ID").Value & " " & r.Cells("Vol Real").Value).ToArray()
         Assert.Equal({"GAS 9101 1000", "GAS Area I -3 EDS 2000"}, rows) ' 9101, 9102, 9103 within 5 miles
-    End Sub
-
-    ' The same comparison with a radius in kilometres where the decimal separator is a comma: 5 km is 3.107 miles.
-    <Fact>
-    Public Sub OutletReviewComparisonInKilometresOnACommaDecimalMachine()
-        AreasData.Outlets()
+        ' The same radius in kilometres where the decimal separator is a comma: 5 km is 3.107 miles.
         Dim s = ZALLALIA.My.MySettings.Default, unit = s.TA_UNIT, culture = Threading.Thread.CurrentThread.CurrentCulture
         s.TA_UNIT = "KM"
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
         Try
-            Dim f As New OUTLET_REVIEW
-            Dim d = Dialogs.Run(Sub()
-                                    f.setselectedEDS_ID(9101)
-                                    f.iniID(9101, Nothing)
-                                    f.Show()
-                                    f.RadioButton2.Checked = True
-                                    f.TS_REFRESH.PerformClick()
-                                End Sub)
+            d = Dialogs.Run(Sub() f.TS_REFRESH.PerformClick())
             Assert.Equal({"No Picture available for outlet 9101"}, d.Messages)
-            Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("Prod").Value & " " & r.Cells("ID").Value).ToArray()
+            rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("Prod").Value & " " & r.Cells("ID").Value).ToArray()
             Assert.Equal({"GAS 9101", "GAS Area I -3 EDS"}, rows)
         Finally
             Threading.Thread.CurrentThread.CurrentCulture = culture

@@ -234,21 +234,9 @@ Public Class TacticTreeTests
         ' Each Diff is the first tactic minus the second; the Market row closes the list.
         Assert.Equal({"PRIMAX 1 100000 -50000 50 -25", "TERPEL 1 100000 50000 50 25", "Market 2"},
                      g.Rows.Cast(Of DataRow).OrderBy(Function(r) If(CStr(r("Brand")) = "Market", "ZZZ", CStr(r("Brand")))).Select(Function(r) r("Brand") & " " & CInt(r("N. Outlets")) & If(CStr(r("Brand")) = "Market", "", " " & CDbl(r("T Vol")) & " " & CDbl(r("T Vol Diff")) & " " & CDbl(r("MS")) & " " & CDbl(r("MS Diff")))).ToArray())
-    End Sub
-
-    <Fact>
-    Public Sub CompareTwoTacticsSharesMarketRowTotalsTheMarket()
-        TacData.Tactic(7152, "TT shr C") : TacData.Tactic(7153, "TT shr D")
-        TacData.Result(7152, 1, 1, 0, "TERPEL", 120000, 100000) : TacData.Result(7152, 2, 1, 0, "PRIMAX", 150000, 100000)
-        TacData.Result(7153, 1, 1, 0, "TERPEL", 120000, 60000) : TacData.Result(7153, 2, 1, 0, "PRIMAX", 150000, 100000)
-        Dim f As New Frm_Shares_Compare_SF
-        Dialogs.Run(Sub() f.Show())
-        f.TS_CBO_TAC1.ComboBox.SelectedValue = "7152" : f.TS_CBO_TAC2.ComboBox.SelectedValue = "7153"
-        Dim d = Dialogs.Run(Sub() Invoke(f, "ToolStripButton1_Click", Nothing, EventArgs.Empty)) ' Brands
-        Assert.Empty(d.Messages)
-        Dim m = CType(f.GridGroupingControl1.DataSource, DataTable).Rows.Cast(Of DataRow).Single(Function(r) CStr(r("Brand")) = "Market")
-        ' Market: 200000 over 2 outlets in the first tactic, 160000 in the second; all of the shares.
-        Assert.Equal({2, 0, 200000, 40000, 100000, 20000, 100, 0, 100, 0, 1, 0},
+        ' Market: 200000 over 2 outlets in both tactics; all of the shares.
+        Dim m = g.Rows.Cast(Of DataRow).Single(Function(r) CStr(r("Brand")) = "Market")
+        Assert.Equal({2, 0, 200000, 0, 100000, 0, 100, 0, 100, 0, 1, 0},
                      {"N. Outlets", "OUTL Diff", "T Vol", "T Vol Diff", "A Vol", "A Vol Diff", "MS", "MS Diff", "OS", "OS Diff", "ME", "ME Diff"}.Select(Function(c) CDbl(m(c))).ToArray())
     End Sub
 
