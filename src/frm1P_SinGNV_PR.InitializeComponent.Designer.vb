@@ -2017,7 +2017,7 @@ Partial Class frm1P_SinGNV_PR
         Me.CheckBox56.Name = "CheckBox56"
         Me.CheckBox56.Size = New System.Drawing.Size(129, 18)
         Me.CheckBox56.TabIndex = 604
-        Me.CheckBox56.Tag = "SERV_TRUCK_OIL_CHG"
+        Me.CheckBox56.Tag = "SERV_CHECK_CASHING"
         Me.CheckBox56.Text = "Descuentan cheques"
         Me.CheckBox56.UseVisualStyleBackColor = False
         '

@@ -93,6 +93,11 @@ Public Class OnePagerTests
         Assert.Empty(d.Messages)
         Assert.Contains("1 / Calle 26", f.Text)
         If tag IsNot Nothing Then Assert.Equal(value, Tagged(f, tag).Text)
+        If form = "frm1P_SinGNV_PR" Then ' the check-cashing box shows its own field, not the truck oil change
+            CType(Member(f, "dr"), DataRow)("SERV_CHECK_CASHING") = 1
+            CallByName(f, "fillControls", CallType.Method, Member(f, "CheckBox56"))
+            Assert.True(CType(Member(f, "CheckBox56"), CheckBox).Checked)
+        End If
         If form = "frm_OnePG_PREV_YR" OrElse form = "frm_OnePG_CST" Then Return ' no print job
         d = Dialogs.Run(Sub() CType(Member(f, "PrintToolStripMenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"DialogForm"})
         Assert.Equal({"DialogForm"}, d.Shown)
