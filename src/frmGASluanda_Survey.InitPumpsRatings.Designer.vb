@@ -28,7 +28,7 @@ Partial Class frmGASluanda_Survey
         Me.RadioButtonDORVANEX14.Size = New System.Drawing.Size(53, 24)
         Me.RadioButtonDORVANEX14.TabIndex = 481
         Me.RadioButtonDORVANEX14.TabStop = True
-        Me.RadioButtonDORVANEX14.Tag = "1"
+        Me.RadioButtonDORVANEX14.Tag = "0"
         Me.RadioButtonDORVANEX14.Text = "N/A"
         Me.RadioButtonDORVANEX14.UseVisualStyleBackColor = True
         '

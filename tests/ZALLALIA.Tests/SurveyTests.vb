@@ -334,10 +334,11 @@ Public Class SurveyTests
         f.iniID(9111, New GMapControl)
         Dialogs.Run(Sub() f.Show())
         f.RadioButtonDORVANEX89.Checked = True : f.RadioButtonDORVANEX86.Checked = True ' pedestrian 4, inside appearance 2
+        f.RadioButtonDORVANEX14.Checked = True ' forecourt layout N/A
         Dim d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal({"Store attributes have been saved"}, d.Messages)
-        Dim r = BD.QueryView("SELECT CST_PED_RATE, CST_INSIDE_APPEARANCE FROM OUTL WHERE OUTL_ID=9111").Rows(0)
-        Assert.Equal({"4", "2"}, {CStr(r(0)), CStr(r(1))})
+        Dim r = BD.QueryView("SELECT CST_PED_RATE, CST_INSIDE_APPEARANCE, FORECOURT_LAYOUT FROM OUTL WHERE OUTL_ID=9111").Rows(0)
+        Assert.Equal({"4", "2", "0"}, {CStr(r(0)), CStr(r(1)), CStr(r(2))})
         CloseForm(f)
     End Sub
 
