@@ -292,6 +292,36 @@ Partial Public Class frmGASluanda_Survey
                 Dim _TipoTienda() As String = {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
                 Dim _TamanoTienda() As String = {" ", "Pequeno", "Medio", "Grande"}
                 Dim _TipoCaja() As String = {"Nenhum", "Manual", "Automatica"}
+                Select Case Nombre_Array
+                    Case "TYPE_LOCATION"
+                        aa = _direccion
+                    Case "HYPERMARKET_TYPE"
+                        aa = _tipoHyper
+                    Case "SITE_LOCATION"
+                        aa = _ubicacion
+                    Case "TYPE_OF_OPERATION"
+                        aa = _tipoOperacion
+                    Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "GNV_APPEARANCE", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                        aa = _Apariencia
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                        aa = _ChecoDerecho
+                    Case "NEAR_FAR_CORNER"
+                        aa = _EsquinaCercaLejana
+                    Case "FORECOURT_LAYOUT", "Disposicion_Islas_GNV"
+                        aa = _DisposicionIslasBombas
+                    Case "PAYMENT_LOCATION"
+                        aa = _IllasBombas
+                    Case "LOTFRONT", "LOTDEPTH"
+                        aa = _FrenteLote
+                    Case "CST_SELLING_AREA"
+                        aa = _fondoLote
+                    Case "CST_STORE_TYPE"
+                        aa = _TipoTienda
+                    Case "CST_GONDOLAS_SIZE"
+                        aa = _TamanoTienda
+                    Case "WSH_FAC_TYPE"
+                        aa = _TipoCaja
+                End Select
         End Select
 
         DLookup_Array = aa
