@@ -84,7 +84,7 @@ Partial Public Class frmGasLat
             myRadioButton = cntl
             If myRadioButton.Tag <> "" Then
 
-                If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then
+                If myRadioButton.Tag.ToString.Substring(0, 1) <> "*" Then
                     If myRadioButton.Checked Then
                         Update_Str = Update_Str & myRadioButton.Tag & "=1" & ", "
                         dr(myRadioButton.Tag) = 1

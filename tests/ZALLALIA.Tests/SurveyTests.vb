@@ -378,6 +378,9 @@ Public Class SurveyTests
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal("130", CStr(Scalar("SELECT P1_A_OVRD FROM OUTL_TAC WHERE OUTL_ID=9107 AND TACTIC_ID=9107")))
         Assert.Equal("0", CStr(Scalar("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9107")))
+        Dim sql = ""
+        f.setData(sql, New RadioButton With {.Tag = "PMT_LOYALTY", .Checked = True}) ' a tagged radio button is written
+        Assert.Equal("PMT_LOYALTY=1, ", sql)
         f.txtOverrideAreaScore1.Text = "300"
         Dim ev As New System.ComponentModel.CancelEventArgs
         d = Dialogs.Run(Sub() GetType(frmGasLat).GetMethod("txtOverrideAreaScore1_Validating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.txtOverrideAreaScore1, ev}))
