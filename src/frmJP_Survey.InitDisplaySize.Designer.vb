@@ -1007,7 +1007,7 @@ Partial Class frmJP_Survey
         Me.RadioButtonDORVANEX143.TabIndex = 481
         Me.RadioButtonDORVANEX143.TabStop = True
         Me.RadioButtonDORVANEX143.Tag = "4"
-        Me.RadioButtonDORVANEX143.Text = "4 OR LESS SHELVES"
+        Me.RadioButtonDORVANEX143.Text = "3 SHELVES"
         Me.RadioButtonDORVANEX143.UseVisualStyleBackColor = True
         '
         'RadioButtonDORVANEX144

@@ -191,6 +191,7 @@ Public Class SurveyTests
         Dim d = Dialogs.Run(Sub() f.Show())
         Assert.Empty(d.Messages)
         Assert.Equal("Sapporo Station", f.txtOutlName.Text)
+        Assert.Equal("3 SHELVES", f.RadioButtonDORVANEX143.Text) ' Produce 4, between 2 shelves (3) and 1 gondola (5)
         f.txtOutlName.Text = "Sapporo Kita"
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal({"Store attributes have been saved"}, d.Messages)
