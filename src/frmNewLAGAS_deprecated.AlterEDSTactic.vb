@@ -28,9 +28,9 @@ Partial Public Class frmNewLAGAS_deprecated
         If Tipo_de_Tactica = 2 Then       'Level
 
 
-            next_id = 0
+            next_id = NZ(bd2.QueryView("select max(OUTL_ID) from OUTL_TAC").Rows(0)(0), 0)
 
-            ' next_id is always 0 here, so it is raised to 10000 and the box shows 10001.
+            ' The box shows the next id after the highest in OUTL_TAC, and at least 10001.
             If next_id < 10000 Then next_id = 10000
 
             Me.txtOUTL_ID.Text = next_id + 1

@@ -50,6 +50,20 @@ Public Class SurveyTests
         Dialogs.Run(Sub() f.Close(), answer:=DialogResult.Yes)
     End Sub
 
+    ''' <summary>Two new-site (type 2) rows of tactic tac made by the form's Create_Alter_EDS take two ids above 10000.</summary>
+    Private Shared Sub TwoNewSiteTacticRows(f As Form, tac As Integer)
+        Dim bd2 As New BDindependent : bd2.setConnecionString(BD.getConnecionString())
+        Dim make = f.GetType.GetMethod("Create_Alter_EDS", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(BDindependent), GetType(Integer), GetType(Integer)}, Nothing)
+        Try
+            For i = 1 To 2
+                Assert.Equal({"Tactica creada"}, Dialogs.Run(Sub() make.Invoke(f, {bd2, 2, tac})).Messages)
+            Next
+            Assert.Equal(2, CInt(Scalar("SELECT COUNT(DISTINCT OUTL_ID) FROM OUTL_TAC WHERE OUTL_ID>10000 AND TACTIC_ID=" & tac)))
+        Finally
+            BD.QueryDelete("DELETE FROM OUTL_TAC WHERE TACTIC_ID=" & tac)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LaTwoTabsOpensEditsAndSavesAnOutlet()
         LaMarket(1, 1)
@@ -394,6 +408,7 @@ Public Class SurveyTests
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal({"Outlet attributes have been saved"}, d.Messages)
         Assert.Equal("Boyaca Vieja", Scalar("SELECT OUTL_NAME FROM OUTL WHERE OUTL_ID=9108"))
+        TwoNewSiteTacticRows(f, 9108)
         f.txtOUTL_ID.Text = "x8"
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal({"El OUTL ID debe ser un numero."}, d.Messages)
