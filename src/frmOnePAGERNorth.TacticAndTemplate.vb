@@ -13,7 +13,7 @@ Partial Public Class frmOnePAGERNorth
         Dim cbx As ComboBox
         Dim original_id As Integer = CInt(txtOUTL_ID.Text)
         If Tipo_de_Tactica = 2 Then
-            Dim max_id As Integer = 0
+            Dim max_id As Integer = NZ(bd2.QueryView("select max(OUTL_ID) from " & If(new_tactic_id = -1, "OUTL", "OUTL_TAC")).Rows(0)(0), 0)
             If max_id < 10000 Then max_id = 10000
             txtOUTL_ID.Text = max_id + 1
         End If
