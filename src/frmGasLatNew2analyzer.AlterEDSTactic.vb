@@ -27,11 +27,11 @@ Partial Public Class frmGasLatNew2analyzer
         ' The text is converted to Integer implicitly, so a non-numeric outlet id throws before
         ' any query is built.
         tact_id = txtOUTL_ID.Text
-        ' Type 2 gives the outlet box a new code. Codes are floored at 10000, so starting from 0
-        ' the box gets 10001.
+        ' Type 2 gives the outlet box a new code, after the highest in OUTL_TAC. Codes are floored
+        ' at 10000, so the box gets at least 10001.
         If Tipo_de_Tactica = 2 Then
             Dim max_new_out_code As Integer
-            max_new_out_code = 0
+            max_new_out_code = NZ(bd2.QueryView("select max(OUTL_ID) from OUTL_TAC").Rows(0)(0), 0)
             If max_new_out_code < 10000 Then
                 max_new_out_code = 10000
             End If

@@ -26,8 +26,8 @@ Partial Public Class frmLAGAS_2Tabs
         old_out_id = CInt(txtOUTL_ID.Text)
 
         If Tipo_de_Tactica = 2 Then
-            New_Out_ID = 0
-            ' This clamp always lifts the value to 10000, so tactic type 2 always shows 10001
+            New_Out_ID = NZ(bd2.QueryView("select max(OUTL_ID) from OUTL_TAC").Rows(0)(0), 0)
+            ' Tactic type 2 shows the next id after the highest in OUTL_TAC, and at least 10001,
             ' while the controls are read.
             If New_Out_ID < 10000 Then New_Out_ID = 10000
             txtOUTL_ID.Text = CStr(New_Out_ID + 1)
@@ -174,7 +174,7 @@ Partial Public Class frmLAGAS_2Tabs
         text2 = text2 & 1 & ")"
 
         ' The displayed ID is restored before the insert runs, but the row text already holds any
-        ' value read from this field during the walk. For type 2 that value is 10001.
+        ' value read from this field during the walk. For type 2 that value is the new id.
         txtOUTL_ID.Text = old_out_id.ToString
         bd2.QueryInsert(text1 & text2, "")
         MsgBox("Tactica creada")

@@ -82,6 +82,7 @@ Public Class SurveyTests
         Dim r = BD.QueryView("SELECT OUTL_NAME, P1_VOL, P2_BR_NAME FROM OUTL WHERE OUTL_ID=9101").Rows(0)
         Assert.Equal({"Boyaca Sur", "95000", "BIOMAX"}, {CStr(r(0)), CStr(r(1)), CStr(r(2))})
         Assert.Equal("Boyaca Sur", Scalar("SELECT OUTL_NAME FROM OUTL_HISTORIC WHERE OUTL_ID=9101"))
+        TwoNewSiteTacticRows(f, 9101)
         CloseForm(f)
     End Sub
 
