@@ -1483,7 +1483,7 @@ Partial Class frmOnePageNicaragua20
         Me.CheckBox45.Name = "CheckBox45"
         Me.CheckBox45.Size = New System.Drawing.Size(183, 16)
         Me.CheckBox45.TabIndex = 100200
-        Me.CheckBox45.Tag = "CST_SANDWICH"
+        Me.CheckBox45.Tag = "CST_FF_PREPARED_ONSITE"
         Me.CheckBox45.Text = "Comidas preparadas al momento"
         Me.CheckBox45.UseVisualStyleBackColor = False
         '

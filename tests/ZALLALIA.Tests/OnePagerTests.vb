@@ -196,16 +196,18 @@ Public Class OnePagerTests
         Assert.True(radios.Count > 1)
     End Sub
 
-    ' The hot drinks box shows CST_HOT_DRINKS, not the cigarettes field.
+    ' The hot drinks box shows CST_HOT_DRINKS, not the cigarettes field; Nicaragua's prepared-meals box is not the sandwich
+    ' field.
     <Theory> <InlineData("frmOnePAGERPrint1")> <InlineData("frmOnePAGERColombia")>
-    Public Sub HotDrinksBoxShowsTheHotDrinksField(form As String)
+    <InlineData("frmOnePageNicaragua20", "CST_SANDWICH", "CST_FF_PREPARED_ONSITE", "CheckBox43", "CheckBox45")>
+    Public Sub HotDrinksBoxShowsTheHotDrinksField(form As String, Optional onField As String = "CST_HOT_DRINKS", Optional offField As String = "CST_CIGARRILLOS", Optional onBox As String = "CheckBox14", Optional offBox As String = "CheckBox19")
         Const id = 91204
         BD.QueryDelete("delete from OUTL where OUTL_ID=" & id)
-        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME, CST_HOT_DRINKS, CST_CIGARRILLOS) values (" & id & "," & id & ",'Hot drinks', 1, 0)")
+        BD.QueryInsert("insert into OUTL (OUTL_ID, ID, OUTL_NAME, " & onField & ", " & offField & ") values (" & id & "," & id & ",'Hot drinks', 1, 0)")
         Try
             Dim f = Open(form, id)
-            Assert.True(CType(f.Controls.Find("CheckBox14", True)(0), CheckBox).Checked) ' "Bebidas Caliente"
-            Assert.False(CType(f.Controls.Find("CheckBox19", True)(0), CheckBox).Checked) ' "Cigarrillos"
+            Assert.True(CType(f.Controls.Find(onBox, True)(0), CheckBox).Checked)
+            Assert.False(CType(f.Controls.Find(offBox, True)(0), CheckBox).Checked)
         Finally
             BD.QueryDelete("delete from OUTL where OUTL_ID=" & id)
         End Try
