@@ -3258,7 +3258,7 @@ Partial Class frmOnePagePeru
         Me.CheckBox12.Name = "CheckBox12"
         Me.CheckBox12.Size = New System.Drawing.Size(15, 14)
         Me.CheckBox12.TabIndex = 570
-        Me.CheckBox12.Tag = "GAS_ATTD_OCT2_POSTED"
+        Me.CheckBox12.Tag = "GAS_ATTD_OCT3_POSTED"
         Me.CheckBox12.UseVisualStyleBackColor = False
         '
         'Label15

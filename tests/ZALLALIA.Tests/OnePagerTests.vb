@@ -197,9 +197,10 @@ Public Class OnePagerTests
     End Sub
 
     ' The hot drinks box shows CST_HOT_DRINKS, not the cigarettes field; Nicaragua's prepared-meals box is not the sandwich
-    ' field.
+    ' field, and Peru's grade-3 posted-price box not grade 2's.
     <Theory> <InlineData("frmOnePAGERPrint1")> <InlineData("frmOnePAGERColombia")>
     <InlineData("frmOnePageNicaragua20", "CST_SANDWICH", "CST_FF_PREPARED_ONSITE", "CheckBox43", "CheckBox45")>
+    <InlineData("frmOnePagePeru", "GAS_ATTD_OCT2_POSTED", "GAS_ATTD_OCT3_POSTED", "CheckBox5", "CheckBox12")>
     Public Sub HotDrinksBoxShowsTheHotDrinksField(form As String, Optional onField As String = "CST_HOT_DRINKS", Optional offField As String = "CST_CIGARRILLOS", Optional onBox As String = "CheckBox14", Optional offBox As String = "CheckBox19")
         Const id = 91204
         BD.QueryDelete("delete from OUTL where OUTL_ID=" & id)
