@@ -72,6 +72,7 @@ Partial Public Class frmOnePAGERPrint1
                 ElseIf TypeOf Ctr Is ComboBox Then
                     combo = Ctr
                     combo.Items.Clear()
+                    combo.Items.AddRange(DLookup_Array(combo.Tag))
 
                     Dim id As Object = NZ(dr2(combo.Tag), 0)
                     ' The comparison index is selected first so combo.Text reflects it when the
