@@ -64,6 +64,7 @@ Partial Public Class frmOnePAGERprint2
                 ElseIf TypeOf ctrl Is ComboBox Then
                     combo = ctrl
                     combo.Items.Clear()   'This line is important when re deal with same Dta like item source cxomes EMPTY items.
+                    combo.Items.AddRange(DLookup_Array(combo.Tag))
 
                     combo.SelectedIndex = NZ(dr2(combo.Tag), 0) ''This LINE POBLATES
                     If NZ(dr(combo.Tag), 0) = NZ(dr2(combo.Tag), 0) Then
