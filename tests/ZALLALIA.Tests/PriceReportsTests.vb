@@ -73,9 +73,11 @@ Public Class PriceReportsTests
         Assert.Equal(Color.LightBlue, Rows(g)(0).DefaultCellStyle.BackColor) ' the own station's row
         Assert.Equal("1 d 3 H 15 M ", Rows(g)(3).Cells("Tiempo Respuesta").Value)
         Assert.Equal("Centro", Rows(g)(0).Cells("Zone_Name").Value)
-        ' Manager 2 ("Sur"): only station B's zone, distance hidden.
+        ' Manager 2 ("Sur"): only station B's zone, distance hidden; B's competitor has moved again, 10 days after B.
+        BD.QueryInsert("insert into PRICE (outl_id, PRODUCT_ID, price, DATE1) values (7303, 1, 101, '2026-12-10 09:00')")
         f.ComboDORVANEX1.SelectedValue = "2"
         Assert.Equal({"7302", "7303"}, Rows(g).Select(Function(r) CStr(r.Cells("DORVANEX ID").Value)))
+        Assert.Equal("10 d 0 H 0 M ", Rows(g)(1).Cells("Tiempo Respuesta").Value)
         Assert.False(g.Columns("Distance").Visible)
     End Sub
 
