@@ -46,6 +46,11 @@ Public Class TacticPlannerSheetTests
         Dim brands = g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("Brand").Value)).ToArray()
         Assert.Contains("PRIMAX", brands) : Assert.Contains("TERPEL", brands)
         Assert.Equal("MARKET", brands.Last())
+        ' Gasoline and diesel together (product 5): TERPEL keeps 1 of the 2 outlets, with 110000 of 150000.
+        f.cboProduct.SelectedValue = "5"
+        Dialogs.Run(Sub() Ctl(f, "Button1").PerformClick())
+        Dim t = g.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("Brand").Value) = "TERPEL")
+        Assert.Equal("50 73.33", t.Cells("OS").Value & " " & t.Cells("MS").Value)
     End Sub
 
     ' TACTIC_MAIN Impact Report, StatusStripButton1 on all rows, then again with "override" (frm_TACTIC_SYNFUSION.savePoly).

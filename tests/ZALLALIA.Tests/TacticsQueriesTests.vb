@@ -137,6 +137,19 @@ Public Class TacticsTests
         Assert.Empty(d.Messages)
         Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("EDS").Value & " " & r.Cells("Tactic Volume").Value & " " & r.Cells("Diff").Value).ToArray()
         Assert.Equal({"9521 30000 30000", "1 -10000 -10000"}, rows)
+        ' Shares of gasoline and diesel together (product 5, in a market that models it): TERPEL has 1 of 2 outlets, 100000 of 130000.
+        BD.QueryInsert("insert into PRODS (Ref_Prod, Abreviacion, Modeled) values (5, 'GAS & DSL', 1)")
+        Try
+            Dim f5 As New frmCompare2tactics
+            f5.Show()
+            f5.cboTactic1.ComboBox.SelectedValue = "9520" : f5.cboTactic2.ComboBox.SelectedValue = "9521" : f5.cboProduct.ComboBox.SelectedValue = "5"
+            f5.rbShares.Checked = True
+            d = Dialogs.Run(Sub() f5.Button1.PerformClick())
+            Dim t = f5.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Brand").Value = "TERPEL")
+            Assert.Equal("50 -50 76.92 -23.08", t.Cells("OS").Value & " " & t.Cells("OS Diff").Value & " " & t.Cells("MS").Value & " " & t.Cells("MS Diff").Value)
+        Finally
+            BD.QueryDelete("delete from PRODS where Ref_Prod=5")
+        End Try
     End Sub
 
     <Fact>
@@ -521,6 +534,13 @@ Public Class TacticReportsTests
         Dim rows = g.Rows.Cast(Of DataRow).Select(Function(r) r("Brand") & " " & r("# OUTL") & " " & r("OUTL Diff") & " " & r("Tot Vol") & " " & r("MS")).ToArray()
         ' TERPEL keeps 1 of its 10 base outlets; the new PRIMAX outlet replaces its base one; brands without outlets show 0; then the market.
         Assert.Equal({"TERPEL 1 -9 100000 66.67", "PRIMAX 1 0 50000 33.33", "BIOMAX 0 -1 0 0", "TEXACO 0 -1 0 0", "MOBIL 0 -1 0 0", "MARKET 2 -12 150000 100"}, rows)
+        ' Gasoline and diesel together (product 5): TERPEL keeps 1 of the 2 outlets, with 100000 of 150000.
+        Dialogs.Run(Sub()
+                        f.TS_CBO_PRODUCT.ComboBox.SelectedValue = "5"
+                        f.ToolStripPanelItem1.PerformClick() ' its refresh button
+                    End Sub)
+        Dim t = CType(f.GridDataBoundGrid1.DataSource, DataTable).Select("Brand = 'TERPEL'")(0)
+        Assert.Equal("50 66.67", t("OS") & " " & t("MS"))
     End Sub
 
     <Fact>
