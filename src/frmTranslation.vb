@@ -83,7 +83,8 @@ Public Class frmTranslation
     ''' <summary>
     ''' Seeded once, when the form is created, from the highest TRANSLATIONS ID, with 0 for an empty
     ''' table. Each inserted row takes the next number. If max(ID) is 120, the first two new rows
-    ''' get 121 and 122. Help table inserts draw on this same counter.
+    ''' get 121 and 122. Help table inserts draw on this same counter, raised first above the help
+    ''' table's own highest ID.
     ''' </summary>
     Dim id As Integer = NZ(BD.QueryView("select max(ID) from TRANSLATIONS").Rows(0)(0), 0)
 
@@ -142,7 +143,7 @@ Public Class frmTranslation
                         DataGridView1.Rows(i).Cells("changed").Value = 0
                     End If
                     If DataGridView1.Rows(i).Cells("changed").Value = 1 And NZ(DataGridView1.Rows(i).Cells(0).Value, 0) = 0 Then
-                        id += 1
+                        id = Math.Max(id, CInt(NZ(BD.QueryView("select max(ID) from DORVANEX_GENERIC_TBLS.HELP_JP").Rows(0)(0), 0))) + 1
                         ' The new ID is written back into the row so a second save updates this
                         ' row instead of inserting it again.
                         DataGridView1.Rows(i).Cells(0).Value = id
@@ -159,7 +160,7 @@ Public Class frmTranslation
                         DataGridView1.Rows(i).Cells("changed").Value = 0
                     End If
                     If DataGridView1.Rows(i).Cells("changed").Value = 1 And NZ(DataGridView1.Rows(i).Cells(0).Value, 0) = 0 Then
-                        id += 1
+                        id = Math.Max(id, CInt(NZ(BD.QueryView("select max(ID) from DORVANEX_GENERIC_TBLS.HELP_LA").Rows(0)(0), 0))) + 1
                         DataGridView1.Rows(i).Cells(0).Value = id
                         BD.QueryInsert("insert into DORVANEX_GENERIC_TBLS.HELP_LA(ID,TEXTO," & Lang & ") values(" & CStr(id) & ",'" & Esc(DataGridView1.Rows(i).Cells(1).Value) & "','" & Esc(DataGridView1.Rows(i).Cells(2).Value) & "')")
                         DataGridView1.Rows(i).Cells("changed").Value = 0

@@ -178,6 +178,18 @@ Public Class CoreTests
         Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
         Assert.Equal({"saved"}, d.Messages)
         Assert.Equal("Hola", CStr(Scalar("select SPANISH from TRANSLATIONS where ID=9401")))
+        ' Help: a new text takes an ID above the help table's own 9402, not the next translation ID.
+        BD.QueryInsert("insert into DORVANEX_GENERIC_TBLS.HELP_LA (ID, TEXTO) values (9402, 'CORE_HELP')")
+        Try
+            f.CheckBox1.Checked = True : f.ComboBox1.Text = "English"
+            Dim g = f.DataGridView1
+            g.CurrentCell = g.Rows(g.NewRowIndex).Cells(1) ' a click in the new row
+            g.BeginEdit(False) : g.EditingControl.Text = "CORE_HELP_NEW" : g.EndEdit()
+            Dialogs.Run(Sub() f.Button1.PerformClick())
+            Assert.Equal("CORE_HELP", CStr(Scalar("select group_concat(TEXTO) from DORVANEX_GENERIC_TBLS.HELP_LA where ID=9402")))
+        Finally
+            BD.QueryDelete("delete from DORVANEX_GENERIC_TBLS.HELP_LA where TEXTO like 'CORE_HELP%'")
+        End Try
         f.Close()
         BD.QueryDelete("delete from TRANSLATIONS where ID=9401")
     End Sub
