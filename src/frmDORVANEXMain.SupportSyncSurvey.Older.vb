@@ -265,7 +265,7 @@ Partial Public Class frmDORVANEXMain
         For Each x In objects.Markers
             If TypeOf x Is MYBCG.NET.GMapMarkerImage Then
                 Dim mm As MYBCG.NET.GMapMarkerImage = x
-                mm.OutPen.Dispose()
+                If mm.OutPen IsNot Nothing Then mm.OutPen.Dispose()
                 mm.OutPen = Nothing
             End If
         Next
