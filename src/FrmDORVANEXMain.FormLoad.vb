@@ -583,11 +583,14 @@ Partial Public Class FrmDORVANEXMain
                     ' depends on which providers survive the name filter.
                     .SelectedIndex = 1
                     DORVANEXMap.Position = New GMap.NET.PointLatLng(43.04886, 141.3521)
+                ElseIf _AppID = Utilities.AppID.Survey Then
+                    ' The supervisor list has only two entries, so it starts on the first.
+                    .SelectedIndex = 0
+                    DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
                 Else
                     ' Last_Session_Maptype indexes the filtered provider list built above. If
                     ' the exclusion patterns change, saved indices point at different
-                    ' providers. A value past the item count throws, and the supervisor list
-                    ' has only two entries.
+                    ' providers. A value past the item count throws.
                     .SelectedIndex = My.Settings.Last_Session_Maptype
                     DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
                 End If
@@ -734,11 +737,12 @@ Partial Public Class FrmDORVANEXMain
             End If
             Me.Appearance = RibbonForm.AppearanceType.Aero
             Me.Borders = New Padding(5)
-            cboMapType.SelectedIndex = My.Settings.Last_Session_Maptype
-            ' This overwrites the position and map type set a few lines up, including the
-            ' fixed start point for the TALDEFEN user. The values saved from the last session
-            ' are what finally apply.
-            DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
+            ' The values saved from the last session apply again here, but not over the fixed
+            ' start point of the TALDEFEN user or the supervisor list's first map type.
+            If Not (Model = "JPCST" And ApplicationEmpresaUser.ToUpper = "TALDEFEN") And _AppID <> Utilities.AppID.Survey Then
+                cboMapType.SelectedIndex = My.Settings.Last_Session_Maptype
+                DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
+            End If
 
         End If
 

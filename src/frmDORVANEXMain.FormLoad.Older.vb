@@ -540,10 +540,13 @@ Partial Public Class frmDORVANEXMain
                 If Model = "JPCST" And ApplicationEmpresaUser.ToUpper = "TALDEFEN" Then
                     .SelectedIndex = 1
                     Me.DORVANEXMap.Position = New GMap.NET.PointLatLng(43.04886, 141.3521)
+                ElseIf _AppID = Utilities.AppID.Survey Then
+                    ' The survey list holds only two entries, so it starts on the first.
+                    .SelectedIndex = 0
+                    Me.DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
                 Else
-                    ' Last_Session_Maptype must be a valid index into the list just built. The
-                    ' Analyzer Survey list holds only two entries, and an out-of-range index
-                    ' throws.
+                    ' Last_Session_Maptype must be a valid index into the list just built; an
+                    ' out-of-range index throws.
                     .SelectedIndex = My.Settings.Last_Session_Maptype
                     Me.DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
                 End If
@@ -670,10 +673,12 @@ Partial Public Class frmDORVANEXMain
             End If
             Me.Appearance = AppearanceType.Office2013
             Me.Borders = New System.Windows.Forms.Padding(5)
-            ' This reapplies the last session's map type and position for every edition, replacing
-            ' the TALDEFEN start point and index set a few steps earlier.
-            cboMapType.SelectedIndex = My.Settings.Last_Session_Maptype
-            Me.DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
+            ' This reapplies the last session's map type and position, but not over the TALDEFEN
+            ' start point and index or the survey edition's first map type set a few steps earlier.
+            If Not (Model = "JPCST" And ApplicationEmpresaUser.ToUpper = "TALDEFEN") And _AppID <> Utilities.AppID.Survey Then
+                cboMapType.SelectedIndex = My.Settings.Last_Session_Maptype
+                Me.DORVANEXMap.Position = New GMap.NET.PointLatLng(My.Settings.Last_Lat, My.Settings.Last_Lon)
+            End If
         End If
 
 

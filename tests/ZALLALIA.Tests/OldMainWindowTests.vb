@@ -8,10 +8,10 @@ Imports ZALLALIA
 ''' </summary>
 <Collection("ui")>
 Public Class OldMainWindowTests
-    Private Shared Function Open(Optional userType As Integer = 1, Optional survey As Boolean = True, Optional db As String = "DEMO_JAPAN", Optional answer As DialogResult = DialogResult.OK) As (f As FrmDORVANEXMain, d As Dialogs)
+    Private Shared Function Open(Optional userType As Integer = 1, Optional survey As Boolean = True, Optional db As String = "DEMO_JAPAN", Optional answer As DialogResult = DialogResult.OK, Optional app As Integer = 2) As (f As FrmDORVANEXMain, d As Dialogs)
         Market.UseDemo(db)
         Utilities.app_for_JPsurvey = survey
-        Utilities._AppID = 2
+        Utilities._AppID = app
         Utilities.ApplicationUserTypeID = userType
         Dim f As New FrmDORVANEXMain()
         f.setUserID(3, survey) ' as FrmStart passes chbLocalServer.Checked
@@ -65,6 +65,20 @@ Public Class OldMainWindowTests
         Assert.Contains("Demo Japan", r.f.Text)
         Assert.Equal(10, Utilities.Outlet_Overlay.Markers.Count) ' the seed stores of DEMO_JAPAN
         CloseAll(r.f)
+        ' The TALDEFEN company starts on map type 1, the survey edition on its first, whatever the last session saved.
+        Dim s = ZALLALIA.My.MySettings.Default, kept = {Utilities.ApplicationEmpresaUser, s.Last_Session_Maptype}
+        Try
+            Utilities.ApplicationEmpresaUser = "TALDEFEN" : s.Last_Session_Maptype = "0"
+            Dim t = Open().f
+            Assert.Equal(1, t.cboMapType.SelectedIndex)
+            CloseAll(t)
+            Utilities.ApplicationEmpresaUser = kept(0) : s.Last_Session_Maptype = "2"
+            Dim sv = Open(app:=4)
+            Assert.Equal(0, sv.f.cboMapType.SelectedIndex)
+            CloseAll(sv.f)
+        Finally
+            Utilities.ApplicationEmpresaUser = kept(0) : s.Last_Session_Maptype = kept(1)
+        End Try
     End Sub
 
     ''' <summary>Opens a window that its Load closes: the closing asks to exit (answered Yes) and saves the
