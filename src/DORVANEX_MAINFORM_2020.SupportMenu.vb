@@ -516,9 +516,10 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
     Private Sub TooltipTestToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TooltipTestToolStripMenuItem1.Click
 
-        Dim tool As New Volume_Chart
+        Dim tool As Volume_Chart
 
         For Each rowOUTL As DataRow In dt_OUTL.Rows
+            tool = New Volume_Chart
             With tool
                 .Visible = False
                 .iniID(rowOUTL.Item("OUTL_ID"), DORVANEXMap)

@@ -170,10 +170,10 @@ Partial Public Class frmDORVANEXMain
 
     Private Sub TooltipTestToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TooltipTestToolStripMenuItem1.Click
         Dim _chart As Volume_Chart
-        _chart = New Volume_Chart
 
 
         For Each row As DataRow In dt_OUTL.Rows
+            _chart = New Volume_Chart
 
             With _chart
 
