@@ -80,7 +80,7 @@ Partial Public Class frmTrend
                     " (                select Brand1 As Brand,year1 as Year,count(*) As N_Site,Round(avg(CALC_VOL)) As Vol, round(avg(Demand)) As Demand, round(avg(Traff)) As Traffic, Round(avg(FAc)) As Facility, " +
                     " Round(avg(Merch)) As Merch, round(avg(BC),2) As BC, round(avg(BA),2) As BA,  Round(avg(Price)) As Price, Round(avg(LOC_Vol)) as LOC_Vol, Round(avg(AREA_SCR)) as AREA_SCR, Round(avg(Calc_Oper)) as Calc_Oper, Round(avg(Brd_FL)) as Brd_FL " +
                     " from ( " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR,CALC_VOL-OPER_VOL as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2014 as year1 " +
                     " FROM " & DT.Rows(0)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 and C.ref_prod= " & prod_code & " ) as tab1 " +
@@ -144,11 +144,11 @@ Partial Public Class frmTrend
                     " Round(avg(Merch)) As Merch, round(avg(BC),2) As BC, round(avg(BA),2) As BA,  Round(avg(Price)) As Price, Round(avg(LOC_Vol)) as LOC_Vol, " +
                     " Round(avg(AREA_SCR)) as AREA_SCR, Round(avg(Calc_Oper)) as Calc_Oper, Round(avg(Brd_FL)) as Brd_FL " +
                     " from ( " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2013 as year1 " +
                     " FROM " & DT.Rows(1)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 And ref_prod= " & prod_code & " UNION " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR, Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2014 as year1 " +
                     " FROM " & DT.Rows(0)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 And C.ref_prod= " & prod_code & " ) as tab1 " +
@@ -220,15 +220,15 @@ Partial Public Class frmTrend
                     " (                select Brand1 As Brand,year1 as Year,count(*) As N_Site,Round(avg(CALC_VOL)) As Vol, round(avg(Demand)) As Demand, round(avg(Traff)) As Traffic, Round(avg(FAc)) As Facility, " +
                     " Round(avg(Merch)) As Merch, round(avg(BC),2) As BC, round(avg(BA),2) As BA,  Round(avg(Price)) As Price, Round(avg(LOC_Vol)) as LOC_Vol, Round(avg(AREA_SCR)) as AREA_SCR, Round(avg(Calc_Oper)) as Calc_Oper, Round(avg(Brd_FL)) as Brd_FL " +
                     " from ( " +
-                    " SELECT B.OUTL_ID as outl_id, B.br_name as Brand1,B.Calc_Vol,  B.DMD_SCR As Demand,  B.TRAFFIC_SCR As Traff,  B.Fac_SCR As FAc, B.Merch_SCR As Merch,  B.BC_SCR As BC, B.BC_SCR As BA, " +
+                    " SELECT B.OUTL_ID as outl_id, B.br_name as Brand1,B.Calc_Vol,  B.DMD_SCR As Demand,  B.TRAFFIC_SCR As Traff,  B.Fac_SCR As FAc, B.Merch_SCR As Merch,  B.BC_SCR As BC, B.BA_SCR As BA, " +
                     " B.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2012 as year1 " +
                     " FROM " & DT.Rows(2)("BD") & ".VVSR as B " +
                     " Where B.CALC_VOL>0 and ref_prod= " & prod_code & " UNION " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2013 as year1 " +
                     " FROM " & DT.Rows(1)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 and ref_prod= " & prod_code & " UNION " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2014 as year1 " +
                     " FROM " & DT.Rows(0)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 and C.ref_prod= " & prod_code & " ) as tab1 " +
@@ -315,19 +315,19 @@ Partial Public Class frmTrend
                     " (                select Brand1 As Brand,year1 as Year,count(*) As N_Site,Round(avg(CALC_VOL)) As Vol, round(avg(Demand)) As Demand, round(avg(Traff)) As Traffic, Round(avg(FAc)) As Facility, " +
                     " Round(avg(Merch)) As Merch, round(avg(BC),2) As BC, round(avg(BA),2) As BA,  Round(avg(Price)) As Price, Round(avg(LOC_Vol)) as LOC_Vol, Round(avg(AREA_SCR)) as AREA_SCR, Round(avg(Calc_Oper)) as Calc_Oper, Round(avg(Brd_FL)) as Brd_FL " +
                     " from ( " +
-                    " SELECT A.OUTL_ID as outl_id, A.br_name as Brand1, A.Calc_Vol, A.DMD_SCR As Demand, A.TRAFFIC_SCR As Traff,  A.Fac_SCR As FAc, A.Merch_SCR As Merch, A.BC_SCR As BC, A.BC_SCR As BA, " +
+                    " SELECT A.OUTL_ID as outl_id, A.br_name as Brand1, A.Calc_Vol, A.DMD_SCR As Demand, A.TRAFFIC_SCR As Traff,  A.Fac_SCR As FAc, A.Merch_SCR As Merch, A.BC_SCR As BC, A.BA_SCR As BA, " +
                     " A.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2011 as year1 " +
                     " FROM " & DT.Rows(3)("BD") & ".VVSR as A " +
                     " Where A.CALC_VOL>0 and ref_prod= " & prod_code & " UNION " +
-                    " SELECT B.OUTL_ID as outl_id, B.br_name as Brand1,B.Calc_Vol,  B.DMD_SCR As Demand,  B.TRAFFIC_SCR As Traff,  B.Fac_SCR As FAc, B.Merch_SCR As Merch,  B.BC_SCR As BC, B.BC_SCR As BA, " +
+                    " SELECT B.OUTL_ID as outl_id, B.br_name as Brand1,B.Calc_Vol,  B.DMD_SCR As Demand,  B.TRAFFIC_SCR As Traff,  B.Fac_SCR As FAc, B.Merch_SCR As Merch,  B.BC_SCR As BC, B.BA_SCR As BA, " +
                     " B.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2012 as year1 " +
                     " FROM " & DT.Rows(2)("BD") & ".VVSR as B " +
                     " Where B.CALC_VOL>0 and ref_prod= " & prod_code & " UNION " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2013 as year1 " +
                     " FROM " & DT.Rows(1)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 and ref_prod= " & prod_code & " UNION " +
-                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BC_SCR As BA, " +
+                    " SELECT  C.OUTL_ID as outl_id_2013, C.BR_Name as Brand1, C.Calc_Vol, C.DMD_SCR As Demand,  C.TRAFFIC_SCR As Traff,  C.Fac_SCR As FAC, C.Merch_SCR As Merch, C.BC_SCR As BC, C.BA_SCR As BA, " +
                     " C.Price_SCR As Price, LOC_Vol,AREA_SCR,Calc_Vol-OPER_VOL  as Calc_Oper,BRD_VOL-FL_VOL as Brd_FL, 2014 as year1 " +
                     " FROM " & DT.Rows(0)("BD") & ".VVSR as C " +
                     " Where C.CALC_VOL>0 and C.ref_prod= " & prod_code & " ) as tab1 " +

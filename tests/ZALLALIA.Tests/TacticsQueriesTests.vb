@@ -640,6 +640,8 @@ Public Class ChartsTests
         Assert.Equal(102500, avg.Points(0).Y, 2)
         Dim bars = p.CurveList.First(Function(c) c.Label.Text = "2024") ' the period's bars
         Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
+        d = Dialogs.Run(Sub() Ctl(f, "TS_CBO_VARIABLE").SelectedIndex = 7) ' BA: the seed's BA_SCR 25 (its BC_SCR is 1)
+        Assert.Equal(25.0, f.zg1.MasterPane.PaneList(0).CurveList.First(Function(c) c.Label.Text = "2024").Points(0).Y)
         ' The region view over a stored query that fails (BD shows why): no chart, and the screen goes on.
         BD.QueryInsert("insert into DORVANEX_GENERIC_TBLS.REGIONAL_QUERIES_ (ID, `QUERY`) values (1, 'select * from NO_SUCH_TABLE')")
         Try
