@@ -180,8 +180,8 @@ footer:
                 rws = .Rows(i)
                 route(0) = rws("lat1")
                 route(1) = rws("lon1")
-                route(2) = rws("fromID")
-                route(3) = rws("toID")
+                route(2) = rws("LATY_NUM")
+                route(3) = rws("LONX_NUM")
                 WebBrowser1.Document.InvokeScript("ReRouting", route)
             Next
         End With
