@@ -181,6 +181,23 @@ Partial Module Utilities
             Dim arrayAreaVend = New String() {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
             Dim arrayGondolSize = New String() {" ", "Pequeno", "Medio", "Grande"}
             Dim arrayWshFac = New String() {"Nenhum", "Manual", "Automatica"}
+
+            Select Case Nombre_Array
+                Case "TYPE_LOCATION" : arrDatos = arrayCadTRA
+                Case "HYPERMARKET_TYPE" : arrDatos = arrayCadTipo
+                Case "SITE_LOCATION" : arrDatos = arrayCadSITlocation
+                Case "TYPE_OF_OPERATION" : arrDatos = arrayCadAcceso
+                Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING" : arrDatos = arrayGNVTelem
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER" : arrDatos = arrayBarreraD
+                Case "NEAR_FAR_CORNER" : arrDatos = arrayEsquina
+                Case "FORECOURT_LAYOUT" : arrDatos = arrayIslas
+                Case "PAYMENT_LOCATION" : arrDatos = arrayCajas
+                Case "LOTFRONT", "LOTDEPTH" : arrDatos = arrayLotFront
+                Case "CST_SELLING_AREA" : arrDatos = arrayLotDepth
+                Case "CST_STORE_TYPE" : arrDatos = arrayAreaVend
+                Case "CST_GONDOLAS_SIZE" : arrDatos = arrayGondolSize
+                Case "WSH_FAC_TYPE" : arrDatos = arrayWshFac
+            End Select
         End If
 
         Return arrDatos

@@ -338,8 +338,10 @@ Public Class SurveyTests
         Assert.Equal("Luanda Sul", Scalar("SELECT OUTL_NAME FROM OUTL WHERE OUTL_ID=9106"))
         Utilities.Language = "Portuguese" ' a list-backed combo's list in Portuguese
         Dim list = GetType(frmGASluanda_Survey).GetMethod("DLookup_Array", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {"VISIBILITY_RATING"})
+        Dim common = Utilities.DLookup_Array("VISIBILITY_RATING") ' the same list in the shared lookup
         Utilities.Language = "English"
         Assert.Equal({"Nenhuma", "Inferior", "< Media", "Media", "> Media", "Superior"}, CType(list, String()))
+        Assert.Equal(CType(list, String()), CType(common, String()))
         f.txtOUTL_ID.Text = ""
         d = Dialogs.Run(Sub() f.Save.PerformClick())
         Assert.Equal({"El OUTL ID debe ser un numero."}, d.Messages)
