@@ -55,7 +55,7 @@ End Module
 <Collection("ui")>
 Public Class TacticsTests
     Implements IDisposable
-    Private ReadOnly seeded As DataTable = Market.Keep("DEMO_MARKET.BRAND") ' the compare's brand summary (product 5)
+    Private ReadOnly seeded As DataTable = Market.Keep("DEMO_MARKET.BRAND"), seededTac As DataTable = Market.Keep("DEMO_MARKET.BRAND_TAC") ' the compare's brand summaries (product 5)
 
     Public Sub New()
         TacData.Planner()
@@ -67,7 +67,7 @@ Public Class TacticsTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        Market.Restore("DEMO_MARKET.BRAND", seeded)
+        Market.Restore("DEMO_MARKET.BRAND", seeded) : Market.Restore("DEMO_MARKET.BRAND_TAC", seededTac)
     End Sub
 
     <Fact>
