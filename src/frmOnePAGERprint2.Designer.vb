@@ -2851,7 +2851,7 @@ Partial Class frmOnePAGERprint2
         CheckBox41.Name = "CheckBox41"
         CheckBox41.Size = New Size(70, 17)
         CheckBox41.TabIndex = 435
-        CheckBox41.Tag = "CREDIT_CARD_BANK"
+        CheckBox41.Tag = "PMT_FLEETS"
         CheckBox41.Text = "Flotas"
         CheckBox41.UseVisualStyleBackColor = False
         ' 

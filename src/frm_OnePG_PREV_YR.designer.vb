@@ -877,7 +877,7 @@ Partial Class frm_OnePG_PREV_YR
         Me.CheckBox41.Name = "CheckBox41"
         Me.CheckBox41.Size = New System.Drawing.Size(65, 19)
         Me.CheckBox41.TabIndex = 435
-        Me.CheckBox41.Tag = "CREDIT_CARD_BANK"
+        Me.CheckBox41.Tag = "PMT_FLEETS"
         Me.CheckBox41.Text = "Flotas"
         Me.CheckBox41.UseVisualStyleBackColor = False
         '

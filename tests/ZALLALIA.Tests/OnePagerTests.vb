@@ -303,6 +303,19 @@ Public Class OnePagerTests
         End Try
     End Sub
 
+    ' The fleet card box shows its own column, not the bank credit card's.
+    <Theory>
+    <InlineData("frm_OnePG_PREV_YR")> <InlineData("frmOnePAGER")> <InlineData("frmOnePAGERprint2")> <InlineData("frmOnePAGERNorth")>
+    Public Sub CardBoxesShowTheirOwnColumns(form As String)
+        BD.QueryUpdate("update OUTL set PMT_FLEETS=1 where OUTL_ID=1")
+        Try
+            Dim f = Open(form, 1)
+            Assert.True(CType(Member(f, "CheckBox41"), CheckBox).Checked)
+        Finally
+            BD.QueryUpdate("update OUTL set PMT_FLEETS=0 where OUTL_ID=1")
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PreviousYearValueThatDiffersGetsItsTooltip()
         ' Seed OUTL_PREV_YR: outlet 1 was PRIMAX with 100,000 (now TERPEL, 120,000).
