@@ -898,7 +898,7 @@ Partial Class frmOnePAGER
         Me.CheckBox42.Name = "CheckBox42"
         Me.CheckBox42.Size = New System.Drawing.Size(65, 19)
         Me.CheckBox42.TabIndex = 436
-        Me.CheckBox42.Tag = "CREDIT_CARD_BANK"
+        Me.CheckBox42.Tag = "PMT_LOYALTY"
         Me.CheckBox42.Text = "Lealtad"
         Me.CheckBox42.UseVisualStyleBackColor = False
         '

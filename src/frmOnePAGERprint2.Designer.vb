@@ -2863,7 +2863,7 @@ Partial Class frmOnePAGERprint2
         CheckBox42.Name = "CheckBox42"
         CheckBox42.Size = New Size(97, 22)
         CheckBox42.TabIndex = 436
-        CheckBox42.Tag = "CREDIT_CARD_BANK"
+        CheckBox42.Tag = "PMT_LOYALTY"
         CheckBox42.Text = "Fidelidad"
         CheckBox42.UseVisualStyleBackColor = False
         ' 

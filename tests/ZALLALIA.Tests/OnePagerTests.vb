@@ -303,16 +303,17 @@ Public Class OnePagerTests
         End Try
     End Sub
 
-    ' The fleet card box shows its own column, not the bank credit card's.
+    ' The fleet and loyalty card boxes show their own columns, not the bank credit card's.
     <Theory>
-    <InlineData("frm_OnePG_PREV_YR")> <InlineData("frmOnePAGER")> <InlineData("frmOnePAGERprint2")> <InlineData("frmOnePAGERNorth")>
-    Public Sub CardBoxesShowTheirOwnColumns(form As String)
-        BD.QueryUpdate("update OUTL set PMT_FLEETS=1 where OUTL_ID=1")
+    <InlineData("frm_OnePG_PREV_YR", True)> <InlineData("frmOnePAGER", True)> <InlineData("frmOnePAGERprint2", True)> <InlineData("frmOnePAGERNorth", False)>
+    Public Sub CardBoxesShowTheirOwnColumns(form As String, hasLoyalty As Boolean)
+        BD.QueryUpdate("update OUTL set PMT_FLEETS=1, PMT_LOYALTY=1 where OUTL_ID=1")
         Try
             Dim f = Open(form, 1)
             Assert.True(CType(Member(f, "CheckBox41"), CheckBox).Checked)
+            If hasLoyalty Then Assert.True(CType(Member(f, "CheckBox42"), CheckBox).Checked)
         Finally
-            BD.QueryUpdate("update OUTL set PMT_FLEETS=0 where OUTL_ID=1")
+            BD.QueryUpdate("update OUTL set PMT_FLEETS=0, PMT_LOYALTY=0 where OUTL_ID=1")
         End Try
     End Sub
 
