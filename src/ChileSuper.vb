@@ -122,6 +122,7 @@ Public Module ChileSuper
         ATM = NZ(drVarScr("PROD_OFFR_ATM"), 0)
         '*****************************************************************
         PARK_SPACES_INTERNAL = NZ(drVarScr("PARKING_DEDICATED_CNT"), 0)
+        PARK_SPACES_EXTERNAL = NZ(drVarScr("PARK_SPACES_EXTERNAL"), 0)
         HOURS_OPEN_MON_FRI = NZ(drVarScr("HOURS_MON_FRI"), 0)
         HOURS_OPEN_SAT = NZ(drVarScr("HOURS_SAT"), 0)
         HOURS_OPEN_SUN = NZ(drVarScr("HOURS_SUN"), 0)
@@ -154,10 +155,14 @@ Public Module ChileSuper
         ' SITE_LOCATION is a Byte, so a stored value outside 0 to 255 throws an overflow exception
         ' on conversion.
         SITE_LOCATION = NZ(drVarScr("SITE_LOCATION"), 0)
+        EXTERNAL_SELLING_AREA = NZ(drVarScr("EXTERNAL_SELLING_AREA"), 0)
         CLERKS = NZ(drVarScr("NO_CLERKS"), 0)
         NO_OF_REGISTERS = NZ(drVarScr("REGISTER_CNT_REGULAR"), 0)
         SHELVES = NZ(drVarScr("SHELVES"), 0)
         GONDOLAS_SIZE = NZ(drVarScr("GONDOLAS_SIZE"), 0)
+        GONDOLAS = NZ(drVarScr("GONDOLAS"), 0)
+        OPEN_CASE = NZ(drVarScr("OPEN_CASE"), 0)
+        COOLER_DOORS = NZ(drVarScr("COOLER_DOORS"), 0)
 
 
         '******************* PARAMETROS DE VOLUMENES ******************

@@ -215,19 +215,33 @@ Public Class ModelTests
     <InlineData(4, 120)>
     <InlineData(9, 10)>
     Public Sub SupermarketPriceFollowsThePricePosition(position As Integer, expected As Integer)
-        Dim t As New DataTable
-        For Each c In ("OUTL_ID OUTL_NAME PROD_OFFR_WINE_LIQUOR PROD_OFFR_TOBBACO PROD_OFFR_PAY_CENTER PROD_OFFR_PHONE PROD_OFFR_LOTTO PROD_OFFR_ATM " &
-                "PARKING_DEDICATED_CNT HOURS_MON_FRI HOURS_SAT HOURS_SUN DAY_CLOSED_PER_WEEK TRAFFIC_PRIMARY TRAFFIC_SECONDARY BARRIER_PRIMARY " &
-                "BARRIER_SECONDARY STREET_LANE_CNT_FRONT STREET_LANE_CNT_SIDE ADDRESS1_SEMAFORO ADDRESS2_SEMAFORO NEAR_FAR_CORNER RATING_PRICE_POSITION " &
-                "RATING_INSIDE_APPEARANCE RATING_BUILDING_APPEARANCE RATING_ACC RATING_VISIBILITY RATING_CLEANNESS RATING_INSIDE_PROMO_MERCH " &
-                "TYPE_OF_OPERATION TYPE_LOCATION SITE_LOCATION NO_CLERKS REGISTER_CNT_REGULAR SHELVES GONDOLAS_SIZE P1_VOL P1_OFFR_ANS FORMAT SALES_AREA_SIZE").Split(" "c)
-            t.Columns.Add(c, GetType(Integer))
-        Next
-        Dim r = t.Rows.Add()
+        Dim r = SupermarketRow()
         r("RATING_PRICE_POSITION") = position
         Dim s = ChileSuper.Calc_SUPERMARKET_Scores_2012(r)
         Assert.Equal(expected, s(1, 3))
     End Sub
+
+    ' Its facility score counts cooler doors (3: 22), open cases (2: 10), gondolas (1: 2), external selling area (5: 4)
+    ' and external parking (20: sqrt(20 x 0.2) x 20 = 40), plus 1 for a zero sales area.
+    <Fact>
+    Public Sub SupermarketFacilityCountsCoolersCasesGondolasAndExternalAreaAndParking()
+        Dim r = SupermarketRow()
+        r("COOLER_DOORS") = 3 : r("OPEN_CASE") = 2 : r("GONDOLAS") = 1 : r("EXTERNAL_SELLING_AREA") = 5 : r("PARK_SPACES_EXTERNAL") = 20
+        Assert.Equal(79, ChileSuper.Calc_SUPERMARKET_Scores_2012(r)(1, 1))
+    End Sub
+
+    Private Shared Function SupermarketRow() As DataRow
+        Dim t As New DataTable
+        For Each c In ("OUTL_ID OUTL_NAME PROD_OFFR_WINE_LIQUOR PROD_OFFR_TOBBACO PROD_OFFR_PAY_CENTER PROD_OFFR_PHONE PROD_OFFR_LOTTO PROD_OFFR_ATM " &
+                "PARKING_DEDICATED_CNT PARK_SPACES_EXTERNAL HOURS_MON_FRI HOURS_SAT HOURS_SUN DAY_CLOSED_PER_WEEK TRAFFIC_PRIMARY TRAFFIC_SECONDARY BARRIER_PRIMARY " &
+                "BARRIER_SECONDARY STREET_LANE_CNT_FRONT STREET_LANE_CNT_SIDE ADDRESS1_SEMAFORO ADDRESS2_SEMAFORO NEAR_FAR_CORNER RATING_PRICE_POSITION " &
+                "RATING_INSIDE_APPEARANCE RATING_BUILDING_APPEARANCE RATING_ACC RATING_VISIBILITY RATING_CLEANNESS RATING_INSIDE_PROMO_MERCH " &
+                "TYPE_OF_OPERATION TYPE_LOCATION SITE_LOCATION EXTERNAL_SELLING_AREA NO_CLERKS REGISTER_CNT_REGULAR SHELVES GONDOLAS_SIZE GONDOLAS OPEN_CASE COOLER_DOORS " &
+                "P1_VOL P1_OFFR_ANS FORMAT SALES_AREA_SIZE").Split(" "c)
+            t.Columns.Add(c, GetType(Integer))
+        Next
+        Return t.Rows.Add()
+    End Function
 
     <Fact>
     Public Sub ProductOutsideOneToFourScoresNothing()
