@@ -229,6 +229,7 @@ Public Module CHILE__SUPER
         ATM = Class1.NZ(drVarScr("PROD_OFFR_ATM"), 0)
 
         PARK_SPACES_INTERNAL = Class1.NZ(drVarScr("PARKING_DEDICATED_CNT"), 0)
+        PARK_SPACES_EXTERNAL = Class1.NZ(drVarScr("PARK_SPACES_EXTERNAL"), 0)
         HOURS_OPEN_MON_FRI = Class1.NZ(drVarScr("HOURS_MON_FRI"), 0)
         HOURS_OPEN_SAT = Class1.NZ(drVarScr("HOURS_SAT"), 0)
         HOURS_OPEN_SUN = Class1.NZ(drVarScr("HOURS_SUN"), 0)
@@ -256,11 +257,15 @@ Public Module CHILE__SUPER
         ' caller's per-row handler.
         SITE_LOCATION = Class1.NZ(drVarScr("SITE_LOCATION"), 0)
 
+        EXTERNAL_SELLING_AREA = Class1.NZ(drVarScr("EXTERNAL_SELLING_AREA"), 0)
         CLERKS = Class1.NZ(drVarScr("NO_CLERKS"), 0)
 
         NO_OF_REGISTERS = Class1.NZ(drVarScr("REGISTER_CNT_REGULAR"), 0)
         SHELVES = Class1.NZ(drVarScr("SHELVES"), 0)
         GONDOLAS_SIZE = Class1.NZ(drVarScr("GONDOLAS_SIZE"), 0)
+        GONDOLAS = Class1.NZ(drVarScr("GONDOLAS"), 0)
+        OPEN_CASE = Class1.NZ(drVarScr("OPEN_CASE"), 0)
+        COOLER_DOORS = Class1.NZ(drVarScr("COOLER_DOORS"), 0)
 
         P1_VOL = Class1.NZ(drVarScr("P1_VOL"), 0)
         P1_OFFR_ANS = Class1.NZ(drVarScr("P1_OFFR_ANS"), 0)
