@@ -350,7 +350,7 @@ Partial Public Class frm1P_PRReduced
                 .AllowPrintToFile = True
                 .AllowSelection = True
                 .AllowSomePages = True
-                .PrinterSettings = New Drawing.Printing.PrinterSettings()
+                .Document = PrintDocument1
                 With .PrinterSettings
                     .PrintRange = Drawing.Printing.PrintRange.SomePages
                     .FromPage = 1

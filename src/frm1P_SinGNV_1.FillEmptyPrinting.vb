@@ -274,7 +274,7 @@ Partial Public Class frm1P_SinGNV_1
                 .AllowPrintToFile = True
                 .AllowSelection = True
                 .AllowSomePages = True
-                .PrinterSettings = New System.Drawing.Printing.PrinterSettings()
+                .Document = Me.PrintDocument1
 
                 With .PrinterSettings
                     .PrintRange = PrintRange.SomePages

@@ -362,7 +362,7 @@ Partial Public Class frm1P_SinGNV_PR
                 .AllowPrintToFile = True
                 .AllowSelection = True
                 .AllowSomePages = True
-                .PrinterSettings = New System.Drawing.Printing.PrinterSettings
+                .Document = PrintDocument1
 
                 With (.PrinterSettings)
                     .PrintRange = System.Drawing.Printing.PrintRange.SomePages

@@ -126,6 +126,23 @@ Public Class OnePagerTests
         If doc = "PrintDocument2" AndAlso vol IsNot Nothing Then Assert.Equal("", vol.Text.Trim) ' volumes blanked for field update
     End Sub
 
+    ' "Print selected": the print dialog holds the sheet's own printer settings, so the printer and range picked there are the ones it prints with.
+    <Theory> <InlineData("frm1P_PRReduced")> <InlineData("frm1P_SinGNV_PR")> <InlineData("frm1P_SinGNV_1")>
+    Public Sub PrintSelectedPrintsWithTheDialogsSettings(form As String)
+        Dim photos = {"1L.JPG", "X:\DORVANEX_AREA\Market 2017\Guatemala\L\1L.JPG"} ' frm1P_SinGNV_1 opens with its photo (README)
+        Using bmp As New Bitmap(800, 600)
+            For Each n In photos : bmp.Save(n, Imaging.ImageFormat.Jpeg) : Next
+        End Using
+        Try
+            Dim f = Open(form, 1)
+            Dim d = Dialogs.Run(Sub() CType(Member(f, "PrintSelected_TS_MenuItem"), ToolStripMenuItem).PerformClick(), closeTypes:={"Form", "DialogForm"})
+            Assert.Contains("DialogForm", d.Shown)
+            Assert.Same(CType(Member(f, "PrintDocument1"), PrintDocument).PrinterSettings, CType(Member(f, "PrintDialog1"), PrintDialog).PrinterSettings)
+        Finally
+            For Each n In photos : IO.File.Delete(n) : Next
+        End Try
+    End Sub
+
     <Theory>
     <InlineData("frmOnePAGERPrint1", "PrintBlankFormToolStripMenuItem")>
     <InlineData("frmOnePAGER", "BlankROToolStripMenuItem")>
