@@ -164,6 +164,7 @@ Partial Public Class OUTLET_REVIEW
                        "Round(Avg(VVSR_TAC.Calc_vol/VVSR_TAC.Oper_vol),2) AS `Oper Efft` ,   " &
                        " 0 as Dist , -1 as Rank, ref_prod, OUTL_NAME, 'NADA1',GET_LK(TYPE_OF_OPERATION, 1,'TYPE_OF_OPERATION') as Type_of_operation    " &
                        " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID " &
+                       " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID.ToString & " ) " &
                        "  WHERE(VVSR_TAC.Calc_Vol > 0)   " &
                        " And ST_CONTAINS((Select AREAS.BOUNDS From AREAS where AREA_ID=" & myAreaID & ")," &
                        " point( VVSR_TAC.LATY_NUM, VVSR_TAC.LONX_NUM))  And CR.FR_OUTL_ID=" & myOutlID.ToString & " AND REF_PROD =" & cbo_Product.SelectedValue.ToString & " And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID.ToString & ") " &

@@ -85,6 +85,33 @@ Public Class AreasTests
         f.Close()
     End Sub
 
+    ' The same list over the outlet's defined area (TA_Source 2, area 9105 holding 9101 and 9102): the area average
+    ' counts each listed outlet once, also where another tactic (9150) holds its own conversion row for the outlet.
+    <Fact>
+    Public Sub OutletReviewAveragesTheDefinedAreaOverTheListedOutlets()
+        AreasData.Outlets()
+        AreasData.Sql("INSERT INTO AREAS (AREA_ID, OUTL_ID, Deletable, Area_Name, LEVEL1, LEVEL2, TACTIC_ID) VALUES (9105, 9101, 1, 'TA 9101', 'Polygons', 'Tests', 0)")
+        AreasData.Sql("INSERT INTO AREAS_COORDINATES (SeqNum, Lat, Lon, Area_ID) VALUES (1,4.555,-74.195,9105),(2,4.570,-74.195,9105),(3,4.570,-74.185,9105),(4,4.555,-74.185,9105)")
+        AreasData.Sql("CALL Fill_Bounds_Areas(9105)")
+        AreasData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (9101,9102,9150,1,1)")
+        ZALLALIA.My.MySettings.Default.TA_Source = 2
+        Dim f As New OUTLET_REVIEW
+        Try
+            Dim d = Dialogs.Run(Sub()
+                                    f.setselectedEDS_ID(9101)
+                                    f.iniID(9101, Nothing)
+                                    f.Show()
+                                End Sub)
+            Assert.Empty(d.Messages)
+            Dim rows = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList()
+            Assert.Equal({"T. Area", "TA Centre", "TA Near"}, rows.Select(Function(r) CStr(r.Cells("OUTL_NAME").Value)))
+            Assert.Equal(1500, CInt(rows(0).Cells("Vol Real").Value)) ' (1000 + 2000) / 2
+        Finally
+            ZALLALIA.My.MySettings.Default.TA_Source = 1
+            f.Close()
+        End Try
+    End Sub
+
     ' Main window logo action "Trade Area": IniID + TA_LIST(outlets of the area) + Show.
     <Fact>
     Public Sub TradeAreaReviewListsTheAreaOutletsNearestFirstWithAverages()
