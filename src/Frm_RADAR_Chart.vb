@@ -48,6 +48,7 @@ Public Class Frm_RADAR_Chart
             " AVG(VVSR_TAC.AREA_SCR) AS `AREA_SCR`,   " &
             " Round(100*VVSR_TAC.Calc_vol/VVSR_TAC.Oper_vol,2) AS `Oper_SCR` " &
             " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID   " &
+            " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID & " ) " &
             " WHERE(VVSR_TAC.Calc_Vol > 0)   " &
             " And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & Where_CLause & " And CR.FR_OUTL_ID=" & mOUTL_ID & "  AND REF_PROD =" & Active_Product & " Group By REF_PROD;")
         ' No outlet matched the filters; the chart stays empty because its series were cleared
@@ -82,6 +83,7 @@ Public Class Frm_RADAR_Chart
         ' 6.21 miles * 1.609344 = 10.
         Dim sql As String = "Select OUTL_ID, OUTL_NAME,  BR_NAME, CALC_VOL/1000 as CALC_VOL, TRAFFIC_SCR, DMD_SCR, FAC_SCR, BC_SCR*100 as  BC_SCR, BA_SCR, Merch_SCR, Price_SCR, AREA_SCR as AREA_SCR, 100*calc_vol/oper_vol as OPER_SCR ,Round(" & If(My.Settings.TA_UNIT = "KM", "1.609344*", "1*") & "CR." & Spatial_Col & ",2) As Dist " &
             " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID   " &
+            " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID & " ) " &
             " WHERE(VVSR_TAC.Calc_Vol > 0)   " &
             " And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & Where_CLause & " And CR.FR_OUTL_ID=" & mOUTL_ID & "  AND REF_PROD =" & Active_Product & " Order by Dist Asc Limit 1"
         dt = BD.queryDataTable(sql)

@@ -416,6 +416,7 @@ Public Class Outlet_ViewerCST
             "Round(" & If(My.Settings.TA_UNIT = "KM", "1.609344*", "1*") & "CR.CONV_RATE ,2) As Dist, " &
             "Round(CR.CONV_RATE ,2) As Rank,  Ref_Prod, OUTL_ID As ID, br_name as Brand " &
             " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID   " &
+            " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID & " ) " &
             " WHERE(" &
             "VVSR_TAC.Calc_Vol > 0)    " &
             "And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & " " &
@@ -440,6 +441,7 @@ Public Class Outlet_ViewerCST
             "  Round(Avg(VVSR_TAC.Calc_vol/VVSR_TAC.Oper_vol),2) AS `Oper Efft` , " &
             "   0 as Dist , -1 as Rank, ref_prod, OUTL_NAME, 'NADA1'  " &
             "  FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID   " &
+            " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID & " ) " &
             "WHERE(VVSR_TAC.Calc_Vol > 0)   " &
             "AND CR." & My_Column & "<= " & LARadius.ToString(Globalization.CultureInfo.InvariantCulture) & " And CR.FR_OUTL_ID=" & myOutlID & " AND (REF_PROD =1 or REF_PROD =2)  " &
             "And VVSR_TAC.TACTIC_ID=" & Active_TACTIC_ID & ") tab1  " &
