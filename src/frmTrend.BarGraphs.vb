@@ -54,7 +54,8 @@ Partial Public Class frmTrend
             DT = BD.queryDataTable(Sql_Strg)
         Catch ex As Exception
             ' On failure DT stays the empty table created above, so every array below is sized to
-            ' zero elements.
+            ' zero elements. A query that BD itself reports (an empty one, for instance) also gives
+            ' a table without columns, and the chart is drawn empty.
             MsgBox("Error in query " & Var_Name(TS_CBO_VARIABLE.SelectedIndex))
         End Try
 
@@ -277,7 +278,7 @@ Partial Public Class frmTrend
         End If
 
         Dim myyy As String
-        myyy = DT.Columns.Item(1).ColumnName
+        If DT.Columns.Count > 1 Then myyy = DT.Columns.Item(1).ColumnName
         myPane.YAxis.Title.IsVisible = False
         myPane.YAxis.Type = AxisType.Linear
 

@@ -662,6 +662,15 @@ Public Class ChartsTests
         Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
         d = Dialogs.Run(Sub() Ctl(f, "TS_CBO_VARIABLE").SelectedIndex = 7) ' BA: the seed's BA_SCR 25 (its BC_SCR is 1)
         Assert.Equal(25.0, f.zg1.MasterPane.PaneList(0).CurveList.First(Function(c) c.Label.Text = "2024").Points(0).Y)
+        ' A fifth period, more than the brand query is built for: BD shows why the empty query fails, and the chart is drawn empty.
+        BD.QueryInsert("insert into TREND_ANALYSIS (BD, id, alias) values ('DEMO_MARKET', 2, '2025'), ('DEMO_MARKET', 3, '2026'), ('DEMO_MARKET', 4, '2027'), ('DEMO_MARKET', 5, '2028')")
+        Try
+            d = Dialogs.Run(Sub() Ctl(f, "TS_REFRESH").PerformClick())
+            Assert.Single(d.Messages)
+            Assert.Empty(f.zg1.MasterPane.PaneList(0).XAxis.Scale.TextLabels)
+        Finally
+            BD.QueryInsert("delete from TREND_ANALYSIS where id between 2 and 5")
+        End Try
         ' The region view over a stored query that fails (BD shows why): no chart, and the screen goes on.
         BD.QueryInsert("insert into DORVANEX_GENERIC_TBLS.REGIONAL_QUERIES_ (ID, `QUERY`) values (1, 'select * from NO_SUCH_TABLE')")
         Try
