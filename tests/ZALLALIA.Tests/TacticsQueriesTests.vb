@@ -662,6 +662,15 @@ Public Class ChartsTests
         Assert.Equal({150000.0, 101500, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y))
         d = Dialogs.Run(Sub() Ctl(f, "TS_CBO_VARIABLE").SelectedIndex = 7) ' BA: the seed's BA_SCR 25 (its BC_SCR is 1)
         Assert.Equal(25.0, f.zg1.MasterPane.PaneList(0).CurveList.First(Function(c) c.Label.Text = "2024").Points(0).Y)
+        ' A fifth period, more than the brand query is built for: BD shows why the empty query fails, and the chart is drawn empty.
+        BD.QueryInsert("insert into TREND_ANALYSIS (BD, id, alias) values ('DEMO_MARKET', 2, '2025'), ('DEMO_MARKET', 3, '2026'), ('DEMO_MARKET', 4, '2027'), ('DEMO_MARKET', 5, '2028')")
+        Try
+            d = Dialogs.Run(Sub() Ctl(f, "TS_REFRESH").PerformClick())
+            Assert.Single(d.Messages)
+            Assert.Empty(f.zg1.MasterPane.PaneList(0).XAxis.Scale.TextLabels)
+        Finally
+            BD.QueryInsert("delete from TREND_ANALYSIS where id between 2 and 5")
+        End Try
         ' The region view over a stored query that fails (BD shows why): no chart, and the screen goes on.
         BD.QueryInsert("insert into DORVANEX_GENERIC_TBLS.REGIONAL_QUERIES_ (ID, `QUERY`) values (1, 'select * from NO_SUCH_TABLE')")
         Try
@@ -690,6 +699,20 @@ Public Class ChartsTests
         Assert.Equal({"Trade Area", "9703-Site 9703"}, {c(0).Name, c(1).Name})
         Assert.Equal(70.0, c(0).Points(0).YValues(0)) ' average volume in thousands
         Assert.Equal(40.0, c(1).Points(0).YValues(0))
+    End Sub
+    ' The same radar where another tactic (9707) holds its own conversion row for the nearby outlet: it is averaged once.
+    <Fact>
+    Public Sub RadarAveragesEachTradeAreaOutletOnce()
+        TacData.Tactic(9706, "Tac radar 2", 9706)
+        TacData.Result(9706, 9706, 1, 2, "TERPEL", 0, 40000)
+        TacData.Result(9706, 1, 1, 0, "TERPEL", 120000, 100000)
+        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, ATCF) values (9706, 9706, 9706, 0), (9706, 9706, 1, 2.5), (9707, 9706, 1, 2.5)")
+        Utilities.Active_TACTIC_ID = 9706
+        Dim f As New Frm_RADAR_Chart
+        f.Ini(9706)
+        Dim d = Dialogs.Run(Sub() f.Show())
+        Assert.Empty(d.Messages)
+        Assert.Equal(70.0, f.ChartControl1.Series(0).Points(0).YValues(0)) ' (40 + 100) / 2, in thousands
     End Sub
 
     <Fact>
