@@ -635,7 +635,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                             Try
                                 For Iddex3 As Integer = 0 To SplitCoords.Length - 1
                                     Dim Indep1 As String() = SplitCoords(Iddex3).trim.split(" ")
-                                    olygon_Points.Add(New PointLatLng(Double.Parse(Indep1(0)), Double.Parse(Indep1(1))))
+                                    olygon_Points.Add(New PointLatLng(Double.Parse(Indep1(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(Indep1(1), System.Globalization.CultureInfo.InvariantCulture)))
                                 Next
                             Catch ex As Exception
                             End Try

@@ -321,7 +321,7 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     If coords(j).trim.ToString.Length > 0 Then
                         Dim temp As String() = coords(j).trim.split(" ")
 
-                        points1.Add(New PointLatLng(Double.Parse(temp(0)), Double.Parse(temp(1))))
+                        points1.Add(New PointLatLng(Double.Parse(temp(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(temp(1), System.Globalization.CultureInfo.InvariantCulture)))
                     End If
                 Next
             Catch ex As Exception

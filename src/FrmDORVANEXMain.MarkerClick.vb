@@ -680,7 +680,7 @@ Partial Public Class FrmDORVANEXMain
                             Try
                                 For aa = 0 To CoordsStr.Length - 1
                                     Dim cooStr() As String = CoordsStr(aa).trim.split(" ")
-                                    Points_list.Add(New PointLatLng(Double.Parse(cooStr(0)), Double.Parse(cooStr(1))))
+                                    Points_list.Add(New PointLatLng(Double.Parse(cooStr(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(cooStr(1), System.Globalization.CultureInfo.InvariantCulture)))
                                 Next
 
                             Catch ex As Exception

@@ -244,7 +244,7 @@ Partial Public Module Utilities
                     For ptind As Integer = 0 To Pts.Length - 1
                         If Pts(ptind).trim().ToString.Length > 0 Then
                             szSplit = Pts(ptind).trim().split(" ")
-                            MyPoints.Add(New PointLatLng(Double.Parse(szSplit(0)), Double.Parse(szSplit(1))))
+                            MyPoints.Add(New PointLatLng(Double.Parse(szSplit(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(szSplit(1), System.Globalization.CultureInfo.InvariantCulture)))
                         End If
                     Next
                 Catch ex As Exception
@@ -355,7 +355,7 @@ Partial Public Module Utilities
                     For ptind As Integer = 0 To Pts.Length - 1
                         If Pts(ptind).trim().ToString.Length > 0 Then
                             szSplit = Pts(ptind).trim().split(" ")
-                            polyPoints.Add(New PointLatLng(Double.Parse(szSplit(0)), Double.Parse(szSplit(1))))
+                            polyPoints.Add(New PointLatLng(Double.Parse(szSplit(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(szSplit(1), System.Globalization.CultureInfo.InvariantCulture)))
                         End If
                     Next
                 Catch ex As Exception

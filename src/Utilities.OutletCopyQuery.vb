@@ -612,7 +612,7 @@ Partial Public Module Utilities
                     DMD_Vals = puntos(J).trim.split(" ")
                     ' Each pair here is read as latitude then longitude, the opposite of
                     ' Draw_Polies.
-                    pointsList.Add(New PointLatLng(Double.Parse(DMD_Vals(0)), Double.Parse(DMD_Vals(1))))
+                    pointsList.Add(New PointLatLng(Double.Parse(DMD_Vals(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(DMD_Vals(1), System.Globalization.CultureInfo.InvariantCulture)))
 
                 Next
             Catch ex As Exception
@@ -668,7 +668,7 @@ Partial Public Module Utilities
                     DMD_Vals = puntos(J).trim.split(" ")
                     ' Each pair here is read as longitude then latitude, the opposite of
                     ' Draw_DMD_Polies. For example "-74.1 4.6" becomes Lat 4.6, Lng -74.1.
-                    _pointsList.Add(New PointLatLng(Double.Parse(DMD_Vals(1)), Double.Parse(DMD_Vals(0))))
+                    _pointsList.Add(New PointLatLng(Double.Parse(DMD_Vals(1), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(DMD_Vals(0), System.Globalization.CultureInfo.InvariantCulture)))
 
                 Next
             Catch ex As Exception

@@ -465,7 +465,7 @@ Partial Public Class frmDORVANEXMain
                             Try
                                 For f = 0 To Demarcaciones.Length - 1
                                     Dim Demarcaciones1() As String = Demarcaciones(f).trim.split(" ")
-                                    cCollectionPoints.Add(New PointLatLng(Double.Parse(Demarcaciones1(0)), Double.Parse(Demarcaciones1(1))))
+                                    cCollectionPoints.Add(New PointLatLng(Double.Parse(Demarcaciones1(0), System.Globalization.CultureInfo.InvariantCulture), Double.Parse(Demarcaciones1(1), System.Globalization.CultureInfo.InvariantCulture)))
                                 Next
                             Catch ex As Exception
 

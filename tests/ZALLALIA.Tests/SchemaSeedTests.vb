@@ -51,6 +51,20 @@ Public Class SchemaSeedTests
         Assert.Equal({"1", "4", "4.64 -74.11"}, {p.Name, CStr(p.Points.Count), p.Points(0).Lat & " " & p.Points(0).Lng})
     End Sub
 
+    ' Segments button on a machine whose culture writes decimals with a comma: the stored "4.64 -74.11" stays 4.64, -74.11.
+    <Fact>
+    Public Sub SegmentsAreReadWithTheirDecimalPointUnderACommaCulture()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-CO")
+        Try
+            Dialogs.Run(Sub() TacData.Invoke(Main(), "Display_Segments_Click", Nothing, EventArgs.Empty))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Dim p = Utilities.Demographics_Overlay_areas.Polygons.Single()
+        Assert.Equal({4.64, -74.11}, {p.Points(0).Lat, p.Points(0).Lng})
+    End Sub
+
     ' Production ▸ DrawPolies: the strata of D_Estratos2, "lon lat" pairs split by ";", named by Localidad.
     <Fact>
     Public Sub StrataAreDrawnWithTheirNames()
