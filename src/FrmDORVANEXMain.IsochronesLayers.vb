@@ -226,8 +226,12 @@ Partial Public Class FrmDORVANEXMain
         End Try
     End Sub
     Private Sub DemandRptToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DemandRptToolStripMenuItem.Click
-        ' An outlet id with no match leaves Rows empty and Rows(0) throws; this handler has no
-        ' Try, unlike the isochrone one.
+        ' An outlet id with no match in OUTL (a tactic's new store is only in OUTL_TAC) gets the
+        ' message that T.A. Demog. gives, not the report.
+        If BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows.Count = 0 Then
+            MsgBox("No coordinates found for this Outlet")
+            Exit Sub
+        End If
         Dim outlet_location_latitude As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows(0).Item(0)
         Dim Outlet_location_Longitude As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows(0).Item(0)
         Dim poly As New List(Of GMap.NET.PointLatLng)

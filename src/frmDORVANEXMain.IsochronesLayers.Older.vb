@@ -371,6 +371,12 @@ Partial Public Class frmDORVANEXMain
     End Sub
 
     Private Sub DemandRptToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DemandRptToolStripMenuItem.Click
+        ' An outlet id with no match in OUTL (a tactic's new store is only in OUTL_TAC) gets the
+        ' message that T.A. Demog. gives, not the report.
+        If BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Count = 0 Then
+            MsgBox("No coordinates found for this Outlet")
+            Exit Sub
+        End If
         Dim lat As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
         Dim lng As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
         Dim dist As List(Of PointLatLng) = New List(Of PointLatLng)()

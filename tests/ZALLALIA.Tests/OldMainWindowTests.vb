@@ -229,6 +229,19 @@ Public Class OldMainWindowTests
         End Try
     End Sub
 
+    ' Logo menu "Demand Rpt" on a tactic's new store, whose id is in OUTL_TAC and not in OUTL: the message, not a crash.
+    <Fact>
+    Public Sub DemandReportOnAStoreNotInOutlSaysSo()
+        Dim f = Open().f
+        GetType(FrmDORVANEXMain).GetField("Outlet_Clicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "9901")
+        Try
+            Dim d = Dialogs.Run(Sub() MainWindowTests.CallProtected(f, "DemandRptToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+            Assert.Equal({"No coordinates found for this Outlet"}, d.Messages)
+        Finally
+            CloseAll(f)
+        End Try
+    End Sub
+
     ' KML option prompt (ToolStripButton58) answered with text: the message, not a cast error.
     <Fact>
     Public Sub KmlOptionThatIsNotANumberIsRefused()
