@@ -394,7 +394,7 @@ Partial Public Class frmDORVANEXMain
         Dim query_points As String = " ST_GEOMFROMTEXT('POLYGON(("
 
         For i As Integer = 0 To dist.Count - 1
-            query_points += "" & dist(i).Lat & " " & dist(i).Lng & ","
+            query_points += "" & dist(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & dist(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
 
         Next
         query_points = Strings.Left(query_points, Len(query_points) - 1)
