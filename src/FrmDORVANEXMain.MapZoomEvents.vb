@@ -371,7 +371,7 @@ Partial Public Class FrmDORVANEXMain
         Dim dy As Double
         dy = radius / EARTH_RADIUS * RAD_TO_DEG
         Dim dx As Double
-        dx = dy / Math.Cos(lng0 * DEG_TO_RAD)
+        dx = dy / Math.Cos(lat0 * DEG_TO_RAD)
 
         'reuse these counters to increase performance
         Dim loop2 As Integer
@@ -386,7 +386,7 @@ Partial Public Class FrmDORVANEXMain
             lat = lat0 + (dy * Math.Sin(theta))
 
             Dim p1 As GMap.NET.PointLatLng
-            p1 = New GMap.NET.PointLatLng(lng, lat)
+            p1 = New GMap.NET.PointLatLng(lat, lng)
             points.Add(p1)
         Next
 
