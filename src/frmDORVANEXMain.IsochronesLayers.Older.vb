@@ -371,6 +371,12 @@ Partial Public Class frmDORVANEXMain
     End Sub
 
     Private Sub DemandRptToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles DemandRptToolStripMenuItem.Click
+        ' An outlet id with no match in OUTL (a tactic's new store is only in OUTL_TAC) gets the
+        ' message that T.A. Demog. gives, not the report.
+        If BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Count = 0 Then
+            MsgBox("No coordinates found for this Outlet")
+            Exit Sub
+        End If
         Dim lat As Double = BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
         Dim lng As Double = BD.QueryView("Select LONX_NUM From OUTL Where OUTL_ID=" & Outlet_Clicked).Rows.Item(0).Item(0)
         Dim dist As List(Of PointLatLng) = New List(Of PointLatLng)()
@@ -388,7 +394,7 @@ Partial Public Class frmDORVANEXMain
         Dim query_points As String = " ST_GEOMFROMTEXT('POLYGON(("
 
         For i As Integer = 0 To dist.Count - 1
-            query_points += "" & dist(i).Lat & " " & dist(i).Lng & ","
+            query_points += "" & dist(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & dist(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
 
         Next
         query_points = Strings.Left(query_points, Len(query_points) - 1)
