@@ -140,7 +140,7 @@ Public Class Frm_Create_HiWay_Boundary
             End If
 
         Next
-        BD.QueryInsert(sql_ins)
+        If nro_pts > 0 Then BD.QueryInsert(sql_ins)
         MsgBox("Finished")
     End Sub
 End Class

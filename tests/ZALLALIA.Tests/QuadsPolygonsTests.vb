@@ -571,7 +571,8 @@ Public Class AreaJobsTests
     End Sub
 
     ' Frm_Create_HiWay_Boundary (main window TS_BTN_CREATE_BUFFER_Click) "Create area": the named highway takes the outlets inside
-    ' the buffer polygon; the same name again, not replaced, changes nothing, and replaced, links each outlet once.
+    ' the buffer polygon; the same name again, not replaced, changes nothing, and replaced, links each outlet once, or none
+    ' when no outlet lies inside.
     <Fact>
     Public Sub HighwaySavesTheOutletsInsideTheBufferAndKeepsAnExistingName()
         Make()
@@ -598,6 +599,13 @@ Public Class AreaJobsTests
             d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.Yes)
             Assert.Equal({"this highway already exist, You want to replace it? J Road", "Finished"}, d.Messages)
             Assert.Equal("8001,8002", CStr(QuadData.Scalar(linked)))
+            ' A buffer with no outlet inside: the highway is replaced with no outlets, and no insert is tried.
+            Utilities.polygonHighway = New GMap.NET.WindowsForms.GMapPolygon(New List(Of GMap.NET.PointLatLng) From {
+                New GMap.NET.PointLatLng(3.155, -76.495), New GMap.NET.PointLatLng(3.17, -76.495), New GMap.NET.PointLatLng(3.17, -76.485), New GMap.NET.PointLatLng(3.155, -76.485), New GMap.NET.PointLatLng(3.155, -76.495)}, "hw")
+            AnswerInputBox("J Road")
+            d = Dialogs.Run(Sub() f.btn_Create_Area.PerformClick(), answer:=DialogResult.Yes)
+            Assert.Equal({"this highway already exist, You want to replace it? J Road", "Finished"}, d.Messages)
+            Assert.Equal("", Convert.ToString(QuadData.Scalar(linked)))
         Finally
             Utilities.polygonHighway = kept
             f.Close()
