@@ -97,7 +97,7 @@ Public Class Traffic_Poly_Functions
         Try
             Utilities.routesOverlay.Routes.Clear()
             Mymap = _BCGMAP
-            Dim QueryFlows_Coor As DataTable = BD.QueryView("Select Lon,Lat,Traffic_ID From FLUJOS_COORDINATES ;")
+            Dim QueryFlows_Coor As DataTable = BD.QueryView("Select Lon,Lat,Traffic_ID From FLUJOS_COORDINATES order by Traffic_ID,seqNum ;")
             Dim QueryFlows_Traff As DataTable = BD.QueryView("Select TRAFFICID,GASOLINE_TRAFFIC,DIESEL_TRAFFIC From FLUJOS ;")
             For i = 0 To QueryFlows_Traff.Rows.Count - 1
                 Dim flowCoor As DataRow() = QueryFlows_Coor.Select("TRAFFIC_ID = " & QueryFlows_Traff.Rows(i).Item("TRAFFICID"))

@@ -300,7 +300,7 @@ Public Class Frm_Traaffic_Theme
                 ' One statement runs per route point, so a 200-point route makes 200 database
                 ' calls.
                 For i As Integer = 0 To route.Route.Count - 1
-                    BD.QueryUpdate("Replace Into FLUJOS_COORDINATES (Traffic_Id, Lat, Lon) values (" & _id & ", " & route.Route(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & route.Route(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");")
+                    BD.QueryUpdate("Replace Into FLUJOS_COORDINATES (Traffic_Id, seqNum, Lat, Lon) values (" & _id & ", " & (i + 1) & ", " & route.Route(i).Lat.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & route.Route(i).Lng.ToString(System.Globalization.CultureInfo.InvariantCulture) & ");")
                 Next
             End If
 

@@ -482,4 +482,21 @@ Public Class MainWindowTests
             BD.QueryUpdate("delete from D where DMD_ID in (2501, 2502, 2503)")
         End Try
     End Sub
+
+    ''' <summary>Traffic ▸ Visualize draws each flow's line through its points in their sequence order, not in the order they were stored.</summary>
+    <Fact>
+    Public Sub TrafficVisualizeJoinsTheFlowPointsInSequenceOrder()
+        Dim m = OpenJapan()
+        BD.QueryInsert("insert into FLUJOS (TrafficID, GASOLINE_TRAFFIC) values (2601, 5000)")
+        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, seqNum, Lat, Lon) values (2601, 2, 43.062, 141.35), (2601, 1, 43.061, 141.35), (2601, 3, 43.063, 141.35)")
+        Try
+            Item(Of ToolStripButton)(m, "TS_CKBX_Traffic_Visualize").Checked = True
+            Dim route = Utilities.routesOverlay.Routes.Single(Function(r) r.Name = "2601")
+            Assert.Equal({43.061, 43.062, 43.063}, route.Points.Select(Function(p) p.Lat).ToArray())
+        Finally
+            Item(Of ToolStripButton)(m, "TS_CKBX_Traffic_Visualize").Checked = False
+            BD.QueryUpdate("delete from FLUJOS_COORDINATES where Traffic_ID = 2601")
+            BD.QueryUpdate("delete from FLUJOS where TrafficID = 2601")
+        End Try
+    End Sub
 End Class
