@@ -584,9 +584,9 @@ Partial Public Module Utilities
         Dim _Mycolor As Color
         For i As Integer = 0 To my_DMD.Rows.Count - 1
             Dim med_hh_inc = Class1.NZ(my_DMD.Rows(i)("MED_HH_INC_AMT"), 0)
-            ' Income bands: below 2 is gray, 3 to 5 is blue, 6 to 8 is yellow, 9 to 11 is orange,
+            ' Income bands: 2 and below is gray, 3 to 5 is blue, 6 to 8 is yellow, 9 to 11 is orange,
             ' and above 11 is red.
-            If med_hh_inc < 2 Then
+            If med_hh_inc <= 2 Then
                 _Mycolor = Color.Gray
             ElseIf med_hh_inc >= 3 AndAlso med_hh_inc <= 5 Then
                 _Mycolor = Color.Blue
