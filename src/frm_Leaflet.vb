@@ -51,9 +51,8 @@ Public Class frm_Leaflet
      "order by OUTL_ID  "
 
         tb = BD.QueryView(sqlstr)
-        ' This assumes the query returned at least one row, and it centres the map on the first
-        ' outlet in ID order.
-        WebBrowser1.Document.InvokeScript("center_map", New Object(2) {(tb.Rows(0)("LATY_NUM")), (tb.Rows(0)("LONX_NUM").ToString), Nothing})
+        ' With at least one row, the map is centred on the first outlet in ID order.
+        If tb.Rows.Count > 0 Then WebBrowser1.Document.InvokeScript("center_map", New Object(2) {(tb.Rows(0)("LATY_NUM")), (tb.Rows(0)("LONX_NUM").ToString), Nothing})
         FillComboBox(TS_cbo_From.ComboBox, tb, False, "")
         FillComboBox(TS_cbo_to.ComboBox, tb, False, "")
 
