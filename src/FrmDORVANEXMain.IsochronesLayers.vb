@@ -228,7 +228,7 @@ Partial Public Class FrmDORVANEXMain
     Private Sub DemandRptToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DemandRptToolStripMenuItem.Click
         ' An outlet id with no match in OUTL (a tactic's new store is only in OUTL_TAC) gets the
         ' message that T.A. Demog. gives, not the report.
-        If BD.QueryView("Select LATY_NUM From OUTL Where OUTL_ID=" & Val(Outlet_Clicked)).Rows.Count = 0 Then
+        If QueryParams("Select LATY_NUM From OUTL Where OUTL_ID=@p0", Val(Outlet_Clicked)).Rows.Count = 0 Then
             MsgBox("No coordinates found for this Outlet")
             Exit Sub
         End If
