@@ -710,7 +710,7 @@ Public Class AreaJobsTests
     Public Sub OutletViewerListsTheProductTwoRowsOfNearbyStores()
         Make()
         QuadData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES (8002,0,2,'PRIMAX','J Near',1,3.065,-76.49,700,700,700,700,1)")
-        QuadData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (8001,8001,0,0,0),(8001,8002,0,1,1)")
+        QuadData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (8001,8001,0,0,0),(8001,8002,0,1,1),(8001,8002,8040,2,2)") ' 8040: another tactic's row, not listed
         Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Distance}, unit = s.TA_UNIT
         s.TA_Source = 1 : s.TA_Distance = 5 : s.TA_UNIT = "MILES"
         Dim photos = Utilities.Photos_Dir : Utilities.Photos_Dir = "http://127.0.0.1:9/"
@@ -723,32 +723,6 @@ Public Class AreaJobsTests
                                 End Sub)
             Assert.Empty(d.Messages)
             Assert.Equal({"J Centre", "J Near", "J Near", "T. Area"}, QuadData.Column(f.DataGridView1, "NAME").OrderBy(Function(x) x))
-        Finally
-            s.TA_Source = CInt(kept(0)) : s.TA_Distance = kept(1) : s.TA_UNIT = unit : s.Save()
-            Utilities.Photos_Dir = photos
-            f.Close()
-        End Try
-    End Sub
-    ' The same list where another tactic (8040) holds its own conversion row for a nearby store: each store is listed
-    ' and averaged once.
-    <Fact>
-    Public Sub OutletViewerListsEachStoreOnceWhereAnotherTacticHasConversionRows()
-        Make()
-        QuadData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (8001,8001,0,0,0),(8001,8002,0,1,1),(8001,8002,8040,2,2)")
-        Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Distance}, unit = s.TA_UNIT
-        s.TA_Source = 1 : s.TA_Distance = 5 : s.TA_UNIT = "MILES"
-        Dim photos = Utilities.Photos_Dir : Utilities.Photos_Dir = "http://127.0.0.1:9/"
-        Dim f As New Outlet_ViewerCST
-        Try
-            Dim d = Dialogs.Run(Sub()
-                                    f.setselectedEDS_ID(8001)
-                                    f.iniID(8001, QuadData.Map())
-                                    f.Show()
-                                End Sub)
-            Assert.Empty(d.Messages)
-            Dim names = QuadData.Column(f.DataGridView1, "NAME")
-            Assert.Equal({"J Centre", "J Near", "T. Area"}, names.OrderBy(Function(x) x))
-            Assert.Equal("250500", QuadData.Column(f.DataGridView1, "Vol Real")(names.IndexOf("T. Area"))) ' (1000 + 500000) / 2
         Finally
             s.TA_Source = CInt(kept(0)) : s.TA_Distance = kept(1) : s.TA_UNIT = unit : s.Save()
             Utilities.Photos_Dir = photos

@@ -689,7 +689,7 @@ Public Class ChartsTests
         TacData.Tactic(9703, "Tac radar", 9703)
         TacData.Result(9703, 9703, 1, 2, "TERPEL", 0, 40000)
         TacData.Result(9703, 1, 1, 0, "TERPEL", 120000, 100000)
-        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, ATCF) values (9703, 9703, 9703, 0), (9703, 9703, 1, 2.5)")
+        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, ATCF) values (9703, 9703, 9703, 0), (9703, 9703, 1, 2.5), (9707, 9703, 1, 2.5)") ' 9707: another tactic's row for outlet 1, not averaged
         Utilities.Active_TACTIC_ID = 9703
         Dim f As New Frm_RADAR_Chart
         f.Ini(9703) ' as the main window's outlet menu "Radar" opens it (trade area: ATCF within the set distance)
@@ -699,20 +699,6 @@ Public Class ChartsTests
         Assert.Equal({"Trade Area", "9703-Site 9703"}, {c(0).Name, c(1).Name})
         Assert.Equal(70.0, c(0).Points(0).YValues(0)) ' average volume in thousands
         Assert.Equal(40.0, c(1).Points(0).YValues(0))
-    End Sub
-    ' The same radar where another tactic (9707) holds its own conversion row for the nearby outlet: it is averaged once.
-    <Fact>
-    Public Sub RadarAveragesEachTradeAreaOutletOnce()
-        TacData.Tactic(9706, "Tac radar 2", 9706)
-        TacData.Result(9706, 9706, 1, 2, "TERPEL", 0, 40000)
-        TacData.Result(9706, 1, 1, 0, "TERPEL", 120000, 100000)
-        BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, ATCF) values (9706, 9706, 9706, 0), (9706, 9706, 1, 2.5), (9707, 9706, 1, 2.5)")
-        Utilities.Active_TACTIC_ID = 9706
-        Dim f As New Frm_RADAR_Chart
-        f.Ini(9706)
-        Dim d = Dialogs.Run(Sub() f.Show())
-        Assert.Empty(d.Messages)
-        Assert.Equal(70.0, f.ChartControl1.Series(0).Points(0).YValues(0)) ' (40 + 100) / 2, in thousands
     End Sub
 
     <Fact>
