@@ -394,8 +394,8 @@ Public Class Outlet_ViewerCST
 
         ' The union puts one row per nearby store together with a single trade-area average row.
         ' The average row has Dist 0 and Rank -1, and 'T. Area' sits in the first column because
-        ' union column names come from the first select. The colouring code below reads row 1 as
-        ' that average row.
+        ' union column names come from the first select. Ordered by Rank, then sorted by Dist with
+        ' ties kept in that order, it is row 0, which the colouring code below reads as the average.
         Sql_Strg = "select  tab1.* from " &
             "  (  SELECT  OUTL_NAME As NAME, " &
             " Round(VVSR_TAC.LOC_VOL,0) AS `Vol Ubic`, " &
@@ -495,19 +495,19 @@ Public Class Outlet_ViewerCST
             With DataGridView1
 
                 For x = 0 To .RowCount - 1
-                    ' Row 1 is taken as the area average and is never coloured itself. Column 4 is
-                    ' compared against the value in row 1 of the same column.
-                    If i = 4 And Not x = 1 Then 'Red = Under Average, Blue = Over Average
+                    ' Row 0 is the area average and is never coloured itself. Column 4 is
+                    ' compared against the value in row 0 of the same column.
+                    If i = 4 And Not x = 0 Then 'Red = Under Average, Blue = Over Average
 
-                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(4, 1).Value, 0) Then
+                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(4, 0).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Red
-                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(4, 1).Value, 0) Then
+                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(4, 0).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Blue
                         Else
                             .Item(i, x).Style.ForeColor = Color.Black
                         End If
                         .Columns(i).Width = 53
-                    ElseIf i > 4 And i < 10 And Not x = 1 Then
+                    ElseIf i > 4 And i < 10 And Not x = 0 Then
                         'Red = Under Average, Blue = Over Average
                         If NZ(.Item(i, x).Value, 0) < NZ(.Item(i - 1, x).Value, 0) Then
 
@@ -551,17 +551,17 @@ Public Class Outlet_ViewerCST
                             .Item(i, x).Style.ForeColor = Color.Black
                         End If
                         .Columns(i).Width = 53
-                    ElseIf (i > 9 Or i < 17) And Not x = 1 Then
+                    ElseIf (i > 9 Or i < 17) And Not x = 0 Then
 
-                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(i, 1).Value, 0) Then
+                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(i, 0).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Red
-                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(i, 1).Value, 0) Then
+                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(i, 0).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Blue
                         Else
                             .Item(i, x).Style.ForeColor = Color.Black
                         End If
                         .Columns(i).Width = 37
-                    ElseIf i = 17 And Not x = 1 Then
+                    ElseIf i = 17 And Not x = 0 Then
 
                         If NZ(.Item(i, x).Value, 0) < 95 Then
                             .Item(i, x).Style.ForeColor = Color.Red

@@ -682,7 +682,7 @@ Public Class AreaJobsTests
     Public Sub OutletViewerListsTheTradeAreaWithinTheRadius()
         Make()
         QuadData.Sql("INSERT INTO VVSR_TAC (OUTL_ID, TACTIC_ID, Ref_Prod, BR_NAME, OUTL_NAME, TYPE_OF_OPERATION, LATY_NUM, LONX_NUM, CALC_VOL, CALC_AFT_CIERRE, LOC_VOL, OPER_VOL, ACTIVE) VALUES (8003,0,1,'TEXACO','J Mid',2,3.075,-76.49,600,600,600,600,1)")
-        QuadData.Sql("UPDATE VVSR_TAC SET OPER_VOL = CALC_VOL WHERE OUTL_ID BETWEEN 8001 AND 8003")
+        QuadData.Sql("UPDATE VVSR_TAC SET OPER_VOL = CALC_VOL, FAC_SCR = IF(OUTL_ID = 8001, 10, 30) WHERE OUTL_ID BETWEEN 8001 AND 8003")
         QuadData.Sql("INSERT INTO CR (FR_OUTL_ID, TO_OUTL_ID, TACTIC_ID, CONV_RATE, ATCF) VALUES (8001,8001,0,0,0),(8001,8002,0,1,1),(8001,8003,0,8,8)")
         Dim s = ZALLALIA.My.MySettings.Default, kept = {s.TA_Source, s.TA_Distance}, unit = s.TA_UNIT
         s.TA_Source = 1 : s.TA_Distance = 5 : s.TA_UNIT = "MILES"
@@ -699,6 +699,9 @@ Public Class AreaJobsTests
             Dim names = QuadData.Column(f.DataGridView1, "NAME")
             Assert.Equal({"J Centre", "J Near", "T. Area"}, names.OrderBy(Function(x) x))
             Assert.StartsWith("8001 / STORE:", f.Text)
+            ' Var Inver (FAC_SCR 10 and 30) is coloured against the area average (20), not against another store.
+            Dim g = f.DataGridView1
+            Assert.Equal({Drawing.Color.Red, Drawing.Color.Empty}, {"J Centre", "T. Area"}.Select(Function(n) g.Rows(names.IndexOf(n)).Cells("Var Inver").Style.ForeColor))
         Finally
             s.TA_Source = CInt(kept(0)) : s.TA_Distance = kept(1) : s.TA_UNIT = unit : s.Save()
             Utilities.Photos_Dir = photos
