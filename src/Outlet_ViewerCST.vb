@@ -943,23 +943,27 @@ Public Class Outlet_ViewerCST
     End Sub
 
     ''' <summary>
-    ''' Sorting from a header moves rows, so the colours are recomputed against whatever row now
-    ''' sits at index 1.
+    ''' Sorting from a header moves rows, so the colours are recomputed against the trade-area
+    ''' average row (Rank -1), wherever the sort put it.
     ''' </summary>
     Private Sub DataGridView1_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
         'repaint
+        Dim Av As Integer = 0
+        For Each r As DataGridViewRow In DataGridView1.Rows
+            If NZ(r.Cells("Rank").Value, 0) = -1 Then Av = r.Index
+        Next
         With DataGridView1
             For i = 4 To 18
                 For x = 0 To .RowCount - 1
-                    If i = 4 And Not x = 1 Then 'Red = Under Average, Blue = Over Average
-                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(4, 1).Value, 0) Then
+                    If i = 4 And Not x = Av Then 'Red = Under Average, Blue = Over Average
+                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(4, Av).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Red
-                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(4, 1).Value, 0) Then
+                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(4, Av).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Blue
                         Else
                             .Item(i, x).Style.ForeColor = Color.Black
                         End If
-                    ElseIf i > 4 And i < 10 And Not x = 1 Then
+                    ElseIf i > 4 And i < 10 And Not x = Av Then
                         'Red = Under Average, Blue = Over Average
                         If NZ(.Item(i, x).Value, 0) < NZ(.Item(i - 1, x).Value, 0) Then
 
@@ -1002,16 +1006,16 @@ Public Class Outlet_ViewerCST
                         Else
                             .Item(i, x).Style.ForeColor = Color.Black
                         End If
-                    ElseIf (i > 9 Or i < 17) And Not x = 1 Then
+                    ElseIf (i > 9 Or i < 17) And Not x = Av Then
 
-                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(i, 1).Value, 0) Then
+                        If NZ(.Item(i, x).Value, 0) < NZ(.Item(i, Av).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Red
-                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(i, 1).Value, 0) Then
+                        ElseIf NZ(.Item(i, x).Value, 0) > NZ(.Item(i, Av).Value, 0) Then
                             .Item(i, x).Style.ForeColor = Color.Blue
                         Else
                             .Item(i, x).Style.ForeColor = Color.Black
                         End If
-                    ElseIf i = 17 And Not x = 1 Then
+                    ElseIf i = 17 And Not x = Av Then
 
                         If NZ(.Item(i, x).Value, 0) < 95 Then
                             .Item(i, x).Style.ForeColor = Color.Red

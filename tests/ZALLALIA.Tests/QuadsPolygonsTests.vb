@@ -702,6 +702,10 @@ Public Class AreaJobsTests
             ' Var Inver (FAC_SCR 10 and 30) is coloured against the area average (20), not against another store.
             Dim g = f.DataGridView1
             Assert.Equal({Drawing.Color.Red, Drawing.Color.Empty}, {"J Centre", "T. Area"}.Select(Function(n) g.Rows(names.IndexOf(n)).Cells("Var Inver").Style.ForeColor))
+            ' Also after a header click has sorted the average row last (by name).
+            g.Sort(g.Columns("NAME"), System.ComponentModel.ListSortDirection.Ascending)
+            TacData.Invoke(f, "DataGridView1_ColumnHeaderMouseClick", g, New DataGridViewCellMouseEventArgs(0, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+            Assert.Equal({Drawing.Color.Red, Drawing.Color.Blue, Drawing.Color.Empty}, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Var Inver").Style.ForeColor))
         Finally
             s.TA_Source = CInt(kept(0)) : s.TA_Distance = kept(1) : s.TA_UNIT = unit : s.Save()
             Utilities.Photos_Dir = photos
