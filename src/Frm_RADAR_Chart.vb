@@ -46,7 +46,7 @@ Public Class Frm_RADAR_Chart
             " AVG(VVSR_TAC.Price_SCR) AS `Price_SCR`,    " &
             " AVG(VVSR_TAC.Merch_SCR) AS `Merch_SCR`,  " &
             " AVG(VVSR_TAC.AREA_SCR) AS `AREA_SCR`,   " &
-            " Round(100*VVSR_TAC.Calc_vol/VVSR_TAC.Oper_vol,2) AS `Oper_SCR` " &
+            " Round(AVG(100*VVSR_TAC.Calc_vol/VVSR_TAC.Oper_vol),2) AS `Oper_SCR` " &
             " FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID   " &
             " AND (CR.TACTIC_ID=0 OR  CR.TACTIC_ID=" & Active_TACTIC_ID & " ) " &
             " WHERE(VVSR_TAC.Calc_Vol > 0)   " &

@@ -689,6 +689,7 @@ Public Class ChartsTests
         TacData.Tactic(9703, "Tac radar", 9703)
         TacData.Result(9703, 9703, 1, 2, "TERPEL", 0, 40000)
         TacData.Result(9703, 1, 1, 0, "TERPEL", 120000, 100000)
+        BD.QueryInsert("update VVSR_TAC set OPER_VOL = 80000 where TACTIC_ID = 9703 and OUTL_ID = 1") ' operating efficiency 125, beside 9703's 100
         BD.QueryInsert("insert into CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, ATCF) values (9703, 9703, 9703, 0), (9703, 9703, 1, 2.5), (9707, 9703, 1, 2.5)") ' 9707: another tactic's row for outlet 1, not averaged
         Utilities.Active_TACTIC_ID = 9703
         Dim f As New Frm_RADAR_Chart
@@ -698,6 +699,7 @@ Public Class ChartsTests
         Dim c = f.ChartControl1.Series
         Assert.Equal({"Trade Area", "9703-Site 9703"}, {c(0).Name, c(1).Name})
         Assert.Equal(70.0, c(0).Points(0).YValues(0)) ' average volume in thousands
+        Assert.Equal(112.5, c(0).Points(8).YValues(0)) ' average operating efficiency
         Assert.Equal(40.0, c(1).Points(0).YValues(0))
     End Sub
 
