@@ -26,10 +26,10 @@ Public Class Frm_RADAR_Chart
             Spatial_Col = "ATCF"
             ' CR distances are compared in miles, so a setting in kilometres is converted first,
             ' e.g. 10 km / 1.609344 = 6.21 miles.
-            Where_CLause = " AND CR." & Spatial_Col & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "  "
+            Where_CLause = " AND CR." & Spatial_Col & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) & "  "
         ElseIf My.Settings.TA_Source = 1 Then
             Spatial_Col = "CONV_RATE"
-            Where_CLause = " AND CR." & Spatial_Col & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance) & "  "
+            Where_CLause = " AND CR." & Spatial_Col & "<=" & If(My.Settings.TA_UNIT = "KM", My.Settings.TA_Distance / 1.609344, My.Settings.TA_Distance).ToString(Globalization.CultureInfo.InvariantCulture) & "  "
         ElseIf My.Settings.TA_Source = 2 Then
             Spatial_Col = "CONV_RATE"
             ' The trade area is the outlet's polygon in AREAS instead of a distance cap; the point

@@ -701,6 +701,15 @@ Public Class ChartsTests
         Assert.Equal(70.0, c(0).Points(0).YValues(0)) ' average volume in thousands
         Assert.Equal(112.5, c(0).Points(8).YValues(0)) ' average operating efficiency
         Assert.Equal(40.0, c(1).Points(0).YValues(0))
+        ' The same radius in kilometres where the decimal separator is a comma.
+        Dim s = ZALLALIA.My.MySettings.Default, unit = s.TA_UNIT, culture = Threading.Thread.CurrentThread.CurrentCulture
+        s.TA_UNIT = "KM" : Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+        Try
+            f = New Frm_RADAR_Chart : f.Ini(9703)
+            Assert.Empty(Dialogs.Run(Sub() f.Show()).Messages)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture : s.TA_UNIT = unit
+        End Try
     End Sub
 
     <Fact>
