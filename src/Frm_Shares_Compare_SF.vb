@@ -308,7 +308,7 @@ Public Class Frm_Shares_Compare_SF
             " If (round(VVSR_TAC.Diff, 0) < 0, round(VVSR_TAC.Diff, 0) * -1, round(VVSR_TAC.Diff, 0)) " &
             " As `ABS_Delta` " &
             " From VVSR_TAC " &
-            " Where Ref_Prod = 1 And Tactic_ID = " & TS_CBO_TAC2.ComboBox.SelectedValue & ") As Tab1 " &
+            " Where Ref_Prod = " & TS_cbo_PROD.ComboBox.SelectedValue & " And Tactic_ID = " & TS_CBO_TAC2.ComboBox.SelectedValue & ") As Tab1 " &
             " Left Join " &
             " (SELECT VVSR_TAC.OUTL_ID As EDS,Ref_Prod, VVSR_TAC.BR_Name as Brand, VVSR_TAC.OUTL_NAME as Name,  TAC_TYPE,   " &
             "round(VVSR_TAC.CALC_AFT_CIERRE, 0) As `Tactic Volume2`,   round(VVSR_TAC.Diff,0) As `Diff2`,  If(VVSR_TAC.Survey_Vol=0,100, " &
@@ -317,7 +317,7 @@ Public Class Frm_Shares_Compare_SF
             " round(VVSR_TAC.AREA_SCR, 0) As `Area SCR2`,  VVSR_TAC.PRICE_SCR As `PRICE SCR2`, round(VVSR_TAC.Oper_SCR,0)  As `OPER SCR2`  ," &
             " If(round(VVSR_TAC.Diff, 0) < 0, round(VVSR_TAC.Diff, 0) * -1, round(VVSR_TAC.Diff, 0))  As `ABS_Delta2` " &
             " From VVSR_TAC" &
-            " Where Ref_Prod = 1 And Tactic_ID = " & TS_CBO_TAC1.ComboBox.SelectedValue & ") As Tab2" &
+            " Where Ref_Prod = " & TS_cbo_PROD.ComboBox.SelectedValue & " And Tactic_ID = " & TS_CBO_TAC1.ComboBox.SelectedValue & ") As Tab2" &
             " On Tab1.EDS=Tab2.EDS" &
             " UNION" &
             " Select  VVSR_TAC.BR_Name As Brand, VVSR_TAC.OUTL_ID As EDS, VVSR_TAC.OUTL_NAME As Name,  if(TAC_TYPE=0,'B',if(TAC_TYPE=1,'NB',If(TAC_TYPE,'Alter','Closure'))),  " &
@@ -327,8 +327,8 @@ Public Class Frm_Shares_Compare_SF
             " round(VVSR_TAC.AREA_SCR, 0) As `Var Entorno2`,  VVSR_TAC.PRICE_SCR As `PRICE SCR2`, round(VVSR_TAC.Oper_SCR,0)  As `OPER SCR`  , " &
             " If (round(VVSR_TAC.Diff, 0) < 0, round(VVSR_TAC.Diff, 0) * -1, round(VVSR_TAC.Diff, 0))  As `ABS_Delta2`" &
             " From VVSR_TAC" &
-            " Where Ref_Prod = 1 And Tactic_ID = " & TS_CBO_TAC1.ComboBox.SelectedValue & "" &
-            " And VVSR_TAC.OUTL_ID Not In (Select OUTL_ID FROM VVSR_TAC WHERE Ref_Prod=1 And Tactic_ID=" & TS_CBO_TAC2.ComboBox.SelectedValue & ")" &
+            " Where Ref_Prod = " & TS_cbo_PROD.ComboBox.SelectedValue & " And Tactic_ID = " & TS_CBO_TAC1.ComboBox.SelectedValue & "" &
+            " And VVSR_TAC.OUTL_ID Not In (Select OUTL_ID FROM VVSR_TAC WHERE Ref_Prod=" & TS_cbo_PROD.ComboBox.SelectedValue & " And Tactic_ID=" & TS_CBO_TAC2.ComboBox.SelectedValue & ")" &
             " Order by  Delta Desc")
         Grid_dt = BD.queryDataTable(my_query)
         Grid_dt.TableName = Market_Name

@@ -206,6 +206,7 @@ Public Class TacticTreeTests
         TacData.Result(7140, 1, 1, 0, "TERPEL", 120000, 110000)
         TacData.Result(7140, 7140, 1, 2, "PRIMAX", 0, 30000)
         TacData.Result(7141, 1, 1, 0, "TERPEL", 120000, 100000)
+        TacData.Result(7140, 1, 2, 0, "TERPEL", 0, 8000) ' product 2 (DSL), only in the first
         Dim f As New Frm_Shares_Compare_SF ' as TACTIC_MAIN's "Compare 2 Tactics" opens it
         Dim d = Dialogs.Run(Sub() f.Show())
         Assert.Empty(d.Messages)
@@ -218,6 +219,10 @@ Public Class TacticTreeTests
         ' Outlet 1 is 10000 better in the first tactic; the new outlet is only in the first.
         Assert.Equal({"PRIMAX 7140 30000 30000", "TERPEL 1 110000 10000"},
                      g.Rows.Cast(Of DataRow).Select(Function(r) r("Brand") & " " & r("EDS") & " " & r("Calc Vol") & " " & r("Diff")).ToArray())
+        f.TS_cbo_PROD.SelectedIndex = 1 ' DSL
+        d = Dialogs.Run(Sub() Invoke(f, "ToolStripButton1_Click", Nothing, EventArgs.Empty))
+        g = f.GridGroupingControl1.DataSource
+        Assert.Equal({"TERPEL 1 8000 8000"}, g.Rows.Cast(Of DataRow).Select(Function(r) r("Brand") & " " & r("EDS") & " " & r("Calc Vol") & " " & r("Diff")).ToArray())
     End Sub
 
     <Fact>
