@@ -59,9 +59,9 @@ Partial Public Class FrmDORVANEXMain
 
         Me.ListBox1.ImageList = ImageList1
         Me.ListBox1.Items.Clear()
-        Dim RowNum As Integer = tbAutoComplete.Select("word like '%" & cboOutlets.Text & "%'", "word asc").Count
+        Dim RowNum As Integer = tbAutoComplete.Select("word like '%" & cboOutlets.Text.Replace("'", "''") & "%'", "word asc").Count
         Dim boxWidth As Double
-        For Each row In tbAutoComplete.Select("word like '%" & cboOutlets.Text & "%'", "word asc")
+        For Each row In tbAutoComplete.Select("word like '%" & cboOutlets.Text.Replace("'", "''") & "%'", "word asc")
             Me.ListBox1.Items.Add(New ListBoxIconItem(row.Item("word"), Utilities.Key_Num(NZ(row.Item("brand"), ""), Utilities.Active_Product)))
         Next
         boxWidth = cboOutlets.ComboBox.DropDownWidth + 20

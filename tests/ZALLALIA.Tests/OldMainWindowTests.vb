@@ -64,6 +64,9 @@ Public Class OldMainWindowTests
         Assert.True(r.f.Visible)
         Assert.Contains("Demo Japan", r.f.Text)
         Assert.Equal(10, Utilities.Outlet_Overlay.Markers.Count) ' the seed stores of DEMO_JAPAN
+        r.f.cboOutlets.Text = "Sato's" ' a typed name with an apostrophe is looked up, not a broken filter
+        MainWindowTests.CallProtected(r.f, "cboOutlets_KeyUp", r.f.cboOutlets, New KeyEventArgs(Keys.S))
+        Assert.Equal(0, r.f.ListBox1.Items.Count)
         CloseAll(r.f)
         ' The TALDEFEN company starts on map type 1, the survey edition on its first, whatever the last session saved.
         Dim s = ZALLALIA.My.MySettings.Default, kept = {Utilities.ApplicationEmpresaUser, s.Last_Session_Maptype}
