@@ -160,11 +160,11 @@ Partial Public Class DORVANEX_MAINFORM_2020
                     End If
                     ' The LEFT JOIN keeps outlets that have no VVSR_TAC row for the active product
                     ' with tactic 0.
-                    Dim Querystring As String = "Select 1 as Row, " & Fields & ", GetDistance(" & OUTLS.Rows(0).Item("laty_num") & ", " & OUTLS.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
+                    Dim Querystring As String = "Select 1 as Row, " & Fields & ", GetDistance(" & Convert.ToString(OUTLS.Rows(0).Item("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(OUTLS.Rows(0).Item("lonx_num"), Globalization.CultureInfo.InvariantCulture) & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
                             " As Dist " &
                                                          " FROM OUTL LEFT join VVSR_TAC on (OUTL.OUTL_ID=VVSR_TAC.OUTL_ID " &
                                                          " And VVSR_TAC.Ref_Prod=" & Active_Product & " And VVSR_TAC.Tactic_ID=0) " &
-                                                         " where(GetDistance(" & OUTLS.Rows(0).Item("laty_num") & ", " & OUTLS.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < "
+                                                         " where(GetDistance(" & Convert.ToString(OUTLS.Rows(0).Item("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(OUTLS.Rows(0).Item("lonx_num"), Globalization.CultureInfo.InvariantCulture) & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < "
                     If My.Settings.TA_UNIT <> "KM" Then
                         rads = My.Settings.TA_Distance
                     Else
@@ -173,8 +173,8 @@ Partial Public Class DORVANEX_MAINFORM_2020
 
                     ' Only outlets strictly inside the radius are kept, nearest first. The clicked
                     ' outlet, at distance 0, is included.
-                    Querystring = Querystring & rads & ") " &
-                                                         " Order by GetDistance(" & OUTLS.Rows(0).Item("laty_num") & ", " & OUTLS.Rows(0).Item("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
+                    Querystring = Querystring & rads.ToString(Globalization.CultureInfo.InvariantCulture) & ") " &
+                                                         " Order by GetDistance(" & Convert.ToString(OUTLS.Rows(0).Item("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(OUTLS.Rows(0).Item("lonx_num"), Globalization.CultureInfo.InvariantCulture) & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
 
                     Dim DT As DataTable = BD.queryDataTable(Querystring)
                 Else

@@ -172,12 +172,12 @@ Partial Public Class FrmDORVANEXMain
                         ' The LEFT JOIN keeps outlets with no base-case (Tactic_ID=0) row for the
                         ' active product, and Dist gives each outlet's distance from the chosen
                         ' one.
-                        Query_TA = "Select 1 as Row, " & NAMEID_Fields & ", GetDistance(" & OutlData.Rows(0)("laty_num") &
-                                   ", " & OutlData.Rows(0)("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
+                        Query_TA = "Select 1 as Row, " & NAMEID_Fields & ", GetDistance(" & Convert.ToString(OutlData.Rows(0)("laty_num"), Globalization.CultureInfo.InvariantCulture) &
+                                   ", " & Convert.ToString(OutlData.Rows(0)("lonx_num"), Globalization.CultureInfo.InvariantCulture) & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
                                    " As Dist " &
                                    " FROM OUTL LEFT join VVSR_TAC on (OUTL.OUTL_ID=VVSR_TAC.OUTL_ID " &
                                    " And VVSR_TAC.Ref_Prod=" & Active_Product & " And VVSR_TAC.Tactic_ID=0) " &
-                                   " where(GetDistance(" & OutlData.Rows(0)("laty_num") & ", " & OutlData.Rows(0)("lonx_num") &
+                                   " where(GetDistance(" & Convert.ToString(OutlData.Rows(0)("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(OutlData.Rows(0)("lonx_num"), Globalization.CultureInfo.InvariantCulture) &
                                    ", OUTL.LATY_NUM, OUTL.LONX_NUM) < "
                         ' This is the same mile radius as the drawn circle, so the summary lists
                         ' exactly the outlets inside it.
@@ -187,8 +187,8 @@ Partial Public Class FrmDORVANEXMain
                             _Distance = My.Settings.TA_Distance / 1.609344
                         End If
                         ' Nearest outlets come first.
-                        Query_TA = Query_TA & _Distance & ") " &
-                                   " Order by GetDistance(" & OutlData.Rows(0)("laty_num") & ", " & OutlData.Rows(0)("lonx_num") & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
+                        Query_TA = Query_TA & _Distance.ToString(Globalization.CultureInfo.InvariantCulture) & ") " &
+                                   " Order by GetDistance(" & Convert.ToString(OutlData.Rows(0)("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(OutlData.Rows(0)("lonx_num"), Globalization.CultureInfo.InvariantCulture) & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
                         TA_Table = queryDataTable(Query_TA)
                     Else
                         Dim TA_Field As String = ""
@@ -202,7 +202,7 @@ Partial Public Class FrmDORVANEXMain
                         Dim OutlData As DataTable
                         ' Only tactic 10 rows linked from the chosen outlet for the active product
                         ' are returned.
-                        OutlData = QueryView("Select OUTL_ID, LATY_NUM, LONX_NUM   FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID     Where(VVSR_TAC.TACTIC_ID = 10)  AND CR." & TA_Field & "<=" & CStr(If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344)) & " And CR.FR_OUTL_ID=" & Outlet_Clicked & " AND REF_PROD =" & CStr(Active_Product) & "; ")
+                        OutlData = QueryView("Select OUTL_ID, LATY_NUM, LONX_NUM   FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID     Where(VVSR_TAC.TACTIC_ID = 10)  AND CR." & TA_Field & "<=" & If(My.Settings.TA_UNIT <> "KM", My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344).ToString(Globalization.CultureInfo.InvariantCulture) & " And CR.FR_OUTL_ID=" & Outlet_Clicked & " AND REF_PROD =" & CStr(Active_Product) & "; ")
                         ' The circle is centred on the chosen outlet.
                         Dim CentreData As DataTable = QueryView("Select laty_num, lonx_num From OUTL Where OUTL_ID=" & Outlet_Clicked)
                         Dim coord As New GMap.NET.PointLatLng(CentreData.Rows(0)("laty_num"), CentreData.Rows(0)("lonx_num"))

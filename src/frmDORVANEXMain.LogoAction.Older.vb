@@ -171,14 +171,14 @@ Partial Public Class frmDORVANEXMain
                     ' The distance filter uses the same miles value as the circle radius, and rows
                     ' are ordered nearest first. The LEFT JOIN keeps outlets that have no
                     ' base-case (Tactic_ID=0) row for the active product.
-                    sSQL = "Select 1 as Row, " & sFields & ", GetDistance(" & dtGridData.Rows(0)("laty_num") & ", " & dtGridData.Rows(0)("lonx_num" _
+                    sSQL = "Select 1 as Row, " & sFields & ", GetDistance(" & Convert.ToString(dtGridData.Rows(0)("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(dtGridData.Rows(0)("lonx_num"), Globalization.CultureInfo.InvariantCulture _
                                          ) & ", OUTL.LATY_NUM, OUTL.LONX_NUM)  " &
                                                  " As Dist " &
                                                  " FROM OUTL LEFT join VVSR_TAC on (OUTL.OUTL_ID=VVSR_TAC.OUTL_ID " &
                                                  " And VVSR_TAC.Ref_Prod=" & Utilities.Active_Product & " And VVSR_TAC.Tactic_ID=0) " &
-                                                 " where(GetDistance(" & dtGridData.Rows(0)("laty_num") & ", " & dtGridData.Rows(0)("lonx_num" _
-                                             ) & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < " & If(Not (My.Settings.TA_UNIT = "KM"), My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344) & ") " &
-                                                 " Order by GetDistance(" & dtGridData.Rows(0)("laty_num") & ", " & dtGridData.Rows(0)("lonx_num" _
+                                                 " where(GetDistance(" & Convert.ToString(dtGridData.Rows(0)("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(dtGridData.Rows(0)("lonx_num"), Globalization.CultureInfo.InvariantCulture _
+                                             ) & ", OUTL.LATY_NUM, OUTL.LONX_NUM) < " & If(Not (My.Settings.TA_UNIT = "KM"), My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344).ToString(Globalization.CultureInfo.InvariantCulture) & ") " &
+                                                 " Order by GetDistance(" & Convert.ToString(dtGridData.Rows(0)("laty_num"), Globalization.CultureInfo.InvariantCulture) & ", " & Convert.ToString(dtGridData.Rows(0)("lonx_num"), Globalization.CultureInfo.InvariantCulture _
                                                                      ) & ", OUTL.LATY_NUM, OUTL.LONX_NUM)"
 
                     dtTradeAreas = BD.queryDataTable(sSQL)
@@ -200,7 +200,7 @@ Partial Public Class frmDORVANEXMain
                     Dim dt As DataTable = BD.QueryView("Select OUTL_ID, LATY_NUM, LONX_NUM   " &
                     "FROM VVSR_TAC INNER JOIN CR ON VVSR_TAC.OUTL_ID = CR.TO_OUTL_ID    " &
                     " Where(VVSR_TAC.TACTIC_ID = 10) " &
-                    " AND CR." & strDistColumn & "<=" & If(Not (My.Settings.TA_UNIT = "KM"), My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344) & " And CR.FR_OUTL_ID=" & Outlet_Clicked &
+                    " AND CR." & strDistColumn & "<=" & If(Not (My.Settings.TA_UNIT = "KM"), My.Settings.TA_Distance, My.Settings.TA_Distance / 1.609344).ToString(Globalization.CultureInfo.InvariantCulture) & " And CR.FR_OUTL_ID=" & Outlet_Clicked &
                     " AND REF_PROD =" & Active_Product & "; ")
 
                     ' The circle is centred on the clicked outlet. When that outlet has no row,

@@ -294,7 +294,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub StoreClickRunsTheChosenAction()
         Dim m = OpenJapan()
-        Dim ro = Utilities.version_RO_FORM, src = S.TA_Source
+        Dim ro = Utilities.version_RO_FORM, src = S.TA_Source, culture = Threading.Thread.CurrentThread.CurrentCulture
         Try
             Utilities.version_RO_FORM = 0 : S.TA_Source = 0
             Dim store = Utilities.Outlet_Overlay.Markers.First(Function(k) CStr(k.Tag).StartsWith("OUTLET|1|"))
@@ -310,7 +310,14 @@ Public Class MainWindowTests
             Dialogs.Run(Sub() CallProtected(m, "DORVANEXMap_OnMarkerClick", store, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
             Assert.Equal("Radial T.A.", m.TS_LBL_STATUS.Text)
             Assert.NotEmpty(Utilities.Circle_Overlay.Polygons)
+            ' The Action button's Trade Area summary where the decimal separator is a comma (5 km is 3.107 miles): no SQL error.
+            BD.QueryUpdate("UPDATE OUTL_LABEL SET TA_AVAILABLE=1") : S.TA_UNIT = "KM"
+            Item(Of ToolStripComboBox)(m, "cboOutlets").ComboBox.SelectedValue = "1"
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-ES")
+            Assert.Empty(Dialogs.Run(Sub() CallProtected(m, "Btn_LogoAction_Click", Nothing, EventArgs.Empty)).Messages)
         Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            BD.QueryUpdate("UPDATE OUTL_LABEL SET TA_AVAILABLE=0")
             Utilities.version_RO_FORM = ro : S.TA_Source = src
             Utilities.Circle_Overlay.Polygons.Clear()
         End Try
