@@ -57,10 +57,10 @@ Partial Public Class frmLAGAS_2Tabs
 
             Dim latValue As Double
             Dim lonValue As Double
-            ' Invariant culture makes "." the decimal separator whatever the Windows locale,
-            ' matching the "R" literals written into the SQL below.
-            If Not Double.TryParse(LATY_NUM.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, latValue) OrElse
-               Not Double.TryParse(LONX_NUM.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, lonValue) Then
+            ' The boxes hold the current culture's text, as written above and as setData reads them;
+            ' the SQL below gets invariant "R" literals.
+            If Not Double.TryParse(LATY_NUM.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, latValue) OrElse
+               Not Double.TryParse(LONX_NUM.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.CurrentCulture, lonValue) Then
                 MsgBox("Las coordenadas deben ser numeros.")
                 Me.Cursor = Cursors.Default
                 Exit Sub

@@ -112,7 +112,10 @@ Public Class SurveyTests
         Assert.Equal("Atributos: New", f.Text)
         Assert.Equal(CStr(CInt(Scalar("SELECT MAX(OUTL_ID) FROM OUTL")) + 1), f.txtOUTL_ID.Text)
         f.txtOUTL_ID.Text = "9102" : f.txtOUTLname.Text = "Carrera 15" : f.cboGASBrand.Text = "TERPEL"
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-CO") ' a decimal comma: the map's position is still saved
         d = Dialogs.Run(Sub() f.Save.PerformClick())
+        Threading.Thread.CurrentThread.CurrentCulture = culture
         Assert.Equal({"Store attributes have been saved"}, d.Messages)
         Dim newBrand = "", newName = ""
         Assert.Equal(9102, f.getNew_OUTL_ID(newBrand, newName))
