@@ -704,13 +704,13 @@ Module BD_Version_Adjustments
 
                 'Add Pedestrian Rates
                 BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '0', 'N/A', 'N/A', 'N/A');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '1', 'Negative Impact', '', 'Otro');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '2', 'Some Negative Impact', '', '4-6 Square');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '3', 'None', '', 'Sin tráfico peatonal');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '4', 'Residential Support', '', 'Algún tráfico peatonal');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '5', 'RS + 1 Traff Gen', '', 'TP + 1 Gen Tráfico');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '6', 'RS + 2 Traff Gen', '', 'TP + 2 Gen Tráfico');")
-                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '7', 'RS + 3 Traff Gen', '', 'TP + 13Gen Tráfico');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '1', 'Negative Impact', 'Negative Impact', 'Negative Impact');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '2', 'Some Negative Impact', 'Some Negative Impact', 'Some Negative Impact');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '3', 'None', 'None', 'Sin tráfico peatonal');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '4', 'Residential Support', 'Residential Support', 'Algún tráfico peatonal');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '5', 'RS + 1 Traff Gen', 'RS + 1 Traff Gen', 'TP + 1 Gen Tráfico');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '6', 'RS + 2 Traff Gen', 'RS + 2 Traff Gen', 'TP + 2 Gen Tráfico');")
+                BD.ConsultWithOutAlerts("INSERT INTO `LK` (`LK_GRP_NAME`, `BASE_CODE`, `CODE_NAME`, `English`, `Spanish`) VALUES ('Pedestrian_RATE', '7', 'RS + 3 Traff Gen', 'RS + 3 Traff Gen', 'TP + 3 Gen Tráfico');")
 
             End If
 

@@ -218,6 +218,22 @@ Public Class SchemaSeedTests
         End Try
     End Sub
 
+    ' Start-up schema update of an LA database at version 41: the pedestrian rates get their own labels, English as their codes.
+    <Fact>
+    Public Sub Version42GivesThePedestrianRatesTheirLabels()
+        BD.ChangeBD("DEMO_MARKET", "127.0.0.1", "root", "", 3306)
+        BD.QueryUpdate("CREATE DATABASE ZT_V42")
+        Try
+            BD.ChangeBD("ZT_V42", "127.0.0.1", "root", "", 3306) : Utilities.Model = "LAGAS"
+            BD.QueryUpdate("CREATE TABLE BD_VERSION SELECT 41 AS BD_VERSION1") : BD.QueryUpdate("CREATE TABLE OUTL (ID INT)") : BD.QueryUpdate("CREATE TABLE LK LIKE DEMO_MARKET.LK")
+            Dialogs.Run(Sub() BD_Version_Adjustments.AdjustDBfields_to_CurrentDBVersion())
+            Assert.Equal("Some Negative Impact/Some Negative Impact/Some Negative Impact, None/None/Sin tráfico peatonal, RS + 3 Traff Gen/RS + 3 Traff Gen/TP + 3 Gen Tráfico",
+                         CStr(TacData.Scalar("select group_concat(CODE_NAME, '/', English, '/', Spanish order by BASE_CODE separator ', ') from LK where BASE_CODE in (2, 3, 7)")))
+        Finally
+            BD.QueryUpdate("DROP DATABASE ZT_V42")
+        End Try
+    End Sub
+
     ' Survey (frmLA_GAS_SURVEY) ▸ Clear TC, then Save: the cleared free-text gondola size is saved, with its history row.
     <Fact>
     Public Sub ClearedCStoreIsSavedWithItsHistoryRow()
