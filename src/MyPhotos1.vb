@@ -639,8 +639,7 @@ Public Class MyPhotos1
                     End If
                 Else
                     ' In this branch the resized copy is written straight into
-                    ' SettingPermissFolder under its slot name, and the original source file is
-                    ' deleted from disk.
+                    ' SettingPermissFolder under its slot name; the picked file stays as it is.
                     For i = 0 To filesCount - 1
                         If files(i).Substring(files(i).Length - 3, 3).ToUpper = "JPG" Then
                             Dim img As Bitmap = New Bitmap(files(i))
@@ -702,8 +701,6 @@ Public Class MyPhotos1
 
                             img.Dispose()
                             newImg.Dispose()
-                            ' This deletes the file the user picked, not a copy.
-                            IO.File.Delete(files(i))
                         Else
                             MsgBox("THERE IS A FILE THAT IS NOT AN IMAGE")
                             Exit Sub

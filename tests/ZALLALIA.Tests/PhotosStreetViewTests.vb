@@ -703,7 +703,7 @@ Public Class MediaGapTests
     End Sub
 
     ' Main window PhotoToolStripMenuItem_Click, then Import: the chosen JPG (what Selectfile fills) goes resized into the next free letter,
-    ' the source is deleted; a file that is not a JPG is refused.
+    ' the picked file stays; a file that is not a JPG is refused.
     <Fact>
     Public Sub ImportedPhotoTakesTheNextFreeLetter()
         PhotoData.Photo("8050A.JPG", 40, 30)
@@ -725,7 +725,7 @@ Public Class MediaGapTests
         Using b As New Drawing.Bitmap(PhotoData.Dir & "8050B.JPG")
             Assert.Equal({1024, 768}, {b.Width, b.Height})
         End Using
-        Assert.False(IO.File.Exists(PhotoData.Dir & "new.jpg"))
+        Assert.True(IO.File.Exists(PhotoData.Dir & "new.jpg"))
         GetType(MyPhotos1).GetField("files", flags).SetValue(f, New String() {PhotoData.Dir & "notes.txt", Nothing})
         d = Dialogs.Run(Sub() f.Upload(PhotoData.Dir & "notes.txt"))
         Assert.Equal({"Please change the file name to one without this characters ' "" /", "THERE IS A FILE THAT IS NOT AN IMAGE"}, d.Messages)
