@@ -141,12 +141,12 @@ Module Production_Routines
         For i = 0 To DT_POLY_AREAS.Rows.Count - 1
             ' Without raising group_concat_max_len, the 1024-byte default would cut the point list
             ' and give invalid polygon text. GROUP_CONCAT joins pairs with commas, giving "lat
-            ' lon,lat lon". ST_PolygonFromText needs a closed ring, so the stored points must end
-            ' with the first point repeated.
+            ' lon,lat lon" in the order of the points' ID. ST_PolygonFromText needs a closed ring,
+            ' so the stored points must end with the first point repeated.
             ConsQuery = " SET group_concat_max_len=4294967295;" & _
         "INSERT INTO DORVANEX_POLY (ID, NAme, P_Type, Area) " & _
             " Select ID,DMD_ID,1, " & _
-            " ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon) ,'))' )) " & _
+            " ST_PolygonFromText(concat('POLYGON((', GROUP_CONCAT(Lat , ' ' , Lon ORDER BY ID) ,'))' )) " & _
             " From(areaspoligonos2) " & _
             " Where(DMD_ID = " & DT_POLY_AREAS.Rows(i).Item(0) & ") " & _
             " Group by  areaspoligonos2.DMD_ID;"

@@ -31,14 +31,17 @@ Public Class SchemaSeedTests
         Return New DORVANEX_MAINFORM_2020 ' its handlers, as the ribbon's buttons call them (the window is not shown: licence)
     End Function
 
-    ' Production ▸ Save DORVANEX_POLY: one polygon per demand area of areaspoligonos2.
+    ' Production ▸ Save DORVANEX_POLY: one polygon per demand area of areaspoligonos2, its points in the order of their ID (area 2's stored out of it).
     <Fact>
     Public Sub DemandAreaPointsAreSavedAsAPolygon()
         Try
+            BD.QueryInsert("insert into AREASPOLIGONOS2 (ID, DMD_ID, Lat, Lon) values (4, 2, 1, 1), (1, 2, 1, 1), (2, 2, 2, 1), (3, 2, 2, 2)")
             TacData.Invoke(Main(), "SaveBCGPOLYToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-            Assert.Equal("1 POLYGON((4.67 -74.09,4.69 -74.09,4.69 -74.07,4.67 -74.07,4.67 -74.09))", CStr(TacData.Scalar("select concat(Name, ' ', ST_AsText(Area)) from DORVANEX_POLY")))
+            Assert.Equal("1 POLYGON((4.67 -74.09,4.69 -74.09,4.69 -74.07,4.67 -74.07,4.67 -74.09))", CStr(TacData.Scalar("select concat(Name, ' ', ST_AsText(Area)) from DORVANEX_POLY where Name = '1'")))
+            Assert.Equal("POLYGON((1 1,2 1,2 2,1 1))", CStr(TacData.Scalar("select ifnull(ST_AsText(Area), '') from DORVANEX_POLY where Name = '2'")))
         Finally
             BD.QueryDelete("delete from DORVANEX_POLY")
+            BD.QueryDelete("delete from AREASPOLIGONOS2 where DMD_ID = 2")
         End Try
     End Sub
 
