@@ -141,17 +141,20 @@ Partial Public Module Utilities
                        " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', '" & value(L) & "', " & j & " , " & NZ(row.Item(2), 0) & ", " & NZ(row.Item(3), 0) & ", " & NZ(row.Item(4), 0) & ", " & NZ(row.Item(5), 0) & ", " & NZ(row.Item(6), 0) & ") ;"
                         BD.QueryUpdate(sql)
 
-                        ' The averaged volumes from the first pass also feed Market Share and
-                        ' Market Effectiveness rows for the same brand.
+                        ' The first pass also adds Market Share and Market Effectiveness rows
+                        ' for the same brand; Market Effectiveness divides its averaged volumes.
                         If L = 3 Then
                             ' Begin the add Market Share
-                            Dim LpBase As Integer
+                            Dim LpBase As Double
                             ' A brand row exists only when some selling outlet exists, so this
-                            ' count is at least 1 here.
-                            LpBase = CInt(BD.QueryView("Select Count(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & j & " And TACTIC_ID=0").Rows(0).Item(0))
+                            ' total volume is above 0 here. The share is the brand's volume in
+                            ' each type over it, as a fraction: 300 of 1200 gives 0.25.
+                            LpBase = CDbl(BD.QueryView("Select Sum(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & j & " And TACTIC_ID=0").Rows(0).Item(0))
+                            Dim vol As DataRow = QueryParams("Select Sum(IF(OUTL.Type_Of_Operation IN (1),CALC_VOL,Null)), Sum(IF(OUTL.TYPE_OF_OPERATION IN (2),CALC_VOL,Null)), Sum(IF(OUTL.Type_Of_Operation IN (3),CALC_VOL,Null)), Sum(IF(OUTL.TYPE_OF_OPERATION IN (4),CALC_VOL,Null)), Sum(CALC_VOL) " &
+                            " FROM VVSR_TAC INNER JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID Where VVSR_TAC.CALC_VOL > 0 And VVSR_TAC.Ref_Prod = @p0 And VVSR_TAC.TACTIC_ID = 0 And VVSR_TAC.BR_NAME = @p1", j, row.Item(0)).Rows(0)
                             sql = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
                         " VALUES ('" & MySqlHelper.EscapeString(row.Item(0).ToString()) & "', 'Market Share', " & j & " , " &
-                        Str(NZ(row.Item(2), 0) / LpBase) & ", " & Str(NZ(row.Item(3), 0) / LpBase) & ", " & Str(NZ(row.Item(4), 0) / LpBase) & ", " & Str(NZ(row.Item(5), 0) / LpBase) & ", " & Str(NZ(row.Item(6), 0) / LpBase) & ") ;"
+                        Str(NZ(vol(0), 0) / LpBase) & ", " & Str(NZ(vol(1), 0) / LpBase) & ", " & Str(NZ(vol(2), 0) / LpBase) & ", " & Str(NZ(vol(3), 0) / LpBase) & ", " & Str(NZ(vol(4), 0) / LpBase) & ") ;"
                             BD.QueryUpdate(sql)
                             ' Begin the add SOM EFF
                             Dim LpBase2 As Integer

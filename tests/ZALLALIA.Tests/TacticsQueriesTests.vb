@@ -422,6 +422,20 @@ Public Class QueriesTests
         Dim bars = CType(Ctl(f, "zg1"), ZedGraph.ZedGraphControl).MasterPane.PaneList(0).CurveList(0)
         Assert.Equal({1015000.0, 150000, 100000, 90000, 80000}, Enumerable.Range(0, bars.Points.Count).Select(Function(i) bars.Points(i).Y)) ' TERPEL's 1,015,000 first
     End Sub
+
+    ' The data by type of operation that the summary charts (Utilities.Create_ByTypeOP_Data): TERPEL's Market Share is
+    ' its volume over the market's 1,435,000, 905,000 in CODO (type 1) and 110,000 in OTHER (type 4).
+    <Fact>
+    Public Sub TypeOpMarketShareIsTheBrandsFractionOfTheVolume()
+        Dim kept = {"DEMO_MARKET.TYPE_OP_DATA", "DEMO_MARKET.N_OUTLETS_TYPE_OP"}.Select(AddressOf Market.Keep).ToArray()
+        Try
+            Dialogs.Run(Sub() Utilities.Create_ByTypeOP_Data())
+            Dim r = BD.QueryView("select round(CODO, 4), round(OTHER, 4), round(`Brand Total`, 4) from TYPE_OP_DATA where Brand = 'TERPEL' and Data = 'Market Share'").Rows(0)
+            Assert.Equal({0.6307, 0.0767, 0.7073}, r.ItemArray.Select(Function(x) CDbl(x)))
+        Finally
+            Market.Restore("DEMO_MARKET.TYPE_OP_DATA", kept(0)) : Market.Restore("DEMO_MARKET.N_OUTLETS_TYPE_OP", kept(1))
+        End Try
+    End Sub
 End Class
 
 ''' <summary>Merging, shares, overrides and charts of tactics (TACTIC_MAIN's other windows): tactics and outlets 96xx.</summary>
