@@ -64,6 +64,7 @@ Public Class OldMainWindowTests
         Assert.True(r.f.Visible)
         Assert.Contains("Demo Japan", r.f.Text)
         Assert.Equal(10, Utilities.Outlet_Overlay.Markers.Count) ' the seed stores of DEMO_JAPAN
+        Assert.Contains("PLANNER.JPG", Utilities.PhotoListName) ' the logos load the Planner image with the brands'
         CloseAll(r.f)
         ' The TALDEFEN company starts on map type 1, the survey edition on its first, whatever the last session saved.
         Dim s = ZALLALIA.My.MySettings.Default, kept = {Utilities.ApplicationEmpresaUser, s.Last_Session_Maptype}
