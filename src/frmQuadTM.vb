@@ -453,7 +453,8 @@ Partial Public Class frmQuadTM
                 Dim pta As PointF = New PointF(mydat.Item("LOC_VOL"), mydat.Item("CALC_VOL1"))
 
                 Dim myPt As New PointPair(mydat.Item("LOC_VOL"), mydat.Item("CALC_VOL1"))
-                myPt.Tag = mydat.Item(Xaxistag)
+                ' With the labels set to None there is no tag column, and the point keeps no tag.
+                If Xaxistag <> "" Then myPt.Tag = mydat.Item(Xaxistag)
                 Dim myPrevstore As SymbolObj
 
                 ' Cases are tested top-down and the first match wins. A score of 250 gives 18, 180

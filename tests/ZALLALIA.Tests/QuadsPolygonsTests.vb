@@ -155,6 +155,10 @@ Public Class QuadsTests
         Dim terpel = f.zg1.GraphPane.CurveList(0)
         ' (Its query reads every tactic's rows of the brand, so only the outlets are compared.)
         Assert.Equal({"1", "5", "7", "8", "9", "10", "11", "12", "13", "14", "7401"}, Enumerable.Range(0, terpel.Points.Count).Select(Function(i) CStr(terpel.Points(i).Tag)).Distinct().OrderBy(Function(t) CInt(t)))
+        ' Logos with the labels set to None: the brands are drawn, unlabelled.
+        TacData.Ctl(f, "TS_CKBX_LOGO").Checked = True
+        CType(TacData.Ctl(f, "cbo_Labels"), ToolStripComboBox).SelectedIndex = 0
+        Assert.Empty(Dialogs.Run(Sub() f.TS_btn_Refresh.PerformClick()).Messages)
         f.Close()
     End Sub
 
