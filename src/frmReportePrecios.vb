@@ -130,9 +130,9 @@ Public Class frmReportePrecios
             Dim Num As Integer = 1
 
             For i As Integer = 0 To Dt.Rows.Count - 1
-                ' Marcador holds the manager ID of the current sheet. A change of ID starts a new
-                ' sheet.
-                If Marcador.ToUpper <> Dt.Rows(i)("JEFE_ZONA_ID").ToString.ToUpper Then
+                ' Marcador holds the manager ID of the current sheet. The first row and a change of
+                ' ID start a new sheet (a row with no manager ID gives "", as Marcador starts).
+                If i = 0 OrElse Marcador.ToUpper <> Dt.Rows(i)("JEFE_ZONA_ID").ToString.ToUpper Then
                     Countabc = Countabc + 1
                     zona = 1
                     xlHoja = xlWb.Worksheets.Add(1)
@@ -141,19 +141,20 @@ Public Class frmReportePrecios
                 ' Excel is made visible so the sheets can be watched as they fill.
                 xlArchivo.Visible = True
                 With xlHoja
-                    If Marcador.ToUpper <> Dt.Rows(i)("JEFE_ZONA_ID").ToString.ToUpper Then
+                    If i = 0 OrElse Marcador.ToUpper <> Dt.Rows(i)("JEFE_ZONA_ID").ToString.ToUpper Then
 
                         Marcador = Dt.Rows(i)("JEFE_ZONA_ID").ToString.ToUpper
                         Dim Hoja As String = Dt.Rows(i)("Jefe Zona").ToString.ToUpper()
-                        ' Excel rejects sheet names over 31 characters and names containing "/".
+                        ' Excel rejects sheet names over 31 characters, empty ones and names
+                        ' containing "/". A sheet with no manager name keeps the name it was added with.
                         If Hoja.Length > 30 Then
                             .Name = Hoja.Substring(0, 30)
-                        Else
+                        ElseIf Hoja <> "" Then
                             .Name = Hoja.Replace("/", " ")
                         End If
                         ' The title shows the manager name as read from the row, without the
                         ' upper-casing used for the sheet name.
-                        Dim JefeZona As String = Dt.Rows(i)("Jefe Zona")
+                        Dim JefeZona As String = Dt.Rows(i)("Jefe Zona").ToString
                         .Range("A" & zona & ":I" & zona).Interior.ColorIndex = 37
                         .Range("A" & zona & ":I" & zona).Merge
                         .Range("A" & zona).Value = JefeZona

@@ -87,6 +87,9 @@ Public Class PriceReportsTests
         f.Show()
         Dim d = Dialogs.Run(Sub() f.Button1.PerformClick())
         Assert.Equal({"done"}, d.Messages)
+        ' Station B and its competitor with no manager: they still get a sheet of their own.
+        BD.QueryUpdate("update OUTL set JEFE_ZONA_ID = null where OUTL_ID in (7302, 7303)")
+        Assert.Equal({"done"}, Dialogs.Run(Sub() f.Button1.PerformClick()).Messages)
     End Sub
 
     ' frmPricesChart, as ToolStripButton18 opens it.
