@@ -149,7 +149,9 @@ Namespace SummaryRowSample
             If iTag IsNot Nothing Then
                 Dim custCalc As CustomSummaryCalculation = TryCast(TryCast(iTag, SummaryRowCellTag).Tag, CustomSummaryCalculation)
                 If custCalc IsNot Nothing Then
-                    summaryGrid(1, e.ColIndex).CellValue = custCalc()
+                    ' The delegate reads the model, which stores the new value only after this
+                    ' event, so it runs once the save is done.
+                    CType(grid, Control).BeginInvoke(New MethodInvoker(Sub() summaryGrid(1, e.ColIndex).CellValue = custCalc()))
                 Else
                     Dim t As SummaryType = CType(CType(iTag, SummaryRowCellTag).Tag, SummaryType)
                     If t = SummaryType.None Then
