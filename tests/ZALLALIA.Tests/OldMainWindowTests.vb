@@ -67,6 +67,7 @@ Public Class OldMainWindowTests
         r.f.cboOutlets.Text = "Sato's" ' a typed name with an apostrophe is looked up, not a broken filter
         MainWindowTests.CallProtected(r.f, "cboOutlets_KeyUp", r.f.cboOutlets, New KeyEventArgs(Keys.S))
         Assert.Equal(0, r.f.ListBox1.Items.Count)
+        Assert.Contains("PLANNER.JPG", Utilities.PhotoListName) ' the logos load the Planner image with the brands'
         CloseAll(r.f)
         ' The TALDEFEN company starts on map type 1, the survey edition on its first, whatever the last session saved.
         Dim s = ZALLALIA.My.MySettings.Default, kept = {Utilities.ApplicationEmpresaUser, s.Last_Session_Maptype}
